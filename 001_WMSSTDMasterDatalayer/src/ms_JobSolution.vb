@@ -1,0 +1,404 @@
+Imports Microsoft.VisualBasic
+Imports System
+Imports System.Data
+Imports System.Data.SqlClient
+Imports System.Data.SqlTypes
+Imports WMS_STD_Formula
+
+Public Class ms_JobSolution
+    Inherits WMS_STD_Formula.DBType_SQLServer
+
+    Public Enum enuOperation_Type
+        ADDNEW = 0
+        UPDATE = 1
+        DELETE = 2
+        SEARCH = 3
+        NULL = 4
+    End Enum
+
+    Private _dataTable As DataTable = New DataTable
+
+    Public ReadOnly Property DataTable() As DataTable
+        Get
+            Return _dataTable
+        End Get
+    End Property
+
+    Private _scalarOutput As String
+
+
+    Public ReadOnly Property ScalarOutput() As String
+        Get
+            Return _scalarOutput
+        End Get
+    End Property
+
+
+    Private _JobSolution_Index As String
+
+    Public Property JobSolution_Index() As String
+        Get
+            Return _JobSolution_Index
+        End Get
+        Set(ByVal value As String)
+            _JobSolution_Index = value
+        End Set
+    End Property
+
+    Private _JobSolution_Id As String
+
+    Public Property JobSolution_Id() As String
+        Get
+            Return _JobSolution_Id
+        End Get
+        Set(ByVal value As String)
+            _JobSolution_Id = value
+        End Set
+    End Property
+
+    Private _process_Id As Integer
+
+    Public Property Process_Id() As Integer
+        Get
+            Return _process_Id
+        End Get
+        Set(ByVal value As Integer)
+            _process_Id = value
+        End Set
+    End Property
+
+
+    Private _description As String
+
+    Public Property Description() As String
+        Get
+            Return _description
+        End Get
+        Set(ByVal value As String)
+            _description = value
+        End Set
+    End Property
+
+
+    Private _add_by As String
+    Public Property Add_by() As String
+        Get
+            Return _add_by
+        End Get
+        Set(ByVal value As String)
+            _add_by = value
+        End Set
+    End Property
+
+    Private _add_date As Date
+    Public Property Add_date() As Date
+        Get
+            Return _add_date
+        End Get
+        Set(ByVal value As Date)
+            _add_date = value
+        End Set
+    End Property
+
+    Private _add_branch As Integer
+    Public Property Add_branch() As Integer
+        Get
+            Return _add_branch
+        End Get
+        Set(ByVal value As Integer)
+            _add_branch = value
+        End Set
+    End Property
+
+    Private _update_by As String
+    Public Property Update_by() As String
+        Get
+            Return _update_by
+        End Get
+        Set(ByVal value As String)
+            _update_by = value
+        End Set
+    End Property
+
+    Private _update_date As Date
+    Public Property Update_date() As Date
+        Get
+            Return _update_date
+        End Get
+        Set(ByVal value As Date)
+            _update_date = value
+        End Set
+    End Property
+
+    Private _update_branch As Integer
+    Public Property Update_branch() As Integer
+        Get
+            Return _update_branch
+        End Get
+        Set(ByVal value As Integer)
+            _update_branch = value
+        End Set
+    End Property
+
+    Private objStatus As enuOperation_Type
+
+    '----- Initialize Object --------------
+    Public Sub New(ByVal Operation_Type As enuOperation_Type)
+        objStatus = Operation_Type
+    End Sub
+
+
+    Public Sub SearchJobSolution(ByVal JobSolution_Index As String)
+        Dim strCMD As String = ""
+        Dim strWhere As String = ""
+        Try
+            strCMD = "SELECT     *    "
+            strCMD = strCMD + " FROM       ms_JobSolution "
+            strCMD = strCMD + " WHERE JobSolution_Index = @JobSolution_Index"
+            With SQLServerCommand
+                .Parameters.Clear()
+                .Parameters.Add("@JobSolution_Index", SqlDbType.VarChar).Value = If(JobSolution_Index, "")
+            End With
+            SetSQLString = strCMD & strWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable()
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Sub
+
+    Public Sub SearchData_Click(ByVal pColumnName As String, ByVal pstrFillter As String)
+        Dim strCMD As String = ""
+        Dim strWhere As String = ""
+        Try
+            If pColumnName = "" Then
+                strCMD = "SELECT     *, dbo.ms_Process.Process_Name AS Process_Name "
+                strCMD = strCMD + "  FROM         dbo.ms_JobSolution LEFT OUTER JOIN "
+                strCMD = strCMD + "               dbo.ms_Process ON dbo.ms_JobSolution.Process_Id = dbo.ms_Process.Process_Id "
+                strCMD = strCMD + "  WHERE     (dbo.ms_JobSolution.status_id <> - 1)"
+            Else
+                strCMD = "SELECT   " + pColumnName
+                strCMD = strCMD + "  FROM         dbo.ms_JobSolution LEFT OUTER JOIN "
+                strCMD = strCMD + "               dbo.ms_Process ON dbo.ms_JobSolution.Process_Id = dbo.ms_Process.Process_Id "
+                strCMD = strCMD + "  WHERE     (dbo.ms_JobSolution.status_id <> - 1)"
+            End If
+            'กรณีสร้าง Where เอง
+            strWhere = pstrFillter
+            SetSQLString = strCMD & strWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable()
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Sub
+
+    Public Sub getProblem_Process(ByVal Process_Id As Integer)
+        Dim strCMD As String = " "
+        Try
+            strCMD = " SELECT   * "
+            strCMD += " FROM    ms_JobProblem "
+            strCMD += " WHERE   Status_id = 0 "
+            strCMD = strCMD + " and     Process_Id = " & Process_Id
+            SetSQLString = strCMD
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable()
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Sub
+
+
+    Public Function isChckID(ByVal _JobSolution_Id As String) As Boolean
+        Try
+            Dim strSql As String = " select count(*) from ms_JobSolution where JobSolution_Id = @JobSolution_Id and status_id <> -1   "
+            SQLServerCommand.Parameters.Clear()
+            With SQLServerCommand.Parameters
+                .Add("@JobSolution_Id", SqlDbType.VarChar, 15).Value = _JobSolution_Id
+            End With
+            SetSQLString = strSql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.Scalar
+
+            connectDB()
+            EXEC_Command()
+            _scalarOutput = GetScalarOutput
+            If _scalarOutput.Trim() = "0" Or _scalarOutput.Trim() = "" Then
+                Return False
+            Else
+                Return True
+            End If
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Function
+
+    Private Function Insert_Master() As Boolean
+        Dim strSql As String
+        Try
+            If Trim(_JobSolution_Id) = "" Then
+                Dim getNo As New Sy_AutoNumber
+                _JobSolution_Id = getNo.getSys_ID("JobSolution_Id")
+                getNo = Nothing
+            End If
+
+            strSql = " insert into ms_JobSolution(JobSolution_Index,JobSolution_Id,process_Id,Description,add_by,add_date,add_branch)"
+            strSql += " values(@JobSolution_Index,@JobSolution_Id,@process_Id,@description,@add_by,getdate(),@add_branch)"
+
+            strSql = strSql
+            With SQLServerCommand
+                .Parameters.Clear()
+
+                .Parameters.Add("@JobSolution_Index", SqlDbType.VarChar, 13).Value = _JobSolution_Index
+                .Parameters.Add("@JobSolution_Id", SqlDbType.VarChar, 15).Value = _JobSolution_Id
+                .Parameters.Add("@process_Id", SqlDbType.Int).Value = _process_Id
+                .Parameters.Add("@description", SqlDbType.VarChar, 100).Value = _description
+                .Parameters.Add("@add_by", SqlDbType.VarChar, 50).Value = WV_UserName
+                .Parameters.Add("@add_branch", SqlDbType.Int).Value = WV_Branch_ID
+
+            End With
+
+            SetSQLString = strSql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.NonQuery
+            connectDB()
+            EXEC_Command()
+            Return True
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+            strSql = Nothing
+        End Try
+    End Function
+
+    Private Function Update_Master() As Boolean
+        Dim strSql As String
+        Try
+            strSql = "update ms_JobSolution set JobSolution_Id=@JobSolution_Id ,Description=@description"
+            strSql = strSql & ",process_Id = " & _process_Id & ""
+            strSql = strSql & ",Update_by = @update_by"
+            strSql = strSql & ",update_date=getdate() "
+            strSql = strSql & ",update_branch= " & WV_Branch_ID & " "
+            strSql = strSql & " WHERE JobSolution_Index=@JobSolution_Index "
+
+            With SQLServerCommand
+                .Parameters.Clear()
+                .Parameters.Add("@JobSolution_Id", SqlDbType.VarChar).Value = If(_JobSolution_Id, "")
+                .Parameters.Add("@description", SqlDbType.VarChar).Value = If(_description, "")
+                .Parameters.Add("@update_by", SqlDbType.VarChar).Value = If(WV_UserName, "")
+                .Parameters.Add("@JobSolution_Index", SqlDbType.VarChar).Value = If(_JobSolution_Index, "")
+            End With
+
+            SetSQLString = strSql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.NonQuery
+            connectDB()
+            EXEC_Command()
+            Return True
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+            strSql = Nothing
+        End Try
+    End Function
+
+    Public Function Delete_Master(ByVal JobSolution_Index As String) As Boolean
+        _JobSolution_Index = JobSolution_Index
+        Dim strSql As String
+        Try
+            strSql = "update ms_JobSolution set status_id = -1"
+            strSql = strSql & " WHERE JobSolution_Index=@JobSolution_Index "
+            With SQLServerCommand
+                .Parameters.Clear()
+                .Parameters.Add("@JobSolution_Index", SqlDbType.VarChar).Value = If(_JobSolution_Index, "")
+            End With
+            SetSQLString = strSql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.NonQuery
+            connectDB()
+            EXEC_Command()
+            Return True
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+            strSql = Nothing
+        End Try
+    End Function
+
+    Public Function isExistID(ByVal _JobSolution_Id As String) As Boolean
+        Try
+            Dim strSql As String = " select count(*) from ms_JobSolution where JobSolution_Id = @JobSolution_Id and status_id <> -1 "
+            SQLServerCommand.Parameters.Clear()
+            With SQLServerCommand.Parameters
+                .Add("@JobSolution_Id", SqlDbType.VarChar, 20).Value = _JobSolution_Id
+            End With
+            SetSQLString = strSql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.Scalar
+            connectDB()
+            EXEC_Command()
+            _scalarOutput = GetScalarOutput
+            If _scalarOutput.Trim() = "0" Or _scalarOutput.Trim() = "" Then
+                Return False
+            Else
+                Return True
+            End If
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Function
+
+    Public Function SaveData(ByVal _JobSolution_Index As String, ByVal _JobSolution_Id As String, ByVal _process_Id As Integer, ByVal _description As String) As Boolean
+        Me._JobSolution_Id = _JobSolution_Id
+        Me._process_Id = _process_Id
+        Me._description = _description
+        Select Case objStatus
+            Case enuOperation_Type.ADDNEW
+                Dim getNo As New Sy_AutoNumber
+                Me._JobSolution_Index = getNo.getSys_Value("JobSolution_Index")
+                getNo = Nothing
+            Case enuOperation_Type.UPDATE
+                Me._JobSolution_Index = _JobSolution_Index
+        End Select
+        Try
+            Select Case objStatus
+                Case enuOperation_Type.ADDNEW
+                    If isExistID(_JobSolution_Id) = True Then
+                        Return False
+                    Else
+                        If Insert_Master() = True Then
+                            Return True
+                        Else
+                            Return False
+                        End If
+                    End If
+
+                Case enuOperation_Type.UPDATE
+                    If Update_Master() = True Then
+                        Return True
+                    Else
+                        Return False
+                    End If
+                Case Else
+            End Select
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Function
+
+End Class

@@ -1,0 +1,90 @@
+using System;
+using System.ComponentModel;
+using System.Data;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using System.Drawing.Printing;
+using System.Management;
+
+namespace SetDefaultPrinter
+{
+    public partial class Form1 : System.Windows.Forms.Form
+    {
+        //Required by the Windows Form Designer
+        private System.ComponentModel.IContainer components;
+
+        private ManagementObjectCollection moReturn;
+        private ManagementObjectSearcher moSearch;
+        private ManagementObject mo;
+        #region "Load"
+        private void Form1_Load(object sender, EventArgs e)
+        {
+            GetData();
+
+        }
+
+        private void GetData()
+        {
+            // WMI returns one object per printer installed on this machine, and only its Name is
+            // used.
+            moSearch = new ManagementObjectSearcher("Select * from Win32_Printer ");
+            moReturn = moSearch.Get();
+
+            DataRow dr;
+            DataTable dt = new DataTable();
+            dt.Columns.Add("Name");
+
+            foreach (ManagementObject mo in moReturn)
+            {
+                dr = dt.NewRow();
+
+                dr["Name"] = mo["Name"];
+                dt.Rows.Add(dr);
+            }
+
+            var cb1 = ComboBox1;
+            cb1.DataSource = dt;
+            cb1.ValueMember = "Name";
+            cb1.DisplayMember = "Name";
+            cb1 = null;
+
+            DataTable dtt = new DataTable();
+            // Each combo box gets its own copy of the table. If both were bound to the same table
+            // they would share one position, so picking a pallet printer would also change the box
+            // printer.
+            dtt = dt.Copy();
+            var cb2 = ComboBox2;
+            cb2.DataSource = dtt;
+            cb2.ValueMember = "Name";
+            cb2.DisplayMember = "Name";
+            cb2 = null;
+        }
+        #endregion
+        #region "Button"
+        private void Button2_Click(object sender, EventArgs e)
+        {
+            // This ends the whole application, not only this form.
+            Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
+        }
+
+        private void Button1_Click(object sender, EventArgs e)
+        {
+            DataRow dr;
+            // The table name becomes the element name of the row in the written XML.
+            DataTable dt = new DataTable("SetPrinter");
+            dt.Columns.Add("PALLET");
+            dt.Columns.Add("BOX");
+            dr = dt.NewRow();
+            // Both lists must have a selection here. With no printers found, SelectedValue is
+            // null.
+            dr["PALLET"] = ComboBox1.SelectedValue.ToString();
+            dr["BOX"] = ComboBox2.SelectedValue.ToString();
+            dt.Rows.Add(dr);
+            // This overwrites ConfigPrinter.xml in the program's folder with a single row.
+            dt.WriteXml(System.Windows.Forms.Application.StartupPath + "\\ConfigPrinter.xml");
+
+            Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
+        }
+        #endregion
+    }
+}

@@ -1,0 +1,13 @@
+namespace SetDefaultPrinter.My
+{
+	[global::System.CodeDom.Compiler.GeneratedCodeAttribute("MyTemplate", "8.0.0.0")]
+	[global::System.ComponentModel.EditorBrowsableAttribute(global::System.ComponentModel.EditorBrowsableState.Never)]
+	internal class MyComputer : global::Microsoft.VisualBasic.Devices.Computer
+	{
+		[global::System.Diagnostics.DebuggerHidden]
+		[global::System.ComponentModel.EditorBrowsableAttribute(global::System.ComponentModel.EditorBrowsableState.Never)]
+		public MyComputer() : base()
+		{
+		}
+	}
+}

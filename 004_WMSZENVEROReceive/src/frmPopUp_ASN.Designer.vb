@@ -1,0 +1,260 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmPopUp_ASN
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.gbSearchCriteria = New System.Windows.Forms.GroupBox
+        Me.btnSearch = New System.Windows.Forms.Button
+        Me.cboCondition = New System.Windows.Forms.ComboBox
+        Me.txtCondition = New System.Windows.Forms.TextBox
+        Me.grdPopupList = New System.Windows.Forms.DataGridView
+        Me.col_Index = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_NO = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Col_Customer_ID = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Col_Customer_Index = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Col_Customer_Name = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_Supplier_Name = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_Company_Name = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_Supplier_Index = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_Supplier_ID = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.col_Date = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Col_Expected_Delivery_Date = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Col_Remark = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.btn_cancel = New System.Windows.Forms.Button
+        Me.btn_select = New System.Windows.Forms.Button
+        Me.gbSearchCriteria.SuspendLayout()
+        CType(Me.grdPopupList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'gbSearchCriteria
+        '
+        Me.gbSearchCriteria.Controls.Add(Me.btnSearch)
+        Me.gbSearchCriteria.Controls.Add(Me.cboCondition)
+        Me.gbSearchCriteria.Controls.Add(Me.txtCondition)
+        Me.gbSearchCriteria.Location = New System.Drawing.Point(12, 6)
+        Me.gbSearchCriteria.Name = "gbSearchCriteria"
+        Me.gbSearchCriteria.Size = New System.Drawing.Size(389, 53)
+        Me.gbSearchCriteria.TabIndex = 0
+        Me.gbSearchCriteria.TabStop = False
+        Me.gbSearchCriteria.Text = "ค้นหา"
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Image = My.Resources.Resources.ค้นหา
+        Me.btnSearch.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSearch.Location = New System.Drawing.Point(303, 11)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(80, 38)
+        Me.btnSearch.TabIndex = 2
+        Me.btnSearch.Text = "ค้นหา"
+        Me.btnSearch.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnSearch.UseVisualStyleBackColor = True
+        '
+        'cboCondition
+        '
+        Me.cboCondition.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboCondition.FormattingEnabled = True
+        Me.cboCondition.Items.AddRange(New Object() {"เลขที่ใบ  ASN", "ผู้จัดจำหน่าย"})
+        Me.cboCondition.Location = New System.Drawing.Point(7, 19)
+        Me.cboCondition.Name = "cboCondition"
+        Me.cboCondition.Size = New System.Drawing.Size(144, 21)
+        Me.cboCondition.TabIndex = 0
+        '
+        'txtCondition
+        '
+        Me.txtCondition.Location = New System.Drawing.Point(157, 19)
+        Me.txtCondition.Name = "txtCondition"
+        Me.txtCondition.Size = New System.Drawing.Size(133, 20)
+        Me.txtCondition.TabIndex = 1
+        '
+        'grdPopupList
+        '
+        Me.grdPopupList.AllowUserToAddRows = False
+        Me.grdPopupList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.ColumnHeader
+        Me.grdPopupList.BackgroundColor = System.Drawing.Color.White
+        Me.grdPopupList.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.grdPopupList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdPopupList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.col_Index, Me.col_NO, Me.Col_Customer_ID, Me.Col_Customer_Index, Me.Col_Customer_Name, Me.col_Supplier_Name, Me.col_Company_Name, Me.col_Supplier_Index, Me.col_Supplier_ID, Me.col_Date, Me.Col_Expected_Delivery_Date, Me.Col_Remark})
+        Me.grdPopupList.Location = New System.Drawing.Point(12, 65)
+        Me.grdPopupList.Name = "grdPopupList"
+        Me.grdPopupList.RowHeadersVisible = False
+        Me.grdPopupList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.grdPopupList.Size = New System.Drawing.Size(389, 322)
+        Me.grdPopupList.TabIndex = 1
+        '
+        'col_Index
+        '
+        Me.col_Index.DataPropertyName = "AdvanceShipNotice_Index"
+        Me.col_Index.HeaderText = "AdvanceShipNotice_Index"
+        Me.col_Index.Name = "col_Index"
+        Me.col_Index.Visible = False
+        Me.col_Index.Width = 140
+        '
+        'col_NO
+        '
+        Me.col_NO.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.col_NO.DataPropertyName = "AdvanceShipNotice_No"
+        Me.col_NO.HeaderText = "เลขที่ ASN"
+        Me.col_NO.Name = "col_NO"
+        Me.col_NO.ReadOnly = True
+        Me.col_NO.Width = 120
+        '
+        'Col_Customer_ID
+        '
+        Me.Col_Customer_ID.DataPropertyName = "Customer_ID"
+        Me.Col_Customer_ID.HeaderText = "Customer_ID"
+        Me.Col_Customer_ID.Name = "Col_Customer_ID"
+        Me.Col_Customer_ID.Visible = False
+        Me.Col_Customer_ID.Width = 93
+        '
+        'Col_Customer_Index
+        '
+        Me.Col_Customer_Index.DataPropertyName = "Customer_Index"
+        Me.Col_Customer_Index.HeaderText = "Customer_Index"
+        Me.Col_Customer_Index.Name = "Col_Customer_Index"
+        Me.Col_Customer_Index.Visible = False
+        Me.Col_Customer_Index.Width = 108
+        '
+        'Col_Customer_Name
+        '
+        Me.Col_Customer_Name.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.Col_Customer_Name.DataPropertyName = "Customer_Name"
+        Me.Col_Customer_Name.HeaderText = "ลูกค้า"
+        Me.Col_Customer_Name.Name = "Col_Customer_Name"
+        '
+        'col_Supplier_Name
+        '
+        Me.col_Supplier_Name.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.col_Supplier_Name.DataPropertyName = "Supplier_Name"
+        Me.col_Supplier_Name.HeaderText = "ผู้จัดจำหน่าย"
+        Me.col_Supplier_Name.Name = "col_Supplier_Name"
+        Me.col_Supplier_Name.ReadOnly = True
+        '
+        'col_Company_Name
+        '
+        Me.col_Company_Name.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.col_Company_Name.DataPropertyName = "Company_Name"
+        Me.col_Company_Name.HeaderText = "ผู้รับ"
+        Me.col_Company_Name.Name = "col_Company_Name"
+        '
+        'col_Supplier_Index
+        '
+        Me.col_Supplier_Index.DataPropertyName = "Supplier_Index"
+        Me.col_Supplier_Index.HeaderText = "Supplier_Index"
+        Me.col_Supplier_Index.Name = "col_Supplier_Index"
+        Me.col_Supplier_Index.Visible = False
+        Me.col_Supplier_Index.Width = 102
+        '
+        'col_Supplier_ID
+        '
+        Me.col_Supplier_ID.DataPropertyName = "Supplier_ID"
+        Me.col_Supplier_ID.HeaderText = "Supplier_ID"
+        Me.col_Supplier_ID.Name = "col_Supplier_ID"
+        Me.col_Supplier_ID.Visible = False
+        Me.col_Supplier_ID.Width = 87
+        '
+        'col_Date
+        '
+        Me.col_Date.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.col_Date.DataPropertyName = "AdvanceShipNotice_Date"
+        Me.col_Date.HeaderText = "วันที่แจ้งรับสินค้า"
+        Me.col_Date.Name = "col_Date"
+        Me.col_Date.ReadOnly = True
+        Me.col_Date.Width = 120
+        '
+        'Col_Expected_Delivery_Date
+        '
+        Me.Col_Expected_Delivery_Date.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.Col_Expected_Delivery_Date.DataPropertyName = "Expected_Delivery_Date"
+        Me.Col_Expected_Delivery_Date.HeaderText = "กำหนดส่งสินค้า"
+        Me.Col_Expected_Delivery_Date.Name = "Col_Expected_Delivery_Date"
+        Me.Col_Expected_Delivery_Date.Width = 120
+        '
+        'Col_Remark
+        '
+        Me.Col_Remark.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.Col_Remark.DataPropertyName = "Remark"
+        Me.Col_Remark.HeaderText = "อ้างอิง"
+        Me.Col_Remark.Name = "Col_Remark"
+        '
+        'btn_cancel
+        '
+        Me.btn_cancel.Image = My.Resources.Resources.ลบรายการ
+        Me.btn_cancel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_cancel.Location = New System.Drawing.Point(302, 391)
+        Me.btn_cancel.Name = "btn_cancel"
+        Me.btn_cancel.Size = New System.Drawing.Size(100, 38)
+        Me.btn_cancel.TabIndex = 3
+        Me.btn_cancel.Text = "ยกเลิก"
+        Me.btn_cancel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_cancel.UseVisualStyleBackColor = True
+        '
+        'btn_select
+        '
+        Me.btn_select.Image = My.Resources.Resources.เลือกรายการ___เลือก
+        Me.btn_select.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_select.Location = New System.Drawing.Point(12, 391)
+        Me.btn_select.Name = "btn_select"
+        Me.btn_select.Size = New System.Drawing.Size(100, 38)
+        Me.btn_select.TabIndex = 2
+        Me.btn_select.Text = "เลือก"
+        Me.btn_select.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_select.UseVisualStyleBackColor = True
+        '
+        'frmPopUp_ASN
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(414, 435)
+        Me.Controls.Add(Me.btn_cancel)
+        Me.Controls.Add(Me.btn_select)
+        Me.Controls.Add(Me.gbSearchCriteria)
+        Me.Controls.Add(Me.grdPopupList)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmPopUp_ASN"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "รายการแจ้งรับสินค้า"
+        Me.gbSearchCriteria.ResumeLayout(False)
+        Me.gbSearchCriteria.PerformLayout()
+        CType(Me.grdPopupList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents btn_cancel As System.Windows.Forms.Button
+    Friend WithEvents btn_select As System.Windows.Forms.Button
+    Friend WithEvents gbSearchCriteria As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents cboCondition As System.Windows.Forms.ComboBox
+    Friend WithEvents txtCondition As System.Windows.Forms.TextBox
+    Friend WithEvents grdPopupList As System.Windows.Forms.DataGridView
+    Friend WithEvents col_Index As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_NO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Customer_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Customer_Index As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Customer_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Supplier_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Company_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Supplier_Index As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Supplier_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Date As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Expected_Delivery_Date As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Remark As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

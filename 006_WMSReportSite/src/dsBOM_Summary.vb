@@ -1,0 +1,8 @@
+Partial Class dsBOM_Summary
+
+
+    Partial Class VIEW_RPT_BOM_SummaryDataTable
+
+    End Class
+
+End Class

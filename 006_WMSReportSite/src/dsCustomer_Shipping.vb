@@ -1,0 +1,2 @@
+Partial Class dsCustomer_Shipping
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsLocation
+End Class

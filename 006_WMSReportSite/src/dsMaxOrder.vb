@@ -1,0 +1,4 @@
+Partial Class dsMaxOrder
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class dsReportInventory
+
+
+End Class

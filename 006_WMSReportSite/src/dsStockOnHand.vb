@@ -1,0 +1,2 @@
+Partial Class dsStockOnHand
+End Class

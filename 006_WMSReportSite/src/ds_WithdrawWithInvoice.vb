@@ -1,0 +1,3 @@
+Partial Public Class ds_WithdrawWithInvoice
+
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnInventory As System.Windows.Forms.Button
+    Friend WithEvents btnTransferOrder As System.Windows.Forms.Button
+    Friend WithEvents btnLocationLayout As System.Windows.Forms.Button
+    Friend WithEvents btnPickingOrder As System.Windows.Forms.Button
+    Friend WithEvents mnuJob_Delivery As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJob_ItemTransfer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJob_Service As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJob_Service_RePackage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInventory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInventory_StockOnHand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInventory_StockCard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAccount_Invoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAccount_PaymentHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAccount_ServiceRecord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAccount_ServiceRate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdering As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdering_SalesOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdering_PurchaseOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegister_SKU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegister_VehicleProfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegister_StaffProfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJob_Withdraw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_ShortcutMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_PO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Order As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Order_SummaryOrderByCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Order_SummaryOrderByProduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Order_SummaryPutAway As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Order_SummaryOrderGroupBySKU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw_SummaryPicking As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw_SummaryWithdrawByCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw_SummaryWithdrawByProduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw_SummaryWithdrawGroupBySKU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Withdraw_SummaryDelivery As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location_SummaryMovement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location_SummaryTransfer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location_SummaryStockTake As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location_SummaryAdjust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReports_Location_SummaryWarehouse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Location_SummaryByZone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock_StockOnHand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock_SummaryDailyBalance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock_SafetyStock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock_Overstock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReports_Stock_Transaction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_Stock_StockCard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReports_Stock_ABCAnalysis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_StockAge As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_StockAge_AgingAnalysis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports_StockAge_NoTransaction As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,316 @@
+Imports System.Globalization
+Imports System.Threading
+
+
+Imports WMS_STD_Master
+Imports WMS_STD_Formula
+Imports WMS_STD_Report
+Imports WMS_STD_VRWareHouse
+Imports WMS_STD_Master_Datalayer
+Imports WMS_STD_TMM_TransferStatus
+Imports WMS_STD_TMM_TransferCode
+Imports WMS_STD_TMM_BorrowReturn
+Imports WMS_STD_INB_ASN
+Imports WMS_STD_INB_PO
+Imports WMS_STD_INB_Receive
+Imports WMS_STD_INB_Barcode
+Imports WMS_STD_OUTB
+Imports WMS_STD_OUTB_Report
+Imports WMS_STD_CONFIGURATION
+Imports WMS_STD_RENLARIA_Adjust
+Imports WMS_STD_RENLARIA_INVENTORY
+Imports BelvaLia
+Imports WMS_STD_RENLARIA_Packing
+Imports WMS_STD_OUTB_Reserv
+Imports WMS_STD_OUTB_Transport
+Imports WMS_STD_TMM_Report
+
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend Shared Agesum As Double = 0
+
+    ''' <summary>
+    ''' The program exits only when the user answers Yes; any other answer cancels the close. If an
+    ''' error comes before the question, Cancel keeps the value it came in with.
+    ''' </summary>
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            Dim f As New W_Function(W_Function.enmChkException.Yes)
+            If f.CHK_EXCEPTION_ERROR = True Then
+                If W_MSG_Confirm("ท่านต้องการออกจากโปรแกรม ใช่หรือไม่") = Windows.Forms.DialogResult.Yes Then
+                    e.Cancel = False
+                Else
+                    e.Cancel = True
+                End If
+            Else
+                If W_MSG_Confirm("ท่านต้องการออกจากโปรแกรม ใช่หรือไม่") = Windows.Forms.DialogResult.Yes Then
+                    e.Cancel = False
+                Else
+                    e.Cancel = True
+                End If
+            End If
+        Catch ex As Exception
+            W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim objClassMenu As se_menuItem_Setting
+        Dim objClassReport As se_reportItem_Setting
+        Try
+            ' Sets the thread culture to en-GB, so dates and numbers on this thread use
+            ' day/month/year order and a dot as the decimal separator.
+            System.Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
+            frm_Icon = Me.Icon
+            Me.Text = "โปรแกรมบริหารคลังสินค้า - Dalrovel WMS Version : " + Me.ProductVersion
+            tsmi_Username.Text = "user: " + W_Module.WV_UserFullName
+            lbUser_Rbar.Text = W_Module.WV_UserName
+
+            Dim stHDIndex As String = W_Module.WV_GroupUser_Index
+            objClassMenu = New se_menuItem_Setting(se_menuItem_Setting.enuOperation_Type.SEARCH)
+            objClassReport = New se_reportItem_Setting(se_reportItem_Setting.enuOperation_Type.SEARCH)
+            objClassMenu.SelectAllMenuByGroup(stHDIndex)
+            ' Both permission tables must be filled before the menu walk, because
+            ' Internal_Enable_Menu reads godtMenu_Permission.
+            godtMenu_Permission = objClassMenu.GetDataTable
+            objClassReport.SelectAllJoinByGroupAndWhereIndex(stHDIndex, 1)
+            godtReport_Permission = objClassReport.GetDataTable
+
+            ' Every top-level item must be a ToolStripMenuItem. Any other type fails the cast, and
+            ' the rest of the load, including the alerts, is skipped.
+            For Each oMenu As ToolStripMenuItem In MainMenuStrip.Items
+                Enable_Menu(oMenu)
+            Next
+
+
+            'Clear Permission
+            If stHDIndex = "0010000000000" Then
+                ' This runs after the permission walk, so for this group it overrides whatever the
+                ' table set for these three Setting items.
+                mnuSetting.Enabled = True
+                mnuSetting.Visible = True
+                mnuSetting_UserManagement.Enabled = True
+                mnuSetting_UserManagement.Visible = True
+                mnuSetting_Permission.Enabled = True
+                mnuSetting_Permission.Visible = True
+            End If
+            ' The alerts are checked only after the permissions are applied. Each alert runs only
+            ' when its own setting is on.
+            If True = IsDisplayAlert() Then
+                getCheckAge()
+            End If
+            If True = IsDisplayAlert_Online() Then
+                getOnlineData()
+            End If
+        Catch ex As Exception
+            W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Returns the first row's Config_Value as text, or "0" when the setting has no row.
+    ''' </summary>
+    Function GetUSE_WAREHOUSE_NEW_VERSION() As String
+        Dim str_Class As New config_CustomSetting
+        Dim odt As New DataTable
+        Try
+
+
+            str_Class.GetConfig_Value("USE_WAREHOUSE_NEW_VERSION", "")
+            odt = str_Class.DataTable
+
+            If odt.Rows.Count > 0 Then
+                Return odt.Rows(0).Item("Config_Value").ToString
+            Else
+                Return "0"
+            End If
+        Catch ex As Exception
+            Throw ex
+        Finally
+            odt = Nothing
+            str_Class = Nothing
+        End Try
+    End Function
+
+    Private Sub Timer_frmMain_Tick(sender As Object, e As EventArgs)
+
+    End Sub
+    ''' <summary>
+    ''' Returns 1 only when a USE_WITHDRAW_NEW_VERSION row has Config_Value = 1, and 0 otherwise.
+    ''' </summary>
+    Private Function SetWITHDRAW_NEW_VERSION() As Integer
+        Dim str_Class As New config_CustomSetting
+        Dim odt As New DataTable
+        Try
+            str_Class.GetConfig_Value("USE_WITHDRAW_NEW_VERSION", " AND Config_Value = 1 ")
+            odt = str_Class.DataTable
+            Dim BOOLIS As Integer = 0
+            If odt.Rows.Count > 0 Then
+                BOOLIS = 1
+
+            Else
+                BOOLIS = 0
+
+            End If
+            Return BOOLIS
+        Catch ex As Exception
+            Throw ex
+        Finally
+            odt = Nothing
+            str_Class = Nothing
+        End Try
+    End Function
+
+
+    Private Sub CloseAllChildForm()
+        Try
+            ' A child form that cancels its own closing stays open, and the loop goes on to the
+            ' next one.
+            For Each f As Form In Me.MdiChildren
+                f.Close()
+            Next
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+#Region " Language "
+
+    Public Sub config_txtField(ByVal dtLanguage As DataTable)
+        Try
+            Dim iCountLan As Integer = 0
+            Dim strLanName As String
+            Dim strLanText As String
+
+            For iCountLan = 0 To dtLanguage.Rows.Count - 1
+
+                strLanName = dtLanguage.Rows(iCountLan).Item("Name").ToString
+                strLanText = dtLanguage.Rows(iCountLan).Item("txt").ToString
+
+                ' Each txt value must be at least four characters long, or Substring throws and no
+                ' later rows are applied.
+                If strLanText.Substring(0, 4) = "tsmi" Then
+                    ' Only top-level items are searched by name. A name that is not found gives
+                    ' Nothing, and setting Text on it throws.
+                    MenuStrip1.Items(strLanName).Text = strLanText
+
+                End If
+            Next
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+
+#End Region
+
+#Region "Menu Check Permission"
+    Private Sub Internal_Enable_Menu(ByVal poMenu As ToolStripMenuItem)
+        Dim doRow() As DataRow
+
+        ' Rows are matched on the exact menu name, and only the first matching row is used. The
+        ' Enable column has to read as 1 to enable the item; any other value disables it.
+        doRow = godtMenu_Permission.Select("menuItem_Name = '" & poMenu.Name & "'")
+        If doRow.Length > 0 Then
+            If doRow(0).Item("Enable").ToString = 1 Then
+                poMenu.Enabled = True
+            Else
+                poMenu.Enabled = False
+            End If
+            ' The Visible column is converted straight to Boolean, so it must hold a value that
+            ' converts, such as True/False or 1/0.
+            poMenu.Visible = doRow(0).Item("Visible")
+
+        Else
+            poMenu.Enabled = False
+        End If
+        ' This runs after the table lookup, so these three items are always enabled, even with no
+        ' row. Their visibility still comes from the table.
+        Select Case poMenu.Name.ToLower
+            Case "tsmi_username", "tsmi_timer", "tsmi_shotcutmenu"           '<== Show Always
+                poMenu.Enabled = True
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' This recurses depth-first, setting the parent before its children. Separators are skipped,
+    ''' and every other drop-down item must be a ToolStripMenuItem, or the call below fails its
+    ''' cast.
+    ''' </summary>
+    Private Sub Enable_Menu(ByVal poMenu As ToolStripMenuItem)
+        Try
+            Dim i As Integer
+            Dim strMenuType As String
+
+            If poMenu.DropDownItems.Count > 0 Then
+                Internal_Enable_Menu(poMenu)
+                For i = 0 To poMenu.DropDownItems.Count - 1
+                    strMenuType = poMenu.DropDownItems(i).GetType().FullName.ToUpper
+                    If strMenuType = "System.Windows.Forms.ToolStripSeparator".ToUpper Then
+                    Else
+                        Enable_Menu(poMenu.DropDownItems(i))
+                    End If
+                Next
+            Else
+                Internal_Enable_Menu(poMenu)
+            End If
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+    Private Sub AutoInsertMenuToDB(ByVal poMenu As ToolStripMenuItem)
+        Try
+            Dim ASConnect As New Sy_AutoNumber
+            Dim str_Class As New se_menuItem(se_menuItem.enuOperation_Type.ADDNEW)
+            Dim sstKeyMenuItem As String
+            sstKeyMenuItem = ASConnect.getSys_Value("menuItem_index")
+            Select Case poMenu.Name.ToLower
+                Case "tsmi_username", "tsmi_timer", "tsmi_shotcutmenu"   '<== Show Always
+                    Exit Sub
+            End Select
+            With str_Class
+                ' iCount rises only for items that are actually saved, so the skipped names leave
+                ' no gaps in the order numbers.
+                iCount += 1
+                .SaveData(sstKeyMenuItem, iCount, poMenu.Name.ToString, poMenu.Text, poMenu.Text)
+            End With
+
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' True only when a USE_ALERT_EXPIRED row exists with Config_Value = 1.
+    ''' </summary>
+    Private Function IsDisplayAlert() As Boolean
+        Dim strCls As New config_CustomSetting
+        Dim odt As New DataTable
+        Try
+
+            strCls.GetConfig_Value("USE_ALERT_EXPIRED", " AND Config_Value = 1 ")
+            odt = strCls.DataTable
+            Dim bResult As Boolean = False
+            If odt.Rows.Count > 0 Then
+                bResult = True
+            Else
+                bResult = False
+            End If
+
+            Return bResult
+        Catch ex As Exception
+            Throw ex
+        Finally
+            odt = Nothing
+            strCls = Nothing
+        End Try
+    End Function
+#End Region
+
+
+End Class

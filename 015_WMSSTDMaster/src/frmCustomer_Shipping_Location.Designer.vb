@@ -1,0 +1,650 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCustomer_Shipping_Location
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCustomer_Shipping_Location))
+        Me.grbShipping = New System.Windows.Forms.GroupBox()
+        Me.cboRegion = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cboRoute = New System.Windows.Forms.ComboBox()
+        Me.lblRegion = New System.Windows.Forms.Label()
+        Me.lblSubRoute = New System.Windows.Forms.Label()
+        Me.cboSubRoute = New System.Windows.Forms.ComboBox()
+        Me.txtProvince = New System.Windows.Forms.TextBox()
+        Me.txtCity = New System.Windows.Forms.TextBox()
+        Me.cboCountry = New System.Windows.Forms.ComboBox()
+        Me.grbCustomer = New System.Windows.Forms.GroupBox()
+        Me.txtCustomer_Shipping_Name = New System.Windows.Forms.TextBox()
+        Me.txtCustomer_Shipping_ID = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblCustomerID = New System.Windows.Forms.Label()
+        Me.lblCountry = New System.Windows.Forms.Label()
+        Me.cboCity = New System.Windows.Forms.ComboBox()
+        Me.cboProvince = New System.Windows.Forms.ComboBox()
+        Me.txtZipcode = New System.Windows.Forms.TextBox()
+        Me.lblZipcode = New System.Windows.Forms.Label()
+        Me.lblCity = New System.Windows.Forms.Label()
+        Me.lblProvince = New System.Windows.Forms.Label()
+        Me.btnSeach_Route = New System.Windows.Forms.Button()
+        Me.lblContact_Person3 = New System.Windows.Forms.Label()
+        Me.txtContact_Person3 = New System.Windows.Forms.TextBox()
+        Me.lblContact_Person2 = New System.Windows.Forms.Label()
+        Me.txtContact_Person2 = New System.Windows.Forms.TextBox()
+        Me.txtRoute = New System.Windows.Forms.TextBox()
+        Me.lblRoute = New System.Windows.Forms.Label()
+        Me.lblContact_Person1 = New System.Windows.Forms.Label()
+        Me.txtContact_Person1 = New System.Windows.Forms.TextBox()
+        Me.txtCustomer_Shipping_Location_ID = New System.Windows.Forms.TextBox()
+        Me.lblCustomerShippingID = New System.Windows.Forms.Label()
+        Me.txtRemark = New System.Windows.Forms.TextBox()
+        Me.lblRemark = New System.Windows.Forms.Label()
+        Me.lblFax = New System.Windows.Forms.Label()
+        Me.txtEmail = New System.Windows.Forms.TextBox()
+        Me.lblEmail = New System.Windows.Forms.Label()
+        Me.txtFax = New System.Windows.Forms.TextBox()
+        Me.txtTel = New System.Windows.Forms.TextBox()
+        Me.lblTel = New System.Windows.Forms.Label()
+        Me.lblMobile = New System.Windows.Forms.Label()
+        Me.txtMobile = New System.Windows.Forms.TextBox()
+        Me.txtAddress = New System.Windows.Forms.TextBox()
+        Me.lblAddress = New System.Windows.Forms.Label()
+        Me.txtName = New System.Windows.Forms.TextBox()
+        Me.lblName = New System.Windows.Forms.Label()
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.grbShipping.SuspendLayout()
+        Me.grbCustomer.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'grbShipping
+        '
+        Me.grbShipping.Controls.Add(Me.cboRegion)
+        Me.grbShipping.Controls.Add(Me.Label1)
+        Me.grbShipping.Controls.Add(Me.cboRoute)
+        Me.grbShipping.Controls.Add(Me.lblRegion)
+        Me.grbShipping.Controls.Add(Me.lblSubRoute)
+        Me.grbShipping.Controls.Add(Me.cboSubRoute)
+        Me.grbShipping.Controls.Add(Me.txtProvince)
+        Me.grbShipping.Controls.Add(Me.txtCity)
+        Me.grbShipping.Controls.Add(Me.cboCountry)
+        Me.grbShipping.Controls.Add(Me.grbCustomer)
+        Me.grbShipping.Controls.Add(Me.lblCountry)
+        Me.grbShipping.Controls.Add(Me.cboCity)
+        Me.grbShipping.Controls.Add(Me.cboProvince)
+        Me.grbShipping.Controls.Add(Me.txtZipcode)
+        Me.grbShipping.Controls.Add(Me.lblZipcode)
+        Me.grbShipping.Controls.Add(Me.lblCity)
+        Me.grbShipping.Controls.Add(Me.lblProvince)
+        Me.grbShipping.Controls.Add(Me.btnSeach_Route)
+        Me.grbShipping.Controls.Add(Me.lblContact_Person3)
+        Me.grbShipping.Controls.Add(Me.txtContact_Person3)
+        Me.grbShipping.Controls.Add(Me.lblContact_Person2)
+        Me.grbShipping.Controls.Add(Me.txtContact_Person2)
+        Me.grbShipping.Controls.Add(Me.txtRoute)
+        Me.grbShipping.Controls.Add(Me.lblRoute)
+        Me.grbShipping.Controls.Add(Me.lblContact_Person1)
+        Me.grbShipping.Controls.Add(Me.txtContact_Person1)
+        Me.grbShipping.Controls.Add(Me.txtCustomer_Shipping_Location_ID)
+        Me.grbShipping.Controls.Add(Me.lblCustomerShippingID)
+        Me.grbShipping.Controls.Add(Me.txtRemark)
+        Me.grbShipping.Controls.Add(Me.lblRemark)
+        Me.grbShipping.Controls.Add(Me.lblFax)
+        Me.grbShipping.Controls.Add(Me.txtEmail)
+        Me.grbShipping.Controls.Add(Me.lblEmail)
+        Me.grbShipping.Controls.Add(Me.txtFax)
+        Me.grbShipping.Controls.Add(Me.txtTel)
+        Me.grbShipping.Controls.Add(Me.lblTel)
+        Me.grbShipping.Controls.Add(Me.lblMobile)
+        Me.grbShipping.Controls.Add(Me.txtMobile)
+        Me.grbShipping.Controls.Add(Me.txtAddress)
+        Me.grbShipping.Controls.Add(Me.lblAddress)
+        Me.grbShipping.Controls.Add(Me.txtName)
+        Me.grbShipping.Controls.Add(Me.lblName)
+        Me.grbShipping.Location = New System.Drawing.Point(8, 12)
+        Me.grbShipping.Name = "grbShipping"
+        Me.grbShipping.Size = New System.Drawing.Size(558, 515)
+        Me.grbShipping.TabIndex = 0
+        Me.grbShipping.TabStop = False
+        Me.grbShipping.Text = "รายการชื่อ/ที่อยู่/ข้อมูลการสื่อสาร"
+        '
+        'cboRegion
+        '
+        Me.cboRegion.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboRegion.FormattingEnabled = True
+        Me.cboRegion.Location = New System.Drawing.Point(374, 399)
+        Me.cboRegion.Name = "cboRegion"
+        Me.cboRegion.Size = New System.Drawing.Size(168, 21)
+        Me.cboRegion.TabIndex = 53
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label1.Location = New System.Drawing.Point(25, 401)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(71, 16)
+        Me.Label1.TabIndex = 51
+        Me.Label1.Text = "เส้นทาง(หลัก)"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cboRoute
+        '
+        Me.cboRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboRoute.FormattingEnabled = True
+        Me.cboRoute.Location = New System.Drawing.Point(102, 399)
+        Me.cboRoute.Name = "cboRoute"
+        Me.cboRoute.Size = New System.Drawing.Size(168, 21)
+        Me.cboRoute.TabIndex = 52
+        '
+        'lblRegion
+        '
+        Me.lblRegion.AutoSize = True
+        Me.lblRegion.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblRegion.Location = New System.Drawing.Point(296, 403)
+        Me.lblRegion.Name = "lblRegion"
+        Me.lblRegion.Size = New System.Drawing.Size(72, 13)
+        Me.lblRegion.TabIndex = 50
+        Me.lblRegion.Text = "เขตพื้นที่จัดส่ง"
+        Me.lblRegion.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblSubRoute
+        '
+        Me.lblSubRoute.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblSubRoute.Location = New System.Drawing.Point(25, 426)
+        Me.lblSubRoute.Name = "lblSubRoute"
+        Me.lblSubRoute.Size = New System.Drawing.Size(71, 16)
+        Me.lblSubRoute.TabIndex = 48
+        Me.lblSubRoute.Text = "เส้นทาง(ย่อย)"
+        Me.lblSubRoute.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cboSubRoute
+        '
+        Me.cboSubRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSubRoute.FormattingEnabled = True
+        Me.cboSubRoute.Location = New System.Drawing.Point(102, 424)
+        Me.cboSubRoute.Name = "cboSubRoute"
+        Me.cboSubRoute.Size = New System.Drawing.Size(168, 21)
+        Me.cboSubRoute.TabIndex = 49
+        '
+        'txtProvince
+        '
+        Me.txtProvince.Location = New System.Drawing.Point(102, 153)
+        Me.txtProvince.MaxLength = 100
+        Me.txtProvince.Name = "txtProvince"
+        Me.txtProvince.Size = New System.Drawing.Size(169, 20)
+        Me.txtProvince.TabIndex = 5
+        Me.txtProvince.Visible = False
+        '
+        'txtCity
+        '
+        Me.txtCity.Location = New System.Drawing.Point(103, 177)
+        Me.txtCity.MaxLength = 100
+        Me.txtCity.Name = "txtCity"
+        Me.txtCity.Size = New System.Drawing.Size(168, 20)
+        Me.txtCity.TabIndex = 7
+        Me.txtCity.Visible = False
+        '
+        'cboCountry
+        '
+        Me.cboCountry.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboCountry.FormattingEnabled = True
+        Me.cboCountry.Location = New System.Drawing.Point(102, 128)
+        Me.cboCountry.Name = "cboCountry"
+        Me.cboCountry.Size = New System.Drawing.Size(169, 21)
+        Me.cboCountry.TabIndex = 3
+        '
+        'grbCustomer
+        '
+        Me.grbCustomer.Controls.Add(Me.txtCustomer_Shipping_Name)
+        Me.grbCustomer.Controls.Add(Me.txtCustomer_Shipping_ID)
+        Me.grbCustomer.Controls.Add(Me.Label2)
+        Me.grbCustomer.Controls.Add(Me.lblCustomerID)
+        Me.grbCustomer.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.grbCustomer.Location = New System.Drawing.Point(6, 459)
+        Me.grbCustomer.Name = "grbCustomer"
+        Me.grbCustomer.Size = New System.Drawing.Size(546, 50)
+        Me.grbCustomer.TabIndex = 4
+        Me.grbCustomer.TabStop = False
+        Me.grbCustomer.Text = "ผู้รับสินค้า"
+        '
+        'txtCustomer_Shipping_Name
+        '
+        Me.txtCustomer_Shipping_Name.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtCustomer_Shipping_Name.Location = New System.Drawing.Point(325, 19)
+        Me.txtCustomer_Shipping_Name.MaxLength = 100
+        Me.txtCustomer_Shipping_Name.Name = "txtCustomer_Shipping_Name"
+        Me.txtCustomer_Shipping_Name.ReadOnly = True
+        Me.txtCustomer_Shipping_Name.Size = New System.Drawing.Size(212, 20)
+        Me.txtCustomer_Shipping_Name.TabIndex = 3
+        '
+        'txtCustomer_Shipping_ID
+        '
+        Me.txtCustomer_Shipping_ID.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtCustomer_Shipping_ID.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCustomer_Shipping_ID.Location = New System.Drawing.Point(106, 19)
+        Me.txtCustomer_Shipping_ID.MaxLength = 50
+        Me.txtCustomer_Shipping_ID.Name = "txtCustomer_Shipping_ID"
+        Me.txtCustomer_Shipping_ID.ReadOnly = True
+        Me.txtCustomer_Shipping_ID.Size = New System.Drawing.Size(137, 20)
+        Me.txtCustomer_Shipping_ID.TabIndex = 0
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label2.Location = New System.Drawing.Point(249, 22)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(66, 13)
+        Me.Label2.TabIndex = 0
+        Me.Label2.Text = "ชื่อผู้รับสินค้า"
+        '
+        'lblCustomerID
+        '
+        Me.lblCustomerID.AutoSize = True
+        Me.lblCustomerID.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblCustomerID.Location = New System.Drawing.Point(28, 22)
+        Me.lblCustomerID.Name = "lblCustomerID"
+        Me.lblCustomerID.Size = New System.Drawing.Size(72, 13)
+        Me.lblCustomerID.TabIndex = 0
+        Me.lblCustomerID.Text = "รหัสผู้รับสินค้า"
+        '
+        'lblCountry
+        '
+        Me.lblCountry.AutoSize = True
+        Me.lblCountry.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblCountry.Location = New System.Drawing.Point(51, 131)
+        Me.lblCountry.Name = "lblCountry"
+        Me.lblCountry.Size = New System.Drawing.Size(45, 13)
+        Me.lblCountry.TabIndex = 41
+        Me.lblCountry.Text = "ประเทศ"
+        '
+        'cboCity
+        '
+        Me.cboCity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboCity.FormattingEnabled = True
+        Me.cboCity.Location = New System.Drawing.Point(102, 177)
+        Me.cboCity.Name = "cboCity"
+        Me.cboCity.Size = New System.Drawing.Size(169, 21)
+        Me.cboCity.TabIndex = 6
+        '
+        'cboProvince
+        '
+        Me.cboProvince.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboProvince.FormattingEnabled = True
+        Me.cboProvince.Location = New System.Drawing.Point(102, 152)
+        Me.cboProvince.Name = "cboProvince"
+        Me.cboProvince.Size = New System.Drawing.Size(169, 21)
+        Me.cboProvince.TabIndex = 4
+        '
+        'txtZipcode
+        '
+        Me.txtZipcode.Location = New System.Drawing.Point(102, 201)
+        Me.txtZipcode.MaxLength = 50
+        Me.txtZipcode.Name = "txtZipcode"
+        Me.txtZipcode.Size = New System.Drawing.Size(169, 20)
+        Me.txtZipcode.TabIndex = 8
+        '
+        'lblZipcode
+        '
+        Me.lblZipcode.AutoSize = True
+        Me.lblZipcode.Location = New System.Drawing.Point(27, 205)
+        Me.lblZipcode.Name = "lblZipcode"
+        Me.lblZipcode.Size = New System.Drawing.Size(69, 13)
+        Me.lblZipcode.TabIndex = 35
+        Me.lblZipcode.Text = "รหัสไปรษณีย์"
+        '
+        'lblCity
+        '
+        Me.lblCity.AutoSize = True
+        Me.lblCity.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblCity.Location = New System.Drawing.Point(60, 180)
+        Me.lblCity.Name = "lblCity"
+        Me.lblCity.Size = New System.Drawing.Size(36, 13)
+        Me.lblCity.TabIndex = 34
+        Me.lblCity.Text = "อำเภอ"
+        '
+        'lblProvince
+        '
+        Me.lblProvince.AutoSize = True
+        Me.lblProvince.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblProvince.Location = New System.Drawing.Point(58, 156)
+        Me.lblProvince.Name = "lblProvince"
+        Me.lblProvince.Size = New System.Drawing.Size(38, 13)
+        Me.lblProvince.TabIndex = 33
+        Me.lblProvince.Text = "จังหวัด"
+        '
+        'btnSeach_Route
+        '
+        Me.btnSeach_Route.Location = New System.Drawing.Point(266, 370)
+        Me.btnSeach_Route.Name = "btnSeach_Route"
+        Me.btnSeach_Route.Size = New System.Drawing.Size(27, 23)
+        Me.btnSeach_Route.TabIndex = 18
+        Me.btnSeach_Route.Text = "..."
+        Me.btnSeach_Route.UseVisualStyleBackColor = True
+        '
+        'lblContact_Person3
+        '
+        Me.lblContact_Person3.AutoSize = True
+        Me.lblContact_Person3.Location = New System.Drawing.Point(24, 274)
+        Me.lblContact_Person3.Name = "lblContact_Person3"
+        Me.lblContact_Person3.Size = New System.Drawing.Size(72, 13)
+        Me.lblContact_Person3.TabIndex = 27
+        Me.lblContact_Person3.Text = "ผู้ติดต่อคนที่ 3"
+        '
+        'txtContact_Person3
+        '
+        Me.txtContact_Person3.Location = New System.Drawing.Point(102, 270)
+        Me.txtContact_Person3.MaxLength = 100
+        Me.txtContact_Person3.Name = "txtContact_Person3"
+        Me.txtContact_Person3.Size = New System.Drawing.Size(441, 20)
+        Me.txtContact_Person3.TabIndex = 15
+        '
+        'lblContact_Person2
+        '
+        Me.lblContact_Person2.AutoSize = True
+        Me.lblContact_Person2.Location = New System.Drawing.Point(24, 251)
+        Me.lblContact_Person2.Name = "lblContact_Person2"
+        Me.lblContact_Person2.Size = New System.Drawing.Size(72, 13)
+        Me.lblContact_Person2.TabIndex = 25
+        Me.lblContact_Person2.Text = "ผู้ติดต่อคนที่ 2"
+        '
+        'txtContact_Person2
+        '
+        Me.txtContact_Person2.Location = New System.Drawing.Point(102, 247)
+        Me.txtContact_Person2.MaxLength = 100
+        Me.txtContact_Person2.Name = "txtContact_Person2"
+        Me.txtContact_Person2.Size = New System.Drawing.Size(441, 20)
+        Me.txtContact_Person2.TabIndex = 14
+        '
+        'txtRoute
+        '
+        Me.txtRoute.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtRoute.ForeColor = System.Drawing.Color.Black
+        Me.txtRoute.Location = New System.Drawing.Point(102, 373)
+        Me.txtRoute.MaxLength = 100
+        Me.txtRoute.Name = "txtRoute"
+        Me.txtRoute.ReadOnly = True
+        Me.txtRoute.Size = New System.Drawing.Size(162, 20)
+        Me.txtRoute.TabIndex = 17
+        '
+        'lblRoute
+        '
+        Me.lblRoute.AutoSize = True
+        Me.lblRoute.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblRoute.Location = New System.Drawing.Point(20, 376)
+        Me.lblRoute.Name = "lblRoute"
+        Me.lblRoute.Size = New System.Drawing.Size(76, 13)
+        Me.lblRoute.TabIndex = 2
+        Me.lblRoute.Text = "เส้นทางเดินรถ"
+        '
+        'lblContact_Person1
+        '
+        Me.lblContact_Person1.AutoSize = True
+        Me.lblContact_Person1.Location = New System.Drawing.Point(24, 227)
+        Me.lblContact_Person1.Name = "lblContact_Person1"
+        Me.lblContact_Person1.Size = New System.Drawing.Size(72, 13)
+        Me.lblContact_Person1.TabIndex = 23
+        Me.lblContact_Person1.Text = "ผู้ติดต่อคนที่ 1"
+        '
+        'txtContact_Person1
+        '
+        Me.txtContact_Person1.Location = New System.Drawing.Point(102, 224)
+        Me.txtContact_Person1.MaxLength = 100
+        Me.txtContact_Person1.Name = "txtContact_Person1"
+        Me.txtContact_Person1.Size = New System.Drawing.Size(441, 20)
+        Me.txtContact_Person1.TabIndex = 13
+        '
+        'txtCustomer_Shipping_Location_ID
+        '
+        Me.txtCustomer_Shipping_Location_ID.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.txtCustomer_Shipping_Location_ID.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCustomer_Shipping_Location_ID.Location = New System.Drawing.Point(102, 19)
+        Me.txtCustomer_Shipping_Location_ID.MaxLength = 50
+        Me.txtCustomer_Shipping_Location_ID.Name = "txtCustomer_Shipping_Location_ID"
+        Me.txtCustomer_Shipping_Location_ID.Size = New System.Drawing.Size(169, 20)
+        Me.txtCustomer_Shipping_Location_ID.TabIndex = 0
+        '
+        'lblCustomerShippingID
+        '
+        Me.lblCustomerShippingID.AutoSize = True
+        Me.lblCustomerShippingID.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblCustomerShippingID.Location = New System.Drawing.Point(67, 22)
+        Me.lblCustomerShippingID.Name = "lblCustomerShippingID"
+        Me.lblCustomerShippingID.Size = New System.Drawing.Size(29, 13)
+        Me.lblCustomerShippingID.TabIndex = 0
+        Me.lblCustomerShippingID.Text = "รหัส"
+        '
+        'txtRemark
+        '
+        Me.txtRemark.Location = New System.Drawing.Point(102, 293)
+        Me.txtRemark.MaxLength = 255
+        Me.txtRemark.Multiline = True
+        Me.txtRemark.Name = "txtRemark"
+        Me.txtRemark.Size = New System.Drawing.Size(441, 74)
+        Me.txtRemark.TabIndex = 16
+        '
+        'lblRemark
+        '
+        Me.lblRemark.AutoSize = True
+        Me.lblRemark.Location = New System.Drawing.Point(44, 296)
+        Me.lblRemark.Name = "lblRemark"
+        Me.lblRemark.Size = New System.Drawing.Size(52, 13)
+        Me.lblRemark.TabIndex = 29
+        Me.lblRemark.Text = "หมายเหตุ"
+        '
+        'lblFax
+        '
+        Me.lblFax.AutoSize = True
+        Me.lblFax.Location = New System.Drawing.Point(318, 180)
+        Me.lblFax.Name = "lblFax"
+        Me.lblFax.Size = New System.Drawing.Size(42, 13)
+        Me.lblFax.TabIndex = 17
+        Me.lblFax.Text = "โทรสาร"
+        '
+        'txtEmail
+        '
+        Me.txtEmail.Location = New System.Drawing.Point(366, 200)
+        Me.txtEmail.MaxLength = 100
+        Me.txtEmail.Name = "txtEmail"
+        Me.txtEmail.Size = New System.Drawing.Size(177, 20)
+        Me.txtEmail.TabIndex = 12
+        '
+        'lblEmail
+        '
+        Me.lblEmail.AutoSize = True
+        Me.lblEmail.Location = New System.Drawing.Point(328, 203)
+        Me.lblEmail.Name = "lblEmail"
+        Me.lblEmail.Size = New System.Drawing.Size(32, 13)
+        Me.lblEmail.TabIndex = 21
+        Me.lblEmail.Text = "Email"
+        '
+        'txtFax
+        '
+        Me.txtFax.Location = New System.Drawing.Point(366, 177)
+        Me.txtFax.MaxLength = 100
+        Me.txtFax.Name = "txtFax"
+        Me.txtFax.Size = New System.Drawing.Size(177, 20)
+        Me.txtFax.TabIndex = 11
+        '
+        'txtTel
+        '
+        Me.txtTel.Location = New System.Drawing.Point(366, 129)
+        Me.txtTel.MaxLength = 100
+        Me.txtTel.Name = "txtTel"
+        Me.txtTel.Size = New System.Drawing.Size(177, 20)
+        Me.txtTel.TabIndex = 9
+        '
+        'lblTel
+        '
+        Me.lblTel.AutoSize = True
+        Me.lblTel.Location = New System.Drawing.Point(312, 136)
+        Me.lblTel.Name = "lblTel"
+        Me.lblTel.Size = New System.Drawing.Size(48, 13)
+        Me.lblTel.TabIndex = 15
+        Me.lblTel.Text = "โทรศัพท์"
+        '
+        'lblMobile
+        '
+        Me.lblMobile.AutoSize = True
+        Me.lblMobile.Location = New System.Drawing.Point(303, 159)
+        Me.lblMobile.Name = "lblMobile"
+        Me.lblMobile.Size = New System.Drawing.Size(57, 13)
+        Me.lblMobile.TabIndex = 19
+        Me.lblMobile.Text = "เบอร์มือถือ"
+        '
+        'txtMobile
+        '
+        Me.txtMobile.Location = New System.Drawing.Point(366, 153)
+        Me.txtMobile.MaxLength = 100
+        Me.txtMobile.Name = "txtMobile"
+        Me.txtMobile.Size = New System.Drawing.Size(177, 20)
+        Me.txtMobile.TabIndex = 10
+        '
+        'txtAddress
+        '
+        Me.txtAddress.Location = New System.Drawing.Point(102, 65)
+        Me.txtAddress.MaxLength = 255
+        Me.txtAddress.Multiline = True
+        Me.txtAddress.Name = "txtAddress"
+        Me.txtAddress.Size = New System.Drawing.Size(441, 60)
+        Me.txtAddress.TabIndex = 2
+        '
+        'lblAddress
+        '
+        Me.lblAddress.AutoSize = True
+        Me.lblAddress.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblAddress.Location = New System.Drawing.Point(69, 68)
+        Me.lblAddress.Name = "lblAddress"
+        Me.lblAddress.Size = New System.Drawing.Size(27, 13)
+        Me.lblAddress.TabIndex = 4
+        Me.lblAddress.Text = "ที่อยู่"
+        '
+        'txtName
+        '
+        Me.txtName.Location = New System.Drawing.Point(102, 42)
+        Me.txtName.MaxLength = 100
+        Me.txtName.Name = "txtName"
+        Me.txtName.Size = New System.Drawing.Size(441, 20)
+        Me.txtName.TabIndex = 1
+        '
+        'lblName
+        '
+        Me.lblName.AutoSize = True
+        Me.lblName.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.lblName.Location = New System.Drawing.Point(51, 45)
+        Me.lblName.Name = "lblName"
+        Me.lblName.Size = New System.Drawing.Size(45, 13)
+        Me.lblName.TabIndex = 2
+        Me.lblName.Text = "ชื่อผู้รับ"
+        '
+        'btnSave
+        '
+        Me.btnSave.Image = My.Resources.Resources.Save
+        Me.btnSave.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSave.Location = New System.Drawing.Point(6, 533)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(107, 38)
+        Me.btnSave.TabIndex = 1
+        Me.btnSave.Text = "บันทึก"
+        Me.btnSave.UseVisualStyleBackColor = True
+        '
+        'btnExit
+        '
+        Me.btnExit.Image = My.Resources.Resources.ออกจากระบบ
+        Me.btnExit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnExit.Location = New System.Drawing.Point(453, 533)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(107, 38)
+        Me.btnExit.TabIndex = 2
+        Me.btnExit.Text = "ออก"
+        Me.btnExit.UseVisualStyleBackColor = True
+        '
+        'frmCustomer_Shipping_Location
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(590, 607)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.grbShipping)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmCustomer_Shipping_Location"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "รายละเอียดผู้รับ / ที่อยู่จัดส่งสินค้า"
+        Me.grbShipping.ResumeLayout(False)
+        Me.grbShipping.PerformLayout()
+        Me.grbCustomer.ResumeLayout(False)
+        Me.grbCustomer.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents grbShipping As System.Windows.Forms.GroupBox
+    Friend WithEvents txtRemark As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemark As System.Windows.Forms.Label
+    Friend WithEvents lblFax As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmail As System.Windows.Forms.Label
+    Friend WithEvents txtFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtTel As System.Windows.Forms.TextBox
+    Friend WithEvents lblTel As System.Windows.Forms.Label
+    Friend WithEvents lblMobile As System.Windows.Forms.Label
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents lblAddress As System.Windows.Forms.Label
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents txtCustomer_Shipping_Location_ID As System.Windows.Forms.TextBox
+    Friend WithEvents lblCustomerShippingID As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblContact_Person3 As System.Windows.Forms.Label
+    Friend WithEvents txtContact_Person3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblContact_Person2 As System.Windows.Forms.Label
+    Friend WithEvents txtContact_Person2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblContact_Person1 As System.Windows.Forms.Label
+    Friend WithEvents txtContact_Person1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoute As System.Windows.Forms.TextBox
+    Friend WithEvents lblRoute As System.Windows.Forms.Label
+    Friend WithEvents btnSeach_Route As System.Windows.Forms.Button
+    Friend WithEvents grbCustomer As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCustomer_Shipping_Name As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustomer_Shipping_ID As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblCustomerID As System.Windows.Forms.Label
+    Friend WithEvents txtProvince As System.Windows.Forms.TextBox
+    Friend WithEvents txtCity As System.Windows.Forms.TextBox
+    Friend WithEvents cboCountry As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCountry As System.Windows.Forms.Label
+    Friend WithEvents cboCity As System.Windows.Forms.ComboBox
+    Friend WithEvents cboProvince As System.Windows.Forms.ComboBox
+    Friend WithEvents txtZipcode As System.Windows.Forms.TextBox
+    Friend WithEvents lblZipcode As System.Windows.Forms.Label
+    Friend WithEvents lblCity As System.Windows.Forms.Label
+    Friend WithEvents lblProvince As System.Windows.Forms.Label
+    Friend WithEvents cboRegion As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboRoute As System.Windows.Forms.ComboBox
+    Friend WithEvents lblRegion As System.Windows.Forms.Label
+    Friend WithEvents lblSubRoute As System.Windows.Forms.Label
+    Friend WithEvents cboSubRoute As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmProductionOrder
+    Inherits System.Windows.Forms.Form
+
+End Class

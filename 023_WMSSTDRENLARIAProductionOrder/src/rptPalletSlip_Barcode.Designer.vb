@@ -1,0 +1,59 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.ComponentModel
+
+Public Class rptPalletSlip_Barcode
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "rptPalletSlip_Barcode.rpt"
+        End Get
+        Set(ByVal value As String)
+            'Do nothing
+        End Set
+    End Property
+
+    <Browsable(False)> _
+     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+     Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(0)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+     Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(1)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+     Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(2)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+     Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(3)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+     Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(4)
+        End Get
+    End Property
+
+
+End Class

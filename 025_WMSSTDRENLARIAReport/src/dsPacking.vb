@@ -1,0 +1,6 @@
+Partial Class dsPacking
+    Partial Class View_rptPackingDataTable
+
+    End Class
+
+End Class

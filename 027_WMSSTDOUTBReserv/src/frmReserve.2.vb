@@ -1,0 +1,6 @@
+#Region "dclDefaultSetting"
+Partial Public Class frmReserve
+    Inherits System.Windows.Forms.Form
+
+End Class
+#End Region

@@ -1,0 +1,2 @@
+Partial Class dsDelivery_Note_Sharp
+End Class

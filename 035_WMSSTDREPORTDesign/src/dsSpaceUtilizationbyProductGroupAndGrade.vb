@@ -1,0 +1,2 @@
+Partial Class dsSpaceUtilizationbyProductGroupAndGrade
+End Class

@@ -1,0 +1,250 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' SQL Server data-access base of the datalayer classes: the caller sets the statement
+''' (SetSQLString), its kind (SetCommandType) and how it runs (SetEXEC_TYPE), then calls
+''' EXEC_Command or EXEC_DataAdapter and reads GetScalarOutput, GetDataTable or GetDataReader.
+''' The connection comes from W_Module.WV_ConnectionString when the instance is made.
+''' Callers spell one member many ways; each spelling keeps the meaning its callers give it.
+''' </summary>
+Public Class DBType_SQLServer
+    Dim fldSQLString As String = ""
+    Dim fldCommandType As enuCommandType = enuCommandType.Text
+    Dim fldEXEC_TYPE As EXEC = EXEC.NonQuery
+    Dim fldDataReader As SqlDataReader
+    Dim fldDataTable As DataTable = New DataTable
+    Dim fldScalarOutput As String = ""
+
+    Public Connection As SqlConnection = New SqlConnection(W_Module.WV_ConnectionString)
+    Public DataAdapter As SqlDataAdapter = New SqlDataAdapter
+    Public SQLServerCommand As SqlCommand = New SqlCommand
+    Public SQLServerTransaction As SqlTransaction
+    Public Transaction As SqlTransaction
+    Public DS As DataSet = New DataSet
+
+    ''' <summary>
+    ''' Every spelling is a statement text, except the stored-procedure ones, which name a
+    ''' procedure when the text is one bare name (callers also hand them whole statements).
+    ''' </summary>
+    Public Enum enuCommandType
+        Text
+        TEXT_
+        CommandText
+        SQLString
+        SQL
+        SQLString_Text
+        CT_Text
+        CommandType_Text
+        SQL_Command
+        Content
+        Action
+        SqlText
+        Command
+        SQL_String
+        dbCMD_Text
+        SQLStatement
+        Insert_Command
+        iSQLText
+        SQLCommand
+        zSet_CommandType_Text
+        Text_Command_Type
+        SQL_TEXT
+        AddCommandType_SQLString
+        Query
+        cmText
+        clsText
+        SQL_Query
+        QueryString_Text
+        COMMAND_TEXT
+        vbText
+        ctSQLString
+        TextType
+        TextCmd
+        Statement
+        EXEC_TYPE_TEXT
+        EXEC_NON_SELECT
+        adCmdText
+        TextPlanitext
+        EXEC_String
+        StoredProcedure = 100
+        StoreProcedure
+        SP
+        SQL_Procedure
+        AddCommandType_StoredProcedure
+    End Enum
+
+    ''' <summary>
+    ''' How EXEC_Command runs the statement: without a result (the default group), keeping the
+    ''' first value of the result (Scalar group, read through GetScalarOutput) or keeping an open
+    ''' reader (Reader group, read through GetDataReader).
+    ''' </summary>
+    Public Enum EXEC
+        NonQuery
+        ExecuteNonQuery
+        Command
+        EXEC_Command
+        Non_Query
+        Execute_Command
+        EXEC_NonQuery
+        dbExecNoQuery
+        SqlString
+        sExecuteNonQuery
+        NONSCALAR
+        NONEQUERY
+        EXECUTE
+        iExecuteNonQuery
+        WITHOUT_DataAdapter
+        Non_Result
+        NonSelect
+        Execute_Non_Query
+        E_COMMAND
+        zEXEC_Command
+        execNonQuery
+        clsNonQuery
+        ExecCommand
+        EXEC_TYPE_COMMAND
+        Other
+        Update
+        SPRecSQL
+        Scalar = 100
+        ExecuteScalar
+        EXEC_Scalar
+        zEXEC_Scalar
+        iExecuteScalar
+        Only_ExecuteScalar
+        Execute_Scalar
+        ExecuteScalarOutput
+        ExecScalar
+        clsScalar
+        QUERY
+        sca
+        is_EXEC_SCALAR
+        ScalarValue
+        ScalarOutput
+        SCALAR_QUERY
+        [Readonly]
+        ExecureScalar
+        Com
+        Reader = 200
+        EXEC_READER
+    End Enum
+
+    WriteOnly Property SetSQLString() As String
+        Set(ByVal Value As String)
+            fldSQLString = Value
+        End Set
+    End Property
+
+    WriteOnly Property SetCommandType() As enuCommandType
+        Set(ByVal Value As enuCommandType)
+            fldCommandType = Value
+        End Set
+    End Property
+
+    WriteOnly Property SetEXEC_TYPE() As EXEC
+        Set(ByVal Value As EXEC)
+            fldEXEC_TYPE = Value
+        End Set
+    End Property
+
+    ReadOnly Property GetDataTable() As DataTable
+        Get
+            Return fldDataTable
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The first value of the last Scalar run as text; "" when it gave no row or a NULL.
+    ''' </summary>
+    ReadOnly Property GetScalarOutput() As String
+        Get
+            Return fldScalarOutput
+        End Get
+    End Property
+
+    ReadOnly Property GetDataReader() As SqlDataReader
+        Get
+            Return fldDataReader
+        End Get
+    End Property
+
+    Private Sub PrepareCommand()
+        SQLServerCommand.Connection = Connection
+        SQLServerCommand.CommandText = fldSQLString
+        If fldCommandType >= enuCommandType.StoredProcedure AndAlso fldSQLString.Trim.IndexOfAny(New Char() {" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf}) < 0 Then
+            SQLServerCommand.CommandType = CommandType.StoredProcedure
+        Else
+            SQLServerCommand.CommandType = CommandType.Text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs the statement as SetEXEC_TYPE says. Opens the connection when it is closed, and
+    ''' closes it again only then, so a caller's open connection and transaction stay open.
+    ''' </summary>
+    Public Sub EXEC_Command()
+        Dim opened As Boolean = False
+        Try
+            opened = connectDB()
+            PrepareCommand()
+            If fldEXEC_TYPE >= EXEC.Reader Then
+                opened = False
+                fldDataReader = SQLServerCommand.ExecuteReader()
+            ElseIf fldEXEC_TYPE >= EXEC.Scalar Then
+                Dim value As Object = SQLServerCommand.ExecuteScalar()
+                If value Is Nothing OrElse IsDBNull(value) Then fldScalarOutput = "" Else fldScalarOutput = value.ToString
+            Else
+                SQLServerCommand.ExecuteNonQuery()
+            End If
+        Catch SQLException As SqlException
+            Throw New Exception("Database Exception " & Chr(13) & Chr(10) & SQLException.Message)
+        Finally
+            If opened Then disconnectDB()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills a fresh GetDataTable through SQLServerCommand, so its parameters and transaction
+    ''' apply. The connection is handled as in EXEC_Command.
+    ''' </summary>
+    Public Sub EXEC_DataAdapter()
+        Dim opened As Boolean = False
+        Try
+            opened = connectDB()
+            PrepareCommand()
+            DataAdapter.SelectCommand = SQLServerCommand
+            fldDataTable = New DataTable
+            DataAdapter.Fill(fldDataTable)
+        Catch SQLException As SqlException
+            Throw New Exception("Database Exception " & Chr(13) & Chr(10) & SQLException.Message)
+        Finally
+            If opened Then disconnectDB()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' True only when this call opened the connection.
+    ''' </summary>
+    Public Function connectDB() As Boolean
+        Try
+            If Connection.State = ConnectionState.Closed Then
+                If Connection.ConnectionString = "" Then Connection.ConnectionString = W_Module.WV_ConnectionString
+                Connection.Open()
+                Return True
+            Else
+                Return False
+            End If
+        Catch SQLException As SqlException
+            Throw New Exception("Database Exception " & Chr(13) & Chr(10) & SQLException.Message)
+        End Try
+    End Function
+
+    Public Sub disconnectDB()
+        Try
+            If fldDataReader IsNot Nothing AndAlso Not fldDataReader.IsClosed Then fldDataReader.Close()
+            If Connection.State <> ConnectionState.Closed Then Connection.Close()
+        Catch SQLException As SqlException
+            Throw New Exception("Database Exception " & Chr(13) & Chr(10) & SQLException.Message)
+        End Try
+    End Sub
+End Class

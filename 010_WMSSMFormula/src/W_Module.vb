@@ -66,4 +66,90 @@ Public Class W_Module
 #End Region
 
     Public Shared WV_Function As New W_Function(W_Function.enmChkException.Chk)
+
+#Region " Enums "
+    ''' <summary>
+    ''' The W_Language languages under the names the callers use: Thai is 0 and English 1.
+    ''' </summary>
+    Public Enum enmLanguage
+        Thai = 0
+        TH = 0
+        Thailand = 0
+        LA_TH = 0
+        enLanguage_TH = 0
+        Default_Language = 0
+        FORM_SYSTEM = 0
+        English = 1
+        ENG = 1
+        EN = 1
+    End Enum
+
+    ''' <summary>
+    ''' Screen numbers handed to W_Language as Process_Id; -10 is its default, the screen's own
+    ''' texts with no process of their own.
+    ''' </summary>
+    Public Enum enmScreen_Name
+        Reserve_View = 17
+    End Enum
+    Public Enum enuFormNumber
+        frmReportCalFuelPrice = -10
+    End Enum
+    Public Enum enmSystem_Menu
+        frmMainCurrency = -10
+    End Enum
+    Public Enum enmControlLabe
+        Form = -10
+    End Enum
+    Public Enum enuLanguageIndex
+        frmProductionOrder = -10
+    End Enum
+    Public Enum W_FORM_ENM
+        Form_TMM_BorrowReturn = -10
+    End Enum
+    Public Enum enmModule_Index
+        W_MD_INV_Invoice = -10
+    End Enum
+    Public Enum enmPacking
+        Withdraw_Return_Process = -10
+    End Enum
+
+    Public Enum enuWorkingStatus
+        Cancel = -1
+        Open = 0
+        Awaiting = 1
+        Confirm = 2
+    End Enum
+    Public Enum enuProductionOrderStatus
+        Pending = 3
+        IsComplete = 4
+        Start = 5
+        Close = 6
+    End Enum
+    Public Enum enmStatus_Index
+        W_MD_STATUS_NEW = 1
+        W_MD_STATUS_CHECK = 2
+        W_MD_STATUS_APPROVE = 3
+        W_MD_STATUS_PRINT = 4
+    End Enum
+    Public Enum enmDocStatus
+        Create = 1
+        Modify = 2
+        Reserved = 3
+        PartialShipped = 4
+        FullShipped = 5
+        Posted = 6
+        Closed = 7
+    End Enum
+    Public Enum enmAction_Type_Index
+        W_MD_KEY_NEW = 0
+        W_MD_KEY_EDIT = 1
+    End Enum
+    ''' <summary>
+    ''' Document bound: I inbound, O outbound.
+    ''' </summary>
+    Public Enum enmBoundType
+        I = 1
+        O = 2
+    End Enum
+#End Region
 End Class

@@ -325,7 +325,7 @@ Partial Public Class frmInvoice
             End If
             If Not String.IsNullOrEmpty(txtInvoice_No.Text) Then
 
-                Dim clsAutoNumber As New Sy_AutoyyyyMM
+                Dim clsAutoNumber As New Sy_AutoyyyyMM_PrintPallet
                 ' A False result means the typed number is already taken. The user then either
                 ' stops, or, after entering the password, lets the number be cleared and
                 ' continues.

@@ -123,7 +123,7 @@ Partial Public Class frmMemoMain
 
 
             If Not String.IsNullOrEmpty(txtMemoID.Text) Then
-                Dim C_SV_Auto As New Sy_AutoyyyyMM
+                Dim C_SV_Auto As New Sy_AutoyyyyMM_PrintPallet
                 If Not C_SV_Auto.Auto_DocumentType_Number_Reset(cboDocumentType.SelectedValue, txtMemoID.Text, Memo_Index) Then
                     If W_MSG_Confirm("เลขที่เอกสารซ้ำ" & vbCr & "คุณต้องการให้ระบบแก้ไขหรือไม่") = DialogResult.No Then
                         C_SV_Auto = Nothing

@@ -128,7 +128,7 @@ Public Class InvTransaction
             ' A blank or Nothing Invoice_No gets a number built from the document type and invoice
             ' date. The open connection and transaction are passed along to the numbering call.
             If Trim(_objHeader.Invoice_No) = "" Then
-                Dim sy_AutoyyyyMM As New Sy_AutoyyyyMM
+                Dim sy_AutoyyyyMM As New Sy_AutoyyyyMM_PrintPallet
                 _objHeader.Invoice_No = sy_AutoyyyyMM.Auto_DocumentType_Number(Connection, myTrans, _objHeader.DocumentType_Index, _objHeader.Invoice_Date, "")
                 sy_AutoyyyyMM = Nothing
             End If
@@ -337,7 +337,7 @@ Public Class InvTransaction
 
             ' Same numbering rule as InsertData: only a blank or Nothing Invoice_No is replaced.
             If Trim(_objHeader.Invoice_No) = "" Then
-                Dim sy_AutoyyyyMM As New Sy_AutoyyyyMM
+                Dim sy_AutoyyyyMM As New Sy_AutoyyyyMM_PrintPallet
                 _objHeader.Invoice_No = sy_AutoyyyyMM.Auto_DocumentType_Number(Connection, myTrans, _objHeader.DocumentType_Index, _objHeader.Invoice_Date, "")
                 sy_AutoyyyyMM = Nothing
             End If

@@ -346,7 +346,7 @@ Public Class MemoTransaction
         Try
             Dim objNumber As New WMS_STD_Formula.Sy_AutoNumber
             If Trim(_objMemoHeader.Memo_Id) = "" Then
-                Dim objDocAuto As New WMS_STD_Formula.Sy_AutoyyyyMM
+                Dim objDocAuto As New WMS_STD_Formula.Sy_AutoyyyyMM_PrintPallet
                 _objMemoHeader.Memo_Id = objDocAuto.Auto_DocumentType_Number(Me.Connection, mst, _objMemoHeader.DocumentType_Index, _objMemoHeader.Memo_Date, "")
                 objDocAuto = Nothing
             End If
@@ -592,7 +592,7 @@ Public Class MemoTransaction
         Dim objNumber As New WMS_STD_Formula.Sy_AutoNumber
         Try
             If Trim(_objMemoHeader.Memo_Id) = "" Then
-                Dim objDocAuto As New WMS_STD_Formula.Sy_AutoyyyyMM
+                Dim objDocAuto As New WMS_STD_Formula.Sy_AutoyyyyMM_PrintPallet
                 _objMemoHeader.Memo_Id = objDocAuto.Auto_DocumentType_Number(Me.Connection, mst, _objMemoHeader.DocumentType_Index, _objMemoHeader.Memo_Date, "")
                 objDocAuto = Nothing
             End If

@@ -146,7 +146,7 @@ Public Class ProductionOrderTransaction
         Me.SQLServerCommand.Transaction = oTrans
         Try
             If Trim(_objHeader.ProductionOrder_No) = "" Then
-                Dim objAuto As New Sy_AutoyyyyMM
+                Dim objAuto As New Sy_AutoyyyyMM_PrintPallet
                 _objHeader.ProductionOrder_No = objAuto.Auto_DocumentType_Number(Me.Connection, oTrans, _objHeader.DocumentType_Index, _objHeader.ProductionOrder_date, "")
                 objAuto = Nothing
             End If
@@ -267,7 +267,7 @@ Public Class ProductionOrderTransaction
         Me.SQLServerCommand.Transaction = oTrans
         Try
             If Trim(_objHeader.ProductionOrder_No) = "" Then
-                Dim objAuto As New Sy_AutoyyyyMM
+                Dim objAuto As New Sy_AutoyyyyMM_PrintPallet
                 _objHeader.ProductionOrder_No = objAuto.Auto_DocumentType_Number(Me.Connection, oTrans, _objHeader.DocumentType_Index, _objHeader.ProductionOrder_date, "")
                 objAuto = Nothing
             End If

@@ -10,6 +10,17 @@ Public Class W_Language
     Public Enum enmLanguage
         Thai = 0
         English = 1
+        TH = 0
+        Thailand = 0
+        ThaiLanguage = 0
+        Thai_Language = 0
+        W_Thai = 0
+        eThai = 0
+        enm_TH = 0
+        Eng = 1
+        EN = 1
+        ENGLAND = 1
+        ENU = 1
     End Enum
     Private _Current_Language As enmLanguage
     Public Property Current_Language() As enmLanguage

@@ -40,6 +40,16 @@ Public Class config_CustomSetting
         Return _dataTable.Rows(0)("Config_Value").ToString
     End Function
 
+    ''' <summary>
+    ''' The extra SQL (a filter or grouping) stored as the value of the key, "" when there is none;
+    ''' pstrWhere is added to the key's filter as in GetConfig_Value.
+    ''' </summary>
+    Public Function GetOther_Where(ByVal pstrConfig_Key As String, ByVal pstrWhere As String) As String
+        GetConfig_Value(pstrConfig_Key, pstrWhere)
+        If DataTable.Rows.Count = 0 Then Return ""
+        Return DataTable.Rows(0)("Config_Value").ToString
+    End Function
+
     Public Function getConfig_Key_USE(ByVal pstrConfig_Key As String) As Boolean
         Return getConfig_Key_DEFUALT(pstrConfig_Key).Trim = "1"
     End Function

@@ -17,6 +17,8 @@ Public Class PackingBomTransaction
         SEARCH
         NULL
         CANCEL
+        Add = ADDNEW
+        Remove = DELETE
     End Enum
 
     Private _dataTable As New DataTable

@@ -24,6 +24,7 @@ Public Class ScoreTransaction
         DELETE
         SEARCH
         NULL
+        Save = ADDNEW
     End Enum
 
     Private objStatus As enuOperation_Type
@@ -82,7 +83,7 @@ Public Class ScoreTransaction
                 End With
 
                 SetSQLString = _Sql.ToString
-                SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+                SetCommandType = enuCommandType.Text
                 SetEXEC_TYPE = EXEC.Execute_Command
                 EXEC_Command()
 

@@ -27,6 +27,12 @@ Public Class config_UserByCustomer
         DELETE
         SEARCH
         [NULL]
+        C_Operation_Retrieve_By_SQL_Text = 100
+        GetCustomerDefault = 101
+        getScalar = 102
+        Others = 103
+        Selectforajax = 104
+        View = 105
     End Enum
     Public ReadOnly Property DataTable() As DataTable
         Get

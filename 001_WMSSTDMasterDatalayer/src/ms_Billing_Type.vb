@@ -393,5 +393,6 @@ Public Class ms_Billing_Type
         DELETE
         SEARCH
         NULL
+        SearchWithCondition = 100
     End Enum
 End Class

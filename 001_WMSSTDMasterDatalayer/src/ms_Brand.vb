@@ -428,5 +428,6 @@ Public Class ms_Brand
         DELETE
         SEARCH
         NULL
+        SearchAll = 100
     End Enum
 End Class

@@ -116,6 +116,10 @@ Public Class ms_Carrier
 #End Region
 
 #Region "Constructor"
+    Public Sub New()
+        Me.New(enuOperation_Type.NULL)
+    End Sub
+
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type
     End Sub
@@ -404,6 +408,10 @@ Public Class ms_Carrier
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        OpenLOV = 100
+        Popup = 101
+        Select_by_Criteria = 102
+        Transaction = 103
     End Enum
 #End Region
 

@@ -172,6 +172,10 @@ Public Class ms_Container : Inherits DBType_SQLServer
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        CheckExitsing_Value = 100
+        GetList = 101
+        Others = 102
+        SearchData = 103
     End Enum
 
 

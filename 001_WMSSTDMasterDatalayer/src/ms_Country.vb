@@ -154,6 +154,16 @@ Public Class ms_Country : Inherits DBType_SQLServer
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Adm_User_by_Click = 100
+        Create = ADDNEW
+        DropDownList = 101
+        Insert_Master = ADDNEW
+        Read = 102
+        SearchWithCondition = 103
+        SelectAll = 104
+        Show_Form = 105
+        Update_Master = UPDATE
+        UseForWCF = 106
     End Enum
     Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type

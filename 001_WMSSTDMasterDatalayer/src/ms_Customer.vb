@@ -15,6 +15,68 @@ Public Class ms_Customer
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        _Browse = 100
+        _View = 101
+        Add = ADDNEW
+        Add_Mode_Click = ADDNEW
+        All = 102
+        Browse = 103
+        Browse_List_Data = 104
+        ByCidW = 105
+        C_Operation_Retrieve_By_SQL_Text = 106
+        Combo_Box = 107
+        Constructor_SearchData_Click = 108
+        Customer_Select_popup = 109
+        Data_Display = 110
+        DataSource = 111
+        Delivery_Note = 112
+        DropDownList = 113
+        ForGetData = 114
+        FORM_MODE = 115
+        ForSearch = 116
+        gc_oper_Group = 117
+        getCus = 118
+        GetCustomerAtCrossDock = 119
+        GetPopup = 120
+        Input_Define_with_Master = 121
+        Insert = ADDNEW
+        Is_Call_Store = 122
+        LOADED = 123
+        NO_INSERT_UPDATE_DELETE = 124
+        None = 125
+        Normal = 126
+        OpenLOV = 127
+        opr_Select = 128
+        Other = 129
+        Others = 130
+        Popup = 131
+        Popup_ms_Customer_getByIndex = 132
+        PopupSearch = 133
+        Read = 134
+        Read_All_Active_Record = 135
+        Read_Only = 136
+        Receive = 137
+        Reference = 138
+        ReportData = 139
+        Search_Combobox = 140
+        Search_Data = 141
+        SearchAll = 142
+        SearchByCriteria = 143
+        SearchData = 144
+        Searching_ZENVERO = 145
+        SearchName = 146
+        [Select] = 147
+        SELECT_BY = 148
+        SELECT_DB = 149
+        SelectALL = 150
+        SelectDataForEdit = 199
+        Selectforajax = 151
+        selectMasterList = 152
+        SnapShort = 153
+        type_Form = 154
+        View = 155
+        ViewLIST = 156
+        Zero = 157
     End Enum
 #End Region
 
@@ -421,6 +483,10 @@ Public Class ms_Customer
 
 #Region "Property Status For Command"
     Private objStatus As enuOperation_Type                      '//-- Property สำหรับกำหนดประเภทที่ใช้
+
+    Public Sub New()
+        Me.New(enuOperation_Type.NULL)
+    End Sub
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type

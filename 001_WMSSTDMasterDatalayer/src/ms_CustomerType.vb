@@ -33,6 +33,8 @@ Public Class ms_CustomerType
         DELETE
         SEARCH
         NULL
+        Adm_User_by_Click = 100
+        SearchWithCondition = 101
     End Enum
 
     Sub New(ByVal Operation_Type As enuOperation_Type)

@@ -219,7 +219,10 @@ Public Class ms_Customer_Shipping_Location_Day
             SQL = "  Select Description "
             SQL &= " from ms_Day"
             SQL &= " Where 1 = 1 and status_id <> -1 "
-            Me._scalarOutput = CStr(Me.EXEC_Scalar(SQL & strWhere))
+            Me.SetSQLString = SQL & strWhere
+            Me.SetEXEC_TYPE = EXEC.EXEC_Scalar
+            Me.EXEC_Command()
+            Me._scalarOutput = GetScalarOutput
             If _scalarOutput Is Nothing Then
                 Return ("0")
             Else

@@ -12,6 +12,12 @@ Public Class ms_Department
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Combo_Box = 100
+        DataGridView = 101
+        GetPopUp_Department = 102
+        None = 103
+        Read_Master = 104
+        ViewLIST = 105
     End Enum
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)

@@ -167,6 +167,14 @@ Public Class ms_District
         DELETE
         SEARCH
         NULL
+        Adm_User_by_Click = 100
+        DropDownList = 101
+        Read = 102
+        SearchData_Click = 103
+        SearchWithCondition = 104
+        SelectAll = 105
+        Show_Form = 106
+        UseForWCF = 107
     End Enum
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)

@@ -10,6 +10,9 @@ Public Class ms_DocumentType_ItemStatus
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        None = 100
+        SearchData = 101
+        Select_Record = 102
     End Enum
     Private objStatus As enuOperation_Type
     Private _dataTable As New DataTable

@@ -9,6 +9,11 @@ Public Class ms_Driver
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        CheckExitsing_Value = 100
+        Cls_Delete = DELETE
+        Cls_RunSequence = 101
+        GetAllAsDataTable = 102
+        Select_by_Criteria = 103
     End Enum
 
 

@@ -217,6 +217,11 @@ Public Class ms_Holiday
         DELETE = 2
         SEARCH = 3
         [NULL] = 4
+        Add = ADDNEW
+        CheckDup = 100
+        Chk_Unit = 101
+        Edit = UPDATE
+        Insert = ADDNEW
     End Enum
     Dim objStatus As ms_Holiday.enuOperation_Type
 #End Region

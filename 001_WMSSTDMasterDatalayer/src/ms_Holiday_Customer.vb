@@ -281,6 +281,11 @@ Public Class ms_Holiday_Customer
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Add = ADDNEW
+        CheckDup = 100
+        Chk_Unit = 101
+        Edit = UPDATE
+        Insert = ADDNEW
     End Enum
 
     'add paramter

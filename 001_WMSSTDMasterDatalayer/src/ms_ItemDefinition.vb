@@ -13,6 +13,12 @@ Public Class ms_ItemDefinition
         SEARCH
         [NULL]
 
+        DataTable = 100
+        Delete_click = DELETE
+        Inquiry = 101
+        Insert = ADDNEW
+        Only_MasterData = 102
+        SearchData_Click = 103
     End Enum
 
 #Region "Variable"

@@ -125,8 +125,52 @@ Public Class ms_ItemStatus
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Add = ADDNEW
+        bySearch = 100
+        CHECKSTOCKLIST = 101
+        Combobox = 102
+        Constructor_SearchData_Click = 103
+        DataBase = 104
+        eSearch = 105
+        ForGetData = 106
+        GETDATA = 107
+        GetItemStatus = 108
+        Inquiry = 109
+        ItemStatus_Select_To_ComboBox = 110
+        LOAD = 111
+        NO_INSERT_UPDATE_DELETE = 112
+        None = 113
+        odoDefault = 114
+        Only_MasterData = 115
+        OrderDataLayer = 116
+        Other = 117
+        PopUp = 118
+        Popup_Search = 119
+        PopupSearch = 120
+        READ = 121
+        Read_All_Active_Record = 122
+        Read_Master = 123
+        Read_Only = 124
+        Receive = 125
+        RoleBaseControl = 126
+        SearchAll = 127
+        SearchByCriteria = 128
+        SearchData = 129
+        Searching_ZENVERO = 130
+        [Select] = 131
+        Select_ItemStatus_Detail = 132
+        Show = 133
+        singleSearchByName = 134
+        SnapShort = 135
+        Status = 136
+        Use = 137
+        Zero = 138
     End Enum
     Private objStatus As enuOperation_Type
+    Public Sub New()
+        Me.New(enuOperation_Type.NULL)
+    End Sub
+
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type
     End Sub

@@ -26,6 +26,12 @@ Public Class ms_Package
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Inquiry = 100
+        PopUpSelect = 101
+        Receive = 102
+        SearchData = 103
+        Show_All_by_Order_by_Desc = 104
+        singleSearchByName = 105
     End Enum
 
     Private _dataTable As DataTable = New DataTable
@@ -220,6 +226,10 @@ Public Class ms_Package
 #End Region
 
 #Region "Method"
+
+    Public Sub New()
+        Me.New(enuOperation_Type.NULL)
+    End Sub
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         Me.objStatus = Operation_Type

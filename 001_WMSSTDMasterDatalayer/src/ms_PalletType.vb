@@ -500,6 +500,13 @@ Public Class ms_PalletType
         DELETE
         SEARCH
         NULL
+        All = 100
+        Inquiry = 101
+        INSERT = ADDNEW
+        opt_arrpoduct_Lot = 102
+        Read = 103
+        SELECT_ALL = 104
+        ShowFromDataView = 105
     End Enum
     Public Function SaveData(ByVal _palletType_Index As String, _
                              ByVal _palletType_Id As String, _

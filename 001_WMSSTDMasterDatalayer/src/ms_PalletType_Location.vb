@@ -385,6 +385,14 @@ Public Class ms_PalletType_Location
         DELETE
         SEARCH
         NULL
+        Add = ADDNEW
+        All = 100
+        Editt = UPDATE
+        FromIndex = 101
+        Only_Insert = ADDNEW
+        Only_Update = UPDATE
+        Only_View = 102
+        opt_arrpoduct_Lot = 103
     End Enum
     Public Function SaveData(ByVal _PalletType_Location_Index As String, _
                              ByVal _PalletType_Location_Id As String, _

@@ -37,6 +37,9 @@ Public Class ms_Plant
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Construct = 100
+        load = 101
+        Tranction = 102
     End Enum
 #End Region
 #Region " Property "

@@ -36,6 +36,7 @@ Public Class ms_Process
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        DataTable = 100
     End Enum
 #End Region
 #Region " Property "

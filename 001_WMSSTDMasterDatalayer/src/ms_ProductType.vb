@@ -144,6 +144,39 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
         DELETE
         SEARCH
         NULL
+        Browse_List_Data = 100
+        bySearch = 101
+        Combo_Box = 102
+        Combobox = 103
+        Constructor_SearchData_Click = 104
+        DataBase = 105
+        DataSource = 106
+        Delivery_Note = 107
+        ForGetData = 108
+        FORM_MODE = 109
+        ForSaveData = ADDNEW
+        ForSearch = 110
+        ForSearchingUI = 111
+        ForUpdata = UPDATE
+        LOAD = 112
+        NO_INSERT_UPDATE_DELETE = 113
+        None = 114
+        Normal = 115
+        Other_Type = 116
+        Popup = 117
+        Popup_Search = 118
+        ProductType_Select_To_ComboBox = 119
+        Read = 120
+        Read_All_Active_Record = 121
+        Read_Only = 122
+        Receive = 123
+        Save = ADDNEW
+        SEARCH_DATA = 124
+        SearchByCriteria = 125
+        Searching_ZENVERO = 126
+        [Select] = 127
+        Show_All_by_Order_by_Desc = 128
+        SnapShort = 129
     End Enum
 #End Region
 
@@ -692,6 +725,15 @@ Public Class ms_Province : Inherits DBType_SQLServer
         DELETE
         SEARCH
         NULL
+        Adm_User_by_Click = 100
+        Delete_Type = DELETE
+        DropDownList = 101
+        SearchWithCondition = 102
+        Select_Type = 103
+        SelectAll = 104
+        Show_Form = 105
+        UseForWCF = 106
+        Viewdata = 107
     End Enum
 #End Region
 

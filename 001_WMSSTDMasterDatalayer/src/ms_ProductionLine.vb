@@ -14,6 +14,13 @@ Public Class ms_ProductionLine
         DELETE
         SEARCH
         NULL
+        Construct = 100
+        Insert = ADDNEW
+        Non_Query = 101
+        Retrieve = 102
+        Save = ADDNEW
+        SELECTION = 103
+        Tranction = 104
     End Enum
 
     Private _dataTable As New DataTable

@@ -23,6 +23,26 @@ Public Class ms_Room
         DELETE
         SEARCH
         NULL
+        Add = ADDNEW
+        Browse_List_Data = 100
+        Combobox = 101
+        Compo_Value = 102
+        Data_Grid_View = 103
+        DataBase = 104
+        Dropdown = 105
+        eSearch = 106
+        ForGetData = 107
+        gc_oper_Group = 108
+        Insert = ADDNEW
+        LOAD = 109
+        Multi_KeySearch = 110
+        PopUp = 111
+        Read = 112
+        Reference = 113
+        Room_Select_To_ComboBox = 114
+        [Select] = 115
+        SelectALL = 116
+        Visual_Basic = 117
     End Enum
     Dim objStatus As enuOperation_Type
 

@@ -14,6 +14,9 @@ Public Class ms_Route
         DELETE
         SEARCH
         NULL
+        GetList = 100
+        Read = 101
+        UseForWCF = 102
     End Enum
 
 

@@ -11,6 +11,10 @@ Public Class ms_SKURatio
         DELETE
         SEARCH
         NULL
+        All = 100
+        Browse = 101
+        SkipPaging = 102
+        View = 103
     End Enum
 #End Region
 

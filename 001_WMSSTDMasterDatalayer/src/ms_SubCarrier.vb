@@ -24,6 +24,12 @@ Public Class ms_SubCarrier
         DELETE
         SEARCH
         NULL
+        Insert_Data = ADDNEW
+        operAdd = ADDNEW
+        operSearch_ID = 100
+        operUpdate = UPDATE
+        Show_action = 101
+        Update_Data = UPDATE
     End Enum
 #End Region
 

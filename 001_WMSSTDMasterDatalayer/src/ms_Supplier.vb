@@ -8,6 +8,14 @@ Public Class ms_Supplier
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Browse = 100
+        [GET] = 101
+        Popup = 102
+        Report = 103
+        SearchData = 104
+        SelectDataForEdit = 199
+        Transaction = 105
+        ViewLIST = 106
     End Enum
 #End Region
 
@@ -64,6 +72,10 @@ Public Class ms_Supplier
 #End Region
 
 #Region "Constructor"
+    Public Sub New()
+        Me.New(enuOperation_Type.NULL)
+    End Sub
+
     Sub New(ByVal Operation_Type As enuOperation_Type)
         Me.objStatus = Operation_Type
     End Sub
@@ -761,7 +773,7 @@ Public Class ms_Supplier
             End With
 
             Me.SetSQLString = sql
-            Me.SetCommandType = Me.CommandType_Text
+            Me.SetCommandType = enuCommandType.CommandType_Text
             Me.SetEXEC_TYPE = EXEC.EXEC_COMMAND
 
             Me.connectDB()
@@ -862,7 +874,7 @@ Public Class ms_Supplier
             End With
 
             Me.SetSQLString = sql
-            Me.SetCommandType = Me.CommandType_Text
+            Me.SetCommandType = enuCommandType.CommandType_Text
             Me.SetEXEC_TYPE = EXEC.EXEC_COMMAND
 
             Me.connectDB()
@@ -903,7 +915,7 @@ Public Class ms_Supplier
             End With
 
             Me.SetSQLString = sql
-            Me.SetCommandType = Me.CommandType_Text
+            Me.SetCommandType = enuCommandType.CommandType_Text
             Me.SetEXEC_TYPE = EXEC.EXEC_COMMAND
 
             Me.connectDB()
@@ -937,7 +949,7 @@ Public Class ms_Supplier
             Me.SQLServerCommand.Parameters.Clear()
             Me.SQLServerCommand.Parameters.Add("@Supplier_Id", SqlDbType.VarChar, 20).Value = _Supplier_Id
             Me.SetSQLString = sql
-            Me.SetCommandType = Me.CommandType_Text
+            Me.SetCommandType = enuCommandType.CommandType_Text
             Me.SetEXEC_TYPE = EXEC.EXEC_SCALAR
 
             Me.connectDB()

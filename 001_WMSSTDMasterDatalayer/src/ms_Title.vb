@@ -12,6 +12,10 @@ Public Class ms_Title
         DELETE
         SEARCH
         NULL
+        Adm_User_by_Click = 100
+        Insert = ADDNEW
+        Save = ADDNEW
+        SearchWithCondition = 101
     End Enum
 
 

@@ -12,6 +12,10 @@ Public Class ms_TransportJobType
         DELETE
         SEARCH
         NULL
+        GetList = 100
+        [Nothing] = 101
+        OpenLOV = 102
+        type_Form = 103
     End Enum
 
 

@@ -9,6 +9,8 @@ Public Class ms_TransportRegion
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        OpenLOV = 100
+        UseForWCF = 101
     End Enum
 
     Dim _dataTable As New DataTable

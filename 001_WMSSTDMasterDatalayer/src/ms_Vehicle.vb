@@ -9,6 +9,12 @@ Public Class ms_Vehicle
         DELETE
         SEARCH
         NULL
+        enuDelete = DELETE
+        enuSelect = 100
+        Load = 101
+        SaveData = ADDNEW
+        Select_by_Criteria = 102
+        UpdateData = UPDATE
     End Enum
 #End Region
 

@@ -160,6 +160,14 @@ Public Class ms_VehicleType
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        CheckExitsing_Value = 100
+        Edit = UPDATE
+        [Nothing] = 101
+        Others = 102
+        SearchData = 103
+        [Select] = 104
+        Select_by_Criteria = 105
+        type_Form = 106
     End Enum
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)

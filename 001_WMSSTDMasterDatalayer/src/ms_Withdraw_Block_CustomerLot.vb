@@ -22,6 +22,9 @@ Public Class ms_Withdraw_Block_CustomerLot
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        deleteMaster = DELETE
+        Save = ADDNEW
+        selectMasterList = 100
     End Enum
 #End Region
 

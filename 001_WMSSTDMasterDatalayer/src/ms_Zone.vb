@@ -27,6 +27,7 @@ Public Class ms_Zone
         DELETE
         [SEARCH]
         [NULL]
+        ByRef_Data = 100
     End Enum
 
     Private objStatus As enuOperation_Type

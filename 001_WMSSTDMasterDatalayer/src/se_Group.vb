@@ -144,6 +144,12 @@ Public Class se_Group
         DELETE
         SEARCH
         NULL
+        AllData = 100
+        GET_DATA = 101
+        INSERT_Data = ADDNEW
+        INSERTDATA_PERSONAL = ADDNEW
+        Retrieve_By_Field_And_Status = 102
+        Update_Data = UPDATE
     End Enum
 
     Private objStatus As enuOperation_Type
@@ -197,7 +203,7 @@ Public Class se_Group
             End With
 
             SetSQLString = Sql
-            SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Execute_Command
             connectDB()
             EXEC_Command()
@@ -244,7 +250,7 @@ Public Class se_Group
             End With
 
             SetSQLString = Sql
-            SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Execute_Command
             connectDB()
             EXEC_Command()
@@ -274,7 +280,7 @@ Public Class se_Group
             SQLServerCommand.Parameters.Add("@Group_Index", SqlDbType.VarChar, 50).Value = _Group_Index
 
             SetSQLString = Sql
-            SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Execute_Command
             connectDB()
             EXEC_Command()

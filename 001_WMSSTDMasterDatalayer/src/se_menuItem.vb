@@ -198,7 +198,7 @@ Public Class se_menuItem
             End With
 
             SetSQLString = Sql
-            SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Execute_Command
             connectDB()
             EXEC_Command()
@@ -222,7 +222,7 @@ Public Class se_menuItem
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@menuItem_id", SqlDbType.VarChar, 50).Value = _menuItem_id
             SetSQLString = sql
-            SetCommandType = SetEXEC_TYPE.Execute_Command_Text
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Execute_Scalar
             connectDB()
             EXEC_Command()

@@ -168,6 +168,12 @@ Public Class svms_Currency
         DELETE
         SEARCH
         NULL
+        Inbound = 100
+        Insert = ADDNEW
+        [Nothing] = 101
+        OpenLOV = 102
+        opr_Select = 103
+        SearchData = 104
     End Enum
     Private objStatus As enuOperation_Type
     'Porpose : Get All Currency

@@ -206,6 +206,9 @@ Public Class tb_HandlingType
         DELETE
         SEARCH
         NULL
+        CheckExitsing_Value = 100
+        Monitor = 101
+        Others = 102
     End Enum
     Private objStatus As enuOperation_Type
     'Porpose : Get All Table Handling Type

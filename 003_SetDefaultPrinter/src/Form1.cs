@@ -4,7 +4,6 @@ using System.Data;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using System.Drawing.Printing;
-using System.Management;
 
 namespace SetDefaultPrinter
 {
@@ -13,9 +12,6 @@ namespace SetDefaultPrinter
         //Required by the Windows Form Designer
         private System.ComponentModel.IContainer components;
 
-        private ManagementObjectCollection moReturn;
-        private ManagementObjectSearcher moSearch;
-        private ManagementObject mo;
         #region "Load"
         private void Form1_Load(object sender, EventArgs e)
         {
@@ -25,20 +21,17 @@ namespace SetDefaultPrinter
 
         private void GetData()
         {
-            // WMI returns one object per printer installed on this machine, and only its Name is
-            // used.
-            moSearch = new ManagementObjectSearcher("Select * from Win32_Printer ");
-            moReturn = moSearch.Get();
-
+            // One row per printer installed on this machine, by its name. The list comes from
+            // PrinterSettings rather than WMI, whose printer query Mono does not implement.
             DataRow dr;
             DataTable dt = new DataTable();
             dt.Columns.Add("Name");
 
-            foreach (ManagementObject mo in moReturn)
+            foreach (string printerName in PrinterSettings.InstalledPrinters)
             {
                 dr = dt.NewRow();
 
-                dr["Name"] = mo["Name"];
+                dr["Name"] = printerName;
                 dt.Rows.Add(dr);
             }
 

@@ -37,7 +37,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
-            Dim f As New W_Function(W_Function.enmChkException.Yes)
+            Dim f As New W_Function(W_Function.enmChkException.Chk)
             If f.CHK_EXCEPTION_ERROR = True Then
                 If W_MSG_Confirm("ท่านต้องการออกจากโปรแกรม ใช่หรือไม่") = Windows.Forms.DialogResult.Yes Then
                     e.Cancel = False
@@ -109,6 +109,14 @@ Partial Public Class frmMain
         End Try
     End Sub
     ''' <summary>
+    ''' Both stand in frmMain.4.vb with the screens of the other parts; a build without that piece
+    ''' leaves their calls above out.
+    ''' </summary>
+    Partial Private Sub getCheckAge()
+    End Sub
+    Partial Private Sub getOnlineData()
+    End Sub
+    ''' <summary>
     ''' Returns the first row's Config_Value as text, or "0" when the setting has no row.
     ''' </summary>
     Function GetUSE_WAREHOUSE_NEW_VERSION() As String
@@ -162,6 +170,107 @@ Partial Public Class frmMain
         End Try
     End Function
 
+
+    ''' <summary>
+    ''' Reads the EXPIRE_DATE_START setting. A failed read shows its message and returns an empty
+    ''' string, so callers must handle "" as well as a date text.
+    ''' </summary>
+    Function GetStartExpDate() As String
+        Try
+            Dim config As New WMS_STD_Formula.config_CustomSetting
+            Dim dt As New DataTable
+            Dim STR_START As String = ""
+            Try
+                ' The inner Try reports the error and keeps going with the default. The outer
+                ' Catch only rethrows, so nothing that fails here reaches the caller.
+                STR_START = config.getConfig_Key_USE("EXPIRE_DATE_START")
+            Catch ex As Exception
+                W_Language.W_MSG_Error(ex.Message)
+            Finally
+                dt = Nothing
+                config = Nothing
+            End Try
+            Return STR_START
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Function
+    ''' <summary>
+    ''' Reads USE_ALERT_ONLINE as a Boolean. A failed read, or a value that can't convert to
+    ''' Boolean, shows its message and returns False, which keeps the online alert off.
+    ''' </summary>
+    Function IsDisplayAlert_Online() As Boolean
+        Try
+            Dim config As New WMS_STD_Formula.config_CustomSetting
+            Dim dt As New DataTable
+            Dim Str_use As Boolean = False
+            Try
+                ' The setting's value is converted to Boolean on this assignment. The conversion
+                ' is inside the inner Try, so a conversion error is handled the same way as a read
+                ' error.
+                Str_use = config.getConfig_Key_USE("USE_ALERT_ONLINE")
+            Catch ex As Exception
+                W_Language.W_MSG_Error(ex.Message)
+            Finally
+                dt = Nothing
+                config = Nothing
+            End Try
+            Return Str_use
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Function
+    ''' <summary>
+    ''' Reads EXPIRE_DATE_END from the first row of the config table. Unlike GetStartExpDate, a
+    ''' failure here goes to the caller instead of being shown, and an empty result gives "".
+    ''' </summary>
+    Function GetEndExpDate() As String
+        Dim config As New WMS_STD_Formula.config_CustomSetting
+        Dim dt As New DataTable
+        Dim STR_START As String = ""
+        Try
+            config.GetConfig_Value("EXPIRE_DATE_END", "")
+            dt = config.DataTable
+            ' With no matching row the value stays "". Only row 0 is used if the key has more than
+            ' one row.
+            If dt.Rows.Count > 0 Then
+                STR_START = dt.Rows(0).Item("Config_Value").ToString
+            End If
+
+        Catch ex As Exception
+            Throw ex
+        Finally
+            dt = Nothing
+            config = Nothing
+        End Try
+        Return STR_START
+    End Function
+
+
+#Region "ToolStripContainer: Shortcut Menu"
+    Private Sub tsmi_ShortcutMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmi_ShortcutMenu.Click
+        Try
+            ' Toggles the shortcut panel. Screen handlers below set it to False, and only this
+            ' item brings it back.
+            ToolStripContainer_main.Visible = Not ToolStripContainer_main.Visible
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:btnLogOff_Click"
+    Private Sub btnLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogOff.Click
+        Try
+            ' Hidden first, then closed.
+            Me.Visible = False
+            Me.Close()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
 
     Private Sub CloseAllChildForm()
         Try

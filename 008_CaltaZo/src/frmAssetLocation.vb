@@ -1,5 +1,5 @@
 Imports BELLENEX_Formula
-Imports BELLENEX_DataLayer
+Imports GarteMex
 
 Public Class frmAssetLocation
 

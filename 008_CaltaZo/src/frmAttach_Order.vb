@@ -1,4 +1,4 @@
-Imports BELLENEX_DataLayer
+Imports GarteMex
 Imports BELLENEX_Formula
 Imports System.Data.SqlClient
 
@@ -173,6 +173,44 @@ Public Class frmAttach_Order
             Attach_Order.Parameter_Image = CType(grdAttach_Order.CurrentRow.Cells("Col_FileName").Value, String)
             Attach_Order.ShowDialog()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Stores the rows added on this screen (status 1): each file is copied into the attach folder
+    ''' when one is set, and a tb_Attachment row is written for the attachment item.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Try
+            For Each Row As DataGridViewRow In grdAttach_Order.Rows
+                If Val(Row.Cells("col_status").Value & "") <> 1 Then Continue For
+                Dim TbAttachment As New tb_Attachment
+                Dim objAutoNumber As New Sy_AutoNumber
+                Dim strFileName As String = Row.Cells("Col_FileName").Value.ToString
+                If _DEFAULT_Attach_Path <> "" Then
+                    Dim strTarget As String = System.IO.Path.Combine(_DEFAULT_Attach_Path, System.IO.Path.GetFileName(strFileName))
+                    System.IO.File.Copy(strFileName, strTarget, True)
+                    strFileName = strTarget
+                End If
+                With TbAttachment
+                    .Attach_Index = objAutoNumber.getSys_Value("Attach_Index")
+                    .Attach_Item_Index = strAttachmentItem
+                    .Attach_Id = StrAttachmentID
+                    .Sku_Index = strSkuIndex
+                    .Supplier_Index = strSupplierIndex
+                    .PLot = strPLOT
+                    .Ref_No1 = strRef1
+                    .Ref_No2 = strRef2
+                    .Attach_FileName = strFileName
+                    .Insert()
+                    Row.Cells("Col_FileName").Value = strFileName
+                    Row.Cells("Col_Index").Value = .Attach_Index
+                    Row.Cells("col_status").Value = 0
+                End With
+            Next
+            W_Language.W_MSG_Information_ByIndex(1)
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click

@@ -1,4 +1,4 @@
-Imports BELLENEX_DataLayer
+Imports GarteMex
 Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
 Imports BELLENEX_Formula

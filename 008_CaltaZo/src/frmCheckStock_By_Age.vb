@@ -60,7 +60,7 @@ Public Class frmCheckStock_By_Age
     End Sub
 
     Private Sub getItemStatus_To_ComboBox()
-        Dim obj As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.ItemStatus_Select_To_ComboBox)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.ItemStatus_Select_To_ComboBox)
         Dim dtb As New DataTable
 
         Try
@@ -90,7 +90,7 @@ Public Class frmCheckStock_By_Age
     End Sub
 
     Private Sub getProductType()
-        Dim obj As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.ProductType_Select_To_ComboBox)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.ProductType_Select_To_ComboBox)
         Dim dtb As New DataTable
 
         Try
@@ -120,7 +120,7 @@ Public Class frmCheckStock_By_Age
     End Sub
 
     Private Sub getWarehouse()
-        Dim obj As New GarteMex.ms_Warehouse(GarteMex.ms_Warehouse.enuOperation_Type.Warehouse_Select_To_ComboBox)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.Warehouse_Select_To_ComboBox)
         Dim dtb As New DataTable
 
         Try
@@ -147,7 +147,7 @@ Public Class frmCheckStock_By_Age
     End Sub
 
     Private Sub getRoom()
-        Dim obj As New GarteMex.ms_Room(GarteMex.ms_Room.enuOperation_Type.Room_Select_To_ComboBox)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_Room(WMS_STD_Master_Datalayer.ms_Room.enuOperation_Type.Room_Select_To_ComboBox)
         Dim dtb As New DataTable
 
         Try
@@ -307,7 +307,7 @@ Public Class frmCheckStock_By_Age
 
     Private Sub getCustomer()
 
-        Dim obj As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Customer_Select_popup)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Customer_Select_popup)
 
 
         Dim dtb As New DataTable

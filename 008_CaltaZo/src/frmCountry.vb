@@ -41,7 +41,7 @@ Public Class frmCountry
                 Case 0 'New
 
                 Case 1 'Edit 
-                    Dim _ms_Country As New GarteMex.ms_Country(GarteMex.ms_Country.enuOperation_Type.Read)
+                    Dim _ms_Country As New WMS_STD_Master_Datalayer.ms_Country(WMS_STD_Master_Datalayer.ms_Country.enuOperation_Type.Read)
                     _ms_Country.SearchCountry_Index("", "", Country_Index)
                     Dim dt As New DataTable
                     dt = _ms_Country.DataTable
@@ -98,14 +98,14 @@ Public Class frmCountry
 
             Select Case SaveType
                 Case 0 'New
-                    Dim _ms_Country As New GarteMex.ms_Country(GarteMex.ms_Country.enuOperation_Type.Read)
+                    Dim _ms_Country As New WMS_STD_Master_Datalayer.ms_Country(WMS_STD_Master_Datalayer.ms_Country.enuOperation_Type.Read)
                     Dim isCheck As Boolean = _ms_Country.isChckID(txtId.Text)
                     If isCheck = True Then
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(45)
                         btnSave.Enabled = True
                         Exit Sub
                     Else
-                        Dim _ms_Country_New As New GarteMex.ms_Country(GarteMex.ms_Country.enuOperation_Type.Create)
+                        Dim _ms_Country_New As New WMS_STD_Master_Datalayer.ms_Country(WMS_STD_Master_Datalayer.ms_Country.enuOperation_Type.Create)
                         Dim _sy_auto As New WMS_SM_Formula.Sy_AutoNumber
                         ' The new index is drawn from the number series only after the code check
                         ' has passed.
@@ -117,7 +117,7 @@ Public Class frmCountry
                         Me.Close()
                     End If
                 Case 1 'Edit 
-                    Dim _ms_Country_Update As New GarteMex.ms_Country(GarteMex.ms_Country.enuOperation_Type.Update)
+                    Dim _ms_Country_Update As New WMS_STD_Master_Datalayer.ms_Country(WMS_STD_Master_Datalayer.ms_Country.enuOperation_Type.Update)
                     ' Re-check the code only when it differs from the one loaded, so an edit that
                     ' keeps its own code does not collide with itself.
                     If Country_Id_Old <> txtId.Text.Trim Then

@@ -1,5 +1,5 @@
 Imports BELLENEX_Formula
-Imports BELLENEX_DataLayer
+Imports GarteMex
 ''' <summary>
 ''' Add/edit form for one delivery recipient of a customer. SaveType picks the mode: 0 adds, 1
 ''' edits, and any other value makes both Load and Save do nothing.

@@ -76,13 +76,13 @@ Public Class frmHoliday
                     If Holiday_Customer_index = "" Then
 
 
-                        Dim ms_Holiday As New GarteMex.ms_Holiday
+                        Dim ms_Holiday As New WMS_STD_Master_Datalayer.ms_Holiday
                         ms_Holiday.Search_Holiday(Holiday_Index)
                         da = ms_Holiday.DataTable
 
                     Else      ' กรณี มี ประเภทลูกค้า
 
-                        Dim ms_Holiday_cus As New GarteMex.ms_Holiday_Customer
+                        Dim ms_Holiday_cus As New WMS_STD_Master_Datalayer.ms_Holiday_Customer
                         ms_Holiday_cus.Search_Holiday(Holiday_Customer_index)
                         da = ms_Holiday_cus.DataTable
 
@@ -172,7 +172,7 @@ Public Class frmHoliday
             Dim Chk_ID As Boolean
             Select Case SaveType
                 Case 0
-                    Dim chk As New GarteMex.ms_Holiday(GarteMex.ms_Holiday.enuOperation_Type.Chk_Unit)
+                    Dim chk As New WMS_STD_Master_Datalayer.ms_Holiday(WMS_STD_Master_Datalayer.ms_Holiday.enuOperation_Type.Chk_Unit)
                     Chk_ID = chk.isChckID(txtID.Text)
                     If Chk_ID = True Then       'ตรวจสอบชื่อย่อ กรณี บันทึกเพื่อให้ไม่มีชื่อย่อ ซ้ำกัน
                         Call W_Language.W_MSG_Information("มีชื่อย่อนี้ในระบบแล้ว")
@@ -181,14 +181,14 @@ Public Class frmHoliday
                     End If
 
                     ' In add mode txtIndex is still empty, so an empty index is passed here.
-                    Dim ms_Holiday As New GarteMex.ms_Holiday(GarteMex.ms_Holiday.enuOperation_Type.Add)
+                    Dim ms_Holiday As New WMS_STD_Master_Datalayer.ms_Holiday(WMS_STD_Master_Datalayer.ms_Holiday.enuOperation_Type.Add)
                     ms_Holiday.SaveData(txtIndex.Text, txtID.Text, Holiday_date, txtDes.Text, txtremark.Text)
                     Call W_Language.W_MSG_Information_ByIndex(1)
                     ' The form closes only after a successful save. On a duplicate abbreviation it
                     ' stays open so the user can correct it.
                     Me.Close()
                 Case 1
-                    Dim ms_Holiday As New GarteMex.ms_Holiday(GarteMex.ms_Holiday.enuOperation_Type.Edit)
+                    Dim ms_Holiday As New WMS_STD_Master_Datalayer.ms_Holiday(WMS_STD_Master_Datalayer.ms_Holiday.enuOperation_Type.Edit)
 
                     ' The check runs only when the abbreviation was changed from the one loaded.
                     If ID_Old <> txtID.Text.Trim Then
@@ -220,7 +220,7 @@ Public Class frmHoliday
             Dim Chk_ID As Boolean
             Select Case SaveType
                 Case 0
-                    Dim chk As New GarteMex.ms_Holiday_Customer(GarteMex.ms_Holiday_Customer.enuOperation_Type.Chk_Unit)
+                    Dim chk As New WMS_STD_Master_Datalayer.ms_Holiday_Customer(WMS_STD_Master_Datalayer.ms_Holiday_Customer.enuOperation_Type.Chk_Unit)
                     Chk_ID = chk.isChckID(txtID.Text)
                     If Chk_ID = True Then       'ตรวจสอบชื่อย่อ กรณี บันทึกเพื่อให้ไม่มีชื่อย่อ ซ้ำกัน
                         Call W_Language.W_MSG_Information("มีชื่อย่อนี้ในระบบแล้ว")
@@ -228,12 +228,12 @@ Public Class frmHoliday
                         Exit Sub
                     End If
 
-                    Dim ms_Holiday As New GarteMex.ms_Holiday_Customer(GarteMex.ms_Holiday_Customer.enuOperation_Type.Add)
+                    Dim ms_Holiday As New WMS_STD_Master_Datalayer.ms_Holiday_Customer(WMS_STD_Master_Datalayer.ms_Holiday_Customer.enuOperation_Type.Add)
                     ms_Holiday.SaveData(Customer_index, txtIndex.Text, txtID.Text, Holiday_date, txtDes.Text, txtremark.Text)
                     Call W_Language.W_MSG_Information_ByIndex(1)
                     Me.Close()
                 Case 1
-                    Dim ms_Holiday As New GarteMex.ms_Holiday_Customer(GarteMex.ms_Holiday_Customer.enuOperation_Type.Edit)
+                    Dim ms_Holiday As New WMS_STD_Master_Datalayer.ms_Holiday_Customer(WMS_STD_Master_Datalayer.ms_Holiday_Customer.enuOperation_Type.Edit)
 
                     If ID_Old <> txtID.Text.Trim Then
 

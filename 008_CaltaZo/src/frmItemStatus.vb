@@ -31,7 +31,7 @@ Public Class frmItemStatus
 
     Private Sub frmItemStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim _ms_ItemStatus As GarteMex.ms_ItemStatus
+        Dim _ms_ItemStatus As WMS_STD_Master_Datalayer.ms_ItemStatus
         Dim _table As DataTable
 
         Try
@@ -41,7 +41,7 @@ Public Class frmItemStatus
             Select Case SaveType
                 Case enuOpretion_Type.Add
                 Case enuOpretion_Type.Update
-                    _ms_ItemStatus = New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.SearchAll)
+                    _ms_ItemStatus = New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.SearchAll)
                     _ms_ItemStatus.Searchms_ItemStatus("", "", ItemStatus_Index)
                     _table = New DataTable
                     _table = _ms_ItemStatus.DataTable
@@ -107,24 +107,24 @@ Public Class frmItemStatus
 
     Public Sub saveItemStatus(ByVal Index As String, ByVal ID As String, ByVal _show As Integer, ByVal _seq As Integer, ByVal _description As String)
         Dim Chk_ID As Boolean
-        Dim ms_ItemStatus As GarteMex.ms_ItemStatus
+        Dim ms_ItemStatus As WMS_STD_Master_Datalayer.ms_ItemStatus
         Try
             Select Case SaveType
                 Case enuOpretion_Type.Add
-                    ms_ItemStatus = New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.SearchAll)
+                    ms_ItemStatus = New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.SearchAll)
                     Chk_ID = ms_ItemStatus.isChckID(txtID.Text)
                     If Chk_ID = True Then
                         W_Language.W_MSG_Information_ByIndex(CStr(45))
                         btnSave.Enabled = True
                         Exit Sub
                     Else
-                        Dim _ms_ItemStatus As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.Add)
+                        Dim _ms_ItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.Add)
                         _ms_ItemStatus.SaveData("", txtID.Text, SetShowStatus, Me.textSeq.Text, Me.txtDes.Text)
                         W_Language.W_MSG_Information_ByIndex(CStr(1))
                         Me.Close()
                     End If
                 Case enuOpretion_Type.Update
-                    Dim _ms_ItemStatus As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.Update)
+                    Dim _ms_ItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.Update)
 
                     ' The duplicate check runs only when the code changed, so re-saving a record
                     ' under its own code never matches itself.

@@ -10,12 +10,6 @@ Partial Public Class frmLocationReserve
 
 #Region "Enum"
 
-    Enum enuOperation_Type
-        INSERT
-        UPDATE
-        COPY
-        CONFIRM
-    End Enum
 
 #End Region
 

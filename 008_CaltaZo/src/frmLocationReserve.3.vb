@@ -9,7 +9,10 @@ Partial Public Class frmLocationReserve
         DELETE = 2
         SEARCH = 3
         NULL = 4
-
+        MODIFY = 5
+        INSERT = 6
+        COPY = 7
+        CONFIRM = 8
     End Enum
 
 #Region " Property "
@@ -161,7 +164,7 @@ Partial Public Class frmLocationReserve
 
     Private Sub getCustomer()
         Dim obj_Cus As New  _
-             BELLENEX_DataLayer.ms_Customer(BELLENEX_DataLayer.ms_Customer.enuOperation_Type.SEARCH)
+             WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
 
         Dim ldtb As New DataTable
         Try
@@ -190,7 +193,7 @@ Partial Public Class frmLocationReserve
 
     Public Sub SkuDes()
         Try
-            Dim obj_Cus As New BELLENEX_DataLayer.ms_SKU(BELLENEX_DataLayer.ms_SKU.enuOperation_Type.SEARCH)
+            Dim obj_Cus As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
 
             Dim ldtb As New DataTable
             Dim str1 As String = ""

@@ -8,16 +8,6 @@ Partial Public Class frmLocationReserve
 #Region "Defind Variable"
 
     ''' <summary>
-    ''' Operation modes for the form. Only ADDNEW is assigned in this declaration, and it is the
-    ''' value a new instance starts with.
-    ''' </summary>
-    Private Enum enuOperation_Type
-        ADDNEW
-        MODIFY
-        DELETE
-    End Enum
-
-    ''' <summary>
     ''' Defaults to ADDNEW, so a form that is never given another mode behaves as a new entry.
     ''' </summary>
     Private _Operation_Type As enuOperation_Type = enuOperation_Type.ADDNEW

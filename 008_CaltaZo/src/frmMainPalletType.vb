@@ -1,5 +1,5 @@
 Option Explicit On
-Imports BELLENEX_DataLayer
+Imports GarteMex
 Imports BELLENEX_Formula
 Public Class frmMainPalletType
     Public SaveType As Int32 = 0

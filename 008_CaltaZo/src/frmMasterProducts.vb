@@ -21,7 +21,7 @@ Partial Public Class frmMasterProducts
         showgrdProducts()
     End Sub
     Sub AddcbProductType()
-        Dim obj_ms_ProductType As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.Show_All_by_Order_by_Desc)
+        Dim obj_ms_ProductType As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Show_All_by_Order_by_Desc)
         Dim dtb As New DataTable
         Try
             grdProduct.Rows.Clear()
@@ -40,7 +40,7 @@ Partial Public Class frmMasterProducts
         End Try
     End Sub
     Sub AddcbPackage()
-        Dim obj_ms_Package As New GarteMex.ms_Package(GarteMex.ms_Package.enuOperation_Type.Show_All_by_Order_by_Desc)
+        Dim obj_ms_Package As New WMS_STD_Master_Datalayer.ms_Package(WMS_STD_Master_Datalayer.ms_Package.enuOperation_Type.Show_All_by_Order_by_Desc)
         Dim dtb As New DataTable
         Try
             grdProduct.Rows.Clear()
@@ -60,7 +60,7 @@ Partial Public Class frmMasterProducts
     End Sub
 
     Sub showgrdProducts()
-        Dim mdb As New GarteMex.ms_Product(GarteMex.ms_Product.enuOperation_Type.Show_All_by_Order_by_Desc)
+        Dim mdb As New WMS_STD_Master_Datalayer.ms_Product(WMS_STD_Master_Datalayer.ms_Product.enuOperation_Type.Show_All_by_Order_by_Desc)
         Dim dtb As New DataTable
         Try
             grdProduct.Rows.Clear()
@@ -108,14 +108,14 @@ Partial Public Class frmMasterProducts
         Select Case SaveType
             Case 0
                 'Save
-                Dim obj_ms_Product As New GarteMex.ms_Product(GarteMex.ms_Product.enuOperation_Type.Save)
+                Dim obj_ms_Product As New WMS_STD_Master_Datalayer.ms_Product(WMS_STD_Master_Datalayer.ms_Product.enuOperation_Type.Save)
                 ' A new product passes an empty index, because SaveType 0 means insert.
                 obj_ms_Product.SaveData("", txtProductID.Text, txtNameThai.Text, txtNameEng.Text, cbProductType.SelectedValue.ToString, cbPackage.SelectedValue, txtUnitCost.Text)
                 showgrdProducts()
 
             Case 1
                 'Update
-                Dim obj_ms_Product As New GarteMex.ms_Product(GarteMex.ms_Product.enuOperation_Type.Update)
+                Dim obj_ms_Product As New WMS_STD_Master_Datalayer.ms_Product(WMS_STD_Master_Datalayer.ms_Product.enuOperation_Type.Update)
                 ' The update is keyed on lbIndex.Text, which holds the Product_Index of the row
                 ' last selected in the grid.
                 obj_ms_Product.SaveData(lbIndex.Text, txtProductID.Text, txtNameThai.Text, txtNameEng.Text, cbProductType.SelectedValue.ToString, cbPackage.SelectedValue, txtUnitCost.Text)
@@ -224,7 +224,7 @@ Partial Public Class frmMasterProducts
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If WMS_SM_Formula.W_Language.W_MSG_Confirm_ByIndex(5) = Windows.Forms.DialogResult.Yes Then
             'Delete
-            Dim obj_ms_Product As New GarteMex.ms_Product(GarteMex.ms_Product.enuOperation_Type.Delete_Master)
+            Dim obj_ms_Product As New WMS_STD_Master_Datalayer.ms_Product(WMS_STD_Master_Datalayer.ms_Product.enuOperation_Type.Delete_Master)
             ' The delete is keyed on the Product_Index held in lbIndex.
             obj_ms_Product.Delete_Master(lbIndex.Text)
         End If

@@ -41,7 +41,7 @@ Public Class frmPalletType
 
                 Case 1
 
-                    Dim ms_PalletType As New GarteMex.ms_PalletType(GarteMex.ms_PalletType.enuOperation_Type.SEARCH)
+                    Dim ms_PalletType As New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.SEARCH)
                     ms_PalletType.SearchPalletType("", "", PalletType_Index)
                     Dim dt_PalletType As New DataTable
                     dt_PalletType = ms_PalletType.DataTable
@@ -132,7 +132,7 @@ Public Class frmPalletType
             Select Case SaveType
                 Case 0 ' Save
 
-                    Dim ms_PalletType As New GarteMex.ms_PalletType(GarteMex.ms_PalletType.enuOperation_Type.SEARCH)
+                    Dim ms_PalletType As New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.SEARCH)
 
                     ' A true result means the code already exists. The insert is skipped and the
                     ' form stays open for correction.
@@ -144,14 +144,14 @@ Public Class frmPalletType
                         Exit Sub
                     End If
 
-                    ms_PalletType = New GarteMex.ms_PalletType(GarteMex.ms_PalletType.enuOperation_Type.INSERT)
+                    ms_PalletType = New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.INSERT)
                     ms_PalletType.SaveData("", txtID.Text, txtDes.Text, CInt(Val(txtQty.Text)), CInt(Val(txtRemain.Text)), CInt(Val(txtDamageQty.Text)), Val(txtWeight.Text))
                     W_Language.W_MSG_Information_ByIndex(1)
                     ' The form closes only after SaveData returns without an error.
                     Me.Close()
                     Exit Sub
                 Case 1 ' Edit
-                    Dim ms_PalletType As New GarteMex.ms_PalletType(GarteMex.ms_PalletType.enuOperation_Type.UPDATE)
+                    Dim ms_PalletType As New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.UPDATE)
                     ' The duplicate check runs only when the code was changed, so saving a record
                     ' under its own unchanged code does not collide with itself.
                     If PalletType_Id_Old <> Me.txtID.Text.Trim Then

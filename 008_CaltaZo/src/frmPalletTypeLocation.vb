@@ -28,7 +28,7 @@ Public Class frmPalletTypeLocation
                 Case 0
                 Case 1
                     'ดึงข้อมูลมาแก้ไข
-                    Dim t_ms_PalletType_Location As New GarteMex.ms_PalletType_Location(GarteMex.ms_PalletType_Location.enuOperation_Type.Only_View)
+                    Dim t_ms_PalletType_Location As New WMS_STD_Master_Datalayer.ms_PalletType_Location(WMS_STD_Master_Datalayer.ms_PalletType_Location.enuOperation_Type.Only_View)
                     ' Edit mode looks up the record by index only, so the caller must set
                     ' PalletType_Location_Index before showing the form. If no row comes back, the
                     ' boxes stay empty.
@@ -78,7 +78,7 @@ Public Class frmPalletTypeLocation
         Try
             Select Case SaveType
                 Case 0
-                    Dim t_ms_PalletType_Location As New GarteMex.ms_PalletType_Location(GarteMex.ms_PalletType_Location.enuOperation_Type.Only_View)
+                    Dim t_ms_PalletType_Location As New WMS_STD_Master_Datalayer.ms_PalletType_Location(WMS_STD_Master_Datalayer.ms_PalletType_Location.enuOperation_Type.Only_View)
                     ResultAction = t_ms_PalletType_Location.isChckID(txtID.Text)
 
                     ' True means the code is already taken. The form stays open so the user can
@@ -88,7 +88,7 @@ Public Class frmPalletTypeLocation
                         btnSave.Enabled = True
                         Exit Sub
                     End If
-                    Dim t_ms_PalletType_Location_Save As New GarteMex.ms_PalletType_Location(GarteMex.ms_PalletType_Location.enuOperation_Type.Only_Insert)
+                    Dim t_ms_PalletType_Location_Save As New WMS_STD_Master_Datalayer.ms_PalletType_Location(WMS_STD_Master_Datalayer.ms_PalletType_Location.enuOperation_Type.Only_Insert)
                     ' A new record passes an empty index; only the code and name are sent.
                     t_ms_PalletType_Location_Save.SaveData("", txtID.Text, txtLocation_Name.Text)
 
@@ -96,7 +96,7 @@ Public Class frmPalletTypeLocation
                     ' The form closes only after a successful save.
                     Me.Close()
                 Case 1
-                    Dim t_ms_PalletType_Location_Save As New GarteMex.ms_PalletType_Location(GarteMex.ms_PalletType_Location.enuOperation_Type.Only_Update)
+                    Dim t_ms_PalletType_Location_Save As New WMS_STD_Master_Datalayer.ms_PalletType_Location(WMS_STD_Master_Datalayer.ms_PalletType_Location.enuOperation_Type.Only_Update)
                     ' Editing without changing the code skips the duplicate check, so the record's
                     ' own code is not reported as already used.
                     If PalletType_Location_Id_Old <> txtID.Text.Trim Then

@@ -55,7 +55,7 @@ Public Class frmProductionLine
                 Case ACTION_STATE.Add
 
                 Case ACTION_STATE.Edit
-                    Dim objProductionLine As New ms_ProductionLine(GarteMex.ms_ProductionLine.enuOperation_Type.Non_Query)
+                    Dim objProductionLine As New ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.Non_Query)
                     objProductionLine.Searchms_ProductionLine("", "", ProductionLine_Index)
                     Dim dtProductionLine As New DataTable
                     dtProductionLine = objProductionLine.DataTable
@@ -111,7 +111,7 @@ Public Class frmProductionLine
 #Region "Fucntion"
 
     Private Sub LoadLocation()
-        Dim objProductionLine As New ms_Location(GarteMex.ms_Location.enuOperation_Type.Non_Query)
+        Dim objProductionLine As New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Non_Query)
         Dim dtLocation As New DataTable
         Try
             objProductionLine.SearchData_Edit("", "")
@@ -136,7 +136,7 @@ Public Class frmProductionLine
         Try
             Select Case Me.SaveType
                 Case ACTION_STATE.Add
-                    Dim objProductionLine As New ms_ProductionLine(GarteMex.ms_ProductionLine.enuOperation_Type.Non_Query)
+                    Dim objProductionLine As New ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.Non_Query)
                     Dim Check As Boolean = objProductionLine.isChckID(txtid.Text)
                     ' On a duplicate code the form stays open so the user can correct it.
                     If Check = True Then
@@ -146,7 +146,7 @@ Public Class frmProductionLine
                         Exit Sub
                     End If
 
-                    Dim objInsertProductionLine As New ms_ProductionLine(GarteMex.ms_ProductionLine.enuOperation_Type.Insert)
+                    Dim objInsertProductionLine As New ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.Insert)
                     objInsertProductionLine.SaveData("", txtid.Text, txtDes.Text, txtPlant_Id.Tag, cboLocation.SelectedValue, txtDepartment_DES.Text)
                     W_Language.W_MSG_Information_ByIndex(MSG_INFORMATION.S0001)
 
@@ -155,7 +155,7 @@ Public Class frmProductionLine
 
                     Me.Close()
                 Case ACTION_STATE.Edit
-                    Dim objUpdateProductionLine As New ms_ProductionLine(GarteMex.ms_ProductionLine.enuOperation_Type.Update)
+                    Dim objUpdateProductionLine As New ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.Update)
                     ' The uniqueness check runs only when the code differs from the loaded one, so
                     ' re-saving a record under its own code does not collide with itself.
                     If Me.ProductionLine_ID_Old <> txtid.Text.Trim Then

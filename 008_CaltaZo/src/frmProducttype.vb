@@ -1,5 +1,5 @@
-Imports BELLENEX_DataLayer
-Imports BELLENEX_DataLayer.ms_ProductType
+Imports GarteMex
+Imports WMS_STD_Master_Datalayer.ms_ProductType
 Imports BELLENEX_Formula.W_Language
 Imports BELLENEX_Formula
 Public Class frmProducttype

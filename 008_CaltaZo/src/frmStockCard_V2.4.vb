@@ -1,4 +1,4 @@
-Imports BELLENEX_DataLayer
+Imports GarteMex
 Imports BELLENEX_Formula.Report
 Imports BELLENEX_Formula
 Imports System.Windows.Forms

@@ -17,7 +17,7 @@ Public Class frmSubCarrier
                 Case 0
                 Case 1
                     'Search
-                    Dim Objms_SubCarrier As New GarteMex.ms_SubCarrier(GarteMex.ms_SubCarrier.enuOperation_Type.Show_action)
+                    Dim Objms_SubCarrier As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Show_action)
                     ' The lookup is by index only, so code and description are passed empty.
                     Objms_SubCarrier.SearchCarrier("", "", Me.SubCarrier_Index)
                     Dim dt As New DataTable
@@ -87,7 +87,7 @@ Public Class frmSubCarrier
             Select Case SaveType
                 ' save
                 Case 0
-                    Dim objport As New GarteMex.ms_SubCarrier(GarteMex.ms_SubCarrier.enuOperation_Type.Show_action)
+                    Dim objport As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Show_action)
                     ' Duplicate codes are checked only when inserting. The update path saves
                     ' without this check.
                     Dim chk As Boolean = objport.isChckID(txtid.Text)
@@ -95,7 +95,7 @@ Public Class frmSubCarrier
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(45)
                         Me.btnSave.Enabled = True
                     Else
-                        Dim objmain As New GarteMex.ms_SubCarrier(GarteMex.ms_SubCarrier.enuOperation_Type.Insert_Data)
+                        Dim objmain As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Insert_Data)
                         ' An empty index is passed because a new record has no index yet.
                         objmain.SaveData("", txtid.Text, txtDes.Text, txtSubCarrier_ID.Tag)
                         txtid.ReadOnly = True
@@ -104,7 +104,7 @@ Public Class frmSubCarrier
                     End If
 
                 Case 1
-                    Dim objUpdate As New GarteMex.ms_SubCarrier(GarteMex.ms_SubCarrier.enuOperation_Type.Update_Data)
+                    Dim objUpdate As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Update_Data)
                     objUpdate.SaveData(Me.SubCarrier_Index, txtid.Text, txtDes.Text, txtSubCarrier_ID.Tag)
                     WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(1)
                     Me.Close()

@@ -44,7 +44,7 @@ Public Class frmTitle
                 Case 0 'Insert
 
                 Case 1 'Edit
-                    Dim Title As New GarteMex.ms_Title(GarteMex.ms_Title.enuOperation_Type.Search)
+                    Dim Title As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Search)
                     Title.SearchTitle("", "", Title_Index)
                     Dim dt As New DataTable
                     dt = Title.DataTable
@@ -95,7 +95,7 @@ Public Class frmTitle
 
                 Case 0 '******** Insert ********'
 
-                    Dim Title As New GarteMex.ms_Title(GarteMex.ms_Title.enuOperation_Type.Search)
+                    Dim Title As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Search)
                     Dim isCheck As Boolean = Title.isChckID(txtTitle_ID.Text)
 
                     If isCheck = True Then
@@ -103,7 +103,7 @@ Public Class frmTitle
                         btnSave.Enabled = True
                         Exit Sub
                     Else
-                        Dim objTitle As New GarteMex.ms_Title(GarteMex.ms_Title.enuOperation_Type.Save)
+                        Dim objTitle As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Save)
                         objTitle.SaveData("", txtTitle_ID.Text, txtTitle_Name.Text)
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(1)
                         ' The form closes only after a successful save. On a duplicate it stays
@@ -113,7 +113,7 @@ Public Class frmTitle
 
                 Case 1 '******** Update ********
 
-                    Dim objTitle As New GarteMex.ms_Title(GarteMex.ms_Title.enuOperation_Type.Update)
+                    Dim objTitle As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Update)
                     ' The duplicate check runs only when the code changed, so the record's own
                     ' code is not reported as a duplicate.
                     If Title_ID_Old <> txtTitle_ID.Text.Trim Then

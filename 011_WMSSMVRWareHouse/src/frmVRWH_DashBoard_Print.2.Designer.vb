@@ -42,7 +42,7 @@ Partial Class frmVRWH_DashBoard_Print
     Public WithEvents cboWareHouse As System.Windows.Forms.ComboBox
     Public WithEvents lblWarehouse As System.Windows.Forms.Label
     Public WithEvents btnSearch As System.Windows.Forms.Button
-    Public WithEvents UcOverProcess1 As WMS_SM_VR_WareHouse.ucOverProcess
+    Public WithEvents UcOverProcess1 As WMS_STD_VRWareHouse.ucOverProcess
     Public WithEvents txtReference As System.Windows.Forms.TextBox
     Public WithEvents cboReference As System.Windows.Forms.ComboBox
     Public WithEvents dtpToDate_Ex As System.Windows.Forms.DateTimePicker

@@ -103,7 +103,7 @@ Partial Class frmVRWH_DashBoard_Print
         Me.grbReport = New System.Windows.Forms.GroupBox
         Me.lsvReport = New System.Windows.Forms.ListView
         Me.tbpWarehouse_Activity = New System.Windows.Forms.TabPage
-        Me.UcOverProcess1 = New WMS_SM_VR_WareHouse.ucOverProcess
+        Me.UcOverProcess1 = New WMS_STD_VRWareHouse.ucOverProcess
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn

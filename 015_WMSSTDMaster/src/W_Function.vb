@@ -69,7 +69,7 @@ Public Class W_Function
                 strDateTime = CType(dDate, String)
             End If
             strMonth = Month(strDateTime)
-            strDay = Day(strDateTime)
+            strDay = DateAndTime.Day(strDateTime)
             strYear = Year(strDateTime)
 
             'ถ้าปีเป็น พ.ศ. ให้แปลงเป็น คศ. ก่อน

@@ -3,6 +3,10 @@ Imports System.Data.SqlClient
 Imports WMS_STD_Formula
 
 Public Class W_Language
+    Public Enum enmTextLabel
+        THAI = 0
+        ENGLISH = 1
+    End Enum
     Private _Current_Language As enmLanguage = enmLanguage.TH
     Public Sub New(Optional ByVal penmLanguage As enmLanguage = enmLanguage.TH)
         _Current_Language = penmLanguage
@@ -31,7 +35,7 @@ Public Class W_Language
                 ' ENG, both entries stay empty strings, so callers get an empty box rather than an
                 ' error.
                 If odt.Rows.Count > 0 Then
-                    Select Case WV_Language
+                    Select Case WV_Language.Current_Language
                         Case enmLanguage.TH
                             ValueRet(0) = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Rows(0).Item("MsgHeader_th"), GetType(System.String))
                             ValueRet(1) = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Rows(0).Item("MsgData_th"), GetType(System.String))
@@ -131,7 +135,7 @@ Public Class W_Language
         If odr.Length > 0 Then
             ' The language comes from the shared WV_Language setting. A value other than TH or ENG
             ' leaves Text unchanged.
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case enmLanguage.TH
                     pControls.Text = odr(0).Item("control_name_th").ToString
                 Case enmLanguage.ENG
@@ -182,7 +186,7 @@ Public Class W_Language
         ' how Insert writes it.
         odr = odt.Select("control_txt = '" & pForm.Name & "'")
         If odr.Length > 0 Then
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case enmLanguage.TH
                     pForm.Text = odr(0).Item("control_name_th").ToString
                 Case enmLanguage.ENG
@@ -223,7 +227,7 @@ Public Class W_Language
                         objColumn.Visible = False
                     ElseIf CBool(odr(0).Item("IsUse")) Then
                         If objColumn.Visible = True Then
-                            Select Case WV_Language
+                            Select Case WV_Language.Current_Language
                                 Case enmLanguage.TH
                                     objColumn.HeaderText = odr(0).Item("Column_Text_Th").ToString
                                 Case enmLanguage.ENG

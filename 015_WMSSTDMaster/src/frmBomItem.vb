@@ -15,6 +15,10 @@ Public Class frmBomItem
     ''' changing the package unit sets it again.
     ''' </summary>
     Public SaveType As Integer = 0
+    Public Enum enuSaveType
+        Insert = 0
+        UpdatebyBomView = 1
+    End Enum
 
     Dim objMsg As New Windows.Forms.Message
 

@@ -16,7 +16,7 @@ Public Class frmBomView
     End Sub
 
     Private Sub frmBomView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim lng As New W_Module.W_Language
+        Dim lng As New W_Language
         lng.SwitchLanguage(Me, -10)
         lng.SW_Language_Column(Me, grdOrderItem, -10)
         getPackingBomView()

@@ -141,4 +141,70 @@ Partial Public Class frmCustomer_Des
     Private _USE_CUSTOMER_RECEIVE_LOCATION As Boolean = True
     Private _USE_CUSTOMER_CUSTOMERSHIPPING As Boolean = True
     Private _USE_CUSTOMER_USERPASSWORD As Boolean = True
+
+    Public Enum enuSaveType
+        Insert = 0
+        Update = 1
+    End Enum
+
+    ''' <summary>
+    ''' 0 adds a new customer, 1 edits the one named by Customer_Index.
+    ''' </summary>
+    Public Property SaveType() As Integer
+        Get
+            Return _SaveType
+        End Get
+        Set(ByVal value As Integer)
+            _SaveType = value
+        End Set
+    End Property
+
+    Public Property Customer_Index() As String
+        Get
+            Return _Customer_Index
+        End Get
+        Set(ByVal value As String)
+            _Customer_Index = value
+        End Set
+    End Property
+
+    Private Sub frmCustomer_Des_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Try
+            Dim oLang As New W_Language
+            oLang.SwitchLanguage(Me)
+            grdCustomer.AutoGenerateColumns = False
+            grdCustomer_Shipping.AutoGenerateColumns = False
+            AddcbNameType()
+            AddcbCountry()
+            AddcbCity()
+            AddcbAddress2()
+            AddcbCustomerType()
+            AddcbBillingType()
+            USE_CUSTOMER_RECEIVE_LOCATION()
+            USE_CUSTOMER_CUSTOMERSHIPPING()
+            USE_CUSTOMER_USERPASSWORD()
+
+            Select Case _SaveType
+                Case enuSaveType.Insert
+                    ' The sub lists need the customer's key, so they stay locked until the first save.
+                    btnAddCustomer_Shipp.Enabled = False
+                    BtnEditCustomer_Shipp.Enabled = False
+                    btnDeleteCustomer_Shipp.Enabled = False
+                    btnAdd_CustomerShipping.Enabled = False
+                    btnUpdate_CustomerShipping.Enabled = False
+                    btnDelete_CustomerShipping.Enabled = False
+                Case enuSaveType.Update
+                    txtCustomerID.Enabled = False
+                    showCustomer_forEdit()
+                    ShowCustomer_Receive_Location()
+                    ShowCustomer_Shipping()
+            End Select
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
 End Class

@@ -55,7 +55,7 @@ Public Class frmCustomer_Shipping_Location_V2
 
         Try
             'Multi Language
-            Dim LG As New WMS_STD_Formula.W_Language(WMS_STD_Formula.W_Module.enmLanguage.Thai)
+            Dim LG As New W_Language(WMS_STD_Formula.W_Module.enmLanguage.Thai)
             LG.SwitchLanguage(Me, 5 - 15.00)
 
             Set_cbCity()

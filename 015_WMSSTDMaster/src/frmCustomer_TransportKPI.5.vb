@@ -7,20 +7,15 @@ Partial Public Class frmCustomer_TransportKPI
     Public Enum enuOperation_Type
         ADDNEW = 0
         UPDATE = 1
+        Create = ADDNEW
+        FM_ADD = ADDNEW
+        FM_EDIT = UPDATE
     End Enum
 
 #End Region
 
 #Region "PROPERTY"
 
-    Public Property Customer_Index() As String
-        Get
-            Return _Customer_Index
-        End Get
-        Set(ByVal value As String)
-            _Customer_Index = value
-        End Set
-    End Property
 
 
 #End Region

@@ -13,6 +13,10 @@ Public Class frmMasterVehicleType
     ''' </summary>
     ''' <remarks></remarks>
     Public SaveType As Integer = 0
+    Public Enum enmSaveType
+        Insert = 0
+        Update = 1
+    End Enum
     '''ต้องการค่าก่อนแก้ไข  VehicleType_Id_Old
     Private _VehicleType_Index As String = ""
     Private _VehicleType_Id_Old As String
@@ -72,7 +76,7 @@ Public Class frmMasterVehicleType
             End Select
 
         Catch ex As Exception
-            WMS_STD_Formula.W_Module.W_Language.W_MSG_Error(ex.Message)
+            WMS_STD_Formula.W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -112,7 +116,7 @@ Public Class frmMasterVehicleType
             saveVehicleType(VehicleType_Index, txtID.Text.Trim, txtDes.Text.Trim, txtWeight.Text, txtVolum.Text, txtpallet.Text)
         Catch ex As Exception
             '=====On Error ========
-            WMS_STD_Formula.W_Module.W_Language.W_MSG_Error(ex.Message)
+            WMS_STD_Formula.W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
     Public Sub saveVehicleType(ByVal Index As String, ByVal ID As String, ByVal Description As String, ByVal weight As String, ByVal palle As String, ByVal Volume As String)

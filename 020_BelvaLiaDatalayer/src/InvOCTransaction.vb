@@ -397,6 +397,7 @@ Public Class InvOCTransaction
         SEARCH
         NULL
         UPDATE_RESET
+        INSERT = ADDNEW
     End Enum
     Public Sub New()
 

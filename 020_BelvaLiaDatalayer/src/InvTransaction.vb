@@ -41,6 +41,10 @@ Public Class InvTransaction
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Add = ADDNEW
+        Edit = UPDATE
+        opr_Delete = DELETE
+        Action = DELETE
     End Enum
     Public ReadOnly Property ScalarOutput() As String
         Get

@@ -26,12 +26,18 @@ Public Class MemoTransaction
         SEARCH = 3
         NULL = 4
         CANCEL = 5
+        Create = ADDNEW
+        Save = ADDNEW
+        Is_Call_Store = SEARCH
+        Invoice_Prorate = SEARCH
     End Enum
     Public Enum enuOperation_Process
         RECEIVE = 1
         WITHDRW = 2
         TRANSFER = 5
         PACKING = 7
+        Order = RECEIVE
+        WithDraw = WITHDRW
     End Enum
 
     Public Enum enuOperation_MemoProcess
@@ -39,6 +45,9 @@ Public Class MemoTransaction
         ManaulMemo = 1
 
         ManaulInvoice = 2
+        PLAN_MEMO = ManaulMemo
+        MOVE_Document = ManaulMemo
+        Accept = ManaulInvoice
     End Enum
 
 #Region "Property"

@@ -859,5 +859,17 @@ Public Class svar_Service_Charge
         DELETE
         SEARCH
         NULL
+        Others
+        SelectData
+        SearchData
+        Data_Search
+        Data_Update
+        Edit
+        Insert_Master
+        Add_Mode_Click
+        cmb_by_Customer
+        search_combo
+        Service_Charge_in
+        Operator_List
     End Enum
 End Class

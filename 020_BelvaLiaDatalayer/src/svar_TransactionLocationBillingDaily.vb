@@ -6,6 +6,7 @@ Public Class svar_TransactionLocationBillingDaily
         UPDATE
         DELETE
         SEARCH
+        Insert = ADDNEW
     End Enum
     Private _objStatus As enuOperation_Type
     Private _objItemDalily As List(Of svar_TransactionLocationBillingDaily)

@@ -30,6 +30,9 @@ Public Class svms_ServiceFee_Unit
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Others
+        SelectItem
+        SelectbyGroup
 
     End Enum
     Private objStatus As enuOperation_Type

@@ -14,6 +14,9 @@ Public Class tb_Invoice
         SEARCH
         NULL
         UPDATE_RESET
+        UpdateStatus = UPDATE
+        ConfirmData = UPDATE
+        ResetStatus = UPDATE_RESET
     End Enum
 #End Region
 

@@ -22,6 +22,7 @@ Public Class tb_InvoiceOtherCharge
         SEARCH = 3
         NULL = 4
         UPDATE_RESET = 5
+        GetByInvoice_Index = SEARCH
     End Enum
 #End Region
 

@@ -59,6 +59,8 @@ Public Class tb_Invoice_Payment
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        I_Insert = ADDNEW
+        U_Update = UPDATE
     End Enum
 
     ' property .

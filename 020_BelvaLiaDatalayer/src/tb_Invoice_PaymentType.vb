@@ -120,6 +120,8 @@ Public Class tb_Invoice_PaymentType
         DELETE
         SEARCH
         NULL
+        R_GetAll = SEARCH
+        opr_Select = SEARCH
     End Enum
     Private objStatus As enuOperation_Type
 #End Region

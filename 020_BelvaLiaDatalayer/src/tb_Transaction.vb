@@ -106,6 +106,7 @@ Public Class tb_Transaction
         DELETE
         SEARCH
         NULL
+        ListView = SEARCH
     End Enum
 #End Region
 

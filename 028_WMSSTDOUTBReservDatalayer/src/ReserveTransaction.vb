@@ -820,7 +820,7 @@ Public Class ReserveTransaction
                     dblTempWeight = DS.Tables("tbl").Rows(i)("Weight")
 
                     Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.NONE_TYPE)
-                    objPick.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, tx, WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Action.CANCEL, "17", "", "ยกเลิกการจอง", _strLocationBalance_Index, 0, 0, 0, 0, 0, 0, 0, dblTempTotal_Qty, dblTempVolume, dblTempItem_Qty, dblTempPrice)
+                    objPick.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, tx, WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Action.CANCEL, "17", "", "ยกเลิกการจอง", _strLocationBalance_Index, 0, 0, 0, 0, 0, 0, dblTempTotal_Qty, dblTempWeight, dblTempVolume, dblTempItem_Qty, dblTempPrice)
                     strSQL = " SELECT   LocationBalance_Index,Order_Index, Qty_Bal ,PalletType_Index,Pallet_Qty  FROM  tb_LocationBalance " & _
                              "   where LocationBalance_Index =@LocationBalance_Index  "
                     With Me.SQLServerCommand

@@ -594,7 +594,7 @@ Public Class SOTransaction
             oLog.Document_No = _objSaleOrder.SalesOrder_No
             oLog.Ref_No1 = _objSaleOrder.Str1
             oLog.Ref_No1 = _objSaleOrder.Str2
-            oLog.Insert(Sy_Audit_Log.Log_Type.LOG_INSERT)
+            oLog.Insert(Sy_Audit_Log.Log_Type.Create_SO)
 
             M_trans.Commit()
             Return _newSaleOrder_Index
@@ -928,7 +928,7 @@ Public Class SOTransaction
             oLog = New Sy_Audit_Log
             oLog.Document_Index = SalesOrder_Index
             oLog.Document_No = _objSaleOrder.SalesOrder_No
-            oLog.Insert(Sy_Audit_Log.Log_Type.LOG_CONFIRM)
+            oLog.Insert(Sy_Audit_Log.Log_Type.Confirm_SO)
 
             '---------------Update Status Reserve---------------------
             M_SQLString = "SELECT *"
@@ -1128,7 +1128,7 @@ Public Class SOTransaction
             oLog = New Sy_Audit_Log
             oLog.Document_Index = oSaleOrder.SalesOrder_Index
             oLog.Document_No = oSaleOrder.SalesOrder_No
-            oLog.Insert(Sy_Audit_Log.Log_Type.LOG_CANCEL)
+            oLog.Insert(Sy_Audit_Log.Log_Type.Cancel_SO)
 
             M_trans.Commit()
             Cancel_SO = True

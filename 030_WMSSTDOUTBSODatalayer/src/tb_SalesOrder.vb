@@ -1040,7 +1040,7 @@ Public Class tb_SalesOrder
                 UseDocNum = Nothing
             End If
 
-            With SQLServerCommand()
+            With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
                 .Parameters.Add("@SalesOrder_No", SqlDbType.VarChar, 13).Value = _SalesOrder_No
@@ -1132,7 +1132,7 @@ Public Class tb_SalesOrder
                 UseDocNum = Nothing
             End If
 
-            With SQLServerCommand()
+            With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
                 .Parameters.Add("@SalesOrder_No", SqlDbType.VarChar, 13).Value = _SalesOrder_No
@@ -1256,7 +1256,7 @@ Public Class tb_SalesOrder
                      "       WHERE          SalesOrder_Index = @SalesOrder_Index"
 
 
-            With SQLServerCommand()
+            With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
                 .Parameters.Add("@SalesOrder_No", SqlDbType.VarChar, 50).Value = _SalesOrder_No
@@ -1330,7 +1330,7 @@ Public Class tb_SalesOrder
         Dim strSQL As String = ""
         Try
             strSQL = " UPDATE tb_SalesOrder SET Status_Id=-1 WHERE SalesOrder_Index=@SalesOrder_Index"
-            With SQLServerCommand()
+            With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
             End With

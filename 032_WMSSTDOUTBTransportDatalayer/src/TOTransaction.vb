@@ -347,7 +347,7 @@ Public Class TOTransaction
             objLog.Document_No = _objSaleOrder.SalesOrder_No
             objLog.Ref_No1 = _objSaleOrder.Str1
             objLog.Ref_No1 = _objSaleOrder.Str2
-            objLog.Insert(Sy_Audit_Log.Log_Type.INSERT)
+            objLog.Insert(Sy_Audit_Log.Log_Type.Create_SO)
             'ตัดยอดเอกสาร ตอน Save So เอง ตัดยอดตอน Save Wr
             For Each _objSaleOrderItem In _objSaleOrderItemCollection
                 If _objSaleOrderItem.DocumentProcess <> "" Then
@@ -804,7 +804,7 @@ Public Class TOTransaction
             Dim objLog As New Sy_Audit_Log
             objLog.Document_Index = oSaleOrder.SalesOrder_Index
             objLog.Document_No = oSaleOrder.SalesOrder_No
-            objLog.Insert(Sy_Audit_Log.Log_Type.CANCEL)
+            objLog.Insert(Sy_Audit_Log.Log_Type.Cancel_SO)
             DocPlanTo = ""
             Dim dataTable1 As New DataTable
             SQL = " SELECT DocumentPlanTO from tb_SalesOrder "

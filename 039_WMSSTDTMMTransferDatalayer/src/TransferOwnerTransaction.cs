@@ -3,7 +3,7 @@ using System.Data;
 using System.Data.SqlClient;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using WMS_STD_Formula;
+using WMS_SM_Formula;
 
 namespace WMS_STD_TMM_Transfer_Datalayer
 {

@@ -54,7 +54,7 @@ namespace WMS_STD_TMM_TransferCode
                     // after it.
                     if ((grdTransferCodeLocation.Rows[Row].Cells["col_TransferCodeLocation_Index"].Value.ToString() ?? "") == "")
                     {
-                        objPicking_Function = new WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.Picking);
+                        objPicking_Function = new WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING);
                         Destination_DocumentDetail_LocationBalance = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["Col_LocationBalance_Index"].Value);
                         Destination_Length = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Move_Total_Qty"].Value);
                         Destination_Weight = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Weight"].Value);

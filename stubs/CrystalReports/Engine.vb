@@ -19,7 +19,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Private _data As DataTable
 
         ''' <summary>The layout file given to Load.</summary>
-        Public ReadOnly Property FileName As String
+        Friend ReadOnly Property FileName As String
             Get
                 Return _fileName
             End Get
@@ -104,11 +104,6 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End Using
         End Sub
 
-        Public Sub Close()
-            _data = Nothing
-            _subreports.Clear()
-        End Sub
-
         ''' <summary>The name shown for the report: its resource or file name.</summary>
         Friend Overridable ReadOnly Property Title As String
             Get
@@ -190,12 +185,6 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _items.Count
-            End Get
-        End Property
-
         Friend Function GetOrAdd(name As String) As ParameterFieldDefinition
             Dim p = Item(name)
             If p Is Nothing Then
@@ -219,7 +208,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         Public ReadOnly Property Name As String Implements IParameterField.Name
 
-        Public Property CurrentValue As Object Implements IParameterField.CurrentValue
+        Public Property CurrentValue As Object
     End Class
 
     Public Class ReportDefinition
@@ -228,8 +217,6 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
     ''' <summary>The sections of the layout. No layout is read, so it holds none.</summary>
     Public Class Sections
-        Implements IEnumerable
-
         Private ReadOnly _items As New List(Of Section)
 
         Default Public ReadOnly Property Item(index As Integer) As Section
@@ -238,19 +225,9 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _items.Count
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _items.GetEnumerator()
-        End Function
     End Class
 
     Public Class Section
-        Public Property Name As String = ""
     End Class
 
 End Namespace

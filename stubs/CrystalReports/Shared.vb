@@ -6,7 +6,6 @@ Namespace CrystalDecisions.Shared
     ''' <summary>A report parameter as the typed report classes hand it out.</summary>
     Public Interface IParameterField
         ReadOnly Property Name As String
-        ReadOnly Property CurrentValue As Object
     End Interface
 
     Public Enum PaperSize

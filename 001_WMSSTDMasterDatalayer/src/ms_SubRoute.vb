@@ -1,0 +1,42 @@
+Imports System.Data.SqlClient
+
+''' <summary>Master data: table ms_SubRoute.</summary>
+Public Class ms_SubRoute
+    Inherits DBType_SQLServer
+
+    Public Enum enuOperation_Type
+        ADDNEW = 0
+        UPDATE = 1
+        DELETE = 2
+        SEARCH = 3
+        [NULL] = 4
+        GetList = 100
+        Read = 101
+        UseForWCF = 102
+    End Enum
+
+    Private objStatus As enuOperation_Type
+    Private _dataTable As New DataTable
+    Private _scalarOutput As String = ""
+
+    Public Sub New()
+        objStatus = enuOperation_Type.NULL
+    End Sub
+
+    Public Sub New(ByVal Operation_Type As enuOperation_Type)
+        objStatus = Operation_Type
+    End Sub
+
+    Public ReadOnly Property DataTable() As DataTable
+        Get
+            Return _dataTable
+        End Get
+    End Property
+
+    Public ReadOnly Property ScalarOutput() As String
+        Get
+            Return _scalarOutput
+        End Get
+    End Property
+
+End Class

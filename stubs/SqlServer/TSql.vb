@@ -1,0 +1,388 @@
+' Part of the plain SQL Server stand-in for this program: rewrites the T-SQL idioms the program's statements use into
+' SQLite, and loads the program's database script (every *.sql file of the folder, in name order).
+Public Class Token
+    Public Kind As Char ' s string, i identifier/keyword, v @variable, n number, w space/comment, p punctuation
+    Public Text As String
+    Public Sub New(kind As Char, text As String)
+        Me.Kind = kind
+        Me.Text = text
+    End Sub
+    Public Function IsWord(ParamArray words As String()) As Boolean
+        Return Kind = "i"c AndAlso words.Any(Function(x) x.Equals(Text, StringComparison.OrdinalIgnoreCase))
+    End Function
+End Class
+
+Public Module TSql
+    ''' <summary>Column names of text columns in the loaded schema (for telling string + from numeric +).</summary>
+    Public ReadOnly TextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly StringFunctions As String() = {"sql_left", "sql_right", "substring", "substr", "ltrim", "rtrim", "replace", "upper", "lower", "trim"}
+    Private ReadOnly SegmentBreaks As String() = {"SELECT", "FROM", "WHERE", "AND", "OR", "AS", "ON", "WHEN", "THEN", "ELSE", "END", "SET", "BY", "IN", "LIKE", "IS", "NOT", "BETWEEN", "VALUES", "JOIN", "HAVING", "UNION", "ORDER", "GROUP", "CASE", "INTO"}
+    Private ReadOnly NowSql As String = "(strftime('%Y-%m-%d %H:%M:%f','now','localtime'))"
+
+    Public Function Tokenize(sql As String) As List(Of Token)
+        Dim list As New List(Of Token)
+        Dim i = 0, n = sql.Length
+        While i < n
+            Dim c = sql(i)
+            Dim nextChar = If(i + 1 < n, sql(i + 1), ChrW(0))
+            Dim j = i + 1
+            If Char.IsWhiteSpace(c) Then
+                While j < n AndAlso Char.IsWhiteSpace(sql(j)) : j += 1 : End While
+                list.Add(New Token("w"c, sql.Substring(i, j - i)))
+            ElseIf c = "-"c AndAlso nextChar = "-"c Then
+                While j < n AndAlso sql(j) <> vbLf : j += 1 : End While
+                list.Add(New Token("w"c, " "))
+            ElseIf c = "/"c AndAlso nextChar = "*"c Then
+                j = sql.IndexOf("*/", i + 2)
+                j = If(j < 0, n, j + 2)
+                list.Add(New Token("w"c, " "))
+            ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso nextChar = "'"c) Then
+                Dim start = If(c = "'"c, i, i + 1)
+                j = start + 1
+                While j < n
+                    If sql(j) = "'"c Then
+                        If j + 1 < n AndAlso sql(j + 1) = "'"c Then j += 2 Else Exit While
+                    Else
+                        j += 1
+                    End If
+                End While
+                j = Math.Min(j + 1, n)
+                list.Add(New Token("s"c, sql.Substring(start, j - start)))
+            ElseIf c = "["c OrElse c = """"c Then
+                Dim close = If(c = "["c, "]"c, """"c)
+                While j < n AndAlso sql(j) <> close : j += 1 : End While
+                list.Add(New Token("i"c, """" & sql.Substring(i + 1, Math.Min(j, n) - i - 1).Replace("""", """""") & """"))
+                j = Math.Min(j + 1, n)
+            ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "@"c OrElse c = "#"c Then
+                While j < n AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse "_@#$".IndexOf(sql(j)) >= 0) : j += 1 : End While
+                list.Add(New Token(If(c = "@"c, "v"c, "i"c), sql.Substring(i, j - i)))
+            ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso Char.IsDigit(nextChar)) Then
+                While j < n AndAlso (Char.IsDigit(sql(j)) OrElse sql(j) = "."c) : j += 1 : End While
+                list.Add(New Token("n"c, sql.Substring(i, j - i)))
+            Else
+                Dim two = If(i + 1 < n, sql.Substring(i, 2), "")
+                If two = "<>" OrElse two = "<=" OrElse two = ">=" OrElse two = "!=" OrElse two = "||" Then j = i + 2
+                list.Add(New Token("p"c, sql.Substring(i, j - i)))
+            End If
+            i = j
+        End While
+        Return list
+    End Function
+
+    ''' <summary>The statements of a batch or script: separated by ';' or by GO on a line of its own.</summary>
+    Public Function Split(sql As String) As List(Of String)
+        Dim result As New List(Of String)
+        Dim current As New StringBuilder
+        Dim tokens = Tokenize(sql)
+        For k = 0 To tokens.Count - 1
+            Dim t = tokens(k)
+            Dim isGo = t.IsWord("GO") AndAlso (k = 0 OrElse tokens(k - 1).Text.Contains(vbLf)) AndAlso (k = tokens.Count - 1 OrElse tokens(k + 1).Text.Contains(vbLf))
+            If isGo OrElse (t.Kind = "p"c AndAlso t.Text = ";") Then
+                If current.ToString().Trim() <> "" Then result.Add(current.ToString())
+                current.Clear()
+            Else
+                current.Append(t.Text)
+            End If
+        Next
+        If current.ToString().Trim() <> "" Then result.Add(current.ToString())
+        Return result
+    End Function
+
+    Private Function NextSig(tokens As List(Of Token), k As Integer) As Integer
+        k += 1
+        While k < tokens.Count AndAlso tokens(k).Kind = "w"c : k += 1 : End While
+        Return k
+    End Function
+
+    Private Function PrevSig(tokens As List(Of Token), k As Integer) As Integer
+        k -= 1
+        While k >= 0 AndAlso tokens(k).Kind = "w"c : k -= 1 : End While
+        Return k
+    End Function
+
+    Private Function At(tokens As List(Of Token), k As Integer) As Token
+        Return If(k >= 0 AndAlso k < tokens.Count, tokens(k), New Token("w"c, ""))
+    End Function
+
+    Private Function IsP(tokens As List(Of Token), k As Integer, text As String) As Boolean
+        Return k >= 0 AndAlso k < tokens.Count AndAlso tokens(k).Kind = "p"c AndAlso tokens(k).Text = text
+    End Function
+
+    ''' <summary>Index of the parenthesis that closes the one at k.</summary>
+    Private Function Closing(tokens As List(Of Token), k As Integer) As Integer
+        Dim depth = 0
+        For m = k To tokens.Count - 1
+            If IsP(tokens, m, "(") Then depth += 1
+            If IsP(tokens, m, ")") Then depth -= 1 : If depth = 0 Then Return m
+        Next
+        Return tokens.Count - 1
+    End Function
+
+    Private Function Join(tokens As IEnumerable(Of Token)) As String
+        Return String.Concat(tokens.Select(Function(t) t.Text))
+    End Function
+
+    ''' <summary>A date written in the statement becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
+    Private Function NormalizeDateLiteral(literal As String) As String
+        Dim inner = literal.Substring(1, literal.Length - 2)
+        If Not Regex.IsMatch(inner, "^\s*(\d{4}[-/]\d{1,2}[-/]\d{1,2}|\d{1,2}/\d{1,2}/\d{4})(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*$") Then Return literal
+        Dim d = SqlFunctions.ParseDate(inner)
+        Return If(d Is Nothing, literal, "'" & SqlFunctions.DateText(CDate(d)) & "'")
+    End Function
+
+    ''' <summary>Rewrites one T-SQL statement into SQLite.</summary>
+    Public Function Translate(sql As String) As String
+        Return If(Regex.IsMatch(sql, "^\s*CREATE\s+TABLE\b", RegexOptions.IgnoreCase), CreateTable(sql), Rewrite(sql))
+    End Function
+
+    Private Function Rewrite(sql As String) As String
+        Dim t = Tokenize(sql)
+        Dim k = 0
+        While k < t.Count
+            Dim tok = t(k)
+            Dim nx = NextSig(t, k)
+            If tok.Kind = "s"c Then
+                tok.Text = NormalizeDateLiteral(tok.Text)
+            ElseIf tok.IsWord("dbo", """dbo""") AndAlso IsP(t, nx, ".") Then
+                ' dbo.Table, Database.dbo.Table
+                Dim p = PrevSig(t, k)
+                If IsP(t, p, ".") AndAlso PrevSig(t, p) >= 0 Then
+                    Dim databaseAt = PrevSig(t, p)
+                    t.RemoveRange(databaseAt, k - databaseAt)
+                    k = databaseAt
+                    Continue While
+                End If
+                t.RemoveRange(k, nx - k + 1)
+                Continue While
+            ElseIf tok.IsWord("DELETE") AndAlso At(t, nx).Kind = "i"c AndAlso Not At(t, nx).IsWord("FROM") AndAlso Not At(t, NextSig(t, nx)).IsWord("FROM") Then
+                t.Insert(k + 1, New Token("i"c, " FROM")) ' T-SQL lets FROM out: DELETE Table WHERE ...
+            ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK") Then
+                t.RemoveRange(k, Closing(t, nx) - k + 1)
+                Continue While
+            ElseIf IsP(t, k, "(") AndAlso At(t, nx).IsWord("NOLOCK") Then
+                t.RemoveRange(k, Closing(t, k) - k + 1)
+                Continue While
+            ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") Then
+                Dim arg = NextSig(t, nx)
+                If tok.IsWord("ISNULL") Then
+                    tok.Text = "ifnull"
+                ElseIf tok.IsWord("LEFT", "RIGHT") Then
+                    tok.Text = "sql_" & tok.Text.ToLowerInvariant()
+                ElseIf tok.IsWord("DATEADD", "DATEDIFF", "DATEPART", "DATENAME") AndAlso At(t, arg).Kind = "i"c Then
+                    t(arg) = New Token("s"c, "'" & t(arg).Text.ToLowerInvariant() & "'")
+                ElseIf tok.IsWord("CONVERT") Then
+                    ' CONVERT(type, expr[, style]) -> convert('type', expr[, style])
+                    Dim comma = arg
+                    Dim close = Closing(t, nx)
+                    While comma < close AndAlso Not IsP(t, comma, ",") : comma = If(IsP(t, comma, "("), Closing(t, comma) + 1, comma + 1) : End While
+                    Dim typeText = Join(t.GetRange(arg, comma - arg)).Replace(" ", "").Replace("""", "")
+                    t.RemoveRange(arg, comma - arg)
+                    t.Insert(arg, New Token("s"c, "'" & typeText & "'"))
+                ElseIf tok.IsWord("CAST") Then
+                    ' CAST(expr AS type) -> convert('type', expr)
+                    Dim close = Closing(t, nx)
+                    Dim asAt = -1, m = arg
+                    While m < close
+                        If t(m).IsWord("AS") Then asAt = m
+                        m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1)
+                    End While
+                    If asAt > 0 Then
+                        Dim typeText = Join(t.GetRange(asAt + 1, close - asAt - 1)).Replace(" ", "").Replace("""", "")
+                        t.RemoveRange(asAt, close - asAt)
+                        t.InsertRange(arg, {New Token("s"c, "'" & typeText & "'"), New Token("p"c, ","), New Token("w"c, " ")})
+                        tok.Text = "convert"
+                    End If
+                End If
+            ElseIf tok.IsWord("TOP") AndAlso At(t, PrevSig(t, k)).IsWord("SELECT", "DISTINCT", "ALL") Then
+                ' SELECT TOP n ... -> SELECT ... LIMIT n, at the end of this SELECT
+                Dim countEnd = nx
+                If IsP(t, nx, "(") Then countEnd = Closing(t, nx)
+                Dim count = Join(t.GetRange(nx, countEnd - nx + 1))
+                Dim after = NextSig(t, countEnd)
+                Dim percent = At(t, after).IsWord("PERCENT")
+                If percent Then countEnd = after
+                If At(t, NextSig(t, countEnd)).IsWord("WITH") AndAlso At(t, NextSig(t, NextSig(t, countEnd))).IsWord("TIES") Then countEnd = NextSig(t, NextSig(t, countEnd))
+                t.RemoveRange(k, countEnd - k + 1)
+                If Not percent Then
+                    Dim depth = 0, m = k
+                    While m < t.Count
+                        If IsP(t, m, "(") Then depth += 1
+                        If IsP(t, m, ")") Then depth -= 1 : If depth < 0 Then Exit While
+                        If depth = 0 AndAlso (IsP(t, m, ";") OrElse t(m).IsWord("UNION", "EXCEPT", "INTERSECT")) Then Exit While
+                        m += 1
+                    End While
+                    t.Insert(m, New Token("i"c, " LIMIT " & count & " "))
+                End If
+                Continue While
+            End If
+            k += 1
+        End While
+        StringConcatenation(t)
+        Return Join(t)
+    End Function
+
+    ''' <summary>'+' between strings becomes '||': every '+' of an expression that has a string operand next to a '+'.</summary>
+    Private Sub StringConcatenation(t As List(Of Token))
+        Dim segmentOf(t.Count - 1) As Integer
+        Dim stringSegments As New HashSet(Of Integer)
+        Dim stack As New Stack(Of Integer)
+        Dim segment = 0
+        For k = 0 To t.Count - 1
+            Dim tok = t(k)
+            If IsP(t, k, "(") Then
+                stack.Push(segment) : segment = k * 2 + 1
+            ElseIf IsP(t, k, ")") Then
+                segment = If(stack.Count > 0, stack.Pop(), segment)
+            ElseIf (tok.Kind = "p"c AndAlso "+-*/%".IndexOf(tok.Text) < 0 AndAlso tok.Text <> "||" AndAlso tok.Text <> ".") OrElse
+                    (tok.Kind = "i"c AndAlso SegmentBreaks.Any(Function(b) tok.IsWord(b))) Then
+                segment = k * 2 + 2
+            End If
+            segmentOf(k) = segment
+            If IsP(t, k, "+") AndAlso (IsStringOperand(t, PrevSig(t, k), True) OrElse IsStringOperand(t, NextSig(t, k), False)) Then stringSegments.Add(segment)
+        Next
+        For k = 0 To t.Count - 1
+            If IsP(t, k, "+") AndAlso stringSegments.Contains(segmentOf(k)) Then t(k).Text = "||"
+        Next
+    End Sub
+
+    Private Function IsStringOperand(t As List(Of Token), k As Integer, leftSide As Boolean) As Boolean
+        If k < 0 OrElse k >= t.Count Then Return False
+        Dim tok = t(k)
+        If tok.Kind = "s"c Then Return True
+        If Not leftSide Then
+            While tok.Kind = "i"c AndAlso IsP(t, NextSig(t, k), ".")
+                k = NextSig(t, NextSig(t, k))
+                tok = At(t, k)
+            End While
+        End If
+        If tok.Kind = "i"c AndAlso Not (Not leftSide AndAlso IsP(t, NextSig(t, k), "(")) Then Return TextColumns.Contains(tok.Text.Trim(""""c))
+        Dim open = -1
+        If leftSide AndAlso IsP(t, k, ")") Then
+            Dim depth = 0
+            For m = k To 0 Step -1
+                If IsP(t, m, ")") Then depth += 1
+                If IsP(t, m, "(") Then depth -= 1 : If depth = 0 Then open = m : Exit For
+            Next
+        ElseIf Not leftSide AndAlso t(k).Kind = "i"c Then
+            open = NextSig(t, k)
+        End If
+        If open <= 0 Then Return False
+        Dim fn = At(t, PrevSig(t, open))
+        If StringFunctions.Any(Function(f) fn.IsWord(f)) Then Return True
+        Return fn.IsWord("convert") AndAlso Regex.IsMatch(At(t, NextSig(t, open)).Text, "char|text", RegexOptions.IgnoreCase)
+    End Function
+
+    ''' <summary>The SQL Server type of result columns named after a CONVERT/CAST (e.g. convert(bit,0) as chkSelect).</summary>
+    Public Function TypeHints(sql As String) As Dictionary(Of String, String)
+        Dim hints As New Dictionary(Of String, String)
+        Dim pattern = "(?:convert\s*\(\s*(?<t>\w+)[^(),]*(?:\([^()]*\))?\s*,(?:[^()]|\([^()]*\))*\)|cast\s*\((?:[^()]|\([^()]*\))*?\bas\s+(?<t>\w+)\s*(?:\([^()]*\))?\s*\))\s*(?:as\s+)?[\[""]?(?<a>\w+)"
+        For Each m As Match In Regex.Matches(sql, pattern, RegexOptions.IgnoreCase)
+            hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
+        Next
+        Return hints
+    End Function
+
+    ''' <summary>CREATE TABLE as SQL Server takes it, made SQLite's: types keep their names behind "sql_" (the
+    ''' stand-in reads them back for the result's column types), text compares case-blind, IDENTITY autoincrements.</summary>
+    Private Function CreateTable(sql As String) As String
+        sql = Regex.Replace(sql, "getdate\s*\(\s*\)", NowSql, RegexOptions.IgnoreCase)
+        Dim t = Tokenize(sql)
+        Dim open = t.FindIndex(Function(x) x.Kind = "p"c AndAlso x.Text = "(")
+        If open < 0 Then Return sql
+        Dim close = Closing(t, open)
+        Dim head = Rewrite(Join(t.GetRange(0, open)))
+        Dim parts As New List(Of List(Of Token))
+        Dim current As New List(Of Token)
+        Dim k = open + 1
+        While k < close
+            If IsP(t, k, ",") Then
+                parts.Add(current) : current = New List(Of Token)
+                k += 1
+            ElseIf IsP(t, k, "(") Then
+                Dim c = Closing(t, k)
+                current.Add(New Token("p"c, Join(t.GetRange(k, c - k + 1))))
+                k = c + 1
+            Else
+                current.Add(t(k)) : k += 1
+            End If
+        End While
+        parts.Add(current)
+        Dim hasIdentity = parts.Any(Function(p) p.Any(Function(x) x.IsWord("IDENTITY")))
+        Dim output As New List(Of String)
+        For Each part In parts
+            Dim sig = part.Where(Function(x) x.Kind <> "w"c).ToList()
+            If sig.Count = 0 Then Continue For
+            ' drop what SQLite has no use for: CLUSTERED, WITH (...), ON [PRIMARY], NOT FOR REPLICATION, ROWGUIDCOL
+            Dim kept As New List(Of Token)
+            For m = 0 To sig.Count - 1
+                Dim x = sig(m)
+                If x.IsWord("CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL") Then Continue For
+                If x.IsWord("WITH") AndAlso m + 1 < sig.Count AndAlso sig(m + 1).Text.StartsWith("(") Then m += 1 : Continue For
+                If x.IsWord("ON") AndAlso m + 1 < sig.Count AndAlso Not sig(m + 1).IsWord("DELETE", "UPDATE") Then m += 1 : Continue For
+                If x.IsWord("NOT") AndAlso m + 2 < sig.Count AndAlso sig(m + 1).IsWord("FOR") Then m += 2 : Continue For
+                kept.Add(x)
+            Next
+            If kept(0).IsWord("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK", "INDEX") Then
+                If hasIdentity AndAlso kept.Any(Function(x) x.IsWord("PRIMARY")) Then Continue For
+                output.Add(Rewrite(String.Join(" ", kept.Select(Function(x) x.Text))))
+                Continue For
+            End If
+            ' column: name type[(n[,m])] rest
+            Dim typeName = If(kept.Count > 1, kept(1).Text.Trim(""""c), "")
+            Dim rest = 2
+            If kept.Count > 2 AndAlso kept(2).Text.StartsWith("(") Then typeName &= Regex.Replace(kept(2).Text.Replace(" ", ""), "\(max\)", "(-1)", RegexOptions.IgnoreCase) : rest = 3
+            Dim restText = String.Join(" ", kept.Skip(rest).Select(Function(x) x.Text))
+            If kept.Any(Function(x) x.IsWord("IDENTITY")) Then
+                restText = Regex.Replace(restText, "IDENTITY\s*(\([^)]*\))?|PRIMARY\s+KEY|\bNOT\s+NULL\b|\bNULL\b", "", RegexOptions.IgnoreCase)
+                output.Add(kept(0).Text & " INTEGER PRIMARY KEY AUTOINCREMENT " & Rewrite(restText))
+            Else
+                Dim collate = If(Regex.IsMatch(typeName, "char|text", RegexOptions.IgnoreCase) AndAlso Not restText.ToUpperInvariant().Contains("COLLATE"), " COLLATE NOCASE", "")
+                restText = Regex.Replace(restText, "COLLATE\s+\w+", "COLLATE NOCASE", RegexOptions.IgnoreCase)
+                output.Add(kept(0).Text & " sql_" & typeName & collate & " " & Rewrite(restText))
+            End If
+        Next
+        Return head & "(" & vbLf & "  " & String.Join("," & vbLf & "  ", output) & vbLf & ")"
+    End Function
+End Module
+
+Public Module ScriptLoader
+    ''' <summary>Runs every *.sql file of the folder in name order; a statement SQLite refuses is reported and skipped.</summary>
+    Public Sub Load(folder As String)
+        If Not Directory.Exists(folder) Then
+            Console.Error.WriteLine("Database script folder not found: " & folder)
+            Return
+        End If
+        Dim files = Directory.GetFiles(folder, "*.sql").OrderBy(Function(f) Path.GetFileName(f), StringComparer.Ordinal).ToList()
+        Dim ok = 0, failed = 0
+        For Each file In files
+            For Each statement In TSql.Split(IO.File.ReadAllText(file))
+                If Regex.IsMatch(statement, "^\s*(SET|USE|PRINT)\b", RegexOptions.IgnoreCase) Then Continue For
+                Try
+                    SqlFunctions.Exec(TSql.Translate(statement))
+                    ok += 1
+                Catch ex As Exception
+                    failed += 1
+                    Console.Error.WriteLine(Path.GetFileName(file) & ": " & ex.Message.Replace(vbLf, " ") & " in: " & Left(statement.Trim(), 200))
+                End Try
+            Next
+        Next
+        ' Remember which column names hold text, for telling string '+' from numeric '+'.
+        Dim numeric As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type = 'table'", Db)
+            Dim tables As New List(Of String)
+            Using r = cmd.ExecuteReader()
+                While r.Read() : tables.Add(r.GetString(0)) : End While
+            End Using
+            For Each table In tables
+                cmd.CommandText = "PRAGMA table_info(""" & table.Replace("""", """""") & """)"
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        If Regex.IsMatch(Convert.ToString(r.GetValue(2)), "char|text", RegexOptions.IgnoreCase) Then TSql.TextColumns.Add(Convert.ToString(r.GetValue(1))) Else numeric.Add(Convert.ToString(r.GetValue(1)))
+                    End While
+                End Using
+            Next
+        End Using
+        TSql.TextColumns.ExceptWith(numeric)
+        Console.WriteLine("Loaded " & files.Count & " script file(s): " & ok & " statement(s) run, " & failed & " refused.")
+    End Sub
+End Module

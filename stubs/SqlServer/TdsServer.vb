@@ -1,0 +1,414 @@
+' A plain stand-in for SQL Server for this program (not SQL Server): it listens on 127.0.0.1 and speaks the part of
+' TDS 7.4 that Mono's System.Data.SqlClient sends (pre-login without encryption, login7, SQL batches, RPC of
+' sp_executesql, transaction manager requests, attention), and hands every statement to an in-memory SQLite database
+' loaded at start from the program's database script.
+' Usage: mono SqlServer.exe [port (1433)] [database script folder]
+Public Module Program
+    Public Db As SqliteConnection
+    Public ReadOnly DbLock As New Object
+
+    Public Function Main(args As String()) As Integer
+        Dim port = If(args.Length > 0, CInt(args(0)), 1433)
+        Dim folder = If(args.Length > 1, args(1), "Database")
+        SqlFunctions.RegisterAll()
+        Db = New SqliteConnection("Data Source=:memory:")
+        Db.Open()
+        ScriptLoader.Load(folder)
+        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Start()
+        Console.WriteLine("SQL Server stand-in listening on 127.0.0.1:" & port)
+        Dim sessionId = 50
+        Do
+            Dim client = listener.AcceptTcpClient()
+            sessionId += 1
+            Dim session As New TdsSession(client, sessionId)
+            Dim worker As New Threading.Thread(AddressOf session.Run) With {.IsBackground = True}
+            worker.Start()
+        Loop
+    End Function
+End Module
+
+''' <summary>One client connection: reads TDS messages and answers them with token streams.</summary>
+Public Class TdsSession
+    Private Const ServerName As String = "SqlServerStandIn"
+    ' Thai_CI_AS (LCID 0x041E, case/kana/width insensitive): the code page the client uses for varchar parameters.
+    Private Shared ReadOnly Collation As Byte() = {&H1E, &H4, &HD0, &H0, &H0}
+    Private ReadOnly Client As TcpClient
+    Private ReadOnly Net As NetworkStream
+    Private ReadOnly Id As Integer
+    Private PacketSize As Integer = 4096
+    Private TranCount As Integer
+    Private ReadOnly Out As New MemoryStream
+    Private ReadOnly W As New BinaryWriter(Out)
+
+    Public Sub New(client As TcpClient, id As Integer)
+        Me.Client = client
+        client.NoDelay = True
+        Net = client.GetStream()
+        Me.Id = id
+    End Sub
+
+    Public Sub Run()
+        Try
+            Do
+                Dim type As Byte, status As Byte
+                Dim msg = ReadMessage(type, status)
+                If msg Is Nothing Then Exit Do
+                SyncLock DbLock
+                    If (status And &H8) <> 0 Then RollbackAll()
+                    Select Case type
+                        Case &H12 : PreLogin()
+                        Case &H10 : Login(msg)
+                        Case &H1 : ExecuteBatch(Encoding.Unicode.GetString(msg, HeadersLength(msg), msg.Length - HeadersLength(msg)), Nothing, False)
+                        Case &H3 : Rpc(msg)
+                        Case &HE : TransactionRequest(msg)
+                        Case &H6 : Done(&HFD, &H20, 0, 0)
+                        Case Else
+                            ErrorToken(50000, "Unsupported TDS message type " & type)
+                            Done(&HFD, 2, 0, 0)
+                    End Select
+                End SyncLock
+                Send(&H4)
+            Loop
+        Catch ex As IOException
+        Catch ex As SocketException
+        Catch ex As ObjectDisposedException
+        Finally
+            SyncLock DbLock
+                RollbackAll()
+            End SyncLock
+            Client.Close()
+        End Try
+    End Sub
+
+    ' ---- packets ----
+
+    Private Function ReadExact(n As Integer) As Byte()
+        Dim buf(n - 1) As Byte
+        Dim got = 0
+        While got < n
+            Dim k = Net.Read(buf, got, n - got)
+            If k <= 0 Then Return Nothing
+            got += k
+        End While
+        Return buf
+    End Function
+
+    Private Function ReadMessage(ByRef type As Byte, ByRef status As Byte) As Byte()
+        Dim body As New MemoryStream
+        Dim first = True
+        Do
+            Dim head = ReadExact(8)
+            If head Is Nothing Then Return Nothing
+            If first Then type = head(0) : status = head(1) : first = False
+            Dim length = head(2) * 256 + head(3)
+            If length > 8 Then
+                Dim data = ReadExact(length - 8)
+                If data Is Nothing Then Return Nothing
+                body.Write(data, 0, data.Length)
+            End If
+            If (head(1) And 1) <> 0 Then Return body.ToArray()
+        Loop
+    End Function
+
+    Private Sub Send(type As Byte)
+        W.Flush()
+        Dim data = Out.ToArray()
+        Out.SetLength(0)
+        Dim chunk = Math.Min(PacketSize, 4096) - 8
+        Dim pos = 0, packetId = 1
+        Do
+            Dim n = Math.Min(chunk, data.Length - pos)
+            Dim last = pos + n >= data.Length
+            Dim head As Byte() = {type, CByte(If(last, 1, 0)), CByte((n + 8) \ 256), CByte((n + 8) Mod 256), 0, CByte(Id), CByte(packetId Mod 256), 0}
+            Dim packet(n + 7) As Byte
+            head.CopyTo(packet, 0)
+            Array.Copy(data, pos, packet, 8, n)
+            Net.Write(packet, 0, packet.Length)
+            pos += n
+            packetId += 1
+            If last Then Exit Do
+        Loop
+    End Sub
+
+    Private Shared Function HeadersLength(msg As Byte()) As Integer
+        Dim total = If(msg.Length >= 4, BitConverter.ToInt32(msg, 0), 0)
+        Return If(total >= 4 AndAlso total <= msg.Length AndAlso total < 1024, total, 0)
+    End Function
+
+    ' ---- tokens ----
+
+    Private Sub BVarChar(s As String)
+        W.Write(CByte(s.Length))
+        W.Write(Encoding.Unicode.GetBytes(s))
+    End Sub
+
+    Private Sub EnvChange(kind As Byte, newValue As String, oldValue As String)
+        W.Write(CByte(&HE3))
+        W.Write(CUShort(3 + 2 * (newValue.Length + oldValue.Length)))
+        W.Write(kind)
+        BVarChar(newValue)
+        BVarChar(oldValue)
+    End Sub
+
+    Private Sub EnvChangeBytes(kind As Byte, newValue As Byte(), oldValue As Byte())
+        W.Write(CByte(&HE3))
+        W.Write(CUShort(3 + newValue.Length + oldValue.Length))
+        W.Write(kind)
+        W.Write(CByte(newValue.Length)) : W.Write(newValue)
+        W.Write(CByte(oldValue.Length)) : W.Write(oldValue)
+    End Sub
+
+    Private Sub ErrorToken(number As Integer, message As String, Optional severity As Byte = 16)
+        If message.Length > 2000 Then message = message.Substring(0, 2000)
+        W.Write(CByte(&HAA))
+        W.Write(CUShort(4 + 1 + 1 + 2 + 2 * message.Length + 1 + 2 * ServerName.Length + 1 + 4))
+        W.Write(number)
+        W.Write(CByte(1))
+        W.Write(severity)
+        W.Write(CUShort(message.Length))
+        W.Write(Encoding.Unicode.GetBytes(message))
+        BVarChar(ServerName)
+        BVarChar("")
+        W.Write(1)
+    End Sub
+
+    ''' <summary>DONE (0xFD), DONEPROC (0xFE) or DONEINPROC (0xFF); status 1 more, 2 error, 0x10 count valid, 0x20 attention.</summary>
+    Private Sub Done(token As Byte, status As Integer, curCmd As Integer, count As Long)
+        W.Write(token)
+        W.Write(CUShort(status))
+        W.Write(CUShort(curCmd))
+        W.Write(count)
+    End Sub
+
+    ' ---- pre-login and login ----
+
+    Private Sub PreLogin()
+        ' VERSION, ENCRYPTION (2 = not supported), INSTOPT, THREADID, MARS, terminator.
+        Dim data As Byte()() = {New Byte() {11, 0, 0, 0, 0, 0}, New Byte() {2}, New Byte() {0}, New Byte() {0, 0, 0, 0}, New Byte() {0}}
+        Dim offset = data.Length * 5 + 1
+        For i = 0 To data.Length - 1
+            W.Write(CByte(i))
+            W.Write(CByte(offset \ 256)) : W.Write(CByte(offset Mod 256))
+            W.Write(CByte(0)) : W.Write(CByte(data(i).Length))
+            offset += data(i).Length
+        Next
+        W.Write(CByte(&HFF))
+        For Each d In data
+            W.Write(d)
+        Next
+    End Sub
+
+    Private Shared Function LoginString(msg As Byte(), at As Integer) As String
+        Dim offset = BitConverter.ToUInt16(msg, at), length = BitConverter.ToUInt16(msg, at + 2)
+        Return Encoding.Unicode.GetString(msg, offset, length * 2)
+    End Function
+
+    Private Sub Login(msg As Byte())
+        Dim requested = BitConverter.ToInt32(msg, 8)
+        Dim database = LoginString(msg, 68)
+        If database = "" Then database = "master"
+        EnvChange(1, database, "master")
+        EnvChangeBytes(7, Collation, New Byte() {})
+        EnvChange(2, "us_english", "")
+        Dim progName = "Microsoft SQL Server"
+        W.Write(CByte(&HAD))
+        W.Write(CUShort(1 + 4 + 1 + 2 * progName.Length + 4))
+        W.Write(CByte(1))
+        W.Write(New Byte() {&H74, 0, 0, 4})
+        BVarChar(progName)
+        W.Write(New Byte() {11, 0, 0, 0})
+        If requested >= 512 AndAlso requested <= 32767 Then PacketSize = requested
+        EnvChange(4, PacketSize.ToString(), "4096")
+        Done(&HFD, 0, 0, 0)
+    End Sub
+
+    ' ---- transactions: each open transaction of a session is a SQLite savepoint on the shared connection ----
+
+    Private Function Descriptor() As Byte()
+        Return BitConverter.GetBytes(CLng(Id))
+    End Function
+
+    Private Sub BeginTran()
+        TranCount += 1
+        If TranCount > 1 Then Return
+        SqlFunctions.Exec("SAVEPOINT tx" & Id)
+        EnvChangeBytes(8, Descriptor(), New Byte() {})
+    End Sub
+
+    Private Function CommitTran() As Boolean
+        If TranCount = 0 Then
+            ErrorToken(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+            Return False
+        End If
+        TranCount -= 1
+        If TranCount = 0 Then
+            Try
+                SqlFunctions.Exec("RELEASE tx" & Id)
+            Catch ex As SqliteException
+            End Try
+            EnvChangeBytes(9, New Byte() {}, Descriptor())
+        End If
+        Return True
+    End Function
+
+    Private Function RollbackTran() As Boolean
+        If TranCount = 0 Then
+            ErrorToken(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+            Return False
+        End If
+        RollbackAll()
+        EnvChangeBytes(10, New Byte() {}, Descriptor())
+        Return True
+    End Function
+
+    Private Sub RollbackAll()
+        If TranCount = 0 Then Return
+        TranCount = 0
+        Try
+            SqlFunctions.Exec("ROLLBACK TO tx" & Id)
+            SqlFunctions.Exec("RELEASE tx" & Id)
+        Catch ex As SqliteException
+        End Try
+    End Sub
+
+    Private Sub TransactionRequest(msg As Byte())
+        Dim request = BitConverter.ToUInt16(msg, HeadersLength(msg))
+        Dim ok = True
+        Select Case request
+            Case 5 : BeginTran()
+            Case 7 : ok = CommitTran()
+            Case 8 : ok = RollbackTran()
+            Case 9 ' save point: nothing to keep
+            Case Else
+                ErrorToken(50000, "Unsupported transaction manager request " & request)
+                ok = False
+        End Select
+        Done(&HFD, If(ok, 0, 2), 0, 0)
+    End Sub
+
+    ' ---- SQL batches and RPC ----
+
+    Private Sub Rpc(msg As Byte())
+        Dim r As New BinaryReader(New MemoryStream(msg))
+        r.BaseStream.Position = HeadersLength(msg)
+        Dim nameLength = r.ReadUInt16()
+        Dim name As String
+        If nameLength = &HFFFF Then
+            Dim procId = r.ReadUInt16()
+            name = If(procId = 10, "sp_executesql", "procid " & procId)
+        Else
+            name = Encoding.Unicode.GetString(r.ReadBytes(nameLength * 2))
+        End If
+        r.ReadUInt16() ' option flags
+        Dim values As New List(Of KeyValuePair(Of String, Object))
+        Try
+            While r.BaseStream.Position < msg.Length
+                Dim b = r.ReadByte()
+                If b = &H80 OrElse b = &HFF Then Exit While ' a second RPC in the same message is not supported
+                Dim pname = Encoding.Unicode.GetString(r.ReadBytes(b * 2))
+                r.ReadByte() ' status flags
+                values.Add(New KeyValuePair(Of String, Object)(pname, TdsValues.ReadParameter(r)))
+            End While
+        Catch ex As Exception
+            ErrorToken(50000, "Could not read the RPC parameters: " & ex.Message)
+            Done(&HFE, 2, 0, 0)
+            Return
+        End Try
+        Dim shortName = name.Substring(name.LastIndexOf("."c) + 1).Trim("["c, "]"c)
+        If Not shortName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) OrElse values.Count = 0 Then
+            ErrorToken(2812, "Could not find stored procedure '" & name & "'.")
+            Done(&HFE, 2, 0, 0)
+            Return
+        End If
+        Dim parameters = values.Skip(2).ToList()
+        Dim ok = ExecuteBatch(CStr(values(0).Value), parameters, True)
+        W.Write(CByte(&H79))
+        W.Write(If(ok, 0, -6))
+        Done(&HFE, If(ok, 0, 2), 0, 0)
+    End Sub
+
+    ''' <summary>Runs each statement of the text; inside an RPC its results end with DONEINPROC.</summary>
+    Private Function ExecuteBatch(text As String, parameters As List(Of KeyValuePair(Of String, Object)), inProc As Boolean) As Boolean
+        Dim statements = TSql.Split(text)
+        Dim token As Byte = If(inProc, CByte(&HFF), CByte(&HFD))
+        If statements.Count = 0 AndAlso Not inProc Then Done(token, 0, 0, 0)
+        For i = 0 To statements.Count - 1
+            Dim more = If(inProc OrElse i < statements.Count - 1, 1, 0)
+            Dim stmt = statements(i)
+            Try
+                Dim keyword = Regex.Match(stmt, "^\s*(\w+)(\s+(\w+))?").Groups
+                Dim first = keyword(1).Value.ToUpperInvariant(), second = keyword(3).Value.ToUpperInvariant()
+                If first = "BEGIN" AndAlso second.StartsWith("TRAN") Then
+                    BeginTran()
+                    Done(token, more, 0, 0)
+                ElseIf first = "COMMIT" OrElse first = "ROLLBACK" Then
+                    If Not If(first = "COMMIT", CommitTran(), RollbackTran()) Then
+                        Done(token, more Or 2, 0, 0)
+                        Return False
+                    End If
+                    Done(token, more, 0, 0)
+                ElseIf first = "EXEC" OrElse first = "EXECUTE" Then
+                    ' the program's stored procedures are not in the database script
+                    ErrorToken(2812, "Could not find stored procedure '" & Regex.Match(stmt, "^\s*\w+\s+([\w.\[\]""]+)").Groups(1).Value & "'.")
+                    Done(token, If(inProc, 3, 2), 0, 0)
+                    Return False
+                ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
+                    Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                Else
+                    RunStatement(stmt, parameters, token, more)
+                End If
+            Catch ex As Exception
+                Dim message = Regex.Replace(ex.Message, "^SQLite error\s*|\s*[\r\n]+\s*", " ").Trim()
+                Console.Error.WriteLine("Error: " & message & " in: " & stmt.Trim())
+                ErrorToken(If(message.Contains("UNIQUE"), 2627, If(message.Contains("NOT NULL"), 515, 50000)), message)
+                Done(token, If(inProc, 3, 2), 0, 0)
+                Return False
+            End Try
+        Next
+        Return True
+    End Function
+
+    Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
+        Dim translated = TSql.Translate(stmt)
+        Using cmd As New SqliteCommand(translated, Db)
+            If parameters IsNot Nothing Then
+                For Each p In parameters
+                    cmd.Parameters.Add(New SqliteParameter(p.Key, SqlFunctions.ToSqlite(p.Value)))
+                Next
+            End If
+            Using reader = cmd.ExecuteReader()
+                If reader.FieldCount = 0 Then
+                    Dim verb = Regex.Match(stmt, "^\s*(\w+)").Groups(1).Value.ToUpperInvariant()
+                    Dim curCmd = If(verb = "INSERT", &HC3, If(verb = "DELETE", &HC4, If(verb = "UPDATE", &HC5, 0)))
+                    Done(token, more Or If(curCmd = 0, 0, &H10), curCmd, Math.Max(reader.RecordsAffected, 0))
+                    Return
+                End If
+                Dim columns = New ResultColumn(reader.FieldCount - 1) {}
+                Dim hints = TSql.TypeHints(stmt)
+                For i = 0 To reader.FieldCount - 1
+                    columns(i) = New ResultColumn With {.Name = reader.GetName(i), .Declared = reader.GetDataTypeName(i)}
+                Next
+                Dim rows As New List(Of Object())
+                While reader.Read()
+                    Dim values(reader.FieldCount - 1) As Object
+                    For i = 0 To reader.FieldCount - 1
+                        values(i) = reader.GetValue(i)
+                    Next
+                    rows.Add(values)
+                End While
+                For i = 0 To columns.Length - 1
+                    TdsValues.DecideType(columns(i), rows, i, hints)
+                Next
+                TdsValues.WriteColumns(W, columns, Collation)
+                For Each values In rows
+                    W.Write(CByte(&HD1))
+                    For i = 0 To columns.Length - 1
+                        TdsValues.WriteValue(W, columns(i), values(i))
+                    Next
+                Next
+                Done(token, more Or &H10, &HC1, rows.Count)
+            End Using
+        End Using
+    End Sub
+End Class

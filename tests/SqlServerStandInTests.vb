@@ -1,0 +1,133 @@
+''' <summary>
+''' Starts the SQL Server stand-in (stubs/SqlServer) on a test port with the program's database script
+''' (007_WMSSiteIXLANORRM/src/Database) and points W_Module.WV_ConnectionString at it. Test classes that need
+''' the database join the "Database" collection.
+''' </summary>
+Public Class DatabaseFixture
+    Implements IDisposable
+    Public Const Port As Integer = 14330
+    Private ReadOnly Server As Process
+
+    Public Sub New()
+        Dim root = AppDomain.CurrentDomain.BaseDirectory
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs"))
+            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
+        End While
+        Dim configuration = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Name
+        Dim exe = IO.Path.Combine(root, "stubs", "SqlServer", "bin", configuration, "SqlServer.exe")
+        Dim scripts = IO.Path.Combine(root, "007_WMSSiteIXLANORRM", "src", "Database")
+        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{scripts}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Server.BeginOutputReadLine()
+        Server.BeginErrorReadLine()
+        Dim deadline = Date.Now.AddSeconds(30)
+        Do
+            Try
+                Using probe As New System.Net.Sockets.TcpClient("127.0.0.1", Port)
+                End Using
+                Exit Do
+            Catch ex As System.Net.Sockets.SocketException When Date.Now < deadline AndAlso Not Server.HasExited
+                Threading.Thread.Sleep(200)
+            End Try
+        Loop
+        W_Module.WV_ConnectionString = $"Data Source=127.0.0.1,{Port};Initial Catalog=WMS;User ID=sa;Password=sa"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        System.Data.SqlClient.SqlConnection.ClearAllPools()
+        If Not Server.HasExited Then Server.Kill()
+        Server.Dispose()
+    End Sub
+End Class
+
+<CollectionDefinition("Database")>
+Public Class DatabaseCollection
+    Implements ICollectionFixture(Of DatabaseFixture)
+End Class
+
+''' <summary>The data path every datalayer class takes: DBType_SQLServer against the server.</summary>
+<Collection("Database")>
+Public Class SqlServerStandInTests
+    Private Shared ReadOnly EventDate As New Date(2024, 3, 15, 8, 30, 0)
+
+    Private Shared Function NewIndex() As String
+        Return "T" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Sub InsertLog(db As DBType_SQLServer, index As String, description As String)
+        With db.SQLServerCommand.Parameters
+            .Clear()
+            .Add("@Audit_Log_Index", SqlDbType.VarChar, 13).Value = index
+            .Add("@Log_Type_ID", SqlDbType.Int).Value = 101
+            .Add("@Event_Date", SqlDbType.DateTime).Value = EventDate
+            .Add("@Description", SqlDbType.VarChar).Value = description
+        End With
+        db.SetSQLString = "INSERT INTO Sy_Audit_Log (Audit_Log_Index, Log_Type_ID, Event_Date, Description) VALUES (@Audit_Log_Index, @Log_Type_ID, @Event_Date, @Description)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    <Fact>
+    Public Sub Select_FillsDataTableWithTypedColumns()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "received")
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT TOP 1 Log_Type_ID, Event_Date, ISNULL(Str1, 'none') + '/' + Description AS Note FROM [dbo].[Sy_Audit_Log] WHERE Audit_Log_Index = '" & index & "'"
+        db.EXEC_DataAdapter()
+        Dim row = db.GetDataTable.Rows(0)
+        Assert.Equal(1, db.GetDataTable.Rows.Count)
+        Assert.Equal(101, row("Log_Type_ID"))
+        Assert.Equal(EventDate, row("Event_Date"))
+        Assert.Equal("none/received", row("Note"))
+    End Sub
+
+    <Fact>
+    Public Sub Scalar_GivesTheFirstValueAsText_AndEmptyForNoRow()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "counted")
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM dbo.Sy_Audit_Log WHERE Audit_Log_Index = '" & index & "'"))
+        Assert.Equal("", Scalar("SELECT Description FROM Sy_Audit_Log WHERE Audit_Log_Index = 'no such row'"))
+    End Sub
+
+    <Fact>
+    Public Sub ParameterisedInsert_ReadsBackTheSameValues()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "รับสินค้า O'Brien")
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Add("@Audit_Log_Index", SqlDbType.VarChar, 13).Value = index
+        db.SetSQLString = "SELECT Description, Event_Date FROM Sy_Audit_Log WHERE Audit_Log_Index = @Audit_Log_Index"
+        db.EXEC_DataAdapter()
+        Assert.Equal("รับสินค้า O'Brien", db.GetDataTable.Rows(0)("Description"))
+        Assert.Equal(EventDate, db.GetDataTable.Rows(0)("Event_Date"))
+    End Sub
+
+    <Fact>
+    Public Sub RolledBackTransaction_LeavesNoRow()
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.connectDB()
+        Dim trans = db.Connection.BeginTransaction()
+        db.SQLServerCommand.Transaction = trans
+        InsertLog(db, index, "rolled back")
+        trans.Rollback()
+        db.disconnectDB()
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Sy_Audit_Log WHERE Audit_Log_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub BadStatement_ThrowsToTheCaller_AndClosesTheConnection()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT * FROM No_Such_Table"
+        Dim ex = Assert.Throws(Of Exception)(Sub() db.EXEC_DataAdapter())
+        Assert.Contains("No_Such_Table", ex.Message)
+        Assert.Equal(ConnectionState.Closed, db.Connection.State)
+    End Sub
+End Class

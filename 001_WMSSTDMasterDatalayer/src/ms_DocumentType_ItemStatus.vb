@@ -14,6 +14,11 @@ Public Class ms_DocumentType_ItemStatus
         SearchData = 101
         Select_Record = 102
     End Enum
+
+    ''' <summary>The processes whose statuses getProcessStatus lists (VIEW_ProcessStatus.Process_Id).</summary>
+    Public Enum DocType
+        ManifestOut = 24
+    End Enum
     Private objStatus As enuOperation_Type
     Private _dataTable As New DataTable
     Private _scalarOutput As String = ""

@@ -262,53 +262,18 @@ Public Class ms_Location
 #End Region
 
 #Region "Data access"
-    Private Sub SetParameters(ByVal values() As Object)
-        SQLServerCommand.Parameters.Clear()
-        For i As Integer = 0 To values.Length - 1
-            SQLServerCommand.Parameters.AddWithValue("@p" & i, If(values(i) Is Nothing, DBNull.Value, values(i)))
-        Next
-    End Sub
-
     ''' <summary>Runs a query with its values as @p0, @p1 ...; the rows go to DataTable and GetDataTable.</summary>
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        Try
-            SetParameters(values)
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            connectDB()
-            EXEC_DataAdapter()
-            _dataTable = GetDataTable
-        Finally
-            disconnectDB()
-        End Try
+        _dataTable = FillTable(Me, strSQL, values)
     End Sub
 
     Private Function Scalar(ByVal strSQL As String, ByVal ParamArray values() As Object) As String
-        Try
-            SetParameters(values)
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            SetEXEC_TYPE = EXEC.Scalar
-            connectDB()
-            EXEC_Command()
-            _scalarOutput = GetScalarOutput
-            Return _scalarOutput
-        Finally
-            disconnectDB()
-        End Try
+        _scalarOutput = ScalarText(Me, strSQL, values)
+        Return _scalarOutput
     End Function
 
     Private Sub Execute(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        Try
-            SetParameters(values)
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            SetEXEC_TYPE = EXEC.NonQuery
-            connectDB()
-            EXEC_Command()
-        Finally
-            disconnectDB()
-        End Try
+        ExecSql(Me, strSQL, values)
     End Sub
 
     Private Function ScalarInt(ByVal strSQL As String, ByVal ParamArray values() As Object) As Integer

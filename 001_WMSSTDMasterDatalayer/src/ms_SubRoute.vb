@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-''' <summary>Master data: table ms_SubRoute.</summary>
+''' <summary>Master data: the sub-routes of a transport route (table ms_SubRoute).</summary>
 Public Class ms_SubRoute
     Inherits DBType_SQLServer
 
@@ -17,7 +17,6 @@ Public Class ms_SubRoute
 
     Private objStatus As enuOperation_Type
     Private _dataTable As New DataTable
-    Private _scalarOutput As String = ""
 
     Public Sub New()
         objStatus = enuOperation_Type.NULL
@@ -33,10 +32,14 @@ Public Class ms_SubRoute
         End Get
     End Property
 
-    Public ReadOnly Property ScalarOutput() As String
-        Get
-            Return _scalarOutput
-        End Get
-    End Property
+    ''' <summary>The sub-routes of a route (all of them for an empty route).</summary>
+    Public Sub GetAllAsDataTable(ByVal Route_Index As String)
+        _dataTable = FillTable(Me, " SELECT * FROM ms_SubRoute WHERE status_id <> -1 AND (@p0 = '' OR Route_Index = @p0) ORDER BY Description ", If(Route_Index, ""))
+    End Sub
+
+    ''' <summary>Sub-routes under the caller's conditions (starting with AND).</summary>
+    Public Sub GetSubRoute_BystrAnd(ByVal strAnd As String)
+        _dataTable = FillTable(Me, " SELECT * FROM ms_SubRoute WHERE 1 = 1 " & strAnd & " ORDER BY Description ")
+    End Sub
 
 End Class

@@ -286,6 +286,27 @@ Partial Public Class frmMain
 
 #Region " Language "
 
+    ''' <summary>
+    ''' The language every form takes from here on (W_Module.WV_Language); the main window switches now.
+    ''' </summary>
+    Private Sub mnuSetting_Language_Thai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_Language_Thai.Click
+        Try
+            W_Module.WV_Language.Current_Language = W_Language.enmLanguage.Thai
+            W_Module.WV_Language.SwitchLanguage(Me)
+        Catch ex As Exception
+            W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub mnuSetting_Language_Eng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_Language_Eng.Click
+        Try
+            W_Module.WV_Language.Current_Language = W_Language.enmLanguage.English
+            W_Module.WV_Language.SwitchLanguage(Me)
+        Catch ex As Exception
+            W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
     Public Sub config_txtField(ByVal dtLanguage As DataTable)
         Try
             Dim iCountLan As Integer = 0

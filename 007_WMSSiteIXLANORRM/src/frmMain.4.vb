@@ -716,5 +716,124 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "ToolStripContainer_main:mnuJob_ASN_Click"
+    Private Sub mnuJob_ASN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_ASN.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_STD_INB_ASN.frmASNview
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuAccount_ServiceRate_Click"
+    Private Sub mnuAccount_ServiceRate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccount_ServiceRate.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New BelvaLia.frmServiceCharge_Config
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuAccount_ServiceRecord_Click"
+    Private Sub mnuAccount_ServiceRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccount_ServiceRecord.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New BelvaLia.frmServiceCharge_Main
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuAccount_ServiceReportSummary_Click"
+    Private Sub mnuAccount_ServiceReportSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccount_ServiceReportSummary.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New BelvaLia.frmInvoieSummary
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuReports_Location_SummaryTransfer_Status_Click"
+    Private Sub mnuReports_Location_SummaryTransfer_Status_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Location_SummaryTransfer_Status.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_Report_Site.frmTransferSummary
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuReports_Location_SummaryTransfer_Sku_Click"
+    Private Sub mnuReports_Location_SummaryTransfer_Sku_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Location_SummaryTransfer_Sku.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_Report_Site.frmTransferCodeSummary
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuReports_Stat_InOut_Click"
+    Private Sub mnuReports_Stat_InOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Stat_InOut.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_Report_Site.frmSummaryInOut
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
 
 End Class

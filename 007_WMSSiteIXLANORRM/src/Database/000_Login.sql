@@ -1,7 +1,8 @@
 -- Part 007 (the program): what a first start needs to sign in and open the main menu.
 -- The user, group and permission tables of part 001 (se_User, se_Group, se_menuItem(_Setting),
--- se_reportItem(_Setting)) and the running numbers of part 010 (Sy_AutoNumber), with columns as
--- their data classes name them; then one user (admin / admin), its group and its menu permissions.
+-- se_reportItem(_Setting)), the running numbers and custom settings of part 010 (Sy_AutoNumber,
+-- config_CustomSetting: frmMain reads its USE_ keys on opening), with columns as their data classes
+-- name them; then one user (admin / admin), its group and its menu permissions.
 CREATE TABLE [dbo].[se_Group](
 	[group_index] [varchar](13) NOT NULL,
 	[group_id] [varchar](50) NULL,
@@ -105,6 +106,12 @@ CREATE TABLE [dbo].[Sy_AutoNumber](
 	[Sys_Value] [varchar](50) NULL,
 	[Branch_ID] [int] NULL,
  CONSTRAINT [PK_Sy_AutoNumber] PRIMARY KEY CLUSTERED ([Sys_Key] ASC)
+)
+GO
+CREATE TABLE [dbo].[config_CustomSetting](
+	[Config_Key] [varchar](100) NOT NULL,
+	[Config_Value] [nvarchar](500) NULL,
+ CONSTRAINT [PK_config_CustomSetting] PRIMARY KEY CLUSTERED ([Config_Key] ASC)
 )
 GO
 -- The administrators' group (frmMain always opens its Setting menu) and its user admin, password admin

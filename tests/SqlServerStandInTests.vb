@@ -5,7 +5,8 @@
 ''' </summary>
 Public Class DatabaseFixture
     Implements IDisposable
-    Public Const Port As Integer = 14330
+    ''' <summary>A free loopback port, so that test runs side by side each get their own server.</summary>
+    Public Shared ReadOnly Port As Integer = FreePort()
     Private ReadOnly Server As Process
 
     Public Sub New()
@@ -32,6 +33,14 @@ Public Class DatabaseFixture
         Loop
         W_Module.WV_ConnectionString = $"Data Source=127.0.0.1,{Port};Initial Catalog=WMS;User ID=sa;Password=sa"
     End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim listener As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim free = CType(listener.LocalEndpoint, System.Net.IPEndPoint).Port
+        listener.Stop()
+        Return free
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         System.Data.SqlClient.SqlConnection.ClearAllPools()
@@ -120,6 +129,16 @@ Public Class SqlServerStandInTests
         trans.Rollback()
         db.disconnectDB()
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Sy_Audit_Log WHERE Audit_Log_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ChkExceptionError_RunsTheScriptsProcedure_AndGivesFalseForNoError()
+        Dim f As New W_Function(W_Function.enmChkException.Chk)
+        Try
+            Assert.False(CBool(f.CHK_EXCEPTION_ERROR()))
+        Finally
+            f.disconnectDB()
+        End Try
     End Sub
 
     <Fact>

@@ -21,7 +21,7 @@ Public Class ms_Location
         Execute = 106
         Insert = ADDNEW
         LOAD = 107
-        LOADDAHSBOARD = ADDNEW
+        LOADDAHSBOARD = 198
         Non_Query = 108
         None = 109
         Null_Type = 110

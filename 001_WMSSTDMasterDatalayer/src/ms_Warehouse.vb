@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-''' <summary>Master data: table ms_Warehouse.</summary>
+''' <summary>Master data: warehouses (table ms_Warehouse).</summary>
 Public Class ms_Warehouse
     Inherits DBType_SQLServer
 
@@ -37,7 +37,6 @@ Public Class ms_Warehouse
 
     Private objStatus As enuOperation_Type
     Private _dataTable As New DataTable
-    Private _scalarOutput As String = ""
 
     Public Sub New()
         objStatus = enuOperation_Type.NULL
@@ -53,10 +52,14 @@ Public Class ms_Warehouse
         End Get
     End Property
 
-    Public ReadOnly Property ScalarOutput() As String
-        Get
-            Return _scalarOutput
-        End Get
-    End Property
+    ''' <summary>Warehouses (Warehouse_Index, Description ...) under the caller's conditions.</summary>
+    Public Sub SearchData_Click(ByVal strField As String, ByVal strWhere As String)
+        If strField.Trim = "" Then strField = "*"
+        _dataTable = FillTable(Me, " SELECT " & strField & " FROM ms_Warehouse WHERE status_id <> -1 " & strWhere & " ORDER BY Warehouse_Id ")
+    End Sub
+
+    Public Function GetWarehouseNameByWareIndex(ByVal Warehouse_Index As String) As String
+        Return ScalarText(Me, " SELECT Description FROM ms_Warehouse WHERE Warehouse_Index = @p0 ", Warehouse_Index)
+    End Function
 
 End Class

@@ -14,7 +14,6 @@ using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 using System.Windows.Forms;
 using WMS_OP_Barcode.My.Resources;
-using CaltaZo;
 using GarteMex;
 using WMS_SM_Formula;
 

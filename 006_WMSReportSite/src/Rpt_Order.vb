@@ -1,4 +1,4 @@
-Imports WMS_Report_Site.DBType_SQLServer
+Imports WMS_SM_Formula.DBType_SQLServer
 
 Public Class Rpt_Order
     Inherits DBType_SQLServer

@@ -18,7 +18,7 @@ Public Class frmAdjustSummary
     End Sub
     Public Sub Set_cbCustomers()
 
-        Dim clsCustomer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type._View)
+        Dim clsCustomer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type._View)
         Dim dt As New DataTable
 
         Try

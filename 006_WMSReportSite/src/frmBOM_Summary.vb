@@ -28,7 +28,7 @@ Public Class frmBOM_Summary
     ' FILL Customers dropdown list
     ' *********************************************************
     Public Sub Set_cbCustomers()
-        Dim Local_objCT As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Normal)
+        Dim Local_objCT As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Normal)
         Dim Local_objDT As New DataTable
         Try
             cboCustomer.Items.Clear()
@@ -62,7 +62,7 @@ Public Class frmBOM_Summary
     ' FILL Product types dropdown list
     ' *********************************************************
     Public Sub Set_ProductType()
-        Dim Local_objCT As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.Normal)
+        Dim Local_objCT As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Normal)
         Dim Local_objDT As New DataTable
         Try
             cboProducttype.Items.Clear()

@@ -1,5 +1,5 @@
-Imports GarteMex.ms_Warehouse
-Imports GarteMex.ms_Warehouse.enuOperation_Type
+Imports WMS_STD_Master_Datalayer.ms_Warehouse
+Imports WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type
 Imports System.Data.SqlClient
 
 Public Class frmBar_SpaceUsedByWH
@@ -28,7 +28,7 @@ Public Class frmBar_SpaceUsedByWH
     End Sub
 #Region "Function"
     Private Sub Set_WareHouse()
-        Dim ds_WareHouse As New GarteMex.ms_Warehouse(GarteMex.ms_Warehouse.enuOperation_Type.enuSearch_All)
+        Dim ds_WareHouse As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.enuSearch_All)
         Dim dt_WareHouse As New DataTable
 
         Try

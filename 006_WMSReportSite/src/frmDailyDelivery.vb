@@ -10,7 +10,7 @@ Public Class frmDailyDelivery
     Sub Set_cbCustomers()
 
 
-        Dim clsdata As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SEARCH)
+        Dim clsdata As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
         Dim _DataTabel As New DataTable
 
         Try

@@ -25,7 +25,7 @@ Public Class frmDeadStockSummary
         Me.cboProducttype.Enabled = False
     End Sub
     Public Sub Set_cbCustomers()
-        Dim obj_Customer As GarteMex.ms_Customer = New ms_Customer(ms_Customer.enuOperation_Type.SearchName)
+        Dim obj_Customer As WMS_STD_Master_Datalayer.ms_Customer = New ms_Customer(ms_Customer.enuOperation_Type.SearchName)
         Dim dt_Customer As New DataTable
 
         Try

@@ -42,7 +42,7 @@ Public Class frmDepositReport
     End Sub
 
     Public Sub Set_cbCustomers()
-        Dim Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Reference)
+        Dim Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Reference)
         Dim objData As New DataTable
 
         Try
@@ -98,7 +98,7 @@ Public Class frmDepositReport
     End Sub
 
     Public Sub Set_ComboWarehouse()
-        Dim Address As New GarteMex.ms_Warehouse(GarteMex.ms_Warehouse.enuOperation_Type.Reference)
+        Dim Address As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.Reference)
         Dim objData As New DataTable
         Try
             cbStore.Items.Clear()
@@ -117,7 +117,7 @@ Public Class frmDepositReport
     End Sub
 
     Public Sub Set_ComboRoom()
-        Dim Room As New GarteMex.ms_Room(GarteMex.ms_Room.enuOperation_Type.Reference)
+        Dim Room As New WMS_STD_Master_Datalayer.ms_Room(WMS_STD_Master_Datalayer.ms_Room.enuOperation_Type.Reference)
         Dim objData As New DataTable
         Try
             ' This reads the warehouse selected in cbStore, so it must run after

@@ -35,7 +35,7 @@ Public Class frmInOutDailyBalance
 
     Sub Set_cbCustomers()
 
-        Dim objW_WM As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.ForSearch)
+        Dim objW_WM As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.ForSearch)
 
         Dim dtBind As New DataTable
         ' A load failure is shown as a message, and the form still opens with whatever the list
@@ -66,7 +66,7 @@ Public Class frmInOutDailyBalance
 
     Sub Set_ms_ProductType()
 
-        Dim objW_WM As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.ForSearch)
+        Dim objW_WM As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.ForSearch)
         Dim dtBind As New DataTable
 
         Try

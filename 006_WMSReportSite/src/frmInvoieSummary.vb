@@ -31,7 +31,7 @@ Public Class frmInvoieSummary
 
     Public Sub Set_Customers()
 
-        Dim Customer As GarteMex.ms_Customer = New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.DropDownList)
+        Dim Customer As WMS_STD_Master_Datalayer.ms_Customer = New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.DropDownList)
         Dim dtCustomers As DataTable = New DataTable
         Try
             cboCustomer.Items.Clear()
@@ -91,7 +91,7 @@ Public Class frmInvoieSummary
 
     Public Sub Set_DocumentType()
 
-        Dim DocumentType As GarteMex.ms_DocumentType = New GarteMex.ms_DocumentType(GarteMex.ms_DocumentType.enuOperation_Type.DropDownList)
+        Dim DocumentType As WMS_STD_Master_Datalayer.ms_DocumentType = New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.DropDownList)
         Dim dt As DataTable = New DataTable
 
         Try

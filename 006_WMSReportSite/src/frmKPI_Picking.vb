@@ -52,7 +52,7 @@ Public Class frmKPI_Picking
         End Try
     End Sub
     Public Sub Set_cbItemStatus()
-        Dim ClassApp As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.Read_Only)
+        Dim ClassApp As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.Read_Only)
         Dim RecordList As New DataTable
 
         Try
@@ -79,7 +79,7 @@ Public Class frmKPI_Picking
         End Try
     End Sub
     Public Sub Set_cbCustomers()
-        Dim ClassApp As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Read_Only)
+        Dim ClassApp As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Read_Only)
         Dim RecordList As New DataTable
 
         Try
@@ -106,7 +106,7 @@ Public Class frmKPI_Picking
         End Try
     End Sub
     Public Sub Set_ProductType()
-        Dim ClassApp As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.Read_Only)
+        Dim ClassApp As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Read_Only)
         Dim RecordList As New DataTable
 
         Try

@@ -8,7 +8,7 @@ Public Class frmLocationByZone
     End Sub
 
     Sub Set_Zone()
-        Dim objZone As New GarteMex.ms_Zone(GarteMex.ms_Zone.enuOperation_Type.ByRef_Data)
+        Dim objZone As New WMS_STD_Master_Datalayer.ms_Zone(WMS_STD_Master_Datalayer.ms_Zone.enuOperation_Type.ByRef_Data)
         Dim dt As New DataTable()
         Try
             cbZone.Items.Clear()

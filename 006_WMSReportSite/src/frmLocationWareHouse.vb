@@ -40,7 +40,7 @@ Public Class frmLocationWareHouse
     End Sub
 
     Sub Set_WareHouse()
-        Dim objWarehouse As New GarteMex.ms_Warehouse(GarteMex.ms_Warehouse.enuOperation_Type.ByRef_Data)
+        Dim objWarehouse As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.ByRef_Data)
         Dim dt As New DataTable()
         Try
             cbWarehouse.Items.Clear()

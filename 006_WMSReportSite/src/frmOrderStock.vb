@@ -18,7 +18,7 @@ Public Class frmOrderStock
 
 #Region "Set UP"
     Sub Set_cbCustomers()
-        Dim objCu As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SEARCH)
+        Dim objCu As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
         Dim dtCu As New DataTable
         Try
 
@@ -47,7 +47,7 @@ Public Class frmOrderStock
 
     End Sub
     Sub Set_ProductType()
-        Dim objcb As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.SEARCH)
+        Dim objcb As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             cboProducttype.Items.Clear()

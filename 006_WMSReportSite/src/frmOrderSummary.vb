@@ -31,7 +31,7 @@ Public Class frmOrderSummary
     End Sub
 
     Sub Set_cbCustomers()
-        Dim ms_Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SearchData)
+        Dim ms_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SearchData)
         Dim ms_CustomerDT As New DataTable
 
         Try

@@ -32,7 +32,7 @@ Public Class frmOrderWithPo
 
     End Sub
     Public Sub Set_cbCustomers()
-        Dim myCustomer As GarteMex.ms_Customer = New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Browse)
+        Dim myCustomer As WMS_STD_Master_Datalayer.ms_Customer = New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Browse)
         Dim tbCustomer As DataTable = New DataTable
 
         Try

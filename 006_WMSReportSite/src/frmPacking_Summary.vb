@@ -23,7 +23,7 @@ Public Class frmPacking_Summary
     End Sub
 
     Sub Set_cbCustomers()
-        Dim obj As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.DataSource)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.DataSource)
         Dim dt As New DataTable
         Try
             ''---------------------------
@@ -54,7 +54,7 @@ Public Class frmPacking_Summary
     End Sub
 
     Sub Set_ProductType()
-        Dim obj As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.DataSource)
+        Dim obj As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.DataSource)
         Dim dt As New DataTable
         Try
             ''----------------------------------------

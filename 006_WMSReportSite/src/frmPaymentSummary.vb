@@ -20,7 +20,7 @@ Public Class frmPaymentSummary
         dtEndDate.Value = Date.Now
     End Sub
     Sub Set_Customers()
-        Dim objCustomer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Read)
+        Dim objCustomer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Read)
         Dim dtbData As New DataTable
         Try
             cboCustomer.Items.Clear()
@@ -44,7 +44,7 @@ Public Class frmPaymentSummary
     End Sub
 
     Sub Set_DocumentType()
-        Dim objDocumentType As New GarteMex.ms_DocumentType(GarteMex.ms_DocumentType.enuOperation_Type.Read)
+        Dim objDocumentType As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.Read)
         Dim dtbData As New DataTable
         Try
             cboDocumentType.Items.Clear()

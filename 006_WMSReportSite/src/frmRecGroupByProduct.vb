@@ -1,4 +1,4 @@
-Imports GarteMex.ms_Customer
+Imports WMS_STD_Master_Datalayer.ms_Customer
 Public Class frmRecGroupByProduct
 
     Private Sub frmRecGroupByProduct_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -13,7 +13,7 @@ Public Class frmRecGroupByProduct
 
     End Sub
     Private Sub LoadCboCustomer()
-        Dim CusBI As New GarteMex.ms_Customer(enuOperation_Type.Customer)
+        Dim CusBI As New WMS_STD_Master_Datalayer.ms_Customer(enuOperation_Type.Customer)
         Dim dtCustomer As New DataTable
 
         Try

@@ -14,7 +14,7 @@ Public Class frmRecGroupBySKU
 
 
     Private Sub LoadCboCustomer()
-        Dim ms_Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.getCus)
+        Dim ms_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.getCus)
         Dim DT_Cus As New DataTable
         Try
             CboCustomer.Items.Clear()

@@ -27,7 +27,7 @@ Public Class frmReportAudit_Log
 
     End Sub
     Private Sub getComboUser()
-        Dim _se_User As GarteMex.se_User = New GarteMex.se_User(GarteMex.se_User.enuOperation_Type.Select_by_Criteria)
+        Dim _se_User As WMS_STD_Master_Datalayer.se_User = New WMS_STD_Master_Datalayer.se_User(WMS_STD_Master_Datalayer.se_User.enuOperation_Type.Select_by_Criteria)
         Dim _talbe As DataTable = New DataTable
         Try
             _se_User.SelectAll()

@@ -1,5 +1,5 @@
 Imports WMS_SM_Formula.W_Language
-Imports GarteMex.ms_Customer
+Imports WMS_STD_Master_Datalayer.ms_Customer
 
 
 Public Class frmReportMaster
@@ -26,7 +26,7 @@ Public Class frmReportMaster
     End Sub
     Sub Set_cbCustomers()
 
-        Dim ms As New GarteMex.ms_Customer(enuOperation_Type.Find)
+        Dim ms As New WMS_STD_Master_Datalayer.ms_Customer(enuOperation_Type.Find)
         Dim result As New DataTable
 
         Try

@@ -28,7 +28,7 @@ Public Class frmSafetyStock
 
 #Region "Set_cbCustomers"
     Public Sub Set_cbCustomers()
-        Dim MST_Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SEARCH_DATA)
+        Dim MST_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH_DATA)
         Dim DataTableCus As New DataTable
 
         Try
@@ -56,7 +56,7 @@ Public Class frmSafetyStock
 
 #Region "Set_ProductType"
     Public Sub Set_ProductType()
-        Dim ms_ProductType As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.SEARCH_DATA)
+        Dim ms_ProductType As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.SEARCH_DATA)
         Dim DataTablePT As New DataTable
 
         Try

@@ -18,7 +18,7 @@ Partial Public Class frmStockAgeAnalysis
     End Sub
 
     Public Sub LoadCustomers()
-        Dim r_ms_Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.FORM_MODE)
+        Dim r_ms_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.FORM_MODE)
         Dim dt As New DataTable
         Try
             cboCustomer.Items.Clear()
@@ -41,7 +41,7 @@ Partial Public Class frmStockAgeAnalysis
     End Sub
 
     Public Sub LoadProductType()
-        Dim r_ms_ProductType As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.FORM_MODE)
+        Dim r_ms_ProductType As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.FORM_MODE)
         Dim dt As New DataTable
         Try
             cboProductType.Items.Clear()

@@ -20,7 +20,7 @@ Public Class frmStockAgingAnalysis
     End Sub
 
     Sub Set_cbCustomers()
-        Dim C As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Delivery_Note)
+        Dim C As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Delivery_Note)
         Dim oDt As New DataTable
         Try
             cbCustomer.Items.Clear()
@@ -43,7 +43,7 @@ Public Class frmStockAgingAnalysis
         End Try
     End Sub
     Sub Set_ProductType()
-        Dim C As New GarteMex.ms_ProductType(GarteMex.ms_ProductType.enuOperation_Type.Delivery_Note)
+        Dim C As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Delivery_Note)
         Dim oDt As New DataTable
         Try
             cbProductType.Items.Clear()

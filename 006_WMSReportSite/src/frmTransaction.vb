@@ -17,7 +17,7 @@ Public Class frmTransaction
         dtStartDate.Value = dtStartDate.Value.AddMonths(-1)
     End Sub
     Public Sub Set_cbCustomers()
-        Dim ms_Customer As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type._Browse)
+        Dim ms_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type._Browse)
         Dim dt As New DataTable
         Try
             cbCustomer.Items.Clear()

@@ -1,7 +1,7 @@
 Imports WMS_SM_Formula
 Imports GarteMex
 Imports WMS_SM_Formula.SQLCommands
-Imports GarteMex.ms_Customer
+Imports WMS_STD_Master_Datalayer.ms_Customer
 Imports WMS_SM_Formula.W_Language
 
 Public Class frmTransferCodeSummary

@@ -25,8 +25,8 @@ Public Class frmWELROTRA_Monthly
 
     End Sub
     Sub Set_cbCustomers()
-        Dim objCustomer As GarteMex.ms_Customer
-        objCustomer = New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SearchAll)
+        Dim objCustomer As WMS_STD_Master_Datalayer.ms_Customer
+        objCustomer = New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SearchAll)
         Dim dt As DataTable = New DataTable
 
         Try
@@ -49,8 +49,8 @@ Public Class frmWELROTRA_Monthly
         End Try
     End Sub
     Sub Set_ms_Brand()
-        Dim objBrand As GarteMex.ms_Brand
-        objBrand = New GarteMex.ms_Brand(GarteMex.ms_Brand.enuOperation_Type.SearchAll)
+        Dim objBrand As WMS_STD_Master_Datalayer.ms_Brand
+        objBrand = New WMS_STD_Master_Datalayer.ms_Brand(WMS_STD_Master_Datalayer.ms_Brand.enuOperation_Type.SearchAll)
         Dim dt As DataTable = New DataTable
 
         Try

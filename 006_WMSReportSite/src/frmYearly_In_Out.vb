@@ -13,7 +13,7 @@ Public Class frmYearly_In_Out
     End Sub
 
     Public Sub Set_cbCustomers()
-        Dim ObjCustomers As New GarteMex.ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Input_Define_with_Master)
+        Dim ObjCustomers As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Input_Define_with_Master)
         Dim dt As New DataTable
 
         Try
@@ -42,7 +42,7 @@ Public Class frmYearly_In_Out
         End Try
     End Sub
     Public Sub Set_ms_SKU()
-        Dim objDefine As New GarteMex.ms_SKU(GarteMex.ms_SKU.enuOperation_Type.Input_Define_with_Master)
+        Dim objDefine As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.Input_Define_with_Master)
         Dim dt As New DataTable
 
         Try

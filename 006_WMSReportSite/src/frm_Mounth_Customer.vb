@@ -1,4 +1,4 @@
-Imports GarteMex.ms_Customer
+Imports WMS_STD_Master_Datalayer.ms_Customer
 Public Class frm_Mounth_Customer
 
     Private Sub frm_Mounth_Customer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -15,7 +15,7 @@ Public Class frm_Mounth_Customer
 
     Sub Set_cbCustomers()
 
-        Dim cData As New GarteMex.ms_Customer(enuOperation_Type.Search_Data)
+        Dim cData As New WMS_STD_Master_Datalayer.ms_Customer(enuOperation_Type.Search_Data)
         Dim dt As New DataTable
 
         Try

@@ -146,7 +146,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub mnuBasicData_Location_Province_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBasicData_Location_Province.Click
         Try
-            Dim F As New WMS_STD_Master.frmMainProvince
+            Dim F As New WMS_STD_Master.frmProvince_Popup
             F.Icon = Me.Icon
             F.ShowDialog()
         Catch Exp As Exception

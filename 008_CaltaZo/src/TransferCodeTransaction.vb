@@ -310,7 +310,7 @@ Public Class TransferCodeTransaction
                             '------- Origin Status 
 
                             Dim picking3 As New PICKING
-                            picking3.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, GarteMex.PICKING.enmPicking_Action.UPDATE, 5, "", "ยืนยันการโอน,คืนค่าจอง", pstrLocationBalance_Index, 0, 0, 0, 0, 0, 0, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice)
+                            picking3.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, PICKING.enmPicking_Action.UPDATE, 5, "", "ยืนยันการโอน,คืนค่าจอง", pstrLocationBalance_Index, 0, 0, 0, 0, 0, 0, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice)
 
                             Str = " UPDATE ms_Location  SET  "
                             Str &= " Space_Used =1,Current_Qty=Current_Qty+" & pdblTotal_Qty & ",Current_Weight=Current_Weight+" & pdblWeight & ",Current_Volume=Current_Volume+" & pdblVolume & "  "
@@ -361,7 +361,7 @@ Public Class TransferCodeTransaction
 
                             Dim picking3 As New PICKING
 
-                            picking3.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, GarteMex.PICKING.enmPicking_Action.TRANSFER_QTYOUT, 5, "", "ยืนยันการโอน", pstrLocationBalance_Index, dblMoveQty, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice)
+                            picking3.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, PICKING.enmPicking_Action.TRANSFER_QTYOUT, 5, "", "ยืนยันการโอน", pstrLocationBalance_Index, dblMoveQty, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice, pdblTotal_Qty, pdblWeight, pdblVolume, pdblItem_Qty, pdblPrice)
                             Dim sysvalue As New Sy_AutoNumber
                             pstrTagNo = sysvalue.getSys_Value("Tag_No")
                             sysvalue = Nothing
@@ -1303,7 +1303,7 @@ Public Class TransferCodeTransaction
 
 
                 Dim clsP As New PICKING
-                clsP.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, GarteMex.PICKING.enmPicking_Action.UPDATE, 5, TransferCode_Index, "ยกเลิกจอง", pstrLocationBalance_Index, 0, 0, 0, 0, 0, 0, dblQty, dblWeight, dblVolume, dblItemQTY, dblPrice)
+                clsP.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Trans, PICKING.enmPicking_Action.UPDATE, 5, TransferCode_Index, "ยกเลิกจอง", pstrLocationBalance_Index, 0, 0, 0, 0, 0, 0, dblQty, dblWeight, dblVolume, dblItemQTY, dblPrice)
 
             Next
             Trans.Commit()

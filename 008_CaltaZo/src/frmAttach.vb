@@ -312,7 +312,7 @@ Public Class frmAttach
         ' Only Nothing stops here. An empty string still goes to the lookup and ends in the
         ' cleared branch.
         If _Supplier_Index Is Nothing Then Exit Sub
-        Dim _ms_Supplier As New ms_Supplier(ms_Supplier.enuOperation_Type.GET)
+        Dim _ms_Supplier As New WMS_STD_Master_Datalayer.ms_Supplier(WMS_STD_Master_Datalayer.ms_Supplier.enuOperation_Type.GET)
         Dim _DT As New DataTable
 
         Try

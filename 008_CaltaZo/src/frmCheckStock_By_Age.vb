@@ -287,7 +287,7 @@ Public Class frmCheckStock_By_Age
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        Dim obj As New WMS_SM_Formula.config_Report
+        Dim obj As New config_Report
         Dim frm As New frmReportViewerMain
         Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
 

@@ -28,17 +28,17 @@ Public Class frmCheckStock_By_Condition_bak
             arrShowAll = New String(8) {}
             arrShowAll(0) = "-11"
             Select Case WV_Language.Current_Language
-                Case enmLanguage.Thai_Language
+                Case W_Language.enmLanguage.Thai_Language
                     arrShowAll(6) = "แสดงทุกรายการ"
-                Case enmLanguage.English_Language
+                Case W_Language.enmLanguage.English
                     arrShowAll(7) = "Show All"
             End Select
             DT_ms_DocumentType.Rows.Add(arrShowAll)
 
             Select Case WV_Language.Current_Language
-                Case enmLanguage.Thai_Language
+                Case W_Language.enmLanguage.Thai_Language
                     cboReference.DisplayMember = "Description_th"
-                Case enmLanguage.English_Language
+                Case W_Language.enmLanguage.English
                     cboReference.DisplayMember = "Description_en"
             End Select
 
@@ -608,10 +608,10 @@ Public Class frmCheckStock_By_Condition_bak
     Private Sub frmCheckStock_By_Condition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
-            Dim FM As New W_Language(enmLanguage.Thai_Language)
+            Dim FM As New W_Language(W_Language.enmLanguage.Thai_Language)
             FM.SwitchLanguage(Me)
             FM.SW_Language_Column(Me, grdProductList)
-            Dim FGRD As New W_Language(enmLanguage.Thai_Language)
+            Dim FGRD As New W_Language(W_Language.enmLanguage.Thai_Language)
             FGRD.SwitchLanguage(Me)
             Me.grdProductList.AutoGenerateColumns = False
             FGRD.SW_Language_Column(Me, grdProductList)

@@ -247,9 +247,9 @@ Public Class frmGet_CustomerShipping_Old
                         ' Switching to edit mode makes the next Save update the record just
                         ' created instead of inserting it again.
                         SaveType = 1
-                        W_Language.W_MSG_Information_ByIndex(W_Language.enuMSG_Information.mc_str_Save_Success)
+                        W_Language.W_MSG_Information_ByIndex(ms_MSG_Information.mc_str_Save_Success)
                     Else
-                        W_Language.W_MSG_Information_ByIndex(W_Language.enuMSG_Information.mc_str_Save_Fail)
+                        W_Language.W_MSG_Information_ByIndex(ms_MSG_Information.mc_str_Save_Fail)
                     End If
 
                     ' -- Edit --
@@ -278,9 +278,9 @@ Public Class frmGet_CustomerShipping_Old
                                           txtCustomerShippingID.Text, _
                                           cboCountry.SelectedValue.ToString(), txtCity.Text, txtProvince.Text, txtTaxID.Text)
                     If Result Then
-                        W_Language.W_MSG_Information_ByIndex(W_Language.enuMSG_Information.mc_str_Save_Success)
+                        W_Language.W_MSG_Information_ByIndex(ms_MSG_Information.mc_str_Save_Success)
                     Else
-                        W_Language.W_MSG_Information_ByIndex(W_Language.enuMSG_Information.mc_str_Save_Fail)
+                        W_Language.W_MSG_Information_ByIndex(ms_MSG_Information.mc_str_Save_Fail)
                     End If
                 Case Else
 

@@ -243,7 +243,7 @@ Public Class frmSerialNoImport_Popup
     End Sub
 
     Private Sub frmSerialNoImport_Popup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim o_Language As New W_Language(W_Language.enmLanguage.ThaiLao)
+        Dim o_Language As New W_Language(W_Language.enmLanguage.Thai)
         Call o_Language.SwitchLanguage(Me)
         Call o_Language.SW_Language_Column(Me, grdSerialImport)
 

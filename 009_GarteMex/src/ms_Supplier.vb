@@ -484,6 +484,9 @@ Public Class ms_Supplier
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        SearchData = 5
+        Browse = 6
+        [Select] = 7
     End Enum
 
     Dim objStatus As enuOperation_Type

@@ -221,8 +221,7 @@ Public Class tb_LocationReserveTransaction
             SetEXEC_TYPE = EXEC.NonQuery
             EXEC_Command()
             objTransac.Commit()
-            ' Returns the index held in _objHeader, not strLocationReserve_Index.
-            Return _objHeader.LocationReserve_Index
+            Return True
         Catch ex As Exception
             objTransac.Rollback()
             Throw ex

@@ -79,6 +79,7 @@ Public Class W_Module
         enLanguage_TH = 0
         Default_Language = 0
         FORM_SYSTEM = 0
+        W_LG_Customer_Shipping_Location = 0
         English = 1
         ENG = 1
         EN = 1

@@ -20,14 +20,14 @@ Partial Public Class frmVRWH_DashBoard_Print
 #Region " Right Click - Yellow Layout"
 
     Private Sub tsmitsmiActive_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmitsmiActive_Close.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
         Try
             If _Layout_Index = "" Then Exit Sub
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             ' A location that ChkBlock_Location reports as blocked is left unchanged, and only
             ' message 300055 is shown.
             If _ms_Location.ChkBlock_Location(_Layout_Index) Then
@@ -37,10 +37,10 @@ Partial Public Class frmVRWH_DashBoard_Print
 
             ' The check uses a BasicConnection instance, and the update uses a separate
             ' TransactionConnection instance.
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
             ' False is passed here and True in the matching Open handler. The enum picks which
             ' flag is changed; here it is the active flag.
-            _ms_Location.Update_Action_Id(False, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuActive)
+            _ms_Location.Update_Action_Id(False, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuActive)
 
             ' Both the summary and the chart are reloaded so the pie reflects the changed flag.
             Call LoadLocationSummary()
@@ -52,21 +52,21 @@ Partial Public Class frmVRWH_DashBoard_Print
     End Sub
 
     Private Sub tsmitsmiActive_Open_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmitsmiActive_Open.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
         Try
             If _Layout_Index = "" Then Exit Sub
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             If _ms_Location.ChkBlock_Location(_Layout_Index) Then
                 Call W_MSG_Information_ByIndex(300055)
                 Exit Sub
             End If
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
-            _ms_Location.Update_Action_Id(True, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuActive)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location.Update_Action_Id(True, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuActive)
 
             Call LoadLocationSummary()
             Call Graph_LocationStatus()
@@ -81,7 +81,7 @@ Partial Public Class frmVRWH_DashBoard_Print
 #Region " Right Click - Pink Layout"
 
     Private Sub tsmiBlockWithDraw_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBlockWithDraw_Close.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
@@ -90,8 +90,8 @@ Partial Public Class frmVRWH_DashBoard_Print
 
             ' The withdrawal commands go straight to the update, without the ChkBlock_Location
             ' check the active and reserve commands make.
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
-            _ms_Location.Update_Action_Id(False, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuWithDraw)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location.Update_Action_Id(False, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuWithDraw)
 
             Call LoadLocationSummary()
             Call Graph_LocationStatus()
@@ -102,15 +102,15 @@ Partial Public Class frmVRWH_DashBoard_Print
     End Sub
 
     Private Sub tsmiBlockWithDraw_Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBlockWithDraw_Open.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
         Try
             If _Layout_Index = "" Then Exit Sub
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
-            _ms_Location.Update_Action_Id(True, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuWithDraw)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location.Update_Action_Id(True, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuWithDraw)
 
             Call LoadLocationSummary()
             Call Graph_LocationStatus()
@@ -125,21 +125,21 @@ Partial Public Class frmVRWH_DashBoard_Print
 #Region " Right Click - Cyan Layout"
 
     Private Sub tsmiReserv_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiReserv_Close.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
         Try
             If _Layout_Index = "" Then Exit Sub
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             If _ms_Location.ChkBlock_Location(_Layout_Index) Then
                 Call W_MSG_Information_ByIndex(300055)
                 Exit Sub
             End If
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
-            _ms_Location.Update_Action_Id(False, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuReserve)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location.Update_Action_Id(False, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuReserve)
 
             Call LoadLocationSummary()
             Call Graph_LocationStatus()
@@ -150,21 +150,21 @@ Partial Public Class frmVRWH_DashBoard_Print
     End Sub
 
     Private Sub tsmiReserv_Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiReserv_Open.Click
-        Dim _ms_Location As GarteMex.ms_Location
+        Dim _ms_Location As WMS_STD_Master_Datalayer.ms_Location
 
         If _Layout_Index Is Nothing Then Exit Sub
 
         Try
             If _Layout_Index = "" Then Exit Sub
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             If _ms_Location.ChkBlock_Location(_Layout_Index) Then
                 Call W_MSG_Information_ByIndex(300055)
                 Exit Sub
             End If
 
-            _ms_Location = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.TransactionConnection)
-            _ms_Location.Update_Action_Id(True, _Layout_Index, "", GarteMex.ms_Location.enuOperation_Active.enuReserve)
+            _ms_Location = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.TransactionConnection)
+            _ms_Location.Update_Action_Id(True, _Layout_Index, "", WMS_STD_Master_Datalayer.ms_Location.enuOperation_Active.enuReserve)
 
             Call LoadLocationSummary()
             Call Graph_LocationStatus()
@@ -231,7 +231,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 dat.SeriesList.Clear()
             End With
 
-            Dim dtb_Location As New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            Dim dtb_Location As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             Call dtb_Location.SearchLocation_Summary(CStr(cboWareHouse.SelectedValue), CStr(cboRoom.SelectedValue))
 
             Dim _Num_Use As Double
@@ -409,7 +409,7 @@ Partial Public Class frmVRWH_DashBoard_Print
 #Region " Graphic Product Type "
 
     Private Sub Graph_ProductType()
-        Dim dtb_Location_NoTop4 As GarteMex.ms_Location
+        Dim dtb_Location_NoTop4 As WMS_STD_Master_Datalayer.ms_Location
 
         Dim SelectQuery As String
 
@@ -486,13 +486,13 @@ Partial Public Class frmVRWH_DashBoard_Print
             N_Random3 = 200
 
             dtb_Top4 = New DataTable
-            Dim dtb_Location_Top4 As New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            Dim dtb_Location_Top4 As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             ' The query text returned by the Top4 search is passed into the NoTop4 search, so
             ' these two calls must run in this order.
             SelectQuery = dtb_Location_Top4.SearchLocation_Summary_ProductType_Top4(CStr(cboWareHouse.SelectedValue), CStr(cboRoom.SelectedValue))
             dtb_Top4 = dtb_Location_Top4.GetDataTable
 
-            dtb_Location_NoTop4 = New GarteMex.ms_Location(GarteMex.ms_Location.enuOperation_Type.BasicConnection)
+            dtb_Location_NoTop4 = New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
             dtb_NoTop4 = New DataTable
             dtb_Location_NoTop4.SearchLocation_Summary_ProductType_NoTop4(CStr(cboWareHouse.SelectedValue), CStr(cboRoom.SelectedValue), SelectQuery)
             dtb_NoTop4 = dtb_Location_NoTop4.GetDataTable

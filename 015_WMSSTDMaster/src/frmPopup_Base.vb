@@ -14,6 +14,9 @@ Public Class frmPopup_Base
     Friend WithEvents grdPopupList As New DataGridView
     Friend WithEvents btn_select As New Button
     Friend WithEvents btnExit As New Button
+    Friend WithEvents btnAdd As New Button
+    Friend WithEvents btnUpdate As New Button
+    Friend WithEvents btnDelete As New Button
 
     Public Sub New()
         Dim pnlTop As New Panel With {.Dock = DockStyle.Top, .Height = 36}
@@ -31,7 +34,17 @@ Public Class frmPopup_Base
         btnExit.SetBounds(104, 7, 90, 28)
         btnExit.Text = "Exit"
         btnExit.Name = "btnExit"
-        pnlBottom.Controls.AddRange(New Control() {btn_select, btnExit})
+        btnAdd.SetBounds(200, 7, 90, 28)
+        btnAdd.Text = "Add"
+        btnAdd.Name = "btnAdd"
+        btnUpdate.SetBounds(296, 7, 90, 28)
+        btnUpdate.Text = "Edit"
+        btnUpdate.Name = "btnUpdate"
+        btnDelete.SetBounds(392, 7, 90, 28)
+        btnDelete.Text = "Delete"
+        btnDelete.Name = "btnDelete"
+        btnAdd.Visible = False : btnUpdate.Visible = False : btnDelete.Visible = False
+        pnlBottom.Controls.AddRange(New Control() {btn_select, btnExit, btnAdd, btnUpdate, btnDelete})
         With grdPopupList
             .Name = "grdPopupList"
             .Dock = DockStyle.Fill
@@ -49,6 +62,74 @@ Public Class frmPopup_Base
         Me.MinimizeBox = False
         Me.AcceptButton = btnSearch
         Me.CancelButton = btnExit
+    End Sub
+
+    ''' <summary>
+    ''' Turns the dialog into a master list screen: Add / Edit / Delete instead of Select.
+    ''' </summary>
+    Protected Sub UseAsMasterList()
+        btn_select.Visible = False
+        btnAdd.Visible = True : btnUpdate.Visible = True : btnDelete.Visible = True
+        btnAdd.Left = btn_select.Left : btnUpdate.Left = btnExit.Left + btnExit.Width + 6
+        btnDelete.Left = btnUpdate.Left + btnUpdate.Width + 6 : btnExit.Left = btnDelete.Left + btnDelete.Width + 6
+    End Sub
+
+    ''' <summary>Opens the add dialog of a master list screen.</summary>
+    Protected Overridable Sub AddRecord()
+    End Sub
+
+    ''' <summary>Opens the edit dialog for the chosen row.</summary>
+    Protected Overridable Sub EditRecord(ByVal row As DataRow)
+    End Sub
+
+    ''' <summary>Deletes the chosen row.</summary>
+    Protected Overridable Sub DeleteRecord(ByVal row As DataRow)
+    End Sub
+
+    Private Function CurrentDataRow() As DataRow
+        If grdPopupList.CurrentRow Is Nothing Then Return Nothing
+        Dim drv As DataRowView = TryCast(grdPopupList.CurrentRow.DataBoundItem, DataRowView)
+        If drv Is Nothing Then Return Nothing
+        Return drv.Row
+    End Function
+
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        Try
+            AddRecord()
+            ShowList()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        Try
+            Dim row As DataRow = CurrentDataRow()
+            If row Is Nothing Then
+                W_Language.W_MSG_Information_ByIndex(77)
+                Exit Sub
+            End If
+            EditRecord(row)
+            ShowList()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        Try
+            Dim row As DataRow = CurrentDataRow()
+            If row Is Nothing Then
+                W_Language.W_MSG_Error_ByIndex(76)
+                Exit Sub
+            End If
+            If W_Language.W_MSG_Confirm_ByIndex(5) = System.Windows.Forms.DialogResult.Yes Then
+                DeleteRecord(row)
+                ShowList()
+            End If
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>SELECT ... FROM ... WHERE ... of the popup; the search adds AND clauses.</summary>
@@ -105,7 +186,7 @@ Public Class frmPopup_Base
         Return String.Join(",", names.ToArray)
     End Function
 
-    Private Sub ShowList()
+    Protected Sub ShowList()
         grdPopupList.DataSource = GetList(txtSearch.Text)
     End Sub
 
@@ -127,10 +208,10 @@ Public Class frmPopup_Base
     End Sub
 
     Private Sub SelectCurrent()
-        If grdPopupList.CurrentRow Is Nothing Then Exit Sub
-        Dim drv As DataRowView = TryCast(grdPopupList.CurrentRow.DataBoundItem, DataRowView)
-        If drv Is Nothing Then Exit Sub
-        SetSelected(drv.Row)
+        If Not btn_select.Visible Then Exit Sub
+        Dim row As DataRow = CurrentDataRow()
+        If row Is Nothing Then Exit Sub
+        SetSelected(row)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
@@ -139,7 +220,8 @@ Public Class frmPopup_Base
     End Sub
 
     Private Sub grdPopupList_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdPopupList.CellDoubleClick
-        If e.RowIndex >= 0 Then SelectCurrent()
+        If e.RowIndex < 0 Then Exit Sub
+        If btn_select.Visible Then SelectCurrent() Else btnUpdate.PerformClick()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -1297,5 +1297,8 @@ Public Class ml_Packing_Receive_JobOrderTransaction
         SEARCH
         CHECK_BALANCE
         NULL
+        JobOrder_Add = ADDNEW
+        OrderItemLocation_Add = ADDNEW
+        ProductSelection = SEARCH
     End Enum
 End Class

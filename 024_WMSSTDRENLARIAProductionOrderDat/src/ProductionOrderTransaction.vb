@@ -249,8 +249,8 @@ Public Class ProductionOrderTransaction
             objAuditLo.Document_Index = _objHeader.ProductionOrder_Index
             objAuditLo.Document_No = _objHeader.ProductionOrder_No
             objAuditLo.Ref_No1 = _objHeader.Ref_No1
-            objAuditLo.Ref_No1 = _objHeader.Ref_No2
-            objAuditLo.Insert(Sy_Audit_Log.Log_Type.DOC_ISSUE_ADD_NEW)
+            objAuditLo.Ref_No2 = _objHeader.Ref_No2
+            objAuditLo.Insert(Sy_Audit_Log.Log_Type.Create_ProductionOrder)
             oTrans.Commit()
             Return _objHeader.ProductionOrder_Index
         Catch ex As Exception
@@ -446,10 +446,10 @@ Public Class ProductionOrderTransaction
             objAuditLog.Document_No = pOPaking.ProductionOrder_No
             Select Case Status
                 Case 2
-                    objAuditLog.Insert(Sy_Audit_Log.Log_Type.Doc_Issue_Cancel)
+                    objAuditLog.Insert(Sy_Audit_Log.Log_Type.Confirm_ProductionOrder)
 
                 Case -1
-                    objAuditLog.Insert(Sy_Audit_Log.Log_Type.Doc_Issue_Approve)
+                    objAuditLog.Insert(Sy_Audit_Log.Log_Type.Cancel_ProductionOrder)
             End Select
 
             oTrans.Commit()

@@ -17,8 +17,8 @@ Public Class ProductionOrderTransaction_TAG
     Private _newProductionOrder_Index As String = ""
     Private _objPalletType As New WMS_STD_Master_Datalayer.tb_PalletType_History
     Private _objPalletTypeCollection As New List(Of WMS_STD_Master_Datalayer.tb_PalletType_History)
-    Private _objOrderItemsku_Collection As New List(Of WMS_STD_INB_Receive_Datalayer.tb_OrderItemSku)
-    Private _objItemsku As New WMS_STD_INB_Receive_Datalayer.tb_OrderItemSku
+    Private _objOrderItemsku_Collection As New List(Of GarteMex.tb_OrderItemSku)
+    Private _objItemsku As New GarteMex.tb_OrderItemSku
 
 #Region "Property"
     Public ReadOnly Property DataTable() As DataTable
@@ -61,7 +61,7 @@ Public Class ProductionOrderTransaction_TAG
         _objPalletTypeCollection = objPalletTypeCollection
     End Sub
 
-    Public Sub New(ByVal objItemCollection As List(Of WMS_STD_INB_Receive_Datalayer.tb_OrderItemSku))
+    Public Sub New(ByVal objItemCollection As List(Of GarteMex.tb_OrderItemSku))
         _objOrderItemsku_Collection = objItemCollection
     End Sub
 

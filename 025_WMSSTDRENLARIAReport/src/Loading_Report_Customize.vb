@@ -199,7 +199,7 @@ Public Class Loading_Report_Customize
             strSQL += " WHERE  Invoice_Index=@Invoice_Index" & pstrWhere
 
             With SQLServerCommand
-                .Connection() = Connection()
+                .Connection = Connection
                 .CommandText = strSQL
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Invoice_Index", If(pstrInvoice_Index, ""))
@@ -233,7 +233,7 @@ Public Class Loading_Report_Customize
             strSQL += " GROUP BY	INV.Invoice_Index,INVI.Str3 ,INVI.Str5 ,INVI.Str6  "
 
             With SQLServerCommand
-                .Connection() = Connection()
+                .Connection = Connection
                 .CommandText = strSQL
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Invoice_Index", If(pstrInvoice_Index, ""))
@@ -250,7 +250,7 @@ Public Class Loading_Report_Customize
                 strSQL += " 				tb_Invoice INV ON INVI.Invoice_Index = INV.Invoice_Index "
                 strSQL += "  WHERE  INV.Invoice_Index=@Invoice_Index"
                 With SQLServerCommand
-                    .Connection() = Connection()
+                    .Connection = Connection
                     .CommandText = strSQL
                 End With
                 DataAdapter.SelectCommand = SQLServerCommand

@@ -6,14 +6,21 @@ Partial Public Class frmDetail_Layout
     Inherits System.Windows.Forms.Form
 
 #Region "Propery"
-    Public Property AppMode As Mode
-    Public Property WareHouseIndex As String
-    Public Property WareHouseName As String
-    Public Property WhRoomIndex As String
-    Public Property WhRoomName As String
-    Public Property WhLock As String
-    Public Property WhDepth As String
-    Public Property WhLayoutIndex As String
+    ''' <summary>
+    ''' The form starts in Mode.Normal. Any other mode has to be set explicitly after construction.
+    ''' </summary>
+    Public Property AppMode As Mode = Mode.Normal
+    ''' <summary>
+    ''' These start as empty strings rather than Nothing, so concatenation, Trim or comparison on
+    ''' them cannot raise a null reference before they are first assigned.
+    ''' </summary>
+    Public Property WareHouseIndex As String = ""
+    Public Property WareHouseName As String = ""
+    Public Property WhRoomIndex As String = ""
+    Public Property WhRoomName As String = ""
+    Public Property WhLock As String = ""
+    Public Property WhDepth As String = ""
+    Public Property WhLayoutIndex As String = ""
 #End Region
 
 

@@ -90,7 +90,7 @@ Partial Public Class frmDetail_Layout
 
             ShapeContainer.Shapes.Clear()
 
-            ms_Location = New ms_Location(DBType_SQLServer.enuOperation_Type.Read)
+            ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
             ms_Location.Select3dMaxByLayoutIndex(_WhLayoutIndex)
             dtbDepth = ms_Location.GetDataTable
 
@@ -210,7 +210,7 @@ Partial Public Class frmDetail_Layout
 
             ShapeContainer.Shapes.Clear()
 
-            ms_Location = New ms_Location(DBType_SQLServer.enuOperation_Type.Read)
+            ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
             ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
             dtbDepth = ms_Location.GetDataTable
 
@@ -305,7 +305,7 @@ Partial Public Class frmDetail_Layout
 
             ShapeContainer.Shapes.Clear()
 
-            ms_Location = New ms_Location(DBType_SQLServer.enuOperation_Type.Read)
+            ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
             ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
             dtbRow = ms_Location.GetDataTable
             ' A null maximum from the lock query closes the form before anything is drawn.
@@ -405,7 +405,7 @@ Partial Public Class frmDetail_Layout
 
                 ShapeContainer.Shapes.Clear()
 
-                ms_Location = New ms_Location(DBType_SQLServer.enuOperation_Type.Read)
+                ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
                 ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
                 dtbRow = ms_Location.GetDataTable
 

@@ -66,27 +66,12 @@ Partial Public Class frmDetail_Layout
     Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    ''' <summary>
-    ''' These start as empty strings rather than Nothing, so concatenation, Trim or comparison on
-    ''' them cannot raise a null reference before they are first assigned.
-    ''' </summary>
-    Private _WareHouseIndex As String = ""
-    Private _WareHouseName As String = ""
-    Private _WhRoomIndex As String = ""
-    Private _WhRoomName As String = ""
-    Private _WhLock As String = ""
-    Private _WhDepth As String = ""
-    Private _WhLayoutIndex As String = ""
     Private _DEFAULT_ImagePath As String = ""
     ''' <summary>
     ''' Integer defaults of 51 and 70 that stay in effect until reassigned.
     ''' </summary>
     Private _UcBinWight As Integer = 51
     Private _UcBinheight As Integer = 70
-    ''' <summary>
-    ''' The form starts in Mode.Normal. Any other mode has to be set explicitly after construction.
-    ''' </summary>
-    Private _AppMode As Mode = Mode.Normal
 #Region "Declare Variable"
 
     ''' <summary>

@@ -120,7 +120,7 @@ Partial Public Class frmSetting_Layout
 #End Region
     Private Sub tsBtnAdd_Bin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsBtnAdd_Bin.Click
         Try
-            Dim f As New frmAddLockRack
+            Dim f As New frmCreateMatrix_Location
 
             ' If no warehouse or room is selected, ToString fails here and the error is shown as a
             ' message.

@@ -64,7 +64,7 @@ Partial Public Class frmVRWH_DashBoard
 
             ' Only Thai and English set a caption. Any other language leaves the "show all" row
             ' with an empty display text.
-            Select Case W_Module.WV_Language
+            Select Case W_Module.WV_Language.Current_Language
                 Case W_Module.enmLanguage.Thai
                     row("ItemStatus") = "--- เลือกทั้งหมด ---"
                 Case W_Module.enmLanguage.English
@@ -111,7 +111,7 @@ Partial Public Class frmVRWH_DashBoard
 
             ' As with item status, a language other than Thai or English leaves this caption
             ' empty.
-            Select Case W_Module.WV_Language
+            Select Case W_Module.WV_Language.Current_Language
                 Case W_Module.enmLanguage.Thai
                     row("Description") = "--- เลือกทั้งหมด ---"
                 Case W_Module.enmLanguage.English

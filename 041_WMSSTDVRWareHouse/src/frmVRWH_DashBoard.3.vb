@@ -14,7 +14,7 @@ Partial Public Class frmVRWH_DashBoard
             cls.getReference_Field_Name_Only(102)
             dt = cls.DataTable
             ' For any other language, DisplayMember is left as it was.
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case enmLanguage.Thai
                     cboReference.DisplayMember = "Description_th"
                 Case enmLanguage.English
@@ -40,7 +40,7 @@ Partial Public Class frmVRWH_DashBoard
         Try
             cls.getReference_Field_Name_Only(103)
             dt = cls.DataTable
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case enmLanguage.Thai
                     cboOther1.DisplayMember = "Description_th"
                 Case enmLanguage.English

@@ -66,11 +66,11 @@ Partial Public Class frmVRWH_DashBoard
 
 
 
-        Dim plb_Object As Label
+        Dim plb_Object As System.Windows.Forms.Label
         Dim pint_FontStyle As Integer
         Dim pobj_Font As Font
         Try
-            plb_Object = New Label()
+            plb_Object = New System.Windows.Forms.Label()
             pnlWareHouse.Controls.Add(plb_Object)
             With plb_Object
                 .Location = New Point(podrData("LocationX").ToString, podrData("LocationY").ToString)
@@ -112,9 +112,9 @@ Partial Public Class frmVRWH_DashBoard
     ''' Doors always get the same fixed border and light yellow fill.
     ''' </summary>
     Private Sub CreateDoor(ByVal podrData As DataRow)
-        Dim plb_Object As Label
+        Dim plb_Object As System.Windows.Forms.Label
         Try
-            plb_Object = New Label
+            plb_Object = New System.Windows.Forms.Label
             pnlWareHouse.Controls.Add(plb_Object)
             With plb_Object
                 .Location = New Point(podrData("X").ToString, podrData("y").ToString)

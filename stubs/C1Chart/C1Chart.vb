@@ -20,7 +20,7 @@ Namespace C1.Win.C1Chart
         Public Sub New()
             ChartGroups = New ChartGroups(Me)
             Legend = New Legend(Me)
-            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint Or ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
         Public Property PropBag As String = ""

@@ -50,6 +50,8 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Public Property SelectionColor As Color = SystemColors.Highlight
         ''' <summary>Shown by the container when the shape is right-clicked.</summary>
         Public Property ContextMenuStrip As ContextMenuStrip
+        ''' <summary>Kept for the callers that set it; shapes keep their bounds when the container resizes.</summary>
+        Public Property Anchor As AnchorStyles = AnchorStyles.Top Or AnchorStyles.Left
 
         ''' <summary>The container that draws this shape; setting it moves the shape there.</summary>
         Public Property Parent As ShapeContainer
@@ -276,6 +278,26 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Get
             Set(value As Size)
                 _bounds.Size = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property Width As Integer
+            Get
+                Return _bounds.Width
+            End Get
+            Set(value As Integer)
+                _bounds.Width = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property Height As Integer
+            Get
+                Return _bounds.Height
+            End Get
+            Set(value As Integer)
+                _bounds.Height = value
                 Invalidate()
             End Set
         End Property

@@ -12,7 +12,16 @@ Public Class Token
     End Function
 End Class
 
+''' <summary>A stored procedure the database script or a client created: its parameters (name and default
+''' text, Nothing when it has none) and the statements of its body.</summary>
+Public Class StoredProcedure
+    Public Name As String
+    Public ReadOnly Parameters As New List(Of KeyValuePair(Of String, String))
+    Public Body As String
+End Class
+
 Public Module TSql
+    Public ReadOnly Procedures As New Dictionary(Of String, StoredProcedure)(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Column names of text columns in the loaded schema (for telling string + from numeric +).</summary>
     Public ReadOnly TextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly StringFunctions As String() = {"sql_left", "sql_right", "substring", "substr", "ltrim", "rtrim", "replace", "upper", "lower", "trim"}
@@ -69,7 +78,8 @@ Public Module TSql
         Return list
     End Function
 
-    ''' <summary>The statements of a batch or script: separated by ';' or by GO on a line of its own.</summary>
+    ''' <summary>The statements of a batch or script: separated by ';' or by GO on a line of its own (a CREATE
+    ''' PROCEDURE runs to GO or the end, as in SQL Server).</summary>
     Public Function Split(sql As String) As List(Of String)
         Dim result As New List(Of String)
         Dim current As New StringBuilder
@@ -77,7 +87,7 @@ Public Module TSql
         For k = 0 To tokens.Count - 1
             Dim t = tokens(k)
             Dim isGo = t.IsWord("GO") AndAlso (k = 0 OrElse tokens(k - 1).Text.Contains(vbLf)) AndAlso (k = tokens.Count - 1 OrElse tokens(k + 1).Text.Contains(vbLf))
-            If isGo OrElse (t.Kind = "p"c AndAlso t.Text = ";") Then
+            If isGo OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase)) Then
                 If current.ToString().Trim() <> "" Then result.Add(current.ToString())
                 current.Clear()
             Else
@@ -120,6 +130,66 @@ Public Module TSql
 
     Private Function Join(tokens As IEnumerable(Of Token)) As String
         Return String.Concat(tokens.Select(Function(t) t.Text))
+    End Function
+
+    ''' <summary>The last part of a name such as [dbo].[name] or dbo.name at token k; k ends on what follows it.</summary>
+    Private Function ObjectName(t As List(Of Token), ByRef k As Integer) As String
+        Dim name = ""
+        While At(t, k).Kind = "i"c
+            name = t(k).Text.Trim(""""c)
+            k = NextSig(t, k)
+            If Not IsP(t, k, ".") Then Exit While
+            k = NextSig(t, k)
+        End While
+        Return name
+    End Function
+
+    ''' <summary>The pieces between the commas outside parentheses, each from its first non-space token.</summary>
+    Private Function CommaList(t As List(Of Token)) As List(Of List(Of Token))
+        Dim parts As New List(Of List(Of Token)) From {New List(Of Token)}
+        Dim depth = 0
+        For k = 0 To t.Count - 1
+            If IsP(t, k, "(") Then depth += 1
+            If IsP(t, k, ")") Then depth -= 1
+            If depth = 0 AndAlso IsP(t, k, ",") Then
+                parts.Add(New List(Of Token))
+            ElseIf t(k).Kind <> "w"c OrElse parts.Last().Count > 0 Then
+                parts.Last().Add(t(k))
+            End If
+        Next
+        Return parts.Where(Function(p) p.Count > 0).ToList()
+    End Function
+
+    ''' <summary>CREATE PROC[EDURE] name [(]@param type [= default] [OUTPUT], ...[)] AS body.</summary>
+    Public Function ParseProcedure(sql As String) As StoredProcedure
+        Dim t = Tokenize(sql)
+        Dim k = NextSig(t, NextSig(t, NextSig(t, -1)))
+        Dim proc As New StoredProcedure With {.Name = ObjectName(t, k)}
+        Dim asAt = t.FindIndex(Math.Min(k, t.Count), Function(x) x.IsWord("AS"))
+        If proc.Name = "" OrElse asAt < 0 Then Throw New FormatException("Incorrect syntax near 'PROCEDURE'.")
+        For Each part In CommaList(If(IsP(t, k, "("), t.GetRange(k + 1, Closing(t, k) - k - 1), t.GetRange(k, asAt - k)))
+            Dim equals = part.FindIndex(Function(x) x.Kind = "p"c AndAlso x.Text = "=")
+            Dim defaultText = If(equals < 0, Nothing, Join(part.Skip(equals + 1).Where(Function(x) Not x.IsWord("OUTPUT", "OUT", "READONLY"))))
+            proc.Parameters.Add(New KeyValuePair(Of String, String)(part(0).Text, defaultText))
+        Next
+        proc.Body = Join(t.Skip(asAt + 1))
+        Return proc
+    End Function
+
+    ''' <summary>The procedure an EXEC[UTE] [@status =] name [@param =] value [OUTPUT], ... statement (or a statement
+    ''' starting with a name) calls; each value's text goes to args under its parameter's name, "" when by position.</summary>
+    Public Function ParseExec(sql As String, args As List(Of KeyValuePair(Of String, String))) As String
+        Dim t = Tokenize(sql)
+        Dim k = NextSig(t, -1)
+        If At(t, k).IsWord("EXEC", "EXECUTE") Then k = NextSig(t, k)
+        If At(t, k).Kind = "v"c AndAlso IsP(t, NextSig(t, k), "=") Then k = NextSig(t, NextSig(t, k))
+        Dim name = ObjectName(t, k)
+        For Each part In CommaList(t.GetRange(Math.Min(k, t.Count), t.Count - Math.Min(k, t.Count)))
+            Dim named = part(0).Kind = "v"c AndAlso IsP(part, NextSig(part, 0), "=")
+            Dim value = part.Skip(If(named, NextSig(part, NextSig(part, 0)), 0)).Where(Function(x) Not x.IsWord("OUTPUT", "OUT"))
+            args.Add(New KeyValuePair(Of String, String)(If(named, part(0).Text, ""), Join(value)))
+        Next
+        Return name
     End Function
 
     ''' <summary>A date written in the statement becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
@@ -346,7 +416,8 @@ Public Module TSql
 End Module
 
 Public Module ScriptLoader
-    ''' <summary>Runs every *.sql file of the folder in name order; a statement SQLite refuses is reported and skipped.</summary>
+    ''' <summary>Runs every *.sql file of the folder in name order (a CREATE PROCEDURE is kept by name); a statement SQLite
+    ''' refuses is reported and skipped.</summary>
     Public Sub Load(folder As String)
         If Not Directory.Exists(folder) Then
             Console.Error.WriteLine("Database script folder not found: " & folder)
@@ -358,7 +429,12 @@ Public Module ScriptLoader
             For Each statement In TSql.Split(IO.File.ReadAllText(file))
                 If Regex.IsMatch(statement, "^\s*(SET|USE|PRINT)\b", RegexOptions.IgnoreCase) Then Continue For
                 Try
-                    SqlFunctions.Exec(TSql.Translate(statement))
+                    If Regex.IsMatch(statement, "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase) Then
+                        Dim proc = TSql.ParseProcedure(statement)
+                        TSql.Procedures(proc.Name) = proc
+                    Else
+                        SqlFunctions.Exec(TSql.Translate(statement))
+                    End If
                     ok += 1
                 Catch ex As Exception
                     failed += 1

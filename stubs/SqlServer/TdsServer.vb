@@ -1,7 +1,8 @@
 ' A plain stand-in for SQL Server for this program (not SQL Server): it listens on 127.0.0.1 and speaks the part of
 ' TDS 7.4 that Mono's System.Data.SqlClient sends (pre-login without encryption, login7, SQL batches, RPC of
-' sp_executesql, transaction manager requests, attention), and hands every statement to an in-memory SQLite database
-' loaded at start from the program's database script.
+' sp_executesql and of stored procedures, transaction manager requests, attention), and hands every statement to an
+' in-memory SQLite database loaded at start from the program's database script. A stored procedure (CREATE PROCEDURE
+' in the script or from a client) is kept by name and runs its body's statements with its parameters bound.
 ' Usage: mono SqlServer.exe [port (1433)] [database script folder]
 Public Module Program
     Public Db As SqliteConnection
@@ -306,7 +307,7 @@ Public Class TdsSession
             While r.BaseStream.Position < msg.Length
                 Dim b = r.ReadByte()
                 If b = &H80 OrElse b = &HFF Then Exit While ' a second RPC in the same message is not supported
-                Dim pname = Encoding.Unicode.GetString(r.ReadBytes(b * 2))
+                Dim pname = Encoding.Unicode.GetString(r.ReadBytes(b * 2)).TrimEnd() ' SQL Server reads "@X " as @X
                 r.ReadByte() ' status flags
                 values.Add(New KeyValuePair(Of String, Object)(pname, TdsValues.ReadParameter(r)))
             End While
@@ -316,13 +317,16 @@ Public Class TdsSession
             Return
         End Try
         Dim shortName = name.Substring(name.LastIndexOf("."c) + 1).Trim("["c, "]"c)
-        If Not shortName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) OrElse values.Count = 0 Then
-            ErrorToken(2812, "Could not find stored procedure '" & name & "'.")
-            Done(&HFE, 2, 0, 0)
-            Return
-        End If
-        Dim parameters = values.Skip(2).ToList()
-        Dim ok = ExecuteBatch(CStr(values(0).Value), parameters, True)
+        Dim ok = False
+        Try
+            If shortName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) AndAlso values.Count > 0 Then
+                ok = ExecuteBatch(CStr(values(0).Value), values.Skip(2).ToList(), True)
+            Else
+                ok = RunProcedure(shortName, values)
+            End If
+        Catch ex As Exception
+            ErrorToken(50000, ex.Message)
+        End Try
         W.Write(CByte(&H79))
         W.Write(If(ok, 0, -6))
         Done(&HFE, If(ok, 0, 2), 0, 0)
@@ -348,11 +352,24 @@ Public Class TdsSession
                         Return False
                     End If
                     Done(token, more, 0, 0)
-                ElseIf first = "EXEC" OrElse first = "EXECUTE" Then
-                    ' the program's stored procedures are not in the database script
-                    ErrorToken(2812, "Could not find stored procedure '" & Regex.Match(stmt, "^\s*\w+\s+([\w.\[\]""]+)").Groups(1).Value & "'.")
-                    Done(token, If(inProc, 3, 2), 0, 0)
-                    Return False
+                ElseIf first = "CREATE" AndAlso second.StartsWith("PROC") Then
+                    Dim proc = TSql.ParseProcedure(stmt)
+                    If TSql.Procedures.ContainsKey(proc.Name) Then
+                        ErrorToken(2714, "There is already an object named '" & proc.Name & "' in the database.")
+                        Done(token, If(inProc, 3, 2), 0, 0)
+                        Return False
+                    End If
+                    TSql.Procedures(proc.Name) = proc
+                    Done(token, more, 0, 0)
+                ElseIf first = "EXEC" OrElse first = "EXECUTE" OrElse (i = 0 AndAlso (Regex.IsMatch(stmt, "^\s*[\w.\[\]""]+\s*$") OrElse TSql.Procedures.ContainsKey(first))) Then
+                    ' EXEC name ..., or a batch that starts with a procedure's name
+                    Dim args As New List(Of KeyValuePair(Of String, String))
+                    Dim name = TSql.ParseExec(stmt, args)
+                    If Not RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, parameters))).ToList()) Then
+                        Done(token, If(inProc, 3, 2), 0, 0)
+                        Return False
+                    End If
+                    Done(token, more, 0, 0)
                 ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
                     Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
                 Else
@@ -369,14 +386,46 @@ Public Class TdsSession
         Return True
     End Function
 
-    Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
-        Dim translated = TSql.Translate(stmt)
-        Using cmd As New SqliteCommand(translated, Db)
-            If parameters IsNot Nothing Then
-                For Each p In parameters
-                    cmd.Parameters.Add(New SqliteParameter(p.Key, SqlFunctions.ToSqlite(p.Value)))
-                Next
+    ''' <summary>Runs a stored procedure's body with its parameters bound by name or by position, or their defaults.</summary>
+    Private Function RunProcedure(name As String, values As List(Of KeyValuePair(Of String, Object))) As Boolean
+        Dim proc As StoredProcedure = Nothing
+        If Not TSql.Procedures.TryGetValue(name, proc) Then
+            ErrorToken(2812, "Could not find stored procedure '" & name & "'.")
+            Return False
+        End If
+        Dim bound As New List(Of KeyValuePair(Of String, Object))
+        For i = 0 To proc.Parameters.Count - 1
+            Dim p = proc.Parameters(i)
+            Dim given = values.FindIndex(Function(v) v.Key.TrimStart("@"c).Equals(p.Key.TrimStart("@"c), StringComparison.OrdinalIgnoreCase))
+            If given < 0 AndAlso i < values.Count AndAlso values(i).Key = "" Then given = i
+            If given < 0 AndAlso p.Value Is Nothing Then
+                ErrorToken(201, "Procedure or function '" & proc.Name & "' expects parameter '" & p.Key & "', which was not supplied.")
+                Return False
             End If
+            bound.Add(New KeyValuePair(Of String, Object)(p.Key, If(given < 0, Evaluate(p.Value, Nothing), values(given).Value)))
+        Next
+        Return ExecuteBatch(proc.Body, bound, True)
+    End Function
+
+    ''' <summary>The value of an EXEC argument or a parameter's default.</summary>
+    Private Function Evaluate(expression As String, parameters As List(Of KeyValuePair(Of String, Object))) As Object
+        Using cmd = Command("SELECT " & TSql.Translate(expression), parameters)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Function Command(sql As String, parameters As List(Of KeyValuePair(Of String, Object))) As SqliteCommand
+        Dim cmd As New SqliteCommand(sql, Db)
+        If parameters IsNot Nothing Then
+            For Each p In parameters
+                cmd.Parameters.Add(New SqliteParameter(p.Key, SqlFunctions.ToSqlite(p.Value)))
+            Next
+        End If
+        Return cmd
+    End Function
+
+    Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
+        Using cmd = Command(TSql.Translate(stmt), parameters)
             Using reader = cmd.ExecuteReader()
                 If reader.FieldCount = 0 Then
                     Dim verb = Regex.Match(stmt, "^\s*(\w+)").Groups(1).Value.ToUpperInvariant()

@@ -142,3 +142,8 @@ CREATE TABLE [dbo].[tb_TransferData_Log](
  CONSTRAINT [PK_tb_TransferData_Log] PRIMARY KEY ([TransferData_Log_Index])
 )
 GO
+-- Consignee columns the old consignee screen saves (ms_Customer_Shipping_Old).
+ALTER TABLE [dbo].[ms_Customer_Shipping] ADD [Customer_Type_Index] varchar(13) NULL
+GO
+ALTER TABLE [dbo].[ms_Customer_Shipping] ADD [Barcode] nvarchar(255) NULL
+GO

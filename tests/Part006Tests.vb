@@ -1,0 +1,131 @@
+Imports WMS_Report_Site
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Windows.Forms
+
+''' <summary>Part 006: the report screens, their report queries and the report viewer.</summary>
+<Collection("Database")>
+Public Class Part006Tests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
+        Return DirectCast(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Opens the viewer (its Load builds the report); a message it shows instead is closed and fails the test.</summary>
+    Private Shared Sub ShowWithoutMessages(ByVal viewer As Form)
+        Dim messages As New List(Of String)
+        Using closer As New Timer With {.Interval = 2000}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot viewer AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            viewer.Show()
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
+    Private Shared Function Shown(ByVal viewer As Form, ByVal column As String) As String()
+        Dim grid = Find(Of CrystalReportViewer)(viewer, "CrystalReportViewer1").Controls.OfType(Of DataGridView).First
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(column).Value.ToString).ToArray
+    End Function
+
+    <Fact>
+    Public Sub OrderSummary_TheScreensQuery_ViewerShowsTheLiveReceiptsOfTheRange()
+        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006I1', 'T006-1', '2031-03-10 09:00:00', 1)")
+        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006I2', 'T006-2', '2031-03-15 23:00:00', 1)")
+        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006I3', 'T006-3', '2031-03-16 00:00:00', 1)")
+        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006I4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Using screen As New frmOrderSummary
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 3, 10)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 3, 15)
+            Using viewer As New frmReportViewerMain
+                viewer.Report_Name = "rptOrderSummary"
+                viewer.ParameterRPT_1 = "10/03/2031"
+                viewer.ParameterRPT_2 = "15/03/2031"
+                viewer.Document_Index = screen.Set_strSQL()
+                ShowWithoutMessages(viewer)
+                Dim rpt = DirectCast(Find(Of CrystalReportViewer)(viewer, "CrystalReportViewer1").ReportSource, ReportDocument)
+                Assert.Equal("10/03/2031", rpt.DataDefinition.ParameterFields("BDate").CurrentValue)
+                Assert.Equal({"T006-1", "T006-2"}, Shown(viewer, "Order_No").OrderBy(Function(s) s).ToArray)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ABCAnalysis_RanksTheCustomersSkusByWithdrawnQuantity()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Customer_Index) VALUES ('T006A1', 'T006-A1', 'ก', 'A1', 'T006CA')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Customer_Index) VALUES ('T006A2', 'T006-A2', 'ข', 'A2', 'T006CA')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Customer_Index) VALUES ('T006A3', 'T006-A3', 'ค', 'A3', 'T006CA')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006AW1', '2031-09-05 10:00:00', 'T006CA', 2)")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006AW2', '2031-10-05 10:00:00', 'T006CA', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI1', 'T006AW1', 'T006A1', 10)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI2', 'T006AW1', 'T006A2', 85)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI3', 'T006AW1', 'T006A3', 5)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI4', 'T006AW2', 'T006A3', 500)")
+        Using viewer As New frmReportViewerMain
+            viewer.Report_Name = "rptABCAnalysis"
+            viewer.ParameterRPT_1 = "01/09/2031"
+            viewer.ParameterRPT_2 = "30/09/2031"
+            viewer.ParameterRPT_3 = "T006CA"
+            viewer.Document_Index = "  SELECT *  FROM temp_ABC_Value_Report   Order By Seq"
+            ShowWithoutMessages(viewer)
+            Assert.Equal({"T006-A2", "T006-A1", "T006-A3"}, Shown(viewer, "Sku_Id"))
+            Assert.Equal({"A", "B", "C"}, Shown(viewer, "Code"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReportQuery_NamesTheTableTheViewerChecks()
+        Exec("INSERT INTO VIEW_WithDrawSummary (Withdraw_No) VALUES ('T006W1')")
+        Dim ds = New Report_Basic_Data().Report_WithDrawSummary("SELECT * FROM VIEW_WithdrawSummary WHERE Withdraw_No = 'T006W1'")
+        Assert.Equal(1, ds.Tables("VIEW_WithDrawSummary").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub RecGroupBySku_SumsTheLiveReceiptsPerSku_AndAveragesOverTheDays()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Name) VALUES ('T006C1', 'Customer 006')")
+        Exec("INSERT INTO ms_Package (Package_Index, Description) VALUES ('T006P1', 'Box')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Package_Index, Customer_Index) VALUES ('T006S1', 'T006-SKU1', 'หนึ่ง', 'One', 'T006P1', 'T006C1')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('T006R1', '2031-05-02', 'T006C1', 1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('T006R2', '2031-05-03', 'T006C1', -1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume) VALUES ('T006RI1', 'T006R1', 'T006S1', 2, 20, 10, 4)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume) VALUES ('T006RI2', 'T006R1', 'T006S1', 1, 10, 5, 2)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume) VALUES ('T006RI3', 'T006R2', 'T006S1', 9, 90, 90, 90)")
+        Dim ds = New Report_Basic_Data().Report_getOrderBySku(" AND (Cus.Customer_Index  ='T006C1') ", 10, " ORDER BY SKU.SKU_ID  ASC ")
+        Dim row = ds.Tables("dtOrder").Rows.Cast(Of DataRow).Single
+        Assert.Equal(30.0, CDbl(row("Total_Qty")))
+        Assert.Equal(3.0, CDbl(row("Average_Qty")))
+        Assert.Equal(1.5, CDbl(row("Average_Weight")))
+        Assert.Equal("Box", row("Package").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub SummaryInOut_DailyTotals_FromTheDailyBalance()
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2031-07-01', 'T006D1', 1, 5, 2, 3)")
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2031-07-01', 'T006D1', 1, 4, 1, 3)")
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2031-07-02', 'T006D1', 1, 1, 0, 4)")
+        Dim inOut As New RPT_In_Out
+        inOut.GetQtyIN_OUT(" AND Customer_Index = 'T006D1'", "", "QTY")
+        Assert.Equal(2, inOut.DataTable.Rows.Count)
+        Dim first = inOut.DataTable.Select("SelectDay = 1")(0)
+        Assert.Equal(9.0, CDbl(first("Sum_Qty_In")))
+        Assert.Equal(3.0, CDbl(first("Sum_Qty_Out")))
+    End Sub
+
+    <Fact>
+    Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
+        Exec("INSERT INTO VIEW_rptPacking (Packing_Index) VALUES ('T006K1')")
+        Exec("INSERT INTO VIEW_rptPacking (Packing_Index) VALUES ('T006K2')")
+        Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
+        Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
+    End Sub
+End Class

@@ -1,0 +1,81 @@
+Imports CaltaZo
+
+''' <summary>
+''' Part 008: the assets (serial / asset numbers) kept on a location balance, as frmAssetLocation
+''' opens them: one more asset is made from the balance row, and an asset's numbers are saved.
+''' </summary>
+<Collection("Database")>
+Public Class Part008Tests
+
+    Private Shared Function NewIndex() As String
+        Return "A" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewBalance() As String
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        With db.SQLServerCommand.Parameters
+            .Clear()
+            .Add("@LocationBalance_Index", SqlDbType.VarChar, 13).Value = index
+        End With
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Tag_No, Sku_Index, PLot, ItemStatus_Index, Qty_Bal, Weight_Bal, Volume_Bal, Package_Index) " &
+                          "VALUES (@LocationBalance_Index, '0010000000005', 'TAG-1', '0010000000007', 'P1', '0010000000003', 12, 24, 0.5, '0010000000002')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Return index
+    End Function
+
+    Private Shared Function NewAsset(balance As String, serial As String) As String
+        Dim asset As New tb_AssetLocationBalance With {.LocationBalance_Index = balance, .Serial_No = serial, .Asset_No = "AS-" & serial,
+                                                       .Str1 = "", .Str2 = "", .Str3 = "", .Str4 = "", .Str5 = "", .Description = "chair"}
+        Return asset.Insert_AssetManagement()
+    End Function
+
+    <Fact>
+    Public Sub Insert_AssetManagement_MakesOneAssetFromTheBalanceRow()
+        Dim balance = NewBalance()
+        Dim serial = NewIndex()
+
+        Dim index = NewAsset(balance, serial)
+
+        Assert.NotEqual("", index)
+        Dim where = " FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & index & "'"
+        Assert.Equal(serial, Scalar("SELECT Serial_No" & where))
+        Assert.Equal(balance, Scalar("SELECT LocationBalance_Index" & where))
+        Assert.Equal("0010000000005|TAG-1|0010000000007|P1", Scalar("SELECT Location_Index + '|' + Tag_No + '|' + Sku_Index + '|' + PLot" & where))
+        Assert.Equal("1|1", Scalar("SELECT CAST(Status AS varchar(5)) + '|' + CAST(Qty_Bal AS varchar(5))" & where))
+    End Sub
+
+    <Fact>
+    Public Sub Insert_AssetManagement_ForABalanceThatIsNotThere_AddsNoAsset()
+        Dim missing = NewIndex()
+
+        NewAsset(missing, NewIndex())
+
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_AssetLocationBalance WHERE LocationBalance_Index = '" & missing & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Update_AssetManagement_SavesTheNumbersOfThatAssetOnly()
+        Dim balance = NewBalance()
+        Dim first = NewAsset(balance, NewIndex())
+        Dim otherSerial = NewIndex()
+        Dim other = NewAsset(balance, otherSerial)
+        Dim newSerial = NewIndex()
+
+        Dim asset As New tb_AssetLocationBalance With {.AssetLocationBalance_Index = first, .Serial_No = newSerial, .Asset_No = "AS-NEW",
+                                                       .Str1 = "", .Str2 = "", .Str3 = "", .Str4 = "", .Str5 = "", .Description = "desk"}
+        asset.Update_AssetManagement()
+
+        Assert.Equal(newSerial & "|AS-NEW|desk", Scalar("SELECT Serial_No + '|' + Asset_No + '|' + Description FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & first & "'"))
+        Assert.Equal(otherSerial, Scalar("SELECT Serial_No FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & other & "'"))
+    End Sub
+End Class

@@ -1,0 +1,92 @@
+Imports GarteMex
+
+''' <summary>
+''' Part 009: a location reservation (008's frmLocationReserve) saves its header and lines in one
+''' transaction and marks each reserved location (ms_Location.Action_Id 2); clearing it releases
+''' the lines not yet put away.
+''' </summary>
+<Collection("Database")>
+Public Class Part009Tests
+
+    Private Shared Function NewIndex() As String
+        Return "L" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewLocation() As String
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Clear()
+        db.SQLServerCommand.Parameters.Add("@Location_Index", SqlDbType.VarChar, 13).Value = index
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Action_Id, status_id) VALUES (@Location_Index, @Location_Index, 1, 0)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Return index
+    End Function
+
+    Private Shared Function Line(location As String, status As Integer) As tb_LocationReserveitem
+        Return New tb_LocationReserveitem With {.Location_Index = location, .Sku_Index = "0010000000007", .PLot = "P1", .Status = status,
+                                                .Reserve_Date = New Date(2024, 3, 1), .Putaway_Date = New Date(2024, 3, 2)}
+    End Function
+
+    Private Shared Function Header() As tb_LocationReserve
+        Return New tb_LocationReserve With {.Customer_Index = "0010000000001", .sku_index = "0010000000007", .PLot = "P1",
+                                            .LocationReserve_Date = New Date(2024, 3, 1), .Remark = "test"}
+    End Function
+
+    Private Shared Function ActionId(location As String) As String
+        Return Scalar("SELECT Action_Id FROM ms_Location WHERE Location_Index = '" & location & "'")
+    End Function
+
+    <Fact>
+    Public Sub InsertData_WritesHeaderAndLines_AndMarksTheLocationsReserved()
+        Dim loc1 = NewLocation(), loc2 = NewLocation()
+        Dim head = Header()
+        Dim trans As New tb_LocationReserveTransaction(head, New List(Of tb_LocationReserveitem) From {Line(loc1, 0), Line(loc2, 0)})
+
+        Dim no = trans.InsertData()
+
+        Assert.StartsWith("LR", no)
+        Assert.Equal(no, Scalar("SELECT LocationReserve_No FROM tb_LocationReserve WHERE LocationReserve_Index = '" & head.LocationReserve_Index & "'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_LocationReserveitem WHERE LocationReserve_Index = '" & head.LocationReserve_Index & "'"))
+        Assert.Equal("2", ActionId(loc1))
+        Assert.Equal("2", ActionId(loc2))
+    End Sub
+
+    <Fact>
+    Public Sub InsertData_LineThatFails_RollsBackHeaderLinesAndLocations()
+        Dim loc1 = NewLocation(), loc2 = NewLocation()
+        Dim head = Header()
+        head.LocationReserve_No = NewIndex()
+        Dim first = Line(loc1, 0), second = Line(loc2, 0)
+        first.LocationReserveitem_Index = NewIndex()
+        second.LocationReserveitem_Index = first.LocationReserveitem_Index
+        Dim trans As New tb_LocationReserveTransaction(head, New List(Of tb_LocationReserveitem) From {first, second})
+
+        Assert.ThrowsAny(Of Exception)(Sub() trans.InsertData())
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_LocationReserve WHERE LocationReserve_No = '" & head.LocationReserve_No & "'"))
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_LocationReserveitem WHERE LocationReserveitem_Index = '" & first.LocationReserveitem_Index & "'"))
+        Assert.Equal("1", ActionId(loc1))
+    End Sub
+
+    <Fact>
+    Public Sub ClearReserveLocation_ReleasesOpenLines_AndKeepsThePutAwayOnes()
+        Dim open = NewLocation(), putAway = NewLocation()
+        Dim head = Header()
+        Call New tb_LocationReserveTransaction(head, New List(Of tb_LocationReserveitem) From {Line(open, 0), Line(putAway, 2)}).InsertData()
+
+        Call New tb_LocationReserveTransaction().ClearReserveLocation(head.LocationReserve_Index)
+
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_LocationReserveitem WHERE LocationReserve_Index = '" & head.LocationReserve_Index & "'"))
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_LocationReserveitem WHERE LocationReserve_Index = '" & head.LocationReserve_Index & "'"))
+        Assert.Equal("1", ActionId(open))
+        Assert.Equal("2", ActionId(putAway))
+    End Sub
+End Class

@@ -1,0 +1,95 @@
+Imports WMS_STD_VRWareHouse
+
+''' <summary>Part 041: the warehouse layout (layout settings, its boxes and circles, the dashboards).</summary>
+<Collection("Database")>
+Public Class Part041Tests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function LayoutItem(ByVal index As String, ByVal controlType As String, ByVal objectType As String, ByVal layer As Integer) As ms_Layout
+        Return New ms_Layout With {.Layout_Index = index, .ControlType = controlType, .ObjectName = objectType, .ObjectType = objectType,
+            .BackColor = -1, .FillColor = -16777216, .SizeWidth = 28, .SizeHeight = 35, .LocationX = 10, .LocationY = 20,
+            .FontUnit = "", .Room_Index = "T041R", .Warehouse_Index = "T041W", .Split = 2, .Layer = layer}
+    End Function
+
+    ''' <summary>Saving the layout screen replaces the room's objects, and the screen repaints them from the view.</summary>
+    <Fact>
+    Public Sub LayoutSave_ReplacesTheRoomsObjects_AndTheScreenReadsThemBack()
+        Dim first As New List(Of ms_Layout) From {LayoutItem("T041L1", "RECTANGLE", "Rack_horizontal", 1), LayoutItem("T041L2", "CIRCLE", "Allthing", 0)}
+        Dim save As New ms_Layout(ms_Layout.enuOperation_Type.ADDNEW, first)
+        save.DELETE_LAYOUT("T041R", "T041W")
+        Assert.Equal("T041R", save.SaveData())
+
+        Dim read As New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
+        read.SelectAllObjectInLayout("T041R", "T041W")
+        Dim rows = read.GetDataTable.AsEnumerable.ToList
+        Assert.Equal({"T041L2", "T041L1"}, rows.Select(Function(r) r("Layout_Index").ToString).ToArray)
+        Assert.Equal("Rack_horizontal", rows(1)("ObjectType").ToString)
+        Assert.Equal(2, CInt(rows(1)("Split")))
+
+        Dim again As New ms_Layout(ms_Layout.enuOperation_Type.ADDNEW, New List(Of ms_Layout) From {LayoutItem("T041L3", "RECTANGLE", "Floor_load", 0)})
+        again.DELETE_LAYOUT("T041R", "T041W")
+        again.SaveData()
+        read.SelectAllObjectInLayout("T041R", "T041W")
+        Assert.Equal({"T041L3"}, read.GetDataTable.AsEnumerable.Select(Function(r) r("Layout_Index").ToString).ToArray)
+    End Sub
+
+    ''' <summary>The layout screen tells boxes and circles apart by these type names and reads the shape at Shapes(0).</summary>
+    <Fact>
+    Public Sub BoxAndCircle_AreTheTypesTheLayoutScreenMatches()
+        Using box As New ucBox, circle As New ucCircle
+            Assert.Equal("WMS_STD_VRWareHouse.ucBox", box.GetType.ToString)
+            Assert.Equal("WMS_STD_VRWareHouse.ucCircle", circle.GetType.ToString)
+            Assert.Equal("ucBox", box.Name)
+            Assert.Same(box.Box, box.ShapeContainer1.Shapes(0))
+            Assert.Same(circle.Circle, circle.ShapeContainer1.Shapes(0))
+            Assert.Equal("Microsoft.VisualBasic.PowerPacks.RectangleShape", box.Box.GetType.ToString)
+            Assert.Equal("Microsoft.VisualBasic.PowerPacks.OvalShape", circle.Circle.GetType.ToString)
+            box.Size = New Size(40, 30)
+            Assert.Equal(New Size(39, 29), box.Box.Size)
+        End Using
+    End Sub
+
+    ''' <summary>The day's documents are pending at Status 1 and complete from 2; cancelled ones count as neither.</summary>
+    <Fact>
+    Public Sub Dashboard_CountsTheDaysPendingAndCompleteDocuments()
+        Dim before As New Dashboard
+        before.Select_All_Data()
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('T041O1', '2031-07-04 09:00', 1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('T041O2', '2031-07-04 17:30', 1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('T041O3', '2031-07-04 10:00', 2)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('T041O4', '2031-07-04 11:00', -1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('T041O5', '2031-07-05 00:00', 1)")
+
+        Dim dash As New Dashboard
+        dash.getData_DashBoard_Pending_Complete(New Date(2031, 7, 4).ToString("yyyy/MM/dd"))
+        Dim row = dash.GetDataTable.Rows(0)
+        Assert.Equal("Order", row("Order_Id").ToString)
+        Assert.Equal(2, CInt(row("Order_Pending")))
+        Assert.Equal(1, CInt(row("Order_Complete")))
+        Assert.Equal(0, CInt(row("ASN_Pending")))
+
+        dash.Select_All_Data()
+        Assert.Equal(CInt(before.All_Order) + 3, CInt(dash.All_Order))
+    End Sub
+
+    ''' <summary>The forms build from their resources (images, icons, image lists, chart layouts).</summary>
+    <Theory>
+    <InlineData(GetType(frmVRWH_DashBoard))>
+    <InlineData(GetType(frmVR_WareHouse))>
+    <InlineData(GetType(frmVRWH_PutAway))>
+    <InlineData(GetType(frmSetting_Layout))>
+    <InlineData(GetType(frmDetail_Layout))>
+    <InlineData(GetType(frmCreateMatrix_Location))>
+    Public Sub Forms_BuildFromTheirResources(ByVal formType As Type)
+        Using frm = CType(Activator.CreateInstance(formType), Form)
+            Assert.NotNull(frm)
+        End Using
+    End Sub
+
+End Class

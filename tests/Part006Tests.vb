@@ -71,16 +71,12 @@ Public Class Part006Tests
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI2', 'T006AW1', 'T006A2', 85)")
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI3', 'T006AW1', 'T006A3', 5)")
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006AI4', 'T006AW2', 'T006A3', 500)")
-        Using viewer As New frmReportViewerMain
-            viewer.Report_Name = "rptABCAnalysis"
-            viewer.ParameterRPT_1 = "01/09/2031"
-            viewer.ParameterRPT_2 = "30/09/2031"
-            viewer.ParameterRPT_3 = "T006CA"
-            viewer.Document_Index = "  SELECT *  FROM temp_ABC_Value_Report   Order By Seq"
-            ShowWithoutMessages(viewer)
-            Assert.Equal({"T006-A2", "T006-A1", "T006-A3"}, Shown(viewer, "Sku_Id"))
-            Assert.Equal({"A", "B", "C"}, Shown(viewer, "Code"))
-        End Using
+        ' As the viewer's rptABCAnalysis case: the procedure first, then the screen's query.
+        Dim query As New Report_Basic_Data
+        query.EXEC_sp_Gen_ABC_ValueReport("01/09/2031", "30/09/2031", "T006CA")
+        Dim rows = query.Report_ABCAnalysis("  SELECT *  FROM temp_ABC_Value_Report   Order By Seq", "").Tables("VIEW_RPT_ABC_Value").Rows.Cast(Of DataRow)
+        Assert.Equal({"T006-A2 A", "T006-A1 B", "T006-A3 C"}, rows.Select(Function(r) r("Sku_Id").ToString & " " & r("Code").ToString).ToArray)
+        Assert.Equal(100.0, CDbl(rows.Last()("Aggr_Value_Percent")))
     End Sub
 
     <Fact>

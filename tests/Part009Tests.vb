@@ -1,9 +1,10 @@
 Imports GarteMex
 
 ''' <summary>
-''' Part 009: a location reservation (008's frmLocationReserve) saves its header and lines in one
-''' transaction and marks each reserved location (ms_Location.Action_Id 2); clearing it releases
-''' the lines not yet put away.
+''' Part 009: put-away picks a free location for each received item, filling one up to its
+''' Max_Qty before the next; a location reservation (008's frmLocationReserve) saves its header
+''' and lines in one transaction and marks each reserved location (ms_Location.Action_Id 2);
+''' clearing it releases the lines not yet put away.
 ''' </summary>
 <Collection("Database")>
 Public Class Part009Tests
@@ -88,5 +89,36 @@ Public Class Part009Tests
         Assert.Equal("2", Scalar("SELECT Status FROM tb_LocationReserveitem WHERE LocationReserve_Index = '" & head.LocationReserve_Index & "'"))
         Assert.Equal("1", ActionId(open))
         Assert.Equal("2", ActionId(putAway))
+    End Sub
+
+    Private Shared Sub NewPutAwayLocation(locationAlias As String, maxQty As Double)
+        Dim db As New DBType_SQLServer
+        With db.SQLServerCommand.Parameters
+            .Clear()
+            .Add("@Location_Index", SqlDbType.VarChar, 13).Value = NewIndex()
+            .Add("@Location_Alias", SqlDbType.VarChar, 50).Value = locationAlias
+            .Add("@Max_Qty", SqlDbType.Float).Value = maxQty
+        End With
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, score, Max_Qty, Action_Id, status_id) VALUES (@Location_Index, @Location_Alias, '!', @Max_Qty, 1, 0)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    <Fact>
+    Public Sub AutoPutAway_FillsALocationUpToItsMaxQty_ThenTakesTheNext()
+        Dim prefix = "!" & NewIndex()
+        NewPutAwayLocation(prefix & "-1", 10)
+        NewPutAwayLocation(prefix & "-2", 10)
+        Dim items As New DataTable
+        items.Columns.Add("OrderItem_Index", GetType(String))
+        items.Columns.Add("Total_Qty", GetType(Double))
+        items.Columns.Add("Location_Alias", GetType(String))
+        For Each qty In {4.0, 4.0, 5.0}
+            items.Rows.Add(NewIndex(), qty, "")
+        Next
+
+        Dim result = New PutAway(PutAway.enuOperation_Type.SEACH, items).AutoPutAway()
+
+        Assert.Equal({prefix & "-1", prefix & "-1", prefix & "-2"}, result.Rows.Cast(Of DataRow).Select(Function(r) r("Location_Alias").ToString).ToArray())
     End Sub
 End Class

@@ -577,7 +577,7 @@ Public Class ms_Location
 
     ''' <summary>True when a tag of this number is already kept.</summary>
     Public Function isExistTag_Number(ByVal Tag_No As Object) As Boolean
-        Return ScalarInt(" SELECT COUNT(*) FROM tb_TAG WHERE Tag_No = @p0 AND ISNULL(Status, 0) <> -1 ", CStr(Tag_No)) > 0
+        Return ScalarInt(" SELECT COUNT(*) FROM tb_TAG WHERE Tag_No = @p0 AND ISNULL(TAG_Status, 0) <> -1 ", CStr(Tag_No)) > 0
     End Function
 
     Public Function getLocation_Index(ByVal Location_Alias As Object) As String

@@ -1,4 +1,5 @@
 Imports WMS_SM_Formula
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 Partial Public Class JobOrderTransaction
     Inherits WMS_SM_Formula.DBType_SQLServer
@@ -372,3 +373,4 @@ Partial Public Class JobOrderTransaction
 #End Region
 
 End Class
+End Namespace

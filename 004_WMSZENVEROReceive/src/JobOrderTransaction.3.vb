@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports WMS_SM_Formula
 Imports CaltaZo.clsBasic_Data
 Imports GarteMex.ManageData
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 Partial Public Class JobOrderTransaction
     Inherits DBType_SQLServer
 
@@ -670,3 +671,4 @@ Partial Public Class JobOrderTransaction
 #End Region
 
 End Class
+End Namespace

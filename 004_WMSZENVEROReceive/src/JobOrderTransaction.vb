@@ -4,6 +4,7 @@ Imports System.Data.SqlClient
 Imports System.Data.Common
 Imports WMS_SM_Formula
 Imports WMS_SM_VR_WareHouse
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 Partial Public Class JobOrderTransaction
     Inherits WMS_SM_Formula.DBType_SQLServer
@@ -647,3 +648,4 @@ Partial Public Class JobOrderTransaction
 
 
 End Class
+End Namespace

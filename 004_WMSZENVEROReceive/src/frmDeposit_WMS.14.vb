@@ -423,7 +423,7 @@ Partial Public Class frmDeposit_WMS
 
     Private Sub btnSearch_Origin_Country_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSearch_Origin_Country.Click
         Try
-            Dim frm As New CaltaZo.frmCountry_Popup
+            Dim frm As New WMS_STD_Master.frmCountry_Popup
             frm.ShowDialog()
             ' Whatever the country popup returns replaces the current origin country.
             txtOrigin_Country.Text = frm.CountryId
@@ -436,7 +436,7 @@ Partial Public Class frmDeposit_WMS
 
     Private Sub btnSearch_Destination_Country_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSearch_Destination_Country.Click
         Try
-            Dim frm As New CaltaZo.frmCountry_Popup
+            Dim frm As New WMS_STD_Master.frmCountry_Popup
             frm.ShowDialog()
             ' Whatever the country popup returns replaces the current destination country.
             txtDestination_Country.Text = frm.CountryId
@@ -551,7 +551,7 @@ Partial Public Class frmDeposit_WMS
 
     Private Sub btnDeOrderReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeOrderReturn.Click
         Try
-            Dim frm As New CaltaZo.frmDepartment_Popup
+            Dim frm As New WMS_STD_Master.frmDepartment_Popup
             frm.ShowDialog()
             Dim ID As String = ""
             ID = frm.Department_index

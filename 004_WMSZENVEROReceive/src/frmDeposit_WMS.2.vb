@@ -26,9 +26,9 @@ Partial Public Class frmDeposit_WMS
     Friend WithEvents btn_ItemDefinition As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents cbo_HandlingType As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents chk_Mfg_Date As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents Col_Mfg_Date As CaltaZo.CalendarColumn
+    Friend WithEvents Col_Mfg_Date As WMS_STD_Master.CalendarColumn
     Friend WithEvents chkExp_date As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents col_Exp_Date As CaltaZo.CalendarColumn
+    Friend WithEvents col_Exp_Date As WMS_STD_Master.CalendarColumn
     Friend WithEvents col_Reference As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Reference2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Coment As System.Windows.Forms.DataGridViewTextBoxColumn

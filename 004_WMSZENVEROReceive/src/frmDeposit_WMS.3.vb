@@ -12,8 +12,6 @@ Partial Public Class frmDeposit_WMS
     Friend WithEvents cbo_Receive_Package As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents cbo_ItemStatus As System.Windows.Forms.DataGridViewComboBoxColumn
 
-    Public Property Order_Index() As String
-
     ''' <summary>
     ''' Looks up the customer by _CustomerIndex. On no match, it clears the index and both text
     ''' boxes so they stay consistent.

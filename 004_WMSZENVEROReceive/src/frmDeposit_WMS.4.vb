@@ -33,14 +33,6 @@ Partial Public Class frmDeposit_WMS
     Friend WithEvents col_ItemPrice As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cbo_PalletType As System.Windows.Forms.DataGridViewComboBoxColumn
 
-    Public Property Location_Alias() As String
-        Get
-            Return _Location_Alias
-        End Get
-        Set(ByVal value As String)
-            _Location_Alias = value
-        End Set
-    End Property
     ''' <summary>
     ''' Fills one grid row from the SKU master when a product code is entered. This covers
     ''' description, package, size, weight, price, location, lot, and the per-row package, handling
@@ -443,7 +435,7 @@ Partial Public Class frmDeposit_WMS
         End Try
     End Sub
     Private Sub getPalletTypeToGRD()
-        Dim ms_PalletType As New CaltaZo.tb_PalletType_History
+        Dim ms_PalletType As New WMS_STD_Master_Datalayer.tb_PalletType_History
         Dim dt As New DataTable
         Try
             ms_PalletType.getPalletType()

@@ -63,7 +63,7 @@ Partial Class frmDeposit_WMS
     Friend WithEvents lblComment As System.Windows.Forms.Label
     Friend WithEvents lblContactName As System.Windows.Forms.Label
     Friend WithEvents cboContact_Name As System.Windows.Forms.ComboBox
-    Friend WithEvents CalendarColumn1 As CaltaZo.CalendarColumn
+    Friend WithEvents CalendarColumn1 As WMS_STD_Master.CalendarColumn
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents btnCopy As System.Windows.Forms.Button
     Friend WithEvents gbOrderItemList As System.Windows.Forms.GroupBox

@@ -23,8 +23,8 @@ Partial Public Class frmDeposit_WMS
 
         Dim _cnt As Integer = 0
 
-        Dim _PalletType_History As New CaltaZo.tb_PalletType_History
-        Dim _lsPalletType_History As New List(Of CaltaZo.tb_PalletType_History)
+        Dim _PalletType_History As New WMS_STD_Master_Datalayer.tb_PalletType_History
+        Dim _lsPalletType_History As New List(Of WMS_STD_Master_Datalayer.tb_PalletType_History)
 
         Try
 
@@ -627,7 +627,7 @@ Partial Public Class frmDeposit_WMS
             For _i_Palletcnt = 0 To grdPallet.Rows.Count - 1
                 With grdPallet
                     If .Rows(_i_Palletcnt).Cells("col_UsePallet").Value <> 0 Then
-                        _PalletType_History = New CaltaZo.tb_PalletType_History
+                        _PalletType_History = New WMS_STD_Master_Datalayer.tb_PalletType_History
                         If .Rows(_i_Palletcnt).Cells("col_PalletType_History_Index").Value = "" Then
                             Dim _Sy_AutoNum As New Sy_AutoNumber
                             .Rows(_i_Palletcnt).Cells("col_PalletType_History_Index").Value = _Sy_AutoNum.getSys_Value("PalletType_History_Index ")

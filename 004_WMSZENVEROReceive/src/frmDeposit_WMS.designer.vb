@@ -52,7 +52,7 @@ Partial Class frmDeposit_WMS
         Me.lblComment = New System.Windows.Forms.Label
         Me.lblContactName = New System.Windows.Forms.Label
         Me.cboContact_Name = New System.Windows.Forms.ComboBox
-        Me.CalendarColumn1 = New CaltaZo.CalendarColumn
+        Me.CalendarColumn1 = New WMS_STD_Master.CalendarColumn
         Me.gbOrderItemList = New System.Windows.Forms.GroupBox
         Me.tbcOrder = New System.Windows.Forms.TabControl
         Me.tbpOrderItem = New System.Windows.Forms.TabPage
@@ -120,9 +120,9 @@ Partial Class frmDeposit_WMS
         Me.btn_ItemDefinition = New System.Windows.Forms.DataGridViewButtonColumn
         Me.cbo_HandlingType = New System.Windows.Forms.DataGridViewComboBoxColumn
         Me.chk_Mfg_Date = New System.Windows.Forms.DataGridViewCheckBoxColumn
-        Me.Col_Mfg_Date = New CaltaZo.CalendarColumn
+        Me.Col_Mfg_Date = New WMS_STD_Master.CalendarColumn
         Me.chkExp_date = New System.Windows.Forms.DataGridViewCheckBoxColumn
-        Me.col_Exp_Date = New CaltaZo.CalendarColumn
+        Me.col_Exp_Date = New WMS_STD_Master.CalendarColumn
         Me.col_Reference = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.col_Reference2 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.col_Coment = New System.Windows.Forms.DataGridViewTextBoxColumn

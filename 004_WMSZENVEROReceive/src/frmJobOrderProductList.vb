@@ -33,7 +33,6 @@ Partial Public Class frmJobOrderProductList
 
     'Edit Status
     Private objStatus As enuOperation_Type
-    Private _Supplier_Index As String
 
     'Current select row for column Order Item
 

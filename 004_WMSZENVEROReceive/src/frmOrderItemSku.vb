@@ -348,7 +348,7 @@ Public Class frmOrderItemSku
             Select Case _mColumnId
 
                 Case "colBtnSku"
-                    Dim frmSku As New CaltaZo.frmProduct_Popup(CaltaZo.frmProduct_Popup.enuOperation_Type.Create_Popup, "")
+                    Dim frmSku As New WMS_STD_Master.frmProduct_Popup(WMS_STD_Master.frmProduct_Popup.enuOperation_Type.Create_Popup, "")
                     frmSku.ShowDialog()
                     ' A value set in code skips the CellEndEdit lookup, so the detail lookup is
                     ' called directly here.

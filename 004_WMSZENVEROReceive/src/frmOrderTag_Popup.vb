@@ -70,7 +70,7 @@ Public Class frmOrderTag_Popup
     ''' Refills the grid from the order's ready-for-tag items.
     ''' </summary>
     Private Sub getOrderItem()
-        Dim ST As New CaltaZo.tb_OrderItem
+        Dim ST As New tb_OrderItem
         Dim DT As New DataTable
 
         Dim wCondition As String = ""

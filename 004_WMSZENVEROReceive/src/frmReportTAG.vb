@@ -315,7 +315,7 @@ Public Class frmReportTAG
     End Sub
 
     Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
-        Dim frmCutomer As New CaltaZo.frmCustmer_Popup()
+        Dim frmCutomer As New WMS_STD_Master.frmCustmer_Popup()
         Try
             frmCutomer.ShowDialog()
             ' An empty name means nothing was picked, so both the text box and Customer_Index keep

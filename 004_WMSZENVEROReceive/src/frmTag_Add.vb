@@ -414,7 +414,7 @@ Public Class frmTag_Add
     End Sub
 
     Private Sub btnCustmer_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim objqry As New CaltaZo.frmCustmer_Popup()
+        Dim objqry As New WMS_STD_Master.frmCustmer_Popup()
 
         objqry.ShowDialog()
 

@@ -1,3 +1,4 @@
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 Public Class ml_Receive_PO
     Inherits WMS_SM_Formula.DBType_SQLServer
 
@@ -196,3 +197,4 @@ Public Class ml_Receive_PO
         End Try
     End Sub
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 Public Class ml_Receive_Shipment
     Inherits WMS_SM_Formula.DBType_SQLServer
 
@@ -114,3 +115,4 @@ Public Class ml_Receive_Shipment
     End Sub
 
 End Class
+End Namespace

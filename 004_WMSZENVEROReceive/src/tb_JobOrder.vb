@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 ''' <summary>
 ''' Holds one job order together with who added, updated or cancelled it. Unlike tb_Balance, it has
@@ -209,3 +210,4 @@ Public Class tb_JobOrder
 #End Region
 
 End Class
+End Namespace

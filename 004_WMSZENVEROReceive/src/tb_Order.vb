@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 
 Imports WMS_SM_Formula.W_Module
 Imports WMS_SM_Formula.DBType_SQLServer
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 
 Public Class tb_Order
@@ -869,3 +870,4 @@ Public Class tb_Order
 #End Region
 
 End Class
+End Namespace

@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports WMS_SM_Formula
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 ''' <summary>
 ''' Holds one order line's values at a storage location. All setters store the value as given,
@@ -347,3 +348,4 @@ Public Class tb_OrderItemLocation
 
 
 End Class
+End Namespace

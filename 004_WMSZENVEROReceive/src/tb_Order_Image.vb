@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 
 Imports WMS_SM_Formula.W_Module
 Imports WMS_SM_Formula.DBType_SQLServer
+Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 Public Class tb_Order_Image
     Inherits DBType_SQLServer
@@ -321,3 +322,4 @@ Public Class tb_Order_Image
 #End Region
 
 End Class
+End Namespace

@@ -52,15 +52,6 @@ Partial Public Class frmMemoMain
         End Set
     End Property
 
-    Public Property DataTable() As System.Data.DataTable
-        Get
-            Return _DataTable
-        End Get
-        Set(ByVal value As System.Data.DataTable)
-            _DataTable = value
-        End Set
-    End Property
-
     Public Property Cus_Index() As String
         Get
             Return _Cus_Index

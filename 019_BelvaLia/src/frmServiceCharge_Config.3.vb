@@ -4,7 +4,6 @@ Partial Public Class frmServiceCharge_Config
     Inherits System.Windows.Forms.Form
 
     Public Property appStatus As Integer
-    Public Property Customer_Index As String
 
     ''' <summary>
     ''' Fills the handling product-type list from the charge data store. Each item shows the Type

@@ -4,8 +4,6 @@ Imports WMS_STD_Master
 Partial Public Class frmServiceCharge_Config
     Inherits System.Windows.Forms.Form
 
-    Public Property Customer_Index As String
-
 #Region "Event"
 
 #Region "Form Behavior"
@@ -80,7 +78,7 @@ Partial Public Class frmServiceCharge_Config
             Dim dlgCustomer As New frmCustmer_Popup
             dlgCustomer.ShowDialog()
 
-            ' Customer_Index is an auto property, so _Customer_Index below is its backing field.
+            ' _Customer_Index below is the field behind the Customer_Index property.
             ' When the returned index is empty, nothing is reloaded and the previous customer
             ' stays on screen.
             Me.Customer_Index = dlgCustomer.Customer_Index

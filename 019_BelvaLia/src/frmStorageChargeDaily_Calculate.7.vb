@@ -5,27 +5,6 @@ Imports System.Data.SqlClient
 Partial Public Class frmStorageChargeDaily_Calculate
     Inherits System.Windows.Forms.Form
 
-#Region "Property"
-    Public ReadOnly Property Order_Nos() As String
-        Get
-            Return _Order_Nos
-        End Get
-    End Property
-    Public ReadOnly Property Ref_Nos() As String
-        Get
-            Return _Ref_Nos
-        End Get
-    End Property
-
-    Public Property Customer_Index() As String
-        Get
-            Return _Customer_Index
-        End Get
-        Set(ByVal value As String)
-            _Customer_Index = value
-        End Set
-    End Property
-#End Region
     Private Sub btnLoadTransaction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadTransaction.Click
         Dim boolRes As Boolean
         Try

@@ -15,6 +15,8 @@ Public Class SOTransaction
         SEARCH = 3
         [NULL] = 4
         CANCEL = 5
+        View = SEARCH
+        ReadSKU = SEARCH
     End Enum
 
     Private objStatus As enuOperation_Type

@@ -222,6 +222,10 @@ Partial Public Class frmTOItem
       SEARCH = 3
       CANCEL = 4
       NULL = 5
+      Create = ADDNEW
+      Add = ADDNEW
+      Modify = UPDATE
+      Edit = UPDATE
    End Enum
 
 End Class

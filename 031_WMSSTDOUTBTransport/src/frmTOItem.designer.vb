@@ -65,4 +65,25 @@ Partial Class frmTOItem
     Friend WithEvents Col_Last_Withdraw_Date As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_SalesOrderItem_Pending As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents lblDistributionCenter As System.Windows.Forms.Label
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnSearchCustomer As System.Windows.Forms.Button
+    Friend WithEvents txtDeposit_Amt As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscount_Amt As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscount_Percent As System.Windows.Forms.TextBox
+    Friend WithEvents txtNet_Amt As System.Windows.Forms.TextBox
+    Friend WithEvents txtVAT As System.Windows.Forms.TextBox
+    Friend WithEvents txtVAT_Percent As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustomer_Name As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustomer_Address As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustomer_Phone As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustomer_Fax As System.Windows.Forms.TextBox
+    Friend WithEvents cboConditionPay As System.Windows.Forms.ComboBox
+    Friend WithEvents txtUser As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemark As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditTerm As System.Windows.Forms.TextBox
+    Friend WithEvents txtRef1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRef2 As System.Windows.Forms.TextBox
+    Private Sub InitializeComponent()
+    End Sub
 End Class

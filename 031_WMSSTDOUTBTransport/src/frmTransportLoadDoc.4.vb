@@ -6,17 +6,6 @@ Partial Public Class frmTransportLoadDoc
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Manifest that driver and truck-staff rows are written to; picking a vehicle can replace it.
-    ''' </summary>
-    Public Property TransportManifest_Index As String
-        Get
-            Return _TransportManifest_Index
-        End Get
-        Set(ByVal value As String)
-            _TransportManifest_Index = value
-        End Set
-    End Property
-    ''' <summary>
     ''' Adds planned and on-truck figures into the totals, then shows each total as a share of the
     ''' vehicle limit. Example: plan 120 plus on truck 30 gives 150.0000; with a limit of 300.0000
     ''' the share is 50.00. When either the limit or the total is zero, the percent box keeps its

@@ -52,6 +52,14 @@ Partial Public Class frmTransportLoadDoc
     Public SaveType As Integer = 0
 
     ''' <summary>
+    ''' SaveType values: AddNew draws a new manifest, Edit keeps the one set on the form.
+    ''' </summary>
+    Public Enum enumTripAction As Integer
+        AddNew = 0
+        Edit = 1
+    End Enum
+
+    ''' <summary>
     ''' This field has no initializer, so it stays Nothing until assigned. Any read before then must
     ''' allow for Nothing.
     ''' </summary>

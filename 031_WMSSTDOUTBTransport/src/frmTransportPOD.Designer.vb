@@ -117,11 +117,11 @@ Partial Class frmTransportPOD
         Me.col_CustomerShipping_Name = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.col_CustomerShippingLocation = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cboSalesOrder_Status = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.col_Time_DeliveryToDestination = New WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn()
-        Me.col_Time_DocReturnedToDC = New WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn()
-        Me.col_Time_DocReturnedToSource = New WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn()
-        Me.col_Time_DocConfirmedByOwner = New WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn()
-        Me.col_Time_DocReturnedToOwner = New WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn()
+        Me.col_Time_DeliveryToDestination = New WMS_STD_Master.DataGridViewMaskedEditColumn()
+        Me.col_Time_DocReturnedToDC = New WMS_STD_Master.DataGridViewMaskedEditColumn()
+        Me.col_Time_DocReturnedToSource = New WMS_STD_Master.DataGridViewMaskedEditColumn()
+        Me.col_Time_DocConfirmedByOwner = New WMS_STD_Master.DataGridViewMaskedEditColumn()
+        Me.col_Time_DocReturnedToOwner = New WMS_STD_Master.DataGridViewMaskedEditColumn()
         Me.col_Mile_AtDestination = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.col_Weight_Shipped = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.col_Volume_Shipped = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -1249,11 +1249,11 @@ Partial Class frmTransportPOD
     Friend WithEvents col_CustomerShipping_Name As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_CustomerShippingLocation As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cboSalesOrder_Status As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents col_Time_DeliveryToDestination As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToDC As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToSource As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocConfirmedByOwner As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToOwner As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DeliveryToDestination As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToDC As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToSource As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocConfirmedByOwner As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToOwner As WMS_STD_Master.DataGridViewMaskedEditColumn
     Friend WithEvents col_Mile_AtDestination As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Weight_Shipped As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Volume_Shipped As System.Windows.Forms.DataGridViewTextBoxColumn

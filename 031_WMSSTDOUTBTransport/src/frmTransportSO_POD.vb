@@ -10,8 +10,8 @@ Partial Public Class frmTransportSO_POD
 
     Friend WithEvents col_SODocumentType As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_SO_Date As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_Expected_Delivery_Date As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_ExpectedDocPickup As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Expected_Delivery_Date As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_ExpectedDocPickup As WMS_STD_Master.DataGridViewMaskedEditColumn
     Friend WithEvents col_Time_ExpectedDeliveryToDestination_Remark As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -29,13 +29,13 @@ Partial Public Class frmTransportSO_POD
     Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Add_by As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataGridViewMaskedEditColumn1 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn2 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn3 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn4 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn5 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn6 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents DataGridViewMaskedEditColumn7 As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn1 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn2 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn3 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn4 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn5 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn6 As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents DataGridViewMaskedEditColumn7 As WMS_STD_Master.DataGridViewMaskedEditColumn
     Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -64,11 +64,11 @@ Partial Public Class frmTransportSO_POD
     ''' grid raise DataError.
     ''' </summary>
     Friend WithEvents cboSalesOrder_Status As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents col_Time_DeliveryToDestination As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToDC As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToSource As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocConfirmedByOwner As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
-    Friend WithEvents col_Time_DocReturnedToOwner As WMS_STD_OUTB_Transport.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DeliveryToDestination As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToDC As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToSource As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocConfirmedByOwner As WMS_STD_Master.DataGridViewMaskedEditColumn
+    Friend WithEvents col_Time_DocReturnedToOwner As WMS_STD_Master.DataGridViewMaskedEditColumn
     Friend WithEvents col_Mile_AtDestination As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Weight_Shipped As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Volume_Shipped As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -25,6 +25,8 @@ Public Class SODeliveryResult
         COPY
         SEARCH
         NULL
+        Visible_Where = SEARCH
+        READ_SO_TO_DIV_DELIVERY_RESULT = SEARCH
     End Enum
 
 

@@ -31,6 +31,11 @@ Public Class TOTransaction
         SEARCH
         NULL
         CANCEL
+        TO_Save = ADDNEW
+        TO_Update = UPDATE
+        View = SEARCH
+        Transaction = SEARCH
+        CheckCount = SEARCH
     End Enum
     ''' <summary>
     ''' Fixed at construction. It picks the branch SaveData takes.

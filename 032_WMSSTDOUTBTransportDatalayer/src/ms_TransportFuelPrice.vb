@@ -12,6 +12,10 @@ Public Class ms_TransportFuelPrice
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Insert = ADDNEW
+        Read_Data = SEARCH
+        Temp_Del = DELETE
+        [Nothing] = NULL
     End Enum
     Private _datatable As New DataTable
     Private _TransportFuelPriceGap_Index As String

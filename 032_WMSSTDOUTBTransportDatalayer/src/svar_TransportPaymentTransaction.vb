@@ -21,6 +21,7 @@ Public Class svar_TransportPaymentTransaction
         UPDATE
         SEARCH
         CANCEL
+        Save_Master = ADDNEW
     End Enum
     Dim objStatus As enuOperation_Type
     Dim _objTransportPayment As New svar_TransportPayment

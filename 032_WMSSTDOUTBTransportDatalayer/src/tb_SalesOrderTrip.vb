@@ -19,6 +19,7 @@ Public Class tb_SalesOrderTrip
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Insert = ADDNEW
     End Enum
     ''' <summary>
     ''' Set once by the constructor and never changed. One instance performs one kind of save, so

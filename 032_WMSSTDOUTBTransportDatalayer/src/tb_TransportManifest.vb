@@ -116,6 +116,12 @@ Public Class tb_TransportManifest
         DELETE
         SEARCH
         NULL
+        Insert = ADDNEW
+        GetDetail = SEARCH
+        Data = SEARCH
+        Preview = SEARCH
+        READ_DELIVERY_RESULT = SEARCH
+        tructManifest = SEARCH
     End Enum
     Private objStatus As enuOperation_Type
     ReadOnly Property DataTable As DataTable

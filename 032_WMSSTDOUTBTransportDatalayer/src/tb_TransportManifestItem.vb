@@ -1787,5 +1787,7 @@ Public Class tb_TransportManifestItem
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        Insert = ADDNEW
+        Value_Update = UPDATE
     End Enum
 End Class

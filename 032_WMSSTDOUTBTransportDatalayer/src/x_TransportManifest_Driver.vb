@@ -181,6 +181,8 @@ Public Class x_TransportManifest_Driver
         DELETE = 2
         SEARCH = 3
         [NULL] = 4
+        Add = ADDNEW
+        CheckExitsing_Value = SEARCH
     End Enum
 #End Region
 

@@ -655,6 +655,7 @@ CREATE TABLE [dbo].[ms_DimensionType](
 	[str4] [nvarchar](255) NULL,
 	[str5] [nvarchar](255) NULL,
 	[Ratio] [float] NULL,
+	[Digit] [int] NULL,
 	[add_by] [nvarchar](255) NULL,
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[add_branch] [int] NULL,
@@ -1303,6 +1304,7 @@ CREATE TABLE [dbo].[ms_Room](
 	[Warehouse_Index] [varchar](13) NULL,
 	[Room_Id] [nvarchar](255) NULL,
 	[Description] [nvarchar](255) NULL,
+	[Seq] [int] NULL,
 	[add_by] [nvarchar](255) NULL,
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[add_branch] [int] NULL,
@@ -1343,13 +1345,16 @@ CREATE TABLE [dbo].[ms_Route](
 )
 GO
 CREATE TABLE [dbo].[ms_Shipper](
+	[Shipper_Index] [varchar](13) NOT NULL,
 	[status_id] [int] NULL DEFAULT (0),
+	[Shipper_Name] [nvarchar](255) NULL,
 	[add_by] [nvarchar](255) NULL,
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[add_branch] [int] NULL,
 	[update_by] [nvarchar](255) NULL,
 	[update_date] [datetime] NULL,
-	[update_branch] [int] NULL
+	[update_branch] [int] NULL,
+ CONSTRAINT [PK_ms_Shipper] PRIMARY KEY CLUSTERED ([Shipper_Index] ASC)
 )
 GO
 CREATE TABLE [dbo].[ms_Size](
@@ -2043,6 +2048,15 @@ CREATE TABLE [dbo].[tb_Zone_SKU](
  CONSTRAINT [PK_tb_Zone_SKU] PRIMARY KEY CLUSTERED ([Zone_SKU_Index] ASC)
 )
 GO
+-- The suggested put-away locations of each customer (part 007's ms_Customer_SugguestLocation, read by
+-- ms_Customer.GetReservCustomerLocationSet).
+CREATE TABLE [dbo].[ms_Customer_SugguestLocation](
+	[Running_Index] [int] NULL,
+	[Customer_Index] [varchar](13) NULL,
+	[Location_Index] [varchar](13) NULL,
+	[Priority] [int] NULL
+)
+GO
 -- The views part 001's classes read: each table with the names its lists show beside it.
 CREATE VIEW [dbo].[VIEW_Driver] AS
 SELECT D.*, ms_Department.Department_Id, ms_Department.Description AS Department, ms_District.District, ms_Province.Province
@@ -2091,4 +2105,14 @@ LEFT JOIN ms_Customer ON W.Customer_Index = ms_Customer.Customer_Index
 LEFT JOIN ms_SKU ON W.Sku_Index = ms_SKU.Sku_Index
 LEFT JOIN ms_Customer_Shipping CS ON W.Customer_Shipping_Index = CS.Customer_Shipping_Index
 WHERE W.Status_id <> -1
+GO
+CREATE VIEW [dbo].[VIEW_PalletType_History] AS
+SELECT H.*, P.pallet_Name AS Pallet_Name, F.Location_Name AS From_PalletType_Location_Name,
+       T.Location_Name AS To_PalletType_Location_Name, D.Location_Name AS Destination_PalletType_Location_Name,
+       '' AS Order_No
+FROM tb_PalletType_History H
+LEFT JOIN ms_PalletType P ON H.PalletType_Index = P.PalletType_Index
+LEFT JOIN ms_PalletType_Location F ON H.From_PalletType_Location_Index = F.PalletType_Location_Index
+LEFT JOIN ms_PalletType_Location T ON H.To_PalletType_Location_Index = T.PalletType_Location_Index
+LEFT JOIN ms_PalletType_Location D ON H.Destination_PalletType_Location_Index = D.PalletType_Location_Index
 GO

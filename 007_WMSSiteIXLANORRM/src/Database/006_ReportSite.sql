@@ -1162,7 +1162,8 @@ GO
 -- sp_Gen_ABC_ValueReport: Report_Basic_Data.EXEC_sp_Gen_ABC_ValueReport runs it before the ABC report
 -- (frmABCAnalysis) reads temp_ABC_Value_Report in Seq order. It ranks the customer's SKUs by the
 -- quantity withdrawn from @BDate to @EDate (dd/MM/yyyy, both days included): Seq 1 is the largest,
--- Aggr_Value the running total, Code A up to 80 % of the total, B up to 95 %, C the rest.
+-- Aggr_Value the running total; Code A while the SKUs before it hold under 80 % of the total, B under
+-- 95 %, C the rest.
 CREATE PROCEDURE [dbo].[sp_Gen_ABC_ValueReport]
 	@BDate varchar(10),
 	@EDate varchar(10),
@@ -1185,6 +1186,7 @@ UPDATE temp_ABC_Value_Report SET Seq = (SELECT COUNT(*) FROM temp_ABC_Value_Repo
 UPDATE temp_ABC_Value_Report SET Aggr_Value = (SELECT SUM(T.Sum_Qty) FROM temp_ABC_Value_Report T WHERE T.Seq <= temp_ABC_Value_Report.Seq);
 UPDATE temp_ABC_Value_Report SET Aggr_Value_Percent = Aggr_Value * 100.0 / (SELECT SUM(T.Sum_Qty) FROM temp_ABC_Value_Report T),
 	CountSKU_Percent = Seq * 100.0 / (SELECT COUNT(*) FROM temp_ABC_Value_Report T);
-UPDATE temp_ABC_Value_Report SET Code = CASE WHEN Aggr_Value_Percent <= 80 THEN 'A' WHEN Aggr_Value_Percent <= 95 THEN 'B' ELSE 'C' END;
+UPDATE temp_ABC_Value_Report SET Code = CASE WHEN (Aggr_Value - Sum_Qty) * 100.0 / (SELECT SUM(T.Sum_Qty) FROM temp_ABC_Value_Report T) < 80 THEN 'A'
+	WHEN (Aggr_Value - Sum_Qty) * 100.0 / (SELECT SUM(T.Sum_Qty) FROM temp_ABC_Value_Report T) < 95 THEN 'B' ELSE 'C' END;
 SELECT @BDate
 GO

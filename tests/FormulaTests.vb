@@ -14,3 +14,25 @@ Public Class FormulaTests
         Assert.Equal("A", ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData("A", GetType(String)))
     End Sub
 End Class
+
+''' <summary>Rules of part 010 that read the database.</summary>
+<Collection("Database")>
+Public Class FormulaDatabaseTests
+
+    <Fact>
+    Public Sub DocumentNumber_FollowsTheHighestOfThisYear_ForATwoLetterPrefix()
+        Dim yy As String = (Now.Year Mod 100).ToString("00")
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Clear()
+        db.SQLServerCommand.Parameters.Add("@No", SqlDbType.VarChar, 50).Value = "LR" & yy & "90000000"
+        db.SetSQLString = "INSERT INTO tb_LocationReserve (LocationReserve_Index, LocationReserve_No, add_date) VALUES ('DOCNO_TEST', @No, getdate())"
+        db.EXEC_Command()
+        Try
+            Assert.Equal("LR" & yy & "90000001", New Sy_DocumentNumber().getAuto_DocumentNumber("LR", "LocationReserve_No", "tb_LocationReserve"))
+        Finally
+            db.SQLServerCommand.Parameters.Clear()
+            db.SetSQLString = "DELETE FROM tb_LocationReserve WHERE LocationReserve_Index = 'DOCNO_TEST'"
+            db.EXEC_Command()
+        End Try
+    End Sub
+End Class

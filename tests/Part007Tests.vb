@@ -50,6 +50,52 @@ Public Class Part007Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MenuItems_OfLandedParts_OpenTheirForms()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        ' Menu item -> the form it opens: basic data and settings (015, modal dialogs), a report (006, MDI child).
+        Dim expected As New Dictionary(Of String, Type) From {
+            {"mnuBasicData_Location_WareHouse", GetType(WMS_STD_Master.frmMainWarehouse)},
+            {"mnuBasicData_Transport_VehicleType", GetType(WMS_STD_Master.frmMasterVehicleType)},
+            {"mnuSetting_User", GetType(WMS_STD_Master.frmMainUser)},
+            {"mnuReports_PO_SummaryPO", GetType(WMS_Report_Site.frmPurchaseOrderSummay)}}
+        Dim opened As New Dictionary(Of String, Type)
+        Dim failure As Exception = Nothing
+        Dim clicking As New Threading.Thread(
+            Sub()
+                Try
+                Using frm As New frmMain
+                    For Each item In expected
+                        Dim seen As Type = Nothing
+                        ' A modal dialog holds the click until it closes: a timer in its loop notes and closes it.
+                        Using t As New Timer With {.Interval = 100}
+                            AddHandler t.Tick, Sub()
+                                                   For Each f As Form In Application.OpenForms
+                                                       If f.GetType() Is item.Value Then seen = f.GetType() : f.Close()
+                                                   Next
+                                               End Sub
+                            t.Start()
+                            CType(GetType(frmMain).GetProperty(item.Key, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), ToolStripMenuItem).PerformClick()
+                        End Using
+                        For Each child In frm.MdiChildren
+                            If child.GetType() Is item.Value Then seen = child.GetType()
+                        Next
+                        opened(item.Key) = seen
+                    Next
+                End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        clicking.SetApartmentState(Threading.ApartmentState.STA)
+        clicking.Start()
+        Assert.True(clicking.Join(120000), "a menu item's form stopped (an error message?)")
+        Assert.Null(failure)
+        For Each item In expected
+            Assert.Equal(item.Value, opened(item.Key))
+        Next
+    End Sub
+
     Private Shared Sub SetEnable(menuName As String, enable As Boolean)
         Dim db As New DBType_SQLServer
         With db.SQLServerCommand.Parameters

@@ -149,4 +149,62 @@ Public Class SqlServerStandInTests
         Assert.Contains("No_Such_Table", ex.Message)
         Assert.Equal(ConnectionState.Closed, db.Connection.State)
     End Sub
+    <Fact>
+    Public Sub BatchWithoutSemicolons_RunsEachStatement()
+        ' SAVE_TB_WITHDRAWITEMLOCATION sends an INSERT and two UPDATEs in one batch with nothing between them.
+        Dim item = NewIndex(), balance = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.SetSQLString = "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Qty, Total_Qty) VALUES ('" & item & "', 1, 1)"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', 1, 0, 0, 0, 0)"
+        db.EXEC_Command()
+        Dim location As New WMS_STD_OUTB_WithDraw_Datalayer.tb_WithdrawItemLocation
+        location.SAVE_TB_WITHDRAWITEMLOCATION("W1", item, balance, 2, "P1", 4, 1, 1, "O1", "S1", "", "", "", "", "L1", "", 1, 4, 0, 1)
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItemLocation WHERE WithdrawItem_Index = '" & item & "'"))
+        Assert.Equal("4", Scalar("SELECT Total_Qty FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & item & "'"))
+        Assert.Equal("5", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeclaredVariables_CarryTheirValuesToTheBatchesLaterStatements()
+        ' The batch of JobOrderTransaction.isMaxDay (part 004): DECLARE, SET and SELECT with no GO between them.
+        Dim db As New DBType_SQLServer
+        db.connectDB()
+        Dim trans = db.Connection.BeginTransaction()
+        db.SQLServerCommand.Transaction = trans
+        db.SetSQLString = "INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('MaxDay', '30')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        db.SetSQLString = " DECLARE  @DateIn Datetime; DECLARE  @MaxDay int; set @MaxDay = (select convert(integer,config_value) as MaxDay from config_CustomSetting" &
+            " where Config_Key = 'MaxDay') set @DateIn = '" & Date.Today.AddDays(-40).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "'" &
+            " select datediff(day,getdate(),@DateIn) as DiffDay,@MaxDay - ABS(datediff(day,getdate(),@DateIn)) as numDay"
+        db.EXEC_DataAdapter()
+        trans.Rollback()
+        db.disconnectDB()
+        Assert.Equal(-40, db.GetDataTable.Rows(0)("DiffDay"))
+        Assert.Equal(-10, db.GetDataTable.Rows(0)("numDay"))
+    End Sub
+
+    <Fact>
+    Public Sub AliasEqualsColumns_AndNestedJoins_ReadAsSqlServerDoes()
+        Dim group As New WMS_STD_Master_Datalayer.se_Group(WMS_STD_Master_Datalayer.se_Group.enuOperation_Type.SEARCH)
+        group.SearchData_Click("", "0010000000000")
+        Assert.Equal("Admin System", group.DataTable.Rows(0)("group_type_des"))
+
+        ' getPackingBomView: ... LEFT OUTER JOIN ms_Product RIGHT OUTER JOIN ms_SKU ON ... ON ...
+        Dim bom = NewIndex(), sku = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.SetSQLString = "INSERT INTO ms_Product (Product_Index, Product_Name_th) VALUES ('" & sku & "', 'Soap')"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('" & sku & "', 'SOAP-1', '" & sku & "')"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, Status_id) VALUES ('" & bom & "', '" & sku & "', 0)"
+        db.EXEC_Command()
+        Dim view As New WMS_STD_Master_Datalayer.tb_PackingBom
+        view.getPackingBomView(bom, "")
+        Assert.Equal("SOAP-1", view.DataTable.Rows(0)("Sku_Id"))
+        Assert.Equal("Soap", view.DataTable.Rows(0)("Product_Name_th"))
+    End Sub
 End Class

@@ -126,7 +126,7 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
     Private Sub btnPrintReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintReport.Click
-        Dim Report As New WMS_SM_Formula.config_Report
+        Dim Report As New WMS_STD_Master.config_Report
         Dim dbl As Boolean = 1
         Dim reportname As String
         reportname = cboPrint.SelectedValue.ToString

@@ -19,6 +19,8 @@ Partial Public Class frmDeposit_WMS
         NotGen = 0
         NormalGen = 1
         GenPerQty = 2
+        AllGen = NormalGen
+        GenOne = GenPerQty
     End Enum
 
     Enum enuOperation_Type
@@ -28,7 +30,23 @@ Partial Public Class frmDeposit_WMS
         SEARCH
         CANCEL
         NULL
+        VIEW
     End Enum
+
+    ' The names the form's load gives the two opening states.
+    Enum OrderStatus
+        AddNew = enuOperation_Type.ADDNEW
+        Edit = enuOperation_Type.UPDATE
+    End Enum
+
+    Private _LocationID As String = ""
+    Private _OrderItem_Id As String = ""
+    Private _odtValidate_Control As DataTable
+    Private _odtValidate_grdOrderItem As DataTable
+    Private _odtValidate_grdPallet As DataTable
+    Private _odtValidate_grdSerial As DataTable
+    Private _odtValidate_grdOrderImage As DataTable
+    Private _odtValidate_grdOrderTruckIn As DataTable
 
 #End Region
 #Region "Event"
@@ -269,10 +287,10 @@ Partial Public Class frmDeposit_WMS
                             ' Only Thai and English stop the check. Under any other language a
                             ' matching cell shows nothing and the loop goes on.
                             Select Case WV_Language.Current_Language
-                                Case enmLanguage.Thai
+                                Case W_Language.enmLanguage.Thai
                                     W_MSG_Information(dr("Msg_Th").ToString)
                                     Return False
-                                Case enmLanguage.Eng
+                                Case W_Language.enmLanguage.Eng
                                     W_MSG_Information(dr("Msg_En").ToString)
                                     Return False
                             End Select
@@ -285,10 +303,10 @@ Partial Public Class frmDeposit_WMS
                         tem_number = pGridName.Rows(i).Cells(strColumn).Value
                         If tem_number = lang Then
                             Select Case WV_Language.Current_Language
-                                Case enmLanguage.Thai
+                                Case W_Language.enmLanguage.Thai
                                     W_MSG_Information(dr("Msg_Th").ToString)
                                     Return False
-                                Case enmLanguage.Eng
+                                Case W_Language.enmLanguage.Eng
                                     W_MSG_Information(dr("Msg_En").ToString)
                                     Return False
                             End Select

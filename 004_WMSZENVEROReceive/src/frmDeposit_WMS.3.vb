@@ -17,7 +17,7 @@ Partial Public Class frmDeposit_WMS
     ''' boxes so they stay consistent.
     ''' </summary>
     Private Sub getCustomer()
-        Dim O_Customer As New ms_Customer(GarteMex.ms_Customer.enuOperation_Type.SEARCH)
+        Dim O_Customer As New ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
         Dim dtHeader As New DataTable
 
         Try
@@ -74,7 +74,7 @@ Partial Public Class frmDeposit_WMS
     ''' </summary>
     Private Sub getDepartment()
         If txtDepartment_Id.Tag Is Nothing Then Exit Sub
-        Dim o_Department As New ms_Department(GarteMex.ms_Department.enuOperation_Type.SEARCH)
+        Dim o_Department As New ms_Department(WMS_STD_Master_Datalayer.ms_Department.enuOperation_Type.SEARCH)
         Dim dtHeader As New DataTable
 
         Try
@@ -255,7 +255,7 @@ Partial Public Class frmDeposit_WMS
     End Function
 
     Private Sub CalcualateDate_In_Gridview(ByVal iRow As Integer)
-        Dim O_CalculateDate As New GarteMex.CalculateDate
+        Dim O_CalculateDate As New WMS_STD_Master_Datalayer.CalculateDate
         Dim Ed As Date
         Dim Md As Date
 
@@ -319,7 +319,7 @@ Partial Public Class frmDeposit_WMS
     ''' </summary>
     Private Function getSKU_Package(ByVal Sku_Index As String, ByVal Package_Index As String, ByVal RowIndex As Integer) As Integer
         Try
-            Dim O_ms_Sku As New GarteMex.ms_SKU(GarteMex.ms_SKU.enuOperation_Type.SEARCH)
+            Dim O_ms_Sku As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
             Dim DtSKU_Package As New DataTable
 
             If Package_Index = "" Then

@@ -39,7 +39,7 @@ Partial Public Class frmDeposit_WMS
     ''' type and status lists.
     ''' </summary>
     Private Sub getSKU_Detail(ByVal Sku_Id As String, ByVal RowIndex As Integer)
-        Dim ms_SKU As New GarteMex.ms_SKU(GarteMex.ms_SKU.enuOperation_Type.SEARCH)
+        Dim ms_SKU As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Dim sku_index As String
         Dim Package_Index As String = ""
@@ -269,7 +269,7 @@ Partial Public Class frmDeposit_WMS
                 sqlcmd.SQLComand("select package_index,Description from ms_package where package_index not in ('-1') and isItem_Package=1")
                 dt_Temp = sqlcmd.DataTable
             Else
-                Dim ms_Package As New GarteMex.ms_Package(GarteMex.ms_Package.enuOperation_Type.SEARCH)
+                Dim ms_Package As New WMS_STD_Master_Datalayer.ms_Package(WMS_STD_Master_Datalayer.ms_Package.enuOperation_Type.SEARCH)
 
                 ms_Package.GetItemPackage_Search(Sku_index, 1, "")
                 dt_Temp = ms_Package.GetDataTable
@@ -348,7 +348,7 @@ Partial Public Class frmDeposit_WMS
     ''' unknown status clears both.
     ''' </summary>
     Private Sub getItemStatus_To_LineItem(ByVal ItemStatus_Id As String, ByVal RowIndex As Integer)
-        Dim ms_ItemStatus As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.SEARCH)
+        Dim ms_ItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Dim ItemStatus As String = ""
         Try
@@ -381,7 +381,7 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
     Private Sub getItemDefinition_To_LineItem(ByVal ItemDefinition_Id As String, ByVal RowIndex As Integer)
-        Dim ms_ItemDefine As New GarteMex.ms_ItemDefinition(GarteMex.ms_ItemDefinition.enuOperation_Type.SEARCH)
+        Dim ms_ItemDefine As New WMS_STD_Master_Datalayer.ms_ItemDefinition(WMS_STD_Master_Datalayer.ms_ItemDefinition.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Dim ItemDefinition As String = ""
         Try
@@ -416,7 +416,7 @@ Partial Public Class frmDeposit_WMS
     ''' choices.
     ''' </summary>
     Private Sub getPalletType()
-        Dim ms_PalletType As New GarteMex.ms_PalletType(GarteMex.ms_PalletType.enuOperation_Type.SEARCH)
+        Dim ms_PalletType As New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             ms_PalletType.getPalletType()
@@ -469,7 +469,7 @@ Partial Public Class frmDeposit_WMS
     ''' ItemStatus_Index.
     ''' </summary>
     Private Sub getItemStatus()
-        Dim ms_ItemStatus As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.SEARCH)
+        Dim ms_ItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             ms_ItemStatus.getItemStatus()
@@ -488,7 +488,7 @@ Partial Public Class frmDeposit_WMS
         End Try
     End Sub
     Private Sub getItemDefinition()
-        Dim ms_ItemDefine As New GarteMex.ms_ItemDefinition(GarteMex.ms_ItemDefinition.enuOperation_Type.SEARCH)
+        Dim ms_ItemDefine As New WMS_STD_Master_Datalayer.ms_ItemDefinition(WMS_STD_Master_Datalayer.ms_ItemDefinition.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             ms_ItemDefine.getItemDefinition()

@@ -437,14 +437,14 @@ Partial Public Class frmDeposit_WMS
         Dim objAUTOREF1 As New config_CustomSetting
         ' With the flag off, _Auto_Fill_Ref1_To keeps whatever value it already had.
         If objAUTOREF1.getConfig_Key_USE("USE_AUTO_ORDER_REF1") = True Then
-            _Auto_Fill_Ref1_To = objAUTOREF1.GetValue_Config("AUTO_ORDER_REF1_TO", "") 'เอาไว้เช็คว่ามีการกำหนดการใส่ของ Ref1
+            _Auto_Fill_Ref1_To = objAUTOREF1.GetOther_Where("AUTO_ORDER_REF1_TO", "") 'เอาไว้เช็คว่ามีการกำหนดการใส่ของ Ref1
         End If
     End Sub
     Public Sub SetAUTO_ORDER_REF2_TO()
         Dim objAUTOREF2 As New config_CustomSetting
         ' With the flag off, _Auto_Fill_Ref2_To keeps whatever value it already had.
         If objAUTOREF2.getConfig_Key_USE("USE_AUTO_ORDER_REF2") = True Then
-            _Auto_Fill_Ref2_To = objAUTOREF2.GetValue_Config("AUTO_ORDER_REF2_TO", "") 'เอาไว้เช็คว่ามีการกำหนดการใส่ของ Ref2
+            _Auto_Fill_Ref2_To = objAUTOREF2.GetOther_Where("AUTO_ORDER_REF2_TO", "") 'เอาไว้เช็คว่ามีการกำหนดการใส่ของ Ref2
         End If
     End Sub
     '******************* Begin Form Order Return *********************

@@ -66,6 +66,7 @@ Partial Class frmDeposit_WMS
     Friend WithEvents CalendarColumn1 As WMS_STD_Master.CalendarColumn
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents btnCopy As System.Windows.Forms.Button
+    Friend WithEvents btnBarCode As System.Windows.Forms.Button
     Friend WithEvents gbOrderItemList As System.Windows.Forms.GroupBox
     Friend WithEvents PanelOrderItemButton As System.Windows.Forms.Panel
     Friend WithEvents txtStr2 As System.Windows.Forms.ComboBox

@@ -216,7 +216,7 @@ Partial Public Class frmDeposit_WMS
 
         Try
             Dim _V_Cutoff_Time As Double = 0.0
-            Dim _ValueSetting As String = _oData.GetValue_Config("CUTOFF_TIME_OFFSET", "")
+            Dim _ValueSetting As String = _oData.GetOther_Where("CUTOFF_TIME_OFFSET", "")
             ' An empty setting leaves dtOrder with whatever value it already holds.
             If _ValueSetting <> "" Then
                 ' The setting is in minutes and is converted implicitly, so a non-numeric value

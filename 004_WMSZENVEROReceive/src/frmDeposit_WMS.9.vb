@@ -19,7 +19,7 @@ Partial Public Class frmDeposit_WMS
         Dim _Order As New tb_Order
         Dim _OrderItem As New tb_OrderItem
         Dim _lsOrderItem As New List(Of tb_OrderItem)
-        Dim _ItemStatus As New ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.READ)
+        Dim _ItemStatus As New ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.READ)
 
         Dim _cnt As Integer = 0
 
@@ -90,7 +90,7 @@ Partial Public Class frmDeposit_WMS
                     If _LocationID Is Nothing = False And _LocationID <> "" Then
 
                         _cnt = _cnt + 1
-                        Dim _ms_Location As New ms_Location(GarteMex.ms_Location.enuOperation_Type.READ)
+                        Dim _ms_Location As New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.READ)
                         Dim DtatTable As New DataTable
                         Dim _CurrentQty As Double
                         Dim _CurrentVolume As Double
@@ -344,7 +344,7 @@ Partial Public Class frmDeposit_WMS
                         _OrderItem.Package_Index = .Rows(_rowding).Cells("cbo_Receive_Package").Value
                     End If
 
-                    Dim _ms_Sku As New ms_SKU(GarteMex.ms_SKU.enuOperation_Type.READ)
+                    Dim _ms_Sku As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.READ)
                     ' Total_Qty is the quantity in base units. Example: 5 packages at a ratio of
                     ' 12 gives 60.
                     _OrderItem.Ratio = _ms_Sku.getRatio(_OrderItem.Sku_Index, _OrderItem.Package_Index)
@@ -529,7 +529,7 @@ Partial Public Class frmDeposit_WMS
                         _OrderItem.Serial_No = .Rows(_rowding).Cells("col_Serial_No").Value
                     End If
                     ' ถ้า SKU นั้น Plot_value ต้องกรอก Lot ผลิต
-                    Dim _msSku As New ms_SKU(GarteMex.ms_SKU.enuOperation_Type.READ)
+                    Dim _msSku As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.READ)
                     ' SKUs flagged by isPlot_Value must have a non-blank production lot (Plot).
                     ' The check runs per line after all other fields are read.
                     If _msSku.isPlot_Value(_OrderItem.Sku_Index) = True Then
@@ -725,7 +725,7 @@ Partial Public Class frmDeposit_WMS
                     Select Case objStatus
                         Case enuOperation_Type.ADDNEW
                             If MessageBox.Show("คุณต้องการจะเพิ่ม รายการลงใน List Disallowed Lot หรือไม่", "ตรวจสอบข้อมูล", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Select
-                            Dim _WithdrawCustomerLot As New ms_Withdraw_Block_CustomerLot(GarteMex.ms_Withdraw_Block_CustomerLot.enuOperation_Type.ADDNEW)
+                            Dim _WithdrawCustomerLot As New ms_Withdraw_Block_CustomerLot(WMS_STD_Master_Datalayer.ms_Withdraw_Block_CustomerLot.enuOperation_Type.ADDNEW)
 
                             ' One entry is saved per item line. The return's consignee is used as
                             ' the shipping customer, and the line's reference is used as the

@@ -232,7 +232,7 @@ Public Class frmImport_Order
             Dim c_order As New tb_Order
             Dim c_OrderItem As New tb_OrderItem
             Dim l_OrderItem As New List(Of tb_OrderItem)
-            Dim c_Customer As New ms_Customer(GarteMex.ms_Customer.enuOperation_Type.Zero)
+            Dim c_Customer As New ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.Zero)
 
             Dim c_PalletType_History As New tb_PalletType_History
             Dim l_PalletType_History As New List(Of tb_PalletType_History)
@@ -356,7 +356,7 @@ Public Class frmImport_Order
                 c_OrderItem.Package_Index = Me.cboSKU_Package.SelectedValue
 
                 'อัตราแปลง
-                Dim c_SKU As New ms_SKU(GarteMex.ms_SKU.enuOperation_Type.Zero)
+                Dim c_SKU As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.Zero)
                 c_OrderItem.Ratio = c_SKU.getRatio(c_OrderItem.Sku_Index, c_OrderItem.Package_Index)
                 c_SKU = Nothing
 
@@ -442,7 +442,7 @@ Public Class frmImport_Order
 
     Private Sub LoadDocumentType()
         Dim dt As DataTable
-        Dim c_ms_DocumentType As New ms_DocumentType(GarteMex.ms_DocumentType.enuOperation_Type.Zero)
+        Dim c_ms_DocumentType As New ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.Zero)
 
         dt = New DataTable
 
@@ -458,7 +458,7 @@ Public Class frmImport_Order
 
     Private Sub LoadItemstatus()
         Dim dt As DataTable
-        Dim c_ms_ItemStatus As New ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.Zero)
+        Dim c_ms_ItemStatus As New ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.Zero)
         dt = New DataTable
         c_ms_ItemStatus.getItemStatus()
 
@@ -485,7 +485,7 @@ Public Class frmImport_Order
 
     Private Sub Get_Default_SKU_Index()
         Dim c_Config_CustomSetting As New config_CustomSetting
-        Dim c_SKU As New ms_SKU(GarteMex.ms_SKU.enuOperation_Type.Zero)
+        Dim c_SKU As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.Zero)
         Dim dt As New DataTable
         Dim i_dt As New DataTable
         Try

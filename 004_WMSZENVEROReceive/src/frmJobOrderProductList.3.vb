@@ -238,7 +238,7 @@ Partial Public Class frmJobOrderProductList
                 End If
 
                 .Qty = grdOrderItem.Rows(RowIndex).Cells("col_Qty_Top").Value
-                Dim ms_Sku As New GarteMex.ms_SKU(3)
+                Dim ms_Sku As New WMS_STD_Master_Datalayer.ms_SKU(3)
                 Dim ratio As Double = 0
                 ' The ratio comes from the SKU and package master, not from the grid totals as in
                 ' SetLocation_fromitem.

@@ -21,6 +21,8 @@ Partial Public Class frmJobOrderProductList
         NotGen = 0
         NormalGen = 1
         GenPerQty = 2
+        Main = NormalGen
+        [Sub] = GenPerQty
     End Enum
 #End Region
 
@@ -413,7 +415,7 @@ Partial Public Class frmJobOrderProductList
             ' the click having already moved the current cell.
             Dim grid_Name As String = CType(sender, DataGridView).CurrentCell.OwningColumn.Name
             If grid_Name = "btnSearhLocation" Then
-                Dim VRscreen As WMS_SM_VR_WareHouse.frmVRWH_PutAway = New WMS_SM_VR_WareHouse.frmVRWH_PutAway
+                Dim VRscreen As WMS_STD_VRWareHouse.frmVRWH_PutAway = New WMS_STD_VRWareHouse.frmVRWH_PutAway
                 VRscreen.ShowDialog()
 
                 With grdOrderItem

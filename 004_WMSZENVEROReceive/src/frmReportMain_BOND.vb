@@ -174,7 +174,7 @@ Public Class frmReportMain_Bond
 
                 Case "STOCKCARD_BOND_SMARTDEPOT"
                     Report_Name = "STOCKCARD_BOND"
-                    mDS = objReportQuery.Report_StockCard_Bond_Smartdepot(_Document_Index)
+                    mDS = objReportQuery.Report_StockCard_Bond(_Document_Index)
 
 
                     oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)

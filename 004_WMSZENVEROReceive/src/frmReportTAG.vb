@@ -353,7 +353,7 @@ Public Class frmReportTAG
         End Try
     End Sub
     Private Sub btnProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProduct.Click
-        Dim Order As New GarteMex.ms_SKU(GarteMex.ms_SKU.enuOperation_Type.ByIndex)
+        Dim Order As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.ByIndex)
         Dim dtb As New DataTable
         Dim frm_order_popup As New frmOrderTag_Popup
         Try

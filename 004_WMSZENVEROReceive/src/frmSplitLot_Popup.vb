@@ -102,7 +102,7 @@ Public Class frmSplitLot_Popup
         End Try
     End Sub
     Sub Set_cbItemStatus()
-        Dim odoItemStatus As New GarteMex.ms_ItemStatus(GarteMex.ms_ItemStatus.enuOperation_Type.odoDefault)
+        Dim odoItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(WMS_STD_Master_Datalayer.ms_ItemStatus.enuOperation_Type.odoDefault)
         Dim odt As New DataTable
         Try
             cboStatus.Items.Clear()

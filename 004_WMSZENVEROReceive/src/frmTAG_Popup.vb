@@ -57,7 +57,7 @@ Public Class frmTAG_Popup
     End Sub
 
     Private Sub getTAG()
-        Dim clsTAG As New GarteMex.LocalControl.WC.TAG.tb_TAG(GarteMex.LocalControl.WC.TAG.tb_TAG.enuOperation_Type.SEARCH)
+        Dim clsTAG As New tb_TAG(tb_TAG.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Dim strWHCondition As String = ""
         Try

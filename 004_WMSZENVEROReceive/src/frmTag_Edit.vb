@@ -397,7 +397,7 @@ Public Class frmTag_Edit
         Try
 
             Dim frm_OrderTag_Popup As New frmOrderTag_Popup
-            Dim obj As New GarteMex.ms_SKU(GarteMex.ms_SKU.enuOperation_Type.SEARCH)
+            Dim obj As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
             Dim dt As New DataTable
 
             ' The item popup gets the order index only while an order number is shown.
@@ -469,7 +469,7 @@ Public Class frmTag_Edit
     ''' </summary>
     Private Sub frmTag_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim objLang As New W_Language(W_Language.enmLanguage.LAO)
+        Dim objLang As New W_Language(W_Language.enmLanguage.Thai)
 
         objLang.SwitchLanguage(Me)
 

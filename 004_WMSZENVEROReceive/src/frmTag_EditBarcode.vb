@@ -111,7 +111,7 @@ Public Class frmTag_EditBarcode
         Dim l_objLanguage As New WMS_SM_Formula.W_Language
         l_objLanguage.SwitchLanguage(Me)
 
-        Dim l_objTAG As New tb_TAG(GarteMex.tb_TAG.enuOperation_Type.SEARCH)
+        Dim l_objTAG As New tb_TAG(tb_TAG.enuOperation_Type.SEARCH)
         Dim l_Datatable As New DataTable
 
         getTagNo(TagNO)
@@ -122,7 +122,7 @@ Public Class frmTag_EditBarcode
     ''' The parameter shadows the TagNO property; this method never updates the property.
     ''' </summary>
     Public Sub getTagNo(ByVal TagNO As String)
-        Dim l_objTAG As New tb_TAG(GarteMex.tb_TAG.enuOperation_Type.SEARCH)
+        Dim l_objTAG As New tb_TAG(tb_TAG.enuOperation_Type.SEARCH)
         Dim l_Datatable As New DataTable
         Try
             ' Doubling single quotes keeps a quote inside the tag number from ending the SQL

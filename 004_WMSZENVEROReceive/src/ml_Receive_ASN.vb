@@ -1,6 +1,13 @@
 Public Class ml_Receive_ASN
     Inherits WMS_SM_Formula.DBType_SQLServer
 
+    ' Plan_Process of a receive line made from this plan (Receive_Type of the plan's StatusReceive);
+    ' DOWNMODE gives the plan back when the line is cancelled.
+    Enum enuPlanStatusASN
+        DOWNMODE = -2
+        Process = 16
+    End Enum
+
     Private _dataTable As New DataTable
     Private _scalarOutput As String
     Enum enuOperation_Type

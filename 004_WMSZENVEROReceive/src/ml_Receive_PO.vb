@@ -2,6 +2,14 @@ Namespace Global.WMS_STD_INB_Receive_Datalayer
 Public Class ml_Receive_PO
     Inherits WMS_SM_Formula.DBType_SQLServer
 
+    ' Plan_Process of a receive line made from this plan (Receive_Type of the plan's StatusReceive);
+    ' DOWNMODE gives the plan back when the line is cancelled.
+    Enum enuPlanStatus
+        DOWNMODE = -2
+        PROCESS = 9
+        Success = 10
+    End Enum
+
     Private _dataTable As New DataTable
     Private _scalarOutput As String
     Enum enuOperation_Type

@@ -2,6 +2,13 @@ Namespace Global.WMS_STD_INB_Receive_Datalayer
 Public Class ml_Receive_Shipment
     Inherits WMS_SM_Formula.DBType_SQLServer
 
+    ' Plan_Process of a receive line made from this plan (Receive_Type of the plan's StatusReceive);
+    ' DOWNMODE gives the plan back when the line is cancelled.
+    Enum enuPlanStatusShipMent
+        DOWNMODE = -2
+        Process = 103
+    End Enum
+
     Private _dataTable As New DataTable
     Private _scalarOutput As String
     Enum enuOperation_Type

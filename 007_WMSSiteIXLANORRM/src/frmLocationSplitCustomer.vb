@@ -32,7 +32,7 @@ Public Class frmLocationSplitCustomer
 
     Private Sub getReservLocation()
         Dim oDataTable As DataTable
-        Dim oConVehicle As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
+        Dim oConVehicle As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
         ' This call sits outside the Try, so its failures go to the caller's handler.
         oConVehicle.GetReservCustomerLocationSet()
         Try

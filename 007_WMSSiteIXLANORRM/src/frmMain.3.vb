@@ -291,7 +291,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub mnuSetting_Language_Thai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_Language_Thai.Click
         Try
-            W_Module.WV_Language.Current_Language = W_Language.enmLanguage.Thai
+            W_Module.WV_Language.Current_Language = WMS_SM_Formula.W_Language.enmLanguage.Thai
             W_Module.WV_Language.SwitchLanguage(Me)
         Catch ex As Exception
             W_MSG_Error(ex.Message)
@@ -300,7 +300,7 @@ Partial Public Class frmMain
 
     Private Sub mnuSetting_Language_Eng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_Language_Eng.Click
         Try
-            W_Module.WV_Language.Current_Language = W_Language.enmLanguage.English
+            W_Module.WV_Language.Current_Language = WMS_SM_Formula.W_Language.enmLanguage.English
             W_Module.WV_Language.SwitchLanguage(Me)
         Catch ex As Exception
             W_MSG_Error(ex.Message)

@@ -159,7 +159,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmStockCard
+            Dim frm As New CaltaZo.frmStockCard_V2
 
             frm.MdiParent = Me
             frm.Show()
@@ -301,6 +301,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuJob_ItemCodeTransfer_Click"
     Private Sub mnuJob_ItemCodeTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_ItemCodeTransfer.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_STD_TMM_TransferCode.frmTransferCode
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -542,6 +549,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuWMS_BarcodePC_Click"
     Private Sub mnuWMS_BarcodePC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_BarcodePC.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_OP_Barcode.frmPrintBarcode
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             ' This handler and some others pass ex.ToString, which includes the exception type and
@@ -563,14 +577,14 @@ Partial Public Class frmMain
 
 #Region "ToolStripContainer_main:mnuInventory_StockCard_Click"
     ''' <summary>
-    ''' Opens the same frmStockCard as btnInventory_Click.
+    ''' Opens the same stock card as btnInventory_Click.
     ''' </summary>
     Private Sub mnuInventory_StockCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInventory_StockCard.Click
         Try
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmStockCard
+            Dim frm As New CaltaZo.frmStockCard_V2
 
             frm.MdiParent = Me
             frm.Show()
@@ -610,7 +624,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmCheckStock_By_Order
+            Dim frm As New CaltaZo.frmCheckStock_By_Order
 
             frm.MdiParent = Me
             frm.Show()
@@ -627,7 +641,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmCheckStock_By_Age
+            Dim frm As New CaltaZo.frmCheckStock_By_Age
 
             frm.MdiParent = Me
             frm.Show()

@@ -7,6 +7,7 @@ Public Class PutAway
 
     Enum enuOperation_Type
         SEACH
+        ADDNEW
     End Enum
 
     Dim _listLocation As New List(Of String)

@@ -223,6 +223,67 @@ Public Class DBType_SQLServer
     End Sub
 
     ''' <summary>
+    ''' The method form some callers use: the statement and its kind are given in the call.
+    ''' </summary>
+    Public Enum eCommandType
+        Text
+        StoredProcedure
+    End Enum
+
+    Public Enum eData
+        DataTable
+    End Enum
+
+    ''' <summary>
+    ''' Runs the statement as a Scalar and gives GetScalarOutput.
+    ''' </summary>
+    Public Function EXEC_Scalar(ByVal pstrSQL As String) As String
+        SetSQLString = pstrSQL
+        SetCommandType = enuCommandType.Text
+        SetEXEC_TYPE = EXEC.Scalar
+        EXEC_Command()
+        Return GetScalarOutput
+    End Function
+
+    ''' <summary>
+    ''' Runs the statement on this instance's connection and gives its rows as a DataTable.
+    ''' </summary>
+    Public Function DBExeQuery(ByVal pstrSQL As String, ByVal pCommandType As eCommandType, ByVal pData As eData) As DataTable
+        SetSQLString = pstrSQL
+        SetCommandType = If(pCommandType = eCommandType.StoredProcedure, enuCommandType.StoredProcedure, enuCommandType.Text)
+        EXEC_DataAdapter()
+        Return GetDataTable
+    End Function
+
+    ''' <summary>
+    ''' Runs the statement on this instance's connection and gives the number of rows it changed.
+    ''' </summary>
+    Public Function DBExeNonQuery(ByVal pstrSQL As String, ByVal pCommandType As eCommandType) As Integer
+        Return DBExeNonQuery(pstrSQL, Connection, SQLServerCommand.Transaction, pCommandType)
+    End Function
+
+    ''' <summary>
+    ''' Runs the statement on the caller's connection and transaction, which stay as they are.
+    ''' </summary>
+    Public Function DBExeNonQuery(ByVal pstrSQL As String, ByVal pConnection As SqlConnection, ByVal pTransaction As SqlTransaction, ByVal pCommandType As eCommandType) As Integer
+        Dim opened As Boolean = False
+        Try
+            If pConnection.State = ConnectionState.Closed Then
+                pConnection.Open()
+                opened = True
+            End If
+            Using command As New SqlCommand(pstrSQL, pConnection, pTransaction)
+                If pCommandType = eCommandType.StoredProcedure Then command.CommandType = CommandType.StoredProcedure
+                Return command.ExecuteNonQuery()
+            End Using
+        Catch SQLException As SqlException
+            Throw New Exception("Database Exception " & Chr(13) & Chr(10) & SQLException.Message)
+        Finally
+            If opened Then pConnection.Close()
+        End Try
+    End Function
+
+    ''' <summary>
     ''' True only when this call opened the connection.
     ''' </summary>
     Public Function connectDB() As Boolean

@@ -288,7 +288,7 @@ Public Class Sy_DocumentNumber
             ' identifiers. MAX compares text, and this matches numeric order only while the tails
             ' are all 8 digits.
             strsql1 = " SELECT     Max( RIGHT(" & Trim(ColumnName).ToString & ",8))  as MaxDocumentNumber     FROM       " & TableName & "  "
-            strsql2 = " WHERE   LEFT( " & ColumnName & ", 3) = '" & Replace(Prefix, "'", "''") & "' AND RIGHT(year(Add_Date),2)=RIGHT(year(getdate()),2)"
+            strsql2 = " WHERE   LEFT( " & ColumnName & ", " & Len(Prefix) & ") = '" & Replace(Prefix, "'", "''") & "' AND RIGHT(year(Add_Date),2)=RIGHT(year(getdate()),2)"
             SetSQLString = strsql1 & strsql2
             SetEXEC_TYPE = EXEC.Reader
             SetCommandType = enuCommandType.Text
@@ -336,7 +336,7 @@ Public Class Sy_DocumentNumber
             ' the next call would read a stale first row.
             DS.Tables("YEAR").Clear()
             strsql1 = " SELECT     Max( RIGHT(" & Trim(ColumnName).ToString & ",8))  as MaxDocumentNumber     FROM       " & TableName & "  "
-            strsql2 = " WHERE   LEFT( " & ColumnName & ", 3) = '" & Replace(Prefix, "'", "''") & "' AND RIGHT(year(Add_Date),2)=RIGHT(year(getdate()),2)"
+            strsql2 = " WHERE   LEFT( " & ColumnName & ", " & Len(Prefix) & ") = '" & Replace(Prefix, "'", "''") & "' AND RIGHT(year(Add_Date),2)=RIGHT(year(getdate()),2)"
             With SQLServerCommand
                 .Connection = Connection
                 .Transaction = myTrans

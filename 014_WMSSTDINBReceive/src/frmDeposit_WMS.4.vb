@@ -87,14 +87,14 @@ Partial Public Class frmDeposit_WMS
         Dim l_config As New WMS_STD_Formula.config_CustomSetting
         ' With the flag off, _Auto_Fill_Ref1_To keeps whatever it held before.
         If l_config.getConfig_Key_USE("USE_AUTO_ORDER_REF1") Then
-            _Auto_Fill_Ref1_To = l_config.GetValue_Config("AUTO_ORDER_REF1_TO", "")
+            _Auto_Fill_Ref1_To = l_config.GetOther_Where("AUTO_ORDER_REF1_TO", "")
         End If
     End Sub
     Public Sub SetAUTO_ORDER_REF2_TO()
         Dim l_config As New WMS_STD_Formula.config_CustomSetting
         ' With the flag off, _Auto_Fill_Ref2_To keeps whatever it held before.
         If l_config.getConfig_Key_USE("USE_AUTO_ORDER_REF2") Then
-            _Auto_Fill_Ref2_To = l_config.GetValue_Config("AUTO_ORDER_REF2_TO", "")
+            _Auto_Fill_Ref2_To = l_config.GetOther_Where("AUTO_ORDER_REF2_TO", "")
         End If
     End Sub
     ''' <summary>
@@ -124,7 +124,7 @@ Partial Public Class frmDeposit_WMS
         Try
             Dim OffsetTime As Double = 0
             Dim l_GenTagType_string As String
-            l_GenTagType_string = l_config.GetValue_Config("CUTOFF_TIME_OFFSET", "")
+            l_GenTagType_string = l_config.GetOther_Where("CUTOFF_TIME_OFFSET", "")
             ' The offset is in minutes and is subtracted from now. "360" at 02:00 sets 20:00 of
             ' the previous day. An empty value leaves dtOrder unchanged, and a non-numeric value
             ' throws.

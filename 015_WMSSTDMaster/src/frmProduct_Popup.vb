@@ -23,6 +23,7 @@ Public Class frmProduct_Popup
         FindWith_Shipping_Object
         SKU
         DataGridView
+        Create_Popup
     End Enum
 
     Public Property Sku_Index As String = ""

@@ -18,13 +18,13 @@ Public Class cls_product
 
             ' Nothing and "" compare equal here, so a missing customer becomes "" before it is
             ' stored and used in the filter.
-            If pCustomer_Index = System.Nothing Then pCustomer_Index = ""
+            If pCustomer_Index = Nothing Then pCustomer_Index = ""
 
             NewRow = DT.NewRow
             ' -11 is the value callers read when the leading entry is selected.
             NewRow.Item("ProductClass_Index") = "-11"
             ' For any other language the display text stays empty.
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case W_Module.enmLanguage.Thai
                     NewRow.Item("ProductClass_ID") = "แสดงทุกรายการ"
                 Case W_Module.enmLanguage.English
@@ -68,7 +68,7 @@ Public Class cls_product
             DT = objPopupDatalayer.DataTable
             NewRow = DT.NewRow
             NewRow.Item("ProductSubClass_Index") = "-11"
-            Select Case WV_Language
+            Select Case WV_Language.Current_Language
                 Case W_Module.enmLanguage.Thai
                     NewRow.Item("ProductSubClass_ID") = "แสดงทุกรายการ"
                 Case W_Module.enmLanguage.English

@@ -5,7 +5,6 @@ Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
 Imports WMS_STD_CONFIGURATION
 Imports WMS_STD_Formula
-Imports System.Windows.Forms.UICues
 Imports WMS_STD_RENLARIA_Report
 Imports Microsoft.Win32
 Imports BelvaLia.FormulaClass_Invfunction

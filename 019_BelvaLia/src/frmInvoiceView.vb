@@ -56,7 +56,7 @@ Public Class frmInvoiceView
     ''' Fills cboPrint with Report_Name values that btn_Print_Click switches on.
     ''' </summary>
     Private Sub getReportName(ByVal Process_Id As Integer)
-        Dim conf As New WMS_STD_RENLARIA_Report.config_Report
+        Dim conf As New WMS_STD_Master.config_Report
         Dim dt As New DataTable
         Try
             conf.GetListReportName(Process_Id)
@@ -339,7 +339,7 @@ ExitRoutine:
     Private Sub btn_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Try
             Dim frm As New WMS_STD_RENLARIA_Report.frmReportViewerMain
-            Dim rpt As New WMS_STD_RENLARIA_Report.config_Report
+            Dim rpt As New WMS_STD_Master.config_Report
             Dim DS As DataSet
             Dim DT As DataTable
             Dim Utilitly As New WMS_STD_RENLARIA_Report.Loading_Report_Customize

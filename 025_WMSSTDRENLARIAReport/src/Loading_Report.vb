@@ -66,9 +66,9 @@ Public Class Loading_Report
             DS = New DataSet
 
             Select Case _Report_Name.ToUpper
-                Case "ADJ_PRINTOUT", "SUM_ADJ_PRINTOUT"
+                Case "ADJ_PRINTOUT", "SUM_ADJ_PRINTOUT", "TO_PRINTOUT"
                     rptDoc = config_Report.GetReportInfo(_Report_Name, _Report_Condition)
-                Case "STORAGECHARGE_DRAFTDEBITNOTE", "STORAGECHARGE_OTHER", "STORAGECHARGE_OTHER_UPDATE", "STORAGECHARGE_GROUPCHARGE"
+                Case "STORAGECHARGE_DRAFTDEBITNOTE", "STORAGECHARGE_OTHER", "STORAGECHARGE_OTHER_UPDATE", "STORAGECHARGE_GROUPCHARGE", "TRANSPORT_FUELPRICE"
                     rptDoc = config_Report.GetReportInfo(_Report_Name, _DS)
             End Select
             Return rptDoc

@@ -240,7 +240,7 @@ Public Class frmReportCalFuelPrice
 
             Dim objfrmReportViewerMain As New frmReportViewerMain
             Dim objDocReport As New Loading_Report(RptName, "")
-            objDocReport.mDS = ObjDS
+            objDocReport.DS = ObjDS
             objfrmReportViewerMain.CrystalReportViewer1.ReportSource = objDocReport.LoadReport()
             objfrmReportViewerMain.ShowDialog()
 

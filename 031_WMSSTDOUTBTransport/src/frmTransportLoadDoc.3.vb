@@ -533,6 +533,7 @@ Partial Public Class frmTransportLoadDoc
             If strResult <> "" Then
                 W_Language.W_MSG_Information_ByIndex(1)
                 SaveType = enumTripAction.Edit
+                Status = 1
                 btnSave.Enabled = False
             Else : W_Language.W_MSG_Information_ByIndex(2)
                 Exit Sub

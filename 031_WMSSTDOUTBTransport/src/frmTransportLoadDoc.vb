@@ -60,6 +60,24 @@ Partial Public Class frmTransportLoadDoc
     End Enum
 
     ''' <summary>
+    ''' How callers that name this form frmTransportManifest open it: ADD is SaveType AddNew, EDIT is Edit.
+    ''' </summary>
+    Public Enum Manifest_Mode As Integer
+        ADD = enumTripAction.AddNew
+        EDIT = enumTripAction.Edit
+    End Enum
+
+    ''' <summary>
+    ''' 0 until a save succeeds, then 1.
+    ''' </summary>
+    Public Status As Integer = 0
+
+    Public Sub New(ByVal pMode As Manifest_Mode)
+        Me.New()
+        SaveType = pMode
+    End Sub
+
+    ''' <summary>
     ''' This field has no initializer, so it stays Nothing until assigned. Any read before then must
     ''' allow for Nothing.
     ''' </summary>

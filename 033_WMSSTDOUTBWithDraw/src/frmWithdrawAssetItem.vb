@@ -69,6 +69,6 @@ Partial Public Class frmWithdrawAssetItem
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
-    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
     End Sub
 End Class

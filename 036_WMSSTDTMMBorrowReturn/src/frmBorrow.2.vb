@@ -80,8 +80,8 @@ Partial Public Class frmBorrow
             txtDepartment_Name.Text = ""
         Else
             txtDepartment_Id.Tag = frm.Department_index
-            txtDepartment_Id.Text = frm._Department_ID
-            txtDepartment_Name.Text = frm._Department_Name
+            txtDepartment_Id.Text = frm.Department_ID
+            txtDepartment_Name.Text = frm.Department_Name
         End If
         frm.Close()
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class frmBorrow
         Dim cls As New config_CustomSetting
         Dim dtb As New DataTable
         Try
-            cls.GetValue_Config("Use_Serial", "")
+            cls.GetConfig_Value("Use_Serial", "")
             dtb = cls.DataTable
             If dtb.Rows.Count > 0 Then
                 If dtb.Rows(0)("Config_Value").ToString = 0 Then

@@ -88,8 +88,8 @@ Partial Public Class frmBorrowReturn
             txtDepartment_Name.Text = ""
         Else
             txtDepartment_Id.Tag = objFrmDepartment_Popup.Department_index
-            txtDepartment_Id.Text = objFrmDepartment_Popup._Department_ID
-            txtDepartment_Name.Text = objFrmDepartment_Popup._Department_Name
+            txtDepartment_Id.Text = objFrmDepartment_Popup.Department_ID
+            txtDepartment_Name.Text = objFrmDepartment_Popup.Department_Name
         End If
         objFrmDepartment_Popup.Close()
     End Sub
@@ -379,7 +379,7 @@ Partial Public Class frmBorrowReturn
         Dim _configDAO As New config_CustomSetting
         Dim dt As New DataTable
         Try
-            _configDAO.GetValue_Config("Use_Serial", "")
+            _configDAO.GetConfig_Value("Use_Serial", "")
             dt = _configDAO.DataTable
             If dt.Rows.Count > 0 Then
                 ' A Use_Serial value of 0, or no config row, moves and enlarges the grid to 6,19

@@ -22,6 +22,8 @@ Partial Public Class frmBorrowReturn
         CANCEL = 3
         NULL = 4
         EDIT = 5
+        ' Saving a new document (Save's name for ADDNEW).
+        Save = ADDNEW
     End Enum
 
 #End Region

@@ -14,6 +14,8 @@ Partial Public Class frmBorrow
         CANCEL = 3
         [Null] = 4
         EDIT = 5
+        ' Saving a new document (Save's name for ADDNEW).
+        INSERT = ADDNEW
     End Enum
     ''' <summary>
     ''' Stamps each incoming location-balance row with the current asset and default target, then

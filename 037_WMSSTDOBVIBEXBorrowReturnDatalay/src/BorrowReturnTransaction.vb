@@ -61,6 +61,12 @@ Public Class BorrowReturnTransaction
     Public Enum enuReturn_Borrow
         ADDNEW
         DELETE
+        ' The screens' names: a return adds to the borrow line's returned quantity, a cancelled
+        ' return (or a return line sent back to borrowed) takes it off again.
+        ADD_RETURN = ADDNEW
+        Returned = ADDNEW
+        CANCEL_RETURN = DELETE
+        Borrow = DELETE
     End Enum
 
 #Region "Private Classes"

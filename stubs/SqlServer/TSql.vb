@@ -78,24 +78,50 @@ Public Module TSql
         Return list
     End Function
 
-    ''' <summary>The statements of a batch or script: separated by ';' or by GO on a line of its own (a CREATE
-    ''' PROCEDURE runs to GO or the end, as in SQL Server).</summary>
+    ''' <summary>The statements of a batch or script: separated by ';', by GO on a line of its own (a CREATE
+    ''' PROCEDURE runs to GO or the end, as in SQL Server), or by the word that starts the next statement.</summary>
     Public Function Split(sql As String) As List(Of String)
         Dim result As New List(Of String)
         Dim current As New StringBuilder
         Dim tokens = Tokenize(sql)
+        ' head: the statement's first word; body: its SET/VALUES/SELECT part has begun; whole: a statement not split by words
+        Dim depth = 0, head = "", body = False, whole = False
         For k = 0 To tokens.Count - 1
             Dim t = tokens(k)
             Dim isGo = t.IsWord("GO") AndAlso (k = 0 OrElse tokens(k - 1).Text.Contains(vbLf)) AndAlso (k = tokens.Count - 1 OrElse tokens(k + 1).Text.Contains(vbLf))
-            If isGo OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase)) Then
+            Dim startsNext = depth = 0 AndAlso head <> "" AndAlso Not whole AndAlso StartsStatement(t, At(tokens, PrevSig(tokens, k)), head, body)
+            If isGo OrElse startsNext OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase)) Then
                 If current.ToString().Trim() <> "" Then result.Add(current.ToString())
                 current.Clear()
-            Else
-                current.Append(t.Text)
+                depth = 0 : head = "" : body = False : whole = False
+                If Not startsNext Then Continue For
             End If
+            current.Append(t.Text)
+            If IsP(tokens, k, "(") Then depth += 1
+            If IsP(tokens, k, ")") Then depth -= 1
+            If head = "" AndAlso t.Kind = "i"c Then
+                head = t.Text.ToUpperInvariant()
+                Dim second = At(tokens, NextSig(tokens, k))
+                whole = t.IsWord("IF", "WHILE", "ELSE", "GRANT", "REVOKE", "DENY") OrElse (t.IsWord("CREATE") AndAlso second.IsWord("PROC", "PROCEDURE", "VIEW", "TRIGGER", "FUNCTION")) OrElse
+                    (t.IsWord("BEGIN") AndAlso Not second.IsWord("TRAN", "TRANSACTION"))
+            End If
+            ' INSERT ... VALUES or INSERT ... (SELECT ...) has its body
+            If (depth = 0 AndAlso t.IsWord("VALUES")) OrElse (head = "INSERT" AndAlso depth = 1 AndAlso IsP(tokens, k, "(") AndAlso At(tokens, NextSig(tokens, k)).IsWord("SELECT")) Then body = True
         Next
         If current.ToString().Trim() <> "" Then result.Add(current.ToString())
         Return result
+    End Function
+
+    ''' <summary>Whether the word t, at the outer level of a statement that began with head, starts a new statement.</summary>
+    Private Function StartsStatement(t As Token, prev As Token, head As String, ByRef body As Boolean) As Boolean
+        If Not t.IsWord("SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "EXEC", "EXECUTE", "CREATE", "DROP", "TRUNCATE") Then Return False
+        If prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "THEN", "FOR", "AS") OrElse prev.Text = "(" Then Return False
+        If (prev.IsWord("ON") AndAlso t.IsWord("DELETE", "UPDATE")) OrElse (prev.IsWord("DELETE", "UPDATE") AndAlso t.IsWord("SET")) Then Return False ' ON DELETE SET NULL
+        If Not body AndAlso ((head = "INSERT" AndAlso t.IsWord("SELECT", "EXEC", "EXECUTE")) OrElse (head = "UPDATE" AndAlso t.IsWord("SET")) OrElse head = "WITH") Then
+            body = True
+            Return False
+        End If
+        Return True
     End Function
 
     Private Function NextSig(tokens As List(Of Token), k As Integer) As Integer
@@ -192,6 +218,21 @@ Public Module TSql
         Return name
     End Function
 
+    ''' <summary>DECLARE @name [AS] type [= value], ...: each variable's name, type and value text (Nothing when none).</summary>
+    Public Function ParseDeclare(sql As String) As List(Of String())
+        Dim t = Tokenize(sql)
+        Dim k = NextSig(t, NextSig(t, -1))
+        Dim result As New List(Of String())
+        For Each part In CommaList(t.GetRange(Math.Min(k, t.Count), t.Count - Math.Min(k, t.Count)))
+            Dim equals = part.FindIndex(Function(x) x.Kind = "p"c AndAlso x.Text = "=")
+            Dim typeText = Join(part.Skip(1).Take(If(equals < 0, part.Count, equals) - 1)).Trim()
+            typeText = Regex.Replace(typeText, "^AS\s+", "", RegexOptions.IgnoreCase)
+            If Regex.IsMatch(typeText, "^n?(var)?char$", RegexOptions.IgnoreCase) Then typeText &= "(1)" ' as SQL Server: a DECLAREd char without a length holds one character
+            result.Add({part(0).Text, typeText, If(equals < 0, Nothing, Join(part.Skip(equals + 1)))})
+        Next
+        Return result
+    End Function
+
     ''' <summary>A date written in the statement becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
     Private Function NormalizeDateLiteral(literal As String) As String
         Dim inner = literal.Substring(1, literal.Length - 2)
@@ -202,7 +243,8 @@ Public Module TSql
 
     ''' <summary>Rewrites one T-SQL statement into SQLite.</summary>
     Public Function Translate(sql As String) As String
-        Return If(Regex.IsMatch(sql, "^\s*CREATE\s+TABLE\b", RegexOptions.IgnoreCase), CreateTable(sql), Rewrite(sql))
+        If Regex.IsMatch(sql, "^\s*CREATE\s+TABLE\s+#", RegexOptions.IgnoreCase) Then sql = Regex.Replace(sql, "^\s*CREATE\s+TABLE", "CREATE TEMP TABLE", RegexOptions.IgnoreCase)
+        Return If(Regex.IsMatch(sql, "^\s*CREATE\s+(TEMP\s+)?TABLE\b", RegexOptions.IgnoreCase), CreateTable(sql), Rewrite(sql))
     End Function
 
     Private Function Rewrite(sql As String) As String
@@ -224,6 +266,19 @@ Public Module TSql
                 End If
                 t.RemoveRange(k, nx - k + 1)
                 Continue While
+            ElseIf tok.IsWord("SELECT") Then
+                AssignedAliases(t, k)
+            ElseIf tok.Kind = "i"c AndAlso tok.Text.StartsWith("#") Then
+                tok.Text = """" & tok.Text & """" ' #temp table
+            ElseIf tok.IsWord("INSERT") Then
+                ' INSERT [INTO] t [(columns)] (SELECT ...): SQLite takes the SELECT without its parentheses
+                Dim m = If(At(t, nx).IsWord("INTO"), NextSig(t, nx), nx)
+                ObjectName(t, m)
+                If IsP(t, m, "(") AndAlso Not At(t, NextSig(t, m)).IsWord("SELECT") Then m = NextSig(t, Closing(t, m))
+                If IsP(t, m, "(") AndAlso At(t, NextSig(t, m)).IsWord("SELECT") Then
+                    t.RemoveAt(Closing(t, m))
+                    t.RemoveAt(m)
+                End If
             ElseIf tok.IsWord("DELETE") AndAlso At(t, nx).Kind = "i"c AndAlso Not At(t, nx).IsWord("FROM") AndAlso Not At(t, NextSig(t, nx)).IsWord("FROM") Then
                 t.Insert(k + 1, New Token("i"c, " FROM")) ' T-SQL lets FROM out: DELETE Table WHERE ...
             ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK") Then
@@ -288,8 +343,59 @@ Public Module TSql
             k += 1
         End While
         StringConcatenation(t)
+        NestedJoins(t)
         Return Join(t)
     End Function
+
+    ''' <summary>T-SQL's "alias = expr" items of the select list of the SELECT at k become "expr AS alias".</summary>
+    Private Sub AssignedAliases(t As List(Of Token), k As Integer)
+        Dim m = NextSig(t, k)
+        If At(t, m).IsWord("DISTINCT", "ALL") Then m = NextSig(t, m)
+        If At(t, m).IsWord("TOP") Then
+            m = NextSig(t, m)
+            m = NextSig(t, If(IsP(t, m, "("), Closing(t, m), m))
+            If At(t, m).IsWord("PERCENT") Then m = NextSig(t, m)
+            If At(t, m).IsWord("WITH") AndAlso At(t, NextSig(t, m)).IsWord("TIES") Then m = NextSig(t, NextSig(t, m))
+        End If
+        Do
+            Dim e = m
+            While e < t.Count AndAlso Not (IsP(t, e, ",") OrElse IsP(t, e, ")") OrElse IsP(t, e, ";") OrElse t(e).IsWord("FROM", "INTO", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "EXCEPT", "INTERSECT", "FOR", "OPTION"))
+                e = If(IsP(t, e, "("), Closing(t, e) + 1, e + 1)
+            End While
+            Dim equals = NextSig(t, m)
+            If At(t, m).Kind = "i"c AndAlso IsP(t, equals, "=") AndAlso Not At(t, m).IsWord("CASE", "NOT", "NULL") Then
+                t.InsertRange(e, {New Token("w"c, " "), New Token("i"c, "AS"), New Token("w"c, " "), New Token("i"c, t(m).Text), New Token("w"c, " ")})
+                t.RemoveRange(m, equals - m + 1)
+                e += 5 - (equals - m + 1)
+            End If
+            If Not IsP(t, e, ",") Then Exit Do
+            m = NextSig(t, e)
+        Loop
+    End Sub
+
+    ''' <summary>T-SQL's nested joins (A JOIN B JOIN C ON b-c ON a-b) get the parentheses SQLite needs: A JOIN (B JOIN C ON b-c) ON a-b.</summary>
+    Private Sub NestedJoins(t As List(Of Token))
+        Dim pending As New Stack(Of Integer()) ' per JOIN without its ON yet: depth, its right source, joins at that depth before it
+        Dim joins As New Dictionary(Of Integer, Integer)
+        Dim depth = 0
+        For k = 0 To t.Count - 1
+            If IsP(t, k, "(") Then depth += 1
+            If IsP(t, k, ")") Then
+                depth -= 1
+                While pending.Count > 0 AndAlso pending.Peek()(0) > depth : pending.Pop() : End While
+            End If
+            If t(k).IsWord("JOIN") AndAlso Not At(t, PrevSig(t, k)).IsWord("CROSS") Then
+                joins(depth) = If(joins.ContainsKey(depth), joins(depth), 0) + 1
+                pending.Push({depth, NextSig(t, k), joins(depth)})
+            ElseIf t(k).IsWord("ON") AndAlso pending.Count > 0 AndAlso pending.Peek()(0) = depth Then
+                Dim j = pending.Pop()
+                If joins(depth) > j(2) Then
+                    t(j(1)).Text = "(" & t(j(1)).Text
+                    t(k).Text = ") " & t(k).Text
+                End If
+            End If
+        Next
+    End Sub
 
     ''' <summary>'+' between strings becomes '||': every '+' of an expression that has a string operand next to a '+'.</summary>
     Private Sub StringConcatenation(t As List(Of Token))
@@ -459,6 +565,9 @@ Public Module ScriptLoader
             Next
         End Using
         TSql.TextColumns.ExceptWith(numeric)
+        ' SQL Server's catalog view of the database's objects (xtype U a table, V a view), over SQLite's
+        SqlFunctions.Exec("CREATE TEMP VIEW sysobjects AS SELECT rowid AS id, name COLLATE NOCASE AS name, " &
+            "(CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE upper(substr(type, 1, 1)) END) COLLATE NOCASE AS xtype FROM main.sqlite_master")
         Console.WriteLine("Loaded " & files.Count & " script file(s): " & ok & " statement(s) run, " & failed & " refused.")
     End Sub
 End Module

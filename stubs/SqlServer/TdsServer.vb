@@ -335,6 +335,9 @@ Public Class TdsSession
     ''' <summary>Runs each statement of the text; inside an RPC its results end with DONEINPROC.</summary>
     Private Function ExecuteBatch(text As String, parameters As List(Of KeyValuePair(Of String, Object)), inProc As Boolean) As Boolean
         Dim statements = TSql.Split(text)
+        ' the batch's variables (DECLARE, SET @v =) go with its parameters to each later statement
+        Dim scope As New List(Of KeyValuePair(Of String, Object))(If(parameters, New List(Of KeyValuePair(Of String, Object))))
+        Dim declared As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         Dim token As Byte = If(inProc, CByte(&HFF), CByte(&HFD))
         If statements.Count = 0 AndAlso Not inProc Then Done(token, 0, 0, 0)
         For i = 0 To statements.Count - 1
@@ -365,15 +368,25 @@ Public Class TdsSession
                     ' EXEC name ..., or a batch that starts with a procedure's name
                     Dim args As New List(Of KeyValuePair(Of String, String))
                     Dim name = TSql.ParseExec(stmt, args)
-                    If Not RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, parameters))).ToList()) Then
+                    If Not RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, scope))).ToList()) Then
                         Done(token, If(inProc, 3, 2), 0, 0)
                         Return False
                     End If
                     Done(token, more, 0, 0)
                 ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
                     Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                ElseIf first = "DECLARE" Then
+                    For Each v In TSql.ParseDeclare(stmt)
+                        declared(v(0)) = v(1)
+                        Assign(scope, declared, v(0), If(v(2) Is Nothing, DBNull.Value, Evaluate(v(2), scope)))
+                    Next
+                    Done(token, more, 0, 0)
+                ElseIf first = "SET" AndAlso Regex.IsMatch(stmt, "^\s*SET\s+@\w+\s*=", RegexOptions.IgnoreCase) Then
+                    Dim m = Regex.Match(stmt, "^\s*SET\s+(@\w+)\s*=(.*)$", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
+                    Assign(scope, declared, m.Groups(1).Value, Evaluate(m.Groups(2).Value, scope))
+                    Done(token, more, 0, 0)
                 Else
-                    RunStatement(stmt, parameters, token, more)
+                    RunStatement(stmt, scope, token, more)
                 End If
             Catch ex As Exception
                 Dim message = Regex.Replace(ex.Message, "^SQLite error\s*|\s*[\r\n]+\s*", " ").Trim()
@@ -385,6 +398,16 @@ Public Class TdsSession
         Next
         Return True
     End Function
+
+    ''' <summary>Gives a batch variable its value, converted to its declared type.</summary>
+    Private Shared Sub Assign(scope As List(Of KeyValuePair(Of String, Object)), declared As Dictionary(Of String, String), name As String, value As Object)
+        Dim typeText As String = Nothing
+        If Not declared.TryGetValue(name, typeText) AndAlso Not scope.Any(Function(p) p.Key.Equals(name, StringComparison.OrdinalIgnoreCase)) Then
+            Throw New InvalidOperationException("Must declare the scalar variable """ & name & """.")
+        End If
+        scope.RemoveAll(Function(p) p.Key.Equals(name, StringComparison.OrdinalIgnoreCase))
+        scope.Add(New KeyValuePair(Of String, Object)(name, If(typeText Is Nothing, value, SqlFunctions.ConvertTo({typeText, value}))))
+    End Sub
 
     ''' <summary>Runs a stored procedure's body with its parameters bound by name or by position, or their defaults.</summary>
     Private Function RunProcedure(name As String, values As List(Of KeyValuePair(Of String, Object))) As Boolean

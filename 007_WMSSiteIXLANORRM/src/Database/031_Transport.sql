@@ -1,0 +1,300 @@
+-- Part 031 (WMS_STD_OUTB_Transport) and its data layer 032: transport settings, delivery statuses,
+-- fuel prices, service (charge) and payment rates, shipping costs, manifest drivers and costs, and
+-- the views the truck-load, manifest and delivery screens read. Columns as the INSERT/UPDATE/SELECT
+-- statements of 031/032 name them. tb_TransportManifest(Item), tb_SalesOrderTrip: 032_Transport.sql.
+CREATE TABLE [dbo].[config_Transport](
+	[Field_Name] varchar(100) NOT NULL,
+	[Description] nvarchar(255) NULL,
+	[IsUse] bit NULL,
+ CONSTRAINT [PK_config_Transport] PRIMARY KEY ([Field_Name])
+)
+GO
+INSERT INTO config_Transport (Field_Name, Description, IsUse) VALUES ('USE_VOLUME_TRANSPORT', 'Volume', 1)
+GO
+INSERT INTO config_Transport (Field_Name, Description, IsUse) VALUES ('USE_WEIGHT_TRANSPORT', 'Weight', 1)
+GO
+INSERT INTO config_Transport (Field_Name, Description, IsUse) VALUES ('USE_TRANSPORT_DATETIME', 'Transport date and time', 1)
+GO
+INSERT INTO config_Transport (Field_Name, Description, IsUse) VALUES ('USE_CUSTOMER_SHIPPING_LOCATION', 'Shipping location', 1)
+GO
+CREATE TABLE [dbo].[config_TransportDespatchStatus](
+	[Status] int NOT NULL,
+	[Description] nvarchar(255) NULL,
+	[Despatch_Status] int NULL,
+	[DespatchDc_Status] int NULL,
+	[DeliveryResult_Status] int NULL,
+ CONSTRAINT [PK_config_TransportDespatchStatus] PRIMARY KEY ([Status])
+)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (1, 'Waiting for truck', 1, 1, 0)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (5, 'Delivered', 0, 0, 1)
+GO
+CREATE TABLE [dbo].[svms_TransportFuelPriceCalendar](
+	[TransportFuelPriceCalendar_Index] varchar(13) NOT NULL,
+	[Setup_Year] int NULL,
+	[Start_Date] datetime NULL,
+	[End_Date] datetime NULL,
+	[Fuel_Price] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svms_TransportFuelPriceCalendar] PRIMARY KEY ([TransportFuelPriceCalendar_Index])
+)
+GO
+CREATE TABLE [dbo].[svms_TransportFuelPriceGap](
+	[TransportFuelPriceGap_Index] varchar(13) NOT NULL,
+	[Price_Start] float NULL,
+	[Price_End] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svms_TransportFuelPriceGap] PRIMARY KEY ([TransportFuelPriceGap_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportCharge](
+	[TransportCharge_Index] varchar(13) NOT NULL,
+	[TransportChargeGroup_Id] varchar(50) NULL,
+	[Description] nvarchar(255) NULL,
+	[Customer_Index] varchar(13) NULL,
+	[TransportJobType_Index] varchar(13) NULL,
+	[TransportRegion_Index] varchar(13) NULL,
+	[Currency_Index] varchar(13) NULL,
+	[RateTransportPerTrip] float NULL,
+	[Minimum_Drop] float NULL,
+	[Minimum_Rate] float NULL,
+	[Percent_TransportChargeTopUp] float NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL, [Str4] nvarchar(255) NULL, [Str5] nvarchar(255) NULL,
+	[Flo1] float NULL, [Flo2] float NULL, [Flo3] float NULL, [Flo4] float NULL, [Flo5] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportCharge] PRIMARY KEY ([TransportCharge_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportChargePerDropItem](
+	[TransportChargePerDropItem_Index] varchar(13) NOT NULL,
+	[TransportCharge_Index] varchar(13) NULL,
+	[QtyDropStart] float NULL,
+	[QtyDropEnd] float NULL,
+	[QtyDropMax] float NULL,
+	[RateTransportPerDrop] float NULL,
+	[isOverflow] bit NULL,
+	[OverflowPerDrop] float NULL,
+	[OverflowPerDropUnit] varchar(50) NULL,
+	[OverflowRate] float NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL, [Str4] nvarchar(255) NULL, [Str5] nvarchar(255) NULL,
+	[Flo1] float NULL, [Flo2] float NULL, [Flo3] float NULL, [Flo4] float NULL, [Flo5] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportChargePerDropItem] PRIMARY KEY ([TransportChargePerDropItem_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportChargeFuel](
+	[TransportChargeFuel_Index] varchar(13) NOT NULL,
+	[TransportChargeFuelGroup_Id] varchar(50) NULL,
+	[TransportChargeGroup_Id] varchar(50) NULL,
+	[Description] nvarchar(255) NULL,
+	[Customer_Index] varchar(13) NULL,
+	[TransportJobType_Index] varchar(13) NULL,
+	[VehicleType_Index] varchar(13) NULL,
+	[Currency_Index] varchar(13) NULL,
+	[RateTransportPerTrip] float NULL,
+	[Minimum_Drop] float NULL,
+	[Minimum_Rate] float NULL,
+	[Percent_TransportChargeTopUp] float NULL,
+	[Percent_TransportChargeFuelTopUp] float NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL, [Str4] nvarchar(255) NULL, [Str5] nvarchar(255) NULL,
+	[Flo1] float NULL, [Flo2] float NULL, [Flo3] float NULL, [Flo4] float NULL, [Flo5] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportChargeFuel] PRIMARY KEY ([TransportChargeFuel_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportChargePerFuelPriceItem](
+	[TransportChargePerFuelPriceItem_Index] varchar(13) NOT NULL,
+	[TransportChargeFuel_Index] varchar(13) NULL,
+	[TransportFuelPriceGap_Index] varchar(13) NULL,
+	[Province_Index] varchar(13) NULL,
+	[RatePerUnit] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportChargePerFuelPriceItem] PRIMARY KEY ([TransportChargePerFuelPriceItem_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportPayment](
+	[TransportPayment_Index] varchar(13) NOT NULL,
+	[TransportPaymentGroup_Id] varchar(50) NULL,
+	[Description] nvarchar(255) NULL,
+	[Customer_Index] varchar(13) NULL,
+	[Carrier_Index] varchar(13) NULL,
+	[TransportJobType_Index] varchar(13) NULL,
+	[TransportRegion_Index] varchar(13) NULL,
+	[Currency_Index] varchar(13) NULL,
+	[RateTransportPerTrip] float NULL,
+	[Minimum_Drop] float NULL,
+	[Minimum_Rate] float NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL, [Str4] nvarchar(255) NULL, [Str5] nvarchar(255) NULL,
+	[Flo1] float NULL, [Flo2] float NULL, [Flo3] float NULL, [Flo4] float NULL, [Flo5] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportPayment] PRIMARY KEY ([TransportPayment_Index])
+)
+GO
+CREATE TABLE [dbo].[svar_TransportPaymentPerDropItem](
+	[TransportPaymentPerDropItem_Index] varchar(13) NOT NULL,
+	[TransportPayment_Index] varchar(13) NULL,
+	[QtyDropStart] float NULL,
+	[QtyDropEnd] float NULL,
+	[QtyDropMax] float NULL,
+	[RateTransportPerDrop] float NULL,
+	[isOverflow] bit NULL,
+	[OverflowPerDrop] float NULL,
+	[OverflowPerDropUnit] varchar(50) NULL,
+	[OverflowRate] float NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL, [Str4] nvarchar(255) NULL, [Str5] nvarchar(255) NULL,
+	[Flo1] float NULL, [Flo2] float NULL, [Flo3] float NULL, [Flo4] float NULL, [Flo5] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status_id] int NULL,
+ CONSTRAINT [PK_svar_TransportPaymentPerDropItem] PRIMARY KEY ([TransportPaymentPerDropItem_Index])
+)
+GO
+CREATE TABLE [dbo].[ms_ShippingCosts](
+	[ShippingCosts_Index] varchar(13) NOT NULL,
+	[ShippingCosts_ID] varchar(50) NULL,
+	[ShippingCosts_Name] nvarchar(255) NULL,
+	[Price] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status] int NULL,
+ CONSTRAINT [PK_ms_ShippingCosts] PRIMARY KEY ([ShippingCosts_Index])
+)
+GO
+CREATE TABLE [dbo].[tb_TransportManifestCosts](
+	[TransportManifestCosts_Index] varchar(13) NOT NULL,
+	[TransportManifest_Index] varchar(13) NULL,
+	[ShippingCosts_Index] varchar(13) NULL,
+	[Qty] float NULL,
+	[Price] float NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+	[status] int NULL,
+ CONSTRAINT [PK_tb_TransportManifestCosts] PRIMARY KEY ([TransportManifestCosts_Index])
+)
+GO
+CREATE TABLE [dbo].[tb_TransportManifestOilCosts](
+	[TransportManifestOilCosts_Index] varchar(13) NOT NULL,
+	[TransportManifest_Index] varchar(13) NULL,
+	[TimeFillOil] datetime NULL,
+	[MileFill] float NULL,
+	[QtyOil] float NULL,
+	[PricePerUnit] float NULL,
+	[TotalPriceOil] float NULL,
+ CONSTRAINT [PK_tb_TransportManifestOilCosts] PRIMARY KEY ([TransportManifestOilCosts_Index])
+)
+GO
+CREATE TABLE [dbo].[x_TransportManifest_Driver](
+	[x_TransportManifest_Driver_Index] varchar(13) NOT NULL,
+	[TransportManifest_Index] varchar(13) NULL,
+	[Driver_Index] varchar(13) NULL,
+	[isSubDriver] int NULL,
+	[Seq] int NULL,
+	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL,
+	[add_by] varchar(50) NULL,
+	[add_date] datetime NULL DEFAULT (getdate()),
+	[add_branch] int NULL,
+	[update_by] varchar(50) NULL,
+	[update_date] datetime NULL,
+	[update_branch] int NULL,
+ CONSTRAINT [PK_x_TransportManifest_Driver] PRIMARY KEY ([x_TransportManifest_Driver_Index])
+)
+GO
+CREATE TABLE [dbo].[tb_KPI_TranportManifest](
+	[SalesOrder_Index] varchar(13) NULL,
+	[TransportManifest_Index] varchar(13) NULL
+)
+GO
+-- Sales orders waiting for a truck, one row each, with the customer, consignee, shipping location
+-- and carrier names and the weight, volume and quantity of their live lines.
+CREATE VIEW [dbo].[VIEW_SO_TruckLoad] AS
+SELECT SO.SalesOrder_Index, SO.SalesOrder_No, SO.SalesOrder_Date, SO.Expected_Delivery_Date, SO.Process_Id, SO.Status, SO.Status_Manifest,
+       SO.Route_Index, SO.SubRoute_Index, SO.DistributionCenter_Index, SO.Department_Index, SO.Remark, SO.Str1, SO.Amount,
+       SO.Customer_Index, C.Customer_Id, C.Customer_Name,
+       SO.Customer_Shipping_Index, SO.Customer_Shipping_Index AS Customer_Shipping_Id, CS.Company_Name,
+       SO.Customer_Shipping_Location_Index, CSL.Customer_Shipping_Location_Id, CSL.Shipping_Location_Name,
+       SO.Carrier_Index, CR.Carrier_Id, CR.Description AS CarrierDES,
+       NULL AS Customer_Receive_Location_Index, NULL AS Time_ExpectedDeliveryToDestination_Remark,
+       0 AS IsTransportCharged, 0 AS IsTransportPaid, 0 AS worker,
+       (SELECT SUM(I.Weight) FROM tb_SalesOrderItem I WHERE I.SalesOrder_Index = SO.SalesOrder_Index AND ISNULL(I.status, 0) <> -1) AS Weight,
+       (SELECT SUM(I.Volume) FROM tb_SalesOrderItem I WHERE I.SalesOrder_Index = SO.SalesOrder_Index AND ISNULL(I.status, 0) <> -1) AS Volume,
+       (SELECT SUM(I.Total_Qty) FROM tb_SalesOrderItem I WHERE I.SalesOrder_Index = SO.SalesOrder_Index AND ISNULL(I.status, 0) <> -1) AS Qty
+FROM tb_SalesOrder SO
+LEFT JOIN ms_Customer C ON C.Customer_Index = SO.Customer_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON CSL.Customer_Shipping_Location_Index = SO.Customer_Shipping_Location_Index
+LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
+GO
+-- The truck-load board (frmBillLoad_View): per sales order its volume and how many of its
+-- withdrawals are being picked (status 1), handed over (4) or complete (2).
+CREATE VIEW [dbo].[VIEW_SO_BillLoad] AS
+SELECT T.SalesOrder_Index, T.SalesOrder_No, T.SalesOrder_Date, T.Expected_Delivery_Date, T.Customer_Name, T.Route_Index, T.SubRoute_Index,
+       T.Process_Id, T.Status, T.Status_Manifest, ISNULL(T.Volume, 0) AS sum_Volume,
+       (SELECT COUNT(*) FROM tb_Withdraw W WHERE W.Status = 1 AND W.Withdraw_Index IN (SELECT WI.Withdraw_Index FROM tb_WithdrawItem WI WHERE WI.DocumentPlan_Index = T.SalesOrder_Index)) AS Count_Withdraw_Pick,
+       (SELECT COUNT(*) FROM tb_Withdraw W WHERE W.Status = 4 AND W.Withdraw_Index IN (SELECT WI.Withdraw_Index FROM tb_WithdrawItem WI WHERE WI.DocumentPlan_Index = T.SalesOrder_Index)) AS Count_Withdraw_Handover,
+       (SELECT COUNT(*) FROM tb_Withdraw W WHERE W.Status = 2 AND W.Withdraw_Index IN (SELECT WI.Withdraw_Index FROM tb_WithdrawItem WI WHERE WI.DocumentPlan_Index = T.SalesOrder_Index)) AS Count_Withdraw_Comple
+FROM VIEW_SO_TruckLoad T
+GO
+-- Manifests (trips) with their status as Status_Id and the number of live items. tb_TransportManifest
+-- stores no sub-manifest flag (its Insert writes none), so every trip is a main manifest here.
+CREATE VIEW [dbo].[VIEW_TransportManifest_Summary] AS
+SELECT TM.TransportManifest_Index, TM.TransportManifest_No, TM.TransportManifest_Date, TM.Vehicle_Index, TM.Vehicle_License_No,
+       TM.Route_Index, TM.SubRoute_Index, TM.Customer_Index, TM.Transport_From, TM.Transport_To,
+       0 AS IsSubmanifest, TM.Status AS Status_Id,
+       (SELECT COUNT(*) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Bill_Sum
+FROM tb_TransportManifest TM
+GO

@@ -1,0 +1,149 @@
+Imports WMS_STD_OUTB_SO_Datalayer
+Imports WMS_STD_OUTB_Transport_Datalayer
+Imports WMS_STD_OUTB_Transport
+
+''' <summary>
+''' Part 031: transport orders and their lists, truck load, manifests, moving items between
+''' manifests, delivery problems, fuel prices, the transport settings and the PO export.
+''' </summary>
+<Collection("Database")>
+Public Class Part031Tests
+
+    ''' <summary>Saves a transport order of process 25 the way frmTOItem does and gives its index.</summary>
+    Private Shared Function SaveTransportOrder() As String
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem_TO
+        Part030Tests.FillLine(line, temp, 3)
+        Dim order As New tb_SalesOrder_TO With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex(), .SalesOrder_Date = Now, .Process_Id = 25}
+        Return New TOTransaction(TOTransaction.enuOperation_Type.TO_Save, order, New List(Of tb_SalesOrderItem_TO) From {line}).SaveData()
+    End Function
+
+    Private Shared Function Contains(dt As DataTable, column As String, value As String) As Boolean
+        Return dt.Select(column & " = '" & value & "'").Length > 0
+    End Function
+
+    ''' <summary>Saves a manifest with one item for a new sales order index and gives both indexes.</summary>
+    Private Shared Function SaveManifest(ByRef itemIndex As String) As String
+        Dim header As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}
+        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {
+            .TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = Part030Tests.NewIndex(), .Process_Id = 10}
+        itemIndex = item.TransportManifestItem_Index
+        Return New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, header, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+    End Function
+
+    <Fact>
+    Public Sub TransportOrderList_ShowsTheSavedOrder_AndTheGoodsReturnListDoesNot()
+        Dim index = SaveTransportOrder()
+
+        Assert.NotEqual("", index)
+        Assert.True(Contains(New frmTOView().SearchOrders(), "SalesOrder_Index", index))
+        Assert.False(Contains(New frmGROView().SearchOrders(), "SalesOrder_Index", index))
+    End Sub
+
+    <Fact>
+    Public Sub TruckLoad_ListsTheWaitingOrdersOfTheChosenRouteOnly()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem
+        Part030Tests.FillLine(line, temp, 4)
+        Dim route = Part030Tests.NewIndex()
+        Dim order As New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex(), .Route_Index = route}
+        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+        ' Picked for withdrawal: status 2, still waiting for a truck (status_manifest 1).
+        Part030Tests.Scalar("UPDATE tb_SalesOrder SET Status = 2, Process_Id = 10, Status_Manifest = 1, Route_Index = '" & route & "' WHERE SalesOrder_Index = '" & so & "'")
+
+        Dim frm As New frmTransportBillLoad(frmTransportBillLoad.Manifest_Mode.ADD) With {.Route_Index = route}
+        Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
+        For Each q In {"SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "'",
+                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND isnull(Process_Id,1) = '10'",
+                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND Status_Manifest IN (SELECT Status FROM dbo.config_TransportDespatchStatus WHERE Despatch_Status = 1)",
+                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND Status not in (-1,1)",
+                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' " & frm.GetWhere().Replace("ORDER BY", "--")}
+            Console.WriteLine("DBG " & Part030Tests.Scalar(q) & " " & q)
+        Next
+        oTM.getSO_Totruck(frm.GetWhere(), 0, frm.Process_Id, False)
+        Assert.True(Contains(oTM.DataTable, "SalesOrder_Index", so))
+        Assert.Equal(4.0, CDbl(oTM.DataTable.Select("SalesOrder_Index = '" & so & "'")(0)("Qty")))
+
+        frm.Route_Index = Part030Tests.NewIndex()
+        oTM.getSO_Totruck(frm.GetWhere(), 0, frm.Process_Id, False)
+        Assert.False(Contains(oTM.DataTable, "SalesOrder_Index", so))
+    End Sub
+
+    <Fact>
+    Public Sub Manifest_Add_NumbersTheTripAndSavesItsItems()
+        Dim itemIndex As String = ""
+        Dim index = SaveManifest(itemIndex)
+
+        Assert.NotEqual("", index)
+        Assert.StartsWith("TM", Part030Tests.Scalar("SELECT TransportManifest_No FROM tb_TransportManifest WHERE TransportManifest_Index = '" & index & "'"))
+        Assert.Equal(index, Part030Tests.Scalar("SELECT TransportManifest_Index FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & itemIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub MoveItem_PutsTheItemOnTheOtherManifest()
+        Dim itemIndex As String = ""
+        SaveManifest(itemIndex)
+        Dim other As String = ""
+        Dim target = SaveManifest(other)
+
+        Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.UPDATE) With {
+            .TransportManifest_Index = target, .TransportManifestItem_Index = itemIndex, .Status = 6}
+        Assert.True(oTM.Update_MoveItemTransportManifest(0))
+        Assert.Equal(target, Part030Tests.Scalar("SELECT TransportManifest_Index FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & itemIndex & "'"))
+        Assert.Equal("2", Part030Tests.Scalar("SELECT Bill_Sum FROM VIEW_TransportManifest_Summary WHERE TransportManifest_Index = '" & target & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryProblem_IsWrittenOnTheManifestItem()
+        Dim itemIndex As String = ""
+        SaveManifest(itemIndex)
+        Dim header As New tb_TransportManifestItem With {.TransportManifestItem_Index = itemIndex, .JobProblem_Desc = "wet boxes", .chk_Problem = True, .IsDamage_Delivered = True}
+
+        Assert.Equal(itemIndex, New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.UPDATE, header).Update_JobPrblam())
+        Assert.Equal("wet boxes", Part030Tests.Scalar("SELECT JobProblem_Desc FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & itemIndex & "'"))
+        Assert.Equal("True", Part030Tests.Scalar("SELECT chk_Problem FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & itemIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Settings_AFieldTurnedOffIsTheOneTheScreensHide()
+        Dim frm As New WMS_STD_CONFIGURATION.frmConfigTransport
+        Dim dt = frm.LoadConfig()
+        Try
+            dt.Select("Field_Name = 'USE_VOLUME_TRANSPORT'")(0)("IsUse") = False
+            frm.SaveConfig(dt)
+
+            Dim hidden = New tb_TransportManifest().getFieldConfig()
+            Assert.True(Contains(hidden, "Field_Name", "USE_VOLUME_TRANSPORT"))
+            Assert.False(Contains(hidden, "Field_Name", "USE_WEIGHT_TRANSPORT"))
+        Finally
+            dt.Select("Field_Name = 'USE_VOLUME_TRANSPORT'")(0)("IsUse") = True
+            frm.SaveConfig(dt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FuelPriceCalendar_SavedPriceIsFoundByItsYear()
+        Dim year = 2031
+        Dim fuel As New ms_TransportFuelPrice(ms_TransportFuelPrice.enuOperation_Type.Insert)
+
+        Assert.True(fuel.InsertTransportFuelCalendar(New Date(year, 1, 1), New Date(year, 1, 31), 29.5, year))
+        Dim dt = fuel.SearchTransportFuelPrice_Calendar(" and Setup_Year = " & year)
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(29.5, CDbl(dt.Rows(0)("Fuel_Price")))
+    End Sub
+
+    <Fact>
+    Public Sub ExportPO_WritesAHeaderAndOneLinePerJob_AndNothingForNoJob()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), Part030Tests.NewIndex())
+        IO.Directory.CreateDirectory(folder)
+        Dim jobs As New DataTable
+        jobs.Columns.Add("PO_No")
+        jobs.Columns.Add("Qty")
+        jobs.Rows.Add("PO1", "5")
+
+        Assert.False(New EXPORT_PO().CreateExport_PO(folder, jobs.Clone()))
+        Assert.True(New EXPORT_PO().CreateExport_PO(folder, jobs))
+        Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(folder).Single())
+        Assert.Equal({"PO_No" & vbTab & "Qty", "PO1" & vbTab & "5"}, lines)
+    End Sub
+End Class

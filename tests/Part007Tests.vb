@@ -55,7 +55,7 @@ Public Class Part007Tests
         Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
         ' Menu item -> the form it opens: basic data and settings (015, modal dialogs), a report (006, MDI child).
         Dim expected As New Dictionary(Of String, Type) From {
-            {"mnuBasicData_Location_WareHouse", GetType(WMS_STD_Master.frmMainWarehouse)},
+            {"mnuBasicData_Department", GetType(WMS_STD_Master.frmMainDepartment)},
             {"mnuBasicData_Transport_VehicleType", GetType(WMS_STD_Master.frmMasterVehicleType)},
             {"mnuSetting_User", GetType(WMS_STD_Master.frmMainUser)},
             {"mnuReports_PO_SummaryPO", GetType(WMS_Report_Site.frmPurchaseOrderSummay)}}
@@ -70,8 +70,8 @@ Public Class Part007Tests
                         ' A modal dialog holds the click until it closes: a timer in its loop notes and closes it.
                         Using t As New Timer With {.Interval = 100}
                             AddHandler t.Tick, Sub()
-                                                   For Each f As Form In Application.OpenForms
-                                                       If f.GetType() Is item.Value Then seen = f.GetType() : f.Close()
+                                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                       If f.GetType() Is item.Value AndAlso f.Visible Then seen = f.GetType() : f.DialogResult = DialogResult.Cancel
                                                    Next
                                                End Sub
                             t.Start()

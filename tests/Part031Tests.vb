@@ -53,13 +53,6 @@ Public Class Part031Tests
 
         Dim frm As New frmTransportBillLoad(frmTransportBillLoad.Manifest_Mode.ADD) With {.Route_Index = route}
         Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
-        For Each q In {"SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "'",
-                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND isnull(Process_Id,1) = '10'",
-                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND Status_Manifest IN (SELECT Status FROM dbo.config_TransportDespatchStatus WHERE Despatch_Status = 1)",
-                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' AND Status not in (-1,1)",
-                       "SELECT COUNT(*) FROM VIEW_SO_TruckLoad WHERE SalesOrder_Index = '" & so & "' " & frm.GetWhere().Replace("ORDER BY", "--")}
-            Console.WriteLine("DBG " & Part030Tests.Scalar(q) & " " & q)
-        Next
         oTM.getSO_Totruck(frm.GetWhere(), 0, frm.Process_Id, False)
         Assert.True(Contains(oTM.DataTable, "SalesOrder_Index", so))
         Assert.Equal(4.0, CDbl(oTM.DataTable.Select("SalesOrder_Index = '" & so & "'")(0)("Qty")))

@@ -188,23 +188,24 @@ Public Class SqlServerStandInTests
 
     <Fact>
     Public Sub AliasEqualsColumns_AndNestedJoins_ReadAsSqlServerDoes()
-        Dim group As New WMS_STD_Master_Datalayer.se_Group(WMS_STD_Master_Datalayer.se_Group.enuOperation_Type.SEARCH)
-        group.SearchData_Click("", "0010000000000")
-        Assert.Equal("Admin System", group.DataTable.Rows(0)("group_type_des"))
-
-        ' getPackingBomView: ... LEFT OUTER JOIN ms_Product RIGHT OUTER JOIN ms_SKU ON ... ON ...
-        Dim bom = NewIndex(), sku = NewIndex()
+        Dim status = NewIndex(), sku = NewIndex(), bom = NewIndex()
         Dim db As New DBType_SQLServer
         db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
-        db.SetSQLString = "INSERT INTO ms_Product (Product_Index, Product_Name_th) VALUES ('" & sku & "', 'Soap')"
-        db.EXEC_Command()
-        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('" & sku & "', 'SOAP-1', '" & sku & "')"
-        db.EXEC_Command()
-        db.SetSQLString = "INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, Status_id) VALUES ('" & bom & "', '" & sku & "', 0)"
-        db.EXEC_Command()
+        For Each statement In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, Status_ID) VALUES ('" & status & "', 'Good', 0)",
+                         "INSERT INTO ms_Product (Product_Index, Product_Name_th) VALUES ('" & sku & "', 'Soap')",
+                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('" & sku & "', 'SOAP-1', '" & sku & "')",
+                         "INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, ItemStatus_Index, Status_id) VALUES ('" & bom & "', '" & sku & "', '" & status & "', 0)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        ' SELECT chkSelect = CASE WHEN ... THEN convert(bit,0) ELSE convert(bit,1) END, ...
+        Dim statuses As New WMS_STD_Master_Datalayer.ms_ItemStatus
+        statuses.getItemStatusByDocumentType_Index_AllStatus("none")
+        Assert.Equal(False, statuses.GetDataTable.Select("ItemStatus_Index = '" & status & "'")(0)("chkSelect"))
+        ' getPackingBomView: ... LEFT OUTER JOIN ms_Product RIGHT OUTER JOIN ms_SKU ON ... ON ...
         Dim view As New WMS_STD_Master_Datalayer.tb_PackingBom
         view.getPackingBomView(bom, "")
-        Assert.Equal("SOAP-1", view.DataTable.Rows(0)("Sku_Id"))
-        Assert.Equal("Soap", view.DataTable.Rows(0)("Product_Name_th"))
+        Dim row = view.DataTable.Rows(0)
+        Assert.Equal({"SOAP-1", "Soap", "Good"}, {CStr(row("Sku_Id")), CStr(row("Product_Name_th")), CStr(row("Status"))})
     End Sub
 End Class

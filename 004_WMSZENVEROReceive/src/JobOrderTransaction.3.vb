@@ -14,6 +14,9 @@ Partial Public Class JobOrderTransaction
         SEARCH
         CHECK_BALANCE
         [NULL]
+        [Nothing] = [NULL]
+        SelectData = SEARCH
+        UPDATE_ITEM_LOCATION_ALL_BY_Order_index = UPDATE
     End Enum
 
     'Property

@@ -3,7 +3,6 @@ Imports GarteMex
 Imports WMS_SM_VR_WareHouse
 Imports CaltaZo
 Imports cls = WMS_SM_Formula.W_Module
-Imports BarTender.Application
 
 
 Partial Public Class frmDeposit_WMS

@@ -172,4 +172,17 @@ Public Class ml_Receive_ASN
             Me.disconnectDB()
         End Try
     End Sub
+    ' The header of a received ASN (VIEW_ASN_ReceivedHeader); pstrWhere starts with " AND ".
+    Sub getVIEW_ASN_ReceivedHeader(ByVal pstrWhere As String)
+        Try
+            Me.SetSQLString = " SELECT * FROM VIEW_ASN_ReceivedHeader WHERE 1=1 " & pstrWhere
+            Me.connectDB()
+            Me.EXEC_DataAdapter()
+            _dataTable = Me.GetDataTable
+        Catch ex As Exception
+            Throw ex
+        Finally
+            Me.disconnectDB()
+        End Try
+    End Sub
 End Class

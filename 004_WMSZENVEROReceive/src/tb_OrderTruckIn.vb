@@ -12,6 +12,7 @@ Public Class tb_OrderTruckIn
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        GET_ORDERTRUCKIN_DETAIL = SEARCH
 
     End Enum
 

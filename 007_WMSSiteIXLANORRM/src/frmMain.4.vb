@@ -704,6 +704,14 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuAccount_Invoice_Click"
     Private Sub mnuAccount_Invoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccount_Invoice.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            ' The invoice list; it opens the invoice, payment and print screens.
+            Dim frm As New BelvaLia.frmInvoiceView
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -21,6 +21,7 @@ Partial Public Class frmDeposit_WMS
         SEARCH
         CANCEL
         [NULL]
+        INSERT = ADDNEW
     End Enum
     Private objStatus As enuOperation_Type
 
@@ -29,6 +30,8 @@ Partial Public Class frmDeposit_WMS
         NotGen = 0
         NormalGen = 1
         GenPerQty = 2
+        Gen_Auto_TAG = NormalGen
+        Gen_Auto_TAG_by_Qty = GenPerQty
     End Enum
 
     Public Enum Receive_Process_Enum

@@ -311,7 +311,7 @@ Partial Public Class frmDeposit_WMS
                 Return -1
             End If
         Catch ex As Exception
-            W_MSG_Error(ex.Message)
+            WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message)
             Return -1
         End Try
     End Function

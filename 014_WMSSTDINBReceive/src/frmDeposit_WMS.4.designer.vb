@@ -299,14 +299,6 @@ Partial Class frmDeposit_WMS
         End Select
     End Sub
 
-    Public Property Order_Index() As String
-        Get
-            Return _order_index
-        End Get
-        Set(ByVal value As String)
-            _order_index = value
-        End Set
-    End Property
 
     Public Property OrderItem_Id() As String
         Get

@@ -210,69 +210,6 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
 
-    Public Property USE_PUTAWAY_BY_TAG() As Boolean
-        Get
-            Return _USE_PUTAWAY_BY_TAG
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_PUTAWAY_BY_TAG = value
-        End Set
-    End Property
-    Public Property USE_Gen_SystemLOT() As Boolean
-        Get
-            Return _USE_Gen_SystemLOT
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_Gen_SystemLOT = value
-        End Set
-    End Property
-    Public Property USE_PACKING_NEW_PRODUCTION() As Boolean
-        Get
-            Return _USE_PACKING_NEW_PRODUCTION
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_PACKING_NEW_PRODUCTION = value
-        End Set
-    End Property
-
-    Public Property USE_RECEIVED_QTY() As Boolean
-        Get
-            Return _USE_RECEIVED_QTY
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_RECEIVED_QTY = value
-        End Set
-    End Property
-
-
-    Public Property USE_BLOCK_LOT() As Boolean
-        Get
-            Return _USE_BLOCK_LOT
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_BLOCK_LOT = value
-        End Set
-    End Property
-    Public Property USE_PUTAWAY_BTNCONFIRM() As Boolean
-        Get
-            Return _USE_PUTAWAY_BTNCONFIRM
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_PUTAWAY_BTNCONFIRM = value
-        End Set
-    End Property
-
-    Public Property USE_BRANCH_ID() As Boolean
-        Get
-            Return _USE_BRANCH_ID
-        End Get
-        Set(ByVal value As Boolean)
-            _USE_BRANCH_ID = value
-        End Set
-    End Property
-
-    Public Property DEFAULT_QTY As Double
-    Public Property DEFAULT_ITEMSTATUS As String
 
     Public Sub SetDEFAULT_ITEMSTATUS()
         Dim l_config As New WMS_STD_Formula.config_CustomSetting

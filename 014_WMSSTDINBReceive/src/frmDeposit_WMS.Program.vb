@@ -249,7 +249,7 @@ Partial Public Class frmDeposit_WMS
                         If pGridName.Rows(intRow).Cells(strColumnName).Value = strValue Then
                             ' When the language is neither Thai nor English, no message is shown
                             ' and checking simply moves on, so that row is not rejected.
-                            Select Case WV_Language
+                            Select Case WV_Language.Current_Language
                                 Case WMS_STD_Formula.W_Module.enmLanguage.Thai
                                     W_Language.W_MSG_Information(dr.Item("Msg_Th").ToString)
                                     Return False
@@ -266,7 +266,7 @@ Partial Public Class frmDeposit_WMS
 
                         If l_value = strValue Then
 
-                            Select Case WV_Language
+                            Select Case WV_Language.Current_Language
                                 Case WMS_STD_Formula.W_Module.enmLanguage.Thai
                                     W_Language.W_MSG_Information(dr.Item("Msg_Th").ToString)
                                     Return False

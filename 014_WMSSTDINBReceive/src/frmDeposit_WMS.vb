@@ -402,7 +402,7 @@ Partial Public Class frmDeposit_WMS
             With cboPlanReceive
                 ' Only Thai and English set DisplayMember. For any other language, DisplayMember
                 ' keeps its previous value.
-                Select Case W_Module.WV_Language
+                Select Case W_Module.WV_Language.Current_Language
                     Case W_Module.enmLanguage.Thai
                         .DisplayMember = "Description_th"
                     Case W_Module.enmLanguage.English

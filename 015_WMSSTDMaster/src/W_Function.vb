@@ -13,6 +13,7 @@ Public Class W_Function
     Public Enum enmChkException As Integer
         nonChk = 0
         Chk = 1
+        Close = Chk
     End Enum
 
     Public Property Current_Chk() As enmChkException

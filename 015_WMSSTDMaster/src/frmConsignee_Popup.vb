@@ -7,6 +7,8 @@ Public Class frmConsignee_Popup
     Inherits frmPopup_Base
 
     Public Property Customer_Index As String = ""
+    ''' <summary>When set, only the consignees of that receive order (its header or its items).</summary>
+    Public Property Order_Index As String = ""
     Public Property Consignee_Index As String = ""
     Public Property Consignee_ID As String = ""
     Public Property Consignee_Name As String = ""
@@ -28,6 +30,11 @@ Public Class frmConsignee_Popup
         If Customer_Index <> "" Then
             sbWhere.Append(" AND ms_Customer_Shipping.Customer_Index = @Customer_Index")
             cmd.Parameters.AddWithValue("@Customer_Index", Customer_Index)
+        End If
+        If Order_Index <> "" Then
+            sbWhere.Append(" AND (ms_Customer_Shipping.Customer_Shipping_Index IN (SELECT Consignee_Index FROM tb_Order WHERE Order_Index = @Order_Index)" &
+                           " OR ms_Customer_Shipping.Customer_Shipping_Index IN (SELECT Consignee_Index FROM tb_OrderItem WHERE Order_Index = @Order_Index))")
+            cmd.Parameters.AddWithValue("@Order_Index", Order_Index)
         End If
     End Sub
 

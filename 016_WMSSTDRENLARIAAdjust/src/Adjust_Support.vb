@@ -435,7 +435,7 @@ Public Class Adjust_Support
 
             objOrderTrans = New WMS_STD_INB_Receive_Datalayer.OrderTransaction(WMS_STD_INB_Receive_Datalayer.OrderTransaction.enuOperation_Type.Save, tb_Order, OrderItem_Collection, PalletType_History_Collection)
 
-            Dim Order_Index As String = objOrderTrans.SaveData_Update
+            Dim Order_Index As String = objOrderTrans.SaveData
             Dim Order_No As String = objOrderTrans.Order_NO
             objOrderTrans = Nothing
 
@@ -447,8 +447,8 @@ Public Class Adjust_Support
             SetLocation_FromItemAll("1", Order_Index, sys_Value1, Tag_No, Plot_Update, Item_status_Update, Location_Index_Update, SKU_Index_Update, Package_Index_Update, Me._Ratio)
 
 
-            datalayer_JobOrder = New WMS_STD_INB_Receive_Datalayer.JobOrderTransaction(WMS_STD_INB_Receive_Datalayer.JobOrderTransaction.enuOperation_Type.Receive_Confirm)
-            datalayer_JobOrder.SaveData_Update(Order_Index)
+            datalayer_JobOrder = New WMS_STD_INB_Receive_Datalayer.JobOrderTransaction(WMS_STD_INB_Receive_Datalayer.JobOrderTransaction.enuOperation_Type.CHECK_BALANCE)
+            datalayer_JobOrder.SaveData(Order_Index)
 
             Return True
         Catch ex As Exception
@@ -522,7 +522,7 @@ Public Class Adjust_Support
             Exit Sub
         End If
 
-        JobOrderTrans = New WMS_STD_INB_Receive_Datalayer.JobOrderTransaction(WMS_STD_INB_Receive_Datalayer.JobOrderTransaction.enuOperation_Type.Save)
+        JobOrderTrans = New WMS_STD_INB_Receive_Datalayer.JobOrderTransaction(WMS_STD_INB_Receive_Datalayer.JobOrderTransaction.enuOperation_Type.ADDNEW)
         JobOrderTrans.Insert_OrderItemLocation_Update(tb_OrderItemLocation_Collection, datalayer_JobOrder)
         JobOrderTrans = Nothing
 

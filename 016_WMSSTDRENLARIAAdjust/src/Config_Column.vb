@@ -1,8 +1,8 @@
 Imports WMS_STD_Formula.DBType_SQLServer
-Imports WMS_STD_Formula.DBType_SQLServer.EXEC
+Imports WMS_SM_Formula.DBType_SQLServer.EXEC
 Imports System.Data
 Imports System.Windows.Forms
-Imports WMS_STD_Formula.DBType_SQLServer.enuCommandType
+Imports WMS_SM_Formula.DBType_SQLServer.enuCommandType
 ''' <summary>
 ''' Keeps each user's column layout per form and grid in config_DataGridColumn_ByUser, keyed by
 ''' Form_Name, DataGrid_Name, Column_Name and User_Name.

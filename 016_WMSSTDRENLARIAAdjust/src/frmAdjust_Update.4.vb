@@ -14,6 +14,7 @@ Partial Public Class frmAdjust_Update
         SEARCH
         CANCEL
         NULL
+        ADD = ADDNEW
     End Enum
 
     Private Sub grdAdjustItem_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdAdjustItem.EditingControlShowing

@@ -35,6 +35,7 @@ Public Class AdjustTransaction
         SEARCH
         NULL
         CONFIRM_ADJUST
+        dml_sql = SEARCH
     End Enum
     Private objStatus As enuOperation_Type
 

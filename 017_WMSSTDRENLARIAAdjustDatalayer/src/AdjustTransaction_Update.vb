@@ -12,6 +12,13 @@ Public Class AdjustTransaction_Update
         SEARCH
         NULL
         CONFIRM_ADJUST
+        ADD_ADJUST = ADDNEW
+        UPDATE_ADJUST = UPDATE
+        Edit = UPDATE
+        Display = SEARCH
+        GetAdjustItemDetail = SEARCH
+        GetAdjustItemForConfirm = SEARCH
+        dml_sql = SEARCH
     End Enum
 
 #Region "Member Variables"

@@ -78,15 +78,15 @@ Public Class frmReCalculate
             GetConfigItem()
 
             Dim tmpCounter As Integer
-            tmpCounter = CInt(Configuration.ConfigurationManager.AppSettings.Count = 0)
+            tmpCounter = CInt(ConfigurationManager.AppSettings.Count = 0)
             Dim tmpSetTime As String = "00:00"
-            If Configuration.ConfigurationManager.AppSettings.Count > 0 Then
-                If Not Configuration.ConfigurationManager.AppSettings("Config_AutoTime") Is Nothing Then
-                    tmpSetTime = Configuration.ConfigurationManager.AppSettings("Config_AutoTime").ToString
+            If ConfigurationManager.AppSettings.Count > 0 Then
+                If Not ConfigurationManager.AppSettings("Config_AutoTime") Is Nothing Then
+                    tmpSetTime = ConfigurationManager.AppSettings("Config_AutoTime").ToString
                     ' The time defaults to midnight today. Config_AutoTime replaces it only when
                     ' that value parses; with no key, 00:00 is used.
                     txtTime.Value = CDate(Now.ToString("dd/MM/yyyy"))
-                    If IsDate(Configuration.ConfigurationManager.AppSettings("Config_AutoTime").ToString) Then
+                    If IsDate(ConfigurationManager.AppSettings("Config_AutoTime").ToString) Then
                         txtTime.Value = CDate(Now.ToString("dd/MM/yyyy") & " " & tmpSetTime)
                     End If
                 Else
@@ -910,9 +910,9 @@ Public Class frmReCalculate
         ' When no row is left, the cycle restarts at Config_AutoTime, the next time the clock
         ' shows it on a selected day. This needs the Config_AutoTime key; without it ToString
         ' throws NullReferenceException.
-        SetTime = Configuration.ConfigurationManager.AppSettings("Config_AutoTime").ToString
+        SetTime = ConfigurationManager.AppSettings("Config_AutoTime").ToString
         txtTime.Value = CDate(Now.ToString("dd/MM/yyyy"))
-        If IsDate(Configuration.ConfigurationManager.AppSettings("Config_AutoTime").ToString) Then
+        If IsDate(ConfigurationManager.AppSettings("Config_AutoTime").ToString) Then
             txtTime.Value = CDate(Now.ToString("dd/MM/yyyy") & " " & SetTime)
         End If
         dtpEndRecalAuto.Checked = True

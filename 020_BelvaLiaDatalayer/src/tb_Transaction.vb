@@ -107,6 +107,10 @@ Public Class tb_Transaction
         SEARCH
         NULL
         ListView = SEARCH
+        C_Operation_Retrieve_By_SQL_Text = SEARCH
+        Selectforajax = SEARCH
+        C_Operation_Save = ADDNEW
+        C_Operation_Update = UPDATE
     End Enum
 #End Region
 

@@ -266,7 +266,7 @@ Public Class PackingTransaction
             _auditLog.Ref_No1 = _objHeader.Ref_No2
             ' The audit entry is written before Commit, so an error while logging rolls back the
             ' header, items and work times together.
-            _auditLog.Insert(Sy_Audit_Log.Log_Type.PAKNEW)
+            _auditLog.Insert(Sy_Audit_Log.Log_Type.Create_Packing)
 
             sqlTran.Commit()
             ' On success the caller gets the header's Packing_Index back. Any failure rolls back
@@ -526,9 +526,9 @@ Public Class PackingTransaction
             ' value changes the row with no log entry.
             Select Case Status
                 Case 2
-                    _auditLog.Insert(Sy_Audit_Log.Log_Type.PAKUPDATECA)
+                    _auditLog.Insert(Sy_Audit_Log.Log_Type.Confirm_Packing)
                 Case -1
-                    _auditLog.Insert(Sy_Audit_Log.Log_Type.PAKCONFIRM)
+                    _auditLog.Insert(Sy_Audit_Log.Log_Type.Cancel_Packing)
             End Select
 
             sqlTran.Commit()

@@ -440,13 +440,13 @@ Partial Public Class frmPacking
                         Select Case Me.SaveType
                             ' Any SaveType other than ADDNEW or EDIT sends nothing. _Packing_Index
                             ' keeps its prior value for the check below.
-                            Case OperationType.ADDNEW
+                            Case enuOperation_Type.ADDNEW
                                 '--- ADDNew
                                 _Mothed = New PackingTransaction(PackingTransaction.enuOperation_Type.ADDNEW, _Domain, _PackingItem, _ListPWT)
                                 Me._Packing_Index = _Mothed.SaveData
                                 _Mothed = Nothing
 
-                            Case OperationType.EDIT
+                            Case enuOperation_Type.UPDATE
                                 '--- Update
                                 _Mothed = New PackingTransaction(PackingTransaction.enuOperation_Type.UPDATE, _Domain, _PackingItem, _ListPWT)
                                 Me._Packing_Index = _Mothed.SaveData

@@ -6,20 +6,6 @@ Imports WMS_STD_Formula
 Partial Public Class frmPackingToOrder
     Inherits System.Windows.Forms.Form
 
-#Region " Public Property "
-    ''' <summary>
-    ''' These values are copied into the customer boxes on load, so they must be set before the form
-    ''' is shown.
-    ''' </summary>
-    Public Property CustomerIndex() As String
-
-    Public Property CustomerID() As String
-
-    Public Property CustomerName() As String
-
-    Public Property Order_Index() As String
-
-#End Region
 
     ''' <summary>
     ''' Fills one grid row from the SKU master for the given SKU id. Defaults and header references

@@ -367,13 +367,4 @@ Partial Public Class frmPackingToOrder
 
     End Sub
 
-    Public Property Order_Index() As String
-        Get
-            Return _order_index
-        End Get
-        Set(ByVal value As String)
-            _order_index = value
-        End Set
-    End Property
-
 End Class

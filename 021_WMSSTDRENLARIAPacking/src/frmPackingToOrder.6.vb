@@ -21,6 +21,13 @@ Partial Public Class frmPackingToOrder
         SEARCH
         CANCEL
         NULL
+        Add_New = ADDNEW
+        Add = ADDNEW
+        Edit = UPDATE
+    End Enum
+    ' Process_Id of ms_DocumentType for the document types of receive orders.
+    Enum enuDocument_Type_External
+        InboundOrder_Type = 1
     End Enum
 
     Public Function RowCopyGrd(ByVal grd As DataGridView) As Integer
@@ -60,7 +67,7 @@ Partial Public Class frmPackingToOrder
     End Function
 
     Public Sub config_txtField()
-        Dim objConfig As New WMS_STD_Master.config_txtfile
+        Dim objConfig As New WMS_STD_Formula.config_txtfile
         Dim dtConfig As DataTable
         Dim intRow As Integer
         ' Fixed at 0, so the Thai column is always used and the English branch is never taken.

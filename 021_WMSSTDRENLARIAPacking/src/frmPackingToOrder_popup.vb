@@ -156,9 +156,8 @@ Public Class frmPackingToOrder_popup
     Public Sub getPackingView()
         Try
             Dim obj As New WMS_STD_RENLARIA_Packing_Datalayer.tb_Packing
-            ' The first load and Clear list only rows with Status 2, while SearchPacking sends AND
-            ' fragments instead of a WHERE clause.
-            obj.getPackingView("  WHERE Status = 2", 0)
+            ' The first load and Clear list only rows with Status 2.
+            obj.getPackingView("  AND VIEW_PackingView.Status = 2", 0)
             Dim dt As New DataTable
             dt = obj.DataTable
             grdOrderItem.DataSource = dt

@@ -16,7 +16,7 @@ Public Class frmPackingView
         Try
 
             '--------- Load multilanguage ----------
-            Dim Lang As WMS_STD_Master.W_Language = New WMS_STD_Master.W_Language(WMS_STD_Formula.W_Module.enmLanguage.ล)
+            Dim Lang As WMS_STD_Master.W_Language = New WMS_STD_Master.W_Language(WMS_STD_Formula.W_Module.enmLanguage.Thai)
             Lang.SwitchLanguage(Me, 7)
             Lang.SW_Language_Column(Me, grdPackingItem, 7)
             '---------------------------------------
@@ -499,7 +499,7 @@ Public Class frmPackingView
             If cbPrint.SelectedIndex = 0 Then
 
                 Dim dsdata As New DataSet
-                Dim objConfigReport As New WMS_STD_RENLARIA_Report.config_Report
+                Dim objConfigReport As New WMS_STD_Master.config_Report
                 Dim frm As New WMS_STD_RENLARIA_Report.frmReportViewerMain
                 Dim customReport As New Report_Customize
                 ' The report is built for the current row, whichever row holds the cursor.
@@ -611,7 +611,7 @@ Public Class frmPackingView
                     Dim frmConfig As New WMS_STD_CONFIGURATION.frmConfigPacking()
                     frmConfig.ShowDialog()
 
-                    Dim Lang As WMS_STD_Master.W_Language = New WMS_STD_Master.W_Language(WMS_STD_Formula.W_Module.enmLanguage.ล)
+                    Dim Lang As WMS_STD_Master.W_Language = New WMS_STD_Master.W_Language(WMS_STD_Formula.W_Module.enmLanguage.Thai)
                     Lang.SwitchLanguage(Me, 7)
                     Lang.SW_Language_Column(Me, grdPackingItem, 7)
                     Lang = Nothing

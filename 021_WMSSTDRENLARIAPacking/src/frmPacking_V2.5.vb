@@ -11,6 +11,11 @@ Partial Public Class frmPacking_V2
         CANCEL
         NULL
     End Enum
+    ' SaveType: 0 saves a new packing job, 1 saves the loaded one.
+    Public Enum enuSave_Type
+        SaveNew = 0
+        SaveEdit = 1
+    End Enum
 #End Region
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
@@ -18,7 +23,7 @@ Partial Public Class frmPacking_V2
             Dim ds As New DataSet
             Dim fRpt As WMS_STD_RENLARIA_Report.frmReportViewerMain
             Dim conReport As Report_Customize
-            Dim StdReport As New WMS_STD_RENLARIA_Report.config_Report
+            Dim StdReport As New WMS_STD_Master.config_Report
             fRpt = New WMS_STD_RENLARIA_Report.frmReportViewerMain
             conReport = New Report_Customize
 

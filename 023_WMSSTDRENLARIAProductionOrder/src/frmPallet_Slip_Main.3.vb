@@ -11,21 +11,6 @@ Partial Public Class frmPallet_Slip_Main
 
 #End Region
 
-#Region " Property Section "
-
-    Public Property ProductionOrderTAG_Index() As String
-
-    Public Property ProductionOrder_Index() As String
-        Get
-            Return _ProductionOrder_Index
-        End Get
-        Set(ByVal value As String)
-            _ProductionOrder_Index = value
-        End Set
-    End Property
-
-#End Region
-
 #Region " Method Section "
 
     Private Sub GetLine()
@@ -570,7 +555,6 @@ Partial Public Class frmPallet_Slip_Main
     End Sub
 #End Region
 
-    Private Declare Function WriteProfileString Lib "kernel32" Alias "WriteProfileStringA" (ByVal lpszSection As String, ByVal lpszKeyName As String, ByVal lpszString As String) As Long
     ''' <summary>
     ''' Writes "name,driver,port", for example "P1,drv,LPT1:", to the Device entry of the [windows]
     ''' section through WriteProfileString. That entry is the Windows default printer.

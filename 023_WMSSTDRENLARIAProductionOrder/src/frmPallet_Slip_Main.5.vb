@@ -10,6 +10,8 @@ Partial Public Class frmPallet_Slip_Main
         SEARCH
         CANCEL
         NULL
+        Create = ADDNEW
+        Detail = UPDATE
     End Enum
     ''' <summary>
     ''' NotGen is 0 and serves as the fallback value in SetDEFAULT_ViewTagBarcode.
@@ -18,6 +20,14 @@ Partial Public Class frmPallet_Slip_Main
         NotGen
         NormalGen
         GenPerQty
+        Auto_TAG_IN = NormalGen
+        Auto_TAG_IN_SumQty = GenPerQty
+    End Enum
+    ' Status of the production order a tag belongs to (0 plan, 1 submitted); its tags can be cancelled
+    ' only then.
+    Public Enum enuProductionOrderTAG_OrderStatus As Integer
+        Prepared = 0
+        Assigned = 1
     End Enum
     ''' <summary>
     ''' GetTAG reloads the grid first. The grid's DataSource must then be a DataTable that has the
@@ -25,7 +35,7 @@ Partial Public Class frmPallet_Slip_Main
     ''' </summary>
     Public Sub Suggest_Location()
         Try
-            Dim objTag_Putaway As New WMS_STD_INB_Receive_Datalayer.PutAway_Pallet(WMS_STD_INB_Receive_Datalayer.PutAway_Pallet.enuOperation_Type.ADDNEW)
+            Dim objTag_Putaway As New GarteMex.PutAway_Pallet(GarteMex.PutAway_Pallet.enuOperation_Type.SEACH)
             GetTAG()
             Dim dt As New DataTable
             Dim dr As DataRow

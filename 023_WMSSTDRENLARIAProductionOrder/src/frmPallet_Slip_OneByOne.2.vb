@@ -301,7 +301,7 @@ Partial Public Class frmPallet_Slip_OneByOne
         End Set
     End Property
 #End Region
-    Private ReadOnly chkProcessStage As Integer = 0
+    Private chkProcessStage As Integer = 0
     Private msg As String = ""
     Private _IS_GARRATO_RM As Boolean = False
     Private _PalletNo As String = ""
@@ -318,7 +318,7 @@ Partial Public Class frmPallet_Slip_OneByOne
     Private serverdate As String = ""
     Private serverdate2 As String = ""
     Private chkEndSub As Boolean = False
-    Private chkQc As Integer = 0
+    Friend chkQc As Integer = 0
     Private chkMax As Boolean = False
     Private chkPrintSet As Integer = 0
     Private _temp_TagIndex As String = ""

@@ -10,7 +10,6 @@ Imports WMS_STD_Formula
 Partial Public Class frmProductionOrder
     Inherits System.Windows.Forms.Form
 
-    Public Property ProductionOrder_Index As String
 #Region ""
     Private Sub GetLineFilterBy_Plant(ByVal pIndex As String)
         Try

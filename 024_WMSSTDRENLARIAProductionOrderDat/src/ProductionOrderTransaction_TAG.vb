@@ -316,6 +316,14 @@ Public Class ProductionOrderTransaction_TAG
         SEARCH
         NULL
         CANCEL
+        ' The names the production-order screens give these operations.
+        Tranction = ADDNEW
+        GETDATA = SEARCH
+        GetHeader = SEARCH
+        Browse = SEARCH
+        SearchData_Shift = SEARCH
+        getPackageSKU = SEARCH
+        ProductionOrderTransaction_TAG_Search = SEARCH
     End Enum
 
 End Class

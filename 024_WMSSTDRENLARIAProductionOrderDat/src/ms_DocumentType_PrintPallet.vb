@@ -146,5 +146,6 @@ Public Class ms_DocumentType_PrintPallet : Inherits DBType_SQLServer
       DELETE = 2
       SEARCH = 3
       [NULL] = 4
+      Tranction = ADDNEW
    End Enum
 End Class

@@ -13,6 +13,20 @@ Public Class tb_ProductionOrderTAG
         DELETE = 2
         SEARCH = 3
         NULL = 4
+        ' The names the production-order screens give these operations.
+        Normal_Insert = ADDNEW
+        GETDATA = SEARCH
+        SELECTION = SEARCH
+        getDetail = SEARCH
+        getPalletType = SEARCH
+        PreLoadFacility = SEARCH
+    End Enum
+
+    ' TAG_Status of a pallet tag: -1 cancelled, 1 made (not yet received), 2 received.
+    Enum enuTAG_Status
+        Cancel = -1
+        Init = 1
+        Received = 2
     End Enum
 
 
@@ -1789,7 +1803,7 @@ Public Class tb_ProductionOrderTAG
         End Try
     End Function
 
-    Public Function UpdatePrintStatus(ByVal ProductionOrderTAG_Index As String, ByVal status As Integer, ByVal pstrPrint As String) As Boolean
+    Public Function UpdatePrintStatus(ByVal ProductionOrderTAG_Index As String, ByVal status As Integer, Optional ByVal pstrPrint As String = "") As Boolean
         _ProductionOrderTAG_Index = ProductionOrderTAG_Index
         Dim strTmp_SQLString As String
         Try
@@ -2174,7 +2188,7 @@ Public Class tb_ProductionOrderTAG
     End Function
 
 
-    Public Function CounterSlip(ByVal TempName As String, ByVal TempIndex1 As String, ByVal TempIndex2 As String) As String
+    Public Function CounterSlip(ByVal TempName As String, ByVal TempIndex1 As String, Optional ByVal TempIndex2 As String = "") As String
 
 
         connectDB()

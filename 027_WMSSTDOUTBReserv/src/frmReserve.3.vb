@@ -9,10 +9,6 @@ Partial Public Class frmReserve
 #Region "============================== Declare Variable =============================="
     'เก็บประวัติการทำงาน
     Private _Plan_Process As Integer = -9
-    Public Enum enuOperation_Type
-        ADD = 0
-        UPDATE = 1
-    End Enum
 
     Private _DocumentPlanItem_Index As String = ""
     Private _DocumentPlan_No As String = ""

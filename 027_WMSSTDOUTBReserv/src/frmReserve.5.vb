@@ -13,6 +13,10 @@ Partial Public Class frmReserve
         UPDATE
         SEARCH
         NULL
+        ADD = ADDNEW
+        SaveAdd = ADDNEW
+        SaveEdit = UPDATE
+        View = SEARCH
     End Enum
 
     Private Sub btnShipper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShipper.Click

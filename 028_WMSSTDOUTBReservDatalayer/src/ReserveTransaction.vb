@@ -19,6 +19,8 @@ Public Class ReserveTransaction
         CHECK_DATA = 4
         NULL = 5
         CANCEL = 6
+        Reserve_Confirm = UPDATE
+        CHECK_ID_REF = CHECK_DATA
     End Enum
 
     Public ReadOnly Property DataTable() As DataTable

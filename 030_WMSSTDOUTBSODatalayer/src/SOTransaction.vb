@@ -17,6 +17,7 @@ Public Class SOTransaction
         CANCEL = 5
         View = SEARCH
         ReadSKU = SEARCH
+        Withdraw = SEARCH
     End Enum
 
     Private objStatus As enuOperation_Type

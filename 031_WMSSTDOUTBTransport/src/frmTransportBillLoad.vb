@@ -18,7 +18,10 @@ Public Class frmTransportBillLoad
     Public Route_Index As String = ""
     Public SubRoute_Index As String = ""
     Public IsSubManifest As Integer = 0
-    Public Process_Id As String = "10"
+    ''' <summary>
+    ''' Empty lists every process: deliveries (10) and pick-ups of returned goods (27) share a truck.
+    ''' </summary>
+    Public Process_Id As String = ""
 
     Friend WithEvents rdbCustomer As System.Windows.Forms.RadioButton
     Friend WithEvents rdbRoute As System.Windows.Forms.RadioButton
@@ -114,7 +117,7 @@ Public Class frmTransportBillLoad
             Dim frm As New frmTransportLoadDoc(frmTransportLoadDoc.Manifest_Mode.ADD)
             frm.dataTable = rows.CopyToDataTable()
             frm.IsSubManifest = IsSubManifest
-            frm.Process_Id = CInt(Process_Id)
+            If Process_Id <> "" Then frm.Process_Id = CInt(Process_Id)
             frm.ShowDialog()
             LoadSO()
         Catch ex As Exception

@@ -74,7 +74,15 @@ namespace BarTender
 		}
 	}
 
-	public class ApplicationClass
+	// CoClass lets the callers write New BarTender.Application, as with the engine's own interop types.
+	[System.Runtime.InteropServices.CoClass(typeof(ApplicationClass))]
+	public interface Application
+	{
+		Formats Formats { get; }
+		void DBtApplication_Quit(BtSaveOptions SaveChanges);
+	}
+
+	public class ApplicationClass : Application
 	{
 		public Formats Formats { get; } = new Formats();
 

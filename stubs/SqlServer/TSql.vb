@@ -455,6 +455,10 @@ Public Module TSql
         For Each m As Match In Regex.Matches(sql, pattern, RegexOptions.IgnoreCase)
             hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
         Next
+        ' and a select list's "alias = convert(type, ...)", also when a CASE's first branch is such a convert
+        For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*(?:case\s+when\b(?:(?!\bend\b).)*?\bthen\s+)?convert\s*\(\s*(?<t>\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
+        Next
         Return hints
     End Function
 

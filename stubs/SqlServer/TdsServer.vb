@@ -2,7 +2,8 @@
 ' TDS 7.4 that Mono's System.Data.SqlClient sends (pre-login without encryption, login7, SQL batches, RPC of
 ' sp_executesql and of stored procedures, transaction manager requests, attention), and hands every statement to an
 ' in-memory SQLite database loaded at start from the program's database script. A stored procedure (CREATE PROCEDURE
-' in the script or from a client) is kept by name and runs its body's statements with its parameters bound.
+' in the script or from a client) is kept by name and runs its body's statements with its parameters bound; a batch's
+' DECLAREd variables are bound the same way in its later statements.
 ' Usage: mono SqlServer.exe [port (1433)] [database script folder]
 Public Module Program
     Public Db As SqliteConnection

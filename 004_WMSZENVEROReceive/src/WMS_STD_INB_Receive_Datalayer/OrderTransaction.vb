@@ -6,7 +6,7 @@ Imports WMS_STD_Master_Datalayer
 
 Namespace Global.WMS_STD_INB_Receive_Datalayer
 
-Public Class OrderTransaction
+Partial Public Class OrderTransaction
     Inherits DBType_SQLServer
 
     ' The spellings callers give the operation: the first group adds an order, the second updates
@@ -225,7 +225,7 @@ Public Class OrderTransaction
         End Try
     End Sub
 
-    Private Const OrderSelect As String = " SELECT O.*, C.Customer_Id, C.Customer_Name, C.Customer_Name AS Company_Name, SP.Supplier_Id, SP.Supplier_Name, CS.Customer_Shipping_Id AS Consignee_Id " & _
+    Private Const OrderSelect As String = " SELECT O.*, C.Customer_Id, C.Customer_Name, C.Customer_Name AS Company_Name, SP.Supplier_Id, SP.Supplier_Name, CS.Customer_Shipping_Index AS Consignee_Id " & _
         " FROM tb_Order O LEFT OUTER JOIN ms_Customer C ON O.Customer_Index = C.Customer_Index " & _
         " LEFT OUTER JOIN ms_Supplier SP ON O.Supplier_Index = SP.Supplier_Index " & _
         " LEFT OUTER JOIN ms_Customer_Shipping CS ON O.Consignee_Index = CS.Customer_Shipping_Index "
@@ -250,8 +250,8 @@ Public Class OrderTransaction
 
     ' The lines of an order with their product and pallet names.
     Public Sub getOrderItem(ByVal Order_Index As String)
-        Fill(" SELECT OI.*, S.Sku_Id, S.Str1 AS Product_Name, PT.Description AS Pallet_Name, OI.Pallet_Qty AS PalletQTY, " & _
-             " PH.PalletType_History_Index, PH.Qty_In, C.Customer_Name AS Company_Name, OI.Consignee_Index AS Customer_Shipping_Index, ID.Description AS ItemDefinition_Name_th " & _
+        Fill(" SELECT OI.*, S.Sku_Id, S.Str1 AS Product_Name, PT.pallet_Name AS Pallet_Name, OI.Pallet_Qty AS PalletQTY, " & _
+             " PH.PalletType_History_Index, PH.Qty_In, C.Company_Name, OI.Consignee_Index AS Customer_Shipping_Index, ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th " & _
              " FROM tb_OrderItem OI LEFT OUTER JOIN ms_SKU S ON OI.Sku_Index = S.Sku_Index " & _
              " LEFT OUTER JOIN ms_PalletType PT ON OI.PalletType_Index = PT.PalletType_Index " & _
              " LEFT OUTER JOIN tb_PalletType_History PH ON PH.Order_Index = OI.Order_Index AND PH.PalletType_Index = OI.PalletType_Index " & _

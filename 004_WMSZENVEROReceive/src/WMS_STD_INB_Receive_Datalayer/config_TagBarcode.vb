@@ -15,6 +15,19 @@ Public Class config_TagBarcode
         End Try
     End Sub
 
+    ''' <summary>The fields printed on the labels of one BarTender template (its rows in use), in GetDataTable.</summary>
+    Public Sub GetAllAsDataTable_Template(ByVal TEMPLATE_Name As String)
+        Try
+            SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@TEMPLATE_Name", SqlDbType.NVarChar, 255).Value = TEMPLATE_Name
+            SetSQLString = " SELECT * FROM config_TagBarcode WHERE IsUse = 1 AND TEMPLATE_Name = @TEMPLATE_Name "
+            SetCommandType = enuCommandType.Text
+            EXEC_DataAdapter()
+        Finally
+            disconnectDB()
+        End Try
+    End Sub
+
 End Class
 
 End Namespace

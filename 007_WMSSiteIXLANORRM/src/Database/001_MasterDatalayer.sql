@@ -1149,7 +1149,8 @@ CREATE TABLE [dbo].[ms_Process](
 	[add_branch] [int] NULL,
 	[update_by] [nvarchar](255) NULL,
 	[update_date] [datetime] NULL,
-	[update_branch] [int] NULL
+	[update_branch] [int] NULL,
+	[useCharge] [bit] NULL
 )
 GO
 CREATE TABLE [dbo].[ms_Product](

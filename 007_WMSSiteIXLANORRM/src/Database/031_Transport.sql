@@ -298,3 +298,30 @@ SELECT TM.TransportManifest_Index, TM.TransportManifest_No, TM.TransportManifest
        (SELECT COUNT(*) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Bill_Sum
 FROM tb_TransportManifest TM
 GO
+-- Sales orders with their delivery status text (the delivery-result screens).
+CREATE VIEW [dbo].[VIEW_SalesOrder_DeliveryResult] AS
+SELECT T.*, SO.Time_ExpectedDocPickup, SO.Status AS Status_So, SO.add_by AS Add_by, DS.Description AS Status_Manifest_Desc
+FROM VIEW_SO_TruckLoad T
+LEFT JOIN tb_SalesOrder SO ON SO.SalesOrder_Index = T.SalesOrder_Index
+LEFT JOIN config_TransportDespatchStatus DS ON DS.Status = T.Status_Manifest
+GO
+-- Manifest items on their truck: the item, its trip, its sales order and the delivery status text.
+-- Every trip is a main manifest (see VIEW_TransportManifest_Summary).
+CREATE VIEW [dbo].[VIEW_TransportManifest_OnTruck] AS
+SELECT I.TransportManifest_Index, I.TransportManifestItem_Index, I.SalesOrder_Index, I.Process_Id, I.Status AS Status_Id_Item,
+       I.Qty_Shipped, I.Weight_Shipped, I.Volume_Shipped, I.Mile_AtDestination, I.chk_Problem, I.Comment AS Comment_ManifestItem,
+       I.Time_DeliveryToDestination, I.Time_DocReturnedToDC, I.Time_DocReturnedToSource, I.Time_DocReturnedToOwner, I.Time_DocConfirmedByOwner,
+       I.Customer_Index, I.Customer_Shipping_Index, I.Customer_Shipping_Location_Index,
+       1 AS chkItemOnTruck, 0 AS IsSubmanifest,
+       TM.TransportManifest_No, TM.TransportManifest_Date, TM.Trip_Sequence, TM.Vehicle_Index, TM.Vehicle_License_No, TM.Vehicle_License_No AS Vehicle_No,
+       TM.Status AS Status_Id,
+       SO.SalesOrder_No, SO.SalesOrder_Date, SO.Status_Manifest, DS.Description AS Status_Manifest_Desc,
+       C.Customer_Name, CS.Company_Name AS Customer_Shipping, CSL.Shipping_Location_Name
+FROM tb_TransportManifestItem I
+INNER JOIN tb_TransportManifest TM ON TM.TransportManifest_Index = I.TransportManifest_Index
+LEFT JOIN tb_SalesOrder SO ON SO.SalesOrder_Index = I.SalesOrder_Index
+LEFT JOIN config_TransportDespatchStatus DS ON DS.Status = SO.Status_Manifest
+LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = I.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON CSL.Customer_Shipping_Location_Index = I.Customer_Shipping_Location_Index
+GO

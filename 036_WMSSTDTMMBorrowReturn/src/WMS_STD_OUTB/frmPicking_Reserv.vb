@@ -26,8 +26,8 @@ Namespace Global.WMS_STD_OUTB
         Friend WithEvents lblCustomer As System.Windows.Forms.Label
         Friend WithEvents lblSku_Id As System.Windows.Forms.Label
         Friend WithEvents txtSku_Id As System.Windows.Forms.TextBox
-        Friend WithEvents chkOrder_No As System.Windows.Forms.CheckBox
-        Friend WithEvents txtOrder_No As System.Windows.Forms.TextBox
+        Public WithEvents chkOrder_No As System.Windows.Forms.CheckBox
+        Public WithEvents txtOrder_No As System.Windows.Forms.TextBox
         Friend WithEvents btnSearch As System.Windows.Forms.Button
         Friend WithEvents grdLocationBalance As System.Windows.Forms.DataGridView
         Friend WithEvents btnSelect As System.Windows.Forms.Button

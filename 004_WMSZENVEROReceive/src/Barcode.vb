@@ -2,6 +2,8 @@ Imports BarcodeNETWorkShop
 Imports System.Data
 Imports System.IO
 
+Namespace Global.WMS_OP_Barcode
+
 ''' <summary>
 ''' Wraps one BarcodeNETWindows instance, so settings made through the setters stay on it for later
 ''' calls on the same object.
@@ -118,3 +120,4 @@ Public Class Barcode
         objBarcode.SupplementalTextStyle = BarcodeNETWorkShop.SUPPLEMENTAL_TEXT_STYLE.ONTOP
     End Sub
 End Class
+End Namespace

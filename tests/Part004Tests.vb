@@ -1,0 +1,128 @@
+Imports WMS_STD_INB_Receive_Datalayer
+Imports WMS_STD_Master_Datalayer
+
+''' <summary>
+''' Part 004 (goods receipt): a receive order is saved with its lines and pallets in one go and
+''' saved again as an update; the lines without tags get tags (one per line), and a tagged line
+''' no longer waits for tags; putting a line away (Insert_OrderItemLocation) and the balance check
+''' after the save set the order's status from what is stored; deleting a line takes its tags.
+''' </summary>
+<Collection("Database")>
+Public Class Part004Tests
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewOrder(ParamArray qty() As Double) As tb_Order
+        Dim order As New tb_Order With {.Order_No = "RC" & Guid.NewGuid().ToString("N").Substring(0, 8), .Order_Date = New Date(2024, 5, 2),
+                                        .Order_Time = "10:30", .Customer_Index = "0010000000001", .DocumentType_Index = "0010000000001", .Lot_No = "L1"}
+        Dim items As New List(Of tb_OrderItem)
+        For i As Integer = 0 To qty.Length - 1
+            items.Add(New tb_OrderItem With {.Sku_Index = "SKU" & i, .Plot = "P" & i, .ItemStatus_Index = "0010000000001", .Package_Index = "0010000000001",
+                                             .Qty = qty(i), .Ratio = 1, .Total_Qty = qty(i), .Weight = 12, .Volume = 3, .Seq = i + 1})
+        Next
+        Dim trans As New OrderTransaction(OrderTransaction.enuOperation_Type.ADDNEW, order, items, New List(Of tb_PalletType_History))
+        Dim saved = trans.SaveData()
+        Assert.Equal(order.Order_Index, saved)
+        Return order
+    End Function
+
+    Private Shared Function ItemIndexes(order As tb_Order) As List(Of String)
+        Dim trans As New OrderTransaction(OrderTransaction.enuOperation_Type.SEARCH)
+        trans.getOrderItem(order.Order_Index)
+        Return trans.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("OrderItem_Index").ToString).ToList()
+    End Function
+
+    <Fact>
+    Public Sub SaveData_AddsTheOrderAndItsLines_ThenUpdatesThemInPlace()
+        Dim order = NewOrder(5, 2)
+
+        Assert.NotEqual("", order.Order_Index)
+        Assert.Equal(order.Order_No, Scalar("SELECT Order_No FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'"))
+        Assert.Equal("7", Scalar("SELECT SUM(Total_Qty) FROM tb_OrderItem WHERE Order_Index = '" & order.Order_Index & "'"))
+
+        Dim lines = ItemIndexes(order)
+        Dim items As New List(Of tb_OrderItem) From {New tb_OrderItem With {.OrderItem_Index = lines(0), .Sku_Index = "SKU0", .Qty = 9, .Ratio = 1, .Total_Qty = 9}}
+        order.Comment = "checked"
+        Dim update As New OrderTransaction(OrderTransaction.enuOperation_Type.UPDATE, order, items, New List(Of tb_PalletType_History))
+        update.SaveData()
+
+        Assert.Equal("checked", Scalar("SELECT Comment FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'"))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_OrderItem WHERE Order_Index = '" & order.Order_Index & "'"))
+        Assert.Equal("9", Scalar("SELECT Total_Qty FROM tb_OrderItem WHERE OrderItem_Index = '" & lines(0) & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Tags_AreMadeForUntaggedLinesOnly_AndCountAgainstTheLinesBalance()
+        Dim order = NewOrder(4, 6)
+        Dim tag As New tb_TAG(tb_TAG.enuOperation_Type.SEARCH)
+        tag.getOrderItemNonTag(order.Order_Index)
+        Assert.Equal(2, tag.DataTable.Rows.Count)
+
+        Dim row = tag.DataTable.Rows(0)
+        Dim one As New tb_TAG(tb_TAG.enuOperation_Type.ADDNEW) With {.Order_Index = order.Order_Index, .Order_No = row("Order_No").ToString,
+            .OrderItem_Index = row("OrderItem_Index").ToString, .Sku_Index = row("Sku_Index").ToString, .Qty = 4, .Qty_per_TAG = 4, .Weight_per_TAG = 12, .Volume_per_TAG = 3}
+        Dim multi As New tb_TAG(tb_TAG.enuOperation_Type.ADDNEW) With {.objItemCollection = New List(Of tb_TAG) From {one}}
+        Dim tagNo = multi.InsertData()
+
+        Assert.NotEqual("", tagNo)
+        tag.getOrderItemNonTag(order.Order_Index)
+        Assert.Equal(1, tag.DataTable.Rows.Count)
+        Assert.NotEqual(one.OrderItem_Index, tag.DataTable.Rows(0)("OrderItem_Index").ToString)
+
+        Dim item As New tb_OrderItem
+        item.searchByOrderItem_Index(one.OrderItem_Index)
+        Assert.Equal(0.0, CDbl(item.DataTable.Rows(0)("Qty_Bal")))
+
+        tag.getView_Tag(" AND T.TAG_No = '" & tagNo & "'")
+        Assert.Equal(order.Order_Index, tag.DataTable.Rows(0)("Order_Index").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub CheckBalance_SetsTheOrderStatus_FromWhatIsPutAway()
+        Dim order = NewOrder(10)
+        Dim line = ItemIndexes(order)(0)
+        Dim job As New tb_JobOrder With {.JobOrder_Index = "J" & Guid.NewGuid().ToString("N").Substring(0, 12), .JobOrder_No = "JO1",
+                                         .JobOrder_Date = New Date(2024, 5, 2), .Order_Index = order.Order_Index}
+        Dim status = Function() Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'")
+
+        Dim check As New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE)
+        check.SaveData(order.Order_Index)
+        Assert.Equal("1", status())
+
+        Dim put = Function(qty As Double) New tb_OrderItemLocation With {.Order_Index = order.Order_Index, .OrderItem_Index = line, .JobOrder_Index = job.JobOrder_Index,
+                                                                         .Sku_Index = "SKU0", .Location_Index = "NOLOC", .Qty = qty, .Total_Qty = qty, .Ratio = 1}
+        Dim store As New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.ADDNEW)
+        store.Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {put(4)}, job)
+        check.SaveData(order.Order_Index)
+        Assert.Equal("4", status())
+
+        store.Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {put(6)}, job)
+        check.SaveData(order.Order_Index)
+        Assert.Equal("5", status())
+        Assert.Equal("5", Scalar("SELECT Status FROM tb_JobOrder WHERE JobOrder_Index = '" & job.JobOrder_Index & "'"))
+        Assert.True(New OrderTransaction(OrderTransaction.enuOperation_Type.SEARCH).isItemLocation(line))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOrderItem_RemovesTheLineAndItsTags()
+        Dim order = NewOrder(3, 1)
+        Dim line = ItemIndexes(order)(0)
+        Dim tag As New tb_TAG(tb_TAG.enuOperation_Type.ADDNEW) With {.Order_Index = order.Order_Index, .OrderItem_Index = line, .Qty_per_TAG = 3}
+        tag.Insert()
+
+        Assert.True(New OrderTransaction(OrderTransaction.enuOperation_Type.DELETE).Delete_OrderItem(line))
+
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_OrderItem WHERE OrderItem_Index = '" & line & "'"))
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_Tag WHERE OrderItem_Index = '" & line & "'"))
+        Assert.Single(ItemIndexes(order))
+        Assert.False(New OrderTransaction(OrderTransaction.enuOperation_Type.SEARCH).isItemLocation(line))
+    End Sub
+
+End Class

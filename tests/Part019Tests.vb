@@ -1,0 +1,82 @@
+Imports BelvaLia
+Imports BelvaLia_Datalayer
+Imports WMS_STD_CONFIGURATION
+
+''' <summary>Part 019 (BelvaLia): the billing screens' settings dialogs save the module's rows, and an invoice's
+''' status reset returns it to the status a newly saved invoice has.</summary>
+<Collection("Database")>
+Public Class Part019Tests
+
+    Private Shared Sub Exec(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewKey() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    <Fact>
+    Public Sub ConfigBillingInvoice_SavesTheEditedValue_WhichConfigInvoiceThenReads()
+        Dim key = "USE_T_" & NewKey()
+        Exec("INSERT INTO config_Invoice (Config_Key, Config_Value) VALUES ('" & key & "', 'False')")
+        Exec("INSERT INTO config_Invoice (Config_Key, Config_Value) VALUES ('" & key & "_kept', 'False')")
+        Using dialog As New frmConfigBillingInvoice
+            Dim rows = dialog.LoadConfig()
+            rows.Select("Config_Key = '" & key & "'")(0)("Config_Value") = "True"
+            dialog.SaveConfig(rows)
+        End Using
+        Assert.True(New config_Invoice().getConfig_Key_USE(key))
+        Assert.False(New config_Invoice().getConfig_Key_USE(key & "_kept"))
+    End Sub
+
+    <Fact>
+    Public Sub ConfigBillingMemo_EditsOnlyTheMemoScreensRows()
+        Dim control = "txt_" & NewKey()
+        Exec("INSERT INTO config_txtField (control_txt, control_name_th, control_name_eng, field_name) VALUES ('" & control & "', 'th', 'en', 'frmMemoMain')")
+        Exec("INSERT INTO config_txtField (control_txt, control_name_th, control_name_eng, field_name) VALUES ('" & control & "', 'th', 'en', 'frmInvoice')")
+        Exec("INSERT INTO config_DataGridColumn (Form_Name, DataGrid_Name, Column_Name, Column_Text_Th, Column_Text_Eng, IsUse, Seq) VALUES ('frmMemoView', 'grdMemoItem', '" & control & "', 'a', 'A', 1, 0)")
+        Using dialog As New frmConfigBillingMemo
+            Dim captions = dialog.LoadRows(" SELECT * FROM config_txtField WHERE field_name IN (@Form1, @Form2) ")
+            Dim columns = dialog.LoadRows(" SELECT * FROM config_DataGridColumn WHERE Form_Name IN (@Form1, @Form2) ")
+            Dim caption = captions.Select("control_txt = '" & control & "'")
+            Assert.Single(caption)
+            caption(0)("control_name_eng") = "Memo No."
+            columns.Select("Column_Name = '" & control & "'")(0)("IsUse") = False
+            dialog.SaveConfig(captions, columns)
+        End Using
+        Assert.Equal("Memo No.", Scalar("SELECT control_name_eng FROM config_txtField WHERE control_txt = '" & control & "' AND field_name = 'frmMemoMain'"))
+        Assert.Equal("en", Scalar("SELECT control_name_eng FROM config_txtField WHERE control_txt = '" & control & "' AND field_name = 'frmInvoice'"))
+        Assert.False(CBool(Scalar("SELECT IsUse FROM config_DataGridColumn WHERE Column_Name = '" & control & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceResetStatus_ReturnsABilledInvoiceToTheStatusOfANewOne()
+        Dim header As New tb_Invoice
+        header.Invoice_Index = NewKey()
+        header.Invoice_No = "INV" & header.Invoice_Index.Substring(0, 8)
+        header.Invoice_Date = Date.Today
+        header.Due_Date = Date.Today
+        header.FullPaid_Date = Date.Today
+        header.Start_Date = Date.Today
+        header.End_Date = Date.Today
+        Dim invoiceIndex = New InvTransaction(InvTransaction.enuOperation_Type.Add, header, New List(Of tb_InvoiceItem)).SaveData()
+        Dim newStatus = Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'")
+        Exec("UPDATE tb_Invoice SET Status = " & CInt(frmInvoice.InvStatus.Billed) & " WHERE Invoice_Index = '" & invoiceIndex & "'")
+
+        ' frmInvoice's reset-status button: a billed invoice goes back to Planing.
+        Dim reset As New tb_Invoice(tb_Invoice.enuOperation_Type.ResetStatus, invoiceIndex, frmInvoice.InvStatus.Planing)
+        reset.SaveData()
+
+        Assert.Equal(newStatus, Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'"))
+    End Sub
+End Class

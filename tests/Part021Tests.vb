@@ -1,0 +1,72 @@
+Imports WMS_STD_Master_Datalayer
+Imports WMS_STD_RENLARIA_Packing
+Imports WMS_STD_RENLARIA_Packing_Datalayer
+
+''' <summary>Part 021: a packing job is saved, confirmed (audit logged) and then offered to packing-to-order.</summary>
+<Collection("Database")>
+Public Class Part021Tests
+
+    Private Shared Function NewIndex() As String
+        Return "K" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    ''' <summary>Saves a new packing job of one line and one work round; gives its index.</summary>
+    Private Shared Function SavePacking(packingNo As String) As String
+        Dim header As New tb_Packing With {.Packing_Index = NewIndex(), .Packing_No = packingNo, .Packing_date = New Date(2024, 3, 1),
+            .Customer_Index = "0010000000001", .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Qty_Product = 12,
+            .MfgDate = "2024-03-01", .ExpDate = "2025-03-01"}
+        Dim item As New tb_PackingItem With {.PackingItem_Index = NewIndex(), .Sku_Index = "0010000000008", .Package_Index = "0010000000002", .Qty = 24}
+        Dim work As New tb_Packing_WorkTime With {.Packing_WorkTime_Index = NewIndex(), .Work_Round = 1, .Employee_num = 2}
+        Dim trans As New PackingTransaction(PackingTransaction.enuOperation_Type.ADDNEW, header, New List(Of tb_PackingItem) From {item}, New List(Of tb_Packing_WorkTime) From {work})
+        Return trans.SaveData()
+    End Function
+
+    <Fact>
+    Public Sub SaveData_WritesTheJobWithItsLinesAndWorkTimes_AsStatus1()
+        Dim no = NewIndex()
+        Dim index = SavePacking(no)
+
+        Assert.Equal(index, Scalar("SELECT Packing_Index FROM tb_Packing WHERE Packing_No = '" & no & "'"))
+        Assert.Equal("1", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & index & "'"))
+        Assert.Equal("24", Scalar("SELECT SUM(Qty) FROM tb_PackingItem WHERE Packing_Index = '" & index & "'"))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_Packing_WorkTime WHERE Packing_Index = '" & index & "'"))
+        Assert.Equal(CStr(CInt(Sy_Audit_Log.Log_Type.Create_Packing)), Scalar("SELECT Log_Type_ID FROM Sy_Audit_Log WHERE Document_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateStatus_Confirm_LogsConfirmAndCancel_LogsCancel()
+        Dim confirmed = SavePacking(NewIndex())
+        Dim cancelled = SavePacking(NewIndex())
+
+        Assert.True(New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = confirmed}, 2))
+        Assert.True(New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = cancelled}, -1))
+
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & confirmed & "'"))
+        Assert.Equal("-1", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & cancelled & "'"))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM Sy_Audit_Log WHERE Document_Index = '" & confirmed & "' AND Log_Type_ID = " & CInt(Sy_Audit_Log.Log_Type.Confirm_Packing)))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM Sy_Audit_Log WHERE Document_Index = '" & cancelled & "' AND Log_Type_ID = " & CInt(Sy_Audit_Log.Log_Type.Cancel_Packing)))
+    End Sub
+
+    <Fact>
+    Public Sub PackingToOrderPopup_ListsConfirmedJobsOnly()
+        Dim confirmed = SavePacking(NewIndex())
+        Dim saved = SavePacking(NewIndex())
+        Call New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = confirmed}, 2)
+
+        Using frm As New frmPackingToOrder_popup
+            frm.getPackingView()
+            Dim listed = CType(CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView).DataSource, DataTable).AsEnumerable().Select(Function(r) r("Packing_Index").ToString()).ToList()
+            Assert.Contains(confirmed, listed)
+            Assert.DoesNotContain(saved, listed)
+        End Using
+    End Sub
+
+End Class

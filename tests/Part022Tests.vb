@@ -1,0 +1,84 @@
+Imports WMS_STD_RENLARIA_Packing_Datalayer
+
+''' <summary>Part 022: the receive order that packing-to-order writes (tb_Order, tb_OrderItem).</summary>
+<Collection("Database")>
+Public Class Part022Tests
+
+    Private Shared Function NewIndex() As String
+        Return "R" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function Line(qty As Double) As ml_Packing_Receive_OrderItem
+        Return New ml_Packing_Receive_OrderItem With {.OrderItem_Index = NewIndex(), .Sku_Index = "0010000000007", .Package_Index = "0010000000002",
+            .Qty = qty, .Ratio = 1, .Total_Qty = qty, .Plot = "L1", .Mfg_Date = New Date(2024, 3, 1), .Exp_date = New Date(2025, 3, 1)}
+    End Function
+
+    <Fact>
+    Public Sub SaveData_OrderAdd_ThenUpdateOrder_KeepsOneOrderWithItsLines()
+        Dim header As New ml_Packing_Receive_Order With {.Order_Index = NewIndex(), .Order_No = NewIndex(), .Customer_Index = "0010000000001", .Ref_No1 = "INV-1"}
+        Dim first = Line(5)
+        Dim index = New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.OrderAdd, header, New List(Of ml_Packing_Receive_OrderItem) From {first}).SaveData()
+        Assert.Equal(header.Order_Index, index)
+        Assert.Equal("1", Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & index & "'"))
+
+        header.Ref_No1 = "INV-2"
+        first.Qty = 7
+        Call New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.UpdateOrder, header, New List(Of ml_Packing_Receive_OrderItem) From {first, Line(3)}).SaveData()
+
+        Dim reader As New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.SELECT_BY)
+        reader.getOrderHeader(index)
+        Assert.Equal(1, reader.DataTable.Rows.Count)
+        Assert.Equal("INV-2", reader.DataTable.Rows(0)("Ref_No1").ToString())
+        reader.getOrderItemDetail(index)
+        Assert.Equal(2, reader.DataTable.Rows.Count)
+        Assert.Equal("10", Scalar("SELECT SUM(Qty) FROM tb_OrderItem WHERE Order_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveData_LineThatFails_RollsBackTheHeader()
+        Dim header As New ml_Packing_Receive_Order With {.Order_Index = NewIndex(), .Order_No = NewIndex()}
+        Dim good = Line(5)
+        ' A line whose property read fails stops the save after the header went in.
+        Dim broken As New BrokenLine With {.OrderItem_Index = NewIndex()}
+        Assert.ThrowsAny(Of Exception)(Sub() Call New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Add_New, header, New List(Of ml_Packing_Receive_OrderItem) From {good, broken}).SaveData())
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_Order WHERE Order_Index = '" & header.Order_Index & "'"))
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_OrderItem WHERE OrderItem_Index = '" & good.OrderItem_Index & "'"))
+    End Sub
+
+    Private Class BrokenLine
+        Inherits ml_Packing_Receive_OrderItem
+        Public Shadows ReadOnly Property Plot As String
+            Get
+                Throw New InvalidOperationException("unreadable")
+            End Get
+        End Property
+    End Class
+
+    <Fact>
+    Public Sub DeleteOrderItem_RemovesTheLine_AndIsItemLocationSeesPutAwayLines()
+        Dim header As New ml_Packing_Receive_Order With {.Order_Index = NewIndex(), .Order_No = NewIndex()}
+        Dim kept = Line(4)
+        Dim dropped = Line(6)
+        Call New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Add_New, header, New List(Of ml_Packing_Receive_OrderItem) From {kept, dropped}).SaveData()
+
+        Dim trans As New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Delete)
+        Assert.True(trans.Delete_OrderItem(dropped.OrderItem_Index))
+        Assert.Equal("4", Scalar("SELECT SUM(Qty) FROM tb_OrderItem WHERE Order_Index = '" & header.Order_Index & "'"))
+
+        Assert.False(trans.isItemLocation(kept.OrderItem_Index))
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, OrderItem_Index, Order_Index) VALUES ('" & NewIndex() & "', '" & kept.OrderItem_Index & "', '" & header.Order_Index & "')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Assert.True(trans.isItemLocation(kept.OrderItem_Index))
+    End Sub
+
+End Class

@@ -1,0 +1,48 @@
+Imports WMS_STD_RENLARIA_ProductionOrder_Datalayer
+
+''' <summary>Part 024: pallet-slip print counters and a tag's print status.</summary>
+<Collection("Database")>
+Public Class Part024Tests
+
+    Private Shared Function NewIndex() As String
+        Return "P" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    <Fact>
+    Public Sub CounterSlip_CountsEachTerminalOnItsOwn()
+        Dim terminalA = NewIndex()
+        Dim terminalB = NewIndex()
+        ' Each print takes a new data object, as frmPallet_Slip_OneByOne does.
+        Assert.Equal("1", New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE).CounterSlip("COUNTER_PALLETSLIP_PRINT", terminalA))
+        Assert.Equal("2", New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE).CounterSlip("COUNTER_PALLETSLIP_PRINT", terminalA))
+        Assert.Equal("1", New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE).CounterSlip("COUNTER_PALLETSLIP_PRINT", terminalB))
+        Assert.Equal("3", New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE).CounterSlip("COUNTER_PALLETSLIP_PRINT", terminalA))
+    End Sub
+
+    <Fact>
+    Public Sub UpdatePrintStatus_CopyCountsReprints_FirstPrintClearsTheCount()
+        Dim tagIndex = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No, TAG_Status) VALUES ('" & tagIndex & "', '" & tagIndex & "', 1)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim tag As New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE)
+
+        tag.UpdatePrintStatus(tagIndex, 1, "COPY(      )")
+        tag.UpdatePrintStatus(tagIndex, 1, "COPY(      )")
+        Assert.Equal("2", Scalar("SELECT Flo1 FROM tb_ProductionOrderTAG WHERE ProductionOrderTAG_Index = '" & tagIndex & "'"))
+        Assert.Equal("1", Scalar("SELECT Print_Status FROM tb_ProductionOrderTAG WHERE ProductionOrderTAG_Index = '" & tagIndex & "'"))
+
+        tag.UpdatePrintStatus(tagIndex, 1)
+        Assert.Equal("", Scalar("SELECT Flo1 FROM tb_ProductionOrderTAG WHERE ProductionOrderTAG_Index = '" & tagIndex & "'"))
+    End Sub
+
+End Class

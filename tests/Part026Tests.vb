@@ -1,0 +1,40 @@
+''' <summary>Part 026 (outbound reports): the reservation printout the reserve screens load by its name.</summary>
+<Collection("Database")>
+Public Class Part026Tests
+
+    Private Shared Function NewIndex() As String
+        Return "P" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Sub Execute(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    ''' <summary>The rows the report was given (the report stand-in keeps them).</summary>
+    Private Shared Function ReportRows(rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument) As DataTable
+        Return CType(rpt.GetType().GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(rpt), DataTable)
+    End Function
+
+    <Fact>
+    Public Sub ReservePrintout_IsListedForTheReserveScreens_AndLoadsTheChosenReservation()
+        Dim list As New WMS_STD_Master.config_Report
+        list.GetListReportName(W_Module.enmScreen_Name.Reserve_View)
+        Assert.Contains("RESERVE_PRINTOUT", list.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Report_Name").ToString))
+
+        Dim customer = NewIndex()
+        Dim chosen = NewIndex()
+        Execute("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & customer & "', 'C1', N'Reserver " & customer & "')")
+        Execute("INSERT INTO tb_Reserve (Reserve_Index, Reserve_No, Reserve_Date, Customer_Index, Status) VALUES ('" & chosen & "', 'RS" & chosen & "', '2024-03-05', '" & customer & "', 1)")
+        Execute("INSERT INTO tb_Reserve (Reserve_Index, Reserve_No, Reserve_Date, Customer_Index, Status) VALUES ('" & NewIndex() & "', 'RS2', '2024-03-05', '" & customer & "', 1)")
+
+        Dim loader As New WMS_STD_OUTB_Report.Loading_Report("RESERVE_PRINTOUT", "And Reserve_Index ='" & chosen & "'")
+        Dim rows = ReportRows(loader.LoadReport())
+        Assert.Equal("VIEW_RPT_ReserveHeader", rows.TableName)
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal("Reserver " & customer, rows.Rows(0)("Customer_Name").ToString)
+    End Sub
+
+End Class

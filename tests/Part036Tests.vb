@@ -1,0 +1,145 @@
+Imports WMS_STD_OBVIBEX_BorrowReturn_Datalayer
+
+''' <summary>
+''' Part 036 (borrow and return screens): the picking dialog they add stock with, the return
+''' quantities their screens book on the borrow lines, the borrow confirmation and their settings dialogs.
+''' </summary>
+<Collection("Database")>
+Public Class Part036Tests
+
+    Private Shared Function NewIndex() As String
+        Return "R" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Sub Execute(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    ' A balance of the customer's receive order (the balance index with "O" for its first letter) at the location.
+    Private Shared Sub InsertBalance(index As String, customer As String, location As String, qty As Double, reserved As Double, weight As Double)
+        Execute("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('O" & index.Substring(1) & "', 'ON" & index & "', '2024-02-01', '" & customer & "', 2)")
+        Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Customer_Index, Package_Index, Item_Package_Index, Tag_No, Lot_No, PLot, ItemStatus_Index, " &
+                " Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio, Mfg_Date, Exp_Date) " &
+                " VALUES ('" & index & "', 'O" & index.Substring(1) & "', '" & location & "', '0010000000007', '" & customer & "', '0010000000002', '0010000000002', 'TAG-" & index & "', 'L1', 'P1', '0010000000001', " &
+                qty & ", " & qty & ", " & weight & ", 0, " & qty & ", 0, " & reserved & ", 0, 0, 0, 0, 1, '2024-01-01', '2025-01-01')")
+    End Sub
+
+    <Fact>
+    Public Sub PickingDialog_ListsTheCustomersFreeStock_AndHandsBackTheTickedShare()
+        Dim customer = NewIndex()
+        Dim balance = NewIndex()
+        InsertBalance(balance, customer, "LOC-A", 10, 2, 20)
+        InsertBalance(NewIndex(), NewIndex(), "LOC-A", 10, 0, 20)
+
+        Dim dlg As New WMS_STD_OUTB.frmPicking_Reserv("0010000000050") With {.Customer_Index = customer}
+        Dim dt = dlg.GetLocationBalance("", "")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(8.0, CDbl(dt.Rows(0)("Qty")))
+
+        dt.Rows(0)("chkSelect") = True
+        dt.Rows(0)("Qty") = 4
+        Dim picked = WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(dt)
+        Assert.Equal(balance, picked.Rows(0)("LocationBalance_Index").ToString)
+        Assert.Equal(8.0, CDbl(picked.Rows(0)("WeightOut")))
+    End Sub
+
+    <Fact>
+    Public Sub PickingDialog_RefusesMoreThanTheFreeStock_AndGivesNothingWhenNoRowIsTicked()
+        Dim dt As New DataTable
+        For Each col In {"LocationBalance_Index", "Sku_Id", "Location_Alias"}
+            dt.Columns.Add(col, GetType(String))
+        Next
+        For Each col In {"Qty_Bal", "Qty_Free", "Weight_Bal", "Volume_Bal", "Qty_Item_Bal", "OrderItem_Price_Bal", "Qty"}
+            dt.Columns.Add(col, GetType(Double))
+        Next
+        dt.Columns.Add("chkSelect", GetType(Boolean))
+        dt.Rows.Add("LB1", "SKU1", "A-01", 10, 8, 20, 0, 10, 0, 9, False)
+        Assert.Null(WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(dt))
+
+        dt.Rows(0)("chkSelect") = True
+        Assert.ThrowsAny(Of Exception)(Function() WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(dt))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnScreens_BookAReturnOnTheBorrowLine_AndTakeItOffWhenTheReturnLineGoes()
+        Dim lineIndex = NewIndex()
+        Dim header As New tb_Borrow With {.Borrow_No = NewIndex(), .Borrow_Date = New Date(2024, 3, 1), .ExpectedReturn_Date = New Date(2024, 3, 15),
+                                          .Customer_Index = "0010000000001", .DocumentType_Index = "0010000000050", .Borrow_Name = "Somchai"}
+        Dim line As New tb_BorrowLocation With {.BorrowLocation_Index = lineIndex, .Sku_Index = "0010000000007", .Package_Index = "0010000000002",
+                                                .Total_Qty = 10, .Item_Qty = 10, .Status = 1, .MfgDate = New Date(2024, 1, 1), .ExpDate = New Date(2025, 1, 1)}
+        Assert.NotEqual("", New BorrowTransaction().SaveBorrow(header, {line}))
+
+        ' frmBorrowReturn adds a borrow line to the return (Returned), then deletes the return line (Borrow).
+        Call New BorrowReturnTransaction().UPDATEBORROW_ALLSTATUS(lineIndex, 4, BorrowReturnTransaction.enuReturn_Borrow.Returned)
+        Assert.Equal(6, New BorrowReturnTransaction().GetRemain_BorrowLocation(lineIndex))
+        Call New BorrowReturnTransaction().UPDATEBORROW_ALLSTATUS(lineIndex, 4, BorrowReturnTransaction.enuReturn_Borrow.Borrow)
+        Assert.Equal(10, New BorrowReturnTransaction().GetRemain_BorrowLocation(lineIndex))
+    End Sub
+
+    <Fact>
+    Public Sub BorrowConfirm_MovesTheWholeBalanceToTheBorrowLocation_AndConfirmsTheDocument()
+        Dim customer = NewIndex()
+        Dim balance = NewIndex()
+        InsertBalance(balance, customer, "LOC-FROM", 5, 5, 10)
+        Dim header As New tb_Borrow With {.Borrow_No = NewIndex(), .Borrow_Date = New Date(2024, 3, 1), .ExpectedReturn_Date = New Date(2024, 3, 15),
+                                          .Customer_Index = customer, .DocumentType_Index = "0010000000050", .Borrow_Name = "Somchai"}
+        Dim line As New tb_BorrowLocation With {.BorrowLocation_Index = NewIndex(), .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Order_Index = "O" & balance.Substring(1),
+                                                .Item_Package_Index = "0010000000002", .Total_Qty = 5, .Item_Qty = 5, .Weight = 10, .Status = 1,
+                                                .From_LocationBalance_Index = balance, .From_Location_Index = "LOC-FROM", .To_Location_Index = "LOC-BORROW",
+                                                .Old_ItemStatus_Index = "0010000000001", .New_ItemStatus_Index = "0010000000001", .Tag_No = "TAG-" & balance,
+                                                .MfgDate = New Date(2024, 1, 1), .ExpDate = New Date(2025, 1, 1)}
+        Dim index = New BorrowTransaction().SaveBorrow(header, {line})
+
+        Dim trans As New BorrowTransaction With {.NewBorrow_Index = index}
+        trans.Confirm_Transaction(New tb_Borrow With {.Borrow_Index = index, .Borrow_Date = New Date(2024, 3, 1)})
+
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_Borrow WHERE Borrow_Index = '" & index & "'"))
+        Assert.Equal("LOC-BORROW", Scalar("SELECT Location_Index FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+        Assert.Equal("0", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Settings_AColumnTurnedOffIsTheOneTheReturnGridHides_AndNotTheBorrowGrid()
+        Dim column = "Col_" & NewIndex()
+        Execute("INSERT INTO config_BorrowReturn (Controls_Name, Description, IsUse) VALUES ('" & column & "', 'Lot', 1)")
+        Execute("INSERT INTO config_Borrow (Controls_Name, Description, IsUse) VALUES ('" & column & "', 'Lot', 1)")
+
+        Dim dlg As New WMS_STD_CONFIGURATION.frmConfigBorrowReturn
+        Dim dt = dlg.LoadConfig()
+        dt.Select("Controls_Name = '" & column & "'")(0)("IsUse") = False
+        dlg.SaveConfig(dt)
+
+        Assert.Single(New tb_BorrowReturnLocation().getFieldConfig().Select("Controls_Name = '" & column & "'"))
+        Assert.Empty(New tb_BorrowLocation().getFieldConfig().Select("Controls_Name = '" & column & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Screens_OpenWithTheirImages()
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowView
+            Assert.NotNull(frm)
+        End Using
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrow
+            Assert.NotNull(frm)
+        End Using
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturnView
+            Assert.NotNull(frm)
+        End Using
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturn
+            Assert.NotNull(frm)
+        End Using
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrow_Popup
+            Assert.NotNull(frm)
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,211 @@
+''' <summary>
+''' Starts the SQL Server stand-in (stubs/SqlServer) on a test port with the program's database script
+''' (007_WMSSiteIXLANORRM/src/Database) and points W_Module.WV_ConnectionString at it. Test classes that need
+''' the database join the "Database" collection.
+''' </summary>
+Public Class DatabaseFixture
+    Implements IDisposable
+    ''' <summary>A free loopback port, so that test runs side by side each get their own server.</summary>
+    Public Shared ReadOnly Port As Integer = FreePort()
+    Private ReadOnly Server As Process
+
+    Public Sub New()
+        Dim root = AppDomain.CurrentDomain.BaseDirectory
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs"))
+            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
+        End While
+        Dim configuration = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Name
+        Dim exe = IO.Path.Combine(root, "stubs", "SqlServer", "bin", configuration, "SqlServer.exe")
+        Dim scripts = IO.Path.Combine(root, "007_WMSSiteIXLANORRM", "src", "Database")
+        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{scripts}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Server.BeginOutputReadLine()
+        Server.BeginErrorReadLine()
+        Dim deadline = Date.Now.AddSeconds(30)
+        Do
+            Try
+                Using probe As New System.Net.Sockets.TcpClient("127.0.0.1", Port)
+                End Using
+                Exit Do
+            Catch ex As System.Net.Sockets.SocketException When Date.Now < deadline AndAlso Not Server.HasExited
+                Threading.Thread.Sleep(200)
+            End Try
+        Loop
+        W_Module.WV_ConnectionString = $"Data Source=127.0.0.1,{Port};Initial Catalog=WMS;User ID=sa;Password=sa"
+    End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim listener As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim free = CType(listener.LocalEndpoint, System.Net.IPEndPoint).Port
+        listener.Stop()
+        Return free
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        System.Data.SqlClient.SqlConnection.ClearAllPools()
+        If Not Server.HasExited Then Server.Kill()
+        Server.Dispose()
+    End Sub
+End Class
+
+<CollectionDefinition("Database")>
+Public Class DatabaseCollection
+    Implements ICollectionFixture(Of DatabaseFixture)
+End Class
+
+''' <summary>The data path every datalayer class takes: DBType_SQLServer against the server.</summary>
+<Collection("Database")>
+Public Class SqlServerStandInTests
+    Private Shared ReadOnly EventDate As New Date(2024, 3, 15, 8, 30, 0)
+
+    Private Shared Function NewIndex() As String
+        Return "T" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Sub InsertLog(db As DBType_SQLServer, index As String, description As String)
+        With db.SQLServerCommand.Parameters
+            .Clear()
+            .Add("@Audit_Log_Index", SqlDbType.VarChar, 13).Value = index
+            .Add("@Log_Type_ID", SqlDbType.Int).Value = 101
+            .Add("@Event_Date", SqlDbType.DateTime).Value = EventDate
+            .Add("@Description", SqlDbType.VarChar).Value = description
+        End With
+        db.SetSQLString = "INSERT INTO Sy_Audit_Log (Audit_Log_Index, Log_Type_ID, Event_Date, Description) VALUES (@Audit_Log_Index, @Log_Type_ID, @Event_Date, @Description)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    <Fact>
+    Public Sub Select_FillsDataTableWithTypedColumns()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "received")
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT TOP 1 Log_Type_ID, Event_Date, ISNULL(Str1, 'none') + '/' + Description AS Note FROM [dbo].[Sy_Audit_Log] WHERE Audit_Log_Index = '" & index & "'"
+        db.EXEC_DataAdapter()
+        Dim row = db.GetDataTable.Rows(0)
+        Assert.Equal(1, db.GetDataTable.Rows.Count)
+        Assert.Equal(101, row("Log_Type_ID"))
+        Assert.Equal(EventDate, row("Event_Date"))
+        Assert.Equal("none/received", row("Note"))
+    End Sub
+
+    <Fact>
+    Public Sub Scalar_GivesTheFirstValueAsText_AndEmptyForNoRow()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "counted")
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM dbo.Sy_Audit_Log WHERE Audit_Log_Index = '" & index & "'"))
+        Assert.Equal("", Scalar("SELECT Description FROM Sy_Audit_Log WHERE Audit_Log_Index = 'no such row'"))
+    End Sub
+
+    <Fact>
+    Public Sub ParameterisedInsert_ReadsBackTheSameValues()
+        Dim index = NewIndex()
+        InsertLog(New DBType_SQLServer, index, "รับสินค้า O'Brien")
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Add("@Audit_Log_Index", SqlDbType.VarChar, 13).Value = index
+        db.SetSQLString = "SELECT Description, Event_Date FROM Sy_Audit_Log WHERE Audit_Log_Index = @Audit_Log_Index"
+        db.EXEC_DataAdapter()
+        Assert.Equal("รับสินค้า O'Brien", db.GetDataTable.Rows(0)("Description"))
+        Assert.Equal(EventDate, db.GetDataTable.Rows(0)("Event_Date"))
+    End Sub
+
+    <Fact>
+    Public Sub RolledBackTransaction_LeavesNoRow()
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.connectDB()
+        Dim trans = db.Connection.BeginTransaction()
+        db.SQLServerCommand.Transaction = trans
+        InsertLog(db, index, "rolled back")
+        trans.Rollback()
+        db.disconnectDB()
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Sy_Audit_Log WHERE Audit_Log_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ChkExceptionError_RunsTheScriptsProcedure_AndGivesFalseForNoError()
+        Dim f As New W_Function(W_Function.enmChkException.Chk)
+        Try
+            Assert.False(CBool(f.CHK_EXCEPTION_ERROR()))
+        Finally
+            f.disconnectDB()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BadStatement_ThrowsToTheCaller_AndClosesTheConnection()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT * FROM No_Such_Table"
+        Dim ex = Assert.Throws(Of Exception)(Sub() db.EXEC_DataAdapter())
+        Assert.Contains("No_Such_Table", ex.Message)
+        Assert.Equal(ConnectionState.Closed, db.Connection.State)
+    End Sub
+    <Fact>
+    Public Sub BatchWithoutSemicolons_RunsEachStatement()
+        ' SAVE_TB_WITHDRAWITEMLOCATION sends an INSERT and two UPDATEs in one batch with nothing between them.
+        Dim item = NewIndex(), balance = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.SetSQLString = "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Qty, Total_Qty) VALUES ('" & item & "', 1, 1)"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', 1, 0, 0, 0, 0)"
+        db.EXEC_Command()
+        Dim location As New WMS_STD_OUTB_WithDraw_Datalayer.tb_WithdrawItemLocation
+        location.SAVE_TB_WITHDRAWITEMLOCATION("W1", item, balance, 2, "P1", 4, 1, 1, "O1", "S1", "", "", "", "", "L1", "", 1, 4, 0, 1)
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItemLocation WHERE WithdrawItem_Index = '" & item & "'"))
+        Assert.Equal("4", Scalar("SELECT Total_Qty FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & item & "'"))
+        Assert.Equal("5", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeclaredVariables_CarryTheirValuesToTheBatchesLaterStatements()
+        ' The batch of JobOrderTransaction.isMaxDay (part 004): DECLARE, SET and SELECT with no GO between them.
+        Dim db As New DBType_SQLServer
+        db.connectDB()
+        Dim trans = db.Connection.BeginTransaction()
+        db.SQLServerCommand.Transaction = trans
+        db.SetSQLString = "INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('MaxDay', '30')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        db.SetSQLString = " DECLARE  @DateIn Datetime; DECLARE  @MaxDay int; set @MaxDay = (select convert(integer,config_value) as MaxDay from config_CustomSetting" &
+            " where Config_Key = 'MaxDay') set @DateIn = '" & Date.Today.AddDays(-40).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "'" &
+            " select datediff(day,getdate(),@DateIn) as DiffDay,@MaxDay - ABS(datediff(day,getdate(),@DateIn)) as numDay"
+        db.EXEC_DataAdapter()
+        trans.Rollback()
+        db.disconnectDB()
+        Assert.Equal(-40, db.GetDataTable.Rows(0)("DiffDay"))
+        Assert.Equal(-10, db.GetDataTable.Rows(0)("numDay"))
+    End Sub
+
+    <Fact>
+    Public Sub AliasEqualsColumns_AndNestedJoins_ReadAsSqlServerDoes()
+        Dim status = NewIndex(), sku = NewIndex(), bom = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, Status_ID) VALUES ('" & status & "', 'Good', 0)",
+                         "INSERT INTO ms_Product (Product_Index, Product_Name_th) VALUES ('" & sku & "', 'Soap')",
+                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('" & sku & "', 'SOAP-1', '" & sku & "')",
+                         "INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, ItemStatus_Index, Status_id) VALUES ('" & bom & "', '" & sku & "', '" & status & "', 0)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        ' SELECT chkSelect = CASE WHEN ... THEN convert(bit,0) ELSE convert(bit,1) END, ...
+        Dim statuses As New WMS_STD_Master_Datalayer.ms_ItemStatus
+        statuses.getItemStatusByDocumentType_Index_AllStatus("none")
+        Assert.Equal(False, statuses.GetDataTable.Select("ItemStatus_Index = '" & status & "'")(0)("chkSelect"))
+        ' getPackingBomView: ... LEFT OUTER JOIN ms_Product RIGHT OUTER JOIN ms_SKU ON ... ON ...
+        Dim view As New WMS_STD_Master_Datalayer.tb_PackingBom
+        view.getPackingBomView(bom, "")
+        Dim row = view.DataTable.Rows(0)
+        Assert.Equal({"SOAP-1", "Soap", "Good"}, {CStr(row("Sku_Id")), CStr(row("Product_Name_th")), CStr(row("Status"))})
+    End Sub
+End Class

@@ -1,0 +1,146 @@
+Imports BelvaLia_Datalayer
+
+''' <summary>Part 020 (BelvaLia_Datalayer): the billing data layer saves invoices and memos, moves their statuses,
+''' keeps service-charge groups unique per customer and reads the module's settings.</summary>
+<Collection("Database")>
+Public Class Part020Tests
+
+    Private Shared Sub Exec(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewKey() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    ''' <summary>A saved memo (status 3, ready to invoice) with one item.</summary>
+    Private Shared Function SaveMemo(ByRef memoItemIndex As String) As String
+        Dim header As New tb_MemoHeader
+        header.Memo_Index = NewKey()
+        header.Memo_Id = "M" & header.Memo_Index.Substring(0, 8)
+        header.Memo_Date = Date.Today
+        header.Customer_Index = "C1"
+        Dim item As New tb_MemoItem
+        item.Memo_Index = header.Memo_Index
+        item.Memo_Item_Index = NewKey()
+        item.ServiceCharge_Index = "SC1"
+        item.Amount = 150
+        item.start_date = Date.Today
+        item.end_date = Date.Today
+        Dim saved = New MemoTransaction(MemoTransaction.enuOperation_Type.Save, header, New List(Of tb_MemoItem) From {item}, New List(Of tb_MemoItemDetail)).SaveData()
+        memoItemIndex = item.Memo_Item_Index
+        Return saved
+    End Function
+
+    <Fact>
+    Public Sub MemoSave_WritesHeaderAndItems_AsSaved()
+        Dim memoItemIndex As String = ""
+        Dim memoIndex = SaveMemo(memoItemIndex)
+        Assert.Equal("1", Scalar("SELECT status_id FROM tb_MemoHeader WHERE Memo_Index = '" & memoIndex & "'"))
+        Assert.Equal("150", Scalar("SELECT Amount FROM tb_MemoItem WHERE Memo_Item_Index = '" & memoItemIndex & "' AND Memo_Index = '" & memoIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub MemoStatusUpdate_MovesHeaderItemsAndDetails()
+        Dim memoItemIndex As String = ""
+        Dim memoIndex = SaveMemo(memoItemIndex)
+        Assert.True(CBool(New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE).UDATE_STATUS(memoIndex, MemoTransaction.enuOperation_Type.SEARCH)))
+        Assert.Equal("3", Scalar("SELECT status_id FROM tb_MemoHeader WHERE Memo_Index = '" & memoIndex & "'"))
+        Assert.Equal("3", Scalar("SELECT status_id FROM tb_MemoItem WHERE Memo_Index = '" & memoIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceAdd_SavesHeaderAndItems_AndMarksTheMemoInvoiced()
+        Dim memoItemIndex As String = ""
+        Dim memoIndex = SaveMemo(memoItemIndex)
+        Call New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE).UDATE_STATUS(memoIndex, 3)
+
+        Dim header As New tb_Invoice
+        header.Invoice_Index = NewKey()
+        header.Invoice_No = "INV" & header.Invoice_Index.Substring(0, 8)
+        header.Invoice_Date = Date.Today
+        header.Due_Date = Date.Today.AddDays(30)
+        header.FullPaid_Date = header.Due_Date
+        header.Start_Date = Date.Today.AddDays(-30)
+        header.End_Date = Date.Today
+        header.Customer_Index = "C1"
+        header.Amount = 150
+        Dim item As New tb_InvoiceItem
+        item.InvoiceItem_Index = NewKey()
+        item.Item_Seq = 1
+        item.Amount = 150
+        item.Memo_Index = memoIndex
+        item.Memo_Item_Index = memoItemIndex
+        item.DocumentPlan_Date = Date.Today
+
+        Dim invoiceIndex = New InvTransaction(InvTransaction.enuOperation_Type.Add, header, New List(Of tb_InvoiceItem) From {item}).SaveData()
+
+        Assert.NotEqual(header.Invoice_Index, invoiceIndex)
+        Assert.Equal(CStr(CInt(enumObjectStatus.Normal)), Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'"))
+        Assert.Equal("1", Scalar("SELECT count(*) FROM tb_InvoiceItem WHERE Invoice_Index = '" & invoiceIndex & "'"))
+        ' The memo's only item went into the invoice, so the memo counts as invoiced (4).
+        Assert.Equal("4", Scalar("SELECT status_id FROM tb_MemoItem WHERE Memo_Item_Index = '" & memoItemIndex & "'"))
+        Assert.Equal("4", Scalar("SELECT status_id FROM tb_MemoHeader WHERE Memo_Index = '" & memoIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceView_ListsTheSavedInvoice_WithItsStatusText_AndStatusFilter()
+        Dim header As New tb_Invoice
+        header.Invoice_Index = NewKey()
+        header.Invoice_No = "INV" & header.Invoice_Index.Substring(0, 8)
+        header.Invoice_Date = Date.Today
+        header.Due_Date = Date.Today
+        header.FullPaid_Date = Date.Today
+        header.Start_Date = Date.Today
+        header.End_Date = Date.Today
+        Dim invoiceIndex = New InvTransaction(InvTransaction.enuOperation_Type.Add, header, New List(Of tb_InvoiceItem)).SaveData()
+
+        Dim view As New tb_Invoice
+        view.getInvoiceView(" AND Invoice_No = '" & header.Invoice_No & "'", "")
+        Assert.Equal(1, view.DataTable.Rows.Count)
+        Assert.Equal(invoiceIndex, view.DataTable.Rows(0)("Invoice_Index").ToString)
+        Assert.Equal("New", view.DataTable.Rows(0)("Description").ToString)
+        view.getInvoiceView(" AND Invoice_No = '" & header.Invoice_No & "'", "2")
+        Assert.Equal(0, view.DataTable.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ServiceChargeGroup_IsExistDesc_FindsOnlyTheSameCustomersLiveGroup()
+        Dim description = "G" & NewKey()
+        Dim group As New svar_ServiceChargeGroup()
+        group.ServiceChargeGroup_Index = NewKey()
+        group.ServiceCharge_Index = "SC1"
+        group.Customer_Index = "C1"
+        group.Description = description
+        group.IsActiveGroup = True
+        group.Insert()
+
+        Dim check As New svar_ServiceChargeGroup()
+        Assert.True(check.isExistDesc("C1", "SC1", description))
+        Assert.False(check.isExistDesc("C2", "SC1", description))
+        Exec("UPDATE svar_ServiceChargeGroup SET status_id = -1 WHERE Description = '" & description & "'")
+        Assert.False(check.isExistDesc("C1", "SC1", description))
+    End Sub
+
+    <Fact>
+    Public Sub ConfigInvoice_ReadsTheFlag_AndAnEmptyOrMissingKeyIsOff()
+        Dim key = "USE_T_" & NewKey()
+        Dim config As New config_Invoice
+        Assert.False(config.getConfig_Key_USE(key))
+        Exec("INSERT INTO config_Invoice (Config_Key, Config_Value) VALUES ('" & key & "', '')")
+        Assert.False(config.getConfig_Key_USE(key))
+        Exec("UPDATE config_Invoice SET Config_Value = 'True' WHERE Config_Key = '" & key & "'")
+        Assert.True(config.getConfig_Key_USE(key))
+        Assert.Equal("True", config.getConfig_Key_DEFUALT(key))
+    End Sub
+End Class

@@ -115,6 +115,28 @@ Public Class Part020Tests
     End Sub
 
     <Fact>
+    Public Sub Payment_IsSaved_MovesTheInvoiceStatus_AndShowsInThePaymentHistory()
+        Dim invoiceIndex = NewKey()
+        Exec("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Status) VALUES ('" & invoiceIndex & "', 'INV" & invoiceIndex.Substring(0, 8) & "', 2)")
+        Dim payment As New tb_Invoice_Payment
+        payment.Payment_Index = NewKey()
+        payment.Payment_No = "P" & payment.Payment_Index.Substring(0, 8)
+        payment.Payment_Date = Date.Today
+        payment.Invoice_Index = invoiceIndex
+        payment.Invoice_Date = Date.Today
+        payment.Payment_Amount = 40
+        payment.Invoice_Amount = 60
+        payment.status_invoice = 4
+        Call New tb_Invoice_Payment(tb_Invoice_Payment.enuOperation_Type.ADDNEW, payment).SaveData()
+
+        Assert.Equal("4", Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'"))
+        Dim history As New tb_Invoice_Payment
+        history.getPaymentHistory(" AND VIEW_PaymentHistory.Payment_No = '" & payment.Payment_No & "'")
+        Assert.Equal(1, history.DataTable.Rows.Count)
+        Assert.Equal("INV" & invoiceIndex.Substring(0, 8), history.DataTable.Rows(0)("Invoice_No").ToString)
+    End Sub
+
+    <Fact>
     Public Sub ServiceChargeGroup_IsExistDesc_FindsOnlyTheSameCustomersLiveGroup()
         Dim description = "G" & NewKey()
         Dim group As New svar_ServiceChargeGroup()

@@ -20,11 +20,19 @@ Public Class Part029Tests
 
     ' Runs a form's method where a message box (none found, an error) can't hold the tests.
     Private Shared Sub Invoke(target As Object, name As String)
+        Dim failure As Exception = Nothing
         Dim run As New Threading.Thread(
-            Sub() target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, Nothing)) With {.IsBackground = True}
+            Sub()
+                Try
+                    target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, Nothing)
+                Catch ex As Reflection.TargetInvocationException
+                    failure = ex.InnerException
+                End Try
+            End Sub) With {.IsBackground = True}
         run.SetApartmentState(Threading.ApartmentState.STA)
         run.Start()
         Assert.True(run.Join(60000), name & " stopped (a message box?)")
+        If failure IsNot Nothing Then Throw failure
     End Sub
 
     ''' <summary>A control of the form (the designer's Friend fields).</summary>

@@ -94,4 +94,44 @@ Public Class Part033Tests
             End Using
         Next
     End Sub
+
+    <Fact>
+    Public Sub WithdrawFromReservation_IsSavedWithItsLines_AndConfirmingTakesTheStockOut()
+        Dim balance = NewIndex(), reserve = NewIndex(), reserveNo = "RS" & NewIndex()
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, ReserveQty, ReserveWeight, ReserveVolume) " &
+             "VALUES ('" & balance & "', '0010000000007', '0010000000001', 10, 10, 20, 0, 4, 8, 0)")
+        Exec("INSERT INTO tb_Reserve (Reserve_Index, Reserve_No, Reserve_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & reserve & "', '" & reserveNo & "', '2024-03-01', '0010000000001', '0010000000050', 2)")
+        Exec("INSERT INTO tb_ReserveLocation (ReserveLocation_Index, Reserve_Index, Sku_Index, LocationBalance_Index, Package_Index, Qty, Total_Qty, Weight, Volume, Status) " &
+             "VALUES ('" & NewIndex() & "', '" & reserve & "', '0010000000007', '" & balance & "', '0010000000002', 4, 4, 8, 0, 1)")
+
+        Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW) With {.Reserve_Index = reserve, .DocumentPlan_No = reserveNo}
+        Dim wth = frm.SaveWithdraw(frm.GetReserveLines(reserve), New Date(2024, 3, 2))
+
+        Assert.False(New WMS_STD_OUTB_Reserv_Datalayer.ReserveTransaction(WMS_STD_OUTB_Reserv_Datalayer.ReserveTransaction.enuOperation_Type.SEARCH).CHECK_CANCEL(reserveNo))
+        Assert.True(New WithdrawTransaction(WithdrawTransaction.enuOperation_Type.chkBarCode_WithDraw).Withdraw_Confirm(wth))
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT Qty_Bal, ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"
+        db.EXEC_DataAdapter()
+        Assert.Equal(6.0, CDbl(db.GetDataTable.Rows(0)("Qty_Bal")))
+        Assert.Equal(0.0, CDbl(db.GetDataTable.Rows(0)("ReserveQty")))
+    End Sub
+
+    <Fact>
+    Public Sub WithdrawFromSalesOrder_ReservesWhatItPicks_AndGivesItBackWhenNotSaved()
+        Dim balance = NewIndex(), so = NewIndex(), customer = NewIndex()
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+             " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', '0010000000007', '" & customer & "', '0010000000002', 10, 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+        Exec("INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, Customer_Index, Status) VALUES ('" & so & "', 'SO" & so & "', '" & customer & "', 1)")
+        Exec("INSERT INTO tb_SalesOrderItem (SalesOrderItem_Index, SalesOrder_Index, Sku_Index, Package_Index, Qty, Total_Qty, status) VALUES ('" & NewIndex() & "', '" & so & "', '0010000000007', '0010000000002', 3, 3, 1)")
+
+        Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW)
+        Dim lines = frm.PickSalesOrders(New List(Of String) From {so})
+        Dim reserved = Function() New DBType_SQLServer With {.SetSQLString = "SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar}
+        Dim q = reserved() : q.EXEC_Command()
+        Assert.Equal("3", q.GetScalarOutput)
+
+        frm.ReleasePicked(lines)
+        q = reserved() : q.EXEC_Command()
+        Assert.Equal("0", q.GetScalarOutput)
+    End Sub
 End Class

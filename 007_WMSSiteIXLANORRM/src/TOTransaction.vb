@@ -392,7 +392,7 @@ Public Class TOTransaction
             audit.Document_No = CType(_objSaleOrder, tb_SalesOrder).SalesOrder_No
             audit.Ref_No1 = CType(_objSaleOrder, tb_SalesOrder).Str1
             audit.Ref_No1 = CType(_objSaleOrder, tb_SalesOrder).Str2
-            audit.Insert(Sy_Audit_Log.Log_Type.TO_INSERT)
+            audit.Insert(Sy_Audit_Log.Log_Type.Create_SO)
 
             ' This second pass runs after the renumbering and is not affected by it, because it
             ' updates the plan line named by DocumentProcess, not the lines just inserted.
@@ -941,7 +941,7 @@ Public Class TOTransaction
             Dim audit As New Sy_Audit_Log
             audit.Document_Index = oSaleOrder.SalesOrder_Index
             audit.Document_No = oSaleOrder.SalesOrder_No
-            audit.Insert(Sy_Audit_Log.Log_Type.TO_CANCEL)
+            audit.Insert(Sy_Audit_Log.Log_Type.Cancel_SO)
 
             ' count and check status completed PO and qty fully complete
             Dim _index As String = ""

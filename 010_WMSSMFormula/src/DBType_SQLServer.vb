@@ -256,6 +256,17 @@ Public Class DBType_SQLServer
     End Function
 
     ''' <summary>
+    ''' Runs the statement as a Scalar on this instance's connection and gives GetScalarOutput.
+    ''' </summary>
+    Public Function DBExeQuery_Scalar(ByVal pstrSQL As String, ByVal pCommandType As eCommandType) As String
+        SetSQLString = pstrSQL
+        SetCommandType = If(pCommandType = eCommandType.StoredProcedure, enuCommandType.StoredProcedure, enuCommandType.Text)
+        SetEXEC_TYPE = EXEC.Scalar
+        EXEC_Command()
+        Return GetScalarOutput
+    End Function
+
+    ''' <summary>
     ''' Runs the statement on this instance's connection and gives the number of rows it changed.
     ''' </summary>
     Public Function DBExeNonQuery(ByVal pstrSQL As String, ByVal pCommandType As eCommandType) As Integer

@@ -9,41 +9,7 @@ Imports System.Windows.Forms
 Partial Public Class frmASN
     Inherits System.Windows.Forms.Form
 
-#Region "Property"
 
-
-    Public Property Department_Index() As String
-        Get
-            Return _Department_Index
-        End Get
-        Set(ByVal value As String)
-            _Department_Index = value
-        End Set
-    End Property
-
-
-    Public Property Customer_Index() As String
-        Get
-            Return _Customer_Index
-        End Get
-        Set(ByVal value As String)
-            _Customer_Index = value
-        End Set
-    End Property
-
-    Public Property status() As String
-
-
-    Public Property AdvanceShipNotice_Index() As String
-        Get
-            Return _AdvanceShipNotice_Index
-        End Get
-        Set(ByVal value As String)
-            _AdvanceShipNotice_Index = value
-        End Set
-    End Property
-
-#End Region
 
 
     'กดปุ่ม ค้นหาลูกค้าผู้รับ ......................................................................................

@@ -98,11 +98,21 @@ CREATE TABLE [dbo].[config_TagBarcode](
 GO
 CREATE TABLE [dbo].[config_Order](
 	[Field_Name] nvarchar(100) NULL,
-	[IsUse] int NULL
+	[Column_Name] nvarchar(100) NULL,
+	[Description] nvarchar(255) NULL,
+	[IsUse] int NULL,
+	[IsRequired] int NULL,
+	[Msg_Th] nvarchar(255) NULL,
+	[Msg_En] nvarchar(255) NULL
 )
 GO
 CREATE TABLE [dbo].[config_OrderItem](
 	[Field_Name] nvarchar(100) NULL,
-	[IsUse] int NULL
+	[Column_Name] nvarchar(100) NULL,
+	[Description] nvarchar(255) NULL,
+	[IsUse] int NULL,
+	[IsRequired] int NULL,
+	[Msg_Th] nvarchar(255) NULL,
+	[Msg_En] nvarchar(255) NULL
 )
 GO

@@ -845,3 +845,81 @@ FROM tb_MemoHeader H
      LEFT JOIN ms_DocumentType D ON D.DocumentType_Index = H.DocumentType_Index
      LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 201 AND PS.Status = H.status_id
 GO
+-- Payment history (frmPaymentHistory, frmPayment): each payment with its invoice, customer and payment type.
+CREATE VIEW [dbo].[VIEW_PaymentHistory] AS
+SELECT P.*, I.Invoice_No, I.Net_Amt, I.Status, C.Customer_Id, C.Customer_Name, T.Description
+FROM tb_Invoice_Payment P
+     LEFT JOIN tb_Invoice I ON I.Invoice_Index = P.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
+     LEFT JOIN tb_Invoice_PaymentType T ON T.PaymentType_Index = P.PaymentType_Index
+GO
+-- Handling types that bear a service charge (frmServiceCharge_Config's handling list).
+CREATE TABLE [dbo].[svar_HandlingType_Charge](
+	[Type_Index] [varchar](100) NULL,
+	[Type] [nvarchar](500) NULL,
+	[Seq] [int] NULL,
+	[status_id] [int] NULL
+)
+GO
+-- A memo's items with their service charge and group (frmMemoMain).
+CREATE VIEW [dbo].[VIEW_MEMO_Item] AS
+SELECT MI.*, MI.status_id AS status, SC.ServiceCharge_Id, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc
+FROM tb_MemoItem MI
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = MI.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = MI.ServiceChargeGroup_Index
+GO
+-- An invoice's lines with their service charge, group and memo (frmInvoice).
+CREATE VIEW [dbo].[VIEW_InvoiceItem] AS
+SELECT II.*, II.Qty AS Total_Qty, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
+       MH.Memo_Id, MH.Memo_Date
+FROM tb_InvoiceItem II
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
+     LEFT JOIN tb_MemoHeader MH ON MH.Memo_Index = II.Memo_Index
+GO
+-- The provisional running numbers of part 010's Sy_Temp_AutoNumber (frmInvoice keys a new invoice by one, "T...",
+-- until InvTransaction gives it its Sy_AutoNumber index on saving).
+CREATE TABLE [dbo].[Sy_Temp_AutoNumber](
+	[Sys_Key] [varchar](50) NOT NULL,
+	[Sys_Value] [varchar](50) NULL,
+ CONSTRAINT [PK_Sy_Temp_AutoNumber] PRIMARY KEY CLUSTERED ([Sys_Key] ASC)
+)
+GO
+INSERT INTO Sy_Temp_AutoNumber (Sys_Key, Sys_Value) VALUES ('Invoice_Index', 'T000000000000')
+GO
+-- Products a customer is not charged for under a service charge (storage-charge calculation, handling rates).
+CREATE TABLE [dbo].[ms_SkuServiceNoCharge](
+	[Sku_Index] [varchar](100) NULL,
+	[Customer_Index] [varchar](100) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[svar_SkuServiceNoCharge](
+	[Sku_Index] [varchar](100) NULL,
+	[Customer_Index] [varchar](100) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[status_id] [int] NULL
+)
+GO
+-- The VAT codes a service charge may carry (frmServiceCharge checks the code typed against them).
+CREATE TABLE [dbo].[config_Winspeed_Vatcode](
+	[VatCode] [varchar](100) NULL,
+	[Description] [nvarchar](500) NULL,
+	[status_id] [int] NULL
+)
+GO
+-- The document references a service-charge rate may be tied to, per process (frmServiceCharge_Config).
+CREATE TABLE [dbo].[ms_DocumentRef](
+	[ref] [varchar](100) NULL,
+	[description] [nvarchar](500) NULL,
+	[process_id] [int] NULL,
+	[status] [int] NULL
+)
+GO
+-- The processes that bear service charges (MemoTransaction.enuOperation_Process), listed by the rate and memo screens.
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Receive', 1, 0, 1)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Withdraw', 2, 0, 1)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Transfer', 5, 0, 1)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Packing', 7, 0, 1)
+GO

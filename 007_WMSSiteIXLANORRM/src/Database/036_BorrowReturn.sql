@@ -96,3 +96,37 @@ FROM tb_Borrow B
      LEFT JOIN ms_SKU S ON S.Sku_Index = BL.Sku_Index
 WHERE B.Status IN (2, 3) AND BL.Total_Qty - ISNULL(BL.Return_Qty, 0) > 0 AND B.ExpectedReturn_Date < GETDATE()
 GO
+-- The lines of borrow documents as the borrow screen, the return screen (lines still out) and the
+-- borrow-overdue report read them. 006_ReportSite.sql holds a placeholder table of this name, which
+-- is replaced here by the view.
+DROP TABLE [dbo].[VIEW_Borrow_Detail]
+GO
+CREATE VIEW [dbo].[VIEW_Borrow_Detail] AS
+SELECT B.Borrow_Index, B.Borrow_No, B.Borrow_Date, B.Borrow_Name, B.ExpectedReturn_Date, B.Comment, B.Tel, B.Email,
+       B.DocumentType_Index, B.Department_index AS Department_Index, B.Department_Name AS Department_Des, B.Customer_Index,
+       C.Customer_Id, C.Title, C.Customer_Name,
+       BL.BorrowLocation_Index, BL.BorrowLocation_Index AS BorrowItem_Index, BL.Status, BL.Sku_Index, S.Sku_Id, S.Str1 AS Sku_Des, S.Str1 AS Description,
+       S.Str2, S.Product_Index, P.ProductType_Index, P.Product_Name_th, P.Product_Name_en, P.Product_Name_en AS Product_Name_eng,
+       S.Model_Index, S.Brand_Index, BL.Order_Index, BL.OrderItem_Index, O.Order_Date, BL.Lot_No, BL.Plot, BL.Serial_No, BL.Asset_No,
+       BL.AssetLocationBalance_Index, BL.Tag_No, BL.Package_Index, BL.Item_Package_Index, PK.Description AS Package_sku,
+       BL.Total_Qty, BL.Total_Qty AS Qty, ISNULL(BL.Return_Qty, 0) AS Return_Qty, BL.Total_Qty AS Borrow_Total_Qty,
+       BL.Weight, BL.Weight AS WeightOut, BL.Volume, BL.Volume AS VolumeOut, BL.Item_Qty AS QtyItemOut, BL.Price AS Price_Out,
+       BL.Pallet_Qty, BL.PalletType_Index, BL.PallNo AS Pallet_No, BL.MfgDate AS Mfg_Date, BL.ExpDate AS Exp_Date,
+       BL.From_LocationBalance_Index AS LocationBalance_Index, BL.To_LocationBalance_Index,
+       BL.Old_ItemStatus_Index, OS.Description AS Old_ItemStatus_Description, OS.Description AS ItemStatus,
+       BL.New_ItemStatus_Index, NS.Description AS New_ItemStatus_Des,
+       BL.From_Location_Index, FL.Location_Alias AS From_Location, BL.To_Location_Index, TL.Location_Alias AS To_Location,
+       TL.Location_Index, TL.Location_Alias, TL.Location_Id,
+       B.ExpectedReturn_Date AS OverOue_Date
+FROM tb_Borrow B
+     INNER JOIN tb_BorrowLocation BL ON BL.Borrow_Index = B.Borrow_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = B.Customer_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = BL.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = BL.Package_Index
+     LEFT JOIN tb_Order O ON O.Order_Index = BL.Order_Index
+     LEFT JOIN ms_ItemStatus OS ON OS.ItemStatus_Index = BL.Old_ItemStatus_Index
+     LEFT JOIN ms_ItemStatus NS ON NS.ItemStatus_Index = BL.New_ItemStatus_Index
+     LEFT JOIN ms_Location FL ON FL.Location_Index = BL.From_Location_Index
+     LEFT JOIN ms_Location TL ON TL.Location_Index = BL.To_Location_Index
+GO

@@ -1,0 +1,75 @@
+-- Columns of tb_Adjust (created in 041_VRWareHouse.sql) that AdjustTransaction_Update writes; the
+-- stored SELECT / ORDER BY text of a config_CustomSetting key (GetConfig_Picking, parts 016, 010).
+ALTER TABLE [dbo].[tb_Adjust] ADD [Adjust_Time] nvarchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Ref_No1] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Ref_No2] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Ref_No3] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Ref_No4] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Ref_No5] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Customer_Index] varchar(13) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [DocumentType_Index] varchar(13) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Comment] nvarchar(255) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Str1] nvarchar(100) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Str2] nvarchar(100) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Str3] nvarchar(100) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Str4] nvarchar(100) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Str5] nvarchar(100) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Flo1] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Flo2] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Flo3] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Flo4] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Flo5] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [Count_Amount] float NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [add_by] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [add_date] datetime NULL DEFAULT (getdate())
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [add_branch] int NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [update_by] varchar(50) NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [update_date] datetime NULL
+GO
+ALTER TABLE [dbo].[tb_Adjust] ADD [update_branch] int NULL
+GO
+ALTER TABLE [dbo].[config_CustomSetting] ADD [Config_Picking] nvarchar(2000) NULL
+GO
+-- The count document printout (ADJ_PRINTOUT, SUM_ADJ_PRINTOUT: dsSummary_Adjust of part 025): one row per
+-- counted line with its document, location, product and customer. frmAdjust_Update lists the
+-- config_Report rows of process 4 in its print box and loads the chosen one with "And Adjust_Index = ...".
+CREATE VIEW [dbo].[VIEW_Summary_Adjust] AS
+SELECT A.Adjust_Index, A.Adjust_No, A.Adjust_Date, A.Status, L.Location_Alias, AIL.Tag_No, S.Sku_Id, P.Product_Name_th,
+       AIL.Lot_No, AIL.Plot AS PLot, AIL.Serial_No, I.Description AS ItemStatus_Description, C.Title, C.Customer_Name,
+       AIL.Qty_Bal, AIL.Qty_1st_Count, AIL.Qty_2nd_Count, AIL.Qty_3rd_Count, AIL.Adjust_Qty
+FROM tb_Adjust A
+     INNER JOIN tb_AdjustItemLocation AIL ON AIL.Adjust_Index = A.Adjust_Index
+     LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ItemStatus I ON I.ItemStatus_Index = AIL.ItemStatus_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = A.Customer_Index
+GO
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('ADJ_PRINTOUT', 'WMS_STD_RENLARIA_Report', 1, 'dsSummary_Adjust', 'VIEW_Summary_Adjust', 'VIEW_Summary_Adjust', 'rptAdjust.rpt', N'ADJ_PRINTOUT', 4, 1),
+('SUM_ADJ_PRINTOUT', 'WMS_STD_RENLARIA_Report', 2, 'dsSummary_Adjust', 'VIEW_Summary_Adjust', 'VIEW_Summary_Adjust', 'rptSummary_Adjust.rpt', N'SUM_ADJ_PRINTOUT', 4, 1)
+GO

@@ -87,26 +87,46 @@ Public Class Part036Tests
         Assert.Equal(10, New BorrowReturnTransaction().GetRemain_BorrowLocation(lineIndex))
     End Sub
 
-    <Fact>
-    Public Sub BorrowConfirm_MovesTheWholeBalanceToTheBorrowLocation_AndConfirmsTheDocument()
+    ''' <summary>A borrow of a whole balance of 5 (its line index in lineIndex), confirmed.</summary>
+    Private Shared Function ConfirmedBorrow(ByRef balance As String, ByRef lineIndex As String) As String
         Dim customer = NewIndex()
-        Dim balance = NewIndex()
+        balance = NewIndex()
+        lineIndex = NewIndex()
         InsertBalance(balance, customer, "LOC-FROM", 5, 5, 10)
         Dim header As New tb_Borrow With {.Borrow_No = NewIndex(), .Borrow_Date = New Date(2024, 3, 1), .ExpectedReturn_Date = New Date(2024, 3, 15),
                                           .Customer_Index = customer, .DocumentType_Index = "0010000000050", .Borrow_Name = "Somchai"}
-        Dim line As New tb_BorrowLocation With {.BorrowLocation_Index = NewIndex(), .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Order_Index = "O" & balance.Substring(1),
+        Dim line As New tb_BorrowLocation With {.BorrowLocation_Index = lineIndex, .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Order_Index = "O" & balance.Substring(1),
                                                 .Item_Package_Index = "0010000000002", .Total_Qty = 5, .Item_Qty = 5, .Weight = 10, .Status = 1,
                                                 .From_LocationBalance_Index = balance, .From_Location_Index = "LOC-FROM", .To_Location_Index = "LOC-BORROW",
                                                 .Old_ItemStatus_Index = "0010000000001", .New_ItemStatus_Index = "0010000000001", .Tag_No = "TAG-" & balance,
                                                 .MfgDate = New Date(2024, 1, 1), .ExpDate = New Date(2025, 1, 1)}
         Dim index = New BorrowTransaction().SaveBorrow(header, {line})
-
         Dim trans As New BorrowTransaction With {.NewBorrow_Index = index}
         trans.Confirm_Transaction(New tb_Borrow With {.Borrow_Index = index, .Borrow_Date = New Date(2024, 3, 1)})
+        Return index
+    End Function
+
+    <Fact>
+    Public Sub BorrowConfirm_MovesTheWholeBalanceToTheBorrowLocation_AndConfirmsTheDocument()
+        Dim balance = "", lineIndex = ""
+        Dim index = ConfirmedBorrow(balance, lineIndex)
 
         Assert.Equal("2", Scalar("SELECT Status FROM tb_Borrow WHERE Borrow_Index = '" & index & "'"))
         Assert.Equal("LOC-BORROW", Scalar("SELECT Location_Index FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
         Assert.Equal("0", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnScreen_ListsWhatIsStillOutOfAConfirmedBorrow()
+        Dim balance = "", lineIndex = ""
+        Dim index = ConfirmedBorrow(balance, lineIndex)
+        Call New BorrowReturnTransaction().UPDATEBORROW_ALLSTATUS(lineIndex, 2, BorrowReturnTransaction.enuReturn_Borrow.Returned)
+
+        Dim trans As New BorrowReturnTransaction
+        trans.GetBorrowLocation(index)
+        Assert.Equal(1, trans.DataTable.Rows.Count)
+        Assert.Equal(3.0, CDbl(trans.DataTable.Rows(0)("Remain_Qty")))
+        Assert.Equal(lineIndex, trans.DataTable.Rows(0)("BorrowLocation_Index").ToString)
     End Sub
 
     <Fact>

@@ -15,6 +15,8 @@ Partial Public Class frmASN
         SEARCH = 3
         CANCEL = 4
         NULL = 5
+        INSERT = ADDNEW
+        Edit = UPDATE
     End Enum
     Public Enum LoadStatus
         Defalt = 0

@@ -179,8 +179,8 @@ Partial Public Class frmASN
 
     Private Sub btnSendOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendOrder.Click
         Try
-            Dim frmDeposit_WMS As New WMS_STD_INB_Receive.frmDeposit_WMS(WMS_STD_INB_Receive.frmDeposit_WMS.enuOperation_Type.Insert)
-            frmDeposit_WMS.Receive_Process = WMS_STD_INB_Receive.frmDeposit_WMS.Receive_Process_Enum.AdvanceShipNotice
+            Dim frmDeposit_WMS As New WMS_STD_INB_Receive.frmDeposit_WMS(WMS_STD_INB_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
+            frmDeposit_WMS.Plan_Process = WMS_STD_INB_Receive.frmDeposit_WMS.Receive_Process_Enum.ASN
             frmDeposit_WMS.DocumentPlan_No = _AdvanceShipNotice_No
             frmDeposit_WMS.DocumentPlan_Index = _AdvanceShipNotice_Index
             frmDeposit_WMS.Icon = Me.Icon

@@ -46,7 +46,7 @@ Public Class frmReportViewerMain_TM
     ''' This document is replaced by the one GetReportInfo returns.
     ''' </summary>
     Public oCrystal As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-    Dim oconfig_Report As New WMS_ZENVERO_Receive.Loading_Report_ZENVERO
+    Dim oconfig_Report As New WMS_STD_Master.config_Report
     ''' <summary>
     ''' Every matched case overwrites this before use.
     ''' </summary>

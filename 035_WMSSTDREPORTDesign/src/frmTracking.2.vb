@@ -225,7 +225,7 @@ Partial Public Class frmTracking
             dt.Rows.InsertAt(dtrNew, 0)
             ' A language other than Thai or English leaves DisplayMember unchanged, which is empty
             ' on first load.
-            Select Case WMS_STD_Formula.W_Module.WV_Language
+            Select Case WMS_STD_Formula.W_Module.WV_Language.Current_Language
                 Case vbLanguage.Thai
                     Me.cboReference.DisplayMember = "Description_th"
                 Case vbLanguage.English

@@ -130,3 +130,8 @@ FROM tb_Borrow B
      LEFT JOIN ms_Location FL ON FL.Location_Index = BL.From_Location_Index
      LEFT JOIN ms_Location TL ON TL.Location_Index = BL.To_Location_Index
 GO
+-- The print-outs the borrow (Process_Id 13) and return (14) screens list (config_Report: 015_Master.sql).
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('rptBorrow', 'WMS_STD_TMM_BorrowReturn', 1, 'dsBorrow', 'VIEW_Borrow_Detail', 'VIEW_Borrow_Detail', 'rptBorrow.rpt', N'Borrow', 13, 1),
+('rptBorrowReturn', 'WMS_STD_TMM_BorrowReturn', 1, 'dsBorrowReturn', 'VIEW_BorrowReturn_Detail', 'VIEW_BorrowReturn_Detail', 'rptBorrowReturn.rpt', N'Borrow return', 14, 1)
+GO

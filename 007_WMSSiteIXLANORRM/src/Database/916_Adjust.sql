@@ -54,6 +54,9 @@ ALTER TABLE [dbo].[tb_Adjust] ADD [update_branch] int NULL
 GO
 ALTER TABLE [dbo].[config_CustomSetting] ADD [Config_Picking] nvarchar(2000) NULL
 GO
+-- The pallet type a document type's new tags start with (016 getBalance.getStrPalletType, Adjust_Support.genTag_No).
+ALTER TABLE [dbo].[ms_DocumentType] ADD [document_group_name] varchar(50) NULL
+GO
 -- The count document printout (ADJ_PRINTOUT, SUM_ADJ_PRINTOUT: dsSummary_Adjust of part 025): one row per
 -- counted line with its document, location, product and customer. frmAdjust_Update lists the
 -- config_Report rows of process 4 in its print box and loads the chosen one with "And Adjust_Index = ...".

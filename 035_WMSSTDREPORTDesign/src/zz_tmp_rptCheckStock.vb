@@ -1,0 +1,3 @@
+Public Class rptCheckStock
+ Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

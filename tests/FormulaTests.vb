@@ -29,6 +29,12 @@ Public Class FormulaDatabaseTests
         db.EXEC_Command()
         Try
             Assert.Equal("LR" & yy & "90000001", New Sy_DocumentNumber().getAuto_DocumentNumber("LR", "LocationReserve_No", "tb_LocationReserve"))
+            ' The form the savers use, on their own connection and transaction.
+            db.connectDB()
+            Dim trans = db.Connection.BeginTransaction()
+            Assert.Equal("LR" & yy & "90000001", New Sy_DocumentNumber().getAuto_DocumentNumber(db.Connection, trans, "LR", "LocationReserve_No", "tb_LocationReserve"))
+            trans.Rollback()
+            db.disconnectDB()
         Finally
             db.SQLServerCommand.Parameters.Clear()
             db.SetSQLString = "DELETE FROM tb_LocationReserve WHERE LocationReserve_Index = 'DOCNO_TEST'"

@@ -16,8 +16,11 @@ Public Class DBType_SQLServer
     Dim fldScalarOutput As String = ""
 
     Public Connection As SqlConnection = New SqlConnection(W_Module.WV_ConnectionString)
-    Public DataAdapter As SqlDataAdapter = New SqlDataAdapter
     Public SQLServerCommand As SqlCommand = New SqlCommand
+    ''' <summary>
+    ''' Selects through SQLServerCommand unless a caller sets another SelectCommand.
+    ''' </summary>
+    Public DataAdapter As SqlDataAdapter = New SqlDataAdapter(SQLServerCommand)
     Public SQLServerTransaction As SqlTransaction
     Public Transaction As SqlTransaction
     Public DS As DataSet = New DataSet

@@ -31,10 +31,10 @@ Partial Public Class frmMain
     ''' Errors go to the caller.
     ''' </summary>
     Private Sub getOnlineData()
-        Dim frmItemAlert As ml_Receive_ASN
+        Dim frmItemAlert As WMS_ZENVERO_Receive.ml_Receive_ASN
         Dim frmNoti As frmAlert_Online
         Try
-            frmItemAlert = New ml_Receive_ASN
+            frmItemAlert = New WMS_ZENVERO_Receive.ml_Receive_ASN
             frmNoti = New frmAlert_Online
             If frmItemAlert.CheckAlert_Online Then
                 frmNoti.ShowDialog()
@@ -346,7 +346,7 @@ Partial Public Class frmMain
         Try
             ' The import dialog is modal and leaves open child windows and the shortcut panel as
             ' they are. It only takes this window's icon.
-            Dim frm_In As New frmImport_Order
+            Dim frm_In As New WMS_ZENVERO_Receive.frmImport_Order
             frm_In.Icon = Me.Icon
             frm_In.ShowDialog()
 
@@ -369,7 +369,9 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuDayEnd_Recalculate_Click"
     Private Sub mnuDayEnd_Recalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDayEnd_Recalculate.Click
         Try
-
+            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmReCalculate
+            frm.Icon = Me.Icon
+            frm.ShowDialog()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -379,7 +381,9 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuDayEnd_NewRecal_Click"
     Private Sub mnuDayEnd_NewRecal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDayEnd_NewRecal.Click
         Try
-
+            Dim frm As New WMS_STD_RENLARIA_INVENTORY.frmNewLastRecal
+            frm.Icon = Me.Icon
+            frm.ShowDialog()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -389,6 +393,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuJob_TransportManifest_Doc_Click"
     Private Sub mnuJob_TransportManifest_Doc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_TransportManifest_Doc.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_STD_OUTB_Transport.frmTransportLoadDoc(WMS_STD_OUTB_Transport.frmTransportLoadDoc.Manifest_Mode.ADD)
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -475,7 +486,13 @@ Partial Public Class frmMain
 
     Private Sub mnuWMS_BorrowDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_BorrowDoc.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
 
+            Dim frm As New WMS_STD_TMM_BorrowReturn.frmBorrowView
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -486,6 +503,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuWMS_BorrowReturnDoc_Click"
     Private Sub mnuWMS_BorrowReturnDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_BorrowReturnDoc.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturnView
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -537,7 +561,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm_RG As New WMS_STD_INB_Receive.frmTag_Main
+            Dim frm_RG As New WMS_ZENVERO_Receive.frmTag_Main
             frm_RG.MdiParent = Me
             frm_RG.Show()
 
@@ -694,6 +718,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuInventory_Tracking_Click"
     Private Sub mnuInventory_Tracking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInventory_Tracking.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New WMS_STD_REPORT_Design.frmTracking
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.ToString)

@@ -5,7 +5,7 @@
 Public Class ucProductTypeGrd
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents grdProductType As New DataGridView
+    Public WithEvents grdProductType As New DataGridView
 
     Public Sub New()
         grdProductType.Dock = DockStyle.Fill

@@ -4,9 +4,9 @@
 Public Class ucRoom
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents lblRoom As New Label
-    Friend WithEvents chkRoom As New CheckBox
-    Friend WithEvents cbRoom As New ComboBox
+    Public WithEvents lblRoom As New Label
+    Public WithEvents chkRoom As New CheckBox
+    Public WithEvents cbRoom As New ComboBox
 
     Public Sub New()
         lblRoom.Text = "ห้อง"

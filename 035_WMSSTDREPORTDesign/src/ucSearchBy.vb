@@ -5,11 +5,11 @@
 Public Class ucSearchBy
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents lblSearchBy As New Label
-    Friend WithEvents chbSearchBy As New CheckBox
-    Friend WithEvents cbSearchBy As New ComboBox
-    Friend WithEvents txtSearchKey As New TextBox
-    Friend WithEvents dtDateCondition As New DateTimePicker
+    Public WithEvents lblSearchBy As New Label
+    Public WithEvents chbSearchBy As New CheckBox
+    Public WithEvents cbSearchBy As New ComboBox
+    Public WithEvents txtSearchKey As New TextBox
+    Public WithEvents dtDateCondition As New DateTimePicker
 
     Public Sub New()
         lblSearchBy.Text = "ค้นหาตาม"

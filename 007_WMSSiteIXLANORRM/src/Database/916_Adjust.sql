@@ -76,3 +76,6 @@ INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTab
 ('ADJ_PRINTOUT', 'WMS_STD_RENLARIA_Report', 1, 'dsSummary_Adjust', 'VIEW_Summary_Adjust', 'VIEW_Summary_Adjust', 'rptAdjust.rpt', N'ADJ_PRINTOUT', 4, 1),
 ('SUM_ADJ_PRINTOUT', 'WMS_STD_RENLARIA_Report', 2, 'dsSummary_Adjust', 'VIEW_Summary_Adjust', 'VIEW_Summary_Adjust', 'rptSummary_Adjust.rpt', N'SUM_ADJ_PRINTOUT', 4, 1)
 GO
+-- The production line Adjust_Support gives the tags of a count above the book (genTag_No: its Id is a digit of the tag).
+INSERT INTO ms_ProductionLine (ProductionLine_Index, ProductionLine_Id, Description) VALUES ('0010000000000', '0', N'Adjust')
+GO

@@ -1,0 +1,41 @@
+-- Part 035 (report designer screens): the views its searches read.
+
+-- Withdrawn items with their withdrawal, SKU, package, status and location
+-- (035 frmTracking "withdraw" search, 002 tb_WithdrawItem.SearchWithDrawAssetItemLocation).
+CREATE VIEW [dbo].[VIEW_WithDrawAssetItemLocation] AS
+SELECT WIL.WithdrawItemLocation_Index, WIL.Withdraw_Index, WIL.WithdrawItem_Index, WIL.Order_Index,
+	W.Withdraw_No, W.Withdraw_Date, W.SO_No, W.Customer_Index, W.DocumentType_Index,
+	W.Ref_No1, W.Ref_No2, W.Ref_No3, WI.Str4 AS str4,
+	WIL.Sku_Index, SKU.Sku_Id, SKU.Str1 AS SKU_Description, P.ProductType_Index,
+	WIL.Qty, WIL.Total_Qty, WIL.Weight AS WeightOut, WIL.Volume AS VolumeOut,
+	WIL.Price AS Price_Out, WIL.Item_Qty AS QtyItemOut,
+	WIL.Package_Index, PK.Description AS Sku_PackageDescription, SPK.Description AS Description,
+	WIL.ItemStatus_Index, IST.Description AS ItemStatus_Description,
+	WIL.Lot_No, WIL.Plot AS PLot, WIL.Tag_No, WIL.Serial_No, WIL.Location_Index, L.Location_Alias,
+	WI.Mfg_Date, WI.Exp_Date, WIL.add_by AS Add_By, WIL.Status
+FROM tb_WithdrawItemLocation WIL
+INNER JOIN tb_Withdraw W ON WIL.Withdraw_Index = W.Withdraw_Index
+LEFT JOIN tb_WithdrawItem WI ON WIL.WithdrawItem_Index = WI.WithdrawItem_Index
+LEFT JOIN ms_SKU SKU ON WIL.Sku_Index = SKU.Sku_Index
+LEFT JOIN ms_Product P ON SKU.Product_Index = P.Product_Index
+LEFT JOIN ms_Package PK ON WIL.Package_Index = PK.Package_Index
+LEFT JOIN ms_Package SPK ON SKU.Package_Index = SPK.Package_Index
+LEFT JOIN ms_ItemStatus IST ON WIL.ItemStatus_Index = IST.ItemStatus_Index
+LEFT JOIN ms_Location L ON WIL.Location_Index = L.Location_Index
+WHERE W.Status <> -1
+GO
+
+-- Serial numbers shipped out, with their sales order, consignee, SKU and delivery trip (035 frmSerachSN).
+CREATE VIEW [dbo].[VIEW_SearchSN] AS
+SELECT WIL.Serial_No, W.SO_No AS SalesOrder_No, W.Withdraw_No, W.Withdraw_Date,
+	W.Customer_Index, W.Customer_Shipping_Index, CS.Company_Name,
+	WIL.Sku_Index AS SKU_Index, SKU.Sku_Id, SKU.Str1, P.ProductType_Index, WIL.Total_Qty,
+	SO.Time_DocTripConfirmed, W.Vehicle_No AS Truck_No, W.Checker_Name AS Employee_name
+FROM tb_WithdrawItemLocation WIL
+INNER JOIN tb_Withdraw W ON WIL.Withdraw_Index = W.Withdraw_Index
+LEFT JOIN tb_SalesOrder SO ON W.SO_No = SO.SalesOrder_No
+LEFT JOIN ms_Customer_Shipping CS ON W.Customer_Shipping_Index = CS.Customer_Shipping_Index
+LEFT JOIN ms_SKU SKU ON WIL.Sku_Index = SKU.Sku_Index
+LEFT JOIN ms_Product P ON SKU.Product_Index = P.Product_Index
+WHERE W.Status <> -1 AND WIL.Serial_No IS NOT NULL AND WIL.Serial_No <> ''
+GO

@@ -1,3 +1,0 @@
-Public Class rptCheckStock
- Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
-End Class

@@ -1,0 +1,67 @@
+Imports WMS_STD_Report
+Imports WMS_STD_REPORT_Design
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Windows.Forms
+
+''' <summary>Part 034: the main report screen, its filters and the report they run.</summary>
+<Collection("Database")>
+Public Class Part034Tests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Control, ByVal name As String) As T
+        Return DirectCast(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a customer box.</summary>
+    Private Shared Sub WriteConfig()
+        Dim xml = "<Report_Configuration><rptT034ABC>" &
+            "<StoreProc_Name>sp_Gen_ABC_ValueReport</StoreProc_Name><Report_File>rptABCAnalysis.rpt</Report_File>" &
+            "<Control><Control_Name>ucFrom</Control_Name><Control_Type>ucStartDate</Control_Type>" &
+            "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@BDate</StoreProc_Parameter_Name></Parameter></Control>" &
+            "<Control><Control_Name>ucTo</Control_Name><Control_Type>ucStartDate</Control_Type>" &
+            "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@EDate</StoreProc_Parameter_Name></Parameter></Control>" &
+            "<Control><Control_Name>ucCustomerBox</Control_Name><Control_Type>ucTextBox</Control_Type>" &
+            "<Parameter><Control_Name_Parameter>PST_UCTEXTBOX</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
+            "</rptT034ABC></Report_Configuration>"
+        IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\XMLReport_Config.xml", xml)
+    End Sub
+
+    ''' <summary>Choosing a report in the tree places its filters; Preview runs its procedure with their values and shows the result.</summary>
+    <Fact>
+    Public Sub ChosenReport_PreviewRunsItsProcedureWithTheFilterValues()
+        WriteConfig()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Customer_Index) VALUES ('T034S1', 'T034-S1', 'A', 'A', 'T034C')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T034W1', '2032-02-10 10:00:00', 'T034C', 2)")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T034W2', '2032-03-10 10:00:00', 'T034C', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T034I1', 'T034W1', 'T034S1', 7)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T034I2', 'T034W2', 'T034S1', 100)")
+        Using screen As New frmMainReport
+            screen.Show()
+            Dim tree As New TreeView
+            Dim node As New TreeNode("ABC") With {.Tag = "rptT034ABC"}
+            tree.Nodes.Add(node)
+            tree.SelectedNode = node
+            screen.AnyTree_DoubleClick(tree, EventArgs.Empty)
+
+            Find(Of ucStartDate)(screen, "ucFrom").dtStartDate.Value = New Date(2032, 2, 1)
+            Find(Of ucStartDate)(screen, "ucTo").dtStartDate.Value = New Date(2032, 2, 28)
+            Find(Of ucTextBox)(screen, "ucCustomerBox").txtTextBox.Text = "T034C"
+            screen.btnPrintReport_Click(Nothing, EventArgs.Empty)
+
+            Dim rpt = DirectCast(Find(Of CrystalReportViewer)(screen, "CrystalReportViewer1").ReportSource, ReportDocument)
+            Assert.NotNull(rpt)
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "SELECT Sku_Id, Sum_Qty FROM temp_ABC_Value_Report"
+            db.EXEC_DataAdapter()
+            Dim row = db.GetDataTable.Rows.Cast(Of DataRow).Single
+            Assert.Equal("T034-S1", row("Sku_Id").ToString)
+            Assert.Equal(7.0, CDbl(row("Sum_Qty")))
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,68 @@
+Imports WMS_STD_REPORT_Design
+
+''' <summary>Part 035: the tracking and serial-number search screens of the report designer part.</summary>
+<Collection("Database")>
+Public Class Part035Tests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Sub InsertWithdrawal(ByVal key As String, ByVal status As Integer)
+        Exec($"INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, Customer_Shipping_Index, SO_No, Vehicle_No, Status) VALUES ('{key}W', '{key}-WD', '2031-05-02 10:00:00', 'T035C', 'T035CS', '{key}-SO', 'TRUCK-1', {status})")
+        Exec($"INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Str4, Mfg_Date, Exp_Date) VALUES ('{key}I', '{key}W', 'T035S', 'PL-9', '2031-01-01', '2032-01-01')")
+        Exec($"INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, WithdrawItem_Index, Order_Index, Sku_Index, Package_Index, Serial_No, Qty, Total_Qty, Weight, Volume, Price, Item_Qty, add_by) VALUES ('{key}L1', '{key}W', '{key}I', 'T035O', 'T035S', 'T035P', '{key}-SN1', 2, 2, 1, 1, 10, 2, 'tester')")
+        Exec($"INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, WithdrawItem_Index, Order_Index, Sku_Index, Package_Index, Serial_No, Qty, Total_Qty, Weight, Volume, Price, Item_Qty, add_by) VALUES ('{key}L2', '{key}W', '{key}I', 'T035O', 'T035S', 'T035P', '{key}-SN2', 3, 3, 1, 1, 15, 3, 'tester')")
+    End Sub
+
+    Private Shared Sub InsertMasters()
+        Exec("DELETE FROM ms_SKU WHERE Sku_Index = 'T035S'")
+        Exec("DELETE FROM ms_Package WHERE Package_Index = 'T035P'")
+        Exec("DELETE FROM ms_Customer_Shipping WHERE Customer_Shipping_Index = 'T035CS'")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index) VALUES ('T035S', 'T035-SKU', 'Tracked goods', 'T035P')")
+        Exec("INSERT INTO ms_Package (Package_Index, Description) VALUES ('T035P', 'BOX')")
+        Exec("INSERT INTO ms_Customer_Shipping (Customer_Shipping_Index, Company_Name) VALUES ('T035CS', 'Consignee 035')")
+    End Sub
+
+    ''' <summary>The tracking screen's withdrawal search: one line per item of the withdrawal, its location lines summed.</summary>
+    <Fact>
+    Public Sub Tracking_WithdrawSearch_SumsTheLocationLinesOfTheWithdrawal()
+        InsertMasters()
+        InsertWithdrawal("T035A", 1)
+        Dim tracking As New Tracking
+        tracking.getWithdrawItemLocationDetail(" WHERE (1=1)  AND (Withdraw_No = 'T035A-WD')")
+        Dim row = tracking.DataTable.Rows.Cast(Of DataRow).Single
+        Assert.Equal("T035-SKU", row("SKU_Id").ToString)
+        Assert.Equal(5.0, CDbl(row("Qty")))
+        Assert.Equal(25.0, CDbl(row("Price_Out")))
+        Assert.Equal("BOX", row("Sku_PackageDescription").ToString)
+        Assert.Equal("PL-9", row("str4").ToString)
+    End Sub
+
+    ''' <summary>A cancelled withdrawal is not tracked.</summary>
+    <Fact>
+    Public Sub Tracking_WithdrawSearch_LeavesOutACancelledWithdrawal()
+        InsertMasters()
+        InsertWithdrawal("T035B", -1)
+        Dim tracking As New Tracking
+        tracking.getWithdrawItemLocationDetail(" WHERE (1=1)  AND (Withdraw_No = 'T035B-WD')")
+        Assert.Equal(0, tracking.DataTable.Rows.Count)
+    End Sub
+
+    ''' <summary>The serial-number search finds the shipped serial number with its sales order and consignee.</summary>
+    <Fact>
+    Public Sub SearchSN_FindsTheShippedSerialNumber()
+        InsertMasters()
+        InsertWithdrawal("T035C", 1)
+        Dim search As New Search_SN
+        search.getSNItem(" AND (Serial_No ='T035C-SN2') ")
+        Dim row = search.DataTable.Rows.Cast(Of DataRow).Single
+        Assert.Equal("T035C-SO", row("SalesOrder_No").ToString)
+        Assert.Equal("Consignee 035", row("Company_Name").ToString)
+        Assert.Equal("TRUCK-1", row("Truck_No").ToString)
+        Assert.Equal(3.0, CDbl(row("Total_Qty")))
+    End Sub
+End Class

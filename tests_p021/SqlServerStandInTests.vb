@@ -54,4 +54,3 @@ Public Class DatabaseCollection
     Implements ICollectionFixture(Of DatabaseFixture)
 End Class
 
-''

@@ -13,11 +13,11 @@ Public Class frmAlert_Online
         Me.grdASN = New DataGridView With {.Name = "grdASN", .Location = New Point(12, 12), .Size = New Size(560, 170), .ReadOnly = True, .AllowUserToAddRows = False}
         Me.grdSO = New DataGridView With {.Name = "grdSO", .Location = New Point(12, 190), .Size = New Size(560, 170), .ReadOnly = True, .AllowUserToAddRows = False}
         Me.btnExit = New Button With {.Name = "btnExit", .Text = "Close", .Location = New Point(497, 368)}
+        Me.ClientSize = New Size(584, 402)
         Me.Controls.AddRange(New Control() {grdASN, grdSO, btnExit})
         Me.Name = "frmAlert_Online"
         Me.Text = "Today's ASN / Sales Orders"
         Me.StartPosition = FormStartPosition.CenterScreen
-        Me.ClientSize = New Size(584, 402)
     End Sub
 
     Private Sub frmAlert_Online_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -14,11 +14,11 @@ Public Class frmExpire
         Me.grdExpire = New DataGridView With {.Name = "grdExpire", .Location = New Point(12, 12), .Size = New Size(660, 360), .ReadOnly = True,
             .AllowUserToAddRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
         Me.btnExit = New Button With {.Name = "btnExit", .Text = "Close", .Location = New Point(597, 380), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
+        Me.ClientSize = New Size(684, 415)
         Me.Controls.AddRange(New Control() {grdExpire, btnExit})
         Me.Name = "frmExpire"
         Me.Text = "Expired Items"
         Me.StartPosition = FormStartPosition.CenterScreen
-        Me.ClientSize = New Size(684, 415)
     End Sub
 
     ''' <summary>True when a balance line with stock left has an expiry date on or before today.</summary>

@@ -29,10 +29,10 @@ Public Class frmOrderView
         Me.grdOrder = New DataGridView With {.Name = "grdOrder", .Location = New Point(12, 44), .Size = New Size(760, 400), .ReadOnly = True,
             .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect,
             .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
+        Me.ClientSize = New Size(784, 456)
         Me.Controls.AddRange(New Control() {dtpFrom, dtpTo, btnSearch, btnAdd, btnExit, grdOrder})
         Me.Name = "frmOrderView"
         Me.Text = "Receive Order"
-        Me.ClientSize = New Size(784, 456)
     End Sub
 
     Private Sub frmOrderView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

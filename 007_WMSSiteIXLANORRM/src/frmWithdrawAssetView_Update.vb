@@ -27,10 +27,10 @@ Public Class frmWithdrawAssetView_Update
         Me.grdWithdraw = New DataGridView With {.Name = "grdWithdraw", .Location = New Point(12, 44), .Size = New Size(760, 400), .ReadOnly = True,
             .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect,
             .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
+        Me.ClientSize = New Size(784, 456)
         Me.Controls.AddRange(New Control() {dtpFrom, dtpTo, btnSearch, btnAdd, btnExit, grdWithdraw})
         Me.Name = "frmWithdrawAssetView_Update"
         Me.Text = "Withdraw"
-        Me.ClientSize = New Size(784, 456)
     End Sub
 
     Private Sub frmWithdrawAssetView_Update_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

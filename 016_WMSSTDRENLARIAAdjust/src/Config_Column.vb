@@ -63,7 +63,7 @@ Public Class config_Column
         Try
             SetSQLString = pstrSQL
             SetCommandType = CommandType_Text
-            SetEXEC_TYPE = clsExec_Command
+            SetEXEC_TYPE = clsNonQuery
             connectDB()
             EXEC_Command()
 
@@ -78,7 +78,7 @@ Public Class config_Column
         Try
             SetSQLString = pstrSQL
             SetCommandType = CommandType_Text
-            SetEXEC_TYPE = clsExec_Command
+            SetEXEC_TYPE = clsNonQuery
             connectDB()
             EXEC_Command()
 
@@ -118,7 +118,7 @@ Public Class config_Column
             End With
             SetSQLString = strSQL
             SetCommandType = CommandType_Text
-            SetEXEC_TYPE = clsExec_Command
+            SetEXEC_TYPE = clsNonQuery
             connectDB()
 
             EXEC_Command()

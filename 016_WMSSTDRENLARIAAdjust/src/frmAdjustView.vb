@@ -21,10 +21,10 @@ Public Class frmAdjustView
         Me.grdAdjust = New DataGridView With {.Name = "grdAdjust", .Location = New Point(12, 44), .Size = New Size(760, 400), .ReadOnly = True,
             .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect,
             .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
+        Me.ClientSize = New Size(784, 456)
         Me.Controls.AddRange(New Control() {dtpFrom, dtpTo, btnSearch, btnAdd, btnExit, grdAdjust})
         Me.Name = "frmAdjustView"
         Me.Text = "Adjust / Check Stock"
-        Me.ClientSize = New Size(784, 456)
     End Sub
 
     Private Sub frmAdjustView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -57,7 +57,7 @@ Public Class frmNewLastRecal
                 objAudit.Description = "ตั้งต้นการปิดยอดใหม่"
                 objAudit.Str1 = txtCustomer_Id.Text.Trim
                 objAudit.Str2 = dtpLastReCal.Value.ToString("dd/MM/yyyy")
-                objAudit.Insert(WMS_STD_Formula.Sy_Audit_Log.Log_Type.ChageLastCalDay)
+                objAudit.Insert(WMS_STD_Formula.Sy_Audit_Log.Log_Type.ClearToStart_Data)
 
                 GroupBox1.Enabled = False
                 ' Stops a second RunWorkerAsync while the worker is busy, which would throw, and

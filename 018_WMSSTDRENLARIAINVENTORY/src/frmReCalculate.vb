@@ -333,7 +333,7 @@ Public Class frmReCalculate
                 tmpLog.Str2 = dtpBeginDateRecal.Value.ToString("dd/MM/yyyy")
                 tmpLog.Str3 = dtpEndRecal.Value.ToString("dd/MM/yyyy")
 
-                tmpLog.Insert(Sy_Audit_Log.Log_Type.Daily_Processing)
+                tmpLog.Insert(Sy_Audit_Log.Log_Type.Closing_Data)
                 _strtStart = Now.ToString
                 ' RunWorkerAsync throws InvalidOperationException while the worker is busy.
                 ' Disabling Start keeps a second click from reaching it.

@@ -1,0 +1,60 @@
+Imports WMS_STD_RENLARIA_INVENTORY
+
+''' <summary>
+''' Part 018: the daily balance closing (frmReCalculate) takes the range it closes from the customer's
+''' transactions and daily balances.
+''' </summary>
+<Collection("Database")>
+Public Class Part018Tests
+
+    Private Shared Function NewIndex() As String
+        Return "V" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Sub Execute(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Sub AddTransaction(customer As String, day As String)
+        Execute("INSERT INTO tb_Transaction (Transaction_Index, Customer_Index, Transation_Date) VALUES ('" & NewIndex() & "', '" & customer & "', '" & day & "')")
+    End Sub
+
+    ''' <summary>The closing range LoadBeginRecal sets for the customer (its date pickers), as the form's Load calls it.</summary>
+    Private Shared Function Range(customer As String) As String
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Using frm As New frmReCalculate With {.Customer_Index = customer}
+            ' Load unchecks the automatic end date and sets en-GB (dates are parsed day first) before LoadBeginRecal.
+            CType(frm.Controls.Find("dtpEndRecalAuto", True)(0), DateTimePicker).Checked = False
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            frm.LoadBeginRecal()
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Dim picker = Function(name As String) CType(frm.Controls.Find(name, True)(0), DateTimePicker).Value.ToString("yyyy-MM-dd")
+            Return picker("dtpBeginDateRecal") & ".." & picker("dtpEndRecal")
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub LoadBeginRecal_WithNoDailyBalance_RunsFromTheFirstToTheLastTransaction()
+        Dim customer = NewIndex()
+        AddTransaction(customer, "2024-03-09")
+        AddTransaction(customer, "2024-03-02")
+        AddTransaction(NewIndex(), "2024-01-01")
+
+        Assert.Equal("2024-03-02..2024-03-09", Range(customer))
+    End Sub
+
+    <Fact>
+    Public Sub LoadBeginRecal_AfterAClosing_StartsFromTheLastClosedDay()
+        Dim customer = NewIndex()
+        AddTransaction(customer, "2024-03-02")
+        AddTransaction(customer, "2024-03-20")
+        Execute("INSERT INTO svar_DailyBalance (Customer_Index, add_date) VALUES ('" & customer & "', '2024-03-05')")
+        Execute("INSERT INTO svar_DailyBalance (Customer_Index, add_date) VALUES ('" & customer & "', '2024-03-11')")
+
+        Assert.Equal("2024-03-11..2024-03-20", Range(customer))
+    End Sub
+
+End Class

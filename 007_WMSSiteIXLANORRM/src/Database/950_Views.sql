@@ -1,0 +1,1892 @@
+-- Tables and views the program's screens read that no other script creates. A view stands over the existing
+-- tables where its meaning is plain from its name and the columns its readers use; the others are plain tables
+-- with the columns their readers name (empty until the program or an import fills them).
+CREATE VIEW [dbo].[VIEW_LocationBalance] AS
+SELECT LB.*,
+       S.Sku_Id,
+       P.Product_Name_Th,
+       P.Product_Name_en,
+       PK.Description AS Package_sku,
+       IST.Description AS ItemStatus_Des,
+       L.Location_Alias,
+       LB.ReserveQty AS Reserve_Qty,
+       P.ProductType_Index,
+       PT.Description AS ProductType_Des,
+       L.Warehouse_Index,
+       L.Room_Index,
+       L.status_id AS status_Location,
+       L.Action_Id,
+       O.Order_Date,
+       PLT.Pallet_Name,
+       P.Product_Name_en AS Sku_Name_Eng,
+       C.Customer_Name AS Company_name,
+       LB.Exp_Date AS ExpDate,
+       P.Product_Name_th AS Sku_Name_Th,
+       S.Barcode1,
+       O.Order_No,
+       LB.Mfg_Date AS MfgDate,
+       S.str5,
+       C.Customer_Id
+FROM tb_LocationBalance LB
+LEFT JOIN ms_Location L ON LB.Location_Index = L.Location_Index
+LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
+LEFT JOIN ms_Package PK ON LB.Package_Index = PK.Package_Index
+LEFT JOIN ms_ItemStatus IST ON LB.ItemStatus_Index = IST.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
+LEFT JOIN ms_Customer C ON LB.Customer_Index = C.Customer_Index
+LEFT JOIN tb_Order O ON LB.Order_Index = O.Order_Index
+LEFT JOIN ms_PalletType PLT ON LB.PalletType_Index = PLT.PalletType_Index
+GO
+CREATE TABLE [dbo].[tb_AssetTransaction](
+	[AssetTransaction_Index] [varchar](13) NULL,
+	[AssetLocationBalance_Index] [varchar](13) NULL,
+	[AssetTransaction_Id] [varchar](100) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[PLot] [varchar](50) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
+	[Process_Id] [int] NULL,
+	[Transation_Date] [datetime] NULL,
+	[Tag_No] [varchar](50) NULL,
+	[From_Location_Index] [varchar](13) NULL,
+	[To_Location_Index] [varchar](13) NULL,
+	[Qty_Sku_Bal] [float] NULL,
+	[Qty_PLot_Bal] [float] NULL,
+	[Qty_ItemStatus_Bal] [float] NULL,
+	[Weight_Sku_Bal] [float] NULL,
+	[Weight_PLot_Bal] [float] NULL,
+	[Weight_ItemStatus_Bal] [float] NULL,
+	[Volume_Sku_Bal] [float] NULL,
+	[Volume_PLot_Bal] [float] NULL,
+	[Volume_ItemStatus_Bal] [float] NULL,
+	[add_by] [varchar](50) NULL,
+	[add_branch] [int] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[ItemDefinition_Index] [varchar](50) NULL,
+	[DocumentType_Index] [varchar](13) NULL,
+	[Referent_1] [nvarchar](255) NULL,
+	[Referent_2] [nvarchar](255) NULL,
+	[Qty_out] [float] NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Order_Date] [datetime] NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[New_ItemStatus_Index] [varchar](50) NULL,
+	[Location_Alias_To] [nvarchar](255) NULL,
+	[Location_Alias_From] [nvarchar](255) NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Asset_No] [varchar](50) NULL,
+	[Qty_Item_Out] [float] NULL,
+	[OrderItem_Price_Out] [float] NULL,
+	[Item_Package_Index] [varchar](13) NULL,
+	[Qty_In] [float] NULL,
+	[Qty_Item_In] [float] NULL,
+	[OrderItem_Price_In] [float] NULL,
+	[AssetTransactionindex_L] [varchar](100) NULL,
+	[LB] [varchar](100) NULL,
+	[Product_Index] [varchar](50) NULL,
+	[Description] [nvarchar](255) NULL,
+	[Weight_In] [float] NULL,
+	[Volume_In] [float] NULL,
+	[Weight_Out] [float] NULL,
+	[Volume_Out] [float] NULL,
+	[Move_Qty] [float] NULL,
+	[Qty_Variance] [float] NULL,
+	[add_date] [datetime] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL,
+	[Qty_Item_Bal] [float] NULL,
+	[OrderItem_Price_Bal] [float] NULL,
+	[Package_Index] [varchar](13) NULL,
+	[IsExp_Date] [bit] NULL,
+	[IsMfg_Date] [bit] NULL,
+	[Exp_Date] [datetime] NULL,
+	[LocationBalance_Index] [varchar](13) NULL,
+	[Volume] [float] NULL,
+	[Ratio] [float] NULL,
+	[Location_Index] [varchar](13) NULL,
+	[Mfg_Date] [datetime] NULL,
+	[Weight] [float] NULL,
+	[AssetTranBal] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[tb_TransferStatusLocation](
+	[TransferStatus_Index] [varchar](50) NULL,
+	[AssetLocationBalance_Index] [varchar](13) NULL,
+	[Status] [int] NULL,
+	[Str4] [nvarchar](100) NULL,
+	[To_LocationBalance_Index] [varchar](50) NULL,
+	[TransferStatusLocation_Index] [varchar](50) NULL,
+	[Tag_No] [varchar](50) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Package_Index] [varchar](13) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[Plot] [varchar](50) NULL,
+	[Old_ItemStatus_Index] [varchar](13) NULL,
+	[New_ItemStatus_Index] [varchar](50) NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Total_Qty] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Item_Qty] [float] NULL,
+	[Price] [float] NULL,
+	[From_Location_Index] [varchar](13) NULL,
+	[To_Location_Index] [varchar](13) NULL,
+	[Str1] [nvarchar](100) NULL,
+	[Str2] [nvarchar](100) NULL,
+	[Str3] [nvarchar](100) NULL,
+	[Str5] [nvarchar](100) NULL,
+	[Flo1] [float] NULL,
+	[Flo2] [float] NULL,
+	[Flo3] [float] NULL,
+	[Flo4] [float] NULL,
+	[Flo5] [float] NULL,
+	[PalletType_Index] [varchar](13) NULL,
+	[Pallet_Qty] [int] NULL,
+	[add_by] [varchar](50) NULL,
+	[add_date] [datetime] NULL,
+	[add_branch] [int] NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[From_LocationBalance_Index] [varchar](13) NULL,
+	[MfgDate] [datetime] NULL,
+	[ExpDate] [datetime] NULL,
+	[PallNo] [varchar](100) NULL,
+	[Asset_No] [varchar](50) NULL,
+	[Item_Package_Index] [varchar](13) NULL,
+	[Qty] [float] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL,
+	[cancel_by] [varchar](50) NULL,
+	[cancel_date] [datetime] NULL,
+	[cancel_branch] [int] NULL,
+	[NewTag_Index] [varchar](13) NULL,
+	[Volume_Bal] [float] NULL,
+	[Weight_Bal] [float] NULL,
+	[Qty_Bal] [float] NULL,
+	[Pallet_Bal] [float] NULL,
+	[DocumentPlanItem_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Tran_Order](
+	[Customer_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
+	[Order_Date] [datetime] NULL,
+	[IsPick_PackRework] [varchar](100) NULL,
+	[Order_No] [nvarchar](255) NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[DesSta] [varchar](100) NULL,
+	[Description] [nvarchar](255) NULL,
+	[ColLot] [varchar](100) NULL,
+	[Str5] [nvarchar](100) NULL,
+	[ColSku_Id] [varchar](100) NULL,
+	[ColMfg] [varchar](100) NULL,
+	[col_Ref_No1_Receive] [varchar](100) NULL,
+	[Ref_No1] [nvarchar](255) NULL,
+	[ColOrder_No] [varchar](100) NULL,
+	[Exp_Date] [datetime] NULL,
+	[Total_Qty] [float] NULL,
+	[ColOrder_Date] [datetime] NULL,
+	[ProductType_ID] [varchar](15) NULL,
+	[Col_ProGroup2] [varchar](100) NULL,
+	[ColDes] [varchar](100) NULL,
+	[ColQty] [float] NULL,
+	[ColExp] [varchar](100) NULL,
+	[PLot] [varchar](50) NULL,
+	[ColUnit] [varchar](100) NULL,
+	[ColPalletNo] [varchar](100) NULL,
+	[ColStatus] [varchar](100) NULL,
+	[Mfg_Date] [datetime] NULL,
+	[str1] [nvarchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[ms_Branch](
+	[ReadyToUpdate] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[ms_Machinery](
+	[status_id] [int] NULL,
+	[ProductionLine_Index] [varchar](50) NULL,
+	[Machinery_Index] [varchar](50) NULL,
+	[Machinery_Id] [varchar](100) NULL,
+	[Description] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_AdjustView](
+	[Adjust_Index] [varchar](13) NULL,
+	[Process_Id] [int] NULL,
+	[Adjust_Date] [datetime] NULL,
+	[Adjust_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Cal_StockCard](
+	[Customer_Index] [varchar](50) NULL,
+	[Plot_id] [varchar](100) NULL,
+	[ItemStatus_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_PurchaseOrder](
+	[File_Status] [varchar](100) NULL,
+	[PurchaseOrder_Number] [varchar](100) NULL,
+	[Remain_Qty] [float] NULL,
+	[Item_Number] [varchar](100) NULL
+)
+GO
+CREATE VIEW [dbo].[VIEW_RPT_SODetail] AS
+SELECT SOI.*,
+       S.Sku_Id AS Sku_Id,
+       S.Str1 AS Sku_Description,
+       PK.Description AS Package_Des
+FROM tb_SalesOrderItem SOI
+LEFT JOIN ms_SKU S ON SOI.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Package PK ON SOI.Package_Index = PK.Package_Index
+GO
+CREATE VIEW [dbo].[VIEW_TO_Header] AS
+SELECT SO.*,
+       C.Customer_Id AS Customer_Id,
+       C.Customer_Name AS Customer_Name
+FROM tb_SalesOrder SO
+LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
+GO
+CREATE TABLE [dbo].[VIEW_TransportCharge_ByFuelRate_CBM_Top](
+	[SalesOrder_Date] [datetime] NULL,
+	[Time_DeliveryToDestination] [datetime] NULL,
+	[TransportJobType_Desc] [varchar](100) NULL,
+	[SalesOrder_No] [nvarchar](255) NULL,
+	[TransportManifest_No] [varchar](50) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Province_Desc] [varchar](100) NULL,
+	[VehicleType_Desc] [nvarchar](500) NULL,
+	[RatePerUnit] [float] NULL,
+	[Total_Volume] [float] NULL,
+	[Total_Charge] [float] NULL,
+	[Time_DocReturnedToSource] [datetime] NULL,
+	[Price_Start] [float] NULL,
+	[Price_End] [float] NULL,
+	[RateFuelPrice] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransportCharge_ByFuelRate_Trip_Top](
+	[SalesOrder_Date] [datetime] NULL,
+	[Time_DeliveryToDestination] [datetime] NULL,
+	[TransportJobType_Desc] [varchar](100) NULL,
+	[SalesOrder_No] [nvarchar](255) NULL,
+	[Count_SO] [varchar](100) NULL,
+	[TransportManifest_No] [varchar](50) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Province_Desc] [varchar](100) NULL,
+	[VehicleType_Desc] [nvarchar](500) NULL,
+	[RatePerUnit] [float] NULL,
+	[Total_Volume] [float] NULL,
+	[Total_Charge] [float] NULL,
+	[Time_DocReturnedToSource] [datetime] NULL,
+	[Price_Start] [float] NULL,
+	[Price_End] [float] NULL,
+	[TRANSPORT_FUELPRICE] [float] NULL,
+	[RateFuelPrice] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
+	[DocumentTypePrintPallet_Index] [varchar](50) NULL,
+	[Description] [nvarchar](255) NULL,
+	[Process_Id] [int] NULL,
+	[status_id] [int] NULL,
+	[Format_Date] [datetime] NULL,
+	[Format_Running] [varchar](100) NULL,
+	[Format_Document] [varchar](100) NULL,
+	[Sys_Key_Name] [varchar](100) NULL,
+	[Reset_Running_By] [varchar](100) NULL,
+	[GENDOCMAX] [varchar](100) NULL,
+	[Max_No] [varchar](100) NULL,
+	[Sys_Value] [varchar](50) NULL,
+	[CHKDOC] [varchar](100) NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL,
+	[ProductionOrder_Date] [datetime] NULL,
+	[ProductionOrderTAG_Index] [varchar](50) NULL,
+	[DUPDOC] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[ms_Shift](
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
+	[Location_Index] [varchar](13) NULL,
+	[add_date] [datetime] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[Sum_QtyIn] [float] NULL,
+	[Qty_Amount] [float] NULL,
+	[Pallet_BF] [float] NULL,
+	[Total_Qty_In] [float] NULL,
+	[Sum_WeightIn] [float] NULL,
+	[Weight_In] [float] NULL,
+	[Sum_VolumeIn] [float] NULL,
+	[Volume_In] [float] NULL,
+	[Pallet_In] [float] NULL,
+	[Sum_QtyOut] [float] NULL,
+	[Total_Qty_Out] [float] NULL,
+	[Sum_WeightOut] [float] NULL,
+	[Weight_Out] [float] NULL,
+	[Sum_VolumeOut] [float] NULL,
+	[Volume_Out] [float] NULL,
+	[Pallet_Out] [float] NULL,
+	[Sum_QtyBal] [float] NULL,
+	[Total_Qty_Bal] [float] NULL,
+	[Sum_WeightBal] [float] NULL,
+	[Weight_Bal] [float] NULL,
+	[Sum_VolumeBal] [float] NULL,
+	[Volume_Bal] [float] NULL,
+	[Pallet_Bal] [float] NULL,
+	[Total_Qty_Charge] [float] NULL,
+	[Weight_Amount] [float] NULL,
+	[Weight_Charge] [float] NULL,
+	[Volume_Amount] [float] NULL,
+	[Volume_Charge] [float] NULL,
+	[Pallet_Charge] [float] NULL,
+	[Num_Day] [varchar](100) NULL,
+	[Pallet_FreeDay] [float] NULL,
+	[Total_Qty_FreeDay] [float] NULL,
+	[Weight_FreeDay] [float] NULL,
+	[Volume_FreeDay] [float] NULL,
+	[Volume_Overflow_IN] [float] NULL,
+	[Weight_Overflow_IN] [float] NULL,
+	[RT_Overflow] [float] NULL,
+	[Total_Qty_Overflow_OUT] [float] NULL,
+	[Volume_FreeLocation] [float] NULL,
+	[Volume_Overflow_BF] [float] NULL,
+	[Weight_Overflow_OUT] [float] NULL,
+	[Volume_Overflow_OUT] [float] NULL,
+	[Total_Qty_FreeLocation] [float] NULL,
+	[Pallet_Overflow_OUT] [float] NULL,
+	[RT_Overflow_BAL] [float] NULL,
+	[Volume_Overflow] [float] NULL,
+	[Pallet_Overflow_BF] [float] NULL,
+	[Total_Qty_Overflow] [float] NULL,
+	[Volume_Overflow_BAL] [float] NULL,
+	[Weight_FreeLocation] [float] NULL,
+	[Weight_Overflow] [float] NULL,
+	[RT_Overflow_OUT] [float] NULL,
+	[RT_Overflow_BF] [float] NULL,
+	[Total_Qty_Overflow_IN] [float] NULL,
+	[Weight_Overflow_BAL] [float] NULL,
+	[Pallet_FreeLocation] [varchar](100) NULL,
+	[RT_Overflow_IN] [float] NULL,
+	[Pallet_Overflow_IN] [float] NULL,
+	[Pallet_Overflow] [float] NULL,
+	[Total_Qty_Overflow_BAL] [float] NULL,
+	[Weight_Overflow_BF] [float] NULL,
+	[Pallet_Overflow_BAL] [float] NULL,
+	[Total_Qty_Overflow_BF] [float] NULL,
+	[Pallet_OverflowAll] [varchar](100) NULL,
+	[Total_Qty_OverflowNO] [float] NULL,
+	[Weight_OverflowNO] [float] NULL,
+	[Volume_OverflowNO] [float] NULL,
+	[Pallet_OverflowNO] [varchar](100) NULL,
+	[Sum_QtyBal_Begin] [float] NULL,
+	[Total_Qty_OverflowAll_BF] [float] NULL,
+	[Sum_WeightBal_Begin] [float] NULL,
+	[Weight_OverflowAll_BF] [float] NULL,
+	[Sum_VolumeBal_Begin] [float] NULL,
+	[Volume_OverflowAll_BF] [float] NULL,
+	[Pallet_OverflowAll_BF] [varchar](100) NULL,
+	[Total_Qty_OverflowNO_BF] [float] NULL,
+	[Weight_OverflowNO_BF] [float] NULL,
+	[Volume_OverflowNO_BF] [float] NULL,
+	[Pallet_OverflowNO_BF] [varchar](100) NULL,
+	[Total_Qty_OverflowAll_IN] [float] NULL,
+	[Weight_OverflowAll_IN] [float] NULL,
+	[Volume_OverflowAll_IN] [float] NULL,
+	[Pallet_OverflowAll_IN] [varchar](100) NULL,
+	[Total_Qty_OverflowNO_IN] [float] NULL,
+	[Weight_OverflowNO_IN] [float] NULL,
+	[Volume_OverflowNO_IN] [float] NULL,
+	[Pallet_OverflowNO_IN] [varchar](100) NULL,
+	[Total_Qty_OverflowAll_OUT] [float] NULL,
+	[Weight_OverflowAll_OUT] [float] NULL,
+	[Volume_OverflowAll_OUT] [float] NULL,
+	[Pallet_OverflowAll_OUT] [varchar](100) NULL,
+	[Total_Qty_OverflowNO_OUT] [float] NULL,
+	[Weight_OverflowNO_OUT] [float] NULL,
+	[Volume_OverflowNO_OUT] [float] NULL,
+	[Pallet_OverflowNO_OUT] [varchar](100) NULL,
+	[Total_Qty_OverflowAll_BAL] [float] NULL,
+	[Weight_OverflowAll_BAL] [float] NULL,
+	[Volume_OverflowAll_BAL] [float] NULL,
+	[Pallet_OverflowALL_BAL] [varchar](100) NULL,
+	[Total_Qty_OverflowNO_BAL] [float] NULL,
+	[Weight_OverflowNO_BAL] [float] NULL,
+	[Volume_OverflowNO_BAL] [float] NULL,
+	[Pallet_OverflowNO_BAL] [varchar](100) NULL,
+	[MaxDate] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[View_Handling](
+	[status_id] [int] NULL,
+	[Str6] [nvarchar](100) NULL,
+	[ServiceFee_Unit_Index] [varchar](100) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[ServiceHandling] [varchar](100) NULL,
+	[Memo_Id] [varchar](100) NULL,
+	[Seq] [int] NULL,
+	[ServiceCharge_desc] [nvarchar](500) NULL
+)
+GO
+CREATE VIEW [dbo].[VIEW_LocationBalance_VR] AS
+SELECT LB.*,
+       S.Str1 AS Str1,
+       P.Product_Name_th,
+       C.Customer_Name,
+       S.Sku_Id,
+       PK.Description AS Recive_Package,
+       PK.Description AS Package_sku,
+       L.Layout_Index,
+       L.Lock,
+       IST.Description AS ItemStatus_Des,
+       PT.Description AS ProductType_Des
+FROM tb_LocationBalance LB
+LEFT JOIN ms_Location L ON LB.Location_Index = L.Location_Index
+LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
+LEFT JOIN ms_Package PK ON LB.Package_Index = PK.Package_Index
+LEFT JOIN ms_ItemStatus IST ON LB.ItemStatus_Index = IST.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
+LEFT JOIN ms_Customer C ON LB.Customer_Index = C.Customer_Index
+GO
+CREATE VIEW [dbo].[VIEW_ProductionOrderView] AS
+SELECT PO.*,
+       S.Sku_Id AS Sku_Id,
+       S.Str1 AS Sku_Description
+FROM tb_ProductionOrder PO
+LEFT JOIN ms_SKU S ON PO.Sku_Index = S.Sku_Index
+GO
+CREATE TABLE [dbo].[VIEW_RPT_InvoiceDraftDebitNote](
+	[Invoice_Date] [datetime] NULL,
+	[Ref_No1] [nvarchar](255) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Customer_Name] [nvarchar](255) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[Service_Charge_desc] [float] NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL,
+	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
+	[Qty] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Pallet] [int] NULL,
+	[Charge_Value] [float] NULL,
+	[Amount] [float] NULL,
+	[AmountItem] [float] NULL,
+	[Discount_Amt] [float] NULL,
+	[UnitPrice] [float] NULL,
+	[Invoice_Index] [varchar](100) NULL,
+	[MinimumRate] [float] NULL,
+	[Str10] [nvarchar](2000) NULL,
+	[MinimumCharge] [float] NULL,
+	[Flo5] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Update](
+	[Invoice_Index] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SaleOrder](
+	[File_Status] [varchar](100) NULL,
+	[SaleOrder_Number] [varchar](100) NULL,
+	[File_Name] [varchar](100) NULL,
+	[Customer_Name] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
+	[SalesOrder_Index] [varchar](13) NULL,
+	[SalesOrder_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
+	[TransferCode_Index] [varchar](50) NULL,
+	[ratio] [float] NULL,
+	[sku_index] [varchar](50) NULL,
+	[Location_Index] [varchar](13) NULL,
+	[LB] [varchar](100) NULL,
+	[TFC] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
+	[Order_Index] [varchar](13) NULL,
+	[Plot] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
+	[Qty_Bal] [float] NULL,
+	[sKU_Index] [varchar](50) NULL,
+	[Barcode1] [nvarchar](255) NULL,
+	[RFIDCode] [nvarchar](255) NULL,
+	[PLot] [varchar](50) NULL,
+	[ERP_Location] [nvarchar](100) NULL,
+	[TAG_NO] [varchar](50) NULL,
+	[Withdraw_Index] [varchar](13) NULL,
+	[WithdrawItem_Index] [varchar](50) NULL,
+	[Location_Index] [varchar](13) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Tag_Index] [varchar](50) NULL,
+	[WithdrawItemLocation_Index] [varchar](13) NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[LocationBalance_Index] [varchar](13) NULL,
+	[QTY] [float] NULL,
+	[package_Index] [varchar](13) NULL,
+	[Ratio] [float] NULL,
+	[Total_Qty] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[config_AssetTransferLocation](
+	[IsUse] [bit] NULL
+)
+GO
+CREATE TABLE [dbo].[config_Menu](
+	[FormSetting] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[config_PrintPalletSlip](
+	[Config_Value] [nvarchar](500) NULL,
+	[Config_Key] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[Config_Text_ItemStatus](
+	[Status_Id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[config_Transfer_Search](
+	[IsUse] [bit] NULL,
+	[Controls_Name] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[config_Withdraw](
+	[IsUse] [bit] NULL,
+	[IsRequired] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[config_Withdraw_Reserv](
+	[IsUse] [bit] NULL
+)
+GO
+CREATE TABLE [dbo].[config_WithdrawItem](
+	[IsUse] [bit] NULL
+)
+GO
+CREATE TABLE [dbo].[ms_ERP_Location](
+	[Status_Id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[ms_Reason](
+	[Status_Id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[ms_SubRoute_Postcode](
+	[SubRoute_Index] [varchar](13) NULL,
+	[Postcode] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[ms_Team](
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_AssetLocationBalancetTransaction](
+	[status_id] [int] NULL,
+	[AssetTransaction_Index] [varchar](13) NULL,
+	[AssetTransaction_Id] [varchar](100) NULL,
+	[Asset_No] [varchar](50) NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Order_date] [datetime] NULL,
+	[Transation_Date] [datetime] NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[Product_Index] [varchar](50) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[DocumentType_Index] [varchar](13) NULL,
+	[Description] [nvarchar](255) NULL,
+	[ItemDefinition_Index] [varchar](50) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[PLot] [varchar](50) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
+	[New_ItemStatus_Index] [varchar](50) NULL,
+	[Process_Id] [int] NULL,
+	[Tag_No] [varchar](50) NULL,
+	[From_Location_Index] [varchar](13) NULL,
+	[To_Location_Index] [varchar](13) NULL,
+	[Location_Alias_To] [nvarchar](255) NULL,
+	[Location_Alias_From] [nvarchar](255) NULL,
+	[Qty_In] [float] NULL,
+	[Weight_In] [float] NULL,
+	[Volume_In] [float] NULL,
+	[Qty_Out] [float] NULL,
+	[Weight_Out] [float] NULL,
+	[Volume_Out] [float] NULL,
+	[Qty_Sku_Bal] [float] NULL,
+	[Weight_Sku_Bal] [float] NULL,
+	[Volume_Sku_Bal] [float] NULL,
+	[Qty_PLot_Bal] [float] NULL,
+	[Weight_PLot_Bal] [float] NULL,
+	[Volume_PLot_Bal] [float] NULL,
+	[Qty_ItemStatus_Bal] [float] NULL,
+	[Weight_ItemStatus_Bal] [float] NULL,
+	[Volume_ItemStatus_Bal] [float] NULL,
+	[Move_Qty] [float] NULL,
+	[Qty_Variance] [float] NULL,
+	[add_by] [varchar](50) NULL,
+	[add_date] [datetime] NULL,
+	[add_branch] [int] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL,
+	[Referent_1] [nvarchar](255) NULL,
+	[Referent_2] [nvarchar](255) NULL,
+	[Qty_Item_In] [float] NULL,
+	[Qty_Item_Out] [float] NULL,
+	[Qty_Item_Bal] [float] NULL,
+	[OrderItem_Price_In] [float] NULL,
+	[OrderItem_Price_Out] [float] NULL,
+	[OrderItem_Price_Bal] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_Order_Image](
+	[status_id] [int] NULL,
+	[Order_Image_Index] [varchar](13) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Image_Path] [nvarchar](500) NULL,
+	[Comment] [nvarchar](255) NULL,
+	[add_by] [varchar](50) NULL,
+	[add_date] [datetime] NULL,
+	[add_branch] [int] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_OrderItemPutawayCompare](
+	[SugguestLocation_Alias] [varchar](100) NULL,
+	[OrderItemLocation_Index] [varchar](13) NULL,
+	[ActualLocation_Alias] [varchar](100) NULL,
+	[add_by] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[tb_OrderTruckIn](
+	[status_id] [int] NULL,
+	[OrderTruckIn_index] [varchar](13) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Container_Index] [varchar](100) NULL,
+	[Transport_From] [varchar](50) NULL,
+	[Transport_To] [varchar](50) NULL,
+	[Vehicle_No] [varchar](50) NULL,
+	[VehicleType_Index] [varchar](13) NULL,
+	[Driver_Name] [nvarchar](255) NULL,
+	[Container_No] [varchar](13) NULL,
+	[Time_InGate] [varchar](50) NULL,
+	[Time_OutGate] [varchar](50) NULL,
+	[Time_StartLoad] [varchar](50) NULL,
+	[Time_FinistLoad] [varchar](50) NULL,
+	[add_by] [varchar](50) NULL,
+	[add_branch] [int] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_branch] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_ProductionOrder_WorkTime](
+	[ProductionOrder_WorkTime_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[TB_ROOM](
+	[ROOM_ID] [nvarchar](255) NULL,
+	[DESCRIPTION] [nvarchar](255) NULL,
+	[WAREHOUSE_NO] [varchar](100) NULL,
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_Shipment](
+	[StatusReceive] [int] NULL,
+	[Shipment_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[tb_Withdraw_Image](
+	[status_id] [int] NULL,
+	[Withdraw_Image_Index] [varchar](13) NULL,
+	[Withdraw_Index] [varchar](13) NULL,
+	[Image_Path] [nvarchar](500) NULL,
+	[Comment] [nvarchar](255) NULL,
+	[add_by] [varchar](50) NULL,
+	[add_date] [datetime] NULL,
+	[add_branch] [int] NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tb_WithDrawSN](
+	[sku_Index] [varchar](50) NULL,
+	[Status_id] [int] NULL,
+	[Withdraw_Index] [varchar](13) NULL,
+	[Serial_No] [varchar](50) NULL,
+	[update_by] [varchar](50) NULL,
+	[update_date] [datetime] NULL,
+	[update_branch] [int] NULL,
+	[WithdrawSN_Index] [varchar](13) NULL,
+	[add_by] [varchar](50) NULL,
+	[add_date] [datetime] NULL,
+	[add_branch] [int] NULL,
+	[Seq] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[tbmars_PoItem](
+	[Receive_Qty] [float] NULL,
+	[Remain_Qty] [float] NULL,
+	[PoItem_index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[tmp_InterfaceSO](
+	[Document_Type_ID] [varchar](100) NULL,
+	[Owner_ID] [varchar](100) NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Sales_Order_No] [varchar](100) NULL,
+	[Sales_Order_Date] [datetime] NULL,
+	[Delivery_Date] [datetime] NULL,
+	[Sold_To_ID] [varchar](100) NULL,
+	[Sold_To_Name] [varchar](100) NULL,
+	[Ship_To_ID] [varchar](100) NULL,
+	[Ship_To_Name] [varchar](100) NULL,
+	[Ship_To_Address] [varchar](100) NULL,
+	[Remark] [nvarchar](255) NULL,
+	[SKU_ID] [nvarchar](255) NULL,
+	[Qty] [float] NULL,
+	[Lot] [varchar](100) NULL,
+	[Creator_By] [varchar](100) NULL,
+	[add_By] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[tmp_LocationReserv](
+	[Amount_Reserv] [float] NULL,
+	[LocationReserv_Index] [varchar](13) NULL,
+	[SO_NO] [nvarchar](255) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[SKU_NAME] [varchar](100) NULL,
+	[Type_Pallet] [varchar](100) NULL,
+	[Begin_Amount_Reserv] [float] NULL,
+	[SKU_Index] [varchar](50) NULL,
+	[QtyClear] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[tmp_locationReserv_Item](
+	[LocationReserv_Index] [varchar](13) NULL,
+	[Barcode] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[V_LocationBalance](
+	[Qty_Bal] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_3PL_TructIn_Report](
+	[Transport_From] [varchar](50) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Transport_To] [varchar](50) NULL,
+	[Vehicle_No] [varchar](50) NULL,
+	[Truck_Size] [varchar](100) NULL,
+	[Driver_Name] [nvarchar](255) NULL,
+	[Time_InGate] [varchar](50) NULL,
+	[Time_OutGate] [varchar](50) NULL,
+	[Time_StartLoad] [varchar](50) NULL,
+	[Time_FinistLoad] [varchar](50) NULL,
+	[Container_No] [varchar](13) NULL,
+	[Container_Size] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_3PL_TructOut_Report](
+	[Transport_From] [varchar](50) NULL,
+	[WithDraw_Index] [varchar](13) NULL,
+	[Transport_To] [varchar](50) NULL,
+	[Vehicle_No] [varchar](50) NULL,
+	[Truck_Size] [varchar](100) NULL,
+	[Driver_Name] [nvarchar](255) NULL,
+	[Time_InGate] [varchar](50) NULL,
+	[Time_OutGate] [varchar](50) NULL,
+	[Time_StartLoad] [varchar](50) NULL,
+	[Time_FinistLoad] [varchar](50) NULL,
+	[Container_No] [varchar](13) NULL,
+	[Container_Size] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_AdjustItemLocation](
+	[Location_Alias] [nvarchar](255) NULL,
+	[Adjust_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_AdjustItemLocation_Update](
+	[Location_Alias] [nvarchar](255) NULL,
+	[Adjust_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Attachment_OrderView](
+	[order_no] [nvarchar](255) NULL,
+	[orderItem_index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_BalanceBYWH1](
+	[TotalQty] [float] NULL,
+	[QtyScrap] [float] NULL,
+	[Qty_Bal] [float] NULL,
+	[Qty_Plan] [float] NULL,
+	[Qty_Bal_ReserveQty] [float] NULL,
+	[Qty_Recieve_Package_ReserveQty] [float] NULL,
+	[Qty_Bal_ReserveQty_Temp] [float] NULL,
+	[SumTotal_Qty] [float] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Qty_Per_Pallet] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_BalanceBYWH2](
+	[TotalQty] [float] NULL,
+	[QtyScrap] [float] NULL,
+	[Qty_Bal] [float] NULL,
+	[Qty_Plan] [float] NULL,
+	[Qty_Bal_ReserveQty] [float] NULL,
+	[Qty_Recieve_Package_ReserveQty] [float] NULL,
+	[Qty_Bal_ReserveQty_Temp] [float] NULL,
+	[SumTotal_Qty] [float] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Qty_Per_Pallet] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ChargePacking](
+	[Status] [int] NULL,
+	[Charge_Status] [int] NULL,
+	[DocumentPlan_Index] [varchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ChargeStorage](
+	[Weight_Amount] [float] NULL,
+	[Volume_Amount] [float] NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[Status] [int] NULL,
+	[status_id] [int] NULL,
+	[Charge_Status] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ChargeStorageLoad](
+	[Sku_Index] [varchar](50) NULL,
+	[Status] [int] NULL,
+	[Charge_Status] [int] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Customer_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ChargeStorageUnLoad](
+	[Sku_Index] [varchar](50) NULL,
+	[Status] [int] NULL,
+	[Charge_Status] [int] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[tmpDailyLoad] [varchar](100) NULL,
+	[DocumentPlan_Index] [varchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
+	[Sku_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Product_Name_en] [nvarchar](255) NULL,
+	[Product_Name_th] [nvarchar](255) NULL,
+	[str1] [nvarchar](100) NULL,
+	[Package_sku] [nvarchar](255) NULL,
+	[PLot] [varchar](50) NULL,
+	[PO_No] [nvarchar](255) NULL,
+	[ItemStatus_Des] [nvarchar](255) NULL,
+	[Item_Package] [varchar](100) NULL,
+	[Ref_No1] [nvarchar](255) NULL,
+	[Ref_No2] [varchar](50) NULL,
+	[Ref_No3] [varchar](50) NULL,
+	[Ref_No4] [varchar](50) NULL,
+	[Ref_No5] [varchar](50) NULL,
+	[Mfg_Date] [datetime] NULL,
+	[Exp_Date] [datetime] NULL,
+	[str5] [nvarchar](100) NULL,
+	[Qty_Bal] [float] NULL,
+	[Qty_Item_Bal] [float] NULL,
+	[Weight_Bal] [float] NULL,
+	[Volume_Bal] [float] NULL,
+	[OrderItem_Price_Bal] [float] NULL,
+	[Location_Alias] [nvarchar](255) NULL,
+	[Customer_Id] [nvarchar](255) NULL,
+	[Customer_Name] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Delivery](
+	[customer_index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_DeliveryNote](
+	[withdraw_index] [varchar](13) NULL,
+	[rptDelivery_Note] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ELLELIA_TAG_Header](
+	[TAG_Status] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Garrato_RatioCTN](
+	[Ratio] [float] NULL,
+	[sku_index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_GRO_Header](
+	[SalesOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_HandlingDetail](
+	[status_id] [int] NULL,
+	[StorageFee_Index] [varchar](100) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[ServiceGroup_Id] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_IXLANOR_UPDATEINVOICE](
+	[SalesOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LOADCHARGE_WITHDRAW](
+	[Invoice_Index_LoadCharge] [float] NULL,
+	[Unit_Index] [varchar](100) NULL,
+	[Rate] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Minimumrate] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Location_Search](
+	[Co_chk] [varchar](100) NULL,
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
+	[tag_no] [varchar](50) NULL,
+	[SUM_QTY] [float] NULL,
+	[Status_Th] [varchar](100) NULL,
+	[Action_Id] [int] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Location_Index] [varchar](13) NULL,
+	[Location_Alias] [nvarchar](255) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Product_Name_th] [nvarchar](255) NULL,
+	[Product_Index] [varchar](50) NULL,
+	[ProductType_Des] [nvarchar](255) NULL,
+	[Package_sku] [nvarchar](255) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
+	[ItemStatus_Des] [nvarchar](255) NULL,
+	[Plot] [varchar](50) NULL,
+	[Warehouse_Index] [varchar](13) NULL,
+	[Room] [nvarchar](255) NULL,
+	[ADJUST_GROUP] [varchar](100) NULL,
+	[ADJUST_Update] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_Balance](
+	[TotalQty] [float] NULL,
+	[QtyScrap] [float] NULL,
+	[Qty_Bal] [float] NULL,
+	[Qty_Plan] [float] NULL,
+	[Qty_Bal_ReserveQty] [float] NULL,
+	[Qty_Recieve_Package_ReserveQty] [float] NULL,
+	[Qty_Bal_ReserveQty_Temp] [float] NULL,
+	[SumTotal_Qty] [float] NULL,
+	[Qty_Per_Pallet] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_Edit_Order](
+	[Status] [int] NULL,
+	[ProductionLine_Index] [varchar](50) NULL,
+	[PLot] [varchar](50) NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_LastPalletNo](
+	[Pallet_No] [nvarchar](255) NULL,
+	[TAG_Status] [int] NULL,
+	[ProductLine] [varchar](100) NULL,
+	[ProductionOrder_Index] [varchar](50) NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_PlanTransportShow](
+	[Sku_Index_Plan] [varchar](100) NULL,
+	[Lot_Plan] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_PutawayWithTAG](
+	[ProductionOrder_Index] [varchar](50) NULL,
+	[Tag_Status] [int] NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_RePack_Pallet](
+	[TAG_Status] [int] NULL,
+	[Pallet_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_TAG_BARCODE](
+	[TAG_No] [varchar](50) NULL,
+	[VIEW_WINDOW_RALBETEC_RM_PRINT_PALLET_TAG] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_TAG_Header](
+	[TAG_Status] [int] NULL,
+	[ProductionOrder_Index] [varchar](50) NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_Transport_Search_SO](
+	[Export_DO] [varchar](100) NULL,
+	[Export_DG] [varchar](100) NULL,
+	[CountWithdraw] [varchar](100) NULL,
+	[Status_Export] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LORDATIX_Withdraw_TransportPlaning_new](
+	[Sku_Index_Plan] [varchar](100) NULL,
+	[Lot_Plan] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_LP_RPT_TRANSPORTMANIFEST](
+	[TransportManifest_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_MoveDetail](
+	[Movement_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_MoveHeader](
+	[Movement_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_MS_Shipping_Location](
+	[Customer_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_MS_SKU_Detail](
+	[sKU_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Order](
+	[order_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Order_PopUp](
+	[status] [int] NULL,
+	[Order_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
+	[OrderItem_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderHeder](
+	[Order_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
+	[OrderItem_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderPutAway_Down](
+	[Order_Index] [varchar](13) NULL,
+	[OrderItem_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderPutAway_Top](
+	[OrderItem_Index] [varchar](50) NULL,
+	[Total_Qty] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_OrderTruckInDetail](
+	[Status_Id] [int] NULL,
+	[Order_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Orderview](
+	[Process_Id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Packing_Detail](
+	[Packing_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Packing_Order](
+	[Packing_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Packing_Popup](
+	[status] [int] NULL,
+	[Packing_Index] [varchar](13) NULL,
+	[Qty_Bal] [float] NULL,
+	[Qty_Product] [float] NULL,
+	[col_Qty] [float] NULL,
+	[Name_th] [varchar](100) NULL,
+	[col_PackingBom_Index] [varchar](13) NULL,
+	[col_Volume] [float] NULL,
+	[Packing_No] [varchar](50) NULL,
+	[col_Qty_Receive] [float] NULL,
+	[col_Name_eng] [varchar](100) NULL,
+	[col_PackingBom_ID] [varchar](100) NULL,
+	[sku_Id] [nvarchar](255) NULL,
+	[col_Name_Th] [varchar](100) NULL,
+	[Package] [nvarchar](255) NULL,
+	[Qty_Receive] [float] NULL,
+	[col_PackingBom_ItemPkg] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[col_PackingBom_Item] [varchar](100) NULL,
+	[Name_eng] [varchar](100) NULL,
+	[col_QtyRemain] [float] NULL,
+	[col_Weight] [float] NULL,
+	[Weight] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_PackingBom](
+	[PackingBom_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_PO_PopUP](
+	[status] [int] NULL,
+	[StatusReceive] [int] NULL,
+	[PurchaseOrder_No] [nvarchar](255) NULL,
+	[PurchaseOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_POPrint_Barcode](
+	[PurchaseOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Production_LORDATIX](
+	[Status] [int] NULL,
+	[ProductionOrder_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ProductionOrder_Detail](
+	[ProductionOrder_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ProductionOrder_Header](
+	[ProductionOrder_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ProductionOrderTAG_Header](
+	[Qty_per_TAG] [float] NULL,
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ProductionOrderTAGPOPUPView](
+	[status] [int] NULL,
+	[ProductionOrder_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_PRT_Attachment](
+	[Status] [int] NULL,
+	[Attach_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_PurchaseOrderHeader](
+	[PurchaseOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ReceiptNote](
+	[Order_Index] [varchar](13) NULL,
+	[Invoice_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Reserve_Auto_Withdraw](
+	[Reserve_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_Inventory_Bond](
+	[Date_to_WH] [datetime] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Owner] [varchar](100) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Qty_Unit] [float] NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Tax1_Bal] [varchar](100) NULL,
+	[Tax2_Bal] [varchar](100) NULL,
+	[Tax3_Bal] [varchar](100) NULL,
+	[Tax4_Bal] [varchar](100) NULL,
+	[Tax5_Bal] [varchar](100) NULL,
+	[Sum_ItemQtyBal] [float] NULL,
+	[Sum_VolumeBal] [float] NULL,
+	[Sum_QtyBal] [float] NULL,
+	[Sum_WeightBal] [float] NULL,
+	[Sum_PriceBal] [float] NULL,
+	[OrderItemSku_index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_Inventory_Bond_Dummy](
+	[Date_to_WH] [datetime] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Owner] [varchar](100) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Qty_Unit] [float] NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Tax1_Bal] [varchar](100) NULL,
+	[Tax2_Bal] [varchar](100) NULL,
+	[Tax3_Bal] [varchar](100) NULL,
+	[Tax4_Bal] [varchar](100) NULL,
+	[Tax5_Bal] [varchar](100) NULL,
+	[Sum_ItemQtyBal] [float] NULL,
+	[Sum_VolumeBal] [float] NULL,
+	[Sum_QtyBal] [float] NULL,
+	[Sum_WeightBal] [float] NULL,
+	[Sum_PriceBal] [float] NULL,
+	[OrderItemSku_index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_Inventory_Bond_Group](
+	[Date_to_WH] [datetime] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Owner] [varchar](100) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Qty_Unit] [float] NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Tax1_Bal] [varchar](100) NULL,
+	[Tax2_Bal] [varchar](100) NULL,
+	[Tax3_Bal] [varchar](100) NULL,
+	[Tax4_Bal] [varchar](100) NULL,
+	[Tax5_Bal] [varchar](100) NULL,
+	[Sum_ItemQtyBal] [float] NULL,
+	[Sum_VolumeBal] [float] NULL,
+	[Sum_QtyBal] [float] NULL,
+	[Sum_WeightBal] [float] NULL,
+	[Sum_PriceBal] [float] NULL,
+	[OrderItemSku_index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge](
+	[Invoice_Index] [varchar](100) NULL,
+	[RT] [float] NULL,
+	[UnitPrice] [float] NULL,
+	[Amount] [float] NULL,
+	[Pallet] [int] NULL,
+	[AmountItem] [float] NULL,
+	[MinimumRate] [float] NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[Charge_Value] [float] NULL,
+	[ServiceFee_Unit_Index] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[Qty] [float] NULL,
+	[Transaction_Date] [datetime] NULL,
+	[Weight] [float] NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Data](
+	[Item_Seq] [int] NULL,
+	[InvoiceOtherCharge_Index] [varchar](100) NULL,
+	[Invoice_Index] [varchar](100) NULL,
+	[Invoice_date] [datetime] NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL,
+	[UnitPrice] [float] NULL,
+	[Transaction_Date] [datetime] NULL,
+	[Container_Index] [varchar](100) NULL,
+	[VehicleType_Index] [varchar](13) NULL,
+	[Type_Index] [varchar](100) NULL,
+	[Type] [varchar](100) NULL,
+	[Qty] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Pallet] [int] NULL,
+	[RT] [float] NULL,
+	[Charge_Value] [float] NULL,
+	[Amount] [float] NULL,
+	[AmountItem] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_LORDATIX_PALLET_TAG](
+	[TAG_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SHARP_InventoryByGrade](
+	[ItemStatus] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SHARP_InventoryByProductGroup](
+	[ProductType] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SHARP_SpaceUtilizationbyProductGroupAndGrade](
+	[Location_Grade1] [varchar](100) NULL,
+	[Location_Other] [varchar](100) NULL,
+	[ProductType] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SHARP_TMSO_Summary](
+	[SalesOrder_Date] [datetime] NULL,
+	[SalesOrder_No] [nvarchar](255) NULL,
+	[VIEW_RPT_TMSO_Summary] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SOREPORT](
+	[SalesOrder_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_SoSearch](
+	[Process_Id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_TMSO_Tracking](
+	[SalesOrder_Date] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_TransactionLocationBillingDaily](
+	[Invoice_Index] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_TransportSOTrip_2](
+	[Postcode] [nvarchar](255) NULL,
+	[Volume] [float] NULL,
+	[TransportJobType_Index] [varchar](13) NULL,
+	[Province_Index_Service] [varchar](100) NULL,
+	[SalesOrder_Date] [datetime] NULL,
+	[To_Customer_Actuality_Date] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_WithDraw_Bond](
+	[WithDraw_Index] [varchar](13) NULL,
+	[WithDraw_Date] [datetime] NULL,
+	[Product_Name_Th] [nvarchar](255) NULL,
+	[sku_Id] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Price] [float] NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Declaration_No_IN] [float] NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Arrival_Date] [datetime] NULL,
+	[Departure_Date] [datetime] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Product_Name_Eng] [varchar](100) NULL,
+	[WithdrawItem6] [varchar](100) NULL,
+	[order_Date] [datetime] NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Tax1] [float] NULL,
+	[Tax2] [float] NULL,
+	[Tax3] [float] NULL,
+	[Tax4] [float] NULL,
+	[Tax5] [float] NULL,
+	[Vassel_Name] [nvarchar](100) NULL,
+	[Title] [nvarchar](255) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Address] [nvarchar](255) NULL,
+	[Postcode] [nvarchar](255) NULL,
+	[District] [varchar](255) NULL,
+	[Province] [varchar](255) NULL,
+	[group_no] [varchar](100) NULL,
+	[Grs_weight] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_WithDraw_Bond_Dummy](
+	[WithDraw_Index] [varchar](13) NULL,
+	[WithDraw_Date] [datetime] NULL,
+	[Product_Name_Th] [nvarchar](255) NULL,
+	[sku_Id] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Price] [float] NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Declaration_No_IN] [float] NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Arrival_Date] [datetime] NULL,
+	[Departure_Date] [datetime] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Product_Name_Eng] [varchar](100) NULL,
+	[WithdrawItem6] [varchar](100) NULL,
+	[order_Date] [datetime] NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Tax1] [float] NULL,
+	[Tax2] [float] NULL,
+	[Tax3] [float] NULL,
+	[Tax4] [float] NULL,
+	[Tax5] [float] NULL,
+	[Vassel_Name] [nvarchar](100) NULL,
+	[Title] [nvarchar](255) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Address] [nvarchar](255) NULL,
+	[Postcode] [nvarchar](255) NULL,
+	[District] [varchar](255) NULL,
+	[Province] [varchar](255) NULL,
+	[Grs_weight] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_RPT_WithDraw_Bond_Group](
+	[WithDraw_Index] [varchar](13) NULL,
+	[WithDraw_Date] [datetime] NULL,
+	[Product_Name_Th] [nvarchar](255) NULL,
+	[sku_Id] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Price] [float] NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Declaration_No_IN] [float] NULL,
+	[Serial_No] [varchar](50) NULL,
+	[Arrival_Date] [datetime] NULL,
+	[Departure_Date] [datetime] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[HS_Code] [varchar](50) NULL,
+	[ItemDescription] [nvarchar](255) NULL,
+	[Product_Name_Eng] [varchar](100) NULL,
+	[WithdrawItem6] [varchar](100) NULL,
+	[order_Date] [datetime] NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Tax1] [float] NULL,
+	[Tax2] [float] NULL,
+	[Tax3] [float] NULL,
+	[Tax4] [float] NULL,
+	[Tax5] [float] NULL,
+	[Vassel_Name] [nvarchar](100) NULL,
+	[Title] [nvarchar](255) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Address] [nvarchar](255) NULL,
+	[Postcode] [nvarchar](255) NULL,
+	[District] [varchar](255) NULL,
+	[Province] [varchar](255) NULL,
+	[Grs_weight] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptInvoice](
+	[status] [int] NULL,
+	[Invoice_Index] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptRecive_Pioneer](
+	[Order_No] [nvarchar](255) NULL,
+	[Order_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[company_Owner] [varchar](100) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Grs_weight] [float] NULL,
+	[Net_Weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[OrderItem_Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[CusNameEng] [varchar](100) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[Recive_Date] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptRecive_Pioneer_Dummy](
+	[Order_No] [nvarchar](255) NULL,
+	[Order_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Owner] [varchar](100) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Grs_weight] [float] NULL,
+	[Net_Weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[OrderItem_Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[CusNameEng] [varchar](100) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptRecive_Pioneer_Group](
+	[Order_No] [nvarchar](255) NULL,
+	[Order_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Owner] [varchar](100) NULL,
+	[Sku_Name] [varchar](100) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Grs_weight] [float] NULL,
+	[Net_Weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[Order_Index] [varchar](13) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[OrderItem_Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[CusNameEng] [varchar](100) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptWithdraw_Pioneer](
+	[Withdraw_No] [nvarchar](255) NULL,
+	[Withdraw_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Sku_Des] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Net_Weight] [float] NULL,
+	[Grs_weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[WithDraw] [varchar](100) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[CusEng] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[Invoice_In] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptWithdraw_Pioneer_Dummy](
+	[Withdraw_No] [nvarchar](255) NULL,
+	[Withdraw_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Sku_Des] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Net_Weight] [float] NULL,
+	[Grs_weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[WithDraw] [varchar](100) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[CusEng] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[Invoice_In] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_rptWithdraw_Pioneer_group](
+	[Withdraw_No] [nvarchar](255) NULL,
+	[Withdraw_Date] [datetime] NULL,
+	[Request_No] [varchar](100) NULL,
+	[Declaration_No] [varchar](50) NULL,
+	[Tax_No] [varchar](100) NULL,
+	[Company_Branch] [varchar](100) NULL,
+	[Company_Name] [nvarchar](255) NULL,
+	[Sku_Des] [nvarchar](255) NULL,
+	[No_of_Pkg] [varchar](100) NULL,
+	[Pkg_Unit] [varchar](100) NULL,
+	[Net_Weight] [float] NULL,
+	[Grs_weight] [float] NULL,
+	[Qty] [float] NULL,
+	[Qty_Unit] [float] NULL,
+	[WithDraw] [varchar](100) NULL,
+	[Group_No] [varchar](100) NULL,
+	[Group_ID] [varchar](50) NULL,
+	[Customer_Shipping_Index] [varchar](13) NULL,
+	[Price] [float] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Tax_No_Consignee] [varchar](100) NULL,
+	[CusEng] [varchar](100) NULL,
+	[DocumentType] [varchar](100) NULL,
+	[Volume] [float] NULL,
+	[Invoice_In] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Search_2D](
+	[status_id] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
+	[Customer_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_ServiceChargeGroup](
+	[status_id] [int] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[IsActiveGroup] [bit] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SHARP_Adjust_Detail](
+	[Adjust_Index] [varchar](13) NULL,
+	[Location_Alias] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SHARP_CDC_RPT_TRANSPORTMANIFEST](
+	[TransportManifest_index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Shipment_Received](
+	[Shipment_No] [varchar](100) NULL,
+	[Qty] [float] NULL,
+	[Received_Qty] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_861](
+	[Order_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_ASN_Heder](
+	[AdvanceShipNotice_Index] [varchar](13) NULL,
+	[VIEW_SOLRITIX_RPT_ASN_Detail] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_Attached5](
+	[Order_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_GEN](
+	[AdvanceShipNotice_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_TRPT_SumPickingList](
+	[WithDraw_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
+	[Customer_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_STORAGECHARGE_WITHDRAW](
+	[Invoice_Index_StorageCharge] [float] NULL,
+	[NumDay] [varchar](100) NULL,
+	[Order_Index] [varchar](13) NULL,
+	[WithDraw_Index] [varchar](13) NULL,
+	[Order_date] [datetime] NULL,
+	[WithDraw_No] [nvarchar](255) NULL,
+	[WithDraw_date] [datetime] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[Total_Qty] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[view_tag](
+	[TAG_Status] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TAG_Header_Transfer](
+	[ProductionOrderTAG_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Tran_Card_StockCard](
+	[Qty_In] [float] NULL,
+	[Qty_Out] [float] NULL,
+	[Qty_Bal_Begin] [float] NULL,
+	[Weight_In] [float] NULL,
+	[Weight_Out] [float] NULL,
+	[Weight_Bal_Begin] [float] NULL,
+	[Volume_In] [float] NULL,
+	[Volume_Out] [float] NULL,
+	[Volume_Bal_Begin] [float] NULL,
+	[OrderItem_Price_In] [float] NULL,
+	[OrderItem_Price_Out] [float] NULL,
+	[OrderItem_Price_Bal_Begin] [float] NULL,
+	[Transation_Date] [datetime] NULL,
+	[OrderItem_Index] [varchar](50) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Qty_Bal] [float] NULL,
+	[Weight_Bal] [float] NULL,
+	[Volume_Bal] [float] NULL,
+	[OrderItem_Price_Bal] [float] NULL,
+	[Tag_No] [varchar](50) NULL,
+	[Transaction_Index] [varchar](50) NULL,
+	[Volume_Sku_Bal] [float] NULL,
+	[Weight_Sku_Bal] [float] NULL,
+	[Qty_Sku_Bal] [float] NULL,
+	[Transaction_Id] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Tran_withdraw](
+	[Withdraw_No] [nvarchar](255) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Transfer_AssetLocation_Detail](
+	[TransferStatus_Index] [varchar](50) NULL,
+	[TransferStatusLocation_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_Transfer_Log](
+	[add_date] [datetime] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransferCode_Detail](
+	[TransferCode_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransferCodeLocation](
+	[TransferCode_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransferStatus_Confirm](
+	[Status] [int] NULL,
+	[TransferStatus_Index] [varchar](50) NULL,
+	[TFS] [varchar](100) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransferStatusLocation](
+	[TransferStatus_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransportFuelPrice](
+	[TranItemstatus_id] [varchar](100) NULL,
+	[TransportChargeFuel_Index] [varchar](13) NULL,
+	[TransportChargeGroup_Id] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransportFuelPriceItem](
+	[Minimum_Drop] [float] NULL,
+	[RatePerUnit] [float] NULL,
+	[TransportJobType_Index] [varchar](13) NULL,
+	[Province_Index] [varchar](13) NULL,
+	[Price_Start] [float] NULL,
+	[Price_End] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[View_TransportManifestCosts](
+	[status] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
+	[status_id] [int] NULL,
+	[Customer_Index] [varchar](50) NULL,
+	[TransportRegion_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TruckManifest](
+	[Status_Id] [int] NULL,
+	[Vehicle_Index] [varchar](13) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_TSS_AssignJob_Detail](
+	[DocumentPlan_No] [varchar](13) NULL,
+	[Plan_Process] [int] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_UNLOADCHARGE_WITHDRAW](
+	[Invoice_Index_UNLOADCharge] [float] NULL,
+	[Unit_Index] [varchar](100) NULL,
+	[Rate] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Minimumrate] [float] NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
+	[TAG_Index] [varchar](50) NULL
+)
+GO
+CREATE TABLE [dbo].[VIEW_WithDraw_Item](
+	[Withdraw_Index] [varchar](13) NULL,
+	[clPallet_No] [varchar](100) NULL,
+	[Str5] [nvarchar](100) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[clMfgDate] [datetime] NULL,
+	[clWithdrawItem_Index] [varchar](13) NULL,
+	[clExpDate] [datetime] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Total_Qty] [float] NULL,
+	[Exp_Date] [datetime] NULL,
+	[clSku_Des] [varchar](100) NULL,
+	[ItemDefinition_Name_th] [nvarchar](255) NULL,
+	[Volume] [float] NULL,
+	[Pallet_No] [nvarchar](255) NULL,
+	[PLot] [varchar](50) NULL,
+	[Str1] [nvarchar](100) NULL,
+	[WithdrawItem_Index] [varchar](50) NULL,
+	[Str2] [nvarchar](100) NULL,
+	[sku_Des] [nvarchar](255) NULL,
+	[Mfg_Date] [datetime] NULL,
+	[ItemDefinition_Index] [varchar](50) NULL,
+	[clSku_ID] [varchar](100) NULL,
+	[clSku_Index] [varchar](13) NULL,
+	[Weight] [float] NULL
+)
+GO
+CREATE VIEW [dbo].[VIEW_WithdrawPopUp] AS
+SELECT W.*,
+       C.Customer_Id AS Customer_Id,
+       C.Customer_Name AS Customer_Name
+FROM tb_Withdraw W
+LEFT JOIN ms_Customer C ON W.Customer_Index = C.Customer_Index
+GO

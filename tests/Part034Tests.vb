@@ -18,8 +18,28 @@ Public Class Part034Tests
         Return DirectCast(frm.Controls.Find(name, True)(0), T)
     End Function
 
+    Private Shared Function Texts(ByVal c As Control) As IEnumerable(Of String)
+        Return {c.Text}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) Texts(x)))
+    End Function
+
+    ''' <summary>Runs a step of the screen; a message box it shows instead is closed and fails the test with its text.</summary>
+    Private Shared Sub WithoutMessages(ByVal screen As Form, ByVal stepToRun As Action)
+        Dim messages As New List(Of String)
+        Using closer As New Timer With {.Interval = 1000}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot screen AndAlso f.Modal).ToList
+                                            messages.Add(String.Join(" ", Texts(box)))
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            stepToRun()
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
     ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a customer box.</summary>
-    Private Shared Sub WriteConfig()
+    Private Shared Sub WriteConfig(ByVal path As String)
         Dim xml = "<Report_Configuration><rptT034ABC>" &
             "<StoreProc_Name>sp_Gen_ABC_ValueReport</StoreProc_Name><Report_File>rptABCAnalysis.rpt</Report_File>" &
             "<Control><Control_Name>ucFrom</Control_Name><Control_Type>ucStartDate</Control_Type>" &
@@ -29,13 +49,12 @@ Public Class Part034Tests
             "<Control><Control_Name>ucCustomerBox</Control_Name><Control_Type>ucTextBox</Control_Type>" &
             "<Parameter><Control_Name_Parameter>PST_UCTEXTBOX</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
             "</rptT034ABC></Report_Configuration>"
-        IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\XMLReport_Config.xml", xml)
+        IO.File.WriteAllText(path.Replace("\"c, IO.Path.DirectorySeparatorChar), xml)
     End Sub
 
     ''' <summary>Choosing a report in the tree places its filters; Preview runs its procedure with their values and shows the result.</summary>
     <Fact>
     Public Sub ChosenReport_PreviewRunsItsProcedureWithTheFilterValues()
-        WriteConfig()
         Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Customer_Index) VALUES ('T034S1', 'T034-S1', 'A', 'A', 'T034C')")
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T034W1', '2032-02-10 10:00:00', 'T034C', 2)")
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T034W2', '2032-03-10 10:00:00', 'T034C', 2)")
@@ -43,16 +62,18 @@ Public Class Part034Tests
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T034I2', 'T034W2', 'T034S1', 100)")
         Using screen As New frmMainReport
             screen.Show()
+            ' Where the screen looks for the list (beside the program, as its Load names it).
+            WriteConfig(CStr(GetType(frmMainReport).GetField("Directory_Report_XML_Control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(screen)))
             Dim tree As New TreeView
             Dim node As New TreeNode("ABC") With {.Tag = "rptT034ABC"}
             tree.Nodes.Add(node)
             tree.SelectedNode = node
-            screen.AnyTree_DoubleClick(tree, EventArgs.Empty)
+            WithoutMessages(screen, Sub() screen.AnyTree_DoubleClick(tree, EventArgs.Empty))
 
             Find(Of ucStartDate)(screen, "ucFrom").dtStartDate.Value = New Date(2032, 2, 1)
             Find(Of ucStartDate)(screen, "ucTo").dtStartDate.Value = New Date(2032, 2, 28)
             Find(Of ucTextBox)(screen, "ucCustomerBox").txtTextBox.Text = "T034C"
-            screen.btnPrintReport_Click(Nothing, EventArgs.Empty)
+            WithoutMessages(screen, Sub() screen.btnPrintReport_Click(Nothing, EventArgs.Empty))
 
             Dim rpt = DirectCast(Find(Of CrystalReportViewer)(screen, "CrystalReportViewer1").ReportSource, ReportDocument)
             Assert.NotNull(rpt)

@@ -493,13 +493,14 @@ Public Class ms_Location
         Return True
     End Function
 
-    ''' <summary>Summary of a room: locations, used, empty, blocked and reserved.</summary>
+    ''' <summary>Summary of a room: locations, used, empty, blocked, reserved and closed.</summary>
     Public Sub SearchLocation_Summary(ByVal Warehouse_Index As String, ByVal Room_Index As String)
         Fill(" SELECT COUNT(*) AS Num_Location, " & _
              " SUM(CASE WHEN ISNULL(Current_Qty, 0) > 0 THEN 1 ELSE 0 END) AS Num_Use, " & _
              " SUM(CASE WHEN ISNULL(Current_Qty, 0) > 0 THEN 0 ELSE 1 END) AS Num_Empty, " & _
              " SUM(CASE WHEN Action_Id IN (3, 4) THEN 1 ELSE 0 END) AS isBlock, " & _
-             " SUM(CASE WHEN Action_Id = 2 THEN 1 ELSE 0 END) AS isReserv " & _
+             " SUM(CASE WHEN Action_Id = 2 THEN 1 ELSE 0 END) AS isReserv, " & _
+             " SUM(CASE WHEN Action_Id = 0 THEN 1 ELSE 0 END) AS isNonActive " & _
              " FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 ", Warehouse_Index, Room_Index)
     End Sub
 

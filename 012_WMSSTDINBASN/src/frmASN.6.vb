@@ -163,10 +163,10 @@ Partial Public Class frmASN
                 txtOrigin_Country.Text = dtb.Rows(0)("Origin_Country_Id").ToString
                 txtDestination_Country.Text = dtb.Rows(0)("Destination_Country_Id").ToString
                 txtTerminal.Text = dtb.Rows(0)("Terminal_Id").ToString
-                ' These dates are assigned through Text, so the string is parsed by the picker
-                ' with the current culture.
-                dtpDeparture_Date.Text = dtb.Rows(0)("Departure_Date").ToString
-                dtpArrival_Date.Text = dtb.Rows(0)("Arrival_Date").ToString
+                ' These dates are parsed with the current culture (the pickers' Text takes only
+                ' their own dd/MM/yyyy display under Mono).
+                dtpDeparture_Date.Value = CDate(dtb.Rows(0)("Departure_Date").ToString)
+                dtpArrival_Date.Value = CDate(dtb.Rows(0)("Arrival_Date").ToString)
                 status = dtb.Rows(0)("Status").ToString
 
                 ' The column is used directly as a Boolean, so it must hold a non-null value that

@@ -7,9 +7,15 @@ SELECT LB.*,
        P.Product_Name_Th,
        P.Product_Name_en,
        PK.Description AS Package_sku,
+       PK.Description AS Item_Package,
        IST.Description AS ItemStatus_Des,
        L.Location_Alias,
        LB.ReserveQty AS Reserve_Qty,
+       CAST(NULL AS float) AS PO_Qty,
+       CAST(NULL AS float) AS SO_Qty,
+       C.Customer_Name AS Customer_Name,
+       PK.Description AS Package,
+       CAST(NULL AS nvarchar(255)) AS Comment,
        P.ProductType_Index,
        PT.Description AS ProductType_Des,
        L.Warehouse_Index,
@@ -18,15 +24,30 @@ SELECT LB.*,
        L.Action_Id,
        O.Order_Date,
        PLT.Pallet_Name,
+       CAST(NULL AS varchar(100)) AS IsPick_PackRework,
+       P.Product_Name_th AS Sku_Name_Th,
+       CAST(NULL AS float) AS Flo1,
+       PK.Description AS Sku_Package,
+       SP.Supplier_Name,
+       LB.Exp_Date AS ExpDate,
+       O.Order_No,
+       CAST(NULL AS nvarchar(255)) AS Pallet_No,
        P.Product_Name_en AS Sku_Name_Eng,
        C.Customer_Name AS Company_name,
-       LB.Exp_Date AS ExpDate,
-       P.Product_Name_th AS Sku_Name_Th,
-       S.Barcode1,
-       O.Order_No,
+       CAST(NULL AS nvarchar(255)) AS Receive_Location_Name,
        LB.Mfg_Date AS MfgDate,
+       S.Barcode1,
+       CAST(NULL AS nvarchar(255)) AS PO_No,
+       CAST(NULL AS nvarchar(255)) AS Ref_No1,
+       CAST(NULL AS varchar(50)) AS Ref_No2,
+       CAST(NULL AS varchar(50)) AS Ref_No3,
+       CAST(NULL AS varchar(50)) AS Ref_No4,
+       CAST(NULL AS varchar(50)) AS Ref_No5,
        S.str5,
-       C.Customer_Id
+       R.Description AS Room_Des,
+       C.Customer_Id,
+       W.Description AS Warehouse_Des,
+       L.Location_Id AS Location_Id
 FROM tb_LocationBalance LB
 LEFT JOIN ms_Location L ON LB.Location_Index = L.Location_Index
 LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
@@ -37,6 +58,9 @@ LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
 LEFT JOIN ms_Customer C ON LB.Customer_Index = C.Customer_Index
 LEFT JOIN tb_Order O ON LB.Order_Index = O.Order_Index
 LEFT JOIN ms_PalletType PLT ON LB.PalletType_Index = PLT.PalletType_Index
+LEFT JOIN ms_Supplier SP ON O.Supplier_Index = SP.Supplier_Index
+LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index
+LEFT JOIN ms_Warehouse W ON L.Warehouse_Index = W.Warehouse_Index
 GO
 CREATE TABLE [dbo].[tb_AssetTransaction](
 	[AssetTransaction_Index] [varchar](13) NULL,
@@ -99,16 +123,16 @@ CREATE TABLE [dbo].[tb_AssetTransaction](
 	[update_branch] [int] NULL,
 	[Qty_Item_Bal] [float] NULL,
 	[OrderItem_Price_Bal] [float] NULL,
-	[Package_Index] [varchar](13) NULL,
-	[IsExp_Date] [bit] NULL,
 	[IsMfg_Date] [bit] NULL,
-	[Exp_Date] [datetime] NULL,
-	[LocationBalance_Index] [varchar](13) NULL,
-	[Volume] [float] NULL,
+	[IsExp_Date] [bit] NULL,
+	[Mfg_Date] [datetime] NULL,
 	[Ratio] [float] NULL,
 	[Location_Index] [varchar](13) NULL,
-	[Mfg_Date] [datetime] NULL,
+	[Exp_Date] [datetime] NULL,
 	[Weight] [float] NULL,
+	[LocationBalance_Index] [varchar](13) NULL,
+	[Package_Index] [varchar](13) NULL,
+	[Volume] [float] NULL,
 	[AssetTranBal] [varchar](100) NULL
 )
 GO
@@ -163,45 +187,47 @@ CREATE TABLE [dbo].[tb_TransferStatusLocation](
 	[cancel_by] [varchar](50) NULL,
 	[cancel_date] [datetime] NULL,
 	[cancel_branch] [int] NULL,
+	[Document_No] [nvarchar](255) NULL,
 	[NewTag_Index] [varchar](13) NULL,
-	[Volume_Bal] [float] NULL,
 	[Weight_Bal] [float] NULL,
 	[Qty_Bal] [float] NULL,
 	[Pallet_Bal] [float] NULL,
+	[Volume_Bal] [float] NULL,
 	[DocumentPlanItem_Index] [varchar](13) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_Tran_Order](
 	[Customer_Index] [varchar](50) NULL,
 	[Sku_Id] [nvarchar](255) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[PLot] [varchar](50) NULL,
 	[ItemStatus_Index] [varchar](50) NULL,
 	[Order_Date] [datetime] NULL,
 	[IsPick_PackRework] [varchar](100) NULL,
 	[Order_No] [nvarchar](255) NULL,
 	[OrderItem_Index] [varchar](50) NULL,
-	[DesSta] [varchar](100) NULL,
-	[Description] [nvarchar](255) NULL,
-	[ColLot] [varchar](100) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[ColSku_Id] [varchar](100) NULL,
-	[ColMfg] [varchar](100) NULL,
-	[col_Ref_No1_Receive] [varchar](100) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[ColOrder_No] [varchar](100) NULL,
-	[Exp_Date] [datetime] NULL,
-	[Total_Qty] [float] NULL,
-	[ColOrder_Date] [datetime] NULL,
-	[ProductType_ID] [varchar](15) NULL,
 	[Col_ProGroup2] [varchar](100) NULL,
-	[ColDes] [varchar](100) NULL,
-	[ColQty] [float] NULL,
+	[ColLot] [varchar](100) NULL,
+	[ProductType_ID] [varchar](15) NULL,
+	[Total_Qty] [float] NULL,
 	[ColExp] [varchar](100) NULL,
-	[PLot] [varchar](50) NULL,
-	[ColUnit] [varchar](100) NULL,
-	[ColPalletNo] [varchar](100) NULL,
+	[DesSta] [varchar](100) NULL,
+	[Ref_No1] [nvarchar](255) NULL,
 	[ColStatus] [varchar](100) NULL,
+	[ColQty] [float] NULL,
 	[Mfg_Date] [datetime] NULL,
-	[str1] [nvarchar](100) NULL
+	[col_Ref_No1_Receive] [varchar](100) NULL,
+	[ColDes] [varchar](100) NULL,
+	[ColOrder_Date] [datetime] NULL,
+	[ColOrder_No] [varchar](100) NULL,
+	[ColUnit] [varchar](100) NULL,
+	[Description] [nvarchar](255) NULL,
+	[ColSku_Id] [varchar](100) NULL,
+	[str1] [nvarchar](100) NULL,
+	[Exp_Date] [datetime] NULL,
+	[ColPalletNo] [varchar](100) NULL,
+	[Str5] [nvarchar](100) NULL,
+	[ColMfg] [varchar](100) NULL
 )
 GO
 CREATE TABLE [dbo].[ms_Branch](
@@ -225,6 +251,7 @@ CREATE TABLE [dbo].[VIEW_AdjustView](
 GO
 CREATE TABLE [dbo].[VIEW_Cal_StockCard](
 	[Customer_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
 	[Plot_id] [varchar](100) NULL,
 	[ItemStatus_Index] [varchar](50) NULL
 )
@@ -232,8 +259,8 @@ GO
 CREATE TABLE [dbo].[VIEW_PurchaseOrder](
 	[File_Status] [varchar](100) NULL,
 	[PurchaseOrder_Number] [varchar](100) NULL,
-	[Remain_Qty] [float] NULL,
-	[Item_Number] [varchar](100) NULL
+	[Item_Number] [varchar](100) NULL,
+	[Remain_Qty] [float] NULL
 )
 GO
 CREATE VIEW [dbo].[VIEW_RPT_SODetail] AS
@@ -300,12 +327,31 @@ CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
 	[Format_Document] [varchar](100) NULL,
 	[Sys_Key_Name] [varchar](100) NULL,
 	[Reset_Running_By] [varchar](100) NULL,
-	[GENDOCMAX] [varchar](100) NULL,
+	[GENDOC] [varchar](100) NULL,
+	[Order_No] [nvarchar](255) NULL,
+	[Order_Date] [datetime] NULL,
+	[Withdraw_No] [nvarchar](255) NULL,
+	[Withdraw_Date] [datetime] NULL,
+	[Adjust_No] [nvarchar](255) NULL,
+	[Adjust_Date] [datetime] NULL,
+	[TransferStatus_No] [nvarchar](255) NULL,
+	[TransferStatus_Date] [datetime] NULL,
+	[Packing_No] [varchar](50) NULL,
+	[Packing_Date] [datetime] NULL,
+	[SalesOrder_No] [nvarchar](255) NULL,
+	[SalesOrder_Date] [datetime] NULL,
+	[AdvanceShipNotice_No] [varchar](50) NULL,
+	[AdvanceShipNotice_Date] [datetime] NULL,
+	[Invoice_No] [nvarchar](255) NULL,
+	[Invoice_Date] [datetime] NULL,
+	[Memo_Id] [varchar](100) NULL,
+	[Memo_Date] [datetime] NULL,
+	[ProductionOrder_No] [nvarchar](255) NULL,
+	[ProductionOrder_date] [datetime] NULL,
 	[Max_No] [varchar](100) NULL,
 	[Sys_Value] [varchar](50) NULL,
 	[CHKDOC] [varchar](100) NULL,
 	[ProductionOrderTAG_No] [nvarchar](255) NULL,
-	[ProductionOrder_Date] [datetime] NULL,
 	[ProductionOrderTAG_Index] [varchar](50) NULL,
 	[DUPDOC] [varchar](100) NULL
 )
@@ -352,35 +398,35 @@ CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
 	[Total_Qty_FreeDay] [float] NULL,
 	[Weight_FreeDay] [float] NULL,
 	[Volume_FreeDay] [float] NULL,
-	[Volume_Overflow_IN] [float] NULL,
-	[Weight_Overflow_IN] [float] NULL,
-	[RT_Overflow] [float] NULL,
-	[Total_Qty_Overflow_OUT] [float] NULL,
-	[Volume_FreeLocation] [float] NULL,
-	[Volume_Overflow_BF] [float] NULL,
 	[Weight_Overflow_OUT] [float] NULL,
+	[Weight_Overflow_IN] [float] NULL,
+	[Total_Qty_Overflow_IN] [float] NULL,
+	[Volume_Overflow_IN] [float] NULL,
+	[Pallet_Overflow] [float] NULL,
 	[Volume_Overflow_OUT] [float] NULL,
+	[Weight_Overflow_BF] [float] NULL,
+	[Weight_FreeLocation] [float] NULL,
+	[Volume_Overflow] [float] NULL,
+	[RT_Overflow_BF] [float] NULL,
+	[Volume_Overflow_BF] [float] NULL,
+	[Pallet_FreeLocation] [varchar](100) NULL,
+	[Total_Qty_Overflow_OUT] [float] NULL,
+	[Pallet_Overflow_BF] [float] NULL,
+	[Pallet_Overflow_BAL] [float] NULL,
+	[Weight_Overflow] [float] NULL,
+	[Pallet_Overflow_IN] [float] NULL,
 	[Total_Qty_FreeLocation] [float] NULL,
+	[RT_Overflow] [float] NULL,
+	[Weight_Overflow_BAL] [float] NULL,
 	[Pallet_Overflow_OUT] [float] NULL,
 	[RT_Overflow_BAL] [float] NULL,
-	[Volume_Overflow] [float] NULL,
-	[Pallet_Overflow_BF] [float] NULL,
-	[Total_Qty_Overflow] [float] NULL,
-	[Volume_Overflow_BAL] [float] NULL,
-	[Weight_FreeLocation] [float] NULL,
-	[Weight_Overflow] [float] NULL,
-	[RT_Overflow_OUT] [float] NULL,
-	[RT_Overflow_BF] [float] NULL,
-	[Total_Qty_Overflow_IN] [float] NULL,
-	[Weight_Overflow_BAL] [float] NULL,
-	[Pallet_FreeLocation] [varchar](100) NULL,
-	[RT_Overflow_IN] [float] NULL,
-	[Pallet_Overflow_IN] [float] NULL,
-	[Pallet_Overflow] [float] NULL,
-	[Total_Qty_Overflow_BAL] [float] NULL,
-	[Weight_Overflow_BF] [float] NULL,
-	[Pallet_Overflow_BAL] [float] NULL,
 	[Total_Qty_Overflow_BF] [float] NULL,
+	[Total_Qty_Overflow] [float] NULL,
+	[RT_Overflow_OUT] [float] NULL,
+	[RT_Overflow_IN] [float] NULL,
+	[Volume_FreeLocation] [float] NULL,
+	[Volume_Overflow_BAL] [float] NULL,
+	[Total_Qty_Overflow_BAL] [float] NULL,
 	[Pallet_OverflowAll] [varchar](100) NULL,
 	[Total_Qty_OverflowNO] [float] NULL,
 	[Weight_OverflowNO] [float] NULL,
@@ -426,13 +472,46 @@ CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
 GO
 CREATE TABLE [dbo].[View_Handling](
 	[status_id] [int] NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[ServiceCharge_Id] [varchar](100) NULL,
+	[ServiceCharge_desc] [nvarchar](500) NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL,
+	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
+	[Container_Index] [varchar](100) NULL,
+	[Container_desc] [nvarchar](500) NULL,
+	[VehicleType_Index] [varchar](13) NULL,
+	[VehicleType_desc] [nvarchar](500) NULL,
+	[Type] [varchar](100) NULL,
+	[Type_Id] [int] NULL,
+	[Type_desc] [nvarchar](500) NULL,
+	[Type_Index] [varchar](100) NULL,
+	[DocumentRef] [varchar](100) NULL,
+	[Description] [nvarchar](255) NULL,
+	[Remark] [nvarchar](255) NULL,
+	[RatePerItem] [float] NULL,
+	[Total_Qty] [float] NULL,
+	[Weight] [float] NULL,
+	[Volume] [float] NULL,
+	[Charge_Value] [float] NULL,
+	[Rate] [float] NULL,
+	[Amount] [float] NULL,
+	[Pallet] [int] NULL,
+	[MinimumRate] [float] NULL,
+	[RT] [float] NULL,
+	[Memo_Id] [varchar](100) NULL,
+	[Memo_Date] [datetime] NULL,
+	[Memo_Index] [varchar](100) NULL,
+	[Memo_Item_Index] [varchar](100) NULL,
+	[Seq] [int] NULL,
+	[Str1] [nvarchar](100) NULL,
+	[Str2] [nvarchar](100) NULL,
+	[Str3] [nvarchar](100) NULL,
+	[Str4] [nvarchar](100) NULL,
+	[Str5] [nvarchar](100) NULL,
 	[Str6] [nvarchar](100) NULL,
 	[ServiceFee_Unit_Index] [varchar](100) NULL,
 	[Customer_Index] [varchar](50) NULL,
-	[ServiceHandling] [varchar](100) NULL,
-	[Memo_Id] [varchar](100) NULL,
-	[Seq] [int] NULL,
-	[ServiceCharge_desc] [nvarchar](500) NULL
+	[ServiceHandling] [varchar](100) NULL
 )
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_VR] AS
@@ -441,7 +520,11 @@ SELECT LB.*,
        P.Product_Name_th,
        C.Customer_Name,
        S.Sku_Id,
+       CAST(NULL AS varchar(50)) AS Declaration_No,
+       CAST(NULL AS nvarchar(255)) AS Invoice_No,
+       CAST(NULL AS varchar(100)) AS ConsigneeName_th,
        PK.Description AS Recive_Package,
+       CAST(NULL AS nvarchar(500)) AS Image_Path,
        PK.Description AS Package_sku,
        L.Layout_Index,
        L.Lock,
@@ -483,9 +566,9 @@ CREATE TABLE [dbo].[VIEW_RPT_InvoiceDraftDebitNote](
 	[UnitPrice] [float] NULL,
 	[Invoice_Index] [varchar](100) NULL,
 	[MinimumRate] [float] NULL,
+	[Flo5] [float] NULL,
 	[Str10] [nvarchar](2000) NULL,
 	[MinimumCharge] [float] NULL,
-	[Flo5] [float] NULL,
 	[Invoice_No] [nvarchar](255) NULL
 )
 GO
@@ -507,38 +590,40 @@ CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
 GO
 CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
 	[TransferCode_Index] [varchar](50) NULL,
-	[ratio] [float] NULL,
+	[TFC] [varchar](100) NULL,
 	[sku_index] [varchar](50) NULL,
-	[Location_Index] [varchar](13) NULL,
-	[LB] [varchar](100) NULL,
-	[TFC] [varchar](100) NULL
+	[ratio] [float] NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
 	[Order_Index] [varchar](13) NULL,
-	[Plot] [varchar](50) NULL
+	[Sku_Index] [varchar](50) NULL,
+	[Plot] [varchar](50) NULL,
+	[ItemStatus_Index] [varchar](50) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
 	[Qty_Bal] [float] NULL,
 	[sKU_Index] [varchar](50) NULL,
 	[Barcode1] [nvarchar](255) NULL,
+	[Barcode2] [nvarchar](255) NULL,
 	[RFIDCode] [nvarchar](255) NULL,
 	[PLot] [varchar](50) NULL,
 	[ERP_Location] [nvarchar](100) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
 	[TAG_NO] [varchar](50) NULL,
-	[Withdraw_Index] [varchar](13) NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Location_Index] [varchar](13) NULL,
-	[Order_Index] [varchar](13) NULL,
-	[Tag_Index] [varchar](50) NULL,
-	[WithdrawItemLocation_Index] [varchar](13) NULL,
+	[Total_Qty] [float] NULL,
+	[TAG_Index] [varchar](50) NULL,
 	[OrderItem_Index] [varchar](50) NULL,
-	[LocationBalance_Index] [varchar](13) NULL,
+	[WithdrawItemLocation_Index] [varchar](13) NULL,
 	[QTY] [float] NULL,
+	[Order_Index] [varchar](13) NULL,
+	[LocationBalance_Index] [varchar](13) NULL,
+	[WithdrawItem_Index] [varchar](50) NULL,
 	[package_Index] [varchar](13) NULL,
+	[Withdraw_Index] [varchar](13) NULL,
 	[Ratio] [float] NULL,
-	[Total_Qty] [float] NULL
+	[Location_Index] [varchar](13) NULL
 )
 GO
 CREATE TABLE [dbo].[config_AssetTransferLocation](
@@ -746,6 +831,20 @@ CREATE TABLE [dbo].[tbmars_PoItem](
 	[PoItem_index] [varchar](13) NULL
 )
 GO
+CREATE TABLE [dbo].[tmp_DataGenBarcode](
+	[PO_No] [nvarchar](255) NULL,
+	[MFG_Date] [datetime] NULL,
+	[SKU_Name] [varchar](100) NULL,
+	[weight] [float] NULL,
+	[ProductType_ID] [varchar](15) NULL,
+	[EXP_Date] [datetime] NULL,
+	[SKU_ID] [nvarchar](255) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[SO_No] [nvarchar](255) NULL,
+	[Qty] [float] NULL
+)
+GO
 CREATE TABLE [dbo].[tmp_InterfaceSO](
 	[Document_Type_ID] [varchar](100) NULL,
 	[Owner_ID] [varchar](100) NULL,
@@ -827,6 +926,17 @@ CREATE TABLE [dbo].[VIEW_AdjustItemLocation_Update](
 	[Adjust_Index] [varchar](13) NULL
 )
 GO
+CREATE VIEW [dbo].[VIEW_Asset] AS
+SELECT AB.*,
+       S.Sku_Id AS Sku_Id,
+       S.Str1 AS Sku_Des,
+       L.Location_Alias AS Location_Alias,
+       IST.Description AS ItemStatus_Des
+FROM tb_AssetLocationBalance AB
+LEFT JOIN ms_SKU S ON AB.SKU_Index = S.Sku_Index
+LEFT JOIN ms_Location L ON AB.Location_Index = L.Location_Index
+LEFT JOIN ms_ItemStatus IST ON AB.ItemStatus_Index = IST.ItemStatus_Index
+GO
 CREATE TABLE [dbo].[VIEW_Attachment_OrderView](
 	[order_no] [nvarchar](255) NULL,
 	[orderItem_index] [varchar](50) NULL
@@ -874,23 +984,21 @@ CREATE TABLE [dbo].[VIEW_ChargeStorage](
 )
 GO
 CREATE TABLE [dbo].[VIEW_ChargeStorageLoad](
-	[Sku_Index] [varchar](50) NULL,
 	[Status] [int] NULL,
 	[Charge_Status] [int] NULL,
 	[Weight] [float] NULL,
 	[Volume] [float] NULL,
+	[Sku_index] [varchar](50) NULL,
 	[Customer_Index] [varchar](50) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_ChargeStorageUnLoad](
-	[Sku_Index] [varchar](50) NULL,
 	[Status] [int] NULL,
 	[Charge_Status] [int] NULL,
 	[Weight] [float] NULL,
 	[Volume] [float] NULL,
-	[Customer_Index] [varchar](50) NULL,
-	[tmpDailyLoad] [varchar](100) NULL,
-	[DocumentPlan_Index] [varchar](255) NULL
+	[Sku_index] [varchar](50) NULL,
+	[Customer_Index] [varchar](50) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
@@ -923,7 +1031,8 @@ CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
 )
 GO
 CREATE TABLE [dbo].[VIEW_Delivery](
-	[customer_index] [varchar](50) NULL
+	[customer_index] [varchar](50) NULL,
+	[Withdraw_No] [nvarchar](255) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_DeliveryNote](
@@ -992,6 +1101,15 @@ CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
 	[ADJUST_GROUP] [varchar](100) NULL,
 	[ADJUST_Update] [datetime] NULL
 )
+GO
+CREATE VIEW [dbo].[VIEW_LocationBlank] AS
+SELECT L.*,
+       W.Description AS Warehouse_Des,
+       R.Description AS Room_Des
+FROM ms_Location L
+LEFT JOIN ms_Warehouse W ON L.Warehouse_Index = W.Warehouse_Index
+LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index
+WHERE NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
 GO
 CREATE TABLE [dbo].[VIEW_LORDATIX_Balance](
 	[TotalQty] [float] NULL,
@@ -1072,7 +1190,9 @@ CREATE TABLE [dbo].[VIEW_MoveHeader](
 )
 GO
 CREATE TABLE [dbo].[VIEW_MS_Shipping_Location](
-	[Customer_Index] [varchar](50) NULL
+	[Customer_Index] [varchar](50) NULL,
+	[status_id] [int] NULL,
+	[Customer_Receive_Location_Id] [nvarchar](255) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_MS_SKU_Detail](
@@ -1131,30 +1251,31 @@ CREATE TABLE [dbo].[VIEW_Packing_Popup](
 	[status] [int] NULL,
 	[Packing_Index] [varchar](13) NULL,
 	[Qty_Bal] [float] NULL,
+	[col_Name_Th] [varchar](100) NULL,
+	[sku_Id] [nvarchar](255) NULL,
+	[Package] [nvarchar](255) NULL,
+	[col_QtyRemain] [float] NULL,
+	[col_PackingBom_Item] [varchar](100) NULL,
+	[col_Name_eng] [varchar](100) NULL,
+	[Name_th] [varchar](100) NULL,
+	[col_Weight] [float] NULL,
+	[col_PackingBom_ID] [varchar](100) NULL,
 	[Qty_Product] [float] NULL,
 	[col_Qty] [float] NULL,
-	[Name_th] [varchar](100) NULL,
-	[col_PackingBom_Index] [varchar](13) NULL,
-	[col_Volume] [float] NULL,
-	[Packing_No] [varchar](50) NULL,
-	[col_Qty_Receive] [float] NULL,
-	[col_Name_eng] [varchar](100) NULL,
-	[col_PackingBom_ID] [varchar](100) NULL,
-	[sku_Id] [nvarchar](255) NULL,
-	[col_Name_Th] [varchar](100) NULL,
-	[Package] [nvarchar](255) NULL,
-	[Qty_Receive] [float] NULL,
-	[col_PackingBom_ItemPkg] [varchar](100) NULL,
-	[Volume] [float] NULL,
-	[col_PackingBom_Item] [varchar](100) NULL,
 	[Name_eng] [varchar](100) NULL,
-	[col_QtyRemain] [float] NULL,
-	[col_Weight] [float] NULL,
-	[Weight] [float] NULL
+	[col_Qty_Receive] [float] NULL,
+	[col_PackingBom_Index] [varchar](13) NULL,
+	[Qty_Receive] [float] NULL,
+	[Packing_No] [varchar](50) NULL,
+	[Weight] [float] NULL,
+	[col_Volume] [float] NULL,
+	[col_PackingBom_ItemPkg] [varchar](100) NULL,
+	[Volume] [float] NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_PackingBom](
-	[PackingBom_Index] [varchar](13) NULL
+	[PackingBom_Index] [varchar](13) NULL,
+	[Sku_IndexBom] [varchar](100) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_PO_PopUP](
@@ -1170,7 +1291,8 @@ CREATE TABLE [dbo].[VIEW_POPrint_Barcode](
 GO
 CREATE TABLE [dbo].[VIEW_Production_LORDATIX](
 	[Status] [int] NULL,
-	[ProductionOrder_Index] [varchar](50) NULL
+	[ProductionOrder_Index] [varchar](50) NULL,
+	[Tag_Index] [varchar](50) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_ProductionOrder_Detail](
@@ -1301,43 +1423,42 @@ CREATE TABLE [dbo].[VIEW_RPT_Inventory_Bond_Group](
 GO
 CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge](
 	[Invoice_Index] [varchar](100) NULL,
-	[RT] [float] NULL,
-	[UnitPrice] [float] NULL,
-	[Amount] [float] NULL,
-	[Pallet] [int] NULL,
-	[AmountItem] [float] NULL,
-	[MinimumRate] [float] NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[Charge_Value] [float] NULL,
 	[ServiceFee_Unit_Index] [varchar](100) NULL,
-	[Volume] [float] NULL,
-	[Qty] [float] NULL,
-	[Transaction_Date] [datetime] NULL,
+	[Charge_Value] [float] NULL,
 	[Weight] [float] NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL
+	[Pallet] [int] NULL,
+	[Amount] [float] NULL,
+	[RT] [float] NULL,
+	[Transaction_Date] [datetime] NULL,
+	[AmountItem] [float] NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[UnitPrice] [float] NULL,
+	[Qty] [float] NULL,
+	[MinimumRate] [float] NULL,
+	[Volume] [float] NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Data](
 	[Item_Seq] [int] NULL,
 	[InvoiceOtherCharge_Index] [varchar](100) NULL,
 	[Invoice_Index] [varchar](100) NULL,
-	[Invoice_date] [datetime] NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[UnitPrice] [float] NULL,
-	[Transaction_Date] [datetime] NULL,
-	[Container_Index] [varchar](100) NULL,
-	[VehicleType_Index] [varchar](13) NULL,
-	[Type_Index] [varchar](100) NULL,
 	[Type] [varchar](100) NULL,
-	[Qty] [float] NULL,
 	[Weight] [float] NULL,
-	[Volume] [float] NULL,
-	[Pallet] [int] NULL,
-	[RT] [float] NULL,
 	[Charge_Value] [float] NULL,
+	[Pallet] [int] NULL,
 	[Amount] [float] NULL,
-	[AmountItem] [float] NULL
+	[Container_Index] [varchar](100) NULL,
+	[RT] [float] NULL,
+	[Transaction_Date] [datetime] NULL,
+	[UnitPrice] [float] NULL,
+	[VehicleType_Index] [varchar](13) NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL,
+	[AmountItem] [float] NULL,
+	[Type_Index] [varchar](100) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
+	[Qty] [float] NULL,
+	[Volume] [float] NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_RPT_LORDATIX_PALLET_TAG](
@@ -1677,12 +1798,14 @@ CREATE TABLE [dbo].[VIEW_Search_2D](
 )
 GO
 CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
-	[Customer_Index] [varchar](50) NULL
+	[Customer_Index] [varchar](50) NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_ServiceChargeGroup](
 	[status_id] [int] NULL,
 	[Customer_Index] [varchar](50) NULL,
+	[ServiceCharge_Index] [varchar](100) NULL,
 	[IsActiveGroup] [bit] NULL
 )
 GO
@@ -1705,9 +1828,12 @@ CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_861](
 	[Order_Index] [varchar](13) NULL
 )
 GO
+CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_ASN_Detail](
+	[AdvanceShipNotice_Index] [varchar](13) NULL
+)
+GO
 CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_ASN_Heder](
-	[AdvanceShipNotice_Index] [varchar](13) NULL,
-	[VIEW_SOLRITIX_RPT_ASN_Detail] [varchar](100) NULL
+	[AdvanceShipNotice_Index] [varchar](13) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_SOLRITIX_RPT_Attached5](
@@ -1722,8 +1848,18 @@ CREATE TABLE [dbo].[VIEW_SOLRITIX_TRPT_SumPickingList](
 	[WithDraw_Index] [varchar](13) NULL
 )
 GO
+CREATE VIEW [dbo].[VIEW_SOView] AS
+SELECT SO.*,
+       C.Customer_Id AS Customer_Id,
+       C.Customer_Name AS Customer_Name,
+       DT.Description AS DocumentType_Des
+FROM tb_SalesOrder SO
+LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
+LEFT JOIN ms_DocumentType DT ON SO.DocumentType_Index = DT.DocumentType_Index
+GO
 CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
-	[Customer_Index] [varchar](50) NULL
+	[Customer_Index] [varchar](50) NULL,
+	[ServiceChargeGroup_Index] [varchar](100) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_STORAGECHARGE_WITHDRAW](
@@ -1750,31 +1886,63 @@ CREATE TABLE [dbo].[VIEW_TAG_Header_Transfer](
 )
 GO
 CREATE TABLE [dbo].[VIEW_Tran_Card_StockCard](
+	[Transation_Date] [datetime] NULL,
+	[TAG_NO] [varchar](50) NULL,
+	[Process_Id] [int] NULL,
+	[Transaction_Id] [nvarchar](255) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[Sku_name_th] [nvarchar](255) NULL,
+	[Sku_name_en] [nvarchar](255) NULL,
+	[StatusName] [nvarchar](255) NULL,
+	[Package_Name] [nvarchar](255) NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[ItemStatus_Index] [varchar](50) NULL,
+	[Package_Index] [varchar](13) NULL,
+	[Plot] [varchar](50) NULL,
+	[UnitWeight_Index] [varchar](13) NULL,
+	[Unit_Volume] [float] NULL,
+	[ProductSubClass_ID] [varchar](15) NULL,
+	[ProductClass_ID] [varchar](15) NULL,
+	[ProductType_ID] [varchar](15) NULL,
+	[ProductType_Index] [varchar](50) NULL,
+	[ProductClass_Index] [varchar](13) NULL,
+	[ProductSubClass_Index] [varchar](13) NULL,
+	[DocuDes] [nvarchar](255) NULL,
+	[DocumentType_index] [varchar](13) NULL,
+	[Ref_No1] [nvarchar](255) NULL,
+	[Ref_No3] [varchar](50) NULL,
+	[Ref_No4] [varchar](50) NULL,
+	[Invoice_In] [varchar](100) NULL,
+	[Supplier_Index] [varchar](13) NULL,
+	[Receive_Location_Name] [nvarchar](255) NULL,
+	[Company_name] [nvarchar](255) NULL,
+	[Consignee_Index] [varchar](13) NULL,
+	[Ref_No2_Out] [varchar](100) NULL,
+	[Ref_No4_Out] [varchar](100) NULL,
+	[Ref_No3_Out] [varchar](100) NULL,
+	[Company_name_out] [varchar](100) NULL,
+	[Remark] [nvarchar](255) NULL,
+	[OrderItem_Index] [varchar](50) NULL,
 	[Qty_In] [float] NULL,
 	[Qty_Out] [float] NULL,
 	[Qty_Bal_Begin] [float] NULL,
+	[Qty_Bal] [float] NULL,
+	[Weight_Bal_Begin] [float] NULL,
 	[Weight_In] [float] NULL,
 	[Weight_Out] [float] NULL,
-	[Weight_Bal_Begin] [float] NULL,
+	[Weight_Bal] [float] NULL,
+	[Volume_Bal_Begin] [float] NULL,
 	[Volume_In] [float] NULL,
 	[Volume_Out] [float] NULL,
-	[Volume_Bal_Begin] [float] NULL,
+	[Volume_Bal] [float] NULL,
+	[OrderItem_Price_Bal_Begin] [float] NULL,
 	[OrderItem_Price_In] [float] NULL,
 	[OrderItem_Price_Out] [float] NULL,
-	[OrderItem_Price_Bal_Begin] [float] NULL,
-	[Transation_Date] [datetime] NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Qty_Bal] [float] NULL,
-	[Weight_Bal] [float] NULL,
-	[Volume_Bal] [float] NULL,
 	[OrderItem_Price_Bal] [float] NULL,
-	[Tag_No] [varchar](50) NULL,
 	[Transaction_Index] [varchar](50) NULL,
 	[Volume_Sku_Bal] [float] NULL,
-	[Weight_Sku_Bal] [float] NULL,
 	[Qty_Sku_Bal] [float] NULL,
-	[Transaction_Id] [nvarchar](255) NULL
+	[Weight_Sku_Bal] [float] NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_Tran_withdraw](
@@ -1811,6 +1979,7 @@ GO
 CREATE TABLE [dbo].[VIEW_TransportFuelPrice](
 	[TranItemstatus_id] [varchar](100) NULL,
 	[TransportChargeFuel_Index] [varchar](13) NULL,
+	[Customer_Index] [varchar](50) NULL,
 	[TransportChargeGroup_Id] [varchar](50) NULL
 )
 GO
@@ -1830,7 +1999,9 @@ GO
 CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
 	[status_id] [int] NULL,
 	[Customer_Index] [varchar](50) NULL,
-	[TransportRegion_Index] [varchar](13) NULL
+	[Carrier_Index] [varchar](13) NULL,
+	[TransportRegion_Index] [varchar](13) NULL,
+	[TransportJobType_Index] [varchar](13) NULL
 )
 GO
 CREATE TABLE [dbo].[VIEW_TruckManifest](
@@ -1858,30 +2029,45 @@ CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
 GO
 CREATE TABLE [dbo].[VIEW_WithDraw_Item](
 	[Withdraw_Index] [varchar](13) NULL,
-	[clPallet_No] [varchar](100) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[clMfgDate] [datetime] NULL,
-	[clWithdrawItem_Index] [varchar](13) NULL,
-	[clExpDate] [datetime] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Total_Qty] [float] NULL,
-	[Exp_Date] [datetime] NULL,
-	[clSku_Des] [varchar](100) NULL,
-	[ItemDefinition_Name_th] [nvarchar](255) NULL,
-	[Volume] [float] NULL,
-	[Pallet_No] [nvarchar](255) NULL,
-	[PLot] [varchar](50) NULL,
+	[clSku_ID] [varchar](100) NULL,
 	[Str1] [nvarchar](100) NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Str2] [nvarchar](100) NULL,
 	[sku_Des] [nvarchar](255) NULL,
+	[Total_Qty] [float] NULL,
+	[clMfgDate] [datetime] NULL,
+	[Sku_Index] [varchar](50) NULL,
+	[Sku_Id] [nvarchar](255) NULL,
+	[clPallet_No] [varchar](100) NULL,
 	[Mfg_Date] [datetime] NULL,
 	[ItemDefinition_Index] [varchar](50) NULL,
-	[clSku_ID] [varchar](100) NULL,
 	[clSku_Index] [varchar](13) NULL,
-	[Weight] [float] NULL
+	[clSku_Des] [varchar](100) NULL,
+	[ItemDefinition_Name_th] [nvarchar](255) NULL,
+	[Str2] [nvarchar](100) NULL,
+	[Pallet_No] [nvarchar](255) NULL,
+	[Exp_Date] [datetime] NULL,
+	[Weight] [float] NULL,
+	[clExpDate] [datetime] NULL,
+	[WithdrawItem_Index] [varchar](50) NULL,
+	[Str5] [nvarchar](100) NULL,
+	[PLot] [varchar](50) NULL,
+	[clWithdrawItem_Index] [varchar](13) NULL,
+	[Volume] [float] NULL
 )
+GO
+CREATE VIEW [dbo].[VIEW_WithdrawItemLocation] AS
+SELECT WIL.*,
+       W.Withdraw_No AS Withdraw_No,
+       W.Withdraw_Date AS Withdraw_Date,
+       W.Customer_Index AS Customer_Index,
+       S.Sku_Id AS Sku_Id,
+       S.Str1 AS Sku_Des,
+       L.Location_Alias AS Location_Alias,
+       PK.Description AS Package_Des
+FROM tb_WithdrawItemLocation WIL
+LEFT JOIN tb_Withdraw W ON WIL.Withdraw_Index = W.Withdraw_Index
+LEFT JOIN ms_SKU S ON WIL.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Location L ON WIL.Location_Index = L.Location_Index
+LEFT JOIN ms_Package PK ON WIL.Package_Index = PK.Package_Index
 GO
 CREATE VIEW [dbo].[VIEW_WithdrawPopUp] AS
 SELECT W.*,

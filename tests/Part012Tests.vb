@@ -1,0 +1,213 @@
+Imports WMS_STD_INB_ASN_Datalayer
+
+''' <summary>Part 012: an advance ship notice is saved with its lines, confirmed, received against,
+''' closed or cancelled through the ASN data layer the ASN screens call, and listed by the ASN list.</summary>
+<Collection("Database")>
+Public Class Part012Tests
+
+    Private Shared Function NewIndex() As String
+        Return "A" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Sub Execute(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Line(seq As Integer, qty As Double) As tb_AdvanceShipNoticeItem
+        Return New tb_AdvanceShipNoticeItem With {.Item_Seq = seq, .Sku_Index = NewIndex(), .Package_Index = "", .Qty = qty, .Ratio = 1, .Total_Qty = qty, .Weight = qty * 2}
+    End Function
+
+    ''' <summary>A notice saved as the ASN screen's Save does for a new one: the screen's
+    ''' provisional index and a blank number.</summary>
+    Private Shared Function SaveNew(expected As Date, ParamArray lines As tb_AdvanceShipNoticeItem()) As tb_AdvanceShipNotice
+        Dim header As New tb_AdvanceShipNotice With {.AdvanceShipNotice_Index = "T000000000001", .AdvanceShipNotice_No = "",
+            .Expected_Delivery_Date = expected, .Remark = NewIndex()}
+        Dim index = New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.INSERT, header, lines.ToList).SaveData()
+        Assert.Equal(header.AdvanceShipNotice_Index, index)
+        Return header
+    End Function
+
+    <Fact>
+    Public Sub SaveData_Insert_KeysAndNumbersTheNotice_AndItsLinesAreListedInSequence()
+        Dim header = SaveNew(Today, Line(2, 5), Line(1, 10))
+
+        Assert.NotEqual("T000000000001", header.AdvanceShipNotice_Index)
+        Assert.StartsWith("ASN", header.AdvanceShipNotice_No)
+        Dim asn As New tb_AdvanceShipNotice
+        asn.GetASN_Heder(header.AdvanceShipNotice_Index)
+        Assert.Equal(header.AdvanceShipNotice_No, asn.DataTable.Rows(0)("AdvanceShipNotice_No").ToString)
+        Assert.Equal("1", asn.DataTable.Rows(0)("Status").ToString)
+        asn.GetASN_Detail(header.AdvanceShipNotice_Index)
+        Assert.Equal(New Double() {10, 5}, asn.DataTable.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Qty"))).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub SaveData_Update_ChangesSavedLines_AndAddsNewOnes()
+        Dim first = Line(1, 10)
+        Dim header = SaveNew(Today, first)
+        first.Qty = 7
+        header.Remark = "changed"
+        Dim index = New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, header, New List(Of tb_AdvanceShipNoticeItem) From {first, Line(2, 3)}).SaveData()
+
+        Assert.Equal(header.AdvanceShipNotice_Index, index)
+        Assert.Equal("changed", Scalar("SELECT Remark FROM tb_AdvanceShipNotice WHERE AdvanceShipNotice_Index = '" & index & "'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNotice_Index = '" & index & "'"))
+        Assert.Equal("7", Scalar("SELECT Qty FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNoticeItem_Index = '" & first.AdvanceShipNoticeItem_Index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveData_OtherOperation_SavesNothing()
+        Dim header As New tb_AdvanceShipNotice With {.AdvanceShipNotice_No = NewIndex()}
+        Assert.Equal("", New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.DELETE, header, New List(Of tb_AdvanceShipNoticeItem)).SaveData())
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_AdvanceShipNotice WHERE AdvanceShipNotice_No = '" & header.AdvanceShipNotice_No & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ASNView_SumsTheLiveLines_WithTheStatusText()
+        Dim header = SaveNew(Today, Line(1, 10), Line(2, 5))
+        Dim asn As New tb_AdvanceShipNotice
+        asn.GetASN_View(" AND (AdvanceShipNotice_NO = '" & header.AdvanceShipNotice_No & "') ")
+        Assert.Equal(1, asn.GetDataTable.Rows.Count)
+        Assert.Equal(15.0, CDbl(asn.GetDataTable.Rows(0)("QTY")))
+        Assert.Equal(30.0, CDbl(asn.GetDataTable.Rows(0)("Weight")))
+        Assert.Equal("New", asn.GetDataTable.Rows(0)("Description").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub Confirm_OpensANewNoticeOnce_AndCancelCancelsItWithItsLines()
+        Dim header = SaveNew(Today, Line(1, 10))
+        Dim trans As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, Nothing, Nothing)
+        Assert.True(trans.Confirm(header.AdvanceShipNotice_Index))
+        Assert.False(trans.Confirm(header.AdvanceShipNotice_Index))
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_AdvanceShipNotice WHERE AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "'"))
+
+        Assert.True(trans.Cancel(header.AdvanceShipNotice_Index))
+        Assert.False(trans.Cancel(header.AdvanceShipNotice_Index))
+        Assert.Equal("-1", Scalar("SELECT Status FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "'"))
+        Dim asn As New tb_AdvanceShipNotice
+        asn.GetASN_Detail(header.AdvanceShipNotice_Index)
+        Assert.Equal(0, asn.DataTable.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Receiving_BlocksCancelAndLineDelete_OpenOrderBlocksClose_AndCutoffCloses()
+        Dim received = Line(1, 10)
+        Dim other = Line(2, 4)
+        Dim header = SaveNew(Today, received, other)
+        Dim trans As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.DELETE, Nothing, Nothing)
+        Assert.False(trans.CheckDelete_ASN(header.AdvanceShipNotice_Index))
+        Assert.False(New tb_AdvanceShipNotice().CheckPartialReceive(header.AdvanceShipNotice_Index))
+
+        ' A receive order (status 1: not finished) made from the first line.
+        Dim order = NewIndex()
+        Execute("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('" & order & "', '" & order & "', getdate(), 1)")
+        Execute("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Total_Qty, DocumentPlan_Index, DocumentPlanItem_Index) VALUES ('" &
+                NewIndex() & "', '" & order & "', '" & received.Sku_Index & "', 6, '" & header.AdvanceShipNotice_Index & "', '" & received.AdvanceShipNoticeItem_Index & "')")
+        Execute("UPDATE tb_AdvanceShipNoticeItem SET Received_Qty = 6 WHERE AdvanceShipNoticeItem_Index = '" & received.AdvanceShipNoticeItem_Index & "'")
+
+        Assert.True(trans.CheckDelete_ASN(header.AdvanceShipNotice_Index))
+        Assert.True(trans.CheckDelete_ASNITEM(received.AdvanceShipNoticeItem_Index))
+        Assert.False(trans.CheckDelete_ASNITEM(other.AdvanceShipNoticeItem_Index))
+        Assert.True(New tb_AdvanceShipNotice().CheckPartialReceive(header.AdvanceShipNotice_Index))
+        Assert.True(trans.CheckClose_ASN(header.AdvanceShipNotice_Index))
+
+        Dim asn As New tb_AdvanceShipNotice
+        asn.getASNOrder_AlreadyReceipt(header.AdvanceShipNotice_Index, 0)
+        Assert.Equal(order, asn.DataTable.Rows(0)("Order_No").ToString)
+
+        Execute("UPDATE tb_Order SET Status = 2 WHERE Order_Index = '" & order & "'")
+        Assert.False(trans.CheckClose_ASN(header.AdvanceShipNotice_Index))
+        Dim cutoff As New Asn_Cutoff
+        cutoff.UpdateASN_Cutoff(header.AdvanceShipNotice_Index)
+        Assert.Equal("3", Scalar("SELECT Status FROM tb_AdvanceShipNotice WHERE AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub OrderRemain_LeavesOutFullyReceivedLines_AndDeleteItemRemovesALine()
+        Dim done = Line(1, 10)
+        Dim open = Line(2, 4)
+        Dim header = SaveNew(Today, done, open)
+        Execute("UPDATE tb_AdvanceShipNoticeItem SET Received_Qty = 10 WHERE AdvanceShipNoticeItem_Index = '" & done.AdvanceShipNoticeItem_Index & "'")
+        Dim asn As New tb_AdvanceShipNotice
+        asn.getASNOrderRemain(header.AdvanceShipNotice_Index)
+        Assert.Equal(New String() {open.AdvanceShipNoticeItem_Index}, asn.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("AdvanceShipNoticeItem_Index").ToString).ToArray)
+
+        Dim trans As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.DELETE, Nothing, Nothing)
+        Assert.True(trans.Delete_AdvanceShipNoticeItem(open.AdvanceShipNoticeItem_Index))
+        Assert.False(trans.Delete_AdvanceShipNoticeItem(open.AdvanceShipNoticeItem_Index))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Alert_ListsOpenNoticesDueByToday_Only()
+        Dim due = SaveNew(Today, Line(1, 1))
+        Dim later = SaveNew(Today.AddDays(3), Line(1, 1))
+        Dim cancelled = SaveNew(Today, Line(1, 1))
+        Call New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, Nothing, Nothing).Cancel(cancelled.AdvanceShipNotice_Index)
+
+        Dim asn As New tb_AdvanceShipNotice
+        asn.GetASN_Alert("")
+        Dim numbers = asn.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("AdvanceShipNotice_No").ToString).ToList
+        Assert.Contains(due.AdvanceShipNotice_No, numbers)
+        Assert.DoesNotContain(later.AdvanceShipNotice_No, numbers)
+        Assert.DoesNotContain(cancelled.AdvanceShipNotice_No, numbers)
+    End Sub
+
+    <Fact>
+    Public Sub PrintSelection_FillsTheScreensTable_AndTheCargoReportTakesTheTickedLines()
+        Dim first = Line(1, 10)
+        Dim second = Line(2, 5)
+        Dim header = SaveNew(Today, first, second)
+        Dim ds As New WMS_STD_INB_Report.dsRPT_ASN
+        Dim asn As New tb_AdvanceShipNotice
+        asn.GetASN_ForSelectPrint(" AND (ASN_H.AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "') ", ds.Tables("dsSelectItem"))
+        Assert.Equal(2, ds.Tables("dsSelectItem").Rows.Count)
+        Assert.Equal(0, CInt(ds.Tables("dsSelectItem").Rows(0)("Opt")))
+
+        ' The selection as frmASN_SelectItemPrint builds it: the last value's quote left open.
+        Dim where = " AdvanceShipNoticeItem_Index = N'" & second.AdvanceShipNoticeItem_Index
+        Dim report = New WMS_STD_INB_Report.Loading_Report_Customize().Report_Recive_Carco(header.AdvanceShipNotice_Index, where, " Item_Seq ,AdvanceShipNoticeItem_Index")
+        Assert.Equal(1, report.Tables(0).Rows.Count)
+        Assert.Equal(5.0, CDbl(report.Tables(0).Rows(0)("Qty")))
+    End Sub
+
+    <Fact>
+    Public Sub ASNViewScreen_ListsTheNoticeOfTheDayOnOpening()
+        Dim header = SaveNew(Today, Line(1, 3))
+        Using screen As New WMS_STD_INB_ASN.frmASNview
+            screen.Show()
+            Dim grid = CType(screen.Controls.Find("grdASNView", True)(0), DataGridView)
+            Dim numbers = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Col_ASN_No").Value)).ToList
+            Assert.Contains(header.AdvanceShipNotice_No, numbers)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASNScreen_OpensForANewNotice_AndForASavedOne()
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            Assert.Equal(W_Module.WV_UserName, screen.Controls.Find("txtUser", True)(0).Text)
+        End Using
+        Dim header = SaveNew(Today, Line(1, 3), Line(2, 4))
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.UPDATE
+            screen.AdvanceShipNotice_Index = header.AdvanceShipNotice_Index
+            screen.Show()
+            Assert.Equal(header.AdvanceShipNotice_No, screen.Controls.Find("txtASN_No", True)(0).Text)
+            Dim grid = CType(screen.Controls.Find("dgvASNItem", True)(0), DataGridView)
+            Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        End Using
+    End Sub
+End Class

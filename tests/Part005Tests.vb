@@ -60,4 +60,42 @@ Public Class Part005Tests
         Assert.Equal(0, afterUnpick)
     End Sub
 
+    <Fact>
+    Public Sub PrintBarcode_LastPage_HoldsTheRemainder_AndOnlyLeadsBack()
+        ' More SKUs than one page (50 rows) holds.
+        For i = 1 To 60
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('P005PG" & i.ToString("0000000") & "', 'P005-PG" & i & "', N'Paged', 0)"
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+
+        Dim total = 0, pages = 0, listed = -1, forward = True, back = False, failure As Exception = Nothing
+        Dim paging As New Threading.Thread(
+            Sub()
+                Try
+                    Using frm As New frmPrintBarcode
+                        Invoke(frm, "OnLoad", EventArgs.Empty)
+                        Invoke(frm, "btnPageLast_Click", frm, EventArgs.Empty)
+                        total = CInt(Member(Of TextBox)(frm, "txtRowCount").Text)
+                        pages = CInt(Member(Of TextBox)(frm, "txtTotalPage").Text)
+                        listed = Member(Of DataGridView)(frm, "grdSKU").Rows.Count
+                        forward = Member(Of Button)(frm, "btnPageNext").Enabled Or Member(Of Button)(frm, "btnPageLast").Enabled
+                        back = Member(Of Button)(frm, "btnPagePrev").Enabled And Member(Of Button)(frm, "btnPageFirst").Enabled
+                    End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        paging.SetApartmentState(Threading.ApartmentState.STA)
+        paging.Start()
+        Assert.True(paging.Join(60000), "frmPrintBarcode stopped (an error message?)")
+        Assert.Null(failure)
+
+        Assert.Equal(CInt(Math.Ceiling(total / 50)), pages)
+        Assert.Equal(total - (pages - 1) * 50, listed)
+        Assert.False(forward)
+        Assert.True(back)
+    End Sub
+
 End Class

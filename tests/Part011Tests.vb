@@ -39,13 +39,6 @@ Public Class Part011Tests
         Dim opening As New Threading.Thread(
             Sub()
                 Try
-                    Dim t As New Timer With {.Interval = 500}
-                    AddHandler t.Tick, Sub()
-                                           For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                               If f.GetType().Name.Contains("MessageBox") Then Console.Error.WriteLine("MSG " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)).Replace(vbCr, " ").Replace(vbLf, " ")) : f.Close()
-                                           Next
-                                       End Sub
-                    t.Start()
                     Using frm As New frmVRWH_DashBoard_Print
                         GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
                         warehouses = frm.cboWareHouse.Items.Count
@@ -64,7 +57,7 @@ Public Class Part011Tests
         Assert.Equal(db.DBExeQuery_Scalar("SELECT COUNT(*) FROM ms_Warehouse WHERE status_id <> -1", DBType_SQLServer.eCommandType.Text), warehouses.ToString)
         ' The grid is the last step of the opening: it is bound only when every step before it succeeded.
         Assert.NotNull(stock)
-        Assert.Contains("Qty_Bal", stock.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))
+        Assert.Equal({"P011-SKU 5"}, stock.Rows.Cast(Of DataRow).Select(Function(r) r("Sku_Id").ToString & " " & CDbl(r("Qty_Bal")).ToString).ToArray())
     End Sub
 
 End Class

@@ -74,7 +74,7 @@ namespace SetDefaultPrinter
             dr["BOX"] = ComboBox2.SelectedValue.ToString();
             dt.Rows.Add(dr);
             // This overwrites ConfigPrinter.xml in the program's folder with a single row.
-            dt.WriteXml(System.Windows.Forms.Application.StartupPath + "\\ConfigPrinter.xml");
+            dt.WriteXml(System.Windows.Forms.Application.StartupPath + "/ConfigPrinter.xml");
 
             Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
         }

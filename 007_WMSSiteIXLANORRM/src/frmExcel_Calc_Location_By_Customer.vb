@@ -130,6 +130,36 @@ Public Class frmExcel_Calc_Location_By_Customer
     End Sub
 
     ''' <summary>
+    ''' Writes every table of ds to the first sheet of a new workbook, one below another, each with
+    ''' its column names in a header row and a blank row after it, and saves the workbook as fileName.
+    ''' </summary>
+    Private Sub exportExcel(ByVal fileName As String, ByVal ds As DataSet)
+        Dim xlApp As New Excel.Application
+        Try
+            Dim xlBook As Excel.Workbook = xlApp.Workbooks.Add()
+            Dim xlSheet As Excel.Worksheet = xlBook.Worksheets(1)
+            Dim row As Integer = 1
+            For Each dt As DataTable In ds.Tables
+                For c As Integer = 0 To dt.Columns.Count - 1
+                    xlSheet.Cells(row, c + 1).Value = dt.Columns(c).ColumnName
+                Next
+                For Each dr As DataRow In dt.Rows
+                    row += 1
+                    For c As Integer = 0 To dt.Columns.Count - 1
+                        xlSheet.Cells(row, c + 1).Value = dr(c)
+                    Next
+                Next
+                row += 2
+            Next
+            xlBook.SaveAs(fileName)
+            isExport = True
+        Finally
+            xlApp.Quit()
+            ReleaseObject(xlApp)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Converts a 1-based index to an Excel column letter: 1 gives A, 26 gives Z, 27 gives AA, 28
     ''' gives AB. Zero or a negative index gives an empty string.
     ''' </summary>

@@ -793,14 +793,6 @@ CREATE TABLE [dbo].[svar_TransactionLocationBilling](
 	[Status_Id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[svar_DailyBalance](
-	[Order_Index] [varchar](100) NULL,
-	[Customer_Index] [varchar](100) NULL,
-	[Charge_Status] [int] NULL,
-	[Check_Date] [datetime] NULL,
-	[add_date] [datetime] NULL
-)
-GO
 CREATE TABLE [dbo].[svar_LastRecalculate](
 	[Order_Index] [varchar](100) NULL,
 	[Customer_Index] [varchar](100) NULL,

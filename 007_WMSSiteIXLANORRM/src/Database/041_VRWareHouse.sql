@@ -53,14 +53,6 @@ GO
 CREATE VIEW [dbo].[VIEW_Layout_Location] AS
 SELECT * FROM ms_Layout
 GO
-CREATE TABLE [dbo].[tb_PurchaseOrder](
-	[PurchaseOrder_Index] [varchar](13) NOT NULL,
-	[PurchaseOrder_No] [varchar](50) NULL,
-	[PurchaseOrder_Date] [datetime] NULL,
-	[Status] [int] NULL,
- CONSTRAINT [PK_tb_PurchaseOrder] PRIMARY KEY CLUSTERED ([PurchaseOrder_Index] ASC)
-)
-GO
 CREATE TABLE [dbo].[tb_TransferStatus](
 	[TransferStatus_Index] [varchar](13) NOT NULL,
 	[TransferStatus_No] [varchar](50) NULL,
@@ -75,14 +67,5 @@ CREATE TABLE [dbo].[tb_Adjust](
 	[Adjust_Date] [datetime] NULL,
 	[Status] [int] NULL,
  CONSTRAINT [PK_tb_Adjust] PRIMARY KEY CLUSTERED ([Adjust_Index] ASC)
-)
-GO
-CREATE TABLE [dbo].[tb_Packing](
-	[Packing_Index] [varchar](13) NOT NULL,
-	[Packing_No] [varchar](50) NULL,
-	[Packing_Date] [datetime] NULL,
-	[Status] [int] NULL,
-	[status_id] [int] NULL,
- CONSTRAINT [PK_tb_Packing] PRIMARY KEY CLUSTERED ([Packing_Index] ASC)
 )
 GO

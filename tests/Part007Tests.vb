@@ -53,12 +53,13 @@ Public Class Part007Tests
     <Fact>
     Public Sub MenuItems_OfLandedParts_OpenTheirForms()
         Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
-        ' Menu item -> the form it opens: basic data and settings (015, modal dialogs), a report (006, MDI child).
+        ' Menu item -> the form it opens: basic data and settings (015, modal dialogs), a report (006, MDI child), the sales-order list (MDI child).
         Dim expected As New Dictionary(Of String, Type) From {
             {"mnuBasicData_Department", GetType(WMS_STD_Master.frmMainDepartment)},
             {"mnuBasicData_Transport_VehicleType", GetType(WMS_STD_Master.frmMasterVehicleType)},
             {"mnuSetting_User", GetType(WMS_STD_Master.frmMainUser)},
-            {"mnuReports_PO_SummaryPO", GetType(WMS_Report_Site.frmPurchaseOrderSummay)}}
+            {"mnuReports_PO_SummaryPO", GetType(WMS_Report_Site.frmPurchaseOrderSummay)},
+            {"mnuOrdering_SalesOrder", GetType(frmSoView_Update)}}
         Dim opened As New Dictionary(Of String, Type)
         Dim failure As Exception = Nothing
         Dim clicking As New Threading.Thread(
@@ -93,6 +94,43 @@ Public Class Part007Tests
         Assert.Null(failure)
         For Each item In expected
             Assert.Equal(item.Value, opened(item.Key))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TransferOwner_PostsASavedTransfer_SplittingOffThePartThatChangesOwner()
+        Dim balance As String = "O" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Clear()
+        db.SQLServerCommand.Parameters.Add("@LocationBalance_Index", SqlDbType.VarChar, 13).Value = balance
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Customer_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal) " &
+                          "VALUES (@LocationBalance_Index, '0010000000005', '0010000000007', '0010000000001', 10, 20, 1, 10)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim header As New WMS_STD_TMM_Transfer_Datalayer.tb_TransferOwner With {
+            .TransferOwner_No = "TO-" & balance, .TransferOwner_Date = Today, .Customer_Index = "0010000000001",
+            .New_Customer_Index = "0010000000002", .DocumentType_Index = "0010000000043"}
+        Dim line As New WMS_STD_TMM_Transfer_Datalayer.tb_TransferOwnerLocation_Update With {
+            .TransferOwnerLocation_Index = balance, .From_LocationBalance_Index = balance, .To_LocationBalance_Index = balance,
+            .Total_Qty = 4, .Item_Qty = 4, .Weight = 8, .Volume = 0.4, .Status = 1, .Plan_Process = -9,
+            .MfgDate = Today, .ExpDate = Today}
+        Dim posting As New TransferOwnerTransaction_Update
+        Dim transfer As String = posting.SaveTransferOwner(header, {line})
+        Assert.NotEqual("", transfer)
+        posting.TranOwner(transfer)
+
+        Dim rows As New DBType_SQLServer
+        rows.SQLServerCommand.Parameters.Clear()
+        rows.SQLServerCommand.Parameters.Add("@From", SqlDbType.VarChar, 13).Value = balance
+        rows.SetSQLString = "SELECT LocationBalance_Index, Customer_Index, Qty_Bal FROM tb_LocationBalance WHERE LocationBalance_Index = @From " &
+                            "OR LocationBalance_Index IN (SELECT To_LocationBalance_Index FROM tb_TransferOwnerLocation WHERE TransferOwnerLocation_Index = @From)"
+        rows.EXEC_DataAdapter()
+        Dim stock As DataTable = rows.GetDataTable
+        Assert.Equal(2, stock.Rows.Count)
+        For Each r As DataRow In stock.Rows
+            Dim source As Boolean = r("LocationBalance_Index").ToString = balance
+            Assert.Equal(If(source, "0010000000001", "0010000000002"), r("Customer_Index").ToString)
+            Assert.Equal(If(source, 6.0, 4.0), CDbl(r("Qty_Bal")))
         Next
     End Sub
 

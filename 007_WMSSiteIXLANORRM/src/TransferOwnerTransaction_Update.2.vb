@@ -337,4 +337,67 @@ Partial Public Class TransferOwnerTransaction_Update
 
     End Function
 
+    ''' <summary>
+    ''' Posts a saved owner transfer: each line's stock passes to the header's New_Customer_Index.
+    ''' A line that takes the whole balance re-owns that row; a part is split off into a new row.
+    ''' </summary>
+    Public Sub TranOwner(ByVal pTransferOwner_Index As String)
+        Dim objTransaction As SqlTransaction
+        connectDB()
+        objTransaction = Connection.BeginTransaction
+        SQLServerCommand.Transaction = objTransaction
+        Try
+            Dim dt As New DataTable
+            SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@TransferOwner_Index", SqlDbType.VarChar, 13).Value = pTransferOwner_Index
+            SQLServerCommand.Connection = Connection
+            SQLServerCommand.CommandText = " SELECT L.TransferOwnerLocation_Index,L.From_LocationBalance_Index,L.Total_Qty,L.Weight,L.Volume,L.Item_Qty,H.New_Customer_Index,B.Qty_Bal " & _
+                " FROM tb_TransferOwnerLocation L INNER JOIN tb_TransferOwner H ON H.TransferOwner_Index=L.TransferOwner_Index " & _
+                " INNER JOIN tb_LocationBalance B ON B.LocationBalance_Index=L.From_LocationBalance_Index WHERE L.TransferOwner_Index=@TransferOwner_Index AND H.Status=1 "
+            DataAdapter.SelectCommand = SQLServerCommand
+            DataAdapter.Fill(dt)
+            For Each dr As DataRow In dt.Rows
+                Dim u As String
+                Dim lstr_LocationBalance_Index As String = dr("From_LocationBalance_Index").ToString
+                If CDbl(dr("Total_Qty")) >= CDbl(dr("Qty_Bal")) Then
+                    u = " UPDATE tb_LocationBalance SET Customer_Index=@New_Customer_Index WHERE LocationBalance_Index=@From_LocationBalance_Index "
+                Else
+                    Dim autoNum As New WMS_STD_Formula.Sy_AutoNumber
+                    lstr_LocationBalance_Index = autoNum.getSys_Value("LocationBalance_Index")
+                    u = " INSERT INTO tb_LocationBalance (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Qty_Item_Bal,OrderItem_Price_Bal,Qty_Recieve_Package,ReserveQty,ReserveWeight,ReserveVolume,Location_Index_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Item_Package_Index,Customer_Index,ERP_Location) " & _
+                        " SELECT @LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,@Total_Qty,@Weight,@Volume,@Item_Qty,OrderItem_Price_Bal,@Total_Qty,0,0,0,Location_Index,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Item_Package_Index,@New_Customer_Index,ERP_Location FROM tb_LocationBalance WHERE LocationBalance_Index=@From_LocationBalance_Index " & _
+                        " UPDATE tb_LocationBalance SET Qty_Bal=Qty_Bal-@Total_Qty,Weight_Bal=Weight_Bal-@Weight,Volume_Bal=Volume_Bal-@Volume,Qty_Item_Bal=Qty_Item_Bal-@Item_Qty WHERE LocationBalance_Index=@From_LocationBalance_Index "
+                End If
+                u &= " UPDATE tb_TransferOwnerLocation SET Status=2,To_LocationBalance_Index=@LocationBalance_Index WHERE TransferOwnerLocation_Index=@TransferOwnerLocation_Index "
+                With SQLServerCommand
+                    .Parameters.Clear()
+                    .Parameters.Add("@New_Customer_Index", SqlDbType.VarChar, 13).Value = dr("New_Customer_Index").ToString
+                    .Parameters.Add("@From_LocationBalance_Index", SqlDbType.VarChar, 13).Value = dr("From_LocationBalance_Index").ToString
+                    .Parameters.Add("@LocationBalance_Index", SqlDbType.VarChar, 13).Value = lstr_LocationBalance_Index
+                    .Parameters.Add("@TransferOwnerLocation_Index", SqlDbType.VarChar, 13).Value = dr("TransferOwnerLocation_Index").ToString
+                    .Parameters.Add("@Total_Qty", SqlDbType.Float, 8).Value = dr("Total_Qty")
+                    .Parameters.Add("@Weight", SqlDbType.Float, 8).Value = dr("Weight")
+                    .Parameters.Add("@Volume", SqlDbType.Float, 8).Value = dr("Volume")
+                    .Parameters.Add("@Item_Qty", SqlDbType.Float, 8).Value = dr("Item_Qty")
+                End With
+                Me.SetSQLString = u
+                Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
+                Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
+                Me.EXEC_Command()
+            Next
+            SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@TransferOwner_Index", SqlDbType.VarChar, 13).Value = pTransferOwner_Index
+            Me.SetSQLString = " UPDATE tb_TransferOwner SET Status=2 WHERE TransferOwner_Index=@TransferOwner_Index "
+            Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
+            Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
+            Me.EXEC_Command()
+            objTransaction.Commit()
+        Catch ex As Exception
+            objTransaction.Rollback()
+            Throw
+        Finally
+            Me.disconnectDB()
+        End Try
+    End Sub
+
 End Class

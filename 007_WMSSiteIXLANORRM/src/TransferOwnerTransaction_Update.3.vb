@@ -10,6 +10,10 @@ Partial Public Class TransferOwnerTransaction_Update
         Packing = 7
         Reserve = 17
         Transport = 25
+        SalesOrder_N = 10
+        PackingPlan = 7
+        ReservationPlan = 17
+        ProjectSalesOrder_N
     End Enum
 #End Region
 

@@ -235,6 +235,23 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "ToolStripContainer_main:mnuOrdering_SalesOrder_Click"
+    Private Sub mnuOrdering_SalesOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrdering_SalesOrder.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New frmSoView_Update
+
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
 #Region "ToolStripContainer_main:mnuJob_GROrder_Click"
     Private Sub mnuJob_GROrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_GROrder.Click
         Try

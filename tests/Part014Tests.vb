@@ -37,12 +37,18 @@ Public Class Part014Tests
                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.UPDATE, order.Order_Index)
                         frm.DEFAULT_AUTO_TAG = mode
                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                        ' Mono raises CellValueChanged even when the value is the same, so the grid's reformatting of
+                        ' weight and volume would re-enter itself without end: fill the row the way the screen
+                        ' does while loading (Counter = -9 ignores cell changes).
+                        Dim counter = GetType(frmDeposit_WMS).GetField("Counter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        counter.SetValue(frm, -9)
                         Dim row = grd.Rows(grd.Rows.Add())
                         row.Cells("col_OrderItem_Index").Value = line
                         row.Cells("col_SKU_Index").Value = "SKU0"
                         row.Cells("col_Qty").Value = qty
                         row.Cells("col_Weight").Value = 6.0
                         row.Cells("col_Volume").Value = 3.0
+                        counter.SetValue(frm, 0)
                         frm.SaveTag(row.Index)
                     End Using
                 Catch ex As Exception

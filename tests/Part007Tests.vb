@@ -147,4 +147,27 @@ Public Class Part007Tests
         db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
         db.EXEC_Command()
     End Sub
+    ''' <summary>frmImportInvoice's lookup by invoice number: clsPostgreSQL reads the interface view .ci/postgres serves.</summary>
+    <Fact>
+    Public Sub ImportInvoice_ReadsTheInvoiceFromThePostgreSQLInterfaceView()
+        Dim invoiceNo As String = "IV-T" & DateTime.Now.Ticks
+        Using cn As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.AppSettings("ConnectionString_PostgreSQL"))
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("INSERT INTO interface_so (Owner_ID, Invoice_No, Sales_Order_No, Seq_Item, SKU_ID, Qty) VALUES ('OW1', @inv, 'SO-1', 1, 'SKU-1', 5)", cn)
+                cmd.Parameters.AddWithValue("inv", invoiceNo)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                Dim dt As DataTable = New clsPostgreSQL().GetDataIV_Datatable(String.Format(" AND Invoice_No ='{0}' ", invoiceNo))
+                Assert.Equal(1, dt.Rows.Count)
+                Assert.Equal("SO-1", dt.Rows(0)("Sales_Order_No"))
+                Assert.Equal(5D, CDec(dt.Rows(0)("Qty")))
+            Finally
+                Using cmd As New Npgsql.NpgsqlCommand("DELETE FROM interface_so WHERE Invoice_No = @inv", cn)
+                    cmd.Parameters.AddWithValue("inv", invoiceNo)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+    End Sub
 End Class

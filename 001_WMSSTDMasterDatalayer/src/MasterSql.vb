@@ -6,22 +6,18 @@ Imports System.Data.SqlClient
 ''' </summary>
 Friend Module MasterSql
 
-    Private Sub SetParameters(ByVal db As DBType_SQLServer, ByVal sql As String, ByVal values() As Object)
+    Private Sub SetParameters(ByVal db As DBType_SQLServer, ByVal values() As Object)
         db.SQLServerCommand.Parameters.Clear()
         For i As Integer = 0 To values.Length - 1
             db.SQLServerCommand.Parameters.AddWithValue("@p" & i, If(values(i) Is Nothing, DBNull.Value, values(i)))
         Next
-        db.SetSQLString = sql
-        db.SetCommandType = DBType_SQLServer.enuCommandType.Text
     End Sub
 
     ''' <summary>The rows of the query (also left in db.GetDataTable).</summary>
     Friend Function FillTable(ByVal db As DBType_SQLServer, ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
         Try
-            SetParameters(db, sql, values)
-            db.connectDB()
-            db.EXEC_DataAdapter()
-            Return db.GetDataTable
+            SetParameters(db, values)
+            Return db.DBExeQuery(sql, DBType_SQLServer.eCommandType.Text, DBType_SQLServer.eData.DataTable)
         Finally
             db.disconnectDB()
         End Try
@@ -30,11 +26,8 @@ Friend Module MasterSql
     ''' <summary>The first value of the query as text ("" for none).</summary>
     Friend Function ScalarText(ByVal db As DBType_SQLServer, ByVal sql As String, ByVal ParamArray values() As Object) As String
         Try
-            SetParameters(db, sql, values)
-            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
-            db.connectDB()
-            db.EXEC_Command()
-            Return db.GetScalarOutput
+            SetParameters(db, values)
+            Return db.EXEC_Scalar(sql)
         Finally
             db.disconnectDB()
         End Try
@@ -42,9 +35,10 @@ Friend Module MasterSql
 
     Friend Sub ExecSql(ByVal db As DBType_SQLServer, ByVal sql As String, ByVal ParamArray values() As Object)
         Try
-            SetParameters(db, sql, values)
+            SetParameters(db, values)
+            db.SetSQLString = sql
+            db.SetCommandType = DBType_SQLServer.enuCommandType.Text
             db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
-            db.connectDB()
             db.EXEC_Command()
         Finally
             db.disconnectDB()

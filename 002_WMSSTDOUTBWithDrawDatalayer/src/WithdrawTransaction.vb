@@ -17,10 +17,7 @@ Public Class WithdrawTransaction
     ''' <summary>Withdrawal process, as tb_Transaction.Process_Id and the billing memos know it.</summary>
     Private Const Process_Withdraw As Integer = 2
 
-    Private objStatus As enuOperation_Type
-
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
-        objStatus = Operation_Type
     End Sub
 
     ''' <summary>

@@ -109,14 +109,6 @@ Partial Public Class frmMain
         End Try
     End Sub
     ''' <summary>
-    ''' Both stand in frmMain.4.vb with the screens of the other parts; a build without that piece
-    ''' leaves their calls above out.
-    ''' </summary>
-    Partial Private Sub getCheckAge()
-    End Sub
-    Partial Private Sub getOnlineData()
-    End Sub
-    ''' <summary>
     ''' Returns the first row's Config_Value as text, or "0" when the setting has no row.
     ''' </summary>
     Function GetUSE_WAREHOUSE_NEW_VERSION() As String

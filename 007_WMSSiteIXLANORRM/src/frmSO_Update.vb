@@ -137,7 +137,11 @@ Public Class frmSO_Update
             End If
 
             Dim oSOHead As New tb_SalesOrder
-            If _Header IsNot Nothing Then FillFrom(oSOHead, _Header)
+            If _Header IsNot Nothing Then
+                FillFrom(oSOHead, _Header)
+                oSOHead.chkExpected_Delivery_Date = Not IsDBNull(_Header("Expected_Delivery_Date"))
+                oSOHead.chkTime_DocPickup = Not IsDBNull(_Header("Time_DocPickup"))
+            End If
             With oSOHead
                 .SalesOrder_Index = SalesOrder_Index
                 .SalesOrder_No = txtSO_No.Text.Trim
@@ -202,10 +206,6 @@ Public Class frmSO_Update
                 p.SetValue(target, CTypeDynamic(row(p.Name), p.PropertyType), Nothing)
             End If
         Next
-        If TypeOf target Is tb_SalesOrder Then
-            CType(target, tb_SalesOrder).chkExpected_Delivery_Date = row.Table.Columns.Contains("Expected_Delivery_Date") AndAlso Not IsDBNull(row("Expected_Delivery_Date"))
-            CType(target, tb_SalesOrder).chkTime_DocPickup = row.Table.Columns.Contains("Time_DocPickup") AndAlso Not IsDBNull(row("Time_DocPickup"))
-        End If
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -26,6 +26,12 @@ Public Class DBType_SQLServer
     Public DS As DataSet = New DataSet
 
     ''' <summary>
+    ''' This workstation's name. Work tables shared by all workstations (temp_Allocate_Qty) keep
+    ''' it in Computer_Name, so each computer reads and clears only its own rows.
+    ''' </summary>
+    Public Shared gComputerName As String = Environment.MachineName
+
+    ''' <summary>
     ''' Every spelling is a statement text, except the stored-procedure ones, which name a
     ''' procedure when the text is one bare name (callers also hand them whole statements).
     ''' </summary>

@@ -22,6 +22,15 @@ Public Class W_Language
         ENGLAND = 1
         ENU = 1
     End Enum
+
+    ''' <summary>
+    ''' The indexes of the warning messages (message table rows) that callers show through
+    ''' W_MSG_Information_ByIndex by name.
+    ''' </summary>
+    Public Enum Warning_Msg
+        Msg_500004 = 500004
+        Msg_500008 = 500008
+    End Enum
     Private _Current_Language As enmLanguage
     Public Property Current_Language() As enmLanguage
         Get

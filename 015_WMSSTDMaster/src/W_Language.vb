@@ -7,6 +7,25 @@ Public Class W_Language
         THAI = 0
         ENGLISH = 1
     End Enum
+    ' Numbers callers pass to SwitchLanguage / SW_Language_Column (as Process_Id) and to
+    ' W_MSG_Information_ByIndex; -10 is the shared "no own number" value (the screen's own texts).
+    Public Enum WMS_Controller_Code
+        Inbound_Advance_Ship_Notice = 16
+    End Enum
+    Public Enum Formname
+        FrmPrintCharge = -10
+    End Enum
+    Public Enum W_MSG_INFORMATIONType
+        MSG_I_NoDataToProcess = -10
+        MSG_I_PleaseInput_EndCustomer = -10
+        MSG_I_PleaseInput_Consignee = -10
+    End Enum
+    Public Enum ChangeLanguageWidthForm
+        Manifest = -10
+    End Enum
+    Public Enum enmLang
+        TH_lang = -10
+    End Enum
     Private _Current_Language As enmLanguage = enmLanguage.TH
     Public Sub New(Optional ByVal penmLanguage As enmLanguage = enmLanguage.TH)
         _Current_Language = penmLanguage

@@ -42,7 +42,6 @@ Public Class frmAdjustView
         db.SQLServerCommand.Parameters.Clear()
         db.SQLServerCommand.Parameters.AddWithValue("@From", dtpFrom.Value.Date)
         db.SQLServerCommand.Parameters.AddWithValue("@To", dtpTo.Value.Date.AddDays(1))
-        db.connectDB()
         db.EXEC_DataAdapter()
         grdAdjust.DataSource = db.GetDataTable
     End Sub

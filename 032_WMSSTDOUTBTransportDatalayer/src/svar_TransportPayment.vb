@@ -14,215 +14,27 @@ Public Class svar_TransportPayment
         End Get
     End Property
 
-    Private _TransportPayment_Index As String = ""
-    Public Property TransportPayment_Index() As String
-        Get
-            Return _TransportPayment_Index
-        End Get
-        Set(ByVal Value As String)
-            _TransportPayment_Index = Value
-        End Set
-    End Property
-
-    Private _Customer_Index As String = ""
-    Public Property Customer_Index() As String
-        Get
-            Return _Customer_Index
-        End Get
-        Set(ByVal Value As String)
-            _Customer_Index = Value
-        End Set
-    End Property
-
-    Private _Carrier_Index As String = ""
-    Public Property Carrier_Index() As String
-        Get
-            Return _Carrier_Index
-        End Get
-        Set(ByVal Value As String)
-            _Carrier_Index = Value
-        End Set
-    End Property
-
-    Private _TransportRegion_Index As String = ""
-    Public Property TransportRegion_Index() As String
-        Get
-            Return _TransportRegion_Index
-        End Get
-        Set(ByVal Value As String)
-            _TransportRegion_Index = Value
-        End Set
-    End Property
-
-    Private _TransportJobType_Index As String = ""
-    Public Property TransportJobType_Index() As String
-        Get
-            Return _TransportJobType_Index
-        End Get
-        Set(ByVal Value As String)
-            _TransportJobType_Index = Value
-        End Set
-    End Property
-
-    Private _Currency_Index As String = ""
-    Public Property Currency_Index() As String
-        Get
-            Return _Currency_Index
-        End Get
-        Set(ByVal Value As String)
-            _Currency_Index = Value
-        End Set
-    End Property
-
-    Private _TransportPaymentGroup_Id As Integer
-    Public Property TransportPaymentGroup_Id() As Integer
-        Get
-            Return _TransportPaymentGroup_Id
-        End Get
-        Set(ByVal Value As Integer)
-            _TransportPaymentGroup_Id = Value
-        End Set
-    End Property
-
-    Private _RateTransportPerTrip As Double
-    Public Property RateTransportPerTrip() As Double
-        Get
-            Return _RateTransportPerTrip
-        End Get
-        Set(ByVal Value As Double)
-            _RateTransportPerTrip = Value
-        End Set
-    End Property
-
-    Private _Minimum_Drop As Double
-    Public Property Minimum_Drop() As Double
-        Get
-            Return _Minimum_Drop
-        End Get
-        Set(ByVal Value As Double)
-            _Minimum_Drop = Value
-        End Set
-    End Property
-
-    Private _Minimum_Rate As Double
-    Public Property Minimum_Rate() As Double
-        Get
-            Return _Minimum_Rate
-        End Get
-        Set(ByVal Value As Double)
-            _Minimum_Rate = Value
-        End Set
-    End Property
-
-    Private _Description As String = ""
-    Public Property Description() As String
-        Get
-            Return _Description
-        End Get
-        Set(ByVal Value As String)
-            _Description = Value
-        End Set
-    End Property
-
-    Private _Str1 As String = ""
-    Public Property Str1() As String
-        Get
-            Return _Str1
-        End Get
-        Set(ByVal Value As String)
-            _Str1 = Value
-        End Set
-    End Property
-
-    Private _Str2 As String = ""
-    Public Property Str2() As String
-        Get
-            Return _Str2
-        End Get
-        Set(ByVal Value As String)
-            _Str2 = Value
-        End Set
-    End Property
-
-    Private _Str3 As String = ""
-    Public Property Str3() As String
-        Get
-            Return _Str3
-        End Get
-        Set(ByVal Value As String)
-            _Str3 = Value
-        End Set
-    End Property
-
-    Private _Str4 As String = ""
-    Public Property Str4() As String
-        Get
-            Return _Str4
-        End Get
-        Set(ByVal Value As String)
-            _Str4 = Value
-        End Set
-    End Property
-
-    Private _Str5 As String = ""
-    Public Property Str5() As String
-        Get
-            Return _Str5
-        End Get
-        Set(ByVal Value As String)
-            _Str5 = Value
-        End Set
-    End Property
-
-    Private _Flo1 As Double
-    Public Property Flo1() As Double
-        Get
-            Return _Flo1
-        End Get
-        Set(ByVal Value As Double)
-            _Flo1 = Value
-        End Set
-    End Property
-
-    Private _Flo2 As Double
-    Public Property Flo2() As Double
-        Get
-            Return _Flo2
-        End Get
-        Set(ByVal Value As Double)
-            _Flo2 = Value
-        End Set
-    End Property
-
-    Private _Flo3 As Double
-    Public Property Flo3() As Double
-        Get
-            Return _Flo3
-        End Get
-        Set(ByVal Value As Double)
-            _Flo3 = Value
-        End Set
-    End Property
-
-    Private _Flo4 As Double
-    Public Property Flo4() As Double
-        Get
-            Return _Flo4
-        End Get
-        Set(ByVal Value As Double)
-            _Flo4 = Value
-        End Set
-    End Property
-
-    Private _Flo5 As Double
-    Public Property Flo5() As Double
-        Get
-            Return _Flo5
-        End Get
-        Set(ByVal Value As Double)
-            _Flo5 = Value
-        End Set
-    End Property
+    Public Property TransportPayment_Index As String = ""
+    Public Property Customer_Index As String = ""
+    Public Property Carrier_Index As String = ""
+    Public Property TransportRegion_Index As String = ""
+    Public Property TransportJobType_Index As String = ""
+    Public Property Currency_Index As String = ""
+    Public Property TransportPaymentGroup_Id As Integer
+    Public Property RateTransportPerTrip As Double
+    Public Property Minimum_Drop As Double
+    Public Property Minimum_Rate As Double
+    Public Property Description As String = ""
+    Public Property Str1 As String = ""
+    Public Property Str2 As String = ""
+    Public Property Str3 As String = ""
+    Public Property Str4 As String = ""
+    Public Property Str5 As String = ""
+    Public Property Flo1 As Double
+    Public Property Flo2 As Double
+    Public Property Flo3 As Double
+    Public Property Flo4 As Double
+    Public Property Flo5 As Double
     ''' <summary>
     ''' Loads the payment rates not marked -1; an empty index loads them all.
     ''' </summary>

@@ -1,10 +1,8 @@
 ''' <summary>
-''' Header of a borrow document (tb_Borrow), as BorrowTransaction saves it.
+''' The columns a borrow header (tb_Borrow) and a borrow-return header (tb_BorrowReturn) share.
 ''' </summary>
-Public Class tb_Borrow
+Public MustInherit Class tb_BorrowHeader
 #Region "Property Variables"
-    Private _Borrow_Date As Date = Now
-    Private _Borrow_No As String = ""
     Private _DocumentType_Index As String = ""
     Private _Customer_Index As String = ""
     Private _Times As String = ""
@@ -22,33 +20,12 @@ Public Class tb_Borrow
     Private _Flo4 As Double
     Private _Flo5 As Double
     Private _Email As String = ""
-    Private _Borrow_Name As String = ""
     Private _Tel As String = ""
     Private _Department_Index As String = ""
     Private _Department_name As String = ""
-    Private _ExpectedReturn_Date As Date = Now
-    Private _Borrow_Index As String = ""
 #End Region
 
 #Region "PropertySet"
-    Public Property Borrow_Date() As Date
-        Get
-            Return _Borrow_Date
-        End Get
-        Set(ByVal value As Date)
-            _Borrow_Date = value
-        End Set
-    End Property
-
-    Public Property Borrow_No() As String
-        Get
-            Return _Borrow_No
-        End Get
-        Set(ByVal value As String)
-            _Borrow_No = value
-        End Set
-    End Property
-
     Public Property DocumentType_Index() As String
         Get
             Return _DocumentType_Index
@@ -202,15 +179,6 @@ Public Class tb_Borrow
         End Set
     End Property
 
-    Public Property Borrow_Name() As String
-        Get
-            Return _Borrow_Name
-        End Get
-        Set(ByVal value As String)
-            _Borrow_Name = value
-        End Set
-    End Property
-
     Public Property Tel() As String
         Get
             Return _Tel
@@ -235,6 +203,51 @@ Public Class tb_Borrow
         End Get
         Set(ByVal value As String)
             _Department_name = value
+        End Set
+    End Property
+
+#End Region
+End Class
+
+''' <summary>
+''' Header of a borrow document (tb_Borrow), as BorrowTransaction saves it.
+''' </summary>
+Public Class tb_Borrow
+    Inherits tb_BorrowHeader
+
+#Region "Property Variables"
+    Private _Borrow_Date As Date = Now
+    Private _Borrow_No As String = ""
+    Private _Borrow_Name As String = ""
+    Private _ExpectedReturn_Date As Date = Now
+    Private _Borrow_Index As String = ""
+#End Region
+
+#Region "PropertySet"
+    Public Property Borrow_Date() As Date
+        Get
+            Return _Borrow_Date
+        End Get
+        Set(ByVal value As Date)
+            _Borrow_Date = value
+        End Set
+    End Property
+
+    Public Property Borrow_No() As String
+        Get
+            Return _Borrow_No
+        End Get
+        Set(ByVal value As String)
+            _Borrow_No = value
+        End Set
+    End Property
+
+    Public Property Borrow_Name() As String
+        Get
+            Return _Borrow_Name
+        End Get
+        Set(ByVal value As String)
+            _Borrow_Name = value
         End Set
     End Property
 

@@ -400,12 +400,19 @@ Public Class tb_BorrowLocation
 
 #End Region
 
+    ''' <summary>The settings table of this document's item grid.</summary>
+    Protected Overridable ReadOnly Property ConfigTable() As String
+        Get
+            Return "config_Borrow"
+        End Get
+    End Property
+
     ''' <summary>
-    ''' The grid columns (Controls_Name) that the settings hide: rows of config_Borrow with IsUse = 0.
+    ''' The grid columns (Controls_Name) that the settings hide: rows of ConfigTable with IsUse = 0.
     ''' </summary>
     Public Function getFieldConfig() As DataTable
         Try
-            SetSQLString = " SELECT *    FROM   config_Borrow  WHERE IsUse=0 "
+            SetSQLString = " SELECT *    FROM   " & ConfigTable & "  WHERE IsUse=0 "
             connectDB()
             EXEC_DataAdapter()
             Return GetDataTable

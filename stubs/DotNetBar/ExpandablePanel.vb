@@ -5,9 +5,6 @@
 Namespace DevComponents.DotNetBar
 
     Public Enum eDotNetBarStyle
-        OfficeXP
-        Office2003
-        VS2005
         Office2007
     End Enum
 
@@ -16,7 +13,6 @@ Namespace DevComponents.DotNetBar
         SingleLine
         Etched
         Raised
-        Sunken
     End Enum
 
     Public Enum eColorSchemePart
@@ -87,12 +83,9 @@ Namespace DevComponents.DotNetBar
                     _expandedHeight = Height
                     Height = TitleHeight
                 End If
-                RaiseEvent ExpandedChanged(Me, EventArgs.Empty)
                 Invalidate()
             End Set
         End Property
-
-        Public Event ExpandedChanged As EventHandler
 
         Private ReadOnly Property TitleBounds As Rectangle
             Get

@@ -14,7 +14,7 @@ Namespace Microsoft.Office.Interop.Excel
         Private _window As WorkbookWindow
 
         Public Sub New()
-            Workbooks = New Workbooks(Me)
+            Workbooks = New Workbooks()
         End Sub
 
         Public ReadOnly Property Workbooks As Workbooks
@@ -50,28 +50,10 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Workbooks
         Implements IEnumerable
 
-        Private ReadOnly _app As Application
         Private ReadOnly _items As New List(Of Workbook)
 
-        Friend Sub New(app As Application)
-            _app = app
-        End Sub
-
-        ''' <summary>The workbook at a 1-based index.</summary>
-        Default Public ReadOnly Property Item(index As Integer) As Workbook
-            Get
-                Return _items(index - 1)
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _items.Count
-            End Get
-        End Property
-
         Public Function Add(Optional template As Object = Nothing) As Workbook
-            Dim wb As New Workbook(_app, "Book" & (_items.Count + 1))
+            Dim wb As New Workbook("Book" & (_items.Count + 1))
             _items.Add(wb)
             Return wb
         End Function
@@ -80,22 +62,15 @@ Namespace Microsoft.Office.Interop.Excel
             _items.Clear()
         End Sub
 
-        Friend Sub Remove(wb As Workbook)
-            _items.Remove(wb)
-        End Sub
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
         End Function
     End Class
 
     Public Class Workbook
-        Private ReadOnly _app As Application
-
-        Friend Sub New(app As Application, name As String)
-            _app = app
+        Friend Sub New(name As String)
             Me.Name = name
-            Worksheets = New Sheets(Me)
+            Worksheets = New Sheets()
             Worksheets.Add()
         End Sub
 
@@ -109,22 +84,10 @@ Namespace Microsoft.Office.Interop.Excel
             IO.File.WriteAllText(path, Worksheets(1).ToCsv(), Encoding.UTF8)
             Name = IO.Path.GetFileName(path)
         End Sub
-
-        Public Sub Close(Optional SaveChanges As Object = Nothing, Optional Filename As Object = Nothing)
-            If SaveChanges IsNot Nothing AndAlso CBool(SaveChanges) Then SaveAs(Filename)
-            _app.Workbooks.Remove(Me)
-        End Sub
     End Class
 
     Public Class Sheets
-        Implements IEnumerable
-
-        Private ReadOnly _book As Workbook
         Private ReadOnly _items As New List(Of Worksheet)
-
-        Friend Sub New(book As Workbook)
-            _book = book
-        End Sub
 
         ''' <summary>The sheet at a 1-based index.</summary>
         Default Public ReadOnly Property Item(index As Integer) As Worksheet
@@ -137,10 +100,6 @@ Namespace Microsoft.Office.Interop.Excel
             Dim ws As New Worksheet("Sheet" & (_items.Count + 1))
             _items.Add(ws)
             Return ws
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _items.GetEnumerator()
         End Function
     End Class
 

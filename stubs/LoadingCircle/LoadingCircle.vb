@@ -8,8 +8,6 @@ Namespace MRG.Controls.UI
 
         Public Enum StylePresets
             MacOSX
-            Firefox
-            IE7
             Custom
         End Enum
 

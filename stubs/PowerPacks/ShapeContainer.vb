@@ -113,24 +113,17 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Property
 
         Public Sub Add(value As Shape)
-            Insert(_items.Count, value)
+            If value.Parent IsNot Nothing AndAlso value.Parent IsNot _owner Then value.Parent.Shapes.Remove(value)
+            _items.Remove(value)
+            _items.Add(value)
+            value.SetParent(_owner)
+            _owner.Invalidate()
         End Sub
 
         Public Sub AddRange(shapes As Shape())
             For Each s In shapes
                 Add(s)
             Next
-        End Sub
-
-        Friend Sub Insert(index As Integer, value As Shape)
-            If value.Parent IsNot Nothing AndAlso value.Parent IsNot _owner Then value.Parent.Shapes.Remove(value)
-            If _items.Contains(value) Then
-                _items.Remove(value)
-                index = Math.Min(index, _items.Count)
-            End If
-            _items.Insert(index, value)
-            value.SetParent(_owner)
-            _owner.Invalidate()
         End Sub
 
         Public Sub Remove(value As Shape)

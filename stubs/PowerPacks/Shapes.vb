@@ -123,44 +123,22 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Friend MustOverride Sub Draw(g As Graphics)
         Friend MustOverride Function HitTest(p As Point) As Boolean
 
-        Protected Overridable Sub OnClick(e As EventArgs)
+        Friend Sub DoClick(e As MouseEventArgs)
             RaiseEvent Click(Me, e)
-        End Sub
-        Protected Overridable Sub OnDoubleClick(e As EventArgs)
-            RaiseEvent DoubleClick(Me, e)
-        End Sub
-        Protected Overridable Sub OnMouseClick(e As MouseEventArgs)
             RaiseEvent MouseClick(Me, e)
         End Sub
-        Protected Overridable Sub OnMouseDoubleClick(e As MouseEventArgs)
+        Friend Sub DoDoubleClick(e As MouseEventArgs)
+            RaiseEvent DoubleClick(Me, e)
             RaiseEvent MouseDoubleClick(Me, e)
         End Sub
-        Protected Overridable Sub OnMouseEnter(e As EventArgs)
-            RaiseEvent MouseEnter(Me, e)
-        End Sub
-        Protected Overridable Sub OnMouseLeave(e As EventArgs)
-            RaiseEvent MouseLeave(Me, e)
-        End Sub
-        Protected Overridable Sub OnMouseHover(e As EventArgs)
-            RaiseEvent MouseHover(Me, e)
-        End Sub
-
-        Friend Sub DoClick(e As MouseEventArgs)
-            OnClick(e)
-            OnMouseClick(e)
-        End Sub
-        Friend Sub DoDoubleClick(e As MouseEventArgs)
-            OnDoubleClick(e)
-            OnMouseDoubleClick(e)
-        End Sub
         Friend Sub DoMouseEnter()
-            OnMouseEnter(EventArgs.Empty)
+            RaiseEvent MouseEnter(Me, EventArgs.Empty)
         End Sub
         Friend Sub DoMouseLeave()
-            OnMouseLeave(EventArgs.Empty)
+            RaiseEvent MouseLeave(Me, EventArgs.Empty)
         End Sub
         Friend Sub DoMouseHover()
-            OnMouseHover(EventArgs.Empty)
+            RaiseEvent MouseHover(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -9,35 +9,22 @@ Namespace ThoughtWorks.QRCode.Codec
     Public Class QRCodeEncoder
 
         Public Enum ENCODE_MODE
-            ALPHA_NUMERIC
-            NUMERIC
             [BYTE]
         End Enum
 
-        Public Enum ERROR_CORRECTION
-            L
-            M
-            Q
-            H
-        End Enum
-
         Public Property QRCodeEncodeMode As ENCODE_MODE = ENCODE_MODE.BYTE
-        Public Property QRCodeErrorCorrect As ERROR_CORRECTION = ERROR_CORRECTION.M
         ''' <summary>Pixels a module.</summary>
         Public Property QRCodeScale As Integer = 4
         ''' <summary>The QR version (1-40), which fixes the size and so how much text fits; 0 picks the smallest that fits.</summary>
         Public Property QRCodeVersion As Integer = 7
-        Public Property QRCodeForegroundColor As Color = Color.Black
-        Public Property QRCodeBackgroundColor As Color = Color.White
 
         Public Function Encode(content As String) As Bitmap
-            Dim ecc = CType([Enum].Parse(GetType(QRCodeGenerator.ECCLevel), QRCodeErrorCorrect.ToString()), QRCodeGenerator.ECCLevel)
             Dim version = If(QRCodeVersion >= 1 AndAlso QRCodeVersion <= 40, QRCodeVersion, -1)
-            ' Byte mode is asked for by forcing UTF-8 bytes; the other modes let QRCoder pick the mode that fits the text.
+            ' Byte mode (the only one the program asks for) is had by forcing UTF-8 bytes.
             Using generator As New QRCodeGenerator(),
-                  data = generator.CreateQrCode(content, ecc, QRCodeEncodeMode = ENCODE_MODE.BYTE, False, QRCodeGenerator.EciMode.Default, version),
+                  data = generator.CreateQrCode(content, QRCodeGenerator.ECCLevel.M, True, False, QRCodeGenerator.EciMode.Default, version),
                   code As New Global.QRCoder.QRCode(data)
-                Return code.GetGraphic(Math.Max(1, QRCodeScale), QRCodeForegroundColor, QRCodeBackgroundColor, True)
+                Return code.GetGraphic(Math.Max(1, QRCodeScale), Color.Black, Color.White, True)
             End Using
         End Function
     End Class

@@ -83,10 +83,6 @@ Public Class tb_OrderItem
     ' The columns OrderTransaction writes, in the order of Parameters.
     Friend Shared ReadOnly Columns() As String = {"OrderItem_Index", "Order_Index", "Sku_Index", "Plot", "Lot_No", "ItemStatus_Index", "Package_Index", "Item_Package_Index", "Qty", "Ratio", "Total_Qty", "Plan_Qty", "Item_Qty", "Qty_Per_Pck", "Weight", "Weight_Per_Pck", "Volume", "Volume_Per_Pck", "OrderItem_Price", "Price_Per_Pck", "Pallet_Qty", "PalletType_Index", "Serial_No", "Mfg_Date", "Exp_date", "IsMfg_Date", "IsExp_Date", "Is_SN", "Consignee_Index", "HandlingType_Index", "ItemDefinition_Index", "DocumentPlan_Index", "DocumentPlanItem_Index", "DocumentPlan_No", "Plan_Process", "ASN_No", "PO_No", "Invoice_No", "Declaration_No", "HS_Code", "ItemDescription", "Comment", "Seq", "Str1", "Str2", "Str3", "Str4", "Str5", "Str6", "Str7", "Str8", "Str9", "Str10", "Flo1", "Flo2", "Flo3", "Flo4", "Tax1", "Tax2", "Tax3", "Tax4", "Tax5"}
 
-    Friend Function GetValue(ByVal Column As String) As Object
-        Return CallByName(Me, Column, CallType.Get)
-    End Function
-
     Public Function getFieldConfig() As DataTable
         Try
             SetSQLString = " SELECT * FROM config_OrderItem WHERE IsUse=0 "

@@ -35,13 +35,4 @@ Namespace Global.WMS_STD_INB_ASN_Datalayer
         Public Property Str8 As String = ""
     End Class
 
-    ''' <summary>The ASN data layer's shared names (the ASN screen imports it; it calls no member).</summary>
-    Public Class cAdvanceShipNotice
-    End Class
-
-    ''' <summary>ASN posting helpers that the program's SO interface imports (Imports
-    ''' WMS_STD_INB_ASN_Datalayer.ASN_Update); it calls none of its members.</summary>
-    Public Class ASN_Update
-    End Class
-
 End Namespace

@@ -134,6 +134,151 @@ Public Class Part007Tests
         Next
     End Sub
 
+    ''' <summary>frmExpire.CheckExpiredItem: stock on hand expired up to today is listed, stock expiring later is not.</summary>
+    <Fact>
+    Public Sub ExpireWarning_ListsTheExpiredBalance_NotTheOneExpiringLater()
+        Dim tag As String = "X" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        For Each b In {New With {.Key = "E", .Exp = Today.AddDays(-1)}, New With {.Key = "F", .Exp = Today.AddDays(5)}}
+            Dim db As New DBType_SQLServer
+            db.SQLServerCommand.Parameters.Clear()
+            db.SQLServerCommand.Parameters.Add("@Index", SqlDbType.VarChar, 13).Value = b.Key & tag
+            db.SQLServerCommand.Parameters.Add("@Exp", SqlDbType.DateTime).Value = b.Exp
+            db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Tag_No, Location_Index, Sku_Index, Customer_Index, Qty_Bal, Exp_Date) " &
+                              "VALUES (@Index, @Index, '0010000000005', '0010000000007', '0010000000001', 3, @Exp)"
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Using frm As New frmExpire
+            Assert.True(frm.CheckExpiredItem())
+            Dim listed = CType(GetType(frmExpire).GetField("_dtExpired", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), DataTable).
+                AsEnumerable().Select(Function(r) r("Tag_No").ToString).ToList()
+            Assert.Contains("E" & tag, listed)
+            Assert.DoesNotContain("F" & tag, listed)
+        End Using
+    End Sub
+
+    ''' <summary>frmOrderView and frmWithdrawAssetView_Update list the documents dated within the chosen range only.</summary>
+    <Fact>
+    Public Sub DocumentLists_ShowOnlyTheDocumentsInTheDateRange()
+        Dim key As String = Guid.NewGuid().ToString("N").Substring(0, 11)
+        For Each d In {New With {.Key = "I", .Day = New Date(2019, 6, 10)}, New With {.Key = "O", .Day = New Date(2019, 6, 20)}}
+            Dim db As New DBType_SQLServer
+            db.SQLServerCommand.Parameters.Clear()
+            db.SQLServerCommand.Parameters.Add("@Index", SqlDbType.VarChar, 13).Value = d.Key & key
+            db.SQLServerCommand.Parameters.Add("@Day", SqlDbType.DateTime).Value = d.Day
+            db.SetSQLString = "INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES (@Index, @Index, @Day, '0010000000001', 1); " &
+                              "INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, Status) VALUES (@Index, @Index, @Day, '0010000000001', 1)"
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        For Each list In {New With {.Form = CType(New frmOrderView, Form), .Show = "ShowOrders", .Grid = "grdOrder", .No = "Order_No"},
+                          New With {.Form = CType(New frmWithdrawAssetView_Update, Form), .Show = "ShowWithdraws", .Grid = "grdWithdraw", .No = "Withdraw_No"}}
+            Using frm As Form = list.Form
+                Dim t As Type = frm.GetType()
+                FormControl(Of DateTimePicker)(frm, "dtpFrom").Value = New Date(2019, 6, 9)
+                FormControl(Of DateTimePicker)(frm, "dtpTo").Value = New Date(2019, 6, 10)
+                t.GetMethod(list.Show, flags).Invoke(frm, Nothing)
+                Dim shown = CType(FormControl(Of DataGridView)(frm, list.Grid).DataSource, DataTable).
+                    AsEnumerable().Select(Function(r) r(list.No).ToString).ToList()
+                Assert.Contains("I" & key, shown)
+                Assert.DoesNotContain("O" & key, shown)
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>frmAlert_Online lists today's open ASNs and sales orders, not a closed one.</summary>
+    <Fact>
+    Public Sub AlertOnline_ListsTodaysOpenAsnAndSalesOrder()
+        Dim key As String = Guid.NewGuid().ToString("N").Substring(0, 11)
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Clear()
+        db.SQLServerCommand.Parameters.Add("@Open", SqlDbType.VarChar, 13).Value = "A" & key
+        db.SQLServerCommand.Parameters.Add("@Closed", SqlDbType.VarChar, 13).Value = "C" & key
+        db.SQLServerCommand.Parameters.Add("@Now", SqlDbType.DateTime).Value = Today.AddHours(9)
+        db.SetSQLString = "INSERT INTO tb_AdvanceShipNotice (AdvanceShipNotice_Index, AdvanceShipNotice_No, AdvanceShipNotice_Date, Customer_Index, Status) VALUES (@Open, @Open, @Now, '0010000000001', 1); " &
+                          "INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, SalesOrder_Date, Customer_Index, Status) VALUES (@Open, @Open, @Now, '0010000000001', 1); " &
+                          "INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, SalesOrder_Date, Customer_Index, Status) VALUES (@Closed, @Closed, @Now, '0010000000001', 3)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim asn As List(Of String) = Nothing, so As List(Of String) = Nothing
+        Dim opening As New Threading.Thread(
+            Sub()
+                Using frm As New frmAlert_Online
+                    GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+                    asn = CType(FormControl(Of DataGridView)(frm, "grdASN").DataSource, DataTable).AsEnumerable().Select(Function(r) r("AdvanceShipNotice_No").ToString).ToList()
+                    so = CType(FormControl(Of DataGridView)(frm, "grdSO").DataSource, DataTable).AsEnumerable().Select(Function(r) r("SalesOrder_No").ToString).ToList()
+                End Using
+            End Sub) With {.IsBackground = True}
+        opening.SetApartmentState(Threading.ApartmentState.STA)
+        opening.Start()
+        Assert.True(opening.Join(60000), "frmAlert_Online stopped opening (an error message?)")
+        Assert.Contains("A" & key, asn)
+        Assert.Contains("A" & key, so)
+        Assert.DoesNotContain("C" & key, so)
+    End Sub
+
+    ''' <summary>frmSO_Update: Save stores a new order with its line through SOTransaction, and the form reads the line back.</summary>
+    <Fact>
+    Public Sub SalesOrderEntry_SavesANewOrderWithItsLine()
+        Dim key As String = "S" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Clear()
+        db.SQLServerCommand.Parameters.Add("@Sku", SqlDbType.VarChar, 13).Value = key
+        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Customer_Index, status_id) VALUES (@Sku, @Sku, N'SO item', '0010000000001', '0010000000001', 0)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim captions As New List(Of String), failure As Exception = Nothing
+        Dim saved As String = "", lines As New List(Of String)
+        Dim saving As New Threading.Thread(
+            Sub()
+                Try
+                    Using frm As New frmSO_Update With {.objStatus = frmSO_Update.enuOperation_Type.ADDNEW}
+                        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                        GetType(Form).GetMethod("OnLoad", flags).Invoke(frm, {EventArgs.Empty})
+                        GetType(frmSO_Update).GetField("_Customer_Index", flags).SetValue(frm, "0010000000001")
+                        FormControl(Of TextBox)(frm, "txtSO_No").Text = "SO-" & key
+                        Dim i As Integer = FormControl(Of DataGridView)(frm, "grdSOItem").Rows.Add()
+                        FormControl(Of DataGridView)(frm, "grdSOItem").Rows(i).Cells("Col_SKU_ID").Value = key
+                        FormControl(Of DataGridView)(frm, "grdSOItem").Rows(i).Cells("Col_Qty").Value = 4
+                        ' The save ends with a message box: a timer notes its caption and closes it.
+                        Using t As New Timer With {.Interval = 100}
+                            AddHandler t.Tick, Sub()
+                                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                       If f IsNot frm AndAlso f.Visible Then captions.Add(f.Text) : f.Close()
+                                                   Next
+                                               End Sub
+                            t.Start()
+                            GetType(frmSO_Update).GetMethod("btnSave_Click", flags).Invoke(frm, {FormControl(Of Button)(frm, "btnSave"), EventArgs.Empty})
+                        End Using
+                        saved = frm.SalesOrder_Index
+                        For Each row As DataGridViewRow In FormControl(Of DataGridView)(frm, "grdSOItem").Rows
+                            If Not row.IsNewRow Then lines.Add(row.Cells("Col_SKU_ID").Value & "|" & row.Cells("Col_Qty").Value)
+                        Next
+                    End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        saving.SetApartmentState(Threading.ApartmentState.STA)
+        saving.Start()
+        Assert.True(saving.Join(60000), "frmSO_Update stopped saving")
+        Assert.Null(failure)
+        Assert.Equal({"Information"}, captions)
+        Assert.Equal({key & "|4"}, lines)
+        Dim check As New DBType_SQLServer
+        check.SQLServerCommand.Parameters.Clear()
+        check.SQLServerCommand.Parameters.Add("@Index", SqlDbType.VarChar, 13).Value = saved
+        check.SetSQLString = "SELECT SalesOrder_No FROM tb_SalesOrder WHERE SalesOrder_Index = @Index"
+        check.EXEC_DataAdapter()
+        Assert.Equal("SO-" & key, check.GetDataTable.Rows(0)("SalesOrder_No").ToString)
+    End Sub
+
+    ''' <summary>A form's Friend control by name.</summary>
+    Private Shared Function FormControl(Of T)(frm As Form, name As String) As T
+        Return CType(frm.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), T)
+    End Function
+
     Private Shared Sub SetEnable(menuName As String, enable As Boolean)
         Dim db As New DBType_SQLServer
         With db.SQLServerCommand.Parameters

@@ -58,6 +58,7 @@ Public Class Part007Tests
             {"mnuBasicData_Department", GetType(WMS_STD_Master.frmMainDepartment)},
             {"mnuBasicData_Transport_VehicleType", GetType(WMS_STD_Master.frmMasterVehicleType)},
             {"mnuSetting_User", GetType(WMS_STD_Master.frmMainUser)},
+            {"mnuSetting_GeneralSetup1", GetType(WMS_STD_Master.frmZoneSystemConfig)},
             {"mnuReports_PO_SummaryPO", GetType(WMS_Report_Site.frmPurchaseOrderSummay)},
             {"mnuOrdering_SalesOrder", GetType(frmSoView_Update)}}
         Dim opened As New Dictionary(Of String, Type)

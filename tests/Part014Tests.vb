@@ -17,6 +17,24 @@ Public Class Part014Tests
         Return db.GetScalarOutput
     End Function
 
+    ''' <summary>Runs the action on its own STA thread: the screen shows its errors in a message box, where a stop
+    ''' can't hold the tests.</summary>
+    Private Shared Sub OnScreen(action As Action)
+        Dim failure As Exception = Nothing
+        Dim screen As New Threading.Thread(
+            Sub()
+                Try
+                    action()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
     ''' <summary>Saves a one-line receive order (part 004), opens it on the screen and tags the line in the given mode.</summary>
     Private Shared Function TagLine(mode As frmDeposit_WMS.enmGenTag_Type, qty As Double) As String
         Dim order As New tb_Order With {.Order_No = "RC" & Guid.NewGuid().ToString("N").Substring(0, 8), .Order_Date = New Date(2024, 5, 2),
@@ -29,36 +47,19 @@ Public Class Part014Tests
         search.getOrderItem(order.Order_Index)
         Dim line = search.DataTable.Rows(0)("OrderItem_Index").ToString
 
-        Dim failure As Exception = Nothing
-        ' The screen shows its errors in a message box: run it where a stop can't hold the tests.
-        Dim tagging As New Threading.Thread(
-            Sub()
-                Try
-                    Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.UPDATE, order.Order_Index)
-                        frm.DEFAULT_AUTO_TAG = mode
-                        Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
-                        ' Mono raises CellValueChanged even when the value is the same, so the grid's reformatting of
-                        ' weight and volume would re-enter itself without end: fill the row the way the screen
-                        ' does while loading (Counter = -9 ignores cell changes).
-                        Dim counter = GetType(frmDeposit_WMS).GetField("Counter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        counter.SetValue(frm, -9)
-                        Dim row = grd.Rows(grd.Rows.Add())
-                        row.Cells("col_OrderItem_Index").Value = line
-                        row.Cells("col_SKU_Index").Value = "SKU0"
-                        row.Cells("col_Qty").Value = qty
-                        row.Cells("col_Weight").Value = 6.0
-                        row.Cells("col_Volume").Value = 3.0
-                        counter.SetValue(frm, 0)
-                        frm.SaveTag(row.Index)
-                    End Using
-                Catch ex As Exception
-                    failure = ex
-                End Try
-            End Sub) With {.IsBackground = True}
-        tagging.SetApartmentState(Threading.ApartmentState.STA)
-        tagging.Start()
-        Assert.True(tagging.Join(60000), "SaveTag stopped (an error message?)")
-        If failure IsNot Nothing Then Throw failure
+        OnScreen(Sub()
+                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.UPDATE, order.Order_Index)
+                         frm.DEFAULT_AUTO_TAG = mode
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Dim row = grd.Rows(grd.Rows.Add())
+                         row.Cells("col_OrderItem_Index").Value = line
+                         row.Cells("col_SKU_Index").Value = "SKU0"
+                         row.Cells("col_Qty").Value = qty
+                         row.Cells("col_Weight").Value = 6.0
+                         row.Cells("col_Volume").Value = 3.0
+                         frm.SaveTag(row.Index)
+                     End Using
+                 End Sub)
         Return line
     End Function
 
@@ -82,6 +83,20 @@ Public Class Part014Tests
         Assert.Equal("1", Scalar("SELECT COUNT(*)" & where))
         Assert.Equal("3", Scalar("SELECT Qty_per_TAG" & where))
         Assert.Equal("1/1", Scalar("SELECT Ref_No3" & where))
+    End Sub
+
+    <Fact>
+    Public Sub TypedNumbers_AreReformattedOnce()
+        OnScreen(Sub()
+                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW)
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Dim row = grd.Rows(grd.Rows.Add())
+                         row.Cells("col_Weight").Value = "3.2"
+                         row.Cells("Col_Tax1").Value = "x"
+                         Assert.Equal("3.2000", row.Cells("col_Weight").Value)
+                         Assert.Equal("0.00", row.Cells("Col_Tax1").Value)
+                     End Using
+                 End Sub)
     End Sub
 
 End Class

@@ -41,7 +41,7 @@ Partial Public Class frmMain
             WMS_STD_Master.W_Language.W_MSG_Error(Exp.Message)
         End Try
     End Sub
-    Private Sub mnuRegister_Sync_Data_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRegister_Sync_Data.Click
+    Private Sub mnuRegister_Sync_Data_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRegister_Sync_Data.Click, mnuJob_SyncData.Click
     End Sub
     Private Sub mnuCustomer_Shipping_Location_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCustomer_Shipping_Location.Click
         ' No Try block here, so an error from this dialog goes to the caller of the click event.
@@ -201,6 +201,9 @@ Partial Public Class frmMain
     End Sub
     Private Sub mnuSetting_Permission_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_Permission.Click
         ShowDialogOf(Function() New WMS_STD_Master.frmMainAuthority)
+    End Sub
+    Private Sub mnuSetting_GeneralSetup1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_GeneralSetup1.Click
+        ShowDialogOf(Function() New WMS_STD_Master.frmZoneSystemConfig)
     End Sub
     Private Sub mnuSetting_GeneralSetup2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSetting_GeneralSetup2.Click
         ShowDialogOf(Function() New WMS_STD_Master.frmScore)

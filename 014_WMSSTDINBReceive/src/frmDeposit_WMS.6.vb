@@ -38,20 +38,19 @@ Partial Public Class frmDeposit_WMS
                 Case "COL_TAX1", "COL_TAX2", "COL_TAX3", "COL_TAX4", "COL_TAX5"
                     If IsNumeric(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value) Then
                         ' Writing the formatted text fires this handler again for the same cell.
-                        ' The second pass sees a numeric string and writes the same text, so it
-                        ' settles. Example: 12.5 becomes "12.50", and anything non-numeric becomes
-                        ' "0.00".
-                        grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value = FormatNumber(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value, 2)
+                        ' The second pass finds the same text and writes nothing, so it settles.
+                        ' Example: 12.5 becomes "12.50", and anything non-numeric becomes "0.00".
+                        SetCellText(grdOrderItem.Rows(e.RowIndex).Cells(ColName), FormatNumber(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value, 2))
                     Else
-                        grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value = FormatNumber(0, 2)
+                        SetCellText(grdOrderItem.Rows(e.RowIndex).Cells(ColName), FormatNumber(0, 2))
                     End If
                 Case "COL_VOLUME_PERPACKAGE", "COL_VOLUME", "COL_WEIGHT_PERPACKAGE", "COL_WEIGHT", "COL_WIDTH_PERPACKAGE", "COL_LONG_PERPACKAGE", "COL_HEIGHT_PERPACKAGE", "COL_ITEMPRICE_PERPACKAGE", "COL_ITEMPRICE", "COL_ITEMPRICE_PERPACKAGE"
                     If IsNumeric(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value) Then
                         ' Same as the tax columns but with four decimals. Example: 3.2 becomes
                         ' "3.2000".
-                        grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value = FormatNumber(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value, 4)
+                        SetCellText(grdOrderItem.Rows(e.RowIndex).Cells(ColName), FormatNumber(grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value, 4))
                     Else
-                        grdOrderItem.Rows(e.RowIndex).Cells(ColName).Value = FormatNumber(0, 4)
+                        SetCellText(grdOrderItem.Rows(e.RowIndex).Cells(ColName), FormatNumber(0, 4))
                     End If
             End Select
             ' Totals are recomputed after every change in any column, re-entrant passes included.
@@ -59,6 +58,11 @@ Partial Public Class frmDeposit_WMS
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
+    End Sub
+    ''' <summary>Writes a reformatted cell only when its text changes: Mono raises CellValueChanged for an
+    ''' equal value too, so an unconditional write would re-enter the handler without end.</summary>
+    Private Sub SetCellText(ByVal Cell As DataGridViewCell, ByVal Text As String)
+        If Not Text.Equals(Cell.Value) Then Cell.Value = Text
     End Sub
     Public Function Check_GroupNo(ByVal Sku_id As String, ByVal Grdrow As Integer) As Integer
         Try

@@ -59,6 +59,15 @@ CREATE TABLE [dbo].[config_ZoneSystem](
  CONSTRAINT [PK_config_ZoneSystem] PRIMARY KEY CLUSTERED ([ZoneSystem_Index] ASC)
 )
 GO
+-- The put-away's zone conditions, one a tb_Zone_X table, in the order of frmZoneConfig's tabs.
+INSERT INTO config_ZoneSystem (ZoneSystem_Index, Status, Seq, TableName, Description, Status_Id) VALUES
+ ('0010000000001', 1, 1, 'tb_Zone_SKU', N'สินค้า', 0),
+ ('0010000000002', 1, 2, 'tb_Zone_Customer', N'ลูกค้า', 0),
+ ('0010000000003', 1, 3, 'tb_Zone_DocumentType', N'ประเภทเอกสาร', 0),
+ ('0010000000004', 1, 4, 'tb_Zone_ProductType', N'ประเภทสินค้า', 0),
+ ('0010000000005', 1, 5, 'tb_Zone_ItemStatus', N'สถานะสินค้า', 0),
+ ('0010000000006', 1, 6, 'tb_Zone_Package', N'บรรจุภัณฑ์', 0)
+GO
 CREATE TABLE [dbo].[ms_billing_Type](
 	[billing_type_Index] [varchar](13) NOT NULL,
 	[billing_Id] [varchar](20) NULL,

@@ -140,4 +140,33 @@ Public Class Part015Tests
             End Using
         Next
     End Sub
+    <Fact>
+    Public Sub ZoneSystemConfig_MovesAConditionDownAndSavesTheNewOrder()
+        Dim messages As New List(Of String)
+        Try
+            Using frm As New frmZoneSystemConfig, closer As New Timer With {.Interval = 200}
+                frm.Show()
+                Dim grd = CType(frm.Controls.Find("grdCondition", True)(0), DataGridView)
+                grd.Rows(0).Selected = True
+                CType(frm.Controls.Find("btnDown", True)(0), Button).PerformClick()
+                ' Save confirms with a message box: a timer in its loop notes and closes it.
+                AddHandler closer.Tick, Sub()
+                                            For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm).ToList
+                                                messages.Add(box.Text)
+                                                box.Close()
+                                            Next
+                                        End Sub
+                closer.Start()
+                CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+            End Using
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "SELECT TableName FROM config_ZoneSystem ORDER BY Seq"
+            db.EXEC_DataAdapter()
+            Assert.Equal({"tb_Zone_Customer", "tb_Zone_SKU"}, db.GetDataTable.Rows.Cast(Of DataRow).Take(2).Select(Function(r) CStr(r(0))))
+            Assert.Single(messages)
+        Finally
+            Exec("UPDATE config_ZoneSystem SET Seq = CAST(RIGHT(ZoneSystem_Index, 1) AS INT)")
+        End Try
+    End Sub
+
 End Class

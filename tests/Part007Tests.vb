@@ -99,6 +99,44 @@ Public Class Part007Tests
     End Sub
 
     <Fact>
+    Public Sub StockDifferenceMenu_OpensReceivingWithItsAdjustBoxTicked()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        Dim ticked As Boolean = False
+        Dim failure As Exception = Nothing
+        Dim clicking As New Threading.Thread(
+            Sub()
+                Try
+                    Using frm As New frmMain, t As New Timer With {.Interval = 200}
+                        CType(GetType(frmMain).GetProperty("mnuJob_OrderStock", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), ToolStripMenuItem).PerformClick()
+                        Dim list = frm.MdiChildren.OfType(Of frmOrderView).Single
+                        ' New opens the receiving form modally: a timer in its loop closes the messages of an empty
+                        ' master list, then notes the form's box and closes it.
+                        AddHandler t.Tick, Sub()
+                                               Dim open = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToArray()
+                                               Dim message = open.FirstOrDefault(Function(x) TypeOf x IsNot WMS_ZENVERO_Receive.frmDeposit_WMS)
+                                               If message IsNot Nothing Then message.Close() : Return
+                                               For Each f In open
+                                                   Dim box = CType(f.Controls.Find("chkReceiveType", True)(0), CheckBox)
+                                                   ticked = box.Visible AndAlso box.Checked
+                                                   f.Close()
+                                               Next
+                                           End Sub
+                        t.Start()
+                        ' The list is not on screen (frmMain is not shown), so its New button is pressed by its handler.
+                        GetType(frmOrderView).GetMethod("btnAdd_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, EventArgs.Empty})
+                    End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        clicking.SetApartmentState(Threading.ApartmentState.STA)
+        clicking.Start()
+        Assert.True(clicking.Join(120000), "the receiving form stopped (an error message?)")
+        Assert.Null(failure)
+        Assert.True(ticked)
+    End Sub
+
+    <Fact>
     Public Sub TransferOwner_PostsASavedTransfer_SplittingOffThePartThatChangesOwner()
         Dim balance As String = "O" & Guid.NewGuid().ToString("N").Substring(0, 12)
         Dim db As New DBType_SQLServer

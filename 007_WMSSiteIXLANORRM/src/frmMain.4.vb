@@ -443,6 +443,25 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "ToolStripContainer_main:mnuJob_OrderStock_Click"
+    Private Sub mnuJob_OrderStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_OrderStock.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New frmOrderView
+
+            ' The same frmOrderView as general receiving, opened to receive a stock difference.
+            frm._ReceiveType = frmOrderView.Receive_Mode.ADJUST_STOCK
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
 #Region "ToolStripContainer_main:mnuWMS_VRWareHouse_Click"
     Private Sub mnuWMS_VRWareHouse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_VRWareHouse.Click
         Try

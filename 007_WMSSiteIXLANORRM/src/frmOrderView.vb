@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The receive-order list that frmMain's receiving menu items open (general receiving, returns). Lists
 ''' tb_Order by date; New and a double-click open 004's receiving form with the mode handed on as its
-''' ReceiveType (2 = return/take-back, which reads the return document type).
+''' ReceiveType (2 = return/take-back, which reads the return document type; 3 = receive to adjust a stock
+''' difference, which shows and ticks the form's box of that name).
 ''' </summary>
 Public Class frmOrderView
     Inherits System.Windows.Forms.Form
@@ -9,6 +10,7 @@ Public Class frmOrderView
     Public Enum Receive_Mode
         GENERAL_RECEIVE = 1
         RETURN_TAKEBACK = 2
+        ADJUST_STOCK = 3
     End Enum
 
     Public _ReceiveType As Receive_Mode = Receive_Mode.GENERAL_RECEIVE

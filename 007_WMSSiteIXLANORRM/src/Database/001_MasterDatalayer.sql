@@ -1688,6 +1688,9 @@ CREATE TABLE [dbo].[ms_Warehouse](
  CONSTRAINT [PK_ms_Warehouse] PRIMARY KEY CLUSTERED ([Warehouse_Index] ASC)
 )
 GO
+-- Warehouse 1, the one whose permissions 000_Login.sql seeds and frmMain reads.
+INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id, add_by) VALUES ('1', 0, N'คลังสินค้า 1', '1', 'admin')
+GO
 CREATE TABLE [dbo].[ms_Withdraw_Block_CustomerLot](
 	[Withdraw_Block_CustomerLot_Index] [varchar](13) NOT NULL,
 	[Customer_Index] [varchar](13) NULL,

@@ -169,4 +169,23 @@ Public Class Part015Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PermissionScreen_OpensOnTheSeededWarehouseWithEveryMenuItem()
+        Dim messages As New List(Of String)
+        Using frm As New frmMainAuthority, closer As New Timer With {.Interval = 200}
+            ' A load error shows a message box: a timer in its loop notes and closes it.
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Assert.Empty(messages)
+            Assert.Equal("1", CType(frm.Controls.Find("cboWarehouse", True)(0), ComboBox).SelectedValue.ToString)
+            Assert.True(CType(frm.Controls.Find("grdMenu", True)(0), DataGridView).Rows.Count > 200)
+        End Using
+    End Sub
+
 End Class

@@ -123,7 +123,7 @@ Public Class Part007Tests
                                            End Sub
                         t.Start()
                         ' The list is not on screen (frmMain is not shown), so its New button is pressed by its handler.
-                        GetType(frmOrderView).GetMethod("btnAdd_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, EventArgs.Empty})
+                        GetType(WMS_STD_Master.frmDocumentList_Base).GetMethod("btnAdd_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, EventArgs.Empty})
                     End Using
                 Catch ex As Exception
                     failure = ex
@@ -211,8 +211,8 @@ Public Class Part007Tests
             db.EXEC_Command()
         Next
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        For Each list In {New With {.Form = CType(New frmOrderView, Form), .Show = "ShowOrders", .Grid = "grdOrder", .No = "Order_No"},
-                          New With {.Form = CType(New frmWithdrawAssetView_Update, Form), .Show = "ShowWithdraws", .Grid = "grdWithdraw", .No = "Withdraw_No"}}
+        For Each list In {New With {.Form = CType(New frmOrderView, Form), .Show = "ShowList", .Grid = "grdList", .No = "Order_No"},
+                          New With {.Form = CType(New frmWithdrawAssetView_Update, Form), .Show = "ShowList", .Grid = "grdList", .No = "Withdraw_No"}}
             Using frm As Form = list.Form
                 Dim t As Type = frm.GetType()
                 FormControl(Of DateTimePicker)(frm, "dtpFrom").Value = New Date(2019, 6, 9)

@@ -1267,12 +1267,12 @@ Public Class ms_Customer
 
     ''' <summary>Customers under the caller's conditions (starting with AND).</summary>
     Public Sub GetCustomer(ByVal strWhere As String)
-        _dataTable = FillTable(Me, " SELECT * FROM ms_Customer WHERE status_id <> -1 " & strWhere & " ORDER BY Customer_Id ")
+        _dataTable = FillTable(" SELECT * FROM ms_Customer WHERE status_id <> -1 " & strWhere & " ORDER BY Customer_Id ")
     End Sub
 
     ''' <summary>Each customer with its first suggested put-away location (SugguestLocation_Index, empty when none is set).</summary>
     Public Sub GetReservCustomerLocationSet()
-        _dataTable = FillTable(Me, " SELECT C.Customer_Index, C.Customer_Id, C.Customer_Name, " & _
+        _dataTable = FillTable(" SELECT C.Customer_Index, C.Customer_Id, C.Customer_Name, " & _
                                " ISNULL((SELECT TOP 1 CONVERT(varchar(50), S.Running_Index) FROM ms_Customer_SugguestLocation S WHERE S.Customer_Index = C.Customer_Index), '') AS SugguestLocation_Index " & _
                                " FROM ms_Customer C WHERE C.status_id <> -1 ORDER BY C.Customer_Id ")
     End Sub

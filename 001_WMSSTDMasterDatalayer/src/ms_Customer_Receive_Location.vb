@@ -34,7 +34,7 @@ Public Class ms_Customer_Receive_Location
     End Property
 
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     ''' <summary>Receive locations with their customer (Customer_Id, Customer_Name) under the caller's conditions.</summary>
@@ -61,7 +61,7 @@ Public Class ms_Customer_Receive_Location
 
     ''' <summary>True when the customer already has a receive location with this ID.</summary>
     Public Function isExistID(ByVal Customer_Receive_Location_Id As String, ByVal Customer_Index As String) As Boolean
-        Return Val(ScalarText(Me, " SELECT COUNT(*) FROM ms_Customer_Receive_Location WHERE status_id <> -1 " & _
+        Return Val(ScalarText(" SELECT COUNT(*) FROM ms_Customer_Receive_Location WHERE status_id <> -1 " & _
                               " AND Customer_Receive_Location_Id = @p0 AND Customer_Index = @p1 ", Customer_Receive_Location_Id, Customer_Index)) > 0
     End Function
 
@@ -79,12 +79,12 @@ Public Class ms_Customer_Receive_Location
         Dim values() As Object = {Index, Id, Customer_Index, Name, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, _
                                   Email, Remark, City, Province, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
         If isNew Then
-            ExecSql(Me, " INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, " & _
+            ExecSql(" INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, " & _
                     " Receive_Location_Name, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, Email, Remark, Str4, Str5, " & _
                     " Contact_Person1, Contact_Person2, Contact_Person3, Str3, status_id, add_by, add_date) " & _
                     " VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, 0, @p19, getdate()) ", values)
         Else
-            ExecSql(Me, " UPDATE ms_Customer_Receive_Location SET Customer_Receive_Location_Id = @p1, Customer_Index = @p2, Receive_Location_Name = @p3, " & _
+            ExecSql(" UPDATE ms_Customer_Receive_Location SET Customer_Receive_Location_Id = @p1, Customer_Index = @p2, Receive_Location_Name = @p3, " & _
                     " Address = @p4, District_Index = @p5, Province_Index = @p6, Postcode = @p7, Tel = @p8, Fax = @p9, Mobile = @p10, Email = @p11, " & _
                     " Remark = @p12, Str4 = @p13, Str5 = @p14, Contact_Person1 = @p15, Contact_Person2 = @p16, Contact_Person3 = @p17, Str3 = @p18, " & _
                     " update_by = @p19, update_date = getdate() WHERE Customer_Receive_Location_Index = @p0 ", values)
@@ -94,7 +94,7 @@ Public Class ms_Customer_Receive_Location
 
     ''' <summary>Marks a receive location deleted.</summary>
     Public Sub Delete_Master(ByVal Customer_Receive_Location_Index As String)
-        ExecSql(Me, " UPDATE ms_Customer_Receive_Location SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Customer_Receive_Location_Index = @p0 ", _
+        ExecSql(" UPDATE ms_Customer_Receive_Location SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Customer_Receive_Location_Index = @p0 ", _
                 Customer_Receive_Location_Index, W_Module.WV_UserName)
     End Sub
 

@@ -84,7 +84,7 @@ Public Class ms_Customer_Shipping
 #End Region
 
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
 #Region "Search"
@@ -137,19 +137,19 @@ Public Class ms_Customer_Shipping
                                                 ByVal Str1 As String, ByVal Str2 As String, ByVal Str3 As String, ByVal Str4 As String, ByVal Str5 As String, _
                                                 ByVal Flo1 As Double, ByVal Flo2 As Double, ByVal Flo3 As Double, ByVal Flo4 As Double, ByVal Flo5 As Double)
         Dim values() As Object = {Customer_Shipping_Index, Customer_Index, RefId, Str1, Str2, Str3, Str4, Str5, Flo1, Flo2, Flo3, Flo4, Flo5, W_Module.WV_UserName}
-        If Val(ScalarText(Me, " SELECT COUNT(*) FROM ms_Customer_Shipping_CusRefId WHERE Customer_Shipping_Index = @p0 AND Customer_Index = @p1 ", Customer_Shipping_Index, Customer_Index)) > 0 Then
-            ExecSql(Me, " UPDATE ms_Customer_Shipping_CusRefId SET RefId = @p2, Str1 = @p3, Str2 = @p4, Str3 = @p5, Str4 = @p6, Str5 = @p7, " & _
+        If Val(ScalarText(" SELECT COUNT(*) FROM ms_Customer_Shipping_CusRefId WHERE Customer_Shipping_Index = @p0 AND Customer_Index = @p1 ", Customer_Shipping_Index, Customer_Index)) > 0 Then
+            ExecSql(" UPDATE ms_Customer_Shipping_CusRefId SET RefId = @p2, Str1 = @p3, Str2 = @p4, Str3 = @p5, Str4 = @p6, Str5 = @p7, " & _
                     " Flo1 = @p8, Flo2 = @p9, Flo3 = @p10, Flo4 = @p11, Flo5 = @p12, update_by = @p13, update_date = getdate() " & _
                     " WHERE Customer_Shipping_Index = @p0 AND Customer_Index = @p1 ", values)
         Else
-            ExecSql(Me, " INSERT INTO ms_Customer_Shipping_CusRefId (Customer_Shipping_Index, Customer_Index, RefId, Str1, Str2, Str3, Str4, Str5, " & _
+            ExecSql(" INSERT INTO ms_Customer_Shipping_CusRefId (Customer_Shipping_Index, Customer_Index, RefId, Str1, Str2, Str3, Str4, Str5, " & _
                     " Flo1, Flo2, Flo3, Flo4, Flo5, add_by, add_date) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, getdate()) ", values)
         End If
     End Sub
 
     ''' <summary>Marks a consignee deleted.</summary>
     Public Sub Delete_Master(ByVal Customer_Shipping_Index As String)
-        ExecSql(Me, " UPDATE ms_Customer_Shipping SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Customer_Shipping_Index = @p0 ", _
+        ExecSql(" UPDATE ms_Customer_Shipping SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Customer_Shipping_Index = @p0 ", _
                 Customer_Shipping_Index, W_Module.WV_UserName)
     End Sub
 #End Region

@@ -53,7 +53,7 @@ Public Class ms_Customer_Shipping_Location
     End Property
 
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     ''' <summary>Locations under the caller's condition, which starts with its own WHERE.</summary>
@@ -76,7 +76,7 @@ Public Class ms_Customer_Shipping_Location
     End Sub
 
     Public Function isExistID(ByVal Customer_Shipping_Location_Id As String) As Boolean
-        Return Val(ScalarText(Me, " SELECT COUNT(*) FROM ms_Customer_Shipping_Location WHERE status_id <> -1 AND Customer_Shipping_Location_Id = @p0 ", _
+        Return Val(ScalarText(" SELECT COUNT(*) FROM ms_Customer_Shipping_Location WHERE status_id <> -1 AND Customer_Shipping_Location_Id = @p0 ", _
                               Customer_Shipping_Location_Id)) > 0
     End Function
 
@@ -96,12 +96,12 @@ Public Class ms_Customer_Shipping_Location
                                   Email, Remark, City, Province, Contact_Person1, Contact_Person2, Contact_Person3, Route_Index, Country_Index, _
                                   SubRoute_Index, TransportRegion_Index, W_Module.WV_UserName}
         If isNew Then
-            ExecSql(Me, " INSERT INTO ms_Customer_Shipping_Location (Customer_Shipping_Location_Index, Customer_Shipping_Location_Id, Customer_Shipping_Index, " & _
+            ExecSql(" INSERT INTO ms_Customer_Shipping_Location (Customer_Shipping_Location_Index, Customer_Shipping_Location_Id, Customer_Shipping_Index, " & _
                     " Shipping_Location_Name, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, Email, Remark, Str4, Str5, " & _
                     " Contact_Person1, Contact_Person2, Contact_Person3, Route_Index, Str3, SubRoute_Index, TransportRegion_Index, status_id, add_by, add_date) " & _
                     " VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20, @p21, 0, @p22, getdate()) ", values)
         Else
-            ExecSql(Me, " UPDATE ms_Customer_Shipping_Location SET Customer_Shipping_Location_Id = @p1, Customer_Shipping_Index = @p2, Shipping_Location_Name = @p3, " & _
+            ExecSql(" UPDATE ms_Customer_Shipping_Location SET Customer_Shipping_Location_Id = @p1, Customer_Shipping_Index = @p2, Shipping_Location_Name = @p3, " & _
                     " Address = @p4, District_Index = @p5, Province_Index = @p6, Postcode = @p7, Tel = @p8, Fax = @p9, Mobile = @p10, Email = @p11, Remark = @p12, " & _
                     " Str4 = @p13, Str5 = @p14, Contact_Person1 = @p15, Contact_Person2 = @p16, Contact_Person3 = @p17, Route_Index = @p18, Str3 = @p19, " & _
                     " SubRoute_Index = @p20, TransportRegion_Index = @p21, update_by = @p22, update_date = getdate() " & _

@@ -35,17 +35,17 @@ Public Class ms_DistributionCenter
 
     ''' <summary>Distribution centers under the caller's conditions; the first columns are index, ID and name.</summary>
     Public Sub GetAllAsDataTable(ByVal strWhere As String)
-        _dataTable = FillTable(Me, " SELECT DistributionCenter_Index, DistributionCenter_Id, Description, Address, Postcode, Tel " & _
+        _dataTable = FillTable(" SELECT DistributionCenter_Index, DistributionCenter_Id, Description, Address, Postcode, Tel " & _
                                " FROM ms_DistributionCenter WHERE status_id <> -1 " & strWhere & " ORDER BY DistributionCenter_Id ")
     End Sub
 
     Public Sub SelectFor_EditData_Click(ByVal DistributionCenter_Index As String)
-        _dataTable = FillTable(Me, " SELECT D.*, ms_Country.Country_Code FROM ms_DistributionCenter D LEFT JOIN ms_Country ON D.Str3 = ms_Country.Country_Index " & _
+        _dataTable = FillTable(" SELECT D.*, ms_Country.Country_Code FROM ms_DistributionCenter D LEFT JOIN ms_Country ON D.Str3 = ms_Country.Country_Index " & _
                                " WHERE D.DistributionCenter_Index = @p0 ", DistributionCenter_Index)
     End Sub
 
     Public Function isExistID(ByVal DistributionCenter_Id As String) As Boolean
-        Return Val(ScalarText(Me, " SELECT COUNT(*) FROM ms_DistributionCenter WHERE status_id <> -1 AND DistributionCenter_Id = @p0 ", DistributionCenter_Id)) > 0
+        Return Val(ScalarText(" SELECT COUNT(*) FROM ms_DistributionCenter WHERE status_id <> -1 AND DistributionCenter_Id = @p0 ", DistributionCenter_Id)) > 0
     End Function
 
     ''' <summary>
@@ -62,11 +62,11 @@ Public Class ms_DistributionCenter
         Dim values() As Object = {Index, Id, Description, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, _
                                   Email, Remark, City, Province, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
         If isNew Then
-            ExecSql(Me, " INSERT INTO ms_DistributionCenter (DistributionCenter_Index, DistributionCenter_Id, Description, Address, District_Index, " & _
+            ExecSql(" INSERT INTO ms_DistributionCenter (DistributionCenter_Index, DistributionCenter_Id, Description, Address, District_Index, " & _
                     " Province_Index, Postcode, Tel, Fax, Mobile, Email, Remark, Str4, Str5, Contact_Person1, Contact_Person2, Contact_Person3, Str3, " & _
                     " status_id, add_by, add_date) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, 0, @p18, getdate()) ", values)
         Else
-            ExecSql(Me, " UPDATE ms_DistributionCenter SET DistributionCenter_Id = @p1, Description = @p2, Address = @p3, District_Index = @p4, " & _
+            ExecSql(" UPDATE ms_DistributionCenter SET DistributionCenter_Id = @p1, Description = @p2, Address = @p3, District_Index = @p4, " & _
                     " Province_Index = @p5, Postcode = @p6, Tel = @p7, Fax = @p8, Mobile = @p9, Email = @p10, Remark = @p11, Str4 = @p12, Str5 = @p13, " & _
                     " Contact_Person1 = @p14, Contact_Person2 = @p15, Contact_Person3 = @p16, Str3 = @p17, update_by = @p18, update_date = getdate() " & _
                     " WHERE DistributionCenter_Index = @p0 ", values)

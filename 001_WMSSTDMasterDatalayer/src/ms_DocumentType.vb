@@ -82,7 +82,7 @@ Public Class ms_DocumentType
     End Property
 
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     ''' <summary>The document types of a process (DocumentType_Index, Description ...).</summary>

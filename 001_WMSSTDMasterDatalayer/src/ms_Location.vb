@@ -264,16 +264,16 @@ Public Class ms_Location
 #Region "Data access"
     ''' <summary>Runs a query with its values as @p0, @p1 ...; the rows go to DataTable and GetDataTable.</summary>
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     Private Function Scalar(ByVal strSQL As String, ByVal ParamArray values() As Object) As String
-        _scalarOutput = ScalarText(Me, strSQL, values)
+        _scalarOutput = ScalarText(strSQL, values)
         Return _scalarOutput
     End Function
 
     Private Sub Execute(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        ExecSql(Me, strSQL, values)
+        ExecSql(strSQL, values)
     End Sub
 
     Private Function ScalarInt(ByVal strSQL As String, ByVal ParamArray values() As Object) As Integer

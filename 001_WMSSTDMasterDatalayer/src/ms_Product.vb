@@ -48,13 +48,13 @@ Public Class ms_Product
 
     Public Sub Select_GetSku(ByVal strField As String, ByVal strWhere As String)
         If strField.Trim = "" Then strField = "*"
-        _dataTable = FillTable(Me, " SELECT " & strField & " FROM " & PRODUCT_VIEW & " WHERE 1 = 1 " & strWhere & " ORDER BY Product_Id ")
+        _dataTable = FillTable(" SELECT " & strField & " FROM " & PRODUCT_VIEW & " WHERE 1 = 1 " & strWhere & " ORDER BY Product_Id ")
     End Sub
 
     ''' <summary>The first 200 products under the caller's conditions.</summary>
     Public Sub SearchData_ClickTop200(ByVal strField As String, ByVal strWhere As String)
         If strField.Trim = "" Then strField = "*"
-        _dataTable = FillTable(Me, " SELECT TOP 200 " & strField & " FROM " & PRODUCT_VIEW & " WHERE 1 = 1 " & strWhere & " ORDER BY Product_Id ")
+        _dataTable = FillTable(" SELECT TOP 200 " & strField & " FROM " & PRODUCT_VIEW & " WHERE 1 = 1 " & strWhere & " ORDER BY Product_Id ")
     End Sub
 
     Public Sub getPopup_Search(ByVal strWhere As String)
@@ -68,10 +68,10 @@ Public Class ms_Product
         If isNew Then Index = New Sy_AutoNumber().getSys_Value("Product_Index")
         Dim values() As Object = {Index, Product_Id, Name_th, Name_en, ProductType_Index, Std_Package_Index, Std_Unit_Cost, W_Module.WV_UserName}
         If isNew Then
-            ExecSql(Me, " INSERT INTO ms_Product (Product_Index, Product_Id, Product_Name_th, Product_Name_en, ProductType_Index, Std_Package_Index, " & _
+            ExecSql(" INSERT INTO ms_Product (Product_Index, Product_Id, Product_Name_th, Product_Name_en, ProductType_Index, Std_Package_Index, " & _
                     " Std_Unit_Cost, status_id, add_by, add_date) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 0, @p7, getdate()) ", values)
         Else
-            ExecSql(Me, " UPDATE ms_Product SET Product_Id = @p1, Product_Name_th = @p2, Product_Name_en = @p3, ProductType_Index = @p4, " & _
+            ExecSql(" UPDATE ms_Product SET Product_Id = @p1, Product_Name_th = @p2, Product_Name_en = @p3, ProductType_Index = @p4, " & _
                     " Std_Package_Index = @p5, Std_Unit_Cost = @p6, update_by = @p7, update_date = getdate() WHERE Product_Index = @p0 ", values)
         End If
         _Product_Index = Index
@@ -80,7 +80,7 @@ Public Class ms_Product
 
     ''' <summary>Marks a product deleted.</summary>
     Public Sub Delete_Master(ByVal Product_Index As String)
-        ExecSql(Me, " UPDATE ms_Product SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Product_Index = @p0 ", Product_Index, W_Module.WV_UserName)
+        ExecSql(" UPDATE ms_Product SET status_id = -1, update_by = @p1, update_date = getdate() WHERE Product_Index = @p0 ", Product_Index, W_Module.WV_UserName)
     End Sub
 
 End Class

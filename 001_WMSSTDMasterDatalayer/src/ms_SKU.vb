@@ -164,7 +164,7 @@ Public Class ms_SKU
 #End Region
 
     Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
-        _dataTable = FillTable(Me, strSQL, values)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
 #Region "Search"
@@ -237,11 +237,11 @@ Public Class ms_SKU
 
     ''' <summary>True when a receipt of the SKU needs its production lot (PLot).</summary>
     Public Function isPlot_Value(ByVal Sku_Index As String) As Boolean
-        Return Val(ScalarText(Me, " SELECT ISNULL(IsPlot, 0) FROM ms_SKU WHERE Sku_Index = @p0 ", Sku_Index)) <> 0
+        Return Val(ScalarText(" SELECT ISNULL(IsPlot, 0) FROM ms_SKU WHERE Sku_Index = @p0 ", Sku_Index)) <> 0
     End Function
 
     Public Function getSKU_Index(ByVal Sku_Id As String) As String
-        _scalarOutput = ScalarText(Me, " SELECT TOP 1 Sku_Index FROM ms_SKU WHERE Sku_Id = @p0 AND status_id <> -1 ", Sku_Id)
+        _scalarOutput = ScalarText(" SELECT TOP 1 Sku_Index FROM ms_SKU WHERE Sku_Id = @p0 AND status_id <> -1 ", Sku_Id)
         Return _scalarOutput
     End Function
 
@@ -287,23 +287,23 @@ Public Class ms_SKU
                                   ByVal Unit_Volume As Double, ByVal Qty_Per_Pallet As Double, ByVal Str2 As String) As Boolean
         If getSKU_Index(Sku_Id) <> "" Then Return False
         Dim objAuto As New Sy_AutoNumber
-        Dim strPackage_Index As String = ScalarText(Me, " SELECT TOP 1 Package_Index FROM ms_Package WHERE (Description = @p0 OR Package_Id = @p0) AND status_id <> -1 ", Unit)
+        Dim strPackage_Index As String = ScalarText(" SELECT TOP 1 Package_Index FROM ms_Package WHERE (Description = @p0 OR Package_Id = @p0) AND status_id <> -1 ", Unit)
         If strPackage_Index = "" Then
             strPackage_Index = objAuto.getSys_Value("Package_Index")
-            ExecSql(Me, " INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, status_id, add_by, add_date) VALUES (@p0, @p1, @p1, 0, 0, @p2, getdate()) ", _
+            ExecSql(" INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, status_id, add_by, add_date) VALUES (@p0, @p1, @p1, 0, 0, @p2, getdate()) ", _
                     strPackage_Index, Unit, W_Module.WV_UserName)
         End If
-        Dim strProductType_Index As String = ScalarText(Me, " SELECT TOP 1 ProductType_Index FROM ms_ProductType WHERE ProductType_Id = @p0 AND status_id <> -1 ", ProductType_Id)
+        Dim strProductType_Index As String = ScalarText(" SELECT TOP 1 ProductType_Index FROM ms_ProductType WHERE ProductType_Id = @p0 AND status_id <> -1 ", ProductType_Id)
         Dim strProduct_Index As String = objAuto.getSys_Value("Product_Index")
-        ExecSql(Me, " INSERT INTO ms_Product (Product_Index, Product_Id, Product_Name_th, Product_Name_en, ProductType_Index, Std_Package_Index, status_id, add_by, add_date) " & _
+        ExecSql(" INSERT INTO ms_Product (Product_Index, Product_Id, Product_Name_th, Product_Name_en, ProductType_Index, Std_Package_Index, status_id, add_by, add_date) " & _
                 " VALUES (@p0, @p1, @p2, @p2, @p3, @p4, 0, @p5, getdate()) ", strProduct_Index, Sku_Id, Sku_Name, strProductType_Index, strPackage_Index, W_Module.WV_UserName)
         _Sku_Index = objAuto.getSys_Value("Sku_Index")
-        ExecSql(Me, " INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Product_Index, Package_Index, Customer_Index, Barcode1, Barcode2, Price1, " & _
+        ExecSql(" INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Str2, Product_Index, Package_Index, Customer_Index, Barcode1, Barcode2, Price1, " & _
                 " Unit_Weight, Unit_Volume, Qty_Per_Pallet, status_id, add_by, add_date) " & _
                 " VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, 0, @p13, getdate()) ", _
                 _Sku_Index, Sku_Id, Sku_Name, Str2, strProduct_Index, strPackage_Index, Customer_Index, Barcode1, Barcode2, Price1, _
                 Unit_Weight, Unit_Volume, Qty_Per_Pallet, W_Module.WV_UserName)
-        ExecSql(Me, " INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id, add_by, add_date) VALUES (@p0, @p1, @p2, @p3, 0, @p4, getdate()) ", _
+        ExecSql(" INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id, add_by, add_date) VALUES (@p0, @p1, @p2, @p3, 0, @p4, getdate()) ", _
                 objAuto.getSys_Value("SKURatio_Index"), _Sku_Index, strPackage_Index, If(Ratio > 0, Ratio, 1), W_Module.WV_UserName)
         _Package_Index = strPackage_Index
         Return True

@@ -34,12 +34,12 @@ Public Class ms_SubRoute
 
     ''' <summary>The sub-routes of a route (all of them for an empty route).</summary>
     Public Sub GetAllAsDataTable(ByVal Route_Index As String)
-        _dataTable = FillTable(Me, " SELECT * FROM ms_SubRoute WHERE status_id <> -1 AND (@p0 = '' OR Route_Index = @p0) ORDER BY Description ", If(Route_Index, ""))
+        _dataTable = FillTable(" SELECT * FROM ms_SubRoute WHERE status_id <> -1 AND (@p0 = '' OR Route_Index = @p0) ORDER BY Description ", If(Route_Index, ""))
     End Sub
 
     ''' <summary>Sub-routes under the caller's conditions (starting with AND).</summary>
     Public Sub GetSubRoute_BystrAnd(ByVal strAnd As String)
-        _dataTable = FillTable(Me, " SELECT * FROM ms_SubRoute WHERE 1 = 1 " & strAnd & " ORDER BY Description ")
+        _dataTable = FillTable(" SELECT * FROM ms_SubRoute WHERE 1 = 1 " & strAnd & " ORDER BY Description ")
     End Sub
 
 End Class

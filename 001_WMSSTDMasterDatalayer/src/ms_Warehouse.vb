@@ -55,11 +55,11 @@ Public Class ms_Warehouse
     ''' <summary>Warehouses (Warehouse_Index, Description ...) under the caller's conditions.</summary>
     Public Sub SearchData_Click(ByVal strField As String, ByVal strWhere As String)
         If strField.Trim = "" Then strField = "*"
-        _dataTable = FillTable(Me, " SELECT " & strField & " FROM ms_Warehouse WHERE status_id <> -1 " & strWhere & " ORDER BY Warehouse_Id ")
+        _dataTable = FillTable(" SELECT " & strField & " FROM ms_Warehouse WHERE status_id <> -1 " & strWhere & " ORDER BY Warehouse_Id ")
     End Sub
 
     Public Function GetWarehouseNameByWareIndex(ByVal Warehouse_Index As String) As String
-        Return ScalarText(Me, " SELECT Description FROM ms_Warehouse WHERE Warehouse_Index = @p0 ", Warehouse_Index)
+        Return ScalarText(" SELECT Description FROM ms_Warehouse WHERE Warehouse_Index = @p0 ", Warehouse_Index)
     End Function
 
 End Class

@@ -60,7 +60,7 @@ Public Class WithdrawTransaction
             myTrans = Connection.BeginTransaction
             SQLServerCommand.Transaction = myTrans
 
-            Dim dtHeader As DataTable = FillTable(" SELECT * FROM tb_Withdraw WHERE Withdraw_Index = @Withdraw_Index ", Withdraw_Index)
+            Dim dtHeader As DataTable = FillByWithdraw(" SELECT * FROM tb_Withdraw WHERE Withdraw_Index = @Withdraw_Index ", Withdraw_Index)
             If dtHeader.Rows.Count = 0 Then
                 myTrans.Rollback()
                 Return False
@@ -72,7 +72,7 @@ Public Class WithdrawTransaction
                 Return False
             End If
 
-            Dim dtLocation As DataTable = FillTable(" SELECT * FROM tb_WithdrawItemLocation WHERE Withdraw_Index = @Withdraw_Index AND Status <> -1 ", Withdraw_Index)
+            Dim dtLocation As DataTable = FillByWithdraw(" SELECT * FROM tb_WithdrawItemLocation WHERE Withdraw_Index = @Withdraw_Index AND Status <> -1 ", Withdraw_Index)
             For Each dr As DataRow In dtLocation.Rows
                 Dim dblTotal_Qty As Double = Val(dr("Total_Qty").ToString)
                 Dim dblWeight As Double = Val(dr("Weight").ToString)
@@ -138,7 +138,7 @@ Public Class WithdrawTransaction
         End Try
     End Function
 
-    Private Function FillTable(ByVal strSQL As String, ByVal Withdraw_Index As String) As DataTable
+    Private Function FillByWithdraw(ByVal strSQL As String, ByVal Withdraw_Index As String) As DataTable
         With SQLServerCommand.Parameters
             .Clear()
             .Add("@Withdraw_Index", SqlDbType.VarChar, 13).Value = Withdraw_Index

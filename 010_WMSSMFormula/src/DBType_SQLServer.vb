@@ -303,6 +303,47 @@ Public Class DBType_SQLServer
         End Try
     End Function
 
+    ''' <summary>The values of a statement as its parameters @p0, @p1 ... (Nothing as NULL).</summary>
+    Private Sub SetParameters(ByVal values() As Object)
+        SQLServerCommand.Parameters.Clear()
+        For i As Integer = 0 To values.Length - 1
+            SQLServerCommand.Parameters.AddWithValue("@p" & i, If(values(i) Is Nothing, DBNull.Value, values(i)))
+        Next
+    End Sub
+
+    ''' <summary>The rows of the query, its values as @p0, @p1 ... (also left in GetDataTable).</summary>
+    Protected Function FillTable(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Try
+            SetParameters(values)
+            Return DBExeQuery(sql, eCommandType.Text, eData.DataTable)
+        Finally
+            disconnectDB()
+        End Try
+    End Function
+
+    ''' <summary>The first value of the query as text ("" for none), its values as @p0, @p1 ...</summary>
+    Protected Function ScalarText(ByVal sql As String, ByVal ParamArray values() As Object) As String
+        Try
+            SetParameters(values)
+            Return EXEC_Scalar(sql)
+        Finally
+            disconnectDB()
+        End Try
+    End Function
+
+    ''' <summary>Runs the statement, its values as @p0, @p1 ...</summary>
+    Protected Sub ExecSql(ByVal sql As String, ByVal ParamArray values() As Object)
+        Try
+            SetParameters(values)
+            SetSQLString = sql
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.NonQuery
+            EXEC_Command()
+        Finally
+            disconnectDB()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' True only when this call opened the connection.
     ''' </summary>

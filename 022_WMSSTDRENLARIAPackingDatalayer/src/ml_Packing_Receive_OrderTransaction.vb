@@ -131,26 +131,14 @@ Public Class ml_Packing_Receive_OrderTransaction
         End Try
     End Function
 
-    Private Sub Fill(ByVal strSQL As String, ByVal Name As String, ByVal Value As String)
-        Try
-            SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.AddWithValue(Name, If(Value, ""))
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            connectDB()
-            EXEC_DataAdapter()
-            _dataTable = GetDataTable()
-        Catch ex As Exception
-            Throw ex
-        Finally
-            disconnectDB()
-        End Try
+    Private Sub Fill(ByVal strSQL As String, ByVal Value As String)
+        _dataTable = FillTable(strSQL, If(Value, ""))
     End Sub
 
     ''' <summary>The order header with its customer's id and name.</summary>
     Public Sub getOrderHeader(ByVal Order_Index As String)
         Fill(" SELECT tb_Order.*, ms_Customer.Customer_Id, ms_Customer.Customer_Name FROM tb_Order LEFT OUTER JOIN ms_Customer ON tb_Order.Customer_Index = ms_Customer.Customer_Index " & _
-             " WHERE tb_Order.Order_Index = @Order_Index ", "@Order_Index", Order_Index)
+             " WHERE tb_Order.Order_Index = @p0 ", Order_Index)
     End Sub
 
     ''' <summary>The lines of an order with their SKU id and item definition name.</summary>
@@ -158,12 +146,12 @@ Public Class ml_Packing_Receive_OrderTransaction
         Fill(" SELECT tb_OrderItem.*, ms_SKU.Sku_Id, ms_ItemDefinition.ItemDefinition_Name_Th AS ItemDefinition_Name_th " & _
              " FROM tb_OrderItem LEFT OUTER JOIN ms_SKU ON tb_OrderItem.Sku_Index = ms_SKU.Sku_Index " & _
              " LEFT OUTER JOIN ms_ItemDefinition ON tb_OrderItem.ItemDefinition_Index = ms_ItemDefinition.ItemDefinition_Index " & _
-             " WHERE tb_OrderItem.Order_Index = @Order_Index ", "@Order_Index", Order_Index)
+             " WHERE tb_OrderItem.Order_Index = @p0 ", Order_Index)
     End Sub
 
     ''' <summary>True when the line is already put away (has rows in tb_OrderItemLocation).</summary>
     Public Function isItemLocation(ByVal OrderItem_Index As String) As Boolean
-        Fill(" SELECT OrderItem_Index FROM tb_OrderItemLocation WHERE OrderItem_Index = @OrderItem_Index ", "@OrderItem_Index", OrderItem_Index)
+        Fill(" SELECT OrderItem_Index FROM tb_OrderItemLocation WHERE OrderItem_Index = @p0 ", OrderItem_Index)
         Return _dataTable.Rows.Count > 0
     End Function
 

@@ -206,23 +206,8 @@ Partial Public Class OrderTransaction
         End Try
     End Function
 
-    Private Sub Fill(ByVal strSQL As String, ByVal ParamArray Params() As Object)
-        With SQLServerCommand
-            .Parameters.Clear()
-            For i As Integer = 0 To Params.Length - 2 Step 2
-                .Parameters.AddWithValue(CStr(Params(i)), If(Params(i + 1), DBNull.Value))
-            Next
-        End With
-        Try
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            EXEC_DataAdapter()
-            _dataTable = GetDataTable
-        Catch ex As Exception
-            Throw ex
-        Finally
-            disconnectDB()
-        End Try
+    Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     Private Const OrderSelect As String = " SELECT O.*, C.Customer_Id, C.Customer_Name, C.Customer_Name AS Company_Name, SP.Supplier_Id, SP.Supplier_Name, CS.Customer_Shipping_Index AS Consignee_Id " & _
@@ -231,7 +216,7 @@ Partial Public Class OrderTransaction
         " LEFT OUTER JOIN ms_Customer_Shipping CS ON O.Consignee_Index = CS.Customer_Shipping_Index "
 
     Public Sub getOrderHeader(ByVal Order_Index As String)
-        Fill(OrderSelect & " WHERE O.Order_Index = @Order_Index ", "@Order_Index", Order_Index)
+        Fill(OrderSelect & " WHERE O.Order_Index = @p0 ", Order_Index)
     End Sub
 
     Public Sub getOrderHeaderReturn(ByVal Order_Index As String)
@@ -245,7 +230,7 @@ Partial Public Class OrderTransaction
 
     ' The receive orders made from one sales order / delivery number (PO_No).
     Public Sub getDeliveryReceive(ByVal PO_No As String)
-        Fill(OrderSelect & " WHERE O.PO_No = @PO_No AND O.Status <> -1 ", "@PO_No", PO_No)
+        Fill(OrderSelect & " WHERE O.PO_No = @p0 AND O.Status <> -1 ", PO_No)
     End Sub
 
     ' The lines of an order with their product and pallet names.
@@ -257,12 +242,12 @@ Partial Public Class OrderTransaction
              " LEFT OUTER JOIN tb_PalletType_History PH ON PH.Order_Index = OI.Order_Index AND PH.PalletType_Index = OI.PalletType_Index " & _
              " LEFT OUTER JOIN ms_Customer_Shipping C ON OI.Consignee_Index = C.Customer_Shipping_Index " & _
              " LEFT OUTER JOIN ms_ItemDefinition ID ON OI.ItemDefinition_Index = ID.ItemDefinition_Index " & _
-             " WHERE OI.Order_Index = @Order_Index ORDER BY OI.Seq ", "@Order_Index", Order_Index)
+             " WHERE OI.Order_Index = @p0 ORDER BY OI.Seq ", Order_Index)
     End Sub
 
     ' True when the line is already put away (has rows in tb_OrderItemLocation).
     Public Function isItemLocation(ByVal OrderItem_Index As String) As Boolean
-        Fill(" SELECT OrderItem_Index FROM tb_OrderItemLocation WHERE OrderItem_Index = @OrderItem_Index ", "@OrderItem_Index", OrderItem_Index)
+        Fill(" SELECT OrderItem_Index FROM tb_OrderItemLocation WHERE OrderItem_Index = @p0 ", OrderItem_Index)
         Return _dataTable.Rows.Count > 0
     End Function
 

@@ -82,23 +82,8 @@ Public Class tb_TAG
         _Operation = Operation_Type
     End Sub
 
-    Private Sub Fill(ByVal strSQL As String, ByVal ParamArray Params() As Object)
-        With SQLServerCommand
-            .Parameters.Clear()
-            For i As Integer = 0 To Params.Length - 2 Step 2
-                .Parameters.AddWithValue(CStr(Params(i)), If(Params(i + 1), DBNull.Value))
-            Next
-        End With
-        Try
-            SetSQLString = strSQL
-            SetCommandType = enuCommandType.Text
-            EXEC_DataAdapter()
-            _dataTable = GetDataTable
-        Catch ex As Exception
-            Throw ex
-        Finally
-            disconnectDB()
-        End Try
+    Private Sub Fill(ByVal strSQL As String, ByVal ParamArray values() As Object)
+        _dataTable = FillTable(strSQL, values)
     End Sub
 
     Private Sub Execute(ByVal strSQL As String, ByVal Tag As tb_TAG)
@@ -233,7 +218,7 @@ Public Class tb_TAG
         Fill(" SELECT O.Order_No, O.Order_Date, O.Order_Time, O.Customer_Index, O.Supplier_Index, OI.OrderItem_Index, OI.Sku_Index, OI.Plot AS PLot, " & _
              " OI.ItemStatus_Index, OI.Package_Index, OI.PalletType_Index, OI.Qty, OI.Weight, OI.Volume, OI.Str1, OI.Str2 " & _
              " FROM tb_OrderItem OI INNER JOIN tb_Order O ON OI.Order_Index = O.Order_Index " & _
-             " WHERE OI.Order_Index = @Order_Index AND NOT EXISTS (SELECT 1 FROM tb_Tag T WHERE T.OrderItem_Index = OI.OrderItem_Index) ", "@Order_Index", Order_Index)
+             " WHERE OI.Order_Index = @p0 AND NOT EXISTS (SELECT 1 FROM tb_Tag T WHERE T.OrderItem_Index = OI.OrderItem_Index) ", Order_Index)
     End Sub
 
     ' The tag states for the status list (Status, Description).
@@ -253,7 +238,7 @@ Public Class tb_TAG
         If ViewName Is Nothing OrElse ViewName.Trim = "" Then
             getView_Tag(" AND T.TAG_No = '" & Replace(TAG_No, "'", "''") & "'")
         Else
-            Fill(" SELECT * FROM " & ViewName & " WHERE TAG_No = @TAG_No ", "@TAG_No", TAG_No)
+            Fill(" SELECT * FROM " & ViewName & " WHERE TAG_No = @p0 ", TAG_No)
         End If
     End Sub
 

@@ -59,21 +59,7 @@ Public Class tb_Packing
     ''' given, picks one, and Where adds conditions that start with AND.
     ''' </summary>
     Public Sub getCurrency(ByVal Currency_Index As String, ByVal Where As String)
-        Try
-            SQLServerCommand.Parameters.Clear()
-            Dim strSQL As String = " SELECT * FROM svms_Currency WHERE status_id = 0 "
-            If Currency_Index <> "" Then
-                strSQL &= " AND Currency_Index = @Currency_Index "
-                SQLServerCommand.Parameters.Add("@Currency_Index", SqlDbType.VarChar, 13).Value = Currency_Index
-            End If
-            SetSQLString = strSQL & Where
-            connectDB()
-            EXEC_DataAdapter()
-        Catch ex As Exception
-            Throw ex
-        Finally
-            disconnectDB()
-        End Try
+        FillTable(" SELECT * FROM svms_Currency WHERE status_id = 0 AND (@p0 = '' OR Currency_Index = @p0) " & Where, If(Currency_Index, ""))
     End Sub
 
     ''' <summary>

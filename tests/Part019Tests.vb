@@ -46,8 +46,8 @@ Public Class Part019Tests
         Exec("INSERT INTO config_txtField (control_txt, control_name_th, control_name_eng, field_name) VALUES ('" & control & "', 'th', 'en', 'frmInvoice')")
         Exec("INSERT INTO config_DataGridColumn (Form_Name, DataGrid_Name, Column_Name, Column_Text_Th, Column_Text_Eng, IsUse, Seq) VALUES ('frmMemoView', 'grdMemoItem', '" & control & "', 'a', 'A', 1, 0)")
         Using dialog As New frmConfigBillingMemo
-            Dim captions = dialog.LoadRows(" SELECT * FROM config_txtField WHERE field_name IN (@Form1, @Form2) ")
-            Dim columns = dialog.LoadRows(" SELECT * FROM config_DataGridColumn WHERE Form_Name IN (@Form1, @Form2) ")
+            Dim captions = dialog.LoadCaptions()
+            Dim columns = dialog.LoadColumns()
             Dim caption = captions.Select("control_txt = '" & control & "'")
             Assert.Single(caption)
             caption(0)("control_name_eng") = "Memo No."

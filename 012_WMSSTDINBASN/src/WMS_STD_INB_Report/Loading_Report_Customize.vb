@@ -7,7 +7,7 @@ Namespace Global.WMS_STD_INB_Report
         ''' <summary>
         ''' The received-cargo report of an advance ship notice: its header fields on every line of
         ''' the chosen lines. pstrWhere is a condition on AdvanceShipNoticeItem_Index (the caller's
-        ''' " AdvanceShipNoticeItem_Index = N'A' OR ..."); pstrSort an ORDER BY list. Table "RECEIVED_CARGO".
+        ''' " AdvanceShipNoticeItem_Index = N'A' OR ... = N'B", without the last quote); pstrSort an ORDER BY list. Table "RECEIVED_CARGO".
         ''' </summary>
         Public Function Report_Recive_Carco(ByVal pstrAdvanceShipNotice_Index As String, ByVal pstrWhere As String, ByVal pstrSort As String) As DataSet
             Try
@@ -24,11 +24,8 @@ Namespace Global.WMS_STD_INB_Report
                     "       LEFT JOIN ms_Package PK ON PK.Package_Index = I.Package_Index " &
                     "  WHERE I.Status <> -1 AND H.AdvanceShipNotice_Index = @Index " &
                     " ) RECEIVED_CARGO "
-                If Trim(pstrWhere) <> "" Then
-                    ' The caller leaves the last value's closing quote off.
-                    If Not pstrWhere.TrimEnd.EndsWith("'") Then pstrWhere &= "'"
-                    strSQL &= " WHERE (" & pstrWhere & ") "
-                End If
+                ' The caller leaves the last value's closing quote off; it is closed here.
+                If Trim(pstrWhere) <> "" Then strSQL &= " WHERE (" & pstrWhere & "') "
                 If Trim(pstrSort) <> "" Then strSQL &= " ORDER BY " & pstrSort
                 SQLServerCommand.Parameters.Clear()
                 SQLServerCommand.Parameters.Add("@Index", SqlDbType.VarChar, 13).Value = If(pstrAdvanceShipNotice_Index, "")

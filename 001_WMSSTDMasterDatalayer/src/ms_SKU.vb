@@ -71,14 +71,20 @@ Public Class ms_SKU
     Private _Max_Volume As Double
     Private _Qty_Per_Pallet As Double
 
-    ''' <summary>SKUs with their product, product type and base package, under the name ms_Sku.</summary>
+    ''' <summary>SKUs with their product, product type, base package (with its dimension type), unit weight, brand
+    ''' and model, under the name ms_Sku.</summary>
     Private Const SKU_VIEW As String = _
         " (SELECT ms_SKU.*, ms_Product.Product_Id, ms_Product.Product_Name_th, ms_Product.Product_Name_en, " & _
         " ms_Product.ProductType_Index, ms_ProductType.ProductType_Id, ms_ProductType.Description AS ProductType, " & _
-        " ms_Package.Description AS Package " & _
+        " ms_Package.Description AS Package, ISNULL(ms_DimensionType.Ratio, 1) AS DimensionRatio, " & _
+        " ISNULL(ms_DimensionType.DimensionType_Id, N'') AS DimensionType_Id, ms_SKU.Unit_Weight AS UnitWeight, " & _
+        " ms_Brand.Description AS Brand, ms_Model.Description AS Model " & _
         " FROM ms_SKU LEFT JOIN ms_Product ON ms_SKU.Product_Index = ms_Product.Product_Index " & _
         " LEFT JOIN ms_ProductType ON ms_Product.ProductType_Index = ms_ProductType.ProductType_Index " & _
         " LEFT JOIN ms_Package ON ms_SKU.Package_Index = ms_Package.Package_Index " & _
+        " LEFT JOIN ms_DimensionType ON ms_Package.DimensionType_Index = ms_DimensionType.DimensionType_Index " & _
+        " LEFT JOIN ms_Brand ON ms_SKU.Brand_Index = ms_Brand.Brand_Index " & _
+        " LEFT JOIN ms_Model ON ms_SKU.Model_Index = ms_Model.Model_Index " & _
         " WHERE ms_SKU.status_id <> -1) ms_Sku "
 
     ''' <summary>The packages of the SKUs with their ratio (Package_Index, Package, Description, Ratio).</summary>

@@ -455,8 +455,8 @@ Partial Public Class frmDeposit_WMS
             Next
 
             ' Only the first pallet row starts with a used-pallet count of "0". The other rows are
-            ' left empty.
-            grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
+            ' left empty; with no pallet type there is no row.
+            If grdPallet.Rows.Count > 0 Then grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
         Catch ex As Exception
             Throw ex
         Finally

@@ -17,6 +17,9 @@ Partial Public Class frmDeposit_WMS
             If e.RowIndex <= -1 Then
                 Exit Sub
             End If
+            ' Mono raises this for an edit of the grid's new row before it adds the row, while its cells still
+            ' read as empty: the change is handled again once the row is in.
+            If e.RowIndex = grdOrderItem.NewRowIndex AndAlso grdOrderItem.IsCurrentCellInEditMode Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf grdList_CellValueChanged), sender, e) : Exit Sub
             Dim s As DataGridView = CType(sender, DataGridView)
             If s.Columns(e.ColumnIndex).Name = "col_SKU_Id" Then
                 Dim str As String = ""
@@ -87,32 +90,32 @@ Partial Public Class frmDeposit_WMS
                 Case "col_ItemPrice"
                     If grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value.ToString <> "" Then
                         Dim _ItemPrice As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value = Format(_ItemPrice, "#,##0.00")
+                        If Format(_ItemPrice, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value = Format(_ItemPrice, "#,##0.00")
                     End If
                 Case "Col_Tax1"
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax1").Value.ToString <> "" Then
                         Dim __Col_Tax1 As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax1").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax1").Value = Format(__Col_Tax1, "#,##0.00")
+                        If Format(__Col_Tax1, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax1").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax1").Value = Format(__Col_Tax1, "#,##0.00")
                     End If
                 Case "Col_Tax2"
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax2").Value.ToString <> "" Then
                         Dim __Col_Tax2 As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax2").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax2").Value = Format(__Col_Tax2, "#,##0.00")
+                        If Format(__Col_Tax2, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax2").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax2").Value = Format(__Col_Tax2, "#,##0.00")
                     End If
                 Case "Col_Tax3"
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax3").Value.ToString <> "" Then
                         Dim __Col_Tax3 As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax3").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax3").Value = Format(__Col_Tax3, "#,##0.00")
+                        If Format(__Col_Tax3, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax3").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax3").Value = Format(__Col_Tax3, "#,##0.00")
                     End If
                 Case "Col_Tax4"
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax4").Value.ToString <> "" Then
                         Dim __Col_Tax4 As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax4").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax4").Value = Format(__Col_Tax4, "#,##0.00")
+                        If Format(__Col_Tax4, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax4").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax4").Value = Format(__Col_Tax4, "#,##0.00")
                     End If
                 Case "Col_Tax5"
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax5").Value.ToString <> "" Then
                         Dim __Col_Tax5 As Double = CDbl(grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax5").Value.ToString)
-                        grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax5").Value = Format(__Col_Tax5, "#,##0.00")
+                        If Format(__Col_Tax5, "#,##0.00") <> grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax5").Value.ToString Then grdOrderItem.Rows(e.RowIndex).Cells("Col_Tax5").Value = Format(__Col_Tax5, "#,##0.00")
                     End If
             End Select
             ' Totals are refreshed after every change to a data row, whichever column changed.

@@ -1847,6 +1847,10 @@ CREATE TABLE [dbo].[tb_HandlingType](
  CONSTRAINT [PK_tb_HandlingType] PRIMARY KEY CLUSTERED ([HandlingType_Index] ASC)
 )
 GO
+-- The handling types the receiving form lists (its handling box and each line's handling column pick the first).
+INSERT INTO tb_HandlingType (HandlingType_Index, Description, status_id) VALUES ('0010000000001', N'Manual', 0)
+INSERT INTO tb_HandlingType (HandlingType_Index, Description, status_id) VALUES ('0010000000002', N'Forklift', 0)
+GO
 CREATE TABLE [dbo].[tb_PackingBom](
 	[PackingBom_Index] [varchar](13) NOT NULL,
 	[PackingBom_Id] [varchar](13) NULL,

@@ -185,4 +185,14 @@ Public Class Part001Tests
         Assert.Contains(pe.ReferenceAssembly, Function(a) a.Name = "WMSSMFormula")
     End Sub
 
+    <Fact>
+    Public Sub CalculateDate_CountsTheProductTypesItemLife_FromTheOrderDateAndBackFromTheExpiry()
+        Exec("INSERT INTO ms_ProductType (ProductType_Index, ProductType_Id, Description, itemLife_y, itemLife_m, itemLife_d, status_id) VALUES ('T001PTL', 'T001PTL', 'Milk', 1, 2, 3, 0)")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index, Product_Name_th) VALUES ('T001PRL', 'T001PTL', 'Milk')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('T001SKL', 'MILK-1', 'T001PRL')")
+        Dim calc As New CalculateDate
+        Assert.Equal(New Date(2025, 3, 13), calc.getExpDate_With_OrderDate("T001SKL", New Date(2024, 1, 10, 15, 20, 0)))
+        Assert.Equal(New Date(2024, 1, 10), calc.getMfgDate_With_ExpDate("T001SKL", New Date(2025, 3, 13)))
+    End Sub
+
 End Class

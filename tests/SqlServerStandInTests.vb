@@ -208,4 +208,22 @@ Public Class SqlServerStandInTests
         Dim row = view.DataTable.Rows(0)
         Assert.Equal({"SOAP-1", "Soap", "Good"}, {CStr(row("Sku_Id")), CStr(row("Product_Name_th")), CStr(row("Status"))})
     End Sub
+
+    <Fact>
+    Public Sub ScriptFunctions_RunInStatements_QualifiedOrNot()
+        Dim sku = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & sku & "P', 'Piece'), ('" & sku & "B', 'Box')",
+                               "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Package_Index) VALUES ('" & sku & "', 'S1', '" & sku & "P')",
+                               "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio) VALUES ('" & sku & "', '" & sku & "', '" & sku & "B', 12)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        db.SetSQLString = "SELECT dbo.udf_Show_PackageItem('" & sku & "', '" & sku & "B') AS Box, udf_Show_PackageItem('" & sku & "', '" & sku & "P') AS Piece, dbo.udf_getStockAgeInterval(2) AS Interval2"
+        db.EXEC_DataAdapter()
+        Dim row = db.GetDataTable.Rows(0)
+        Assert.Equal({"Box (12 Piece)", "Piece"}, {CStr(row("Box")), CStr(row("Piece"))})
+        Assert.Equal(60, row("Interval2"))
+    End Sub
 End Class

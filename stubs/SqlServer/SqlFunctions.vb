@@ -1,6 +1,6 @@
 ' Part of the plain SQL Server stand-in for this program: the T-SQL functions the program's statements call that
 ' SQLite lacks (GETDATE, LEFT, RIGHT, LEN, YEAR, MONTH, DAY, DATEPART, DATEADD, DATEDIFF, CONVERT/CAST, ISNUMERIC),
-' and the value conversions between TDS and SQLite. Dates are kept as text: yyyy-MM-dd HH:mm:ss.fff.
+' the calls of the database script's own scalar functions (sql_udf), and the value conversions between TDS and SQLite. Dates are kept as text: yyyy-MM-dd HH:mm:ss.fff.
 Public Module SqlFunctions
     Private ReadOnly DateFormats As String() = {"yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd",
         "yyyy/M/d H:mm:ss.FFFFFFF", "yyyy/M/d H:mm:ss", "yyyy/M/d H:mm", "yyyy/M/d", "yyyy-M-d", "yyyy-MM-ddTHH:mm:ss.FFFFFFF",
@@ -9,7 +9,7 @@ Public Module SqlFunctions
 
     Public Sub RegisterAll()
         For Each fn In {GetType(FnGetDate), GetType(FnLeft), GetType(FnRight), GetType(FnLen), GetType(FnYear), GetType(FnMonth), GetType(FnDay),
-                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric)}
+                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric), GetType(FnUdf)}
             SqliteFunction.RegisterFunction(fn)
         Next
     End Sub
@@ -283,5 +283,22 @@ Public Class FnIsNumeric : Inherits SqliteFunction
         Dim v = args(0), x As Double
         If TypeOf v Is Long OrElse TypeOf v Is Double Then Return 1L
         Return If(TypeOf v Is String AndAlso Double.TryParse(CStr(v).Trim(), NumberStyles.Any, CultureInfo.InvariantCulture, x), 1L, 0L)
+    End Function
+End Class
+
+''' <summary>sql_udf('name', arguments...): a scalar function of the database script (TSql.Functions), its RETURN expression
+''' run with each argument converted to its parameter's type, the result to the function's type.</summary>
+<SqliteFunction(Name:="sql_udf", Arguments:=-1, FuncType:=FunctionType.Scalar)>
+Public Class FnUdf : Inherits SqliteFunction
+    Public Overrides Function Invoke(args As Object()) As Object
+        Dim fn = TSql.Functions(CStr(args(0)))
+        If args.Length - 1 <> fn.Parameters.Count Then Throw New ArgumentException("An insufficient number of arguments were supplied for the procedure or function " & fn.Name & ".")
+        If fn.Translated Is Nothing Then fn.Translated = TSql.Translate("SELECT " & fn.Body)
+        Using cmd As New SqliteCommand(fn.Translated, Db)
+            For i = 0 To fn.Parameters.Count - 1
+                cmd.Parameters.Add(New SqliteParameter(fn.Parameters(i).Key, ToSqlite(ConvertTo({fn.Parameters(i).Value, args(i + 1)}))))
+            Next
+            Return ConvertTo({fn.ReturnType, cmd.ExecuteScalar()})
+        End Using
     End Function
 End Class

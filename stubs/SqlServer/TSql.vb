@@ -20,8 +20,19 @@ Public Class StoredProcedure
     Public Body As String
 End Class
 
+''' <summary>A scalar function the database script created: CREATE FUNCTION name (@param type, ...) RETURNS type AS
+''' [BEGIN] RETURN expression [END]. A call runs its expression with the parameters bound (SqlFunctions' sql_udf).</summary>
+Public Class UserFunction
+    Public Name As String
+    Public ReadOnly Parameters As New List(Of KeyValuePair(Of String, String)) ' name and type
+    Public ReturnType As String
+    Public Body As String ' the RETURN expression, T-SQL
+    Public Translated As String ' the same made SQLite's, at the first call
+End Class
+
 Public Module TSql
     Public ReadOnly Procedures As New Dictionary(Of String, StoredProcedure)(StringComparer.OrdinalIgnoreCase)
+    Public ReadOnly Functions As New Dictionary(Of String, UserFunction)(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Column names of text columns in the loaded schema (for telling string + from numeric +).</summary>
     Public ReadOnly TextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly StringFunctions As String() = {"sql_left", "sql_right", "substring", "substr", "ltrim", "rtrim", "replace", "upper", "lower", "trim"}
@@ -90,7 +101,7 @@ Public Module TSql
             Dim t = tokens(k)
             Dim isGo = t.IsWord("GO") AndAlso (k = 0 OrElse tokens(k - 1).Text.Contains(vbLf)) AndAlso (k = tokens.Count - 1 OrElse tokens(k + 1).Text.Contains(vbLf))
             Dim startsNext = depth = 0 AndAlso head <> "" AndAlso Not whole AndAlso StartsStatement(t, At(tokens, PrevSig(tokens, k)), head, body)
-            If isGo OrElse startsNext OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase)) Then
+            If isGo OrElse startsNext OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+(PROC|FUNCTION)", RegexOptions.IgnoreCase)) Then
                 If current.ToString().Trim() <> "" Then result.Add(current.ToString())
                 current.Clear()
                 depth = 0 : head = "" : body = False : whole = False
@@ -202,6 +213,23 @@ Public Module TSql
         Return proc
     End Function
 
+    ''' <summary>CREATE FUNCTION name (@param type, ...) RETURNS type AS [BEGIN] RETURN expression [END].</summary>
+    Public Function ParseFunction(sql As String) As UserFunction
+        Dim t = Tokenize(sql)
+        Dim k = NextSig(t, NextSig(t, NextSig(t, -1)))
+        Dim fn As New UserFunction With {.Name = ObjectName(t, k)}
+        Dim returnsAt = t.FindIndex(Math.Min(k, t.Count), Function(x) x.IsWord("RETURNS"))
+        Dim asAt = If(returnsAt < 0, -1, t.FindIndex(returnsAt, Function(x) x.IsWord("AS")))
+        Dim body = Regex.Match(If(asAt < 0, "", Join(t.Skip(asAt + 1))), "^\s*(BEGIN\s+)?RETURN\b(?<e>.*?)(?(1)\bEND)[\s;]*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If fn.Name = "" OrElse Not IsP(t, k, "(") OrElse Not body.Success Then Throw New FormatException("Incorrect syntax near 'FUNCTION' (the stand-in takes a scalar function whose body is RETURN expression).")
+        For Each part In CommaList(t.GetRange(k + 1, Closing(t, k) - k - 1))
+            fn.Parameters.Add(New KeyValuePair(Of String, String)(part(0).Text, Join(part.Skip(1)).Replace(" ", "").Replace("""", "")))
+        Next
+        fn.ReturnType = Join(t.GetRange(returnsAt + 1, asAt - returnsAt - 1)).Replace(" ", "").Replace("""", "")
+        fn.Body = body.Groups("e").Value
+        Return fn
+    End Function
+
     ''' <summary>The procedure an EXEC[UTE] [@status =] name [@param =] value [OUTPUT], ... statement (or a statement
     ''' starting with a name) calls; each value's text goes to args under its parameter's name, "" when by position.</summary>
     Public Function ParseExec(sql As String, args As List(Of KeyValuePair(Of String, String))) As String
@@ -289,7 +317,11 @@ Public Module TSql
                 Continue While
             ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") Then
                 Dim arg = NextSig(t, nx)
-                If tok.IsWord("ISNULL") Then
+                If Functions.ContainsKey(tok.Text.Trim(""""c)) Then
+                    ' udf_X(a, b) -> sql_udf('udf_X', a, b)
+                    t.Insert(nx + 1, New Token("s"c, "'" & tok.Text.Trim(""""c) & "'" & If(IsP(t, arg, ")"), "", ",")))
+                    tok.Text = "sql_udf"
+                ElseIf tok.IsWord("ISNULL") Then
                     tok.Text = "ifnull"
                 ElseIf tok.IsWord("LEFT", "RIGHT") Then
                     tok.Text = "sql_" & tok.Text.ToLowerInvariant()
@@ -425,6 +457,12 @@ Public Module TSql
         If k < 0 OrElse k >= t.Count Then Return False
         Dim tok = t(k)
         If tok.Kind = "s"c Then Return True
+        If Not leftSide AndAlso tok.IsWord("CASE") Then
+            ' a CASE whose first THEN gives a string
+            Dim m = k
+            While m < t.Count AndAlso Not t(m).IsWord("THEN") : m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1) : End While
+            Return IsStringOperand(t, NextSig(t, m), False)
+        End If
         If Not leftSide Then
             While tok.Kind = "i"c AndAlso IsP(t, NextSig(t, k), ".")
                 k = NextSig(t, NextSig(t, k))
@@ -542,6 +580,9 @@ Public Module ScriptLoader
                     If Regex.IsMatch(statement, "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase) Then
                         Dim proc = TSql.ParseProcedure(statement)
                         TSql.Procedures(proc.Name) = proc
+                    ElseIf Regex.IsMatch(statement, "^\s*CREATE\s+FUNCTION", RegexOptions.IgnoreCase) Then
+                        Dim fn = TSql.ParseFunction(statement)
+                        TSql.Functions(fn.Name) = fn
                     Else
                         SqlFunctions.Exec(TSql.Translate(statement))
                     End If

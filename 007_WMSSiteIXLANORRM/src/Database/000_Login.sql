@@ -114,6 +114,16 @@ CREATE TABLE [dbo].[config_CustomSetting](
  CONSTRAINT [PK_config_CustomSetting] PRIMARY KEY CLUSTERED ([Config_Key] ASC)
 )
 GO
+-- The stock-age screens and reports group stock by age in days: up to interval 1, to 2, to 3, and older.
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('StockAge_Interval1', '30'), ('StockAge_Interval2', '60'), ('StockAge_Interval3', '90')
+GO
+CREATE FUNCTION [dbo].[udf_getStockAgeInterval] (@Interval int)
+RETURNS int
+AS
+BEGIN
+	RETURN (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval' + CONVERT(varchar(10), @Interval))
+END
+GO
 -- The administrators' group (frmMain always opens its Setting menu) and its user admin, password admin
 -- (kept as the MD5 text the forms make of it).
 INSERT INTO se_Group (group_index, group_id, group_type, group_des, add_by, add_branch, status_id)

@@ -2129,3 +2129,60 @@ LEFT JOIN ms_PalletType_Location F ON H.From_PalletType_Location_Index = F.Palle
 LEFT JOIN ms_PalletType_Location T ON H.To_PalletType_Location_Index = T.PalletType_Location_Index
 LEFT JOIN ms_PalletType_Location D ON H.Destination_PalletType_Location_Index = D.PalletType_Location_Index
 GO
+-- The package a line was received or withdrawn in, as its grids show it: the package's name and, when it holds
+-- more than one of the SKU's own unit, how many ("Box (12 Piece)").
+CREATE FUNCTION [dbo].[udf_Show_PackageItem] (@Sku_Index varchar(20), @Package_Index varchar(30))
+RETURNS nvarchar(255)
+AS
+BEGIN
+	RETURN (SELECT TOP 1 P.Description + CASE WHEN R.Ratio IS NULL OR R.Ratio = 1 THEN '' ELSE ' (' + CONVERT(varchar(20), R.Ratio) + ' ' + ISNULL(B.Description, '') + ')' END
+		FROM ms_Package P
+		LEFT JOIN ms_SKURatio R ON R.Sku_Index = @Sku_Index AND R.Package_Index = P.Package_Index
+		LEFT JOIN ms_SKU S ON S.Sku_Index = @Sku_Index
+		LEFT JOIN ms_Package B ON B.Package_Index = S.Package_Index
+		WHERE P.Package_Index = @Package_Index)
+END
+GO
+-- A location's alias (the movement screens show the from and to locations by it).
+CREATE FUNCTION [dbo].[udf_Show_Location_Alias] (@Location_Index varchar(13))
+RETURNS nvarchar(255)
+AS
+BEGIN
+	RETURN (SELECT Location_Alias FROM ms_Location WHERE Location_Index = @Location_Index)
+END
+GO
+-- Expiry date of an item of the SKU made (or received) on @Date: the date plus the item life of the SKU's product
+-- type (years, months, days). CalculateDate calls it with the order date or the manufacturing date.
+CREATE FUNCTION [dbo].[udf_getExpDate_With_OrderDate] (@Sku_Index varchar(20), @Date datetime)
+RETURNS datetime
+AS
+BEGIN
+	RETURN (SELECT DATEADD(day, ISNULL(T.itemLife_d, 0), DATEADD(month, ISNULL(T.itemLife_m, 0), DATEADD(year, ISNULL(T.itemLife_y, 0), @Date)))
+		FROM ms_SKU S
+		LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+		LEFT JOIN ms_ProductType T ON T.ProductType_Index = P.ProductType_Index
+		WHERE S.Sku_Index = @Sku_Index)
+END
+GO
+-- The other way: the manufacturing date of an item of the SKU that expires on @Exp_Date.
+CREATE FUNCTION [dbo].[udf_getMfgDate_With_ExpDate] (@Sku_Index varchar(20), @Exp_Date datetime)
+RETURNS datetime
+AS
+BEGIN
+	RETURN (SELECT DATEADD(year, -ISNULL(T.itemLife_y, 0), DATEADD(month, -ISNULL(T.itemLife_m, 0), DATEADD(day, -ISNULL(T.itemLife_d, 0), @Exp_Date)))
+		FROM ms_SKU S
+		LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+		LEFT JOIN ms_ProductType T ON T.ProductType_Index = P.ProductType_Index
+		WHERE S.Sku_Index = @Sku_Index)
+END
+GO
+-- The pallets of a pallet type at a pallet location after a move: what the history brought there (in less out)
+-- and this move's @Qty_In less @Qty_Out (tb_PalletType_History.Qty_Bal of the new row).
+CREATE FUNCTION [dbo].[udf_PalletType_Location_Balance] (@PalletType_Index varchar(13), @PalletType_Location_Index varchar(13), @Qty_In float, @Qty_Out float)
+RETURNS float
+AS
+BEGIN
+	RETURN ISNULL((SELECT SUM(ISNULL(Qty_In, 0) - ISNULL(Qty_Out, 0)) FROM tb_PalletType_History
+		WHERE PalletType_Index = @PalletType_Index AND Destination_PalletType_Location_Index = @PalletType_Location_Index), 0) + @Qty_In - @Qty_Out
+END
+GO

@@ -226,4 +226,40 @@ Public Class SqlServerStandInTests
         Assert.Equal({"Box (12 Piece)", "Piece"}, {CStr(row("Box")), CStr(row("Piece"))})
         Assert.Equal(60, row("Interval2"))
     End Sub
+
+    <Fact>
+    Public Sub UpdateSetWithTheTablesName_UpdatesTheColumn()
+        ' tb_Transaction.UPDATEBAL_MSLOCATION (part 020): UPDATE ms_Location SET ms_Location.Current_Qty = (SELECT SUM ...)
+        Dim location = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"INSERT INTO ms_Location (Location_Index, Location_Alias) VALUES ('" & location & "', 'A-01')",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Qty_Bal, Weight_Bal, Volume_Bal) VALUES ('" & location & "1', '" & location & "', 4, 2, 1), ('" & location & "2', '" & location & "', 6, 3, 1)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        Dim transaction As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.UPDATE)
+        transaction.UPDATEBAL_MSLOCATION()
+        Assert.Equal("10|5", Scalar("SELECT CONVERT(varchar(10), Current_Qty) + '|' + CONVERT(varchar(10), Current_Weight) FROM ms_Location WHERE Location_Index = '" & location & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub TextKeyWithTrailingSpaces_FindsTheSameRow()
+        ' getSys_Value("PalletType_History_Index ") (parts 004, 014, 022) goes on with the counter of the key without the space.
+        Dim key = NewIndex()
+        Dim numbers As New Sy_AutoNumber
+        Dim first = numbers.getSys_Value(key)
+        Assert.NotEqual(first, numbers.getSys_Value(key & "  "))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM Sy_AutoNumber WHERE Sys_Key LIKE '" & key & "%'"))
+    End Sub
+
+    <Fact>
+    Public Sub NumberComparedWithText_ComparesAsNumbers()
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.SetSQLString = "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Str1, Qty) VALUES ('" & index & "', '0123', NULL)"
+        db.EXEC_Command()
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & index & "' AND ISNULL(Qty, 0) = '0' AND LTRIM(Str1) IN (123, 7)"))
+    End Sub
 End Class

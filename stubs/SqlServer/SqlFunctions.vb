@@ -1,6 +1,6 @@
 ' Part of the plain SQL Server stand-in for this program: the T-SQL functions the program's statements call that
 ' SQLite lacks (GETDATE, LEFT, RIGHT, LEN, YEAR, MONTH, DAY, DATEPART, DATEADD, DATEDIFF, CONVERT/CAST, ISNUMERIC),
-' the calls of the database script's own scalar functions (sql_udf), and the value conversions between TDS and SQLite. Dates are kept as text: yyyy-MM-dd HH:mm:ss.fff.
+' the calls of the database script's own scalar functions (sql_udf), the text columns' collation, and the value conversions between TDS and SQLite. Dates are kept as text: yyyy-MM-dd HH:mm:ss.fff.
 Public Module SqlFunctions
     Private ReadOnly DateFormats As String() = {"yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd",
         "yyyy/M/d H:mm:ss.FFFFFFF", "yyyy/M/d H:mm:ss", "yyyy/M/d H:mm", "yyyy/M/d", "yyyy-M-d", "yyyy-MM-ddTHH:mm:ss.FFFFFFF",
@@ -9,7 +9,7 @@ Public Module SqlFunctions
 
     Public Sub RegisterAll()
         For Each fn In {GetType(FnGetDate), GetType(FnLeft), GetType(FnRight), GetType(FnLen), GetType(FnYear), GetType(FnMonth), GetType(FnDay),
-                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric), GetType(FnUdf)}
+                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric), GetType(FnUdf), GetType(CollationCaseBlind)}
             SqliteFunction.RegisterFunction(fn)
         Next
     End Sub
@@ -300,5 +300,14 @@ Public Class FnUdf : Inherits SqliteFunction
             Next
             Return ConvertTo({fn.ReturnType, cmd.ExecuteScalar()})
         End Using
+    End Function
+End Class
+
+''' <summary>The collation of the text columns (sql_ci), as SQL Server's case-insensitive ones: neither case nor trailing
+''' spaces count ('Borrow_No ' = 'borrow_no').</summary>
+<SqliteFunction(Name:="sql_ci", FuncType:=FunctionType.Collation)>
+Public Class CollationCaseBlind : Inherits SqliteFunction
+    Public Overrides Function Compare(a As String, b As String) As Integer
+        Return String.Compare(a.TrimEnd(" "c), b.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase)
     End Function
 End Class

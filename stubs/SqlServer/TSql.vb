@@ -307,6 +307,17 @@ Public Module TSql
                     t.RemoveAt(Closing(t, m))
                     t.RemoveAt(m)
                 End If
+            ElseIf tok.IsWord("UPDATE") AndAlso Not At(t, PrevSig(t, k)).IsWord("ON") Then
+                ' UPDATE t SET t.col = ...: SQLite takes the column without its table
+                Dim m = nx
+                While m < t.Count AndAlso Not t(m).IsWord("SET") : m = NextSig(t, m) : End While
+                Do
+                    m = NextSig(t, m)
+                    If At(t, m).Kind = "i"c AndAlso IsP(t, NextSig(t, m), ".") AndAlso IsP(t, NextSig(t, NextSig(t, NextSig(t, m))), "=") Then t.RemoveRange(m, NextSig(t, m) - m + 1)
+                    While m < t.Count AndAlso Not IsP(t, m, ",") AndAlso Not IsP(t, m, ";") AndAlso Not t(m).IsWord("FROM", "WHERE")
+                        m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1)
+                    End While
+                Loop While IsP(t, m, ",")
             ElseIf tok.IsWord("DELETE") AndAlso At(t, nx).Kind = "i"c AndAlso Not At(t, nx).IsWord("FROM") AndAlso Not At(t, NextSig(t, nx)).IsWord("FROM") Then
                 t.Insert(k + 1, New Token("i"c, " FROM")) ' T-SQL lets FROM out: DELETE Table WHERE ...
             ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK") Then
@@ -376,7 +387,45 @@ Public Module TSql
         End While
         StringConcatenation(t)
         NestedJoins(t)
+        NumberComparisons(t)
         Return Join(t)
+    End Function
+
+    ''' <summary>SQL Server compares a number with a string as numbers; SQLite does so only where a column's type says so. An
+    ''' expression compared with a number (ISNULL(x, 0) = 5, LEFT(x, 3) IN (123)), and a numeric string compared with
+    ''' ISNULL(x, number), get the CAST that makes SQLite compare them as numbers.</summary>
+    Private Sub NumberComparisons(t As List(Of Token))
+        For k = 0 To t.Count - 1
+            Dim l = PrevSig(t, k), r = NextSig(t, k)
+            If t(k).Kind = "p"c AndAlso {"=", "<>", "!=", "<", ">", "<=", ">="}.Contains(t(k).Text) AndAlso IsP(t, l, ")") Then
+                Dim number = If(IsP(t, r, "-"), NextSig(t, r), r)
+                If At(t, number).Kind = "n"c Then
+                    t(number).Text = "CAST(" & If(number = r, "", "-") & t(number).Text & " AS NUMERIC)"
+                    If number <> r Then t(r).Text = ""
+                ElseIf At(t, r).Kind = "s"c AndAlso Double.TryParse(t(r).Text.Trim("'"c), NumberStyles.Float, CultureInfo.InvariantCulture, Nothing) AndAlso
+                        At(t, PrevSig(t, Opening(t, l))).IsWord("ifnull") AndAlso At(t, PrevSig(t, l)).Kind = "n"c Then
+                    t(r).Text = "CAST(" & t(r).Text & " AS NUMERIC)"
+                End If
+            ElseIf t(k).IsWord("IN") AndAlso IsP(t, r, "(") AndAlso IsP(t, If(At(t, l).IsWord("NOT"), PrevSig(t, l), l), ")") Then
+                Dim items = t.GetRange(r + 1, Closing(t, r) - r - 1).Where(Function(x) x.Kind <> "w"c).ToList()
+                If items.Count = 0 OrElse Not items.All(Function(x) x.Kind = "n"c OrElse x.Text = "," OrElse x.Text = "-") Then Continue For
+                Dim close = If(At(t, l).IsWord("NOT"), PrevSig(t, l), l), open = Opening(t, close)
+                Dim fn = PrevSig(t, open)
+                Dim start = If(At(t, fn).Kind = "i"c AndAlso Not SegmentBreaks.Any(Function(b) t(fn).IsWord(b)), fn, open)
+                t(start).Text = "CAST(" & t(start).Text
+                t(close).Text &= " AS NUMERIC)"
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Index of the parenthesis that opens the one that closes at k.</summary>
+    Private Function Opening(tokens As List(Of Token), k As Integer) As Integer
+        Dim depth = 0
+        For m = k To 0 Step -1
+            If IsP(tokens, m, ")") Then depth += 1
+            If IsP(tokens, m, "(") Then depth -= 1 : If depth = 0 Then Return m
+        Next
+        Return 0
     End Function
 
     ''' <summary>T-SQL's "alias = expr" items of the select list of the SELECT at k become "expr AS alias".</summary>
@@ -501,7 +550,8 @@ Public Module TSql
     End Function
 
     ''' <summary>CREATE TABLE as SQL Server takes it, made SQLite's: types keep their names behind "sql_" (the
-    ''' stand-in reads them back for the result's column types), text compares case-blind, IDENTITY autoincrements.</summary>
+    ''' stand-in reads them back for the result's column types), text compares as SQL Server's does (SqlFunctions'
+    ''' collation sql_ci), IDENTITY autoincrements.</summary>
     Private Function CreateTable(sql As String) As String
         sql = Regex.Replace(sql, "getdate\s*\(\s*\)", NowSql, RegexOptions.IgnoreCase)
         Dim t = Tokenize(sql)
@@ -554,8 +604,8 @@ Public Module TSql
                 restText = Regex.Replace(restText, "IDENTITY\s*(\([^)]*\))?|PRIMARY\s+KEY|\bNOT\s+NULL\b|\bNULL\b", "", RegexOptions.IgnoreCase)
                 output.Add(kept(0).Text & " INTEGER PRIMARY KEY AUTOINCREMENT " & Rewrite(restText))
             Else
-                Dim collate = If(Regex.IsMatch(typeName, "char|text", RegexOptions.IgnoreCase) AndAlso Not restText.ToUpperInvariant().Contains("COLLATE"), " COLLATE NOCASE", "")
-                restText = Regex.Replace(restText, "COLLATE\s+\w+", "COLLATE NOCASE", RegexOptions.IgnoreCase)
+                Dim collate = If(Regex.IsMatch(typeName, "char|text", RegexOptions.IgnoreCase) AndAlso Not restText.ToUpperInvariant().Contains("COLLATE"), " COLLATE sql_ci", "")
+                restText = Regex.Replace(restText, "COLLATE\s+\w+", "COLLATE sql_ci", RegexOptions.IgnoreCase)
                 output.Add(kept(0).Text & " sql_" & typeName & collate & " " & Rewrite(restText))
             End If
         Next

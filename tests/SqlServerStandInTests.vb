@@ -262,4 +262,12 @@ Public Class SqlServerStandInTests
         db.EXEC_Command()
         Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & index & "' AND ISNULL(Qty, 0) = '0' AND LTRIM(Str1) IN (123, 7)"))
     End Sub
+
+    <Fact>
+    Public Sub DateOutOfRange_GivesSqlServersError()
+        ' frmTransportLoadDoc (part 031) saves a manifest whose unset times are Nothing (0001-01-01), a statement of several packets.
+        Dim manifest As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest() With {.Time_OutToPickup = Nothing}
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() manifest.Insert())
+        Assert.Contains("SqlDateTime overflow", ex.Message)
+    End Sub
 End Class

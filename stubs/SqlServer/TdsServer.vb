@@ -102,7 +102,9 @@ Public Class TdsSession
         Do
             Dim head = ReadExact(8)
             If head Is Nothing Then Return Nothing
-            If first Then type = head(0) : status = head(1) : first = False
+            ' an attention in the middle of a message drops the part sent (the client stopped writing it, e.g. on a value
+            ' out of range) and is answered as an attention
+            If first OrElse head(0) = &H6 Then type = head(0) : status = head(1) : first = False : body.SetLength(0)
             Dim length = head(2) * 256 + head(3)
             If length > 8 Then
                 Dim data = ReadExact(length - 8)

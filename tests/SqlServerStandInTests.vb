@@ -270,4 +270,19 @@ Public Class SqlServerStandInTests
         Dim ex = Assert.ThrowsAny(Of Exception)(Sub() manifest.Insert())
         Assert.Contains("SqlDateTime overflow", ex.Message)
     End Sub
+
+    <Fact>
+    Public Sub InsertExec_PutsTheProceduresRowsIntoTheTable()
+        ' as svar_StorageCharge (part 020): INSERT INTO tmp_RPT_STORAGECHARGE_WITHDRAW EXEC dbo.spCalculateRateDaily_WithDraw ...
+        Dim name = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"CREATE PROCEDURE sp_" & name & " @Qty float AS SELECT 'A' AS Kind, @Qty * 2 AS Qty UNION ALL SELECT 'B', @Qty",
+                               "CREATE TABLE tmp_" & name & " (Kind varchar(10), Qty float)",
+                               "INSERT INTO tmp_" & name & " EXEC dbo.sp_" & name & " 2.5"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        Assert.Equal("7.5", Scalar("SELECT SUM(Qty) FROM tmp_" & name & " WHERE Kind IN ('A', 'B')"))
+    End Sub
 End Class

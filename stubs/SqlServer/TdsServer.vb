@@ -40,6 +40,7 @@ Public Class TdsSession
     Private ReadOnly Id As Integer
     Private PacketSize As Integer = 4096
     Private TranCount As Integer
+    Private Captured As List(Of Object()) ' the rows a procedure run by INSERT ... EXEC selects
     Private ReadOnly Out As New MemoryStream
     Private ReadOnly W As New BinaryWriter(Out)
 
@@ -367,15 +368,33 @@ Public Class TdsSession
                     End If
                     TSql.Procedures(proc.Name) = proc
                     Done(token, more, 0, 0)
-                ElseIf first = "EXEC" OrElse first = "EXECUTE" OrElse (i = 0 AndAlso (Regex.IsMatch(stmt, "^\s*[\w.\[\]""]+\s*$") OrElse TSql.Procedures.ContainsKey(first))) Then
-                    ' EXEC name ..., or a batch that starts with a procedure's name
+                ElseIf first = "EXEC" OrElse first = "EXECUTE" OrElse (i = 0 AndAlso (Regex.IsMatch(stmt, "^\s*[\w.\[\]""]+\s*$") OrElse TSql.Procedures.ContainsKey(first))) OrElse
+                        (first = "INSERT" AndAlso InsertExec.IsMatch(stmt)) Then
+                    ' EXEC name ..., a batch that starts with a procedure's name, or INSERT [INTO] table [(columns)] EXEC name ...
+                    Dim insert = InsertExec.Match(stmt)
                     Dim args As New List(Of KeyValuePair(Of String, String))
-                    Dim name = TSql.ParseExec(stmt, args)
-                    If Not RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, scope))).ToList()) Then
+                    Dim name = TSql.ParseExec(If(insert.Success, insert.Groups("e").Value, stmt), args)
+                    Dim outer = Captured, rows = If(insert.Success, New List(Of Object()), outer)
+                    Captured = rows
+                    Dim ok As Boolean
+                    Try
+                        ok = RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, scope))).ToList())
+                    Finally
+                        Captured = outer
+                    End Try
+                    If Not ok Then
                         Done(token, If(inProc, 3, 2), 0, 0)
                         Return False
                     End If
-                    Done(token, more, 0, 0)
+                    If insert.Success Then
+                        For Each row In rows
+                            Dim values = row.Select(Function(v, n) New KeyValuePair(Of String, Object)("@p" & n, v)).ToList()
+                            Using cmd = Command(TSql.Translate("INSERT INTO " & insert.Groups("t").Value & " " & insert.Groups("c").Value & " VALUES (" & String.Join(", ", values.Select(Function(v) v.Key)) & ")"), values)
+                                cmd.ExecuteNonQuery()
+                            End Using
+                        Next
+                    End If
+                    Done(token, more Or If(insert.Success, &H10, 0), If(insert.Success, &HC3, 0), If(insert.Success, rows.Count, 0))
                 ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
                     Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
                 ElseIf first = "DECLARE" Then
@@ -401,6 +420,8 @@ Public Class TdsSession
         Next
         Return True
     End Function
+
+    Private Shared ReadOnly InsertExec As New Regex("^\s*INSERT\s+(?:INTO\s+)?(?<t>[^\s(]+)\s*(?<c>\([^()]*\))?\s*(?<e>EXEC(?:UTE)?\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
 
     ''' <summary>Gives a batch variable its value, converted to its declared type.</summary>
     Private Shared Sub Assign(scope As List(Of KeyValuePair(Of String, Object)), declared As Dictionary(Of String, String), name As String, value As Object)
@@ -472,6 +493,11 @@ Public Class TdsSession
                     Next
                     rows.Add(values)
                 End While
+                If Captured IsNot Nothing Then
+                    Captured.AddRange(rows)
+                    Done(token, more Or &H10, &HC1, rows.Count)
+                    Return
+                End If
                 For i = 0 To columns.Length - 1
                     TdsValues.DecideType(columns(i), rows, i, hints)
                 Next

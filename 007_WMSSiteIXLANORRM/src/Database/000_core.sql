@@ -27,3 +27,54 @@ CREATE TABLE [dbo].[Sy_Audit_Log](
  CONSTRAINT [PK_Sy_Audit_Log] PRIMARY KEY CLUSTERED ([Audit_Log_Index] ASC)
 )
 GO
+-- The kinds of audit entry: one row per Sy_Audit_Log.Log_Type number (Log_Type_ID), which the audit report's type
+-- list (frmReportAudit_Log) shows by Log_Type and filters by Log_Type_Id.
+CREATE TABLE [dbo].[Sy_Log_Type](
+	[Log_Type_Id] [int] NOT NULL,
+	[Log_Type] [nvarchar](100) NULL,
+ CONSTRAINT [PK_Sy_Log_Type] PRIMARY KEY CLUSTERED ([Log_Type_Id] ASC)
+)
+GO
+INSERT INTO [dbo].[Sy_Log_Type] ([Log_Type_Id], [Log_Type]) VALUES
+(1, N'User Login'),
+(2, N'User Logout'),
+(100, N'Create Receiving Order'),
+(101, N'Start Receiving'),
+(102, N'Confirm Receiving'),
+(103, N'Cancel Receiving'),
+(121, N'Start Putaway'),
+(122, N'Confirm Putaway'),
+(123, N'Create TAG'),
+(124, N'Edit TAG'),
+(125, N'Create TAG No Scan'),
+(126, N'Confirm TAG (warehouse)'),
+(201, N'Create Picking Order'),
+(202, N'Start Picking'),
+(203, N'Confirm Picking'),
+(204, N'Cancel Picking'),
+(205, N'Approve Picking (warehouse)'),
+(206, N'Confirm Picking (customer service)'),
+(501, N'Create Transfer'),
+(502, N'Confirm Transfer'),
+(503, N'Cancel Transfer'),
+(504, N'Edit Transfer'),
+(901, N'Create PO'),
+(902, N'Confirm PO'),
+(903, N'Close PO'),
+(904, N'Cancel PO'),
+(1001, N'Create SO'),
+(1002, N'Confirm SO'),
+(1003, N'Close SO'),
+(1004, N'Cancel SO'),
+(1005, N'Edit SO'),
+(701, N'Create Packing'),
+(702, N'Confirm Packing'),
+(703, N'Close Packing'),
+(704, N'Cancel Packing'),
+(1006, N'Closing Data'),
+(1007, N'Clear Data To Start'),
+(1201, N'Create Production Order'),
+(1202, N'Confirm Production Order'),
+(1203, N'Close Production Order'),
+(1204, N'Cancel Production Order')
+GO

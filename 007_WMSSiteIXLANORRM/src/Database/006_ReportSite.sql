@@ -29,35 +29,17 @@ CREATE TABLE [dbo].[Temp_Date](
 	[temp_ID] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Audit_Log](
-	[Audit_Log_Index] varchar(50) NULL,
-	[Branch_ID] int NULL,
-	[Log_Date] datetime NULL,
-	[Event_Date] datetime NULL,
-	[Description] nvarchar(255) NULL,
-	[Document_Index] varchar(50) NULL,
-	[Document_No] nvarchar(255) NULL,
-	[userName_add] nvarchar(255) NULL,
-	[Host_Name] nvarchar(255) NULL,
-	[Host_IP] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[Str3] nvarchar(255) NULL,
-	[Str4] nvarchar(255) NULL,
-	[Str5] nvarchar(255) NULL,
-	[Str6] nvarchar(255) NULL,
-	[Str7] nvarchar(255) NULL,
-	[Str8] nvarchar(255) NULL,
-	[Str9] nvarchar(255) NULL,
-	[Str10] nvarchar(255) NULL,
-	[Log_Type_ID] int NULL,
-	[Log_Type] nvarchar(255) NULL,
-	[user_id] nvarchar(255) NULL,
-	[userName] nvarchar(255) NULL,
-	[group_des] nvarchar(255) NULL
-)
+-- The audit report (frmReportAudit_Log, rptAudit_Log_Th/_Eng): each Sy_Audit_Log entry with its kind's name and
+-- the user who made it; Log_Date is when it happened, User_Index and Log_Type_Id are what the report filters on.
+CREATE VIEW [dbo].[VIEW_Audit_Log] AS
+SELECT A.Audit_Log_Index, A.Branch_ID, A.Event_Date AS Log_Date, A.Event_Date, A.Description, A.Document_Index,
+	A.Document_No, A.userName AS userName_add, A.Host_Name, A.Host_IP, A.Ref_No1, A.Ref_No2, A.Str1, A.Str2, A.Str3,
+	A.Str4, A.Str5, A.Str6, A.Str7, A.Str8, A.Str9, A.Str10, A.Log_Type_ID, T.Log_Type, U.user_id,
+	ISNULL(U.userName, A.userName) AS userName, G.group_des, A.user_index AS User_Index
+FROM Sy_Audit_Log A
+LEFT JOIN Sy_Log_Type T ON T.Log_Type_Id = A.Log_Type_ID
+LEFT JOIN se_User U ON U.user_index = A.user_index
+LEFT JOIN se_Group G ON G.group_index = U.group_index
 GO
 CREATE TABLE [dbo].[VIEW_Borrow_Detail](
 	[Borrow_Index] varchar(50) NULL,

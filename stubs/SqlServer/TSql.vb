@@ -287,7 +287,7 @@ Public Module TSql
             ElseIf IsP(t, k, "(") AndAlso At(t, nx).IsWord("NOLOCK") Then
                 t.RemoveRange(k, Closing(t, k) - k + 1)
                 Continue While
-            ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") Then
+            ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") AndAlso Not tok.IsWord("TOP") Then
                 Dim arg = NextSig(t, nx)
                 If tok.IsWord("ISNULL") Then
                     tok.Text = "ifnull"

@@ -116,3 +116,56 @@ CREATE TABLE [dbo].[config_OrderItem](
 	[Msg_En] nvarchar(255) NULL
 )
 GO
+-- The bonded warehouse's movement-balance report (frmReportMain_Bond, report MOVEMENT_BAL): sp_RPT_Bonded_Movement_Bal
+-- (Loading_Report_Bond) fills tmp_RPT_Bonded_Movement_Bal for @StartDate to @EndDate (both days included) from the
+-- stock transactions: per customer and SKU the balance brought forward before @StartDate, what came in and went out
+-- in the period and the balance at its end, in quantity, weight and volume. The report reads it through
+-- VIEW_RPT_Bonded_Movement_Bal_Output with the SKU's and customer's names.
+CREATE TABLE [dbo].[tmp_RPT_Bonded_Movement_Bal](
+	[Customer_Index] varchar(13) NULL,
+	[Sku_Index] varchar(13) NULL,
+	[Start_Date] datetime NULL,
+	[End_Date] datetime NULL,
+	[Qty_BF] float NULL,
+	[Weight_BF] float NULL,
+	[Volume_BF] float NULL,
+	[Qty_In] float NULL,
+	[Weight_In] float NULL,
+	[Volume_In] float NULL,
+	[Qty_Out] float NULL,
+	[Weight_Out] float NULL,
+	[Volume_Out] float NULL,
+	[Qty_Bal] float NULL,
+	[Weight_Bal] float NULL,
+	[Volume_Bal] float NULL
+)
+GO
+CREATE PROCEDURE [dbo].[sp_RPT_Bonded_Movement_Bal]
+	@StartDate smalldatetime,
+	@EndDate smalldatetime
+AS
+DELETE FROM tmp_RPT_Bonded_Movement_Bal;
+INSERT INTO tmp_RPT_Bonded_Movement_Bal (Customer_Index, Sku_Index, Start_Date, End_Date, Qty_BF, Weight_BF, Volume_BF,
+	Qty_In, Weight_In, Volume_In, Qty_Out, Weight_Out, Volume_Out)
+SELECT T.Customer_Index, T.Sku_Index, @StartDate, @EndDate,
+	SUM(CASE WHEN T.Transation_Date < @StartDate THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date < @StartDate THEN ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date < @StartDate THEN ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Qty_In, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Weight_In, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Volume_In, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Qty_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Weight_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date >= @StartDate THEN ISNULL(T.Volume_Out, 0) ELSE 0 END)
+FROM tb_Transaction T
+WHERE T.Transation_Date < DATEADD(day, 1, @EndDate) AND ISNULL(T.Status_Id, 0) <> -1
+GROUP BY T.Customer_Index, T.Sku_Index;
+UPDATE tmp_RPT_Bonded_Movement_Bal SET Qty_Bal = Qty_BF + Qty_In - Qty_Out, Weight_Bal = Weight_BF + Weight_In - Weight_Out,
+	Volume_Bal = Volume_BF + Volume_In - Volume_Out
+GO
+CREATE VIEW [dbo].[VIEW_RPT_Bonded_Movement_Bal_Output] AS
+SELECT M.*, C.Customer_Id, C.Customer_Name, S.Sku_Id, S.Str1 AS Sku_Name_th, S.Str2 AS Sku_Name_en
+FROM tmp_RPT_Bonded_Movement_Bal M
+LEFT JOIN ms_Customer C ON C.Customer_Index = M.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = M.Sku_Index
+GO

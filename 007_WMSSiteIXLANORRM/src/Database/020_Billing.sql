@@ -401,6 +401,58 @@ CREATE TABLE [dbo].[svar_StorageCharge](
 	[update_branch] [varchar](100) NULL
 )
 GO
+-- The storage charge of each withdrawal of an invoice, worked out day by day (svar_StorageCharge
+-- .getReport_StorageCharge_WithDraw): for each withdrawn order item, spCalculateRateDaily_WithDraw gives one row into
+-- tmp_RPT_STORAGECHARGE_WITHDRAW with the customer's storage rate for it and the charge: the rate tier of
+-- svar_StorageCharge whose QtyStart..QtyEnd holds the amount charged by (Unit_Index 1 quantity, 2 weight, 3 volume),
+-- times that amount, times the days kept (@NumDay) after the free days, and never below the tier's Minimumrate.
+CREATE TABLE [dbo].[tmp_RPT_STORAGECHARGE_WITHDRAW](
+	[Invoice_Index] varchar(13) NULL,
+	[WithDraw_No] varchar(50) NULL,
+	[WithDraw_Date] datetime NULL,
+	[Customer_Index] varchar(13) NULL,
+	[Order_Date] datetime NULL,
+	[End_Date] datetime NULL,
+	[OrderItem_Index] varchar(50) NULL,
+	[Total_Qty] float NULL,
+	[Weight] float NULL,
+	[Volume] float NULL,
+	[NumDay] int NULL,
+	[Charge_Day] int NULL,
+	[Unit_Index] varchar(100) NULL,
+	[Rate] float NULL,
+	[Minimumrate] float NULL,
+	[RateTotal] float NULL
+)
+GO
+CREATE PROCEDURE [dbo].[spCalculateRateDaily_WithDraw]
+	@Invoice_Index varchar(13),
+	@WithDraw_No varchar(50),
+	@WithDraw_Date datetime,
+	@Customer_Index varchar(13),
+	@Order_Date datetime,
+	@End_Date datetime,
+	@OrderItem_Index varchar(50),
+	@Total_Qty float,
+	@Weight float,
+	@Volume float,
+	@NumDay int
+AS
+SELECT @Invoice_Index AS Invoice_Index, @WithDraw_No AS WithDraw_No, @WithDraw_Date AS WithDraw_Date,
+	@Customer_Index AS Customer_Index, @Order_Date AS Order_Date, @End_Date AS End_Date, @OrderItem_Index AS OrderItem_Index,
+	@Total_Qty AS Total_Qty, @Weight AS Weight, @Volume AS Volume, @NumDay AS NumDay, R.Charge_Day, R.Unit_Index, R.Rate,
+	R.Minimumrate,
+	CASE WHEN R.Rate * R.Amount * R.Charge_Day < ISNULL(R.Minimumrate, 0) THEN ISNULL(R.Minimumrate, 0)
+		ELSE R.Rate * R.Amount * R.Charge_Day END AS RateTotal
+FROM (SELECT TOP 1 SC.Unit_Index, SC.Rate, SC.Minimumrate,
+		CASE SC.Unit_Index WHEN '2' THEN @Weight WHEN '3' THEN @Volume ELSE @Total_Qty END AS Amount,
+		CASE WHEN @NumDay - ISNULL(SC.FreeDay, 0) > 0 THEN @NumDay - ISNULL(SC.FreeDay, 0) ELSE 0 END AS Charge_Day
+	FROM svar_StorageCharge SC
+	WHERE SC.Customer_Index = @Customer_Index AND ISNULL(SC.status_id, 0) <> -1
+	AND CASE SC.Unit_Index WHEN '2' THEN @Weight WHEN '3' THEN @Volume ELSE @Total_Qty END >= CONVERT(float, ISNULL(SC.QtyStart, 0))
+	AND (ISNULL(SC.QtyEnd, '') = '' OR CASE SC.Unit_Index WHEN '2' THEN @Weight WHEN '3' THEN @Volume ELSE @Total_Qty END <= CONVERT(float, SC.QtyEnd))
+	ORDER BY CONVERT(float, ISNULL(SC.QtyStart, 0)) DESC) R
+GO
 CREATE TABLE [dbo].[svar_Handling](
 	[Handling_Index] [varchar](100) NULL,
 	[StorageFee_Index] [varchar](100) NULL,

@@ -133,6 +133,50 @@ CREATE TABLE [dbo].[svar_TransportChargeFuel](
  CONSTRAINT [PK_svar_TransportChargeFuel] PRIMARY KEY ([TransportChargeFuel_Index])
 )
 GO
+-- spTransportCharge: the service-rate list of a customer (svar_TransportCharge.GetTransportCharge, grid of
+-- frmMainServiceRateTransport): one row per transport job type and region, with the customer's rate header for it;
+-- Status "1" where a header is set (not cancelled), "0" where none is set yet, and TransportCharge_Index '' then.
+CREATE PROCEDURE [dbo].[spTransportCharge]
+	@Customer_Index varchar(13)
+AS
+SELECT cu.Customer_Id, cu.Customer_Name, j.Description AS TransportJobType_desc, r.Description AS TransportRegion_desc,
+	ISNULL(cur.Description, '') AS Currency_desc, ISNULL(c.Description, '') AS Description,
+	ISNULL(c.TransportCharge_Index, '') AS TransportCharge_Index, j.TransportJobType_Index, r.TransportRegion_Index,
+	@Customer_Index AS Customer_Index, ISNULL(c.Currency_Index, '') AS Currency_Index,
+	CASE WHEN c.TransportCharge_Index IS NULL THEN '0' ELSE '1' END AS Status
+FROM ms_TransportJobType j
+CROSS JOIN ms_TransportRegion r
+LEFT JOIN ms_Customer cu ON cu.Customer_Index = @Customer_Index
+LEFT JOIN svar_TransportCharge c ON c.TransportJobType_Index = j.TransportJobType_Index
+	AND c.TransportRegion_Index = r.TransportRegion_Index AND c.Customer_Index = @Customer_Index AND c.status_id <> -1
+LEFT JOIN svms_Currency cur ON cur.Currency_Index = c.Currency_Index
+WHERE ISNULL(j.status_id, 0) <> -1 AND ISNULL(r.status_id, 0) <> -1
+ORDER BY j.TransportJobType_Id, r.TransportRegion_Id
+GO
+-- spTransportChargeFuel: the fuel-rate list of a customer for one transport job type
+-- (svar_TransportChargeFuel.GetTransportChargeFuel): one row per vehicle type, with the customer's fuel-rate header
+-- for it, in the columns of GetTransportChargeFuel_2; Trans_Header_Status_Id 1 where a header is set up, 0 where it
+-- is not (or none exists yet, TransportChargeFuel_Index '' then).
+CREATE PROCEDURE [dbo].[spTransportChargeFuel]
+	@Customer_Index varchar(13),
+	@TransportJobType_Index varchar(13)
+AS
+SELECT ISNULL(f.TransportChargeFuel_Index, '') AS TransportChargeFuel_Index, @Customer_Index AS Customer_Index,
+	v.VehicleType_Index, @TransportJobType_Index AS TransportJobType_Index, f.Minimum_Drop,
+	ISNULL(f.status_id, 0) AS Trans_Header_Status_Id, v.Description AS VehicleType_Desc, cu.Customer_Id, cu.Customer_Name,
+	j.Description AS TransportJobType_Desc, ISNULL(f.status_id, 0) AS status_id,
+	CASE ISNULL(f.status_id, 0) WHEN 1 THEN N'ตั้งค่าเรียบร้อย' ELSE N'ยังไม่ได้ตั้งค่า' END AS Tran_status_id,
+	CASE f.TransportChargeGroup_Id WHEN '1' THEN N'คิดตามปริมาตร' WHEN '2' THEN N'คิดเหมาเที่ยว' END AS TransportChargeGroup_Id,
+	ISNULL(f.Currency_Index, '') AS Currency_Index, ISNULL(cur.Description, '') AS Currency_Desc
+FROM ms_VehicleType v
+LEFT JOIN ms_Customer cu ON cu.Customer_Index = @Customer_Index
+LEFT JOIN ms_TransportJobType j ON j.TransportJobType_Index = @TransportJobType_Index
+LEFT JOIN svar_TransportChargeFuel f ON f.VehicleType_Index = v.VehicleType_Index AND f.Customer_Index = @Customer_Index
+	AND f.TransportJobType_Index = @TransportJobType_Index AND f.status_id <> -1
+LEFT JOIN svms_Currency cur ON cur.Currency_Index = f.Currency_Index
+WHERE ISNULL(v.status_id, 0) <> -1
+ORDER BY v.VehicleType_ID
+GO
 CREATE TABLE [dbo].[svar_TransportChargePerFuelPriceItem](
 	[TransportChargePerFuelPriceItem_Index] varchar(13) NOT NULL,
 	[TransportChargeFuel_Index] varchar(13) NULL,

@@ -469,6 +469,51 @@ CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
 	[MaxDate] [datetime] NULL
 )
 GO
+-- sp_Excel_Calc_Location_By_Customer: the space-usage report frmExcel_Calc_Location_By_Customer exports ("รายงานการใช้
+-- พื้นที่"), over the day-end balances by location: for the month @Month/@Year, or the days @Date_S to @Date_E, one row
+-- per customer (or only @Customer_Index) with the days its goods held a location, the location-days summed over
+-- them, the most locations held on one day and the locations held on an average day of the period.
+CREATE PROCEDURE [dbo].[sp_Excel_Calc_Location_By_Customer]
+	@Month int = NULL,
+	@Year int = NULL,
+	@Date_S date = NULL,
+	@Date_E date = NULL,
+	@Customer_Index varchar(13) = NULL
+AS
+SET @Date_S = ISNULL(@Date_S, DATEADD(month, (@Year - 1900) * 12 + @Month - 1, '1900-01-01'));
+SET @Date_E = ISNULL(@Date_E, DATEADD(day, -1, DATEADD(month, 1, @Date_S)));
+SELECT C.Customer_Id, C.Customer_Name, @Date_S AS Date_Start, @Date_E AS Date_End, COUNT(*) AS Days_Used,
+	SUM(D.Locations) AS Location_Days, MAX(D.Locations) AS Max_Location,
+	ROUND(SUM(D.Locations) * 1.0 / (DATEDIFF(day, @Date_S, @Date_E) + 1), 2) AS Avg_Location
+FROM (SELECT Customer_Index, add_date, COUNT(DISTINCT Location_Index) AS Locations FROM svar_DailyBalanceBy_Location
+	WHERE Sum_QtyBal > 0 AND add_date >= @Date_S AND add_date < DATEADD(day, 1, @Date_E)
+	AND (@Customer_Index IS NULL OR Customer_Index = @Customer_Index)
+	GROUP BY Customer_Index, add_date) D
+LEFT JOIN ms_Customer C ON C.Customer_Index = D.Customer_Index
+GROUP BY D.Customer_Index, C.Customer_Id, C.Customer_Name
+ORDER BY C.Customer_Id
+GO
+-- sp_Excel_Calc_Location_By_Customer_Detail: the detail sheet ("รายละเอียด") of that report for one customer: each
+-- day of the period and each location its goods held that day, with the quantity, weight and volume held.
+CREATE PROCEDURE [dbo].[sp_Excel_Calc_Location_By_Customer_Detail]
+	@Month int = NULL,
+	@Year int = NULL,
+	@Date_S date = NULL,
+	@Date_E date = NULL,
+	@Customer_Index varchar(13) = NULL
+AS
+SET @Date_S = ISNULL(@Date_S, DATEADD(month, (@Year - 1900) * 12 + @Month - 1, '1900-01-01'));
+SET @Date_E = ISNULL(@Date_E, DATEADD(day, -1, DATEADD(month, 1, @Date_S)));
+SELECT D.add_date AS Balance_Date, C.Customer_Id, C.Customer_Name, L.Location_Alias, SUM(D.Sum_QtyBal) AS Qty_Bal,
+	SUM(D.Sum_WeightBal) AS Weight_Bal, SUM(D.Sum_VolumeBal) AS Volume_Bal
+FROM svar_DailyBalanceBy_Location D
+LEFT JOIN ms_Customer C ON C.Customer_Index = D.Customer_Index
+LEFT JOIN ms_Location L ON L.Location_Index = D.Location_Index
+	WHERE D.Sum_QtyBal > 0 AND D.add_date >= @Date_S AND D.add_date < DATEADD(day, 1, @Date_E)
+	AND (@Customer_Index IS NULL OR D.Customer_Index = @Customer_Index)
+GROUP BY D.add_date, D.Customer_Index, C.Customer_Id, C.Customer_Name, D.Location_Index, L.Location_Alias
+ORDER BY D.add_date, L.Location_Alias
+GO
 CREATE TABLE [dbo].[View_Handling](
 	[status_id] [int] NULL,
 	[ServiceCharge_Index] [varchar](100) NULL,
@@ -1101,14 +1146,44 @@ CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
 	[ADJUST_Update] [datetime] NULL
 )
 GO
+-- The blank (stockless) locations the pallet-slip screens reserve for pallets still to come (clsPrintBarcode:
+-- GetLocationBlank, frmUnLocationReserve), counted in one row by pallet size: a location on an upper rack level
+-- (Level above 1) is a "Hi" one, for the large pallet (400), one on the floor level a "Low" one, for the small (200).
+-- LocationAll* counts the blank locations in use (active or reserved), LocationReserve* the reserved ones
+-- (Action_Id 2) and LocationHI / LocationLOW the active ones still free to reserve.
 CREATE VIEW [dbo].[VIEW_LocationBlank] AS
-SELECT L.*,
-       W.Description AS Warehouse_Des,
-       R.Description AS Room_Des
+SELECT ISNULL(SUM(CASE WHEN L.Level > 1 AND ISNULL(L.Action_Id, 1) IN (1, 2) THEN 1 ELSE 0 END), 0) AS LocationAllHi,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND ISNULL(L.Action_Id, 1) IN (1, 2) THEN 1 ELSE 0 END), 0) AS LocationAllLow,
+	ISNULL(SUM(CASE WHEN L.Level > 1 AND L.Action_Id = 2 THEN 1 ELSE 0 END), 0) AS LocationReserveHi,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND L.Action_Id = 2 THEN 1 ELSE 0 END), 0) AS LocationReserveLow,
+	ISNULL(SUM(CASE WHEN L.Level > 1 AND ISNULL(L.Action_Id, 1) = 1 THEN 1 ELSE 0 END), 0) AS LocationHI,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND ISNULL(L.Action_Id, 1) = 1 THEN 1 ELSE 0 END), 0) AS LocationLOW
 FROM ms_Location L
-LEFT JOIN ms_Warehouse W ON L.Warehouse_Index = W.Warehouse_Index
-LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index
-WHERE NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+WHERE ISNULL(L.status_id, 0) <> -1
+AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+GO
+-- sp_LocationReserv: clsPrintBarcode.FncLocationReserve(@TypePallet, @Function, @Amount). @TypePallet 0 is the large
+-- pallet (Hi, upper levels), 1 the small one (Low, floor level), as in VIEW_LocationBlank. @Function 0 reserves
+-- @Amount free blank locations of that size (Action_Id 1 -> 2, in location order), 1 gives @Amount reserved ones back
+-- (2 -> 1, the last reserved first), 2 gives back every reserved blank location of that size.
+CREATE PROCEDURE [dbo].[sp_LocationReserv]
+	@TypePallet int,
+	@Function int,
+	@Amount int
+AS
+UPDATE ms_Location SET Action_Id = 2, update_date = getdate()
+WHERE @Function = 0 AND Location_Index IN (SELECT TOP (@Amount) L.Location_Index FROM ms_Location L
+	WHERE ISNULL(L.status_id, 0) <> -1 AND ISNULL(L.Action_Id, 1) = 1 AND (CASE WHEN L.Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+	ORDER BY L.Location_Alias);
+UPDATE ms_Location SET Action_Id = 1, update_date = getdate()
+WHERE @Function = 1 AND Location_Index IN (SELECT TOP (@Amount) L.Location_Index FROM ms_Location L
+	WHERE ISNULL(L.status_id, 0) <> -1 AND L.Action_Id = 2 AND (CASE WHEN L.Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+	ORDER BY L.Location_Alias DESC);
+UPDATE ms_Location SET Action_Id = 1, update_date = getdate()
+WHERE @Function = 2 AND ISNULL(status_id, 0) <> -1 AND Action_Id = 2 AND (CASE WHEN Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = ms_Location.Location_Index AND LB.Qty_Bal > 0)
 GO
 CREATE TABLE [dbo].[VIEW_LORDATIX_Balance](
 	[TotalQty] [float] NULL,

@@ -41,4 +41,11 @@ Public Class FormulaDatabaseTests
             db.EXEC_Command()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub NumberedMessage_ShowsItsHeaderAndText_InTheChosenLanguage()
+        Assert.Equal({"แจ้งเตือน", "บันทึกข้อมูลเรียบร้อยแล้ว"}, New W_Language(W_Language.enmLanguage.Thai).GetMessage("1"))
+        Assert.Equal({"Confirm", "Do you want to delete the selected item?"}, New W_Language(W_Language.enmLanguage.English).GetMessage("5"))
+        Assert.Equal({"", ""}, New W_Language(W_Language.enmLanguage.English).GetMessage("999999"))
+    End Sub
 End Class

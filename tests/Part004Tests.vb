@@ -125,4 +125,19 @@ Public Class Part004Tests
         Assert.False(New OrderTransaction(OrderTransaction.enuOperation_Type.SEARCH).isItemLocation(line))
     End Sub
 
+    ''' <summary>The bonded movement-balance report (frmReportMain_Bond, MOVEMENT_BAL): brought forward before the
+    ''' period, in and out within it (its last day included) and the balance at its end, per customer and SKU.</summary>
+    <Fact>
+    Public Sub BondedMovementBalance_CarriesTheBalanceThroughThePeriod()
+        Dim t = "T4B" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Customer_Index, Transation_Date, Qty_In, Qty_Out, Weight_In, Weight_Out) VALUES " &
+            "('" & t & "1', '" & t & "', '" & t & "', '2030-02-10', 10, 0, 5, 0), ('" & t & "2', '" & t & "', '" & t & "', '2030-03-05', 4, 0, 2, 0), " &
+            "('" & t & "3', '" & t & "', '" & t & "', '2030-03-31 15:00', 0, 3, 0, 1.5), ('" & t & "4', '" & t & "', '" & t & "', '2030-04-01', 0, 1, 0, 0.5)"
+        db.EXEC_Command()
+        Dim report As New WMS_ZENVERO_Receive.Loading_Report_Bond
+        report.sp_RPT_Bonded_Movement_Bal(New Date(2030, 3, 1), New Date(2030, 3, 31))
+        Dim row = report.Report_Movement_Bal_Report("SELECT * FROM VIEW_RPT_Bonded_Movement_Bal_Output WHERE Sku_Index = '" & t & "'").Tables("VIEW_RPT_Bonded_Movement_Bal_Output").Rows(0)
+        Assert.Equal({"10", "4", "3", "11", "5.5"}, {CStr(row("Qty_BF")), CStr(row("Qty_In")), CStr(row("Qty_Out")), CStr(row("Qty_Bal")), CStr(row("Weight_Bal"))})
+    End Sub
 End Class

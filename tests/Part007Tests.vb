@@ -354,4 +354,53 @@ Public Class Part007Tests
             End Try
         End Using
     End Sub
+
+    ''' <summary>Pallet-slip printing reserves blank locations by pallet size (clsPrintBarcode.FncLocationReserve) and
+    ''' the un-reserve screen gives them back; VIEW_LocationBlank counts them.</summary>
+    <Fact>
+    Public Sub LocationReserve_ReservesAndGivesBackBlankLocations_OfThePalletSize()
+        Dim t = "T7R" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Level, Action_Id, status_id) VALUES " &
+            "('" & t & "1', '0000-" & t & "-1', 2, 1, 0), ('" & t & "2', '0000-" & t & "-2', 2, 1, 0), ('" & t & "3', '0000-" & t & "-3', 2, 1, 0), ('" & t & "4', '0000-" & t & "-4', 1, 1, 0);" &
+            "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Qty_Bal) VALUES ('" & t & "', '" & t & "1', 5)"
+        db.EXEC_Command()
+        Dim print As New clsPrintBarcode
+        print.GetLocationBlank()
+        Dim before = print.DataTable.Rows(0)
+        print.FncLocationReserve(0, 0, 2)
+        Dim reserved = "SELECT COUNT(*) FROM ms_Location WHERE Location_Index IN ('" & t & "1', '" & t & "2', '" & t & "3', '" & t & "4') AND Action_Id = 2 AND Location_Index "
+        Assert.Equal("2", Part030Tests.Scalar(reserved & "IN ('" & t & "2', '" & t & "3')"))
+        print.GetLocationBlank()
+        Dim after = print.DataTable.Rows(0)
+        Assert.Equal(CInt(before("LocationHI")) - 2, CInt(after("LocationHI")))
+        Assert.Equal(CInt(before("LocationReserveHi")) + 2, CInt(after("LocationReserveHi")))
+        Assert.Equal(CInt(before("LocationLOW")), CInt(after("LocationLOW")))
+        print.FncLocationReserve(0, 1, 1)
+        Assert.Equal("1", Part030Tests.Scalar(reserved & "= '" & t & "2'"))
+        Assert.Equal("0", Part030Tests.Scalar(reserved & "<> '" & t & "2'"))
+    End Sub
+
+    ''' <summary>The space-usage export (frmExcel_Calc_Location_By_Customer) for a month and one customer: the summary
+    ''' row of the locations its goods held day by day, and the detail of each day and location.</summary>
+    <Fact>
+    Public Sub SpaceUsageExport_SumsTheLocationsACustomerHeld_InTheMonth()
+        Dim t = "T7X" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & t & "', '" & t & "', 'Space user');" &
+            "INSERT INTO svar_DailyBalanceBy_Location (Location_Index, add_date, Customer_Index, Sum_QtyBal) VALUES " &
+            "('L1', '2031-07-01', '" & t & "', 5), ('L2', '2031-07-01', '" & t & "', 3), ('L1', '2031-07-02', '" & t & "', 5), ('L2', '2031-07-02', '" & t & "', 0), ('L1', '2031-08-01', '" & t & "', 5)"
+        db.EXEC_Command()
+        Dim ds As DataSet = Nothing
+        Using frm As New frmExcel_Calc_Location_By_Customer
+            CType(frm.Controls.Find("radMonth", True)(0), RadioButton).Checked = True
+            CType(frm.Controls.Find("dtpMonth", True)(0), DateTimePicker).Value = New Date(2031, 7, 15)
+            CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+            frm.Controls.Find("txtCustomer", True)(0).Tag = t
+            ds = CType(GetType(frmExcel_Calc_Location_By_Customer).GetMethod("getDataSet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing), DataSet)
+        End Using
+        Dim summary = ds.Tables(0).Rows(0)
+        Assert.Equal({"1", "2", "3", "2"}, {CStr(ds.Tables(0).Rows.Count), CStr(summary("Days_Used")), CStr(summary("Location_Days")), CStr(summary("Max_Location"))})
+        Assert.Equal(3, ds.Tables(1).Rows.Count)
+    End Sub
 End Class

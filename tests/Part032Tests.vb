@@ -48,4 +48,40 @@ Public Class Part032Tests
         Assert.Equal("7", Part030Tests.Scalar("SELECT Total_Qty_Withdraw FROM tb_SalesOrderItem WHERE SalesOrderItem_Index = '" & planItem & "'"))
         Assert.Equal("6", Part030Tests.Scalar("SELECT Status FROM tb_SalesOrder WHERE SalesOrder_Index = '" & plan & "'"))
     End Sub
+
+    ''' <summary>The service-rate list of a customer (frmMainServiceRateTransport): one row per job type and region,
+    ''' "1" with its header where a rate is set, "0" where none is or it was cancelled.</summary>
+    <Fact>
+    Public Sub TransportCharge_ListsEachJobTypeAndRegion_WithTheCustomersRate()
+        Dim t = "T32C" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_TransportJobType (TransportJobType_Index, TransportJobType_Id, Description, status_id) VALUES ('" & t & "J', 'J', 'Delivery', 0);" &
+            "INSERT INTO ms_TransportRegion (TransportRegion_Index, TransportRegion_Id, Description, status_id) VALUES ('" & t & "N', 'N', 'North', 0), ('" & t & "S', 'S', 'South', 0);" &
+            "INSERT INTO svar_TransportCharge (TransportCharge_Index, Customer_Index, TransportJobType_Index, TransportRegion_Index, Description, status_id) VALUES " &
+            "('" & t & "1', '" & t & "', '" & t & "J', '" & t & "S', 'Rate south', 1), ('" & t & "0', '" & t & "', '" & t & "J', '" & t & "N', 'Cancelled', -1)"
+        db.EXEC_Command()
+        Dim charge As New svar_TransportCharge
+        charge.GetTransportCharge(t)
+        Dim rows = charge.GetDataTable.Select("TransportJobType_Index = '" & t & "J'", "TransportRegion_Index")
+        Assert.Equal(2, rows.Length)
+        Assert.Equal({"North", "", "0"}, {CStr(rows(0)("TransportRegion_desc")), CStr(rows(0)("TransportCharge_Index")), CStr(rows(0)("Status"))})
+        Assert.Equal({"South", t & "1", "1", "Rate south"}, {CStr(rows(1)("TransportRegion_desc")), CStr(rows(1)("TransportCharge_Index")), CStr(rows(1)("Status")), CStr(rows(1)("Description"))})
+    End Sub
+
+    ''' <summary>The fuel-rate list of a customer and job type: one row per vehicle type, set up (1) where its header is.</summary>
+    <Fact>
+    Public Sub TransportChargeFuel_ListsEachVehicleType_WithTheCustomersFuelRate()
+        Dim t = "T32F" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_VehicleType (VehicleType_Index, VehicleType_ID, Description, status_id) VALUES ('" & t & "4', '" & t & "4', '4 wheels', 0), ('" & t & "6', '" & t & "6', '6 wheels', 0);" &
+            "INSERT INTO svar_TransportChargeFuel (TransportChargeFuel_Index, Customer_Index, TransportJobType_Index, VehicleType_Index, TransportChargeGroup_Id, Minimum_Drop, status_id) VALUES " &
+            "('" & t & "F', '" & t & "', 'JT', '" & t & "6', '2', 3, 1)"
+        db.EXEC_Command()
+        Dim fuel As New svar_TransportChargeFuel
+        fuel.GetTransportChargeFuel(t, "JT")
+        Dim rows = fuel.GetDataTable.Select("VehicleType_Index LIKE '" & t & "*'", "VehicleType_Index")
+        Assert.Equal(2, rows.Length)
+        Assert.Equal({"", "0"}, {rows(0)("TransportChargeFuel_Index").ToString, rows(0)("Trans_Header_Status_Id").ToString})
+        Assert.Equal({t & "F", "1", "3"}, {rows(1)("TransportChargeFuel_Index").ToString, rows(1)("Trans_Header_Status_Id").ToString, rows(1)("Minimum_Drop").ToString})
+    End Sub
 End Class

@@ -4,8 +4,8 @@ Imports WMS_STD_Master_Datalayer
 ''' <summary>
 ''' Part 004 (goods receipt): a receive order is saved with its lines and pallets in one go and
 ''' saved again as an update; the lines without tags get tags (one per line), and a tagged line
-''' no longer waits for tags; putting a line away (Insert_OrderItemLocation) and the balance check
-''' after the save set the order's status from what is stored; deleting a line takes its tags.
+''' no longer waits for tags; putting a line away (Insert_OrderItemLocation) sets the order's status
+''' from what is stored and SaveData posts what is stored as stock; deleting a line takes its tags.
 ''' </summary>
 <Collection("Database")>
 Public Class Part004Tests
@@ -85,29 +85,28 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
-    Public Sub CheckBalance_SetsTheOrderStatus_FromWhatIsPutAway()
+    Public Sub PutAway_SetsTheStatusFromWhatIsStored_ThenSaveDataPostsItAsStock()
         Dim order = NewOrder(10)
         Dim line = ItemIndexes(order)(0)
         Dim job As New tb_JobOrder With {.JobOrder_Index = "J" & Guid.NewGuid().ToString("N").Substring(0, 12), .JobOrder_No = "JO1",
                                          .JobOrder_Date = New Date(2024, 5, 2), .Order_Index = order.Order_Index}
         Dim status = Function() Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'")
 
-        Dim check As New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE)
-        check.SaveData(order.Order_Index)
-        Assert.Equal("1", status())
-
         Dim put = Function(qty As Double) New tb_OrderItemLocation With {.Order_Index = order.Order_Index, .OrderItem_Index = line, .JobOrder_Index = job.JobOrder_Index,
                                                                          .Sku_Index = "SKU0", .Location_Index = "NOLOC", .Qty = qty, .Total_Qty = qty, .Ratio = 1}
         Dim store As New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.ADDNEW)
         store.Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {put(4)}, job)
-        check.SaveData(order.Order_Index)
         Assert.Equal("4", status())
 
         store.Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {put(6)}, job)
-        check.SaveData(order.Order_Index)
         Assert.Equal("5", status())
         Assert.Equal("5", Scalar("SELECT Status FROM tb_JobOrder WHERE JobOrder_Index = '" & job.JobOrder_Index & "'"))
         Assert.True(New OrderTransaction(OrderTransaction.enuOperation_Type.SEARCH).isItemLocation(line))
+
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE).SaveData(order.Order_Index)
+        Assert.Equal("2", status())
+        Assert.Equal("10", Scalar("SELECT SUM(Qty_Bal) FROM tb_LocationBalance WHERE Order_Index = '" & order.Order_Index & "' AND Location_Index = 'NOLOC'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_Transaction WHERE Transaction_Id = '" & order.Order_No & "'"))
     End Sub
 
     <Fact>

@@ -333,7 +333,7 @@ Partial Public Class frmDeposit_WMS
                 cb.DisplayMember = "Package" : cb.ValueMember = "Package_Index" : cb.DataSource = DtSKU_Package
                 ' Replacing the cell gives this row its own package list instead of the column's
                 ' shared one.
-                grdOrderItem.Rows(RowIndex).Cells("cbo_Receive_Package") = cb : Return 1
+                W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_Receive_Package", cb) : Return 1
             End If
             Return -1
         Catch ex As Exception

@@ -280,7 +280,7 @@ Partial Public Class frmDeposit_WMS
             cboPackage.DataSource = dt_Temp
 
             If dt_Temp.Rows.Count > 0 Then
-                grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty") = cboPackage
+                W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_Package_ItemQty", cboPackage)
                 grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty").Value = dt_Temp.Rows(0)("Package_Index").ToString
                 Return True
             Else
@@ -311,7 +311,7 @@ Partial Public Class frmDeposit_WMS
                 .ValueMember = "HandlingType_Index"
                 .DataSource = dt
             End With
-            grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType") = cbo
+            W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_HandlingType", cbo)
             grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType").Value = dt.Rows(0).Item("HandlingType_Index").ToString
         Catch ex As Exception
             Throw ex

@@ -189,14 +189,14 @@ Partial Public Class frmDeposit_WMS
                 Dim _dtCell As New DataGridViewTextBoxCell
                 _dtCell.Value = " "
                 ' Assigning a new cell object replaces the cell type for this row only.
-                grdOrderItem.Rows(Grdrow).Cells("col_SkuItem") = _dtCell
+                W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", _dtCell)
                 _dtCell.Dispose()
                 Return 0
             Else
                 Dim cell As New DataGridViewButtonCell()
                 ' The button shows the column's NullValue as its text.
                 cell.Value = grdOrderItem.Columns("col_SkuItem").DefaultCellStyle.NullValue
-                grdOrderItem.Rows(Grdrow).Cells("col_SkuItem") = cell
+                W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", cell)
                 cell.Dispose()
                 Return 1
             End If

@@ -141,6 +141,15 @@ Public Class W_Function
     ''' Zero gives fixed text. Otherwise the amount is rounded to two decimals, so 21.505 gives baht
     ''' 21 and satang 51.
     ''' </summary>
+    ''' <summary>Puts Cell in place of the row's cell in the named column (a row's own list in a combo column). Mono's
+    ''' cell collection inserts on an indexed set, shifting the later cells one column on, so the old cell is then
+    ''' taken out.</summary>
+    Public Shared Sub SetGridCell(ByVal Row As System.Windows.Forms.DataGridViewRow, ByVal ColumnName As String, ByVal Cell As System.Windows.Forms.DataGridViewCell)
+        Dim i As Integer = Row.DataGridView.Columns(ColumnName).Index
+        Row.Cells(i) = Cell
+        If Row.Cells.Count > Row.DataGridView.Columns.Count Then Row.Cells.RemoveAt(i + 1)
+    End Sub
+
     Public Shared Function ThaiBaht(ByVal pAmount As Double) As String
         Dim sBaht As String
         Dim sSatang As String

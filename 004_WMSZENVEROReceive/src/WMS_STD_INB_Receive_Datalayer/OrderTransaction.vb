@@ -236,10 +236,9 @@ Partial Public Class OrderTransaction
     ' The lines of an order with their product and pallet names.
     Public Sub getOrderItem(ByVal Order_Index As String)
         Fill(" SELECT OI.*, S.Sku_Id, S.Str1 AS Product_Name, PT.pallet_Name AS Pallet_Name, OI.Pallet_Qty AS PalletQTY, " & _
-             " PH.PalletType_History_Index, PH.Qty_In, C.Company_Name, OI.Consignee_Index AS Customer_Shipping_Index, ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th " & _
+             " C.Company_Name, OI.Consignee_Index AS Customer_Shipping_Index, ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th " & _
              " FROM tb_OrderItem OI LEFT OUTER JOIN ms_SKU S ON OI.Sku_Index = S.Sku_Index " & _
              " LEFT OUTER JOIN ms_PalletType PT ON OI.PalletType_Index = PT.PalletType_Index " & _
-             " LEFT OUTER JOIN tb_PalletType_History PH ON PH.Order_Index = OI.Order_Index AND PH.PalletType_Index = OI.PalletType_Index " & _
              " LEFT OUTER JOIN ms_Customer_Shipping C ON OI.Consignee_Index = C.Customer_Shipping_Index " & _
              " LEFT OUTER JOIN ms_ItemDefinition ID ON OI.ItemDefinition_Index = ID.ItemDefinition_Index " & _
              " WHERE OI.Order_Index = @p0 ORDER BY OI.Seq ", Order_Index)

@@ -117,6 +117,10 @@ GO
 -- The stock-age screens and reports group stock by age in days: up to interval 1, to 2, to 3, and older.
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('StockAge_Interval1', '30'), ('StockAge_Interval2', '60'), ('StockAge_Interval3', '90')
 GO
+-- Receiving makes one tag per line when a line's location is given at the save (1, frmTag_Main's NormalGen), so
+-- the line is put away there and becomes stock; 0 would put nothing away.
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('AUTO_GENTAG', '1')
+GO
 CREATE FUNCTION [dbo].[udf_getStockAgeInterval] (@Interval int)
 RETURNS int
 AS

@@ -1945,6 +1945,7 @@ CREATE TABLE [dbo].[tb_PalletType_History](
 	[Qty_Out] [float] NULL,
 	[Order_Index] [varchar](13) NULL,
 	[Withdraw_Index] [varchar](13) NULL,
+	[Tag_No] [varchar](50) NULL,
 	[status_id] [int] NULL DEFAULT (0),
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[update_by] [nvarchar](255) NULL,

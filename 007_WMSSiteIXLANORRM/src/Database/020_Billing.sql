@@ -931,6 +931,10 @@ CREATE TABLE [dbo].[Sy_Temp_AutoNumber](
 GO
 INSERT INTO Sy_Temp_AutoNumber (Sys_Key, Sys_Value) VALUES ('Invoice_Index', 'T000000000000')
 GO
+-- The receiving form and the ASN form take a new document's index from these keys.
+INSERT INTO Sy_Temp_AutoNumber (Sys_Key, Sys_Value) VALUES ('Order_Index', 'T000000000000')
+INSERT INTO Sy_Temp_AutoNumber (Sys_Key, Sys_Value) VALUES ('AdvanceShipNotice_Index', 'T000000000000')
+GO
 -- Products a customer is not charged for under a service charge (storage-charge calculation, handling rates).
 CREATE TABLE [dbo].[ms_SkuServiceNoCharge](
 	[Sku_Index] [varchar](100) NULL,

@@ -1282,9 +1282,12 @@ CREATE TABLE [dbo].[VIEW_Order_PopUp](
 	[Order_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- One receive line with what it brought, for putting it away (JobOrderTransaction.getProductSelection).
+CREATE VIEW [dbo].[VIEW_OrderAllocateQty] AS
+SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, S.Sku_Id, OI.Lot_No, OI.PLot, OI.Serial_No, OI.ItemStatus_Index,
+       OI.Package_Index, OI.Qty, OI.Total_Qty, OI.Ratio, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price
+FROM tb_OrderItem OI
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
 GO
 CREATE TABLE [dbo].[VIEW_OrderHeder](
 	[Order_Index] [varchar](13) NULL

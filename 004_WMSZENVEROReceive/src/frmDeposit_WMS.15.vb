@@ -72,6 +72,7 @@ Partial Public Class frmDeposit_WMS
 
             If Customer_Index <> "" Then
                 txtCusIDOrderReturn.Tag = Customer_Index
+                _CustomerIndex = Customer_Index ' the receipt's customer, which the save and the line lookups read
                 Call getCustomerReturn()
             Else
                 txtCusIDOrderReturn.Tag = ""

@@ -313,6 +313,7 @@ Partial Public Class frmDeposit_WMS
             ' deposit order tab.
             If ReceiveType = 2 Then
                 tabHeader.TabPages.Remove(TabPage1) '*** Deposit Order  
+                TabOrderReturn.Show() ' Mono leaves the page that takes the removed page's place hidden
             Else
                 tabHeader.TabPages.Remove(TabOrderReturn) '*** Order Return  
             End If

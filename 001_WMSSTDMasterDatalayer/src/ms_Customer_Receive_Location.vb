@@ -37,10 +37,10 @@ Public Class ms_Customer_Receive_Location
         _dataTable = FillTable(strSQL, values)
     End Sub
 
-    ''' <summary>Receive locations with their customer (Customer_Id, Customer_Name) under the caller's conditions.</summary>
+    ''' <summary>Receive locations with their customer (Customer_Id, Customer_Name) under the caller's WHERE clause.</summary>
     Public Sub getPopup_Search(ByVal strWhere As String)
         Fill(" SELECT * FROM (SELECT R.*, ms_Customer.Customer_Id, ms_Customer.Customer_Name FROM ms_Customer_Receive_Location R " & _
-             " LEFT JOIN ms_Customer ON R.Customer_Index = ms_Customer.Customer_Index) ms_Customer_Receive_Location WHERE 1 = 1 " & strWhere & _
+             " LEFT JOIN ms_Customer ON R.Customer_Index = ms_Customer.Customer_Index) ms_Customer_Receive_Location " & strWhere & _
              " ORDER BY Customer_Receive_Location_Id ")
     End Sub
 

@@ -30,7 +30,9 @@ Partial Public Class frmASN
                 ' The found index is written to the row first, so that the read below and the
                 ' package calls use the looked-up record.
                 dgvASNItem.Rows(RowIndex).Cells("col_Sku_Index").Value = dt.Rows(0).Item("Sku_Index").ToString
-                dgvASNItem.Rows(RowIndex).Cells("col_Sku_Id").Value = dt.Rows(0).Item("Sku_ID").ToString
+                ' Written only when it differs: the write raises this grid's CellValueChanged again, which Mono does
+                ' for an equal value too, and that handler calls back here.
+                If CStr(dgvASNItem.Rows(RowIndex).Cells("col_Sku_Id").Value) <> dt.Rows(0).Item("Sku_ID").ToString Then dgvASNItem.Rows(RowIndex).Cells("col_Sku_Id").Value = dt.Rows(0).Item("Sku_ID").ToString
                 dgvASNItem.Rows(RowIndex).Cells("ColDescription").Value = dt.Rows(0).Item("Str1").ToString
                 dgvASNItem.Rows(RowIndex).Cells("cbo_Package_Index").Value = dt.Rows(0).Item("Package").ToString
                 dgvASNItem.Rows(RowIndex).Cells("colProductType").Value = dt.Rows(0).Item("ProductType").ToString

@@ -257,7 +257,7 @@ Partial Public Class frmASN
             pcboPackage.DataSource = pdtbMaster
             ' Assigning a new cell gives this row its own data source, so rows with different SKUs
             ' list different packages.
-            dgvASNItem.Rows(RowIndex).Cells("cbo_PackageCal") = pcboPackage
+            WMS_SM_Formula.W_Function.SetGridCell(dgvASNItem.Rows(RowIndex), "cbo_PackageCal", pcboPackage)
             If pdtbMaster.Rows.Count = 1 Then
                dgvASNItem.Rows(RowIndex).Cells("cbo_PackageCal").Value = pdtbMaster.Rows(0)("Package_Index").ToString
             Else
@@ -287,7 +287,7 @@ Partial Public Class frmASN
             pcboPackage.DisplayMember = "Package"
             pcboPackage.ValueMember = "Package_Index"
             pcboPackage.DataSource = pdtbMaster
-            dgvASNItem.Rows(RowIndex).Cells("cbo_Package_Index") = pcboPackage
+            WMS_SM_Formula.W_Function.SetGridCell(dgvASNItem.Rows(RowIndex), "cbo_Package_Index", pcboPackage)
             dgvASNItem.Rows(RowIndex).Cells("cbo_Package_Index").Value = pdtbMaster.Rows(0)("Package_Index").ToString
 
             Return True

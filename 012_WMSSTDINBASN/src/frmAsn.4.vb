@@ -589,6 +589,9 @@ Partial Public Class frmASN
             If e.RowIndex <= -1 Then
                 Exit Sub
             End If
+            ' Mono raises this for an edit of the grid's new row before it adds the row, while its cells still
+            ' read as empty: the change is handled again once the row is in.
+            If e.RowIndex = dgvASNItem.NewRowIndex AndAlso dgvASNItem.IsCurrentCellInEditMode Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf dgvASNItem_CellValueChanged), sender, e) : Exit Sub
 
             ' While DataGridClick is False, edits here change no other cell and no total. Load
             ' sets it to True before anything else runs.

@@ -311,8 +311,8 @@ Partial Public Class frmDeposit_WMS
 
         Try
             ' When this check returns True, no lines are loaded and the status is not touched.
-            If xASN.CheckGetASNReceive(_DocumentPlan_Index) = True Then Exit Sub
-            xASN.getAdvanceShipNotice_No(_DocumentPlan_Index)
+            If xASN.CheckGetASNReceive(_DocumentPlan_No) = True Then Exit Sub
+            xASN.getAdvanceShipNotice_No(_DocumentPlan_No)
             xASNTable = xASN.DataTable
             If xASNTable.Rows.Count > 0 Then
                 ' The header is loaded before the lines. It also sets cboPlanReceive to 16 and
@@ -374,7 +374,7 @@ Partial Public Class frmDeposit_WMS
                 Next
                 ' The status changes only after every line is added. An exception part-way leaves
                 ' the status unchanged.
-                xASN.UpdateStatusReceive(_DocumentPlan_Index, WMS_STD_Master.invDocument_Status.GR_Checked)
+                xASN.UpdateStatusReceive(_DocumentPlan_No, WMS_STD_Master.invDocument_Status.GR_Checked)
             End If
         Catch ex As Exception
             Throw ex
@@ -424,13 +424,14 @@ Partial Public Class frmDeposit_WMS
             ' This drops the time of day. The round trip assumes the current culture reads
             ' dd/MM/yyyy.
             dtOrder.Value = CDate(Now.ToString("dd/MM/yyyy"))
-            ' A missing or unparseable date leaves the picker unchanged.
+            ' A missing or unparseable date leaves the picker unchanged. The date is set as a value: Mono's
+            ' picker reads a Text only in its own display format.
             If IsDate(xASNRow("Departure_Date").ToString) Then
 
-                dtpDeparture_Date.Text = CDate(xASNRow("Departure_Date").ToString).ToString("dd/MM/yyyy")
+                dtpDeparture_Date.Value = CDate(xASNRow("Departure_Date").ToString).Date
             End If
             If IsDate(xASNRow("Arrival_Date").ToString) Then
-                dtpArrival_Date.Text = CDate(xASNRow("Arrival_Date").ToString).ToString("dd/MM/yyyy")
+                dtpArrival_Date.Value = CDate(xASNRow("Arrival_Date").ToString).Date
             End If
 
             cboDocumentType.Text = xASNRow("DocumentType_Desc").ToString

@@ -305,7 +305,7 @@ Partial Public Class frmDeposit_WMS
                 cbopack.DisplayMember = "Package"
                 cbopack.ValueMember = "Package_Index"
                 cbopack.DataSource = dt
-                grdOrderItem.Rows(RowIndex).Cells("cbo_Receive_Package") = cbopack
+                WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_Receive_Package", cbopack)
                 Return 1
             Else
                 Return -1

@@ -122,7 +122,7 @@ Partial Public Class frmDeposit_WMS
                 Dim c As New DataGridViewTextBoxCell
                 c.Value = " "
 
-                grdOrderItem.Rows(Grdrow).Cells("col_SkuItem") = c
+                WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", c)
                 c.Dispose()
                 Return 0
             End If
@@ -131,7 +131,7 @@ Partial Public Class frmDeposit_WMS
             ' The new button shows the column's NullValue text, so it looks like the column's
             ' other buttons.
             z.Value = grdOrderItem.Columns("col_SkuItem").DefaultCellStyle.NullValue
-            grdOrderItem.Rows(Grdrow).Cells("col_SkuItem") = z
+            WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", z)
             z.Dispose()
 
             Return 1

@@ -32,6 +32,7 @@ Partial Public Class frmDeposit_WMS
                 .Cells("col_ItemPrice_PerPackage").Value = dr("Price1").ToString
                 .Cells("chk_Mfg_Date").Value = False
                 .Cells("chkExp_Date").Value = False
+                For Each Tax As String In {"col_Tax1", "col_Tax2", "col_Tax3", "col_Tax4", "col_Tax5"} : .Cells(Tax).Value = "0.00" : Next
                 If _DEFAULT_QTY > 0 Then .Cells("col_Qty").Value = _DEFAULT_QTY
                 If _Location_Alias <> "" Then .Cells("Col_location").Value = _Location_Alias
                 If _DEFAULT_ITEMSTATUS <> "" Then .Cells("cbo_ItemStatus").Value = _DEFAULT_ITEMSTATUS
@@ -40,6 +41,7 @@ Partial Public Class frmDeposit_WMS
             grdOrderItem.Rows(RowIndex).Cells("cbo_Receive_Package").Value = dt.Rows(0)("Package_Index").ToString
             get_Package(RowIndex, dt.Rows(0)("Sku_Index").ToString)
             getgrdHandlingType(RowIndex)
+            getDocumentType_Itemstatus(RowIndex)
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -50,7 +52,7 @@ Partial Public Class frmDeposit_WMS
         Dim objSKU As New ms_SKU(ms_SKU.enuOperation_Type.enuSelect_Option)
         objSKU.getSKU_Package(Sku_Index)
         Dim cbo As New DataGridViewComboBoxCell With {.DisplayMember = "Package", .ValueMember = "Package_Index", .DataSource = objSKU.DataTable}
-        grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty") = cbo
+        WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_Package_ItemQty", cbo)
         If objSKU.DataTable.Rows.Count > 0 Then grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty").Value = objSKU.DataTable.Rows(0)("Package_Index").ToString
     End Sub
 
@@ -60,7 +62,7 @@ Partial Public Class frmDeposit_WMS
         objHandlingType.GetAllAsDataTable()
         Dim dt As DataTable = objHandlingType.DataTable
         Dim cbo As New DataGridViewComboBoxCell With {.DisplayMember = "Description", .ValueMember = "HandlingType_Index", .DataSource = dt}
-        grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType") = cbo
+        WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_HandlingType", cbo)
         If dt.Rows.Count > 0 Then grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType").Value = dt.Rows(0)("HandlingType_Index").ToString
     End Sub
 

@@ -115,9 +115,9 @@ Public Class frmCustomer_Receive_Location_PopUp
                 End With
             End If
 
-            ' Hiding ends the modal dialog while the chosen values stay readable on the form's
-            ' properties.
-            Me.Visible = False
+            ' Closing ends the modal dialog (Mono's does not end on hiding) while the chosen values
+            ' stay readable on the form's properties.
+            Me.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -133,7 +133,7 @@ Public Class frmCustomer_Receive_Location_PopUp
                 End With
             End If
 
-            Me.Visible = False
+            Me.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

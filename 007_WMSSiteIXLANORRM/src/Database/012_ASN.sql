@@ -56,7 +56,7 @@ CREATE TABLE [dbo].[tb_AdvanceShipNotice](
 	[Checker_Name] [nvarchar](100) NULL,
 	[Trip_Qty] [int] NULL,
 	[Status] [int] NULL,
-	[StatusReceive] [int] NULL,
+	[StatusReceive] [int] NULL DEFAULT (0),
 	[add_by] [varchar](50) NULL,
 	[add_date] [datetime] NULL,
 	[add_branch] [int] NULL,
@@ -101,17 +101,30 @@ CREATE TABLE [dbo].[tb_AdvanceShipNoticeItem](
  CONSTRAINT [PK_tb_AdvanceShipNoticeItem] PRIMARY KEY CLUSTERED ([AdvanceShipNoticeItem_Index] ASC)
 )
 GO
--- The lines of the confirmed notices with their header's transport fields and what is left to receive.
+-- The lines of the confirmed notices with their header's transport fields and what is left to receive (the
+-- line's weight, volume and net weight in proportion); the line's location (Str4) and pallet number (Str5).
 CREATE VIEW [dbo].[VIEW_ASN_Received] AS
 SELECT I.*, H.AdvanceShipNotice_No, H.AdvanceShipNotice_Date, H.Customer_Index, H.Supplier_Index, H.Status AS ASN_Status,
        H.Vassel_Name, H.Flight_No, H.Transport_by, H.Origin_Port_Id, H.Destination_Port_Id, H.Origin_Country_Id,
        H.Destination_Country_Id, H.Terminal_Id, H.Departure_Date, H.Arrival_Date,
-       SKU.Sku_Id, PK.Description AS Package_Des, I.Qty - ISNULL(I.Received_Qty, 0) AS Qty_Bal
+       SKU.Sku_Id, PK.Description AS Package_Des, I.Qty - ISNULL(I.Received_Qty, 0) AS Qty_Bal,
+       I.Str4 AS Location_Alias, I.Str5 AS Pallet_No,
+       ISNULL(I.Weight, 0) * (I.Qty - ISNULL(I.Received_Qty, 0)) / I.Qty AS Weight_Bal,
+       ISNULL(I.Volume, 0) * (I.Qty - ISNULL(I.Received_Qty, 0)) / I.Qty AS Volume_Bal,
+       ISNULL(I.Net_Weight, 0) * (I.Qty - ISNULL(I.Received_Qty, 0)) / I.Qty AS Net_weight_Bal
 FROM tb_AdvanceShipNoticeItem I
      INNER JOIN tb_AdvanceShipNotice H ON H.AdvanceShipNotice_Index = I.AdvanceShipNotice_Index
      LEFT JOIN ms_SKU SKU ON SKU.Sku_Index = I.Sku_Index
      LEFT JOIN ms_Package PK ON PK.Package_Index = I.Package_Index
 WHERE H.Status = 2 AND I.Status <> -1
+GO
+-- The header of a notice being received (the receiving form fills its header from it).
+CREATE VIEW [dbo].[VIEW_ASN_ReceivedHeader] AS
+SELECT H.*, H.Remark AS Comment, CAST(NULL AS nvarchar(200)) AS Str9, D.Description AS DocumentType_Desc,
+       CS.Str1 AS Customer_Shipping_ID, CS.Company_Name
+FROM tb_AdvanceShipNotice H
+     LEFT JOIN ms_DocumentType D ON D.DocumentType_Index = H.DocumentType_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = H.Customer_Shipping_Index
 GO
 -- The document statuses of the ASN process (16) for the screens' status filters.
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (16, 0, 'All', 0, 0)

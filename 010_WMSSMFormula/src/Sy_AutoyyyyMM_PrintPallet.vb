@@ -565,6 +565,18 @@ Public Class Sy_AutoyyyyMM_PrintPallet
                             strField_Date = "ProductionOrder_Date"
                             strField_Index = "ProductionOrderTAG_Index"
 
+                        Case 21
+                            strTable = "tb_Invoice"
+                            strField_No = "Invoice_No"
+                            strField_Date = "Invoice_Date"
+                            strField_Index = "Invoice_Index"
+
+                        Case 201
+                            strTable = "tb_MemoHeader"
+                            strField_No = "Memo_Id"
+                            strField_Date = "Memo_Date"
+                            strField_Index = "Memo_Index"
+
                     End Select
 
                     strSQL = GetSQLCHKAutoNumber(strTable, strField_No, pstrDocument_No, strField_Index, pstrDocument_Index)

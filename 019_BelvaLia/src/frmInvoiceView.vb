@@ -360,7 +360,7 @@ ExitRoutine:
 
 
                     doc_index = grdInvoiceItem.CurrentRow.Cells("col_Invoice_index").Value.ToString
-
+                    frm.CrystalReportViewer1.ReportSource = rpt.GetReportInfo(Process_Report, Utilitly.getReport_DraftDebitNote("'" & doc_index & "'"))
                     frm.ShowDialog()
                 Case "STORAGECHARGE_DRAFTDEBITNOTE"
                     If grdInvoiceItem.Rows.Count <= 0 Then

@@ -134,7 +134,7 @@ Partial Public Class frmInvoice
                     Me.ParameterRPT_2 = frmDate.dtEndDate.Value.ToString("dd/MM/yyyy") ' Last date
                     Document_Index = _Invoice_index
                     Dim ds_Invoice As New DataSet
-                    ds_Invoice = iReportInterface.getReport_DraftDebitNote(Document_Index)
+                    ds_Invoice = iReportInterface.getReport_DraftDebitNote("'" & Document_Index & "'")
                     frmReportViewerMain.CrystalReportViewer1.ReportSource = configreport.GetReportInfo(Report_Name, ds_Invoice)
                     frmReportViewerMain.ShowDialog()
 
@@ -143,7 +143,7 @@ Partial Public Class frmInvoice
                     Document_Index = _Invoice_index
                     Dim dtOtherCharge As New DataTable
                     Dim dsOtherCharge As New DataSet("dsInvoiceOtherCharge")
-                    dsOtherCharge = iReportInterface.getReport_DraftDebitNote(Document_Index)
+                    dsOtherCharge = iReportInterface.getReport_DraftDebitNote("'" & Document_Index & "'")
                     dsOtherCharge.Tables(0).TableName = "VIEW_RPT_InvoiceDraftDebitNote"
                     frmReportViewerMain.CrystalReportViewer1.ReportSource = configreport.GetReportInfo(Report_Name, dsOtherCharge)
                     frmReportViewerMain.ShowDialog()

@@ -417,7 +417,7 @@ Partial Public Class frmServiceCharge_Config
             ElseIf proceess = "22" Then
                 tbcServiceChargeConfig.SelectTab(tbpBillingCharge)
             Else
-                cboProcess.SelectedValue = grdShowService.Rows(e.RowIndex).Cells("col_DEFAULT_Process_Id").Value
+                cboProcess.SelectedValue = CInt(grdShowService.Rows(e.RowIndex).Cells("col_DEFAULT_Process_Id").Value)
                 tbcServiceChargeConfig.SelectTab(tbpHandlingCharge)
             End If
 

@@ -213,7 +213,8 @@ CREATE TABLE [dbo].[tb_Invoice_Payment](
 	[add_branch] [varchar](100) NULL,
 	[status_id] [int] NULL,
 	[update_by] [varchar](100) NULL,
-	[update_branch] [varchar](100) NULL
+	[update_branch] [varchar](100) NULL,
+	[add_date] [datetime] NULL DEFAULT (getdate())
 )
 GO
 CREATE TABLE [dbo].[tb_Invoice_PaymentType](
@@ -227,6 +228,24 @@ CREATE TABLE [dbo].[tb_Invoice_PaymentType](
 	[update_branch] [varchar](100) NULL,
 	[status_id] [int] NULL
 )
+GO
+-- The ways an invoice is paid (frmPayment, frmInvoice's payment condition).
+INSERT INTO tb_Invoice_PaymentType (PaymentType_Index, Description, status_id) VALUES ('1', N'เงินสด', 0)
+INSERT INTO tb_Invoice_PaymentType (PaymentType_Index, Description, status_id) VALUES ('2', N'เช็ค', 0)
+INSERT INTO tb_Invoice_PaymentType (PaymentType_Index, Description, status_id) VALUES ('3', N'โอนเงิน', 0)
+GO
+-- The invoice (process 21) and memo (process 201) document types, and the Sy_AutoNumber keys of their numbering
+-- (ms_DocumentType_PrintPallet rows in 950_Views.sql).
+INSERT INTO ms_DocumentType (DocumentType_Index, Description, status_id, Process_Id, DocumentType_Id) VALUES ('0210000000001', N'ใบแจ้งหนี้', 0, 21, 'INV')
+INSERT INTO ms_DocumentType (DocumentType_Index, Description, status_id, Process_Id, DocumentType_Id) VALUES ('2010000000001', N'บันทึกค่าบริการ', 0, 201, 'MEMO')
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Invoice_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Memo_Id', '0', 1)
+GO
+-- The invoice printouts that frmInvoice and frmInvoiceView list (process 21): the draft debit note over
+-- VIEW_RPT_InvoiceDraftDebitNote, as part 025's Loading_Report_Customize fills it.
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('INV_PRINTOUT', 'BelvaLia', 1, 'dsInvoiceOtherCharge', 'VIEW_RPT_InvoiceDraftDebitNote', 'VIEW_RPT_InvoiceDraftDebitNote', 'INV_PRINTOUT.rpt', N'ใบแจ้งหนี้', 21, 1),
+('STORAGECHARGE_DRAFTDEBITNOTE', 'BelvaLia', 2, 'dsInvoiceOtherCharge', 'VIEW_RPT_InvoiceDraftDebitNote', 'VIEW_RPT_InvoiceDraftDebitNote', 'STORAGECHARGE_DRAFTDEBITNOTE.rpt', N'Draft Debit Note', 21, 1)
 GO
 CREATE TABLE [dbo].[tb_MemoHeader](
 	[Memo_Index] [varchar](100) NULL,
@@ -594,6 +613,15 @@ CREATE TABLE [dbo].[svms_ServiceFee_Unit](
 	[status_id] [int] NULL
 )
 GO
+-- The units a rate charges by (frmServiceCharge_Config's unit lists, group 1; the storage-charge calculation reads
+-- 1 quantity, 2 weight, 3 volume, 4 RT, 9 pallets; 8 is the fixed amount the rate screen saves apart).
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('1', 'QTY', '1', N'จำนวน', 0)
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('2', 'KG', '1', N'น้ำหนัก', 0)
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('3', 'M3', '1', N'ปริมาตร', 0)
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('4', 'RT', '1', N'RT', 0)
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('8', 'FIX', '0', N'เหมาจ่าย', 0)
+INSERT INTO svms_ServiceFee_Unit (ServiceFee_Unit_Index, ServiceFee_Unit_Id, ServiceGroup_Id, Description, status_id) VALUES ('9', 'PALLET', '1', N'พาเลท', 0)
+GO
 CREATE TABLE [dbo].[svar_TransactionLocationBillingDaily](
 	[TransactionLocationBillingDaily_Index] [varchar](100) NULL,
 	[Invoice_Index] [varchar](100) NULL,
@@ -863,7 +891,7 @@ GO
 -- An invoice's lines with their service charge, group and memo (frmInvoice).
 CREATE VIEW [dbo].[VIEW_InvoiceItem] AS
 SELECT II.*, II.Qty AS Total_Qty, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
-       MH.Memo_Id, MH.Memo_Date
+       MH.Memo_Id, MH.Memo_Date, II.Flo5 AS Charge_Value, II.Flo4 AS MinimumRate, II.Flo3 AS Pallet, II.Flo2 AS RT, 0 AS NewRow
 FROM tb_InvoiceItem II
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
      LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index

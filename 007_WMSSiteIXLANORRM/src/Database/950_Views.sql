@@ -321,7 +321,7 @@ CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
 	[Description] [nvarchar](255) NULL,
 	[Process_Id] [int] NULL,
 	[status_id] [int] NULL,
-	[Format_Date] [datetime] NULL,
+	[Format_Date] [varchar](50) NULL,
 	[Format_Running] [varchar](100) NULL,
 	[Format_Document] [varchar](100) NULL,
 	[Sys_Key_Name] [varchar](100) NULL,
@@ -354,6 +354,11 @@ CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
 	[ProductionOrderTAG_Index] [varchar](50) NULL,
 	[DUPDOC] [varchar](100) NULL
 )
+GO
+-- The numbering of the invoice and memo document types (020_Billing.sql), which part 010's Sy_AutoyyyyMM_PrintPallet
+-- reads by the document type's index: running numbers kept in Sy_AutoNumber under Sys_Key_Name.
+INSERT INTO ms_DocumentType_PrintPallet (DocumentTypePrintPallet_Index, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, Reset_Running_By) VALUES ('0210000000001', N'ใบแจ้งหนี้', 21, 0, 'yyMM', '0000', 'INV[Format_Date][Format_Running]', 'Invoice_No', 'M')
+INSERT INTO ms_DocumentType_PrintPallet (DocumentTypePrintPallet_Index, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, Reset_Running_By) VALUES ('2010000000001', N'บันทึกค่าบริการ', 201, 0, 'yyMM', '0000', 'MM[Format_Date][Format_Running]', 'Memo_Id', 'M')
 GO
 CREATE TABLE [dbo].[ms_Shift](
 	[status_id] [int] NULL
@@ -469,49 +474,23 @@ CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
 	[MaxDate] [datetime] NULL
 )
 GO
-CREATE TABLE [dbo].[View_Handling](
-	[status_id] [int] NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[ServiceCharge_Id] [varchar](100) NULL,
-	[ServiceCharge_desc] [nvarchar](500) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
-	[Container_Index] [varchar](100) NULL,
-	[Container_desc] [nvarchar](500) NULL,
-	[VehicleType_Index] [varchar](13) NULL,
-	[VehicleType_desc] [nvarchar](500) NULL,
-	[Type] [varchar](100) NULL,
-	[Type_Id] [int] NULL,
-	[Type_desc] [nvarchar](500) NULL,
-	[Type_Index] [varchar](100) NULL,
-	[DocumentRef] [varchar](100) NULL,
-	[Description] [nvarchar](255) NULL,
-	[Remark] [nvarchar](255) NULL,
-	[RatePerItem] [float] NULL,
-	[Total_Qty] [float] NULL,
-	[Weight] [float] NULL,
-	[Volume] [float] NULL,
-	[Charge_Value] [float] NULL,
-	[Rate] [float] NULL,
-	[Amount] [float] NULL,
-	[Pallet] [int] NULL,
-	[MinimumRate] [float] NULL,
-	[RT] [float] NULL,
-	[Memo_Id] [varchar](100) NULL,
-	[Memo_Date] [datetime] NULL,
-	[Memo_Index] [varchar](100) NULL,
-	[Memo_Item_Index] [varchar](100) NULL,
-	[Seq] [int] NULL,
-	[Str1] [nvarchar](100) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Str3] [nvarchar](100) NULL,
-	[Str4] [nvarchar](100) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[Str6] [nvarchar](100) NULL,
-	[ServiceFee_Unit_Index] [varchar](100) NULL,
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceHandling] [varchar](100) NULL
-)
+-- A customer's rates (020's svar_Handling.getServiceHandling / SelectServiceName: the rate, invoice and memo screens),
+-- with the names of their service charge, group, document type, unit, currency, product, container, vehicle and handling type.
+CREATE VIEW [dbo].[View_Handling] AS
+SELECT H.*, SC.ServiceCharge_Id, SC.Description AS ServiceCharge_desc, SC.Description AS ServiceCharge_Name,
+       SCG.Description AS ServiceChargeGroup_desc, DT.Description AS DocumentType_desc, U.ServiceGroup_Id AS UnitType,
+       U.Description AS UnitName, CU.Description AS Currency_Name, PT.ProductType_Id, CT.Description AS Container_desc,
+       VT.Description AS VehicleType_desc, HT.Type_Index AS Type_Id, HT.Type AS Type_Desc, HT.Type AS HandlingType_Desc
+FROM svar_Handling H
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = H.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = H.ServiceChargeGroup_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = H.DocumentType_Index
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = H.ServiceFee_Unit_Index
+     LEFT JOIN svms_Currency CU ON CU.Currency_Index = H.Currency_Index
+     LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = H.ProductType_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = H.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = H.VehicleType_Index
+     LEFT JOIN svar_HandlingType_Charge HT ON HT.Type_Index = H.HandlingType_Index
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_VR] AS
 SELECT LB.*,
@@ -545,31 +524,22 @@ SELECT PO.*,
 FROM tb_ProductionOrder PO
 LEFT JOIN ms_SKU S ON PO.Sku_Index = S.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceDraftDebitNote](
-	[Invoice_Date] [datetime] NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Company_Name] [nvarchar](255) NULL,
-	[Customer_Name] [nvarchar](255) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[Service_Charge_desc] [float] NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
-	[Qty] [float] NULL,
-	[Weight] [float] NULL,
-	[Volume] [float] NULL,
-	[Pallet] [int] NULL,
-	[Charge_Value] [float] NULL,
-	[Amount] [float] NULL,
-	[AmountItem] [float] NULL,
-	[Discount_Amt] [float] NULL,
-	[UnitPrice] [float] NULL,
-	[Invoice_Index] [varchar](100) NULL,
-	[MinimumRate] [float] NULL,
-	[Flo5] [float] NULL,
-	[Str10] [nvarchar](2000) NULL,
-	[MinimumCharge] [float] NULL,
-	[Invoice_No] [nvarchar](255) NULL
-)
+-- The draft debit note of part 025's Loading_Report_Customize and 020's Report_Customize_Invoice: one row per
+-- invoice line, with its invoice's header, customer, ship-to, service charge and group.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceDraftDebitNote] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Due_Date, I.Tax_No, I.Ref_No1, I.Ref_No2, I.Credit_Term, I.Exchange_Rate,
+       I.Payment_Ref, I.FullPaid_Date, I.Discount_Percent, I.Discount_Amt, I.Deposit_Amt, I.Total_Amt, I.VAT_Percent, I.VAT, I.Net_Amt,
+       I.Billing_Address, I.Billing_Tel, I.Billing_Fax, I.Shipping_Address, I.Shipping_Tel, I.Shipping_Fax, I.Customer_Shipping_Index,
+       I.Customer_Index, I.PaymentMethod_Index, I.Status, I.Flo5, I.Str10, S.Company_Name, C.Customer_Name,
+       II.Item_Seq AS InvoiceItem, II.ServiceCharge_Index, SC.Description AS Service_Charge_desc, II.ServiceChargeGroup_Index,
+       SCG.Description AS ServiceChargeGroup_desc, II.Qty, II.Weight, II.Volume, II.Flo3 AS Pallet, II.Flo5 AS Charge_Value,
+       II.UnitPrice, II.Amount, II.Amount AS AmountItem, II.Flo4 AS MinimumRate, II.Flo4 AS MinimumCharge
+FROM tb_Invoice I
+     INNER JOIN tb_InvoiceItem II ON II.Invoice_Index = I.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_Customer_Shipping S ON S.Customer_Shipping_Index = I.Customer_Shipping_Index
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Update](
 	[Invoice_Index] [varchar](100) NULL
@@ -1801,12 +1771,11 @@ CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
 	[ServiceChargeGroup_Index] [varchar](100) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_ServiceChargeGroup](
-	[status_id] [int] NULL,
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[IsActiveGroup] [bit] NULL
-)
+-- A customer's service-charge groups (020's svar_ServiceChargeGroup.SearchData_Click: the rate, invoice and memo screens).
+CREATE VIEW [dbo].[VIEW_ServiceChargeGroup] AS
+SELECT G.*, SC.ServiceCharge_Id, SC.Description AS ServiceCharge_desc
+FROM svar_ServiceChargeGroup G
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = G.ServiceCharge_Index
 GO
 CREATE TABLE [dbo].[VIEW_SHARP_Adjust_Detail](
 	[Adjust_Index] [varchar](13) NULL,

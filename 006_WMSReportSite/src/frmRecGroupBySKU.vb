@@ -166,7 +166,7 @@ Public Class frmRecGroupBySKU
             ' any time on the last chosen day count. For example, an end date of 15/03/2024 gives
             ' Order_Date < '03/16/2024 00:00:00'.
             EndDate = Format(cboEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString + "  00:00:00"
-            strSQL &= " AND((O.Order_Date >= '" & StartDate & "') AND (O.Order_Date < '" & EndDate & "'))"
+            strSQL &= " AND ((O.Order_Date >= '" & StartDate & "') AND (O.Order_Date < '" & EndDate & "'))"
 
             strStartCusCode = txtStartSKU.Text.Trim
             strEndCusCode = txtEndSKU.Text.Trim

@@ -131,6 +131,14 @@ Public Class frmReportViewerMain
 
 
     ''' <summary>
+    ''' A report with no rows closes the viewer from Load. The close waits for the message loop, so the
+    ''' caller's Show or ShowDialog returns first instead of working on a form disposed under it.
+    ''' </summary>
+    Public Shadows Sub Close()
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf MyBase.Close)) Else MyBase.Close()
+    End Sub
+
+    ''' <summary>
     ''' Reads Report_Name, Document_Index and the public parameter fields once, when the form first
     ''' loads, so callers must set all of them before showing the form. Each Case fetches the rows
     ''' with the filter, tells the user when the named table is empty, and otherwise fills the

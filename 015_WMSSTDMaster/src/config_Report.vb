@@ -120,7 +120,7 @@ Public Class config_Report
         Return GetReportInfo(pstrReport_Name, "")
     End Function
 
-    ''' <summary>The report of the given name, with the rows of its view that pstrWhere (an AND clause) keeps.</summary>
+    ''' <summary>The report of the given name, with the rows of its view that pstrWhere (an AND clause, or a whole SELECT) keeps.</summary>
     Public Function GetReportInfo(ByVal pstrReport_Name As String, ByVal pstrWhere As String) As ReportDocument
         Return GetReportInfo(pstrReport_Name, pstrWhere, Nothing)
     End Function
@@ -130,7 +130,8 @@ Public Class config_Report
         Dim drConfig As DataRow = LoadConfig(pstrReport_Name)
         Dim ds As New DataSet(drConfig("DataSet_Name").ToString)
         SQLServerCommand.Parameters.Clear()
-        Fill("SELECT * FROM " & drConfig("View_Name").ToString & " WHERE 1=1 " & pstrWhere)
+        ' A caller that holds its whole SELECT over the view (019's invoice summary) passes it in place of the clause.
+        Fill(If(pstrWhere.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase), pstrWhere, "SELECT * FROM " & drConfig("View_Name").ToString & " WHERE 1=1 " & pstrWhere))
         Dim dt As DataTable = GetDataTable
         dt.TableName = drConfig("DataTable_Name").ToString
         ds.Tables.Add(dt)

@@ -413,31 +413,21 @@ CREATE TABLE [dbo].[VIEW_RPT_Group_LastWithdrawDate](
 	[LastWithdraw_Date] datetime NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceSummary](
-	[Invoice_No] nvarchar(255) NULL,
-	[Invoice_Date] datetime NULL,
-	[Remark] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Amount] float NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Due_Date] datetime NULL,
-	[DocumentType_Id] nvarchar(255) NULL,
-	[Document_Des] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Process_Name] nvarchar(255) NULL,
-	[Credit_Term] nvarchar(255) NULL,
-	[PaymentMethod_Index] varchar(50) NULL,
-	[Paymen_Des] nvarchar(255) NULL,
-	[Status_das] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Payment_Des] nvarchar(255) NULL,
-	[Status] int NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL
-)
+-- The invoice summary (006's and 019's frmInvoieSummary): one row per invoice line (Seq, Description, Amount,
+-- ServiceCharge_Index) with its invoice's number, dates, customer, document type, payment condition and status.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceSummary] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Remark, I.Ref_No1, I.Ref_No2, II.Amount, I.Net_Amt, I.Customer_Index,
+       C.Customer_Name, C.Customer_Id, I.Due_Date, I.DocumentType_Index, DT.DocumentType_Id, DT.Description AS Document_Des,
+       DT.Process_Id, P.Process_Name, I.Credit_Term, I.PaymentMethod_Index, PT.Description AS Paymen_Des,
+       PT.Description AS Payment_Des, I.Status, PS.Description AS Status_das, II.Item_Seq AS Seq, II.Description,
+       II.ServiceCharge_Index
+FROM tb_Invoice I
+     INNER JOIN tb_InvoiceItem II ON II.Invoice_Index = I.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+     LEFT JOIN ms_Process P ON P.Process_Id = DT.Process_Id
+     LEFT JOIN tb_Invoice_PaymentType PT ON PT.PaymentType_Index = I.PaymentMethod_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 21 AND PS.Status = I.Status
 GO
 CREATE TABLE [dbo].[VIEW_RPT_MonthlyInOut](
 	[Customer_Index] varchar(50) NULL,
@@ -458,14 +448,33 @@ CREATE TABLE [dbo].[VIEW_RPT_Packing_Summary](
 	[Packing_No] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_PaymentSummary](
-	[Payment_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Payment_No] nvarchar(255) NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Invoice_Date] datetime NULL
-)
+-- The payment summary (006's frmPaymentSummary, dsPayment): each payment with its invoice, customer, payment type
+-- and the invoice's document type.
+CREATE VIEW [dbo].[VIEW_RPT_PaymentSummary] AS
+SELECT P.Payment_No, P.Payment_Date, P.Payment_Index, P.Invoice_Index, I.Invoice_No, P.Invoice_Date, P.Payment_Amount,
+       P.Invoice_Amount, P.Customer_Index, P.address, P.tel, P.fax, P.Comment, P.add_by, P.add_date, P.add_branch,
+       P.update_by, P.status_id AS Status_id, T.Description, C.Customer_Name, C.Customer_Id, P.PaymentType_Index,
+       I.DocumentType_Index, DT.Description AS DocumentType_Des
+FROM tb_Invoice_Payment P
+     LEFT JOIN tb_Invoice I ON I.Invoice_Index = P.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
+     LEFT JOIN tb_Invoice_PaymentType T ON T.PaymentType_Index = P.PaymentType_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+GO
+-- The invoices still owing (006's frmPending_Payment, dsPayment): each billed or partly paid invoice with what is paid
+-- (Payment_Amount) and what is left (Invoice_Amount).
+CREATE VIEW [dbo].[VIEW_RPT_Pending_Payment] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Customer_Index, C.Customer_Name, C.Customer_Id, I.DocumentType_Index,
+       DT.Description AS DocumentType_Des, I.Net_Amt, I.Status AS Status_id, PS.Description,
+       (SELECT MAX(P.Payment_No) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index) AS Payment_No,
+       (SELECT MAX(P.Payment_Date) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index) AS Payment_Date,
+       ISNULL((SELECT SUM(P.Payment_Amount) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index), 0) AS Payment_Amount,
+       I.Net_Amt - ISNULL((SELECT SUM(P.Payment_Amount) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index), 0) AS Invoice_Amount
+FROM tb_Invoice I
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 21 AND PS.Status = I.Status
+WHERE I.Status IN (2, 4)
 GO
 CREATE TABLE [dbo].[VIEW_RPT_ProductOverStock](
 	[Sku_Index] varchar(50) NULL,

@@ -208,4 +208,81 @@ Public Class SqlServerStandInTests
         Dim row = view.DataTable.Rows(0)
         Assert.Equal({"SOAP-1", "Soap", "Good"}, {CStr(row("Sku_Id")), CStr(row("Product_Name_th")), CStr(row("Status"))})
     End Sub
+
+    <Fact>
+    Public Sub ScriptFunctions_RunInStatements_QualifiedOrNot()
+        Dim sku = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & sku & "P', 'Piece'), ('" & sku & "B', 'Box')",
+                               "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Package_Index) VALUES ('" & sku & "', 'S1', '" & sku & "P')",
+                               "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio) VALUES ('" & sku & "', '" & sku & "', '" & sku & "B', 12)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        db.SetSQLString = "SELECT dbo.udf_Show_PackageItem('" & sku & "', '" & sku & "B') AS Box, udf_Show_PackageItem('" & sku & "', '" & sku & "P') AS Piece, dbo.udf_getStockAgeInterval(2) AS Interval2"
+        db.EXEC_DataAdapter()
+        Dim row = db.GetDataTable.Rows(0)
+        Assert.Equal({"Box (12 Piece)", "Piece"}, {CStr(row("Box")), CStr(row("Piece"))})
+        Assert.Equal(60, row("Interval2"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateSetWithTheTablesName_UpdatesTheColumn()
+        ' tb_Transaction.UPDATEBAL_MSLOCATION (part 020): UPDATE ms_Location SET ms_Location.Current_Qty = (SELECT SUM ...)
+        Dim location = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"INSERT INTO ms_Location (Location_Index, Location_Alias) VALUES ('" & location & "', 'A-01')",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Qty_Bal, Weight_Bal, Volume_Bal) VALUES ('" & location & "1', '" & location & "', 4, 2, 1), ('" & location & "2', '" & location & "', 6, 3, 1)"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        Dim transaction As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.UPDATE)
+        transaction.UPDATEBAL_MSLOCATION()
+        Assert.Equal("10|5", Scalar("SELECT CONVERT(varchar(10), Current_Qty) + '|' + CONVERT(varchar(10), Current_Weight) FROM ms_Location WHERE Location_Index = '" & location & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub TextKeyWithTrailingSpaces_FindsTheSameRow()
+        ' getSys_Value("PalletType_History_Index ") (parts 004, 014, 022) goes on with the counter of the key without the space.
+        Dim key = NewIndex()
+        Dim numbers As New Sy_AutoNumber
+        Dim first = numbers.getSys_Value(key)
+        Assert.NotEqual(first, numbers.getSys_Value(key & "  "))
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM Sy_AutoNumber WHERE Sys_Key LIKE '" & key & "%'"))
+    End Sub
+
+    <Fact>
+    Public Sub NumberComparedWithText_ComparesAsNumbers()
+        Dim index = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.SetSQLString = "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Str1, Qty) VALUES ('" & index & "', '0123', NULL)"
+        db.EXEC_Command()
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & index & "' AND ISNULL(Qty, 0) = '0' AND LTRIM(Str1) IN (123, 7)"))
+    End Sub
+
+    <Fact>
+    Public Sub DateOutOfRange_GivesSqlServersError()
+        ' frmTransportLoadDoc (part 031) saves a manifest whose unset times are Nothing (0001-01-01), a statement of several packets.
+        Dim manifest As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest() With {.Time_OutToPickup = Nothing}
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() manifest.Insert())
+        Assert.Contains("SqlDateTime overflow", ex.Message)
+    End Sub
+
+    <Fact>
+    Public Sub InsertExec_PutsTheProceduresRowsIntoTheTable()
+        ' as svar_StorageCharge (part 020): INSERT INTO tmp_RPT_STORAGECHARGE_WITHDRAW EXEC dbo.spCalculateRateDaily_WithDraw ...
+        Dim name = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        For Each statement In {"CREATE PROCEDURE sp_" & name & " @Qty float AS SELECT 'A' AS Kind, @Qty * 2 AS Qty UNION ALL SELECT 'B', @Qty",
+                               "CREATE TABLE tmp_" & name & " (Kind varchar(10), Qty float)",
+                               "INSERT INTO tmp_" & name & " EXEC dbo.sp_" & name & " 2.5"}
+            db.SetSQLString = statement
+            db.EXEC_Command()
+        Next
+        Assert.Equal("7.5", Scalar("SELECT SUM(Qty) FROM tmp_" & name & " WHERE Kind IN ('A', 'B')"))
+    End Sub
 End Class

@@ -12,7 +12,8 @@ Public Class frmPending_Payment
             frmReportViewerMain.Report_Name = "rptPending_Payment"
             frmReportViewerMain.Document_Index = Set_strSQL()
             frmReportViewerMain.ShowDialog()
-            Me.Close()
+            ' Closed once Show has returned: a form closed inside its own Load is disposed under the caller's Show.
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message.ToString)
         End Try

@@ -242,12 +242,10 @@ INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Invoice_No', 
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Memo_Id', '0', 1)
 GO
 -- The invoice printouts that frmInvoice and frmInvoiceView list (process 21): the draft debit note over
--- VIEW_RPT_InvoiceDraftDebitNote, as part 025's Loading_Report_Customize fills it; and the invoice summary that
--- frmReportViewerMain_StorageCharge opens by name (not listed).
+-- VIEW_RPT_InvoiceDraftDebitNote, as part 025's Loading_Report_Customize fills it.
 INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
 ('INV_PRINTOUT', 'BelvaLia', 1, 'dsInvoiceOtherCharge', 'VIEW_RPT_InvoiceDraftDebitNote', 'VIEW_RPT_InvoiceDraftDebitNote', 'INV_PRINTOUT.rpt', N'ใบแจ้งหนี้', 21, 1),
-('STORAGECHARGE_DRAFTDEBITNOTE', 'BelvaLia', 2, 'dsInvoiceOtherCharge', 'VIEW_RPT_InvoiceDraftDebitNote', 'VIEW_RPT_InvoiceDraftDebitNote', 'STORAGECHARGE_DRAFTDEBITNOTE.rpt', N'Draft Debit Note', 21, 1),
-('RPTINVOICESUMMARY', 'BelvaLia', 3, 'dsInvoiceSummary', 'VIEW_RPT_InvoiceSummary', 'VIEW_RPT_InvoiceSummary', 'RPTINVOICESUMMARY.rpt', N'RPTINVOICESUMMARY', 0, 0)
+('STORAGECHARGE_DRAFTDEBITNOTE', 'BelvaLia', 2, 'dsInvoiceOtherCharge', 'VIEW_RPT_InvoiceDraftDebitNote', 'VIEW_RPT_InvoiceDraftDebitNote', 'STORAGECHARGE_DRAFTDEBITNOTE.rpt', N'Draft Debit Note', 21, 1)
 GO
 CREATE TABLE [dbo].[tb_MemoHeader](
 	[Memo_Index] [varchar](100) NULL,

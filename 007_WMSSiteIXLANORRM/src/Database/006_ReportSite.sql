@@ -225,20 +225,20 @@ CREATE TABLE [dbo].[VIEW_MovementSummary](
 	[Sku_name_en] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderSummary](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Status_id] int NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Supplier_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Order_date] datetime NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL,
-	[Order_No] nvarchar(255) NULL,
-	[OrderItem_Index] varchar(50) NULL,
-	[Order_Index] varchar(50) NULL
-)
+-- The receipt summary (frmOrderSummary, dsOrderSummary): each receipt line with its receipt, customer, supplier,
+-- product, document type and status text (ms_ProcessStatus of process 1).
+CREATE VIEW [dbo].[VIEW_OrderSummary] AS
+SELECT O.*, 1 AS Process_Id, O.Status AS Status_id, OI.OrderItem_Index, OI.Sku_Index, OI.Plot, OI.ItemStatus_Index, OI.Qty,
+       OI.Total_Qty, OI.Weight, OI.Volume, C.Customer_Id, C.Customer_Name, SP.Supplier_Id, SP.Supplier_Name, S.Sku_Id,
+       P.Product_Name_th, P.Product_Name_en, DT.Description AS DocumentType_Des, PS.Seq, PS.Description
+FROM tb_Order O
+     INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+     LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = O.Supplier_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 1 AND PS.Status = O.Status
 GO
 CREATE TABLE [dbo].[VIEW_OrderWithPO](
 	[OrderItem_Index] varchar(50) NULL,
@@ -391,9 +391,13 @@ CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
 	[ProductType_Index] varchar(50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_Group_LastWithdrawDate](
-	[LastWithdraw_Date] datetime NULL
-)
+-- The last day each SKU went out (frmDeadStockSummary): the latest withdrawal not cancelled.
+CREATE VIEW [dbo].[VIEW_RPT_Group_LastWithdrawDate] AS
+SELECT WI.Sku_Index, MAX(W.Withdraw_Date) AS LastWithdraw_Date
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+WHERE W.Status <> -1 AND ISNULL(WI.Status, 0) <> -1
+GROUP BY WI.Sku_Index
 GO
 -- The invoice summary (006's and 019's frmInvoieSummary): one row per invoice line (Seq, Description, Amount,
 -- ServiceCharge_Index) with its invoice's number, dates, customer, document type, payment condition and status.
@@ -531,20 +535,17 @@ CREATE TABLE [dbo].[VIEW_RPT_RecGroupByProduct](
 	[Status] int NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SKUDetail](
-	[Sku_Id] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Unit_Width] float NULL,
-	[Unit_Volume] float NULL,
-	[Barcode1] nvarchar(255) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[DescriptionPack] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Supplier_Id] nvarchar(255) NULL,
-	[customer_index] varchar(50) NULL,
-	[status_id] int NULL
-)
+-- The SKU register (frmReportMaster, dsMasterSku): each SKU with its product type, package, customer and supplier.
+CREATE VIEW [dbo].[VIEW_RPT_SKUDetail] AS
+SELECT S.Sku_Index, S.Sku_Id, S.Str1, S.Str2, S.Unit_Width, S.Unit_Length, S.Unit_Height, S.Unit_Weight, S.Unit_Volume,
+       S.Barcode1, S.Barcode2, P.ProductType_Index, PT.Description, PK.Description AS DescriptionPack, C.Customer_Id,
+       C.Customer_Name, SP.Supplier_Id, S.Customer_Index AS customer_index, S.status_id
+FROM ms_SKU S
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = S.Customer_Index
+     LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = S.Supplier_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SOpendingWithdraw](
 	[SalesOrder_Index] varchar(50) NULL,
@@ -763,52 +764,30 @@ CREATE TABLE [dbo].[VIEW_RPT_YearlyInOut](
 	[temp_ID] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_StockAgeSummary_ByTag](
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[ItemStatus_Id] nvarchar(255) NULL,
-	[ItemStatus_Des] nvarchar(255) NULL,
-	[Qty_Recieve_Package] float NULL,
-	[Qty_Bal] float NULL,
-	[Location_Alias] nvarchar(255) NULL,
-	[Warehouse_Index] varchar(50) NULL,
-	[Room_Index] varchar(50) NULL,
-	[Mfg_Date] datetime NULL,
-	[Exp_Date] datetime NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[ProductType_Des] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Package_sku] nvarchar(255) NULL,
-	[Recive_Package] nvarchar(255) NULL,
-	[Order_Date] datetime NULL,
-	[Order_No] nvarchar(255) NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[LocationBalance_Index] varchar(50) NULL,
-	[Volume_Bal] float NULL,
-	[Weight_Bal] float NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[Order_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Serial_No] nvarchar(255) NULL,
-	[Pallet_Qty] int NULL,
-	[Product_Index] varchar(50) NULL,
-	[Location_Index] varchar(50) NULL,
-	[AgeRemain] int NULL,
-	[AgeCountFromMfg] int NULL,
-	[AgeCountFromReceive] int NULL,
-	[Pallet_No] nvarchar(255) NULL,
-	[SKU_Name_th] nvarchar(255) NULL,
-	[SKU_Name_en] nvarchar(255) NULL,
-	[AgeHalfLife] int NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Ref_No3] nvarchar(255) NULL,
-	[Price1] float NULL,
-	[SumPrice] float NULL
-)
+-- Stock age by tag (frmExpiredProductSummary, the stock-age reports): each balance of tb_LocationBalance still held,
+-- with its product, status, location, receipt and ages in days (AgeRemain to expiry, from manufacture, from receipt);
+-- Numcount counts the tag.
+CREATE VIEW [dbo].[VIEW_StockAgeSummary_ByTag] AS
+SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB.ItemStatus_Index, ST.ItemStatus_Id,
+       ST.Description AS ItemStatus_Des, LB.Qty_Recieve_Package, LB.Qty_Bal, L.Location_Alias, L.Warehouse_Index, L.Room_Index,
+       LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
+       PK.Description AS Package_sku, PK.Description AS Recive_Package, O.Order_Date, O.Order_No, LB.Tag_No,
+       LB.LocationBalance_Index, LB.Volume_Bal, LB.Weight_Bal, LB.Lot_No, LB.Order_Index, C.Customer_Name, LB.Serial_No,
+       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, CAST(DATEDIFF(day, GETDATE(), LB.Exp_Date) AS int) AS AgeRemain,
+       DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS AgeCountFromMfg, DATEDIFF(day, O.Order_Date, GETDATE()) AS AgeCountFromReceive,
+       LB.Tag_No AS Pallet_No, S.Str1 AS SKU_Name_th, S.Str2 AS SKU_Name_en,
+       DATEDIFF(day, LB.Mfg_Date, LB.Exp_Date) / 2 AS AgeHalfLife, O.Ref_No2, O.Ref_No3, S.Price1,
+       LB.Qty_Bal * ISNULL(S.Price1, 0) AS SumPrice, 1 AS Numcount
+FROM tb_LocationBalance LB
+     LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+     LEFT JOIN ms_ItemStatus ST ON ST.ItemStatus_Index = LB.ItemStatus_Index
+     LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+     LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = LB.Customer_Index
+WHERE LB.Qty_Bal > 0
 GO
 CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByMfgDate](
 	[Sku_Index] varchar(50) NULL,
@@ -998,64 +977,22 @@ CREATE TABLE [dbo].[V_RPT_Movement_Detail](
 	[Customer_Name] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[View_Tran_Card](
-	[Transaction_Index] varchar(50) NULL,
-	[Transaction_Id] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[ItemDefinition_Index] varchar(50) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[New_ItemStatus_Index] varchar(50) NULL,
-	[Process_Id] int NULL,
-	[Transation_Date] datetime NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[From_Location_Index] varchar(50) NULL,
-	[To_Location_Index] varchar(50) NULL,
-	[Location_Alias_To] nvarchar(255) NULL,
-	[Location_Alias_From] nvarchar(255) NULL,
-	[Qty_In] float NULL,
-	[Weight_In] float NULL,
-	[Volume_In] float NULL,
-	[Qty_Out] float NULL,
-	[Weight_Out] float NULL,
-	[Volume_Out] float NULL,
-	[Qty_Sku_Bal] float NULL,
-	[Weight_Sku_Bal] float NULL,
-	[Volume_Sku_Bal] float NULL,
-	[Qty_PLot_Bal] float NULL,
-	[Weight_PLot_Bal] float NULL,
-	[Volume_PLot_Bal] float NULL,
-	[Qty_ItemStatus_Bal] float NULL,
-	[Weight_ItemStatus_Bal] float NULL,
-	[Volume_ItemStatus_Bal] float NULL,
-	[Move_Qty] float NULL,
-	[Qty_Variance] float NULL,
-	[add_by] nvarchar(255) NULL,
-	[add_date] datetime NULL,
-	[add_branch] int NULL,
-	[update_by] datetime NULL,
-	[update_date] datetime NULL,
-	[update_branch] int NULL,
-	[Referent_1] nvarchar(255) NULL,
-	[Referent_2] nvarchar(255) NULL,
-	[Sku_name_th] nvarchar(255) NULL,
-	[Sku_name_en] nvarchar(255) NULL,
-	[StatusName] nvarchar(255) NULL,
-	[To_Location] nvarchar(255) NULL,
-	[From_Location] nvarchar(255) NULL,
-	[package_id] nvarchar(255) NULL,
-	[package_Name] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[ItemDefinition_Name1] nvarchar(255) NULL,
-	[Expr2] nvarchar(255) NULL,
-	[Expr3] nvarchar(255) NULL,
-	[DocuDes] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL
-)
+-- The stock card (frmTransaction, dsTranCard): each stock movement of tb_Transaction with its product's names,
+-- status, locations, package, item definition and document type.
+CREATE VIEW [dbo].[View_Tran_Card] AS
+SELECT T.*, P.Product_Name_th AS Sku_name_th, P.Product_Name_en AS Sku_name_en, ST.Description AS StatusName,
+       LT.Location_Alias AS To_Location, LF.Location_Alias AS From_Location, PK.Package_Id AS package_id,
+       PK.Description AS package_Name, S.Sku_Id, ID.ItemDefinition_Name AS ItemDefinition_Name1, DT.Description AS DocuDes,
+       T.Referent_1 AS Ref_No1
+FROM tb_Transaction T
+     LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ItemStatus ST ON ST.ItemStatus_Index = T.ItemStatus_Index
+     LEFT JOIN ms_Location LT ON LT.Location_Index = T.To_Location_Index
+     LEFT JOIN ms_Location LF ON LF.Location_Index = T.From_Location_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+     LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = T.ItemDefinition_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = T.DocumentType_Index
 GO
 CREATE TABLE [dbo].[ms_ProcessStatus](
 	[Process_Id] int NULL,

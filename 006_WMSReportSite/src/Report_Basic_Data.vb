@@ -179,6 +179,8 @@ Public Class Report_Basic_Data
     End Function
 
     Public Function Report_Audit_Log(ByVal pstrSQL As String) As DataSet
+        ' frmReportAudit_Log passes its clause (" and ...") over the view.
+        If Not pstrSQL.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then pstrSQL = "SELECT * FROM VIEW_Audit_Log WHERE 1=1 " & pstrSQL
         Return Report_Master(pstrSQL, "dsAudit_Log", "VIEW_Audit_Log")
     End Function
 

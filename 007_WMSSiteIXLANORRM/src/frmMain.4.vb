@@ -845,7 +845,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New BelvaLia.frmServiceCharge_Main
+            Dim frm As New BelvaLia.frmMemoView
 
             frm.MdiParent = Me
             frm.Show()

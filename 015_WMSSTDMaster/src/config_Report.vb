@@ -152,7 +152,10 @@ Public Class config_Report
         If TypeOf pSource Is DataTable Then
             dt = DirectCast(pSource, DataTable)
         Else
-            dt = getTableFromReader(CStr(pSource))
+            ' A caller's clause (" and ...", the audit log) keeps the rows of the report's view.
+            Dim strSQL As String = CStr(pSource)
+            If Not strSQL.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then strSQL = "SELECT * FROM " & LoadConfig(pstrReport_Name)("View_Name").ToString & " WHERE 1=1 " & strSQL
+            dt = getTableFromReader(strSQL)
         End If
         Return NewReport(LoadConfig(pstrReport_Name), dt)
     End Function

@@ -933,9 +933,12 @@ CREATE TABLE [dbo].[svar_HandlingType_Charge](
 	[status_id] [int] NULL
 )
 GO
--- A memo's items with their service charge and group (frmMemoMain).
+-- A memo's items with their service charge and group (frmMemoMain), and the quantities, rate and process its Str10
+-- and Flo1..Flo10 hold as frmMemoMain saves them.
 CREATE VIEW [dbo].[VIEW_MEMO_Item] AS
-SELECT MI.*, MI.status_id AS status, SC.ServiceCharge_Id, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc
+SELECT MI.*, MI.status_id AS status, SC.ServiceCharge_Id, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
+       MI.Str10 AS DocumentPlan_Index, MI.Flo1 AS Qty, MI.Flo2 AS Weight, MI.Flo3 AS Volume, MI.Flo4 AS RatePerItem, MI.Flo5 AS Charge_Value,
+       MI.Flo6 AS Pallet, MI.Flo7 AS MinimumRate, MI.Flo8 AS RT, MI.Flo10 AS Process_Id
 FROM tb_MemoItem MI
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = MI.ServiceCharge_Index
      LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = MI.ServiceChargeGroup_Index

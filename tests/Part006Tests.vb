@@ -40,10 +40,14 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub OrderSummary_TheScreensQuery_ViewerShowsTheLiveReceiptsOfTheRange()
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006I1', 'T006-1', '2031-03-10 09:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006I2', 'T006-2', '2031-03-15 23:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006I3', 'T006-3', '2031-03-16 00:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006I4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006-1', '2031-03-10 09:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I1', 'T006O1')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006-2', '2031-03-15 23:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I2', 'T006O2')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006-3', '2031-03-16 00:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I3', 'T006O3')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I4', 'T006O4')")
         Using screen As New frmOrderSummary
             Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 3, 10)
             Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 3, 15)
@@ -123,5 +127,63 @@ Public Class Part006Tests
         Exec("INSERT INTO VIEW_rptPacking (Packing_Index) VALUES ('T006K2')")
         Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
         Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
+    End Sub
+End Class
+
+''' <summary>Part 006 report screens of issue 31: the stock card and stock-age reports read the movements and balances
+''' entered, the audit log takes its clause, and a report with no rows closes its viewer once Show has returned.</summary>
+<Collection("Database")>
+Public Class Part006ReportViewTests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    <Fact>
+    Public Sub StockCard_ListsTheCustomersMovements_WithTheProductsNames()
+        Exec("INSERT INTO ms_Product (Product_Index, Product_Name_th, Product_Name_en) VALUES ('T006P', 'น้ำ', 'Water')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Product_Index, Sku_Id) VALUES ('T006K', 'T006P', 'T006-SKU')")
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Customer_Index, Transation_Date, Qty_In) VALUES ('T006T1', 'T006K', 'T006C', '2031-04-02', 100)")
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Customer_Index, Transation_Date, Qty_Out) VALUES ('T006T2', 'T006K', 'T006C', '2031-04-03', 10)")
+        Dim ds = New Report_Basic_Data().Report_Transation("SELECT * FROM View_Tran_Card WHERE (Customer_Index = 'T006C') AND (Transation_date BETWEEN '04/01/2031' AND '04/30/2031') ORDER BY Transation_date")
+        Dim rows = ds.Tables("View_Tran_Card").Rows
+        Assert.Equal(2, rows.Count)
+        Assert.Equal("T006-SKU", rows(0)("Sku_Id").ToString)
+        Assert.Equal("Water", rows(1)("Sku_name_en").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub ExpiringStock_CountsTheTagsHeld_WithTheirDaysLeft()
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Tag_No, Sku_Index, Customer_Index, Qty_Bal, Exp_Date) VALUES ('T006L1', 'T006-1', 'T006K', 'T006C', 5, '" & Date.Today.AddDays(5).ToString("yyyy-MM-dd") & "')")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Tag_No, Sku_Index, Customer_Index, Qty_Bal, Exp_Date) VALUES ('T006L2', 'T006-2', 'T006K', 'T006C', 5, '" & Date.Today.AddDays(40).ToString("yyyy-MM-dd") & "')")
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT SUM(Numcount) FROM VIEW_StockAgeSummary_ByTag WHERE Customer_Index = 'T006C' AND AgeRemain <= 15"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Assert.Equal("1", db.GetScalarOutput)
+    End Sub
+
+    <Fact>
+    Public Sub AuditLog_TakesTheScreensClause()
+        Dim ds = New Report_Basic_Data().Report_Audit_Log(" and (Log_Date between   '2031/01/01' and '2031/01/02 23:59:00')")
+        Assert.Equal(0, ds.Tables("VIEW_Audit_Log").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ViewerClosedFromLoad_ClosesAfterShowReturns()
+        Using viewer As New frmReportViewerMain
+            Dim shown = False
+            viewer.Report_Name = "none"
+            viewer.Document_Index = " AND 1=0"
+            AddHandler viewer.Load, Sub() viewer.Close()
+            viewer.Show()
+            shown = Not viewer.IsDisposed
+            Application.DoEvents()
+            Assert.True(shown)
+            Assert.False(viewer.Visible)
+        End Using
     End Sub
 End Class

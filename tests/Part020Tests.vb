@@ -166,3 +166,124 @@ Public Class Part020Tests
         Assert.Equal("True", config.getConfig_Key_DEFUALT(key))
     End Sub
 End Class
+
+''' <summary>Part 020 billing jobs of issues 31 and 33: an invoice numbered from its document type and read back
+''' through VIEW_InvoiceItem, a part payment numbered and left owing, a customer's rate, and a memo's lines.</summary>
+<Collection("Database")>
+Public Class Part020BillingJobTests
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar
+        db.EXEC_Command()
+        Return db.GetScalarOutput
+    End Function
+
+    Private Shared Function NewKey() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 12)
+    End Function
+
+    ''' <summary>A saved invoice of document type INV, with no number typed, and one line of 10 x 25.</summary>
+    Private Shared Function SaveInvoice() As String
+        Dim header As New tb_Invoice
+        header.Invoice_Index = NewKey()
+        header.Invoice_Date = Date.Today
+        header.Due_Date = Date.Today
+        header.FullPaid_Date = Date.Today
+        header.Start_Date = Date.Today
+        header.End_Date = Date.Today
+        header.DocumentType_Index = "0210000000001"
+        header.Customer_Index = "C1"
+        header.Net_Amt = 250
+        Dim item As New tb_InvoiceItem
+        item.InvoiceItem_Index = NewKey()
+        item.Item_Seq = 1
+        item.Qty = 10
+        item.UnitPrice = 25
+        item.Amount = 250
+        item.Flo5 = 10
+        item.DocumentPlan_Date = Date.Today
+        Return New InvTransaction(InvTransaction.enuOperation_Type.Add, header, New List(Of tb_InvoiceItem) From {item}).SaveData()
+    End Function
+
+    <Fact>
+    Public Sub InvoiceAdd_NumbersTheInvoiceFromItsDocumentType_AndItsLinesReadBackWithTheirChargeValue()
+        Dim invoiceIndex = SaveInvoice()
+        Dim invoiceNo = Scalar("SELECT Invoice_No FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'")
+        Assert.StartsWith("INV" & Date.Today.ToString("yyMM"), invoiceNo)
+        Assert.Equal(11, invoiceNo.Length)
+        Assert.NotEqual(invoiceNo, Scalar("SELECT Invoice_No FROM tb_Invoice WHERE Invoice_Index = '" & SaveInvoice() & "'"))
+        Assert.Equal("10", Scalar("SELECT Charge_Value FROM VIEW_InvoiceItem WHERE Invoice_Index = '" & invoiceIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub PartPayment_IsNumbered_MarksTheInvoicePartlyPaid_AndLeavesTheRestOwing()
+        Dim invoiceIndex = SaveInvoice()
+        Dim payment As New tb_Invoice_Payment
+        payment.Payment_Index = NewKey()
+        payment.Payment_No = New WMS_STD_Formula.Sy_DocumentNumber().getAuto_DocumentNumber("PAY", "Payment_No", "tb_Invoice_Payment")
+        payment.Payment_Date = Date.Today
+        payment.Invoice_Date = Date.Today
+        payment.Invoice_Index = invoiceIndex
+        payment.Customer_Index = "C1"
+        payment.PaymentType_Index = "1"
+        payment.Payment_Amount = 100
+        payment.Invoice_Amount = 150
+        payment.status_invoice = 4
+        Call New tb_Invoice_Payment(tb_Invoice_Payment.enuOperation_Type.I_Insert, payment).SaveData()
+
+        Assert.NotEqual(payment.Payment_No, New WMS_STD_Formula.Sy_DocumentNumber().getAuto_DocumentNumber("PAY", "Payment_No", "tb_Invoice_Payment"))
+        Assert.Equal("4", Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'"))
+        Assert.Equal("150", Scalar("SELECT Invoice_Amount FROM VIEW_RPT_Pending_Payment WHERE Invoice_Index = '" & invoiceIndex & "'"))
+        Assert.Equal("100", Scalar("SELECT Payment_Amount FROM VIEW_RPT_PaymentSummary WHERE Invoice_Index = '" & invoiceIndex & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub SavedRate_IsListedForItsCustomerAndGroup_WithItsUnit()
+        Dim customer = NewKey()
+        Dim rate As New svar_Handling
+        rate.Handling_Index = NewKey()
+        rate.Customer_Index = customer
+        rate.ServiceCharge_Index = "SC1"
+        rate.ServiceChargeGroup_Index = "G1"
+        rate.ServiceFee_Unit_Index = "1"
+        rate.Rate = 25
+        rate.IsActive = True
+        Call New SeviceStorageCharge().SAVEHANDLINGCHARGE(New List(Of svar_Handling) From {rate})
+
+        Dim list As New svar_Handling
+        list.getServiceHandling(" and ServiceChargeGroup_index = 'G1' and Customer_index = '" & customer & "' and IsActive = 1")
+        Assert.Equal(1, list.DataTable.Rows.Count)
+        Assert.Equal(25.0, CDbl(list.DataTable.Rows(0)("Rate")))
+        Assert.Equal("1", list.DataTable.Rows(0)("UnitType").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub MemoLines_ReadBackWithTheQuantityRateAndChargeTheyWereSavedWith()
+        Dim header As New tb_MemoHeader
+        header.Memo_Index = NewKey()
+        header.Memo_Id = "M" & header.Memo_Index.Substring(0, 8)
+        header.Memo_Date = Date.Today
+        header.Customer_Index = "C1"
+        Dim item As New tb_MemoItem
+        item.Memo_Index = header.Memo_Index
+        item.Memo_Item_Index = NewKey()
+        item.ServiceCharge_Index = "SC1"
+        item.Amount = 50
+        item.Flo1 = 4
+        item.Flo4 = 12.5
+        item.Flo5 = 4
+        item.start_date = Date.Today
+        item.end_date = Date.Today
+        Call New MemoTransaction(MemoTransaction.enuOperation_Type.Save, header, New List(Of tb_MemoItem) From {item}, New List(Of tb_MemoItemDetail)).SaveData()
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE)
+        memo.GET_MemoItem(" WHERE Memo_Index = '" & header.Memo_Index & "'")
+        Dim row = memo.DataTable.Rows(0)
+        Assert.Equal(4.0, CDbl(row("Qty")))
+        Assert.Equal(12.5, CDbl(row("RatePerItem")))
+        Assert.Equal(4.0, CDbl(row("Charge_Value")))
+        Assert.Equal("50", Scalar("SELECT Total_Amount FROM VIEW_Memo_View WHERE Memo_Index = '" & header.Memo_Index & "'"))
+    End Sub
+End Class

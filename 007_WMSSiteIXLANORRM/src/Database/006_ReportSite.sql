@@ -773,7 +773,7 @@ SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB
        LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
        PK.Description AS Package_sku, PK.Description AS Recive_Package, O.Order_Date, O.Order_No, LB.Tag_No,
        LB.LocationBalance_Index, LB.Volume_Bal, LB.Weight_Bal, LB.Lot_No, LB.Order_Index, C.Customer_Name, LB.Serial_No,
-       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, CAST(DATEDIFF(day, GETDATE(), LB.Exp_Date) AS int) AS AgeRemain,
+       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, DATEDIFF(day, GETDATE(), LB.Exp_Date) AS AgeRemain,
        DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS AgeCountFromMfg, DATEDIFF(day, O.Order_Date, GETDATE()) AS AgeCountFromReceive,
        LB.Tag_No AS Pallet_No, S.Str1 AS SKU_Name_th, S.Str2 AS SKU_Name_en,
        DATEDIFF(day, LB.Mfg_Date, LB.Exp_Date) / 2 AS AgeHalfLife, O.Ref_No2, O.Ref_No3, S.Price1,

@@ -17,6 +17,7 @@ Public Class frmEdit_Base
     Private ReadOnly _IndexColumn As String
     Private ReadOnly _Columns As String()
     Private ReadOnly _Boxes As New Dictionary(Of String, TextBox)(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly _Lists As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Friend WithEvents btnSave As New Button
     Friend WithEvents btnExit As New Button
 
@@ -58,6 +59,32 @@ Public Class frmEdit_Base
             Return _Boxes(pColumn)
         End Get
     End Property
+
+    ''' <summary>Shows a column as a drop-down list of pSQL's rows (value, text; a blank one first) over its text box.</summary>
+    Protected Sub UseList(ByVal pColumn As String, ByVal pSQL As String)
+        _Lists(pColumn) = pSQL
+    End Sub
+
+    Private Sub BindLists()
+        For Each kv As KeyValuePair(Of String, String) In _Lists
+            Dim txt As TextBox = _Boxes(kv.Key)
+            Dim objDB As DBType_SQLServer = NewDB()
+            objDB.SetSQLString = kv.Value
+            objDB.EXEC_DataAdapter()
+            Dim dt As DataTable = objDB.GetDataTable
+            dt.Rows.InsertAt(dt.NewRow, 0)
+            dt.Rows(0)(0) = ""
+            Dim cbo As New ComboBox With {.Left = txt.Left, .Top = txt.Top, .Width = txt.Width, .Name = "cbo" & kv.Key, .DropDownStyle = ComboBoxStyle.DropDownList}
+            Me.Controls.Add(cbo)
+            cbo.DisplayMember = dt.Columns(1).ColumnName
+            cbo.ValueMember = dt.Columns(0).ColumnName
+            cbo.DataSource = dt
+            cbo.SelectedValue = txt.Text
+            txt.Visible = False
+            AddHandler cbo.SelectedIndexChanged, Sub() If cbo.SelectedIndex >= 0 Then txt.Text = cbo.SelectedValue.ToString
+            AddHandler txt.TextChanged, Sub() cbo.SelectedValue = txt.Text
+        Next
+    End Sub
 
     Private Function NewDB() As DBType_SQLServer
         Dim objDB As New DBType_SQLServer
@@ -140,6 +167,7 @@ Public Class frmEdit_Base
 
     Private Sub frmEdit_Base_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
+            BindLists()
             If SaveType = 1 Then LoadRecord()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

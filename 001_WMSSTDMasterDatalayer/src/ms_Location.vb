@@ -349,13 +349,13 @@ Public Class ms_Location
     End Sub
 
     Public Sub SelectDepth_Level(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Row As String)
-        Fill(" SELECT MAX(Depth) AS MaxDepth, MAX(Level) AS MaxLevel FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Row = @p2 ", Warehouse_Index, Room_Index, Row)
+        Fill(" SELECT MAX(Depth) AS NumDepth, MAX(Level) AS NumLevel FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Row = @p2 ", Warehouse_Index, Room_Index, Row)
     End Sub
 
     ''' <summary>The location at one depth and level of a row (with its score).</summary>
-    Public Sub SelectViewScore(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Row As String, ByVal Level As Integer, ByVal Depth As Integer)
+    Public Sub SelectViewScore(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Row As String, ByVal Depth As Integer, ByVal Level As Integer)
         Fill(" SELECT Location_Index, Location_Alias, Score FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 " & _
-             " AND Row = @p2 AND Level = @p3 AND Depth = @p4 ", Warehouse_Index, Room_Index, Row, Level, Depth)
+             " AND Row = @p2 AND Depth = @p3 AND Level = @p4 ", Warehouse_Index, Room_Index, Row, Depth, Level)
     End Sub
 #End Region
 

@@ -6,7 +6,7 @@ Imports WMS_STD_Master_Datalayer
 ''' <summary>
 ''' The program's start: the user signs in with a name and password, checked against se_User;
 ''' W_Module then holds the signed-in user and frmMain opens. The program ends when frmMain
-''' closes.
+''' closes, unless it closes by its log-off button, which brings the sign-in back.
 ''' </summary>
 Public Class frmLogin1
 
@@ -44,7 +44,12 @@ Public Class frmLogin1
     End Sub
 
     Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
-        Me.Close()
+        If CType(sender, frmMain).IsLogOff Then
+            txtPassword.Text = ""
+            Me.Show()
+        Else
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>

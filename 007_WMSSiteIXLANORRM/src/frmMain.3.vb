@@ -252,11 +252,13 @@ Partial Public Class frmMain
 #End Region
 
 #Region "ToolStripContainer_main:btnLogOff_Click"
+    ''' <summary>True while the log-off button closes the window: frmLogin1 then opens again instead of the program ending.</summary>
+    Friend IsLogOff As Boolean = False
     Private Sub btnLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogOff.Click
         Try
-            ' Hidden first, then closed.
-            Me.Visible = False
+            IsLogOff = True
             Me.Close()
+            IsLogOff = False
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -119,7 +119,7 @@ Partial Public Class frmMain
         ShowDialogOf(Function() New WMS_STD_Master.frmMainRoom)
     End Sub
     Private Sub mnuBasicData_Location_Zone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBasicData_Location_Zone.Click
-        ShowDialogOf(Function() New WMS_STD_Master.frmZone)
+        ShowDialogOf(Function() New WMS_STD_Master.frmMainZone)
     End Sub
     Private Sub mnuBasicData_Location_LocationType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBasicData_Location_LocationType.Click
         ShowDialogOf(Function() New WMS_STD_Master.frmMainLocationType)

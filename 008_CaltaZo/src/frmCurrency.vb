@@ -93,8 +93,8 @@ Public Class frmCurrency
                         txtDes.Text = row("Description").ToString()
                         txtExrate.Text = row("ExRate").ToString()
                         cbCurrency.SelectedValue = row("BaseCurrency_Index").ToString
-                        dtStart.Text = row("Start_Date").ToString
-                        dtEnd.Text = row("End_Date").ToString
+                        dtStart.Value = CDate(row("Start_Date"))
+                        dtEnd.Value = CDate(row("End_Date"))
 
                         ' IsBaseCurrency may be DBNull, so it goes through the helper before
                         ' CBool.

@@ -102,8 +102,8 @@ Public Class frmCurrency
                         txtDes.Text = dtr("Description").ToString
                         txtExrate.Text = dtr("ExRate").ToString
                         cbCurrency.SelectedValue = dtr("BaseCurrency_Index").ToString
-                        dtStart.Text = dtr("Start_Date").ToString
-                        dtEnd.Text = dtr("End_Date").ToString
+                        dtStart.Value = CDate(dtr("Start_Date"))
+                        dtEnd.Value = CDate(dtr("End_Date"))
                         Dim _chk As New Boolean
                         _chk = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtr("IsBaseCurrency"), GetType(Boolean))
                         If _chk Then

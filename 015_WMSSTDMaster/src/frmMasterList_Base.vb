@@ -9,7 +9,7 @@ Public Class frmMasterList_Base
     Protected ReadOnly Title As String
     Protected ReadOnly Table As String
     Protected ReadOnly IndexColumn As String
-    Private ReadOnly _Fields As String()
+    Protected ReadOnly _Fields As String()
 
     ''' <param name="pFields">column, caption, column, caption ...; the first column is the code.</param>
     Public Sub New(ByVal pTitle As String, ByVal pTable As String, ByVal pIndexColumn As String, ByVal ParamArray pFields As String())

@@ -6,7 +6,7 @@
 Public Class frmProductSKU_Des
     Inherits frmEdit_Base
 
-    Private Const UNIT_SQL As String = "SELECT Package_Index, Description FROM ms_Package WHERE status_id <> -1 AND ISNULL(isItem_Package, 0) = 0 ORDER BY Description"
+    Private Const UNIT_SQL As String = "SELECT Package_Index, Description FROM ms_Package WHERE ISNULL(status_id, 0) <> -1 AND ISNULL(isItem_Package, 0) = 0 ORDER BY Description"
     Private Const UNITS_SQL As String = "SELECT R.SKURatio_Index, R.Package_Index, P.Description, R.Ratio FROM ms_SKURatio R INNER JOIN ms_Package P ON R.Package_Index = P.Package_Index " & _
                                         "WHERE R.Sku_Index = @Sku_Index AND R.status_id <> -1 ORDER BY R.Ratio"
     Friend WithEvents grdUnit As New DataGridView
@@ -21,7 +21,7 @@ Public Class frmProductSKU_Des
 
     Public Sub New()
         MyBase.New("สินค้า", "ms_SKU", "Sku_Index", "Sku_Id", "รหัสสินค้า", "Str1", "ชื่อสินค้า", "Str2", "ชื่อสินค้า (อังกฤษ)", "Customer_Index", "ลูกค้า", "Package_Index", "หน่วยหลัก")
-        UseList("Customer_Index", "SELECT Customer_Index, Customer_Name FROM ms_Customer WHERE status_id <> -1 ORDER BY Customer_Id")
+        UseList("Customer_Index", "SELECT Customer_Index, Customer_Name FROM ms_Customer WHERE ISNULL(status_id, 0) <> -1 ORDER BY Customer_Id")
         UseList("Package_Index", UNIT_SQL)
         Dim y As Integer = btnSave.Top - 8
         btnItemPackage.SetBounds(12, y, 130, 24) : btnItemPackage.Text = "หน่วยบรรจุ..." : btnItemPackage.Name = "btnItemPackage"

@@ -21,7 +21,7 @@ Public Class frmScore
             ' The order matters. Room needs a bound warehouse value, and lock needs both. An empty
             ' warehouse list leaves SelectedValue as Nothing, and the ToString call then throws.
             SetRoomCb(cboWarehouse.SelectedValue.ToString.Trim)
-            SetLockCb(cboWarehouse.SelectedValue.ToString.Trim, cboRoom.SelectedValue.ToString.Trim)
+            SetLockCb(cboWarehouse.SelectedValue.ToString.Trim, CStr(cboRoom.SelectedValue))
 
         Catch ex As Exception
             Throw (ex)
@@ -104,9 +104,9 @@ Public Class frmScore
             If dt.Rows.Count > 0 Then
                 Dim i As Integer = 0
                 For Each dr As DataRow In dt.Rows
-                    cboLock.DataSource = dt
                     cboLock.DisplayMember = "Lock"
                     cboLock.ValueMember = "Lock"
+                    cboLock.DataSource = dt
                     i += 1
                     ' The lock score choices run from 1 to the number of locks in the chosen room.
                     cboLScore.Items.Add(i)

@@ -44,8 +44,10 @@ Public Class frmZone
             grdLocation_Out_Zone.AutoGenerateColumns = False
             Select Case SaveType
                 Case 0  '0:เพิ่ม 
-
-
+                    ' The new zone takes its index now, so both grids list against it and the save uses it.
+                    Zone_Index = New WMS_STD_Formula.Sy_AutoNumber().getSys_Value("Zone_Index")
+                    getLocation_In_Zone()
+                    getLocation_Out_Zone()
                 Case 1    '1:แกไข
                     Dim dt As DataTable
                     Dim oZone As New WMS_STD_Master_Datalayer.ms_Zone
@@ -173,14 +175,12 @@ Public Class frmZone
                     End If
                     With New WMS_STD_Master_Datalayer.ms_Zone
 
-                        .Zone_Index = New WMS_STD_Formula.Sy_AutoNumber().getSys_Value("Zone_Index")
+                        .Zone_Index = Zone_Index
                         .Zone_Id = txtID.Text.Trim
                         .Description = txtDes.Text.Trim
                         .Insert()
 
                         Dim objdt As New DataTable
-                        ' The in-zone grid has no DataSource until a search or a move fills it, so
-                        ' this step is then skipped.
                         If grdLocation_In_Zone.DataSource IsNot Nothing Then
                             objdt = CType(grdLocation_In_Zone.DataSource, DataTable)
                             objdt.AcceptChanges()

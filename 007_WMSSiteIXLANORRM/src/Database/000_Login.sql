@@ -371,3 +371,5 @@ INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('menuItem_inde
 GO
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Group_Id', '00001', 1)
 GO
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Group_Index', '0010000000000', 1)
+GO

@@ -79,3 +79,5 @@ GO
 -- The production line Adjust_Support gives the tags of a count above the book (genTag_No: its Id is a digit of the tag).
 INSERT INTO ms_ProductionLine (ProductionLine_Index, ProductionLine_Id, Description) VALUES ('0010000000000', '0', N'Adjust')
 GO
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('ProductionLine_Index', '0010000000000', 1)
+GO

@@ -51,7 +51,9 @@ Public Class ms_Customer_Receive_Location
 
     ''' <summary>The receive locations of a customer.</summary>
     Public Sub SelectDataEditToCustomerReceive(ByVal Customer_Index As String)
-        Fill(" SELECT * FROM ms_Customer_Receive_Location WHERE status_id <> -1 AND Customer_Index = @p0 ORDER BY Customer_Receive_Location_Id ", Customer_Index)
+        Fill(" SELECT R.*, C.Country_Name, D.District, P.Province FROM ms_Customer_Receive_Location R LEFT JOIN ms_Country C ON R.Str3 = C.Country_Index " & _
+             " LEFT JOIN ms_District D ON R.District_Index = D.District_Index LEFT JOIN ms_Province P ON R.Province_Index = P.Province_index " & _
+             " WHERE R.status_id <> -1 AND R.Customer_Index = @p0 ORDER BY R.Customer_Receive_Location_Id ", Customer_Index)
     End Sub
 
     Public Sub SelectFor_EditData_Click(ByVal Customer_Receive_Location_Index As String)

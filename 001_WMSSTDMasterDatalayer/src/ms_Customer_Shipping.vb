@@ -92,10 +92,12 @@ Public Class ms_Customer_Shipping
         Fill(" SELECT * FROM ms_Customer_Shipping WHERE status_id <> -1 ORDER BY Company_Name ")
     End Sub
 
-    ''' <summary>The consignees (with their customer) under the caller's conditions.</summary>
+    ''' <summary>The consignees (with their country, district and province names) under the caller's conditions.</summary>
     Public Sub ShowDataForMain(ByVal strField As String, ByVal strWhere As String)
         If strField.Trim = "" Then strField = "*"
-        Fill(" SELECT " & strField & " FROM ms_Customer_Shipping WHERE status_id <> -1 " & strWhere & " ORDER BY Str1 ")
+        Fill(" SELECT " & strField & " FROM (SELECT S.*, C.Country_Name, D.District, P.Province FROM ms_Customer_Shipping S " & _
+             " LEFT JOIN ms_Country C ON S.Str3 = C.Country_Index LEFT JOIN ms_District D ON S.District_Index = D.District_Index " & _
+             " LEFT JOIN ms_Province P ON S.Province_Index = P.Province_index) ms_Customer_Shipping WHERE status_id <> -1 " & strWhere & " ORDER BY Str1 ")
     End Sub
 
     ''' <summary>Consignees whose column (named by the caller) has the value.</summary>

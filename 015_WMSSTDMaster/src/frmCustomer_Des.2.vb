@@ -282,7 +282,7 @@ Partial Public Class frmCustomer_Des
                         txtProvince.Text = DataRow.Item("str5").ToString
                     Else
                         cboCity.Visible = True
-                        cboCity.Visible = True
+                        cboProvince.Visible = True
                         cboProvince.SelectedValue = DataRow.Item("Province_Index").ToString
                         cboCity.SelectedValue = DataRow.Item("District_Index").ToString
                         txtCity.Visible = False

@@ -194,6 +194,13 @@ Partial Public Class frmCustomer_Des
                     btnUpdate_CustomerShipping.Enabled = False
                     btnDelete_CustomerShipping.Enabled = False
                 Case enuSaveType.Update
+                    ' A kept customer has its key, so its sub lists open at once (the designer locks them).
+                    btnAddCustomer_Shipp.Enabled = True
+                    BtnEditCustomer_Shipp.Enabled = True
+                    btnDeleteCustomer_Shipp.Enabled = True
+                    btnAdd_CustomerShipping.Enabled = True
+                    btnUpdate_CustomerShipping.Enabled = True
+                    btnDelete_CustomerShipping.Enabled = True
                     txtCustomerID.Enabled = False
                     showCustomer_forEdit()
                     ShowCustomer_Receive_Location()

@@ -287,6 +287,7 @@ Partial Public Class frmMain
         Try
             W_Module.WV_Language.Current_Language = WMS_SM_Formula.W_Language.enmLanguage.Thai
             W_Module.WV_Language.SwitchLanguage(Me)
+            SetMenuText(MainMenuStrip.Items, "menuItem_Th")
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
@@ -296,9 +297,19 @@ Partial Public Class frmMain
         Try
             W_Module.WV_Language.Current_Language = WMS_SM_Formula.W_Language.enmLanguage.English
             W_Module.WV_Language.SwitchLanguage(Me)
+            SetMenuText(MainMenuStrip.Items, "menuItem_Eng")
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>Each menu item's caption in the chosen language, from its se_menuItem row (menuItem_Th / menuItem_Eng, read with the rights).</summary>
+    Private Sub SetMenuText(ByVal pItems As ToolStripItemCollection, ByVal pstrColumn As String)
+        For Each oItem As ToolStripItem In pItems
+            Dim doRow() As DataRow = godtMenu_Permission.Select("menuItem_Name = '" & oItem.Name & "'")
+            If doRow.Length > 0 AndAlso doRow(0).Item(pstrColumn).ToString <> "" Then oItem.Text = doRow(0).Item(pstrColumn).ToString
+            If TypeOf oItem Is ToolStripMenuItem Then SetMenuText(CType(oItem, ToolStripMenuItem).DropDownItems, pstrColumn)
+        Next
     End Sub
 
     Public Sub config_txtField(ByVal dtLanguage As DataTable)
@@ -344,7 +355,8 @@ Partial Public Class frmMain
                 poMenu.Enabled = False
             End If
             ' The Visible column is converted straight to Boolean, so it must hold a value that
-            ' converts, such as True/False or 1/0.
+            ' converts, such as True/False or 1/0. It is the item's own se_menuItem.Visible (mi.* comes
+            ' first; the setting's copy, saved with it by the permission screen, is named Visible1).
             poMenu.Visible = doRow(0).Item("Visible")
 
         Else

@@ -167,6 +167,8 @@ Public Class frmMainAuthority
                     ' CBool accepts "True"/"False" and numeric text, so a cell holding "1" gives
                     ' True and "0" gives False.
                     .Enable = CBool(grdMenu.Rows(i).Cells.Item("enable").Value.ToString)
+                    ' The item's own Visible (se_menuItem, listed with it) goes with the right, as frmMain reads it.
+                    .Visible = CBool(CType(grdMenu.Rows(i).DataBoundItem, DataRowView).Item("Visible"))
                     .add_by = W_Module.WV_UserName.ToString
                     .Insert()
                 Next

@@ -13,6 +13,17 @@ CREATE TABLE [dbo].[config_txtField](
 	[Visible] [bit] NULL
 )
 GO
+-- The main window's shortcut captions in Thai and English (its language menu items switch them).
+INSERT INTO config_txtField (control_txt, control_name_th, control_name_eng, field_name) VALUES
+('lblLogOff', N'ออกจากระบบ', N'Log Off', 'frmMain'),
+('lblTransferOrder', N'โอนสินค้า', N'Transfer', 'frmMain'),
+('lblStockCount', N'Dash Board', N'Dash Board', 'frmMain'),
+('lblReceivingOrder', N'รับสินค้าเข้า', N'Receive', 'frmMain'),
+('lblPickingOrder', N'เบิกสินค้าออก', N'Withdraw', 'frmMain'),
+('lblInventory', N'สินค้าคงคลัง', N'Inventory', 'frmMain'),
+('lblLocationLayout', N'ดูคลัง', N'Warehouse View', 'frmMain'),
+('lblCurrentUser', N'ผู้ใช้งาน', N'User', 'frmMain')
+GO
 CREATE TABLE [dbo].[config_DataGridColumn](
 	[Form_Name] [varchar](200) NULL,
 	[DataGrid_Name] [varchar](200) NULL,

@@ -186,3 +186,21 @@ Public Class Part001Tests
     End Sub
 
 End Class
+
+''' <summary>Part 001's location queries the score screen (015 frmScore) reads.</summary>
+<Collection("Database")>
+Public Class Part001ScoreTests
+    <Fact>
+    Public Sub ScoreQueries_GiveTheRowsDepthAndLevelCounts_AndTheLocationAtADepthAndLevel()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, status_id) " &
+                          "VALUES ('T001S12','T001S12','T001SW','T001SR','L',1,1,2,0),('T001S21','T001S21','T001SW','T001SR','L',1,2,1,0)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim loc As New ms_Location
+        loc.SelectDepth_Level("T001SW", "T001SR", "1")
+        Assert.Equal("2|2", loc.DataTable.Rows(0)("NumDepth").ToString & "|" & loc.DataTable.Rows(0)("NumLevel").ToString)
+        loc.SelectViewScore("T001SW", "T001SR", "1", 2, 1)
+        Assert.Equal("T001S21", loc.DataTable.Rows(0)("Location_Index").ToString)
+    End Sub
+End Class

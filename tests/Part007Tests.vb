@@ -355,3 +355,66 @@ Public Class Part007Tests
         End Using
     End Sub
 End Class
+
+''' <summary>Part 007's main window: its language items and its log-off button.</summary>
+<Collection("Database")>
+Public Class Part007MainWindowTests
+    Private Shared Function Item(frm As frmMain, name As String) As ToolStripMenuItem
+        Return CType(GetType(frmMain).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), ToolStripMenuItem)
+    End Function
+
+    <Fact>
+    Public Sub LanguageItems_ShowTheMenuAndShortcutsInEnglish_AndBackInThai()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        Dim english As String = "", englishLabel As String = "", thai As String = ""
+        Dim opening As New Threading.Thread(
+            Sub()
+                Using frm As New frmMain
+                    GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+                    Item(frm, "mnuSetting_Language_Eng").PerformClick()
+                    english = Item(frm, "mnuRegister_SKU").Text
+                    englishLabel = frm.Controls.Find("lblLogOff", True)(0).Text
+                    Item(frm, "mnuSetting_Language_Thai").PerformClick()
+                    thai = Item(frm, "mnuJob").Text
+                End Using
+            End Sub) With {.IsBackground = True}
+        opening.SetApartmentState(Threading.ApartmentState.STA)
+        opening.Start()
+        Assert.True(opening.Join(60000), "frmMain stopped opening (an error message?)")
+        Assert.Equal("Product Details (SKU)", english)
+        Assert.Equal("Log Off", englishLabel)
+        Assert.Equal("งานประจำวัน", thai)
+    End Sub
+    <Fact>
+    Public Sub LogOff_AnsweredYes_BringsTheSignInBackWithoutEndingTheProgram()
+        Dim loginVisible As Boolean = False, mainOpen As Boolean = True
+        Dim database As String = W_Module.WV_ConnectionString
+        Dim run As New Threading.Thread(
+            Sub()
+                Using login As New frmLogin1, answer As New Timer With {.Interval = 300}
+                    ' Every message box (the confirmation) is answered Yes / OK.
+                    AddHandler answer.Tick, Sub()
+                                                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                                    box.Controls.OfType(Of Button).First(Function(b) {"Yes", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                                                Next
+                                            End Sub
+                    answer.Start()
+                    login.Show()
+                    ' The sign-in reads the program's own setting; the tests' database stays.
+                    W_Module.WV_ConnectionString = database
+                    login.Controls.Find("txtUserName", True)(0).Text = "admin"
+                    login.Controls.Find("txtPassword", True)(0).Text = "admin"
+                    CType(login.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                    Dim main As frmMain = Application.OpenForms.OfType(Of frmMain).First
+                    CType(main.Controls.Find("btnLogOff", True)(0), Button).PerformClick()
+                    loginVisible = login.Visible
+                    mainOpen = Application.OpenForms.OfType(Of frmMain).Any
+                End Using
+            End Sub) With {.IsBackground = True}
+        run.SetApartmentState(Threading.ApartmentState.STA)
+        run.Start()
+        Assert.True(run.Join(60000), "log off stopped (an unanswered message?)")
+        Assert.True(loginVisible)
+        Assert.False(mainOpen)
+    End Sub
+End Class

@@ -189,3 +189,130 @@ Public Class Part015Tests
     End Sub
 
 End Class
+
+''' <summary>Part 015's master-data dialogs as the main menu opens them: SKU units, zones, consignees, currencies, rights.</summary>
+<Collection("Database")>
+Public Class Part015MasterDataTests
+
+    Private Shared Sub Exec(ByVal sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+    End Sub
+
+    Private Shared Function Rows(ByVal sql As String) As String()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.EXEC_DataAdapter()
+        Return db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) v.ToString))).ToArray
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Runs the action while a timer closes any message box it shows; returns the boxes' captions.</summary>
+    Private Shared Function ClosingMessages(ByVal frm As Form, ByVal action As Action) As List(Of String)
+        Dim messages As New List(Of String)
+        Using closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            action()
+        End Using
+        Return messages
+    End Function
+
+    <Fact>
+    Public Sub SkuDialog_SavesItsCustomerBaseUnitAndUnitsWithTheirRatio()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T015MC1','T015MC1','Cust',0)")
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, status_id) VALUES ('T015MPCS','T015MPCS','T015 PCS',0,0),('T015MBOX','T015MBOX','T015 BOX',0,0)")
+        Dim index As String
+        Using frm As New frmProductSKU_Des
+            frm.Show()
+            frm.Field("Sku_Id").Text = "T015MSKU"
+            frm.Field("Customer_Index").Text = "T015MC1"
+            frm.Field("Package_Index").Text = "T015MPCS"
+            Find(Of ComboBox)(frm, "cboUnit").SelectedValue = "T015MBOX"
+            Find(Of TextBox)(frm, "txtRatio").Text = "12"
+            Find(Of Button)(frm, "btnAddUnit").PerformClick()
+            Assert.True(frm.SaveRecord())
+            index = frm.Sku_Index
+        End Using
+        Assert.Equal({"T015MC1|T015MPCS"}, Rows("SELECT Customer_Index, Package_Index FROM ms_SKU WHERE Sku_Index = '" & index & "'"))
+        Dim sku As New WMS_STD_Master_Datalayer.ms_SKU
+        sku.getSKU_Package(index)
+        Assert.Equal({"T015MPCS|1", "T015MBOX|12"}, sku.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Package_Index").ToString & "|" & r("Ratio").ToString).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub ZoneDialog_ANewZoneListsUnzonedLocationsOutside_AndTakesTheMovedOnes()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Lock, Zone_Index, status_id) VALUES ('T015ML1','T015ML1','1','T015',NULL,0),('T015ML2','T015ML2','1','T015','',0)")
+        Using frm As New frmZone With {.SaveType = 0}
+            frm.Show()
+            Dim outside = CType(Find(Of DataGridView)(frm, "grdLocation_Out_Zone").DataSource, DataTable)
+            Assert.Equal(2, outside.Select("Location_Index LIKE 'T015ML%'").Length)
+            Assert.Equal(0, CType(Find(Of DataGridView)(frm, "grdLocation_In_Zone").DataSource, DataTable).Rows.Count)
+            For Each r As DataRow In outside.Select("Location_Index LIKE 'T015ML%'")
+                r("chk") = True
+            Next
+            Find(Of Button)(frm, "btnAdd_Location").PerformClick()
+            Find(Of TextBox)(frm, "txtID").Text = "T015MZ"
+            Find(Of TextBox)(frm, "txtDes").Text = "Zone"
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Assert.Equal({"2"}, Rows("SELECT COUNT(*) FROM ms_Location L JOIN ms_Zone Z ON L.Zone_Index = Z.Zone_Index WHERE Z.Zone_Id = 'T015MZ'"))
+    End Sub
+
+    <Fact>
+    Public Sub ConsigneeDialog_FromTheMenu_KeepsTheChosenCustomer_AndTheCustomerListShowsPlaceNames()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T015MC2','T015MC2','Cust 2',0)")
+        Using frm As New frmCustomer_Shipping_Des
+            frm.Show()
+            frm.Field("Str1").Text = "T015MSH"
+            Find(Of ComboBox)(frm, "cboCustomer_Index").SelectedValue = "T015MC2"
+            Assert.True(frm.SaveRecord())
+        End Using
+        Dim ship As New WMS_STD_Master_Datalayer.ms_Customer_Shipping
+        ship.ShowDataForMain("", " AND Customer_Index = 'T015MC2'")
+        Assert.Equal({"T015MSH"}, ship.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Str1").ToString).ToArray)
+        Assert.True(ship.DataTable.Columns.Contains("Country_Name") AndAlso ship.DataTable.Columns.Contains("Province"))
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyDialog_EditLoadsItsDatesSymbolAndBaseCurrency()
+        Exec("INSERT INTO svms_Currency (Currency_Index, Currency_Id, Description, ExRate, BaseCurrency_Index, Start_Date, End_Date, IsBaseCurrency, Currency_sy, status_id) " &
+             "VALUES ('T015MCB','T015B','Base',1,'0','2026-01-01','2026-01-01',1,'B',0),('T015MCU','T015U','Other',35,'T015MCB','2026-02-03','2026-12-31',0,'$',0)")
+        Using frm As New frmCurrency With {.SaveType = 1, .Currency_Index = "T015MCU"}
+            Dim messages = ClosingMessages(frm, Sub() frm.Show())
+            Assert.Empty(messages)
+            Assert.Equal(New Date(2026, 2, 3), Find(Of DateTimePicker)(frm, "dtStart").Value.Date)
+            Assert.Equal("$", Find(Of TextBox)(frm, "txtSymbol_currency").Text)
+            Assert.Equal("T015MCB", Find(Of ComboBox)(frm, "cbCurrency").SelectedValue.ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FirstSaves_ProductionLineAndUserGroupTakeUnusedIndexes()
+        Dim line As New WMS_STD_Master_Datalayer.ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.ADDNEW)
+        Assert.True(line.SaveData("", "T015MPL", "Line", "", "", ""))
+        Dim group As String = New Sy_AutoNumber().getSys_Value("Group_Index")
+        Assert.Equal({"0"}, Rows("SELECT COUNT(*) FROM se_Group WHERE group_index = '" & group & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub PermissionScreen_SavesEachItemsVisibleWithItsRight()
+        Using frm As New frmMainAuthority
+            ClosingMessages(frm, Sub()
+                                     frm.Show()
+                                     Find(Of Button)(frm, "btnSave").PerformClick()
+                                 End Sub)
+        End Using
+        Assert.Equal({"0"}, Rows("SELECT COUNT(*) FROM se_menuItem_Setting WHERE group_index = '0010000000000' AND Visible = 0"))
+    End Sub
+End Class

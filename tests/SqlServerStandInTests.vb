@@ -285,4 +285,28 @@ Public Class SqlServerStandInTests
         Next
         Assert.Equal("7.5", Scalar("SELECT SUM(Qty) FROM tmp_" & name & " WHERE Kind IN ('A', 'B')"))
     End Sub
+
+    <Fact>
+    Public Sub BulkCopy_FillsTheTable_AsInventoryFRReadsTheReceipts()
+        ' InventoryFR.ListInventoryFR (part 007) bulk-copies the interface's receipts into _TEMP_FR under its GuID.
+        Dim frNo = "FR-" & NewIndex()
+        Using cn As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.AppSettings("ConnectionString_PostgreSQL"))
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("INSERT INTO ""InventoryFR"" (""FR_No"", ""FR_Date"", ""Line_No"", ""SKU_ID"", ""SKU_Name"", ""Lot_No"", ""Qty"", ""Unit"", ""FR_Status"") " &
+                                                  "VALUES (@fr, '2024-03-01', 1, 'SKU-1', 'สินค้า', 'L1', 12.5, 'Box', 'DR'), (@fr, '2024-03-01', 2, 'SKU-2', 'Other', 'L2', 3, 'Box', 'DR')", cn)
+                cmd.Parameters.AddWithValue("fr", frNo)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                Dim list = New WMS_Site_IXLANOR_RM.InventoryFR().ListInventoryFR("G-" & frNo, String.Format(" AND ""FR_No"" = '{0}' ", frNo))
+                Assert.Equal({"SKU-1 12.5 สินค้า", "SKU-2 3 Other"}, list.AsEnumerable().Select(Function(r) r("Sku_ID") & " " & CDec(r("Pending_Qty")).ToString("0.##") & " " & r("Sku_Name")).OrderBy(Function(x) x).ToArray())
+                Assert.Equal("0", Scalar("SELECT COUNT(*) FROM _TEMP_FR WHERE GuID = 'G-" & frNo & "'"))
+            Finally
+                Using cmd As New Npgsql.NpgsqlCommand("DELETE FROM ""InventoryFR"" WHERE ""FR_No"" = @fr", cn)
+                    cmd.Parameters.AddWithValue("fr", frNo)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+    End Sub
 End Class

@@ -172,11 +172,12 @@ Public Module TSql
     ''' <summary>The last part of a name such as [dbo].[name] or dbo.name at token k; k ends on what follows it.</summary>
     Private Function ObjectName(t As List(Of Token), ByRef k As Integer) As String
         Dim name = ""
+        While IsP(t, k, ".") : k = NextSig(t, k) : End While ' ..name: in the current database
         While At(t, k).Kind = "i"c
             name = t(k).Text.Trim(""""c)
             k = NextSig(t, k)
             If Not IsP(t, k, ".") Then Exit While
-            k = NextSig(t, k)
+            While IsP(t, k, ".") : k = NextSig(t, k) : End While
         End While
         Return name
     End Function

@@ -1,6 +1,6 @@
 ' A plain stand-in for SQL Server for this program (not SQL Server): it listens on 127.0.0.1 and speaks the part of
 ' TDS 7.4 that Mono's System.Data.SqlClient sends (pre-login without encryption, login7, SQL batches, RPC of
-' sp_executesql and of stored procedures, transaction manager requests, attention), and hands every statement to an
+' sp_executesql and of stored procedures, transaction manager requests, attention, SqlBulkCopy's bulk load), and hands every statement to an
 ' in-memory SQLite database loaded at start from the program's database script. A stored procedure (CREATE PROCEDURE
 ' in the script or from a client) is kept by name and runs its body's statements with its parameters bound; a batch's
 ' DECLAREd variables are bound the same way in its later statements.
@@ -41,6 +41,8 @@ Public Class TdsSession
     Private PacketSize As Integer = 4096
     Private TranCount As Integer
     Private Captured As List(Of Object()) ' the rows a procedure run by INSERT ... EXEC selects
+    Private FmtOnly As Boolean ' SET FMTONLY ON: a SELECT gives its columns and no rows
+    Private BulkTable As String ' the table of the last "insert bulk", which the bulk load message fills
     Private ReadOnly Out As New MemoryStream
     Private ReadOnly W As New BinaryWriter(Out)
 
@@ -66,6 +68,7 @@ Public Class TdsSession
                         Case &H3 : Rpc(msg)
                         Case &HE : TransactionRequest(msg)
                         Case &H6 : Done(&HFD, &H20, 0, 0)
+                        Case &H7 : BulkLoad(msg)
                         Case Else
                             ErrorToken(50000, "Unsupported TDS message type " & type)
                             Done(&HFD, 2, 0, 0)
@@ -292,6 +295,40 @@ Public Class TdsSession
         Done(&HFD, If(ok, 0, 2), 0, 0)
     End Sub
 
+    ' ---- SqlBulkCopy's bulk load: COLMETADATA, then a ROW per row, into the table of the last "insert bulk" ----
+
+    Private Sub BulkLoad(msg As Byte())
+        Dim r As New BinaryReader(New MemoryStream(msg))
+        Dim names As New List(Of String), infos As New List(Of Byte())
+        Dim count = 0
+        Try
+            While r.BaseStream.Position < msg.Length
+                Dim token = r.ReadByte()
+                If token = &H81 Then
+                    For i = 1 To r.ReadUInt16()
+                        r.ReadBytes(6) ' user type, flags
+                        Dim start = CInt(r.BaseStream.Position)
+                        r.ReadBytes(1 + TdsValues.InfoLength(msg(start)))
+                        infos.Add(msg.Skip(start).Take(CInt(r.BaseStream.Position) - start).ToArray())
+                        names.Add(Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2)))
+                    Next
+                ElseIf token = &HD1 Then
+                    Dim values = infos.Select(Function(info, i) New KeyValuePair(Of String, Object)("@p" & i, TdsValues.ReadParameter(r, New BinaryReader(New MemoryStream(info))))).ToList()
+                    Using cmd = Command(TSql.Translate("INSERT INTO " & BulkTable & " (" & String.Join(", ", names.Select(Function(n) "[" & n & "]")) & ") VALUES (" & String.Join(", ", values.Select(Function(v) v.Key)) & ")"), values)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    count += 1
+                Else
+                    Exit While ' DONE
+                End If
+            End While
+            Done(&HFD, &H10, 0, count)
+        Catch ex As Exception
+            ErrorToken(If(ex.Message.Contains("UNIQUE"), 2627, If(ex.Message.Contains("NOT NULL"), 515, 50000)), Regex.Replace(ex.Message, "^SQLite error\s*|\s*[\r\n]+\s*", " ").Trim())
+            Done(&HFD, 2, 0, 0)
+        End Try
+    End Sub
+
     ' ---- SQL batches and RPC ----
 
     Private Sub Rpc(msg As Byte())
@@ -396,7 +433,12 @@ Public Class TdsSession
                     End If
                     Done(token, more Or If(insert.Success, &H10, 0), If(insert.Success, &HC3, 0), If(insert.Success, rows.Count, 0))
                 ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
-                    Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                    If second = "FMTONLY" Then FmtOnly = Regex.IsMatch(stmt, "\bON\b", RegexOptions.IgnoreCase)
+                    Done(token, more, 0, 0) ' other session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                ElseIf first = "INSERT" AndAlso second = "BULK" Then
+                    ' SqlBulkCopy: insert bulk table (columns), then the rows in a bulk load message
+                    BulkTable = Regex.Match(stmt, "^\s*insert\s+bulk\s+([^\s(]+)", RegexOptions.IgnoreCase).Groups(1).Value
+                    Done(token, more, 0, 0)
                 ElseIf first = "DECLARE" Then
                     For Each v In TSql.ParseDeclare(stmt)
                         declared(v(0)) = v(1)
@@ -436,6 +478,12 @@ Public Class TdsSession
     ''' <summary>Runs a stored procedure's body with its parameters bound by name or by position, or their defaults.</summary>
     Private Function RunProcedure(name As String, values As List(Of KeyValuePair(Of String, Object))) As Boolean
         Dim proc As StoredProcedure = Nothing
+        If Regex.IsMatch(name, "^sp_tablecollations_\d+$", RegexOptions.IgnoreCase) AndAlso values.Count = 1 Then
+            ' SqlBulkCopy asks the collation of each column of its table (N'schema.[table]')
+            Dim table = New KeyValuePair(Of String, Object)("@table", Regex.Match(CStr(values(0).Value), "\[?([^.\[\]]+)\]?$").Groups(1).Value)
+            Return ExecuteBatch("SELECT cid + 1 AS colid, name, NULL AS tds_collation, CASE WHEN type LIKE '%char%' OR type LIKE '%text%' THEN 'Thai_CI_AS' END AS collation_name FROM pragma_table_info(@table)",
+                                New List(Of KeyValuePair(Of String, Object)) From {table}, True)
+        End If
         If Not TSql.Procedures.TryGetValue(name, proc) Then
             ErrorToken(2812, "Could not find stored procedure '" & name & "'.")
             Return False
@@ -472,6 +520,7 @@ Public Class TdsSession
     End Function
 
     Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
+        stmt = Regex.Replace(stmt, "@@trancount\b", TranCount.ToString(), RegexOptions.IgnoreCase)
         Using cmd = Command(TSql.Translate(stmt), parameters)
             Using reader = cmd.ExecuteReader()
                 If reader.FieldCount = 0 Then
@@ -486,7 +535,7 @@ Public Class TdsSession
                     columns(i) = New ResultColumn With {.Name = reader.GetName(i), .Declared = reader.GetDataTypeName(i)}
                 Next
                 Dim rows As New List(Of Object())
-                While reader.Read()
+                While Not FmtOnly AndAlso reader.Read()
                     Dim values(reader.FieldCount - 1) As Object
                     For i = 0 To reader.FieldCount - 1
                         values(i) = reader.GetValue(i)

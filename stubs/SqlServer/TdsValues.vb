@@ -13,8 +13,9 @@ Public Module TdsValues
 
     ' ---- parameters of an RPC: TYPE_INFO followed by the value ----
 
-    Public Function ReadParameter(r As BinaryReader) As Object
-        Dim t = r.ReadByte()
+    Public Function ReadParameter(r As BinaryReader, Optional info As BinaryReader = Nothing) As Object
+        Dim m = If(info, r) ' TYPE_INFO from m, the value from r (a bulk load gives the TYPE_INFO once, in its COLMETADATA)
+        Dim t = m.ReadByte()
         Select Case t
             Case &H1F : Return DBNull.Value
             Case &H30 : Return CLng(r.ReadByte())
@@ -29,7 +30,7 @@ Public Module TdsValues
             Case &H3C : Return ReadMoney(r)
             Case &H7A : Return r.ReadInt32() / 10000D
             Case &H26, &H68, &H6D, &H6E, &H6F, &H24
-                r.ReadByte()
+                m.ReadByte()
                 Dim n = r.ReadByte()
                 If n = 0 Then Return DBNull.Value
                 Select Case t
@@ -43,8 +44,8 @@ Public Module TdsValues
                     Case Else : Return New Guid(r.ReadBytes(16)).ToString().ToUpperInvariant()
                 End Select
             Case &H6A, &H6C
-                r.ReadByte() : r.ReadByte()
-                Dim scale = r.ReadByte()
+                m.ReadByte() : m.ReadByte()
+                Dim scale = m.ReadByte()
                 Dim n = r.ReadByte()
                 If n = 0 Then Return DBNull.Value
                 Dim positive = r.ReadByte() = 1
@@ -56,7 +57,7 @@ Public Module TdsValues
                 If n = 0 Then Return DBNull.Value
                 Return ReadDays(r)
             Case &H29, &H2A, &H2B
-                Dim scale = r.ReadByte()
+                Dim scale = m.ReadByte()
                 Dim n = r.ReadByte()
                 If n = 0 Then Return DBNull.Value
                 Dim timeLength = If(t = &H29, n, If(t = &H2A, n - 3, n - 5))
@@ -68,9 +69,9 @@ Public Module TdsValues
                 If t = &H2B Then value = value.AddMinutes(r.ReadInt16())
                 Return value
             Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD, &HF1
-                Dim maxLength = If(t = &HF1, &HFFFF, CInt(r.ReadUInt16()))
-                If t = &HF1 Then r.ReadByte()
-                Dim collation = If(t = &HA7 OrElse t = &HAF OrElse t = &HE7 OrElse t = &HEF, r.ReadBytes(5), Nothing)
+                Dim maxLength = If(t = &HF1, &HFFFF, CInt(m.ReadUInt16()))
+                If t = &HF1 Then m.ReadByte()
+                Dim collation = If(t = &HA7 OrElse t = &HAF OrElse t = &HE7 OrElse t = &HEF, m.ReadBytes(5), Nothing)
                 Dim data As Byte()
                 If maxLength = &HFFFF Then
                     If r.ReadUInt64() = UInt64.MaxValue Then Return DBNull.Value
@@ -88,13 +89,25 @@ Public Module TdsValues
                 End If
                 Return Decode(t, data, collation)
             Case &H63, &H23, &H22
-                r.ReadInt32()
-                Dim collation = If(t = &H22, Nothing, r.ReadBytes(5))
+                m.ReadInt32()
+                Dim collation = If(t = &H22, Nothing, m.ReadBytes(5))
                 Dim n = r.ReadInt32()
                 If n = -1 Then Return DBNull.Value
                 Return Decode(t, r.ReadBytes(n), collation)
             Case Else
                 Throw New NotSupportedException("parameter type 0x" & t.ToString("X2"))
+        End Select
+    End Function
+
+    ''' <summary>Length of the TYPE_INFO after its type byte, as COLMETADATA gives it for the types this server sends.</summary>
+    Public Function InfoLength(t As Byte) As Integer
+        Select Case t
+            Case &H26, &H68, &H6D, &H6E, &H6F, &H24, &H29, &H2A, &H2B : Return 1
+            Case &H6A, &H6C : Return 3
+            Case &HA7, &HAF, &HE7, &HEF : Return 7
+            Case &HA5, &HAD : Return 2
+            Case &H1F, &H30, &H32, &H34, &H38, &H7F, &H3B, &H3E, &H3D, &H3A, &H3C, &H7A, &H28 : Return 0
+            Case Else : Throw New NotSupportedException("bulk load column type 0x" & t.ToString("X2"))
         End Select
     End Function
 

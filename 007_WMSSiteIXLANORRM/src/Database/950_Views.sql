@@ -625,6 +625,26 @@ CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
 	[Location_Index] [varchar](13) NULL
 )
 GO
+-- Finished-goods receipts read from the interface database (InventoryFR.ListInventoryFR bulk-copies them here, in
+-- the order of its SELECT, under the caller's GuID, joins them to the receipts made, and deletes them again).
+CREATE TABLE [dbo].[_TEMP_FR](
+	[GuID] [varchar](50) NOT NULL,
+	[FR_No] [varchar](50) NULL,
+	[FR_Date] [datetime] NULL,
+	[Line_No] [int] NULL,
+	[SO_No] [varchar](50) NULL,
+	[ProductType_ID] [varchar](50) NULL,
+	[ProductType_Name] [nvarchar](200) NULL,
+	[SKU_ID] [varchar](50) NULL,
+	[SKU_Name] [nvarchar](200) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[MFG_Date] [datetime] NULL,
+	[EXP_Date] [datetime] NULL,
+	[Qty] [decimal](18, 4) NULL,
+	[Unit] [varchar](50) NULL,
+	[FR_Status] [varchar](50) NULL
+)
+GO
 CREATE TABLE [dbo].[config_AssetTransferLocation](
 	[IsUse] [bit] NULL
 )

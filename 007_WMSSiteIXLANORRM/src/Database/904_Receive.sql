@@ -195,6 +195,8 @@ ALTER TABLE [dbo].[tb_OrderItem] ADD [Flo3] float NULL
 GO
 ALTER TABLE [dbo].[tb_OrderItem] ADD [Flo4] float NULL
 GO
+ALTER TABLE [dbo].[tb_OrderItem] ADD [Flo5] float NULL
+GO
 ALTER TABLE [dbo].[tb_OrderItem] ADD [Tax1] float NULL
 GO
 ALTER TABLE [dbo].[tb_OrderItem] ADD [Tax2] float NULL

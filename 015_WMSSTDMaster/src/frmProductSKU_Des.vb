@@ -79,7 +79,7 @@ Public Class frmProductSKU_Des
     ''' <summary>Adds the chosen unit with the typed ratio, or sets the ratio of a unit already listed.</summary>
     Private Sub btnAddUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUnit.Click
         If cboUnit.SelectedIndex < 0 OrElse Not IsNumeric(txtRatio.Text) OrElse Val(txtRatio.Text) <= 0 Then
-            W_Language.W_MSG_Information_ByIndex(75)
+            W_Language.W_MSG_Information_ByIndex(300011)
             Exit Sub
         End If
         Dim rows As DataRow() = _dtUnit.Select("Package_Index = '" & cboUnit.SelectedValue.ToString.Replace("'", "''") & "'")

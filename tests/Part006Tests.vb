@@ -119,8 +119,8 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
-        Exec("INSERT INTO VIEW_rptPacking (Packing_Index) VALUES ('T006K1')")
-        Exec("INSERT INTO VIEW_rptPacking (Packing_Index) VALUES ('T006K2')")
+        Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")
+        Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K2', 'PK2')")
         Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
         Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
     End Sub

@@ -102,44 +102,34 @@ CREATE TABLE [dbo].[VIEW_Borrow_Detail](
 	[EmployeeGroup_Name] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_DepositReport](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Status_id] int NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Warehouse_Index] varchar(50) NULL,
-	[Room] nvarchar(255) NULL,
-	[Zone_Index] varchar(50) NULL,
-	[LocationType_Index] varchar(50) NULL,
-	[Order_date] datetime NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL,
-	[Room_Index] varchar(50) NULL,
-	[Order_No] nvarchar(255) NULL,
-	[OrderItem_Index] varchar(50) NULL,
-	[Order_Index] varchar(50) NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[Location_Alias] nvarchar(255) NULL
-)
+-- The receipts put away, one row per receive line and location it went to (frmDepositReport, rptDepositCustomer):
+-- the receive order's status as the receive process (1) names it, the location's warehouse, room, zone and type.
+CREATE VIEW [dbo].[VIEW_DepositReport] AS
+SELECT 1 AS Process_Id, O.Status, PS.Status_id, O.Customer_Index, C.Customer_Id, C.Customer_Name, L.Warehouse_Index,
+	L.Room_Index AS Room, L.Zone_Index, L.LocationType_Index, O.Order_Date, PS.Seq, PS.Description, L.Room_Index, O.Order_No,
+	OI.OrderItem_Index, O.Order_Index, OIL.Tag_No, L.Location_Alias, S.Sku_Id, S.Str1 AS Sku_Name_th, S.Str2 AS Sku_Name_en,
+	OIL.PLot, OIL.Qty, OIL.Total_Qty, OIL.Weight, OIL.Volume
+FROM tb_Order O
+INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+INNER JOIN tb_OrderItemLocation OIL ON OIL.OrderItem_Index = OI.OrderItem_Index
+LEFT JOIN ms_Location L ON L.Location_Index = OIL.Location_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 1 AND PS.Status = O.Status
 GO
-CREATE TABLE [dbo].[VIEW_JALRINEX_RPT_PO_RECEIPT](
-	[PurchaseOrder_No] nvarchar(255) NULL,
-	[PurchaseOrder_Date] datetime NULL,
-	[Supplier_Name] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Qty_PO] float NULL,
-	[UnitPrice] float NULL,
-	[Amount] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Expected_Delivery_Date] datetime NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Qty_Receive] float NULL,
-	[Order_Date] datetime NULL,
-	[Order_No] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Supplier_Index] varchar(50) NULL,
-	[SKU_ID] nvarchar(255) NULL
-)
+-- Purchase orders against their receipts (frmReport_PO_Receipt, rptPO_Receipt_JALRINEX): each order line with the
+-- quantity ordered, its price and amount, and each receive line made against the order (tb_Order.PO_No) for its SKU.
+CREATE VIEW [dbo].[VIEW_JALRINEX_RPT_PO_RECEIPT] AS
+SELECT PO.PurchaseOrder_No, PO.PurchaseOrder_Date, SUP.Supplier_Name, S.Str1, POI.Qty AS Qty_PO, POI.UnitPrice, POI.Amount,
+	PK.Description, PO.Expected_Delivery_Date, O.Invoice_No, OI.Qty AS Qty_Receive, O.Order_Date, O.Order_No, PO.Status,
+	PO.Supplier_Index, S.Sku_Id AS SKU_ID
+FROM tb_PurchaseOrder PO
+INNER JOIN tb_PurchaseOrderItem POI ON POI.PurchaseOrder_Index = PO.PurchaseOrder_Index
+LEFT JOIN ms_Supplier SUP ON SUP.Supplier_Index = PO.Supplier_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = POI.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = POI.Package_Index
+LEFT JOIN tb_Order O ON O.PO_No = PO.PurchaseOrder_No AND O.Status <> -1
+LEFT JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index AND OI.Sku_Index = POI.Sku_Index
 GO
 CREATE TABLE [dbo].[VIEW_Master_Vehicle](
 	[Vehicle_Index] varchar(50) NULL,
@@ -192,38 +182,21 @@ CREATE TABLE [dbo].[VIEW_MonthlyInOut](
 	[Temp_Description] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_MovementSummary](
-	[MovementItemLocation_Index] varchar(50) NULL,
-	[Movement_Index] varchar(50) NULL,
-	[Movement_No] nvarchar(255) NULL,
-	[Movement_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[sku_des] nvarchar(255) NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[Plot] nvarchar(255) NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[From_Location_Index] varchar(50) NULL,
-	[To_Location_Index] varchar(50) NULL,
-	[Status] int NULL,
-	[Warehouse_IndexFrom] nvarchar(255) NULL,
-	[RoomFrom] nvarchar(255) NULL,
-	[Warehouse_IndexTo] nvarchar(255) NULL,
-	[RoomTo] nvarchar(255) NULL,
-	[ref1] nvarchar(255) NULL,
-	[ref2] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[LocationOld] nvarchar(255) NULL,
-	[LocationNew] nvarchar(255) NULL,
-	[Sku_name_th] nvarchar(255) NULL,
-	[Sku_name_en] nvarchar(255) NULL
-)
+-- The stock moved between locations, one row per moved item (frmMovementSummary, rptMovementSummary): where it came
+-- from and went to (warehouse, room, location), the SKU and its product's names.
+CREATE VIEW [dbo].[VIEW_MovementSummary] AS
+SELECT MIL.MovementItemLocation_Index, M.Movement_Index, M.Movement_No, M.Movement_Date, M.Customer_Index, C.Customer_Id, C.Title,
+	C.Customer_Name, MIL.Sku_Index, S.Sku_Id, S.Str1 AS sku_des, MIL.Lot_No, MIL.Plot, MIL.Tag_No, MIL.Total_Qty,
+	MIL.From_Location_Index, MIL.To_Location_Index, M.Status, LF.Warehouse_Index AS Warehouse_IndexFrom, LF.Room_Index AS RoomFrom,
+	LT.Warehouse_Index AS Warehouse_IndexTo, LT.Room_Index AS RoomTo, M.Ref_No1 AS ref1, M.Str1 AS ref2, P.Product_Name_th,
+	P.Product_Name_en, LF.Location_Alias AS LocationOld, LT.Location_Alias AS LocationNew, S.Str1 AS Sku_name_th, S.Str2 AS Sku_name_en
+FROM tb_Movement M
+INNER JOIN tb_MovementItemLocation MIL ON MIL.Movement_Index = M.Movement_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = M.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = MIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = MIL.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = MIL.To_Location_Index
 GO
 CREATE TABLE [dbo].[VIEW_OrderSummary](
 	[Process_Id] nvarchar(255) NULL,
@@ -240,86 +213,45 @@ CREATE TABLE [dbo].[VIEW_OrderSummary](
 	[Order_Index] varchar(50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderWithPO](
-	[OrderItem_Index] varchar(50) NULL,
-	[Order_Index] varchar(50) NULL,
-	[Order_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[sku_des] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Package] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Order_No] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[DocumentTypeDES] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[StaDes] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[Volume] float NULL,
-	[refer2] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Supplier_Index] varchar(50) NULL,
-	[Supplier_Name] nvarchar(255) NULL,
-	[Supplier_Id] nvarchar(255) NULL,
-	[Plan_Qty] float NULL,
-	[Status] int NULL,
-	[PO_No] nvarchar(255) NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Comment] nvarchar(255) NULL,
-	[ProcessStatus] nvarchar(255) NULL,
-	[ProcessStatusID] int NULL,
-	[Status_id] int NULL,
-	[Seq] int NULL
-)
+-- Receive orders line by line with their purchase order (frmOrderWithPo, ds_OrderWithPo): the SKU, product, package,
+-- document type, supplier and the order's status as the receive process (1) names it.
+CREATE VIEW [dbo].[VIEW_OrderWithPO] AS
+SELECT OI.OrderItem_Index, O.Order_Index, O.Order_Date, O.Customer_Index, OI.Sku_Index, S.Sku_Id, S.Str1 AS sku_des, OI.Total_Qty,
+	PK.Description, OI.Qty, PK.Description AS Package, C.Customer_Name, O.Order_No, S.Str2, DT.Description AS DocumentTypeDES,
+	1 AS Process_Id, P.Product_Name_th, P.Product_Name_en, OI.Weight, IST.Description AS StaDes, C.Customer_Id, OI.Plot AS PLot,
+	OI.Volume, O.Ref_No2 AS refer2, O.Ref_No1, O.Ref_No2, O.DocumentType_Index, O.Supplier_Index, SUP.Supplier_Name, SUP.Supplier_Id,
+	OI.Plan_Qty, O.Status, O.PO_No, O.Invoice_No, O.Comment, PS.Description AS ProcessStatus, PS.Status AS ProcessStatusID,
+	PS.Status_id, OI.Seq
+FROM tb_Order O
+INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = OI.Package_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+LEFT JOIN ms_Supplier SUP ON SUP.Supplier_Index = O.Supplier_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 1 AND PS.Status = O.Status
 GO
-CREATE TABLE [dbo].[VIEW_ProductDeliveryReport](
-	[WithdrawItem_Index] varchar(50) NULL,
-	[Withdraw_Index] varchar(50) NULL,
-	[Withdraw_No] nvarchar(255) NULL,
-	[Withdraw_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[sku_des] nvarchar(255) NULL,
-	[qty_sku] float NULL,
-	[sku_package] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Status] int NULL,
-	[DocType] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[StaDes] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[PLot] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[ProcessStatusDES] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Comment] nvarchar(255) NULL,
-	[SO_No] nvarchar(255) NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Company_Name] nvarchar(255) NULL,
-	[Address] nvarchar(255) NULL,
-	[Tel] nvarchar(255) NULL,
-	[Fax] nvarchar(255) NULL,
-	[Mobile] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Volume] float NULL
-)
+-- Goods delivered, one row per withdrawal line (frmProductDeliveryReport, dsProductDeliveryReport): the SKU, its
+-- package and product, the document type and status, and the consignee the goods went to.
+CREATE VIEW [dbo].[VIEW_ProductDeliveryReport] AS
+SELECT WI.WithdrawItem_Index, W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, W.Customer_Index, C.Customer_Name, WI.Sku_Index,
+	S.Sku_Id, S.Str1 AS sku_des, WI.Total_Qty AS qty_sku, SP.Description AS sku_package, WI.Qty, PK.Description, W.Status,
+	DT.Description AS DocType, P.Product_Name_th, P.Product_Name_en, IST.Description AS StaDes, WI.Weight, WI.PLot, S.Str1,
+	C.Customer_Id, W.Ref_No1, W.Ref_No2, PS.Description AS ProcessStatusDES, 2 AS Process_Id, W.Comment, W.SO_No, W.Invoice_No,
+	CS.Company_Name, CS.Address, CS.Tel, CS.Fax, CS.Mobile, CS.Title, WI.Volume
+FROM tb_Withdraw W
+INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = WI.Package_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = WI.ItemStatus_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = W.Customer_Shipping_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
 GO
 CREATE TABLE [dbo].[VIEW_RPT_ABC_Value](
 	[Sku_Index] varchar(50) NULL,
@@ -347,29 +279,18 @@ CREATE TABLE [dbo].[VIEW_RPT_ABC_Value](
 	[Package_Sku] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_AdjustSummary](
-	[Adjust_Index] varchar(50) NULL,
-	[Adjust_No] nvarchar(255) NULL,
-	[Adjust_Date] datetime NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[Plot] nvarchar(255) NULL,
-	[Location_Alias] nvarchar(255) NULL,
-	[Qty_Bal] float NULL,
-	[Qty_1st_Count] float NULL,
-	[Adjust_Qty] float NULL,
-	[AdjustItemLocation_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[CheckName] nvarchar(255) NULL,
-	[ApporeNamr] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL
-)
+-- Stock counts and their adjustments, one row per counted location item (frmAdjustSummary, frmAdjustConfirmSummary):
+-- the balance, the first count and the adjustment, with the checker and approver of the count.
+CREATE VIEW [dbo].[VIEW_RPT_AdjustSummary] AS
+SELECT A.Adjust_Index, A.Adjust_No, A.Adjust_Date, C.Customer_Id, C.Title, C.Customer_Name, A.Status, AIL.Tag_No, AIL.Plot,
+	L.Location_Alias, AIL.Qty_Bal, AIL.Qty_1st_Count, AIL.Adjust_Qty, AIL.AdjustItemLocation_Index, DT.Description, DT.Process_Id,
+	S.Sku_Id, S.Str1, A.Str1 AS CheckName, A.Str2 AS ApporeNamr, A.Customer_Index
+FROM tb_Adjust A
+INNER JOIN tb_AdjustItemLocation AIL ON AIL.Adjust_Index = A.Adjust_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = A.Customer_Index
+LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = A.DocumentType_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_BOM_Summary](
 	[Sku_Id_Bom] nvarchar(255) NULL,
@@ -421,12 +342,25 @@ CREATE TABLE [dbo].[VIEW_RPT_InvoiceSummary](
 	[Description] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_MonthlyInOut](
-	[Customer_Index] varchar(50) NULL,
-	[SKU_Index] varchar(50) NULL,
-	[SelectYear] nvarchar(255) NULL,
-	[temp_ID] nvarchar(255) NULL
-)
+-- The daily stock movement the monthly in/out report joins to its days (frmMonthlyInOut): per customer, SKU and day,
+-- in and out and the SKU's balance at the day's end; Mon is the month's short English name the screen filters by.
+CREATE VIEW [dbo].[VIEW_RPT_MonthlyInOut] AS
+SELECT G.Customer_Index, G.SKU_Index, G.SelectYear, G.SelectMonth, G.SelectDay, G.SelectDay AS temp_ID,
+	CASE G.SelectMonth WHEN 1 THEN 'Jan' WHEN 2 THEN 'Feb' WHEN 3 THEN 'Mar' WHEN 4 THEN 'Apr' WHEN 5 THEN 'May' WHEN 6 THEN 'Jun'
+		WHEN 7 THEN 'Jul' WHEN 8 THEN 'Aug' WHEN 9 THEN 'Sep' WHEN 10 THEN 'Oct' WHEN 11 THEN 'Nov' ELSE 'Dec' END AS Mon,
+	G.sum_Qty_In, G.sum_Weight_In, G.sum_Volume_In, G.sum_Qty_Out, G.sum_Weight_Out, G.sum_Volume_Out,
+	(SELECT TOP 1 B.Qty_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS sum_Qty_Sku_Bal,
+	(SELECT TOP 1 B.Weight_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS sum_Weight_Sku_Bal,
+	(SELECT TOP 1 B.Volume_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS sum_Volume_Sku_Bal
+FROM (SELECT T.Customer_Index, T.Sku_Index AS SKU_Index, YEAR(T.Transation_Date) AS SelectYear, MONTH(T.Transation_Date) AS SelectMonth,
+		DAY(T.Transation_Date) AS SelectDay, MAX(T.Transation_Date) AS Last_Date, SUM(ISNULL(T.Qty_In, 0)) AS sum_Qty_In,
+		SUM(ISNULL(T.Weight_In, 0)) AS sum_Weight_In, SUM(ISNULL(T.Volume_In, 0)) AS sum_Volume_In, SUM(ISNULL(T.Qty_Out, 0)) AS sum_Qty_Out,
+		SUM(ISNULL(T.Weight_Out, 0)) AS sum_Weight_Out, SUM(ISNULL(T.Volume_Out, 0)) AS sum_Volume_Out
+	FROM tb_Transaction T
+	GROUP BY T.Customer_Index, T.Sku_Index, YEAR(T.Transation_Date), MONTH(T.Transation_Date), DAY(T.Transation_Date)) G
 GO
 CREATE TABLE [dbo].[VIEW_RPT_Packing_Summary](
 	[Process_Id] nvarchar(255) NULL,
@@ -449,35 +383,33 @@ CREATE TABLE [dbo].[VIEW_RPT_PaymentSummary](
 	[Invoice_Date] datetime NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_ProductOverStock](
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[package] nvarchar(255) NULL,
-	[Max_Qty] float NULL,
-	[Min_Qty] float NULL,
-	[Sum_Qty_Bal] float NULL,
-	[Qty_AboveMax] float NULL,
-	[PercentQty_AboveMax] float NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[LocationBalance_Index] varchar(50) NULL
-)
+-- SKUs holding more than their maximum (frmOrderStock, rptMaxOrder): the balance over the SKU's Max_Qty and its share.
+CREATE VIEW [dbo].[VIEW_RPT_ProductOverStock] AS
+SELECT S.Sku_Index, S.Sku_Id, P.Product_Name_th, PK.Description AS package, S.Max_Qty, S.Min_Qty, SUM(ISNULL(LB.Qty_Bal, 0)) AS Sum_Qty_Bal,
+	SUM(ISNULL(LB.Qty_Bal, 0)) - ISNULL(S.Max_Qty, 0) AS Qty_AboveMax,
+	CASE WHEN ISNULL(S.Max_Qty, 0) = 0 THEN 0 ELSE (SUM(ISNULL(LB.Qty_Bal, 0)) - S.Max_Qty) * 100.0 / S.Max_Qty END AS PercentQty_AboveMax,
+	P.ProductType_Index, S.Customer_Index, MAX(LB.LocationBalance_Index) AS LocationBalance_Index
+FROM ms_SKU S
+INNER JOIN tb_LocationBalance LB ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+WHERE ISNULL(S.status_id, 0) <> -1 AND ISNULL(S.Max_Qty, 0) > 0
+GROUP BY S.Sku_Index, S.Sku_Id, P.Product_Name_th, PK.Description, S.Max_Qty, S.Min_Qty, P.ProductType_Index, S.Customer_Index
+HAVING SUM(ISNULL(LB.Qty_Bal, 0)) > S.Max_Qty
 GO
-CREATE TABLE [dbo].[VIEW_RPT_ProductSafetyStock](
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[package] nvarchar(255) NULL,
-	[Max_Qty] float NULL,
-	[Min_Qty] float NULL,
-	[Sum_Qty_Bal] float NULL,
-	[Qty_BelowMin] float NULL,
-	[PercentQty_BelowMin] float NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[LocationBalance_Index] varchar(50) NULL
-)
+-- SKUs holding less than their minimum (frmSafetyStock, rptMinOrder): the shortfall under the SKU's Min_Qty and its share.
+CREATE VIEW [dbo].[VIEW_RPT_ProductSafetyStock] AS
+SELECT S.Sku_Index, S.Sku_Id, P.Product_Name_th, PK.Description AS package, S.Max_Qty, S.Min_Qty, SUM(ISNULL(LB.Qty_Bal, 0)) AS Sum_Qty_Bal,
+	S.Min_Qty - SUM(ISNULL(LB.Qty_Bal, 0)) AS Qty_BelowMin,
+	(S.Min_Qty - SUM(ISNULL(LB.Qty_Bal, 0))) * 100.0 / S.Min_Qty AS PercentQty_BelowMin,
+	P.ProductType_Index, S.Customer_Index, MAX(LB.LocationBalance_Index) AS LocationBalance_Index
+FROM ms_SKU S
+LEFT JOIN tb_LocationBalance LB ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+WHERE ISNULL(S.status_id, 0) <> -1 AND ISNULL(S.Min_Qty, 0) > 0
+GROUP BY S.Sku_Index, S.Sku_Id, P.Product_Name_th, PK.Description, S.Max_Qty, S.Min_Qty, P.ProductType_Index, S.Customer_Index
+HAVING SUM(ISNULL(LB.Qty_Bal, 0)) < S.Min_Qty
 GO
 CREATE TABLE [dbo].[VIEW_RPT_PurchaseOrderSummay](
 	[Status] int NULL,
@@ -489,38 +421,23 @@ CREATE TABLE [dbo].[VIEW_RPT_PurchaseOrderSummay](
 	[Qty] float NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_RecGroupByProduct](
-	[Order_No] nvarchar(255) NULL,
-	[Order_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Order_Index] varchar(50) NULL,
-	[SKU_Index] varchar(50) NULL,
-	[Qty] float NULL,
-	[Total_Qty] float NULL,
-	[Mfg_Date] datetime NULL,
-	[Exp_Date] datetime NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[ItemDefinition_Index] varchar(50) NULL,
-	[ReceiptPackage] nvarchar(255) NULL,
-	[Package_Index] varchar(50) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[SKU_Id] nvarchar(255) NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[Volume] float NULL,
-	[Pallet_No] nvarchar(255) NULL,
-	[ItemStatus] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Doc] nvarchar(255) NULL,
-	[ItemDefinition_Name] nvarchar(255) NULL,
-	[ItemDefinition_Name_th] nvarchar(255) NULL,
-	[SKUPackage] nvarchar(255) NULL,
-	[Status] int NULL
-)
+-- Goods received line by line (frmRecGroupByProduct, dsRecGroupByProduct): the SKU, its package, item status and
+-- item definition, the lot and dates, with the order's document type.
+CREATE VIEW [dbo].[VIEW_RPT_RecGroupByProduct] AS
+SELECT O.Order_No, O.Order_Date, O.Customer_Index, O.Ref_No1, O.Ref_No2, O.Order_Index, OI.Sku_Index AS SKU_Index, OI.Qty, OI.Total_Qty,
+	OI.Mfg_Date, OI.Exp_date AS Exp_Date, OI.ItemStatus_Index, OI.ItemDefinition_Index, PK.Description AS ReceiptPackage, OI.Package_Index,
+	S.Str1, S.Str2, S.Sku_Id AS SKU_Id, OI.Lot_No, OI.Plot AS PLot, OI.Weight, OI.Volume, OI.Str1 AS Pallet_No, IST.Description AS ItemStatus,
+	C.Customer_Name, DT.Description AS Doc, ID.ItemDefinition_Name, ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th,
+	SP.Description AS SKUPackage, O.Status
+FROM tb_Order O
+INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = OI.Package_Index
+LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SKUDetail](
 	[Sku_Id] nvarchar(255) NULL,
@@ -597,14 +514,18 @@ CREATE TABLE [dbo].[VIEW_RPT_SaleOrderSummay](
 	[ProductType_Index] varchar(50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SpaceUsedByCustomer](
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Space_Count] int NULL,
-	[Percent_Use_Customer] float NULL,
-	[Percent_All_Customer] float NULL,
-	[Percent_Graph] nvarchar(255) NULL
-)
+-- The locations each customer's stock takes (Report_Basic_Data.ReportSpaceUsedByCustomer): locations holding its
+-- stock, that count against all locations and against the locations all customers use.
+CREATE VIEW [dbo].[VIEW_RPT_SpaceUsedByCustomer] AS
+SELECT U.Customer_Index, C.Customer_Name, U.Space_Count,
+	U.Space_Count * 100.0 / (SELECT COUNT(*) FROM ms_Location WHERE ISNULL(status_id, 0) <> -1) AS Percent_Use_Customer,
+	U.Space_Count * 100.0 / (SELECT COUNT(DISTINCT Location_Index) FROM tb_LocationBalance WHERE Qty_Bal > 0) AS Percent_All_Customer,
+	U.Space_Count * 100.0 / (SELECT COUNT(DISTINCT Location_Index) FROM tb_LocationBalance WHERE Qty_Bal > 0) AS Percent_Graph
+FROM (SELECT ISNULL(LB.Customer_Index, S.Customer_Index) AS Customer_Index, COUNT(DISTINCT LB.Location_Index) AS Space_Count
+	FROM tb_LocationBalance LB LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+	WHERE LB.Qty_Bal > 0
+	GROUP BY ISNULL(LB.Customer_Index, S.Customer_Index)) U
+LEFT JOIN ms_Customer C ON C.Customer_Index = U.Customer_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SpaceUsedByProductType](
 	[ProductType_Index] varchar(50) NULL,
@@ -615,102 +536,73 @@ CREATE TABLE [dbo].[VIEW_RPT_SpaceUsedByProductType](
 	[Percent_Graph] float NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SpaceUtilize_GroupByWH](
-	[Warehouse_Index] varchar(50) NULL,
-	[WareName] nvarchar(255) NULL,
-	[Room] nvarchar(255) NULL,
-	[RooMName] nvarchar(255) NULL,
-	[Space_Count] int NULL,
-	[Space_Used] int NULL,
-	[Percent_Used] float NULL
-)
+-- Space used by warehouse and room (frmLocationWareHouse, frmBar_SpaceUsedByWH): locations, those holding stock, share used.
+CREATE VIEW [dbo].[VIEW_RPT_SpaceUtilize_GroupByWH] AS
+SELECT L.Warehouse_Index, W.Description AS WareName, L.Room_Index AS Room, R.Description AS RooMName, COUNT(*) AS Space_Count,
+	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) AS Space_Used,
+	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) * 100.0 / COUNT(*) AS Percent_Used
+FROM ms_Location L
+LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index
+LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index
+WHERE ISNULL(L.status_id, 0) <> -1
+GROUP BY L.Warehouse_Index, W.Description, L.Room_Index, R.Description
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SpaceUtilize_GroupByZone](
-	[Zone_Index] varchar(50) NULL,
-	[Zone_Name] nvarchar(255) NULL,
-	[Space_Count] int NULL,
-	[Space_Used] int NULL,
-	[Percent_Used] float NULL
-)
+-- Space used by zone (frmLocationByZone, rptLocation_Zone): locations, those holding stock, share used.
+CREATE VIEW [dbo].[VIEW_RPT_SpaceUtilize_GroupByZone] AS
+SELECT L.Zone_Index, Z.Description AS Zone_Name, COUNT(*) AS Space_Count,
+	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) AS Space_Used,
+	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) * 100.0 / COUNT(*) AS Percent_Used
+FROM ms_Location L
+LEFT JOIN ms_Zone Z ON Z.Zone_Index = L.Zone_Index
+WHERE ISNULL(L.status_id, 0) <> -1
+GROUP BY L.Zone_Index, Z.Description
 GO
-CREATE TABLE [dbo].[VIEW_RPT_TransferCodeSummary](
-	[TransferCode_Index] varchar(50) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Des] nvarchar(255) NULL,
-	[New_Sku_Index] varchar(50) NULL,
-	[New_Sku_Id] nvarchar(255) NULL,
-	[New_Product_Name_th] nvarchar(255) NULL,
-	[Old_ItemStatus_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[TransferCodeLocation_Index] varchar(50) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[New_ItemStatus_Index] varchar(50) NULL,
-	[From_Location] nvarchar(255) NULL,
-	[From_Location_Index] varchar(50) NULL,
-	[To_Location_Index] varchar(50) NULL,
-	[To_Location] nvarchar(255) NULL,
-	[Brand_Des] nvarchar(255) NULL,
-	[Brand_Index] varchar(50) NULL,
-	[Model_Index] varchar(50) NULL,
-	[Model_Des] nvarchar(255) NULL,
-	[AssetLocationBalance_Index] varchar(50) NULL,
-	[Asset_No] nvarchar(255) NULL,
-	[Serial_No] nvarchar(255) NULL,
-	[Order_Index] varchar(50) NULL,
-	[OrderItem_Index] varchar(50) NULL,
-	[Plot] nvarchar(255) NULL,
-	[MfgDate] datetime NULL,
-	[ExpDate] datetime NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[Weight] float NULL,
-	[Volume] float NULL,
-	[Sku_Package] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[PallNo] nvarchar(255) NULL,
-	[Pallet_Qty] float NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[From_LocationBalance_Index] varchar(50) NULL,
-	[To_LocationBalance_Index] varchar(50) NULL,
-	[PalletType_Index] varchar(50) NULL,
-	[New_ItemStatus_Des] nvarchar(255) NULL,
-	[Status] int NULL,
-	[TransferCode_No] nvarchar(255) NULL,
-	[TransferCode_Date] datetime NULL,
-	[Process_Id] nvarchar(255) NULL,
-	[Status_id] int NULL,
-	[DocumentType_Index] varchar(50) NULL
-)
+-- The changes of SKU code (transfer code), one row per changed item (frmTransferCodeSummary, dsTransferCodeSummary):
+-- the old and new SKU and item status, the locations, brand, model and asset, the document's type and status.
+CREATE VIEW [dbo].[VIEW_RPT_TransferCodeSummary] AS
+SELECT TC.TransferCode_Index, TCL.Old_Sku_Index AS Sku_Index, S.Str1 AS Sku_Des, TCL.New_Sku_Index, NS.Sku_Id AS New_Sku_Id,
+	NP.Product_Name_th AS New_Product_Name_th, TCL.Old_ItemStatus_Index, IST.Description, TCL.TransferCodeLocation_Index,
+	TCL.Old_ItemStatus_Index AS ItemStatus_Index, TCL.New_ItemStatus_Index, LF.Location_Alias AS From_Location, TCL.From_Location_Index,
+	TCL.To_Location_Index, LT.Location_Alias AS To_Location, B.Description AS Brand_Des, S.Brand_Index, S.Model_Index,
+	MO.Description AS Model_Des, TCL.AssetLocationBalance_Index, TCL.Asset_No, TCL.Serial_No, TCL.Order_Index, TCL.OrderItem_Index,
+	TCL.Plot, TCL.MfgDate, TCL.ExpDate, TCL.Str1, TCL.Str2, TCL.Total_Qty, TCL.Weight, TCL.Volume, PK.Description AS Sku_Package,
+	S.Sku_Id, TCL.PallNo, TCL.Pallet_Qty, TCL.Tag_No, C.Customer_Name, TC.Customer_Index, TCL.Lot_No, TCL.From_LocationBalance_Index,
+	TCL.To_LocationBalance_Index, TCL.PalletType_Index, NIS.Description AS New_ItemStatus_Des, TC.Status, TC.TransferCode_No,
+	TC.TransferCode_Date, DT.Process_Id, PS.Status_id, TC.DocumentType_Index
+FROM tb_TransferCode TC
+INNER JOIN tb_TransferCodeLocation TCL ON TCL.TransferCode_Index = TC.TransferCode_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TCL.Old_Sku_Index
+LEFT JOIN ms_SKU NS ON NS.Sku_Index = TCL.New_Sku_Index
+LEFT JOIN ms_Product NP ON NP.Product_Index = NS.Product_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = TCL.Old_ItemStatus_Index
+LEFT JOIN ms_ItemStatus NIS ON NIS.ItemStatus_Index = TCL.New_ItemStatus_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = TCL.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = TCL.To_Location_Index
+LEFT JOIN ms_brand B ON B.brand_Index = S.Brand_Index
+LEFT JOIN ms_model MO ON MO.model_Index = S.Model_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = TCL.Package_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = TC.Customer_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = TC.DocumentType_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = DT.Process_Id AND PS.Status = TC.Status
 GO
-CREATE TABLE [dbo].[VIEW_RPT_TransferSummary](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Status_id] int NULL,
-	[TransferStatus_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[ItemStatus_IndexOld] nvarchar(255) NULL,
-	[ItemStatus_IndexNew] nvarchar(255) NULL,
-	[Warehouse_IndexOld] nvarchar(255) NULL,
-	[RoomOld] nvarchar(255) NULL,
-	[Warehouse_IndexNew] nvarchar(255) NULL,
-	[RoomNew] nvarchar(255) NULL,
-	[LocationOld] nvarchar(255) NULL,
-	[LocationNew] nvarchar(255) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ref1] nvarchar(255) NULL,
-	[ref2] nvarchar(255) NULL,
-	[Description] nvarchar(255) NULL,
-	[TransferStatus_No] nvarchar(255) NULL,
-	[TransferStatusLocation_Index] varchar(50) NULL
-)
+-- The changes of item status, one row per changed item (frmTransferSummary): the transfer process (5), its status,
+-- the old and new item status and the locations it left and went to, with the SKU's customer.
+CREATE VIEW [dbo].[VIEW_RPT_TransferSummary] AS
+SELECT 5 AS Process_Id, TS.Status, PS.Status_id, TS.TransferStatus_Date, S.Customer_Index, TSL.Old_ItemStatus_Index AS ItemStatus_IndexOld,
+	TSL.New_ItemStatus_Index AS ItemStatus_IndexNew, LF.Warehouse_Index AS Warehouse_IndexOld, LF.Room_Index AS RoomOld,
+	LT.Warehouse_Index AS Warehouse_IndexNew, LT.Room_Index AS RoomNew, LF.Location_Alias AS LocationOld, LT.Location_Alias AS LocationNew,
+	NULL AS DocumentType_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, TSL.Plot AS PLot, TSL.Str1 AS ref1, TSL.Str2 AS ref2,
+	PS.Description, TS.TransferStatus_No, TSL.TransferStatusLocation_Index, TSL.Tag_No, TSL.Total_Qty, ISO.Description AS ItemStatus_Old,
+	ISN.Description AS ItemStatus_New
+FROM tb_TransferStatus TS
+INNER JOIN tb_TransferStatusLocation TSL ON TSL.TransferStatus_Index = TS.TransferStatus_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TSL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = TSL.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = TSL.To_Location_Index
+LEFT JOIN ms_ItemStatus ISO ON ISO.ItemStatus_Index = TSL.Old_ItemStatus_Index
+LEFT JOIN ms_ItemStatus ISN ON ISN.ItemStatus_Index = TSL.New_ItemStatus_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 5 AND PS.Status = TS.Status
 GO
 CREATE TABLE [dbo].[VIEW_RPT_WithdrawGroupByProduct](
 	[Withdraw_No] nvarchar(255) NULL,
@@ -747,12 +639,23 @@ CREATE TABLE [dbo].[VIEW_RPT_WithdrawGroupByProduct](
 	[Status] int NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_YearlyInOut](
-	[Customer_Index] varchar(50) NULL,
-	[SKU_Index] varchar(50) NULL,
-	[SelectYear] nvarchar(255) NULL,
-	[temp_ID] nvarchar(255) NULL
-)
+-- The monthly stock movement the yearly in/out report joins to its months (frmYearly_In_Out, RPT_In_Out): per
+-- customer, SKU and month, in and out and the SKU's balance at the month's end.
+CREATE VIEW [dbo].[VIEW_RPT_YearlyInOut] AS
+SELECT G.Customer_Index, G.SKU_Index, G.SelectYear, G.SelectMonth, G.SelectMonth AS temp_ID, G.Sum_Qty_In, G.Sum_Weight_In,
+	G.Sum_Volume_In, G.Sum_Qty_Out, G.Sum_Weight_Out, G.Sum_Volume_Out,
+	(SELECT TOP 1 B.Qty_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Sum_Qty_Sku_Bal,
+	(SELECT TOP 1 B.Weight_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Sum_Weight_Sku_Bal,
+	(SELECT TOP 1 B.Volume_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.SKU_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Sum_Volume_Sku_Bal
+FROM (SELECT T.Customer_Index, T.Sku_Index AS SKU_Index, YEAR(T.Transation_Date) AS SelectYear, MONTH(T.Transation_Date) AS SelectMonth,
+		MAX(T.Transation_Date) AS Last_Date, SUM(ISNULL(T.Qty_In, 0)) AS Sum_Qty_In, SUM(ISNULL(T.Weight_In, 0)) AS Sum_Weight_In,
+		SUM(ISNULL(T.Volume_In, 0)) AS Sum_Volume_In, SUM(ISNULL(T.Qty_Out, 0)) AS Sum_Qty_Out, SUM(ISNULL(T.Weight_Out, 0)) AS Sum_Weight_Out,
+		SUM(ISNULL(T.Volume_Out, 0)) AS Sum_Volume_Out
+	FROM tb_Transaction T
+	GROUP BY T.Customer_Index, T.Sku_Index, YEAR(T.Transation_Date), MONTH(T.Transation_Date)) G
 GO
 CREATE TABLE [dbo].[VIEW_StockAgeSummary_ByTag](
 	[Sku_Index] varchar(50) NULL,
@@ -801,78 +704,115 @@ CREATE TABLE [dbo].[VIEW_StockAgeSummary_ByTag](
 	[SumPrice] float NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByMfgDate](
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Main_Package] nvarchar(255) NULL,
-	[SumQty_Bal] float NULL,
-	[AvgAge_day] float NULL,
-	[SKU_Name_Th] nvarchar(255) NULL,
-	[SKU_Name_En] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Qty_Interval1] float NULL,
-	[Qty_Interval2] float NULL,
-	[Qty_Interval3] float NULL,
-	[Qty_Interval4] float NULL,
-	[Percent_Qty_Interval1] float NULL,
-	[Percent_Qty_Interval2] float NULL,
-	[Percent_Qty_Interva3] float NULL,
-	[Percent_Qty_Interval4] float NULL,
-	[Interval1] nvarchar(255) NULL,
-	[Interval3] nvarchar(255) NULL,
-	[Product_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL
-)
+CREATE VIEW [dbo].[VIEW_StockAge_AnalysisByMfgDate] AS
+SELECT A.Sku_Index, S.Sku_Id, PK.Description AS Main_Package, SUM(A.Qty) AS SumQty_Bal,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(A.Qty * A.Age) / SUM(A.Qty) END AS AvgAge_day, S.Str1 AS SKU_Name_Th, S.Str2 AS SKU_Name_En,
+	A.Customer_Index, SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) AS Qty_Interval1,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) AS Qty_Interval2,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval3,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval4,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval1,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval2,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interva3,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval4,
+	(SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AS Interval1, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AS Interval2, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') AS Interval3, S.Product_Index, P.ProductType_Index
+FROM (SELECT LB.Sku_Index, ISNULL(LB.Customer_Index, SK.Customer_Index) AS Customer_Index, LB.Qty_Bal AS Qty, DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS Age
+	FROM tb_LocationBalance LB
+	LEFT JOIN ms_SKU SK ON SK.Sku_Index = LB.Sku_Index
+	LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+	WHERE LB.Qty_Bal > 0) A
+LEFT JOIN ms_SKU S ON S.Sku_Index = A.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+GROUP BY A.Sku_Index, S.Sku_Id, PK.Description, S.Str1, S.Str2, A.Customer_Index, S.Product_Index, P.ProductType_Index
 GO
-CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByMfgDate_WithLot](
-	[Interval1] nvarchar(255) NULL,
-	[Interval3] nvarchar(255) NULL,
-	[SumQty_Bal] float NULL,
-	[Customer_index] varchar(50) NULL,
-	[Product_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[SKU_ID] nvarchar(255) NULL,
-	[AvgAge_Day] float NULL
-)
+CREATE VIEW [dbo].[VIEW_StockAge_AnalysisByMfgDate_WithLot] AS
+SELECT A.Sku_Index, S.Sku_Id, PK.Description AS Main_Package, SUM(A.Qty) AS SumQty_Bal,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(A.Qty * A.Age) / SUM(A.Qty) END AS AvgAge_day, S.Str1 AS SKU_Name_Th, S.Str2 AS SKU_Name_En,
+	A.Customer_Index, SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) AS Qty_Interval1,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) AS Qty_Interval2,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval3,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval4,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval1,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval2,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interva3,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval4,
+	(SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AS Interval1, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AS Interval2, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') AS Interval3, S.Product_Index, P.ProductType_Index, A.PLot
+FROM (SELECT LB.Sku_Index, ISNULL(LB.Customer_Index, SK.Customer_Index) AS Customer_Index, LB.Qty_Bal AS Qty, DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS Age, LB.PLot
+	FROM tb_LocationBalance LB
+	LEFT JOIN ms_SKU SK ON SK.Sku_Index = LB.Sku_Index
+	LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+	WHERE LB.Qty_Bal > 0) A
+LEFT JOIN ms_SKU S ON S.Sku_Index = A.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+GROUP BY A.Sku_Index, S.Sku_Id, PK.Description, S.Str1, S.Str2, A.Customer_Index, S.Product_Index, P.ProductType_Index, A.PLot
 GO
-CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByOrderDate](
-	[Interval1] nvarchar(255) NULL,
-	[Interval3] nvarchar(255) NULL,
-	[SumQty_Bal] float NULL,
-	[Customer_index] varchar(50) NULL,
-	[Product_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[SKU_ID] nvarchar(255) NULL,
-	[AvgAge_Day] float NULL
-)
+-- Stock by age (frmStockAgeAnalysis, frmStockAgingAnalysis): per SKU and customer (and lot in the _WithLot views) the
+-- stock held, its average age in days and how it falls into the age brackets set in config_CustomSetting
+-- (StockAge_Interval1..3), the age counted from the receive order's date or from the manufacturing date.
+CREATE VIEW [dbo].[VIEW_StockAge_AnalysisByOrderDate] AS
+SELECT A.Sku_Index, S.Sku_Id, PK.Description AS Main_Package, SUM(A.Qty) AS SumQty_Bal,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(A.Qty * A.Age) / SUM(A.Qty) END AS AvgAge_day, S.Str1 AS SKU_Name_Th, S.Str2 AS SKU_Name_En,
+	A.Customer_Index, SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) AS Qty_Interval1,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) AS Qty_Interval2,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval3,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval4,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval1,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval2,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interva3,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval4,
+	(SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AS Interval1, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AS Interval2, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') AS Interval3, S.Product_Index, P.ProductType_Index
+FROM (SELECT LB.Sku_Index, ISNULL(LB.Customer_Index, SK.Customer_Index) AS Customer_Index, LB.Qty_Bal AS Qty, DATEDIFF(day, O.Order_Date, GETDATE()) AS Age
+	FROM tb_LocationBalance LB
+	LEFT JOIN ms_SKU SK ON SK.Sku_Index = LB.Sku_Index
+	LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+	WHERE LB.Qty_Bal > 0) A
+LEFT JOIN ms_SKU S ON S.Sku_Index = A.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+GROUP BY A.Sku_Index, S.Sku_Id, PK.Description, S.Str1, S.Str2, A.Customer_Index, S.Product_Index, P.ProductType_Index
 GO
-CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByOrderDate_WithLot](
-	[Interval1] nvarchar(255) NULL,
-	[Interval3] nvarchar(255) NULL,
-	[SumQty_Bal] float NULL,
-	[Customer_index] varchar(50) NULL,
-	[Product_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[SKU_ID] nvarchar(255) NULL,
-	[AvgAge_Day] float NULL
-)
+CREATE VIEW [dbo].[VIEW_StockAge_AnalysisByOrderDate_WithLot] AS
+SELECT A.Sku_Index, S.Sku_Id, PK.Description AS Main_Package, SUM(A.Qty) AS SumQty_Bal,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(A.Qty * A.Age) / SUM(A.Qty) END AS AvgAge_day, S.Str1 AS SKU_Name_Th, S.Str2 AS SKU_Name_En,
+	A.Customer_Index, SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) AS Qty_Interval1,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) AS Qty_Interval2,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval3,
+	SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) AS Qty_Interval4,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval1,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval2,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AND A.Age <= (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interva3,
+	CASE WHEN SUM(A.Qty) = 0 THEN 0 ELSE SUM(CASE WHEN A.Age > (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') THEN A.Qty ELSE 0 END) * 100.0 / SUM(A.Qty) END AS Percent_Qty_Interval4,
+	(SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval1') AS Interval1, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval2') AS Interval2, (SELECT CONVERT(int, Config_Value) FROM config_CustomSetting WHERE Config_Key = 'StockAge_Interval3') AS Interval3, S.Product_Index, P.ProductType_Index, A.PLot
+FROM (SELECT LB.Sku_Index, ISNULL(LB.Customer_Index, SK.Customer_Index) AS Customer_Index, LB.Qty_Bal AS Qty, DATEDIFF(day, O.Order_Date, GETDATE()) AS Age, LB.PLot
+	FROM tb_LocationBalance LB
+	LEFT JOIN ms_SKU SK ON SK.Sku_Index = LB.Sku_Index
+	LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+	WHERE LB.Qty_Bal > 0) A
+LEFT JOIN ms_SKU S ON S.Sku_Index = A.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+GROUP BY A.Sku_Index, S.Sku_Id, PK.Description, S.Str1, S.Str2, A.Customer_Index, S.Product_Index, P.ProductType_Index, A.PLot
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawLocation](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Status_id] int NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Warehouse_Index] varchar(50) NULL,
-	[Room] nvarchar(255) NULL,
-	[Zone_Index] varchar(50) NULL,
-	[LocationType_Index] varchar(50) NULL,
-	[Withdraw_Date] datetime NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL,
-	[Room_Index] varchar(50) NULL,
-	[Withdraw_No] nvarchar(255) NULL,
-	[WithdrawItemLocation_Index] varchar(50) NULL
-)
+-- The goods taken out, one row per withdrawal line and location it was picked from (frmWithdrawLocation,
+-- rptWithdrawLocation, dsWithdrawLocation): the withdrawal's status as the withdraw process (2) names it.
+CREATE VIEW [dbo].[VIEW_WithdrawLocation] AS
+SELECT 2 AS Process_Id, W.Status, PS.Status_id, W.Customer_Index, L.Warehouse_Index, L.Room_Index AS Room, L.Zone_Index,
+	L.LocationType_Index, W.Withdraw_Date, PS.Seq, PS.Description, L.Room_Index, W.Withdraw_No, WIL.WithdrawItemLocation_Index,
+	WIL.WithdrawItem_Index, W.Withdraw_Index, C.Customer_Id, C.Title, C.Customer_Name, WIL.Sku_Index, S.Sku_Id, S.Str1 AS sku_des,
+	WIL.ItemStatus_Index, IST.ItemStatus_Id, IST.Description AS StaDes, WIL.Lot_No, WIL.Plot, WIL.Tag_No, WIL.Location_Index,
+	L.Location_Id, L.Location_Alias, SP.Description AS SkuPack, WIL.Qty AS Qty_WithLocation, WIL.Total_Qty AS Qty_Sub,
+	WIL.Weight, WIL.Volume, WP.Description AS OrderPack
+FROM tb_Withdraw W
+INNER JOIN tb_WithdrawItemLocation WIL ON WIL.Withdraw_Index = W.Withdraw_Index
+LEFT JOIN ms_Location L ON L.Location_Index = WIL.Location_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = WIL.Sku_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = WIL.ItemStatus_Index
+LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+LEFT JOIN ms_Package WP ON WP.Package_Index = WIL.Package_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
 GO
 CREATE TABLE [dbo].[VIEW_WithdrawSummary](
 	[WithdrawItem_Index] varchar(50) NULL,
@@ -944,30 +884,54 @@ CREATE TABLE [dbo].[VIEW_WithdrawWithInvoice](
 	[Seq] int NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_mounth_Report](
-	[day] nvarchar(255) NULL,
-	[SelectDay] int NULL,
-	[SelectYear] int NULL,
-	[SelectMonth] int NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[skudes] nvarchar(255) NULL,
-	[Qty_In] float NULL,
-	[Weight_In] float NULL,
-	[Volume_In] float NULL,
-	[Qty_Out] float NULL,
-	[Weight_Out] float NULL,
-	[Volume_Out] float NULL,
-	[Qty_Sku_Bal] float NULL,
-	[Weight_Sku_Bal] float NULL,
-	[Volume_Sku_Bal] float NULL,
-	[customer_index] varchar(50) NULL
-)
+-- A month's stock movement by day (frm_Mounth_Sku, frm_Mounth_Customer): per customer, SKU and day, what came in and
+-- went out and the SKU's balance after the day's last transaction.
+CREATE VIEW [dbo].[VIEW_mounth_Report] AS
+SELECT G.SelectDay AS day, G.SelectDay, G.SelectYear, G.SelectMonth, C.Customer_Id, C.Customer_Name, S.Sku_Id, S.Str1 AS skudes,
+	G.Qty_In, G.Weight_In, G.Volume_In, G.Qty_Out, G.Weight_Out, G.Volume_Out,
+	(SELECT TOP 1 B.Qty_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.Sku_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Qty_Sku_Bal,
+	(SELECT TOP 1 B.Weight_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.Sku_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Weight_Sku_Bal,
+	(SELECT TOP 1 B.Volume_Sku_Bal FROM tb_Transaction B WHERE B.Sku_Index = G.Sku_Index AND B.Customer_Index = G.Customer_Index
+		AND B.Transation_Date <= G.Last_Date ORDER BY B.Transation_Date DESC) AS Volume_Sku_Bal,
+	G.Customer_Index AS customer_index
+FROM (SELECT T.Customer_Index, T.Sku_Index, YEAR(T.Transation_Date) AS SelectYear, MONTH(T.Transation_Date) AS SelectMonth,
+		DAY(T.Transation_Date) AS SelectDay, MAX(T.Transation_Date) AS Last_Date, SUM(ISNULL(T.Qty_In, 0)) AS Qty_In,
+		SUM(ISNULL(T.Weight_In, 0)) AS Weight_In, SUM(ISNULL(T.Volume_In, 0)) AS Volume_In, SUM(ISNULL(T.Qty_Out, 0)) AS Qty_Out,
+		SUM(ISNULL(T.Weight_Out, 0)) AS Weight_Out, SUM(ISNULL(T.Volume_Out, 0)) AS Volume_Out
+	FROM tb_Transaction T
+	GROUP BY T.Customer_Index, T.Sku_Index, YEAR(T.Transation_Date), MONTH(T.Transation_Date), DAY(T.Transation_Date)) G
+LEFT JOIN ms_Customer C ON C.Customer_Index = G.Customer_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = G.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_rptPacking](
-	[Packing_Index] varchar(50) NULL
-)
+-- The packing job sheet (Report_Packing, 021 Report_Customize.Report_Packing, dsPacking): the packing job with its
+-- product, customer and address, one row per packed item and work round (tb_PackingItem, tb_Packing_WorkTime).
+CREATE VIEW [dbo].[VIEW_rptPacking] AS
+SELECT PA.Packing_Index, PI.PackingItem_Index, PA.Packing_No, PA.Packing_Date AS Packing_date, PA.Process_Id, PA.Status AS status,
+	PA.comment, PA.Qty_Product, PA.Weight, PA.Weight_Sum, PA.VolumeX, PA.VolumeY, PA.VolumeZ, PA.Volume, PA.Cost, PW.Work_Round AS Round,
+	PW.Start_Load_Time, PW.End_Load_Time, PW.Leave_Time, PW.Destination_In, PW.Destination_Out, PW.Return_Time, PA.Cost_Time_Total,
+	PA.House_Peremployee_Total, PA.Employee_Total, PA.House_Total, PA.Cost_Worktotal, PA.Cost_Perwork, PA.Type_Work, PA.Qty_Work,
+	S.Sku_Id, S.Str1 AS Description, PA.Package_Index, PA.Sku_Index, PA.DocumentType_Index, DT.Description AS DocumentType,
+	PA.Customer_Index, C.Customer_Name, PW.Str1 AS Employee_Index, E.Employee_name, PW.Work_Round, PW.Packing_WorkTime_No, PW.Work_house,
+	PW.Employee_num, PW.House_perEmployee, PW.ServiceRate, PI.Qty AS QtyItem, PI.comment AS CommentItem, SI.Sku_Id AS SKU_IdItem,
+	S.Str1 AS Product, SI.Str1 AS ProductItem, PKI.Description AS PackageItem, ISI.Description AS ItemStatusItem, PI.PLot, C.Address,
+	D.District, PR.Province, CO.Country_Name, CO.Country_Name_Th, C.postcode AS Postcode, C.tel AS Tel, C.fax AS Fax, C.mobile AS Mobile,
+	C.email AS Email, C.contact_Person AS Contact_Person, C.contact_Person2 AS Contact_Person2, C.contact_Person3 AS Contact_Person3,
+	C.Customer_Id, PA.Ref_No1, PA.Ref_No2
+FROM tb_Packing PA
+LEFT JOIN tb_PackingItem PI ON PI.Packing_Index = PA.Packing_Index AND ISNULL(PI.Status_Id, 0) <> -1
+LEFT JOIN tb_Packing_WorkTime PW ON PW.Packing_Index = PA.Packing_Index AND ISNULL(PW.status_id, 0) <> -1
+LEFT JOIN ms_SKU S ON S.Sku_Index = PA.Sku_Index
+LEFT JOIN ms_SKU SI ON SI.Sku_Index = PI.Sku_Index
+LEFT JOIN ms_Package PKI ON PKI.Package_Index = PI.Package_Index
+LEFT JOIN ms_ItemStatus ISI ON ISI.ItemStatus_Index = PI.ItemStatus_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = PA.DocumentType_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = PA.Customer_Index
+LEFT JOIN ms_District D ON D.District_Index = C.district_Index
+LEFT JOIN ms_Province PR ON PR.Province_index = C.province_Index
+LEFT JOIN ms_Country CO ON CO.Country_Index = C.str3
+LEFT JOIN ms_Employee E ON E.Employee_Index = PW.Str1
 GO
 CREATE TABLE [dbo].[V_RPT_Movement_Detail](
 	[Movement_Index] varchar(50) NULL,

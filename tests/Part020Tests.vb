@@ -165,4 +165,25 @@ Public Class Part020Tests
         Assert.True(config.getConfig_Key_USE(key))
         Assert.Equal("True", config.getConfig_Key_DEFUALT(key))
     End Sub
+
+    ''' <summary>The storage charge of an invoice's withdrawals, day by day (getReport_StorageCharge_WithDraw runs
+    ''' spCalculateRateDaily_WithDraw for each withdrawn item): the customer's rate tier for the quantity, times the
+    ''' quantity and the days kept after the free days, never below the tier's minimum.</summary>
+    <Fact>
+    Public Sub StorageChargeOfWithdrawals_UsesTheRateTierAndTheDaysAfterTheFreeOnes()
+        Dim t = "T20W" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Exec("INSERT INTO svar_StorageCharge (StorageCharge_Index, Customer_Index, QtyStart, QtyEnd, Rate, Minimumrate, Unit_Index, FreeDay, status_id) VALUES " &
+             "('" & t & "1', '" & t & "', '0', '100', 2, 50, '1', 5, 0), ('" & t & "2', '" & t & "', '101', '', 1.5, 0, '1', 5, 0)")
+        Exec("INSERT INTO VIEW_STORAGECHARGE_WITHDRAW (Invoice_Index_StorageCharge, NumDay, WithDraw_Index, Order_date, WithDraw_No, WithDraw_date, Customer_Index, OrderItem_Index, Total_Qty, Weight, Volume) VALUES " &
+             "(NULL, 20, '" & t & "A', '2030-03-01', '" & t & "A', '2030-03-21', '" & t & "', 'I1', 20, 2, 1), (NULL, 20, '" & t & "B', '2030-03-01', '" & t & "B', '2030-03-21', '" & t & "', 'I2', 150, 2, 1), " &
+             "(NULL, 6, '" & t & "C', '2030-03-15', '" & t & "C', '2030-03-21', '" & t & "', 'I3', 1, 1, 1)")
+        Try
+            Call New svar_StorageCharge().getReport_StorageCharge_WithDraw("")
+            Assert.Equal("600", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "A'"))
+            Assert.Equal("3375", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "B'"))
+            Assert.Equal("50", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "C'"))
+        Finally
+            Exec("DELETE FROM VIEW_STORAGECHARGE_WITHDRAW WHERE Customer_Index = '" & t & "'")
+        End Try
+    End Sub
 End Class

@@ -1302,9 +1302,12 @@ CREATE TABLE [dbo].[VIEW_Order_PopUp](
 	[Order_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The receive line chosen for putting away (JobOrderTransaction.getProductSelection): its SKU, lot, serial number,
+-- item status and package as the put-away dialog copies them.
+CREATE VIEW [dbo].[VIEW_OrderAllocateQty] AS
+SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, OI.Plot, OI.Lot_No, OI.Serial_No, OI.ItemStatus_Index, OI.Package_Index,
+	OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price, OI.Ratio
+FROM tb_OrderItem OI
 GO
 CREATE TABLE [dbo].[VIEW_OrderHeder](
 	[Order_Index] [varchar](13) NULL
@@ -1314,20 +1317,53 @@ CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Down](
-	[Order_Index] [varchar](13) NULL,
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The locations an order's lines were put away to (JobOrderTransaction.getProductLocation_By_OrderIndex,
+-- grdAllocate_Qty of frmJobOrderProductList): tag, location, SKU, packages, quantities, item status and pallet.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Down] AS
+SELECT OIL.Order_Index, OIL.OrderItem_Index, OIL.OrderItemLocation_Index, OIL.MixPallet, OIL.Tag_No, L.Location_Alias, S.Sku_Id,
+	P.Product_Name_th, P.Product_Name_en, T.Pallet_No AS Pallet_NO, OIL.Qty, PR.Description AS PackageRecieve, OIL.Total_Qty,
+	PS.Description AS PackageSKU, OIL.Qty_Item, OIL.OrderItem_Price, OIL.PLot AS Plot, IST.Description AS ItemStatus,
+	PT.pallet_Name AS Pallet_Name, OIL.Pallet_Qty, OIL.Ratio, OIL.Location_Index, OIL.Sku_Index
+FROM tb_OrderItemLocation OIL
+LEFT JOIN ms_Location L ON L.Location_Index = OIL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OIL.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OIL.ItemStatus_Index
+LEFT JOIN ms_PalletType PT ON PT.PalletType_Index = OIL.PalletType_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = OIL.Tag_No AND T.OrderItem_Index = OIL.OrderItem_Index
+WHERE ISNULL(OIL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Top](
-	[OrderItem_Index] [varchar](50) NULL,
-	[Total_Qty] [float] NULL
-)
+-- The receive lines of an order still to put away (JobOrderTransaction.getOrderItemDetail, grdOrderItem of
+-- frmJobOrderProductList): the line's SKU, product, packages, lot, item status and definition and its quantities; the
+-- caller subtracts what tb_OrderItemLocation already holds.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Top] AS
+SELECT OI.Order_Index, OI.OrderItem_Index, OI.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, S.Str1 AS SKU_Description,
+	OI.Str1 AS str1, OI.Str2 AS str2, OI.Str5 AS str5, OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price,
+	OI.Package_Index, PR.Description AS PackageRecieve, PS.Description AS PackageSKU, PI.Description AS Item_Package, OI.Plot AS PLot,
+	OI.ItemStatus_Index, IST.Description AS ItemStatus_Description, OI.Pallet_Qty, OI.ItemDefinition_Index, ID.ItemDefinition_Name,
+	OI.Serial_No, OI.Lot_No, OI.Ratio, OI.Seq
+FROM tb_OrderItem OI
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OI.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PI ON PI.Package_Index = OI.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_Index
+WHERE ISNULL(OI.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderTruckInDetail](
-	[Status_Id] [int] NULL,
-	[Order_Index] [varchar](13) NULL
-)
+-- The trucks and containers that brought a receive order (tb_OrderTruckIn.getOrderTruckInDetail, grdOrderTruckIn of
+-- the receive screen): container size from the container master, vehicle type from its master.
+CREATE VIEW [dbo].[VIEW_OrderTruckInDetail] AS
+SELECT TI.OrderTruckIn_index AS OrderTruckIn_Index, TI.Order_Index, TI.status_id AS Status_Id, TI.Container_Index,
+	CT.Description AS Container_Size, ISNULL(TI.Container_No, CT.Container_No) AS Container_No, TI.Driver_Name, TI.Vehicle_No,
+	VT.Description AS VehicleType, TI.VehicleType_Index, TI.Time_FinistLoad, TI.Time_InGate AS Time_Ingate, TI.Time_OutGate AS Time_Outgate,
+	TI.Time_StartLoad, TI.Transport_From, TI.Transport_To
+FROM tb_OrderTruckIn TI
+LEFT JOIN ms_Container CT ON CT.Container_Index = TI.Container_Index
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = TI.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_Orderview](
 	[Process_Id] [int] NULL

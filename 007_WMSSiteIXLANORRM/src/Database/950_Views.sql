@@ -2157,32 +2157,17 @@ CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
 	[TAG_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithDraw_Item](
-	[Withdraw_Index] [varchar](13) NULL,
-	[clSku_ID] [varchar](100) NULL,
-	[Str1] [nvarchar](100) NULL,
-	[sku_Des] [nvarchar](255) NULL,
-	[Total_Qty] [float] NULL,
-	[clMfgDate] [datetime] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[clPallet_No] [varchar](100) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[ItemDefinition_Index] [varchar](50) NULL,
-	[clSku_Index] [varchar](13) NULL,
-	[clSku_Des] [varchar](100) NULL,
-	[ItemDefinition_Name_th] [nvarchar](255) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Pallet_No] [nvarchar](255) NULL,
-	[Exp_Date] [datetime] NULL,
-	[Weight] [float] NULL,
-	[clExpDate] [datetime] NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[PLot] [varchar](50) NULL,
-	[clWithdrawItem_Index] [varchar](13) NULL,
-	[Volume] [float] NULL
-)
+-- The lines of a withdrawal with their references (frmWithdraw_ItemView.Get_grdView): SKU, item definition, the
+-- line's references and note (Str1, Str2, Str5), quantities, lot, dates and the pallet its tags came from.
+CREATE VIEW [dbo].[VIEW_WithDraw_Item] AS
+SELECT WI.Withdraw_Index, WI.WithdrawItem_Index, WI.Sku_Index, S.Sku_Id, S.Str1 AS sku_Des, WI.ItemDefinition_Index,
+	ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th, WI.Str1, WI.Str2, WI.Str5, WI.Total_Qty, WI.Weight, WI.Volume, WI.PLot,
+	(SELECT MAX(T.Pallet_No) FROM tb_WithdrawItemLocation WIL INNER JOIN tb_Tag T ON T.TAG_No = WIL.Tag_No
+		WHERE WIL.WithdrawItem_Index = WI.WithdrawItem_Index) AS Pallet_No, WI.Mfg_Date, WI.Exp_Date
+FROM tb_WithdrawItem WI
+LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = WI.ItemDefinition_Index
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 CREATE VIEW [dbo].[VIEW_WithdrawItemLocation] AS
 SELECT WIL.*,

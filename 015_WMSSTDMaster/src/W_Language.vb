@@ -15,10 +15,11 @@ Public Class W_Language
     Public Enum Formname
         FrmPrintCharge = -10
     End Enum
+    ' The information messages are config_Msg's numbers of the same texts.
     Public Enum W_MSG_INFORMATIONType
-        MSG_I_NoDataToProcess = -10
-        MSG_I_PleaseInput_EndCustomer = -10
-        MSG_I_PleaseInput_Consignee = -10
+        MSG_I_NoDataToProcess = 13
+        MSG_I_PleaseInput_EndCustomer = 8
+        MSG_I_PleaseInput_Consignee = 9
     End Enum
     Public Enum ChangeLanguageWidthForm
         Manifest = -10

@@ -280,7 +280,7 @@ Partial Public Class frmDeposit_WMS
             cboPackage.DataSource = dt_Temp
 
             If dt_Temp.Rows.Count > 0 Then
-                grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty") = cboPackage
+                W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_Package_ItemQty", cboPackage)
                 grdOrderItem.Rows(RowIndex).Cells("cbo_Package_ItemQty").Value = dt_Temp.Rows(0)("Package_Index").ToString
                 Return True
             Else
@@ -311,7 +311,7 @@ Partial Public Class frmDeposit_WMS
                 .ValueMember = "HandlingType_Index"
                 .DataSource = dt
             End With
-            grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType") = cbo
+            W_Function.SetGridCell(grdOrderItem.Rows(RowIndex), "cbo_HandlingType", cbo)
             grdOrderItem.Rows(RowIndex).Cells("cbo_HandlingType").Value = dt.Rows(0).Item("HandlingType_Index").ToString
         Catch ex As Exception
             Throw ex
@@ -455,8 +455,8 @@ Partial Public Class frmDeposit_WMS
             Next
 
             ' Only the first pallet row starts with a used-pallet count of "0". The other rows are
-            ' left empty.
-            grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
+            ' left empty; with no pallet type there is no row.
+            If grdPallet.Rows.Count > 0 Then grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
         Catch ex As Exception
             Throw ex
         Finally

@@ -1847,6 +1847,10 @@ CREATE TABLE [dbo].[tb_HandlingType](
  CONSTRAINT [PK_tb_HandlingType] PRIMARY KEY CLUSTERED ([HandlingType_Index] ASC)
 )
 GO
+-- The handling types the receiving form lists (its handling box and each line's handling column pick the first).
+INSERT INTO tb_HandlingType (HandlingType_Index, Description, status_id) VALUES ('0010000000001', N'Manual', 0)
+INSERT INTO tb_HandlingType (HandlingType_Index, Description, status_id) VALUES ('0010000000002', N'Forklift', 0)
+GO
 CREATE TABLE [dbo].[tb_PackingBom](
 	[PackingBom_Index] [varchar](13) NOT NULL,
 	[PackingBom_Id] [varchar](13) NULL,
@@ -1941,6 +1945,7 @@ CREATE TABLE [dbo].[tb_PalletType_History](
 	[Qty_Out] [float] NULL,
 	[Order_Index] [varchar](13) NULL,
 	[Withdraw_Index] [varchar](13) NULL,
+	[Tag_No] [varchar](50) NULL,
 	[status_id] [int] NULL DEFAULT (0),
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[update_by] [nvarchar](255) NULL,

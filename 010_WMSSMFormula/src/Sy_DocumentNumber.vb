@@ -104,7 +104,7 @@ Public Class Sy_DocumentNumber
                 strFormatDate_M = strFormatDate_M.Replace("d", "")
                 ' An empty strORDDate uses the client clock. Otherwise CDate parses it with the
                 ' current culture, and text it cannot parse throws.
-                If strORDDate.Trim = "" Then
+                If Trim(strORDDate) = "" Then
                     ' A single-y pattern is filled by hand. It takes the last digit of the
                     ' four-digit year, because the "y" format alone gives up to two digits.
                     ' Example: a year ending in 4 and the third month turn "yMM" into "403".

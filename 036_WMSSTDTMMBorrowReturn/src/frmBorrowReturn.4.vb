@@ -298,11 +298,11 @@ Partial Public Class frmBorrowReturn
                 ' at ratio 12 give 24.
                 _Borrow_QtyOut = (_Borrow_QtyOut * _qtm)
                 ' With 0.75 weight per unit and 24 units, 18 is posted. _volumeOut is scaled from
-                ' the item ratio and _volume_qty from the volume per unit. They go to the update,
+                ' the volume per unit and _volume_qty from the item ratio. They go to the update,
                 ' and to VolumeOut and QtyItemOut, in that order.
                 _weightOut = (_weight_per_ctn * _Borrow_QtyOut)
-                _volumeOut = (_qty_location * _Borrow_QtyOut)
-                _volume_qty = (_Volume_Per_ctn * _Borrow_QtyOut)
+                _volumeOut = (_Volume_Per_ctn * _Borrow_QtyOut)
+                _volume_qty = (_qty_location * _Borrow_QtyOut)
                 _Cost_Per_Qty = (_Price_Per_Qty * _Borrow_QtyOut)
 
 

@@ -337,9 +337,9 @@ Public Class frmBorrow_Popup
         Try
             Call Submit()
 
-            ' The select button hides the form, while a double-click closes it. Errors here are
-            ' shown in a message, whereas a failure in the double-click path propagates.
-            Me.Visible = False
+            ' Errors here are shown in a message, whereas a failure in the double-click path
+            ' propagates.
+            Me.Close()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -728,6 +728,10 @@ CREATE TABLE [dbo].[ms_DocumentType](
 	[Process_Id] [int] NULL,
 	[DocumentType_Id] [nvarchar](255) NULL,
 	[Zone_Index] [varchar](13) NULL,
+	[Format_Date] [varchar](20) NULL,
+	[Format_Running] [varchar](20) NULL,
+	[Format_Document] [varchar](100) NULL,
+	[Sys_Key_Name] [varchar](50) NULL,
 	[add_by] [nvarchar](255) NULL,
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[add_branch] [int] NULL,
@@ -736,6 +740,18 @@ CREATE TABLE [dbo].[ms_DocumentType](
 	[update_branch] [int] NULL,
  CONSTRAINT [PK_ms_DocumentType] PRIMARY KEY CLUSTERED ([DocumentType_Index] ASC)
 )
+GO
+-- Document types whose documents are numbered by 010's Sy_DocumentNumber: Format_Document with its
+-- [Format_Date] (a date pattern) and [Format_Running] (as many digits as Format_Running has), the running
+-- number kept in Sy_AutoNumber under Sys_Key_Name. Receive (1), adjust (4), borrow (13), return (14).
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000001', 'RC', N'รับสินค้า', 1, 0, 'yyMM', '0000', 'RC[Format_Date][Format_Running]', 'Order_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000004', 'AJ', N'ปรับปรุงสินค้า', 4, 0, 'yyMM', '0000', 'AJ[Format_Date][Format_Running]', 'Adjust_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000013', 'BR', N'ยืมสินค้า', 13, 0, 'yyMM', '0000', 'BR[Format_Date][Format_Running]', 'Borrow_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000014', 'RT', N'คืนสินค้า', 14, 0, 'yyMM', '0000', 'RT[Format_Date][Format_Running]', 'BorrowReturn_No', 'admin')
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Order_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Adjust_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Borrow_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('BorrowReturn_No', '0', 1)
 GO
 CREATE TABLE [dbo].[ms_DocumentType_ItemStatus](
 	[DocumentType_ItemStatus_index] [int] IDENTITY(1,1) NOT NULL,

@@ -106,18 +106,18 @@ SELECT B.Borrow_Index, B.Borrow_No, B.Borrow_Date, B.Borrow_Name, B.ExpectedRetu
        B.DocumentType_Index, B.Department_index AS Department_Index, B.Department_Name AS Department_Des, B.Customer_Index,
        C.Customer_Id, C.Title, C.Customer_Name,
        BL.BorrowLocation_Index, BL.BorrowLocation_Index AS BorrowItem_Index, BL.Status, BL.Sku_Index, S.Sku_Id, S.Str1 AS Sku_Des, S.Str1 AS Description,
-       S.Str2, S.Product_Index, P.ProductType_Index, P.Product_Name_th, P.Product_Name_en, P.Product_Name_en AS Product_Name_eng,
+       BL.Str1, BL.Str2, BL.Str3, S.Product_Index, P.ProductType_Index, P.Product_Name_th, P.Product_Name_en, P.Product_Name_en AS Product_Name_eng,
        S.Model_Index, S.Brand_Index, BL.Order_Index, BL.OrderItem_Index, O.Order_Date, BL.Lot_No, BL.Plot, BL.Serial_No, BL.Asset_No,
        BL.AssetLocationBalance_Index, BL.Tag_No, BL.Package_Index, BL.Item_Package_Index, PK.Description AS Package_sku,
-       BL.Total_Qty, BL.Total_Qty AS Qty, ISNULL(BL.Return_Qty, 0) AS Return_Qty, BL.Total_Qty AS Borrow_Total_Qty,
+       BL.Total_Qty, BL.Total_Qty AS Qty, ISNULL(BL.Return_Qty, 0) AS Return_Qty,
        BL.Weight, BL.Weight AS WeightOut, BL.Volume, BL.Volume AS VolumeOut, BL.Item_Qty AS QtyItemOut, BL.Price AS Price_Out,
-       BL.Pallet_Qty, BL.PalletType_Index, BL.PallNo AS Pallet_No, BL.MfgDate AS Mfg_Date, BL.ExpDate AS Exp_Date,
+       BL.Pallet_Qty, BL.PalletType_Index, ISNULL(BL.PallNo, '') AS Pallet_No, BL.MfgDate AS Mfg_Date, BL.ExpDate AS Exp_Date,
        BL.From_LocationBalance_Index AS LocationBalance_Index, BL.To_LocationBalance_Index,
        BL.Old_ItemStatus_Index, OS.Description AS Old_ItemStatus_Description, OS.Description AS ItemStatus,
        BL.New_ItemStatus_Index, NS.Description AS New_ItemStatus_Des,
        BL.From_Location_Index, FL.Location_Alias AS From_Location, BL.To_Location_Index, TL.Location_Alias AS To_Location,
        TL.Location_Index, TL.Location_Alias, TL.Location_Id,
-       B.ExpectedReturn_Date AS OverOue_Date
+       DATEDIFF(day, B.ExpectedReturn_Date, GETDATE()) AS OverOue_Date
 FROM tb_Borrow B
      INNER JOIN tb_BorrowLocation BL ON BL.Borrow_Index = B.Borrow_Index
      LEFT JOIN ms_Customer C ON C.Customer_Index = B.Customer_Index

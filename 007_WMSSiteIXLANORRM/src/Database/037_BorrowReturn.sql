@@ -40,7 +40,7 @@ CREATE TABLE [dbo].[tb_Borrow](
 )
 GO
 CREATE TABLE [dbo].[tb_BorrowLocation](
-	[Return_Qty] [float] NULL,
+	[Return_Qty] [float] NULL DEFAULT (0),
 	[BorrowLocation_Index] [varchar](13) NOT NULL,
 	[Borrow_Index] [varchar](13) NULL,
 	[Sku_Index] [varchar](13) NULL,

@@ -173,6 +173,12 @@ Namespace Global.WMS_STD_OUTB
                 grdLocationBalance.EndEdit()
                 objTmpWithDrawItem = GetPickedRows(CType(grdLocationBalance.DataSource, DataTable))
                 If objTmpWithDrawItem Is Nothing Then Exit Sub
+                ' The picked share is reserved, as PICKING.fnPICKING does; the screens give it back
+                ' when an unsaved line is deleted or the form is closed, and confirm takes it off.
+                Dim oPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING)
+                For Each dr As DataRow In objTmpWithDrawItem.Rows
+                    oPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, CDbl(dr("Qty")), CDbl(dr("WeightOut")), CDbl(dr("VolumeOut")), CDbl(dr("QtyItemOut")), CDbl(dr("Price_Out")))
+                Next
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Catch ex As Exception

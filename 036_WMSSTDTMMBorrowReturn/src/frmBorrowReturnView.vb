@@ -51,7 +51,7 @@ Public Class frmBorrowReturnView
                 Case 0
                     _where += " "
                 Case Else
-                    _where &= " AND tb_BorrowReturn.documentType_index=" & cboDocument_Type.SelectedValue
+                    _where &= " AND tb_BorrowReturn.documentType_index='" & Replace(cboDocument_Type.SelectedValue, "'", "''") & "'"
 
             End Select
             ' Every fragment in _where starts with AND, so it can be appended to the query's own

@@ -414,6 +414,10 @@ Partial Public Class frmMain
             ToolStripContainer_main.Visible = False
 
             Dim frm As New WMS_STD_OUTB_Transport.frmTransportLoadDoc(WMS_STD_OUTB_Transport.frmTransportLoadDoc.Manifest_Mode.ADD)
+            ' A manifest begun from the menu carries no orders yet: the truck-load list's columns, no rows.
+            Dim oTruckLoad As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest(WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest.enuOperation_Type.SEARCH)
+            oTruckLoad.getSO_Totruck(" AND 1 = 0 ", 0, "", False)
+            frm.dataTable = oTruckLoad.DataTable
 
             frm.MdiParent = Me
             frm.Show()

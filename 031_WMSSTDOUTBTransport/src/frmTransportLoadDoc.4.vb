@@ -13,14 +13,14 @@ Partial Public Class frmTransportLoadDoc
     ''' </summary>
     Private Sub calculateValueTruck()
         Try
-            txtWeight_Sum.Text = Format((Val(txtWeight_Plan.Text) + Val(txtWeight_OnTruck.Text)), "#,##0.0000")
-            txtVolume_Sum.Text = Format((Val(txtVolume_Plan.Text) + Val(txtVolume_OnTruck.Text)), "#,##0.0000")
-            txtSumDoc_Sum.Text = Format((Val(txtSumDoc_Plan.Text) + Val(txtSumDoc_OnTruck.Text)), "#,##0")
-            If Val(txtWeight_Limit.Text) <> 0 And Val(txtWeight_Sum.Text) <> 0 Then
-                txtWeight_Percent.Text = Format(Val(txtWeight_Sum.Text) / Val(txtWeight_Limit.Text) * 100, "#,##0.00")
+            txtWeight_Sum.Text = Format((Val(Replace(txtWeight_Plan.Text, ",", "")) + Val(Replace(txtWeight_OnTruck.Text, ",", ""))), "#,##0.0000")
+            txtVolume_Sum.Text = Format((Val(Replace(txtVolume_Plan.Text, ",", "")) + Val(Replace(txtVolume_OnTruck.Text, ",", ""))), "#,##0.0000")
+            txtSumDoc_Sum.Text = Format((Val(Replace(txtSumDoc_Plan.Text, ",", "")) + Val(Replace(txtSumDoc_OnTruck.Text, ",", ""))), "#,##0")
+            If Val(Replace(txtWeight_Limit.Text, ",", "")) <> 0 And Val(Replace(txtWeight_Sum.Text, ",", "")) <> 0 Then
+                txtWeight_Percent.Text = Format(Val(Replace(txtWeight_Sum.Text, ",", "")) / Val(Replace(txtWeight_Limit.Text, ",", "")) * 100, "#,##0.00")
             End If
-            If Val(txtVolume_Limit.Text) <> 0 And Val(txtVolume_Sum.Text) <> 0 Then
-                txtVolume_Percent.Text = Format(Val(txtVolume_Sum.Text) / Val(txtVolume_Limit.Text) * 100, "#,##0.00")
+            If Val(Replace(txtVolume_Limit.Text, ",", "")) <> 0 And Val(Replace(txtVolume_Sum.Text, ",", "")) <> 0 Then
+                txtVolume_Percent.Text = Format(Val(Replace(txtVolume_Sum.Text, ",", "")) / Val(Replace(txtVolume_Limit.Text, ",", "")) * 100, "#,##0.00")
             End If
         Catch ex As Exception
             Throw ex
@@ -152,7 +152,7 @@ Partial Public Class frmTransportLoadDoc
                     transM_Driver.TransportManifest_Index = _TransportManifest_Index
                     ' Takes the first matching vehicle row, so the vehicle must exist in the
                     ' vehicle master.
-                    transM_Driver.Driver_Index = objVehicle.GetDataTable.Rows(0)("Driver_Index").ToString()
+                    transM_Driver.Driver_Index = objVehicle.GetDataTable.Rows(0)("Employee_Index").ToString()
                     transM_Driver.isSubDriver = False
                     transM_Driver.Seq = cboDriver.Items.Count
                     transM_Driver.Insert()

@@ -68,6 +68,7 @@ Public Class ManifestTransaction
             oItem.TransportManifest_Index = _objTransportManifest.TransportManifest_Index
             oItem.Insert()
         Next
+        SetSalesOrderStatus(_objTransportManifest.TransportManifest_Index, _objTransportManifest.Status)
         _TransportManifest_No = _objTransportManifest.TransportManifest_No
         Return _objTransportManifest.TransportManifest_Index
     End Function
@@ -77,6 +78,28 @@ Public Class ManifestTransaction
     ''' </summary>
     Public Sub DeleteItem_CreateNewTMS(ByVal pstrTransportManifest_Index As String, ByVal pstrTransportManifestItem_Index As String)
         DeleteItems(pstrTransportManifest_Index, pstrTransportManifestItem_Index)
+    End Sub
+
+    ''' <summary>
+    ''' The sales orders on the manifest take its status as their transport status (as
+    ''' tb_TransportManifest.Manifest_InGate does), so they leave the truck-load list.
+    ''' </summary>
+    Private Sub SetSalesOrderStatus(ByVal pstrTransportManifest_Index As String, ByVal pintStatus As Integer)
+        Try
+            With SQLServerCommand.Parameters
+                .Clear()
+                .Add("@Status", SqlDbType.Int).Value = pintStatus
+                .Add("@TransportManifest_Index", SqlDbType.VarChar, 13).Value = pstrTransportManifest_Index
+            End With
+            SetSQLString = " UPDATE tb_SalesOrder SET Status_Manifest = @Status WHERE SalesOrder_Index IN " & _
+                           " (SELECT SalesOrder_Index FROM tb_TransportManifestItem WHERE TransportManifest_Index = @TransportManifest_Index) "
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.NonQuery
+            connectDB()
+            EXEC_Command()
+        Finally
+            disconnectDB()
+        End Try
     End Sub
 
     ''' <summary>

@@ -1693,19 +1693,19 @@ Public Class tb_TransportManifest
                     .Add("@Trip_Gas_Volume", SqlDbType.Float, 15).Value = _Trip_Gas_Volume
                     .Add("@Trip_Gas_UnitPrice", SqlDbType.Float, 15).Value = _Trip_Gas_UnitPrice
                     .Add("@Trip_Gas_Amount", SqlDbType.Float, 15).Value = _Trip_Gas_Amount
-                    .Add("@Time_OutToPickup", SqlDbType.DateTime, 23).Value = _Time_OutToPickup
-                    .Add("@Time_SourceInGate", SqlDbType.DateTime, 23).Value = _Time_SourceInGate
-                    .Add("@Time_SourceLoadStart", SqlDbType.DateTime, 23).Value = _Time_SourceLoadStart
-                    .Add("@Time_SourceLoadFinish", SqlDbType.DateTime, 23).Value = _Time_SourceLoadFinish
-                    .Add("@Time_SourceOutGate", SqlDbType.DateTime, 23).Value = _Time_SourceOutGate
-                    .Add("@Time_DestinationInGate", SqlDbType.DateTime, 23).Value = _Time_DestinationInGate
-                    .Add("@Time_DestinationUnloadStart", SqlDbType.DateTime, 23).Value = _Time_DestinationUnloadStart
-                    .Add("@Time_DestinationUnloadFinish", SqlDbType.DateTime, 23).Value = _Time_DestinationUnloadFinish
-                    .Add("@Time_DestinationOutGate", SqlDbType.DateTime, 23).Value = _Time_DestinationOutGate
-                    .Add("@Time_ReturnTruckInGate", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckInGate
-                    .Add("@Time_ReturnTruckUnloadStart", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckUnloadStart
-                    .Add("@Time_ReturnTruckUnloadFinish", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckUnloadFinish
-                    .Add("@Time_ReturnTruckOutGate", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckOutGate
+                    .Add("@Time_OutToPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_OutToPickup = Nothing, DBNull.Value, _Time_OutToPickup)
+                    .Add("@Time_SourceInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceInGate = Nothing, DBNull.Value, _Time_SourceInGate)
+                    .Add("@Time_SourceLoadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceLoadStart = Nothing, DBNull.Value, _Time_SourceLoadStart)
+                    .Add("@Time_SourceLoadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceLoadFinish = Nothing, DBNull.Value, _Time_SourceLoadFinish)
+                    .Add("@Time_SourceOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceOutGate = Nothing, DBNull.Value, _Time_SourceOutGate)
+                    .Add("@Time_DestinationInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationInGate = Nothing, DBNull.Value, _Time_DestinationInGate)
+                    .Add("@Time_DestinationUnloadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationUnloadStart = Nothing, DBNull.Value, _Time_DestinationUnloadStart)
+                    .Add("@Time_DestinationUnloadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationUnloadFinish = Nothing, DBNull.Value, _Time_DestinationUnloadFinish)
+                    .Add("@Time_DestinationOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationOutGate = Nothing, DBNull.Value, _Time_DestinationOutGate)
+                    .Add("@Time_ReturnTruckInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckInGate = Nothing, DBNull.Value, _Time_ReturnTruckInGate)
+                    .Add("@Time_ReturnTruckUnloadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckUnloadStart = Nothing, DBNull.Value, _Time_ReturnTruckUnloadStart)
+                    .Add("@Time_ReturnTruckUnloadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckUnloadFinish = Nothing, DBNull.Value, _Time_ReturnTruckUnloadFinish)
+                    .Add("@Time_ReturnTruckOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckOutGate = Nothing, DBNull.Value, _Time_ReturnTruckOutGate)
                     .Add("@Mile_OutToPickup", SqlDbType.Int, 10).Value = _Mile_OutToPickup
                     .Add("@Mile_AtSource", SqlDbType.Int, 10).Value = _Mile_AtSource
                     .Add("@Mile_AtDestination", SqlDbType.Int, 10).Value = _Mile_AtDestination
@@ -1878,19 +1878,19 @@ Public Class tb_TransportManifest
                     .Add("@Trip_Gas_Volume", SqlDbType.Float, 15).Value = _Trip_Gas_Volume
                     .Add("@Trip_Gas_UnitPrice", SqlDbType.Float, 15).Value = _Trip_Gas_UnitPrice
                     .Add("@Trip_Gas_Amount", SqlDbType.Float, 15).Value = _Trip_Gas_Amount
-                    .Add("@Time_OutToPickup", SqlDbType.DateTime, 23).Value = _Time_OutToPickup
-                    .Add("@Time_SourceInGate", SqlDbType.DateTime, 23).Value = _Time_SourceInGate
-                    .Add("@Time_SourceLoadStart", SqlDbType.DateTime, 23).Value = _Time_SourceLoadStart
-                    .Add("@Time_SourceLoadFinish", SqlDbType.DateTime, 23).Value = _Time_SourceLoadFinish
-                    .Add("@Time_SourceOutGate", SqlDbType.DateTime, 23).Value = _Time_SourceOutGate
-                    .Add("@Time_DestinationInGate", SqlDbType.DateTime, 23).Value = _Time_DestinationInGate
-                    .Add("@Time_DestinationUnloadStart", SqlDbType.DateTime, 23).Value = _Time_DestinationUnloadStart
-                    .Add("@Time_DestinationUnloadFinish", SqlDbType.DateTime, 23).Value = _Time_DestinationUnloadFinish
-                    .Add("@Time_DestinationOutGate", SqlDbType.DateTime, 23).Value = _Time_DestinationOutGate
-                    .Add("@Time_ReturnTruckInGate", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckInGate
-                    .Add("@Time_ReturnTruckUnloadStart", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckUnloadStart
-                    .Add("@Time_ReturnTruckUnloadFinish", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckUnloadFinish
-                    .Add("@Time_ReturnTruckOutGate", SqlDbType.DateTime, 23).Value = _Time_ReturnTruckOutGate
+                    .Add("@Time_OutToPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_OutToPickup = Nothing, DBNull.Value, _Time_OutToPickup)
+                    .Add("@Time_SourceInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceInGate = Nothing, DBNull.Value, _Time_SourceInGate)
+                    .Add("@Time_SourceLoadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceLoadStart = Nothing, DBNull.Value, _Time_SourceLoadStart)
+                    .Add("@Time_SourceLoadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceLoadFinish = Nothing, DBNull.Value, _Time_SourceLoadFinish)
+                    .Add("@Time_SourceOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_SourceOutGate = Nothing, DBNull.Value, _Time_SourceOutGate)
+                    .Add("@Time_DestinationInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationInGate = Nothing, DBNull.Value, _Time_DestinationInGate)
+                    .Add("@Time_DestinationUnloadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationUnloadStart = Nothing, DBNull.Value, _Time_DestinationUnloadStart)
+                    .Add("@Time_DestinationUnloadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationUnloadFinish = Nothing, DBNull.Value, _Time_DestinationUnloadFinish)
+                    .Add("@Time_DestinationOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_DestinationOutGate = Nothing, DBNull.Value, _Time_DestinationOutGate)
+                    .Add("@Time_ReturnTruckInGate", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckInGate = Nothing, DBNull.Value, _Time_ReturnTruckInGate)
+                    .Add("@Time_ReturnTruckUnloadStart", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckUnloadStart = Nothing, DBNull.Value, _Time_ReturnTruckUnloadStart)
+                    .Add("@Time_ReturnTruckUnloadFinish", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckUnloadFinish = Nothing, DBNull.Value, _Time_ReturnTruckUnloadFinish)
+                    .Add("@Time_ReturnTruckOutGate", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnTruckOutGate = Nothing, DBNull.Value, _Time_ReturnTruckOutGate)
                     .Add("@Mile_OutToPickup", SqlDbType.Int, 10).Value = _Mile_OutToPickup
                     .Add("@Mile_AtSource", SqlDbType.Int, 10).Value = _Mile_AtSource
                     .Add("@Mile_AtDestination", SqlDbType.Int, 10).Value = _Mile_AtDestination

@@ -1389,21 +1389,21 @@ Public Class tb_TransportManifestItem
                 .Add("@Appointment_Date", SqlDbType.DateTime, 23).Value = _Appointment_Date
                 .Add("@Appointment_Time", SqlDbType.VarChar, 100).Value = _Appointment_Time
                 .Add("@DocumentReturn_Method_Index", SqlDbType.VarChar, 50).Value = _DocumentReturn_Method_Index
-                .Add("@Time_ExpectedDocPickup", SqlDbType.DateTime, 23).Value = _Time_ExpectedDocPickup
-                .Add("@Time_ExpectedDeliveryToDestination", SqlDbType.DateTime, 23).Value = _Time_ExpectedDeliveryToDestination
-                .Add("@Time_ExpectedReturnPickup", SqlDbType.DateTime, 23).Value = _Time_ExpectedReturnPickup
-                .Add("@Time_ExpectedDocReturnToOwner", SqlDbType.DateTime, 23).Value = _Time_ExpectedDocReturnToOwner
-                .Add("@Time_DocIssued", SqlDbType.DateTime, 23).Value = _Time_DocIssued
-                .Add("@Time_DocPickup", SqlDbType.DateTime, 23).Value = _Time_DocPickup
-                .Add("@Time_DocTripConfirmed", SqlDbType.DateTime, 23).Value = _Time_DocTripConfirmed
-                .Add("@Time_DeliveryToDestination", SqlDbType.DateTime, 23).Value = _Time_DeliveryToDestination
-                .Add("@Time_ReturnPickup", SqlDbType.DateTime, 23).Value = _Time_ReturnPickup
-                .Add("@Time_DocReturnedToDC", SqlDbType.DateTime, 23).Value = _Time_DocReturnedToDC
-                .Add("@Time_DocReturnedToSource", SqlDbType.DateTime, 23).Value = _Time_DocReturnedToSource
-                .Add("@Time_DocReturnedToOwner", SqlDbType.DateTime, 23).Value = _Time_DocReturnedToOwner
-                .Add("@Time_DocConfirmedByOwner", SqlDbType.DateTime, 23).Value = _Time_DocConfirmedByOwner
-                .Add("@Time_NextDeliveryToDestination", SqlDbType.DateTime, 23).Value = _Time_NextDeliveryToDestination
-                .Add("@Time_NextReturnPickup", SqlDbType.DateTime, 23).Value = _Time_NextReturnPickup
+                .Add("@Time_ExpectedDocPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_ExpectedDocPickup = Nothing, DBNull.Value, _Time_ExpectedDocPickup)
+                .Add("@Time_ExpectedDeliveryToDestination", SqlDbType.DateTime, 23).Value = IIf(_Time_ExpectedDeliveryToDestination = Nothing, DBNull.Value, _Time_ExpectedDeliveryToDestination)
+                .Add("@Time_ExpectedReturnPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_ExpectedReturnPickup = Nothing, DBNull.Value, _Time_ExpectedReturnPickup)
+                .Add("@Time_ExpectedDocReturnToOwner", SqlDbType.DateTime, 23).Value = IIf(_Time_ExpectedDocReturnToOwner = Nothing, DBNull.Value, _Time_ExpectedDocReturnToOwner)
+                .Add("@Time_DocIssued", SqlDbType.DateTime, 23).Value = IIf(_Time_DocIssued = Nothing, DBNull.Value, _Time_DocIssued)
+                .Add("@Time_DocPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_DocPickup = Nothing, DBNull.Value, _Time_DocPickup)
+                .Add("@Time_DocTripConfirmed", SqlDbType.DateTime, 23).Value = IIf(_Time_DocTripConfirmed = Nothing, DBNull.Value, _Time_DocTripConfirmed)
+                .Add("@Time_DeliveryToDestination", SqlDbType.DateTime, 23).Value = IIf(_Time_DeliveryToDestination = Nothing, DBNull.Value, _Time_DeliveryToDestination)
+                .Add("@Time_ReturnPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_ReturnPickup = Nothing, DBNull.Value, _Time_ReturnPickup)
+                .Add("@Time_DocReturnedToDC", SqlDbType.DateTime, 23).Value = IIf(_Time_DocReturnedToDC = Nothing, DBNull.Value, _Time_DocReturnedToDC)
+                .Add("@Time_DocReturnedToSource", SqlDbType.DateTime, 23).Value = IIf(_Time_DocReturnedToSource = Nothing, DBNull.Value, _Time_DocReturnedToSource)
+                .Add("@Time_DocReturnedToOwner", SqlDbType.DateTime, 23).Value = IIf(_Time_DocReturnedToOwner = Nothing, DBNull.Value, _Time_DocReturnedToOwner)
+                .Add("@Time_DocConfirmedByOwner", SqlDbType.DateTime, 23).Value = IIf(_Time_DocConfirmedByOwner = Nothing, DBNull.Value, _Time_DocConfirmedByOwner)
+                .Add("@Time_NextDeliveryToDestination", SqlDbType.DateTime, 23).Value = IIf(_Time_NextDeliveryToDestination = Nothing, DBNull.Value, _Time_NextDeliveryToDestination)
+                .Add("@Time_NextReturnPickup", SqlDbType.DateTime, 23).Value = IIf(_Time_NextReturnPickup = Nothing, DBNull.Value, _Time_NextReturnPickup)
                 .Add("@Mile_AtDestination", SqlDbType.Int, 10).Value = _Mile_AtDestination
                 .Add("@Ref_No1", SqlDbType.VarChar, 50).Value = _Ref_No1
                 .Add("@Ref_No2", SqlDbType.VarChar, 50).Value = _Ref_No2

@@ -28,7 +28,17 @@ CREATE TABLE [dbo].[config_TransportDespatchStatus](
 GO
 INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (1, 'Waiting for truck', 1, 1, 0)
 GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (2, 'Waiting for redelivery', 1, 1, 0)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (3, 'Loaded, loading not confirmed', 0, 0, 0)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (4, 'Not delivered', 0, 0, 1)
+GO
 INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (5, 'Delivered', 0, 0, 1)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (6, 'On the truck', 0, 0, 1)
+GO
+INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (7, 'Returned, waiting for a truck', 1, 1, 0)
 GO
 CREATE TABLE [dbo].[svms_TransportFuelPriceCalendar](
 	[TransportFuelPriceCalendar_Index] varchar(13) NOT NULL,
@@ -288,6 +298,8 @@ CREATE TABLE [dbo].[x_TransportManifest_Driver](
 	[Driver_Index] varchar(13) NULL,
 	[isSubDriver] int NULL,
 	[Seq] int NULL,
+	[Status] int NULL DEFAULT (0),
+	[status_id] int NULL DEFAULT (0),
 	[Str1] nvarchar(255) NULL, [Str2] nvarchar(255) NULL, [Str3] nvarchar(255) NULL,
 	[add_by] varchar(50) NULL,
 	[add_date] datetime NULL DEFAULT (getdate()),

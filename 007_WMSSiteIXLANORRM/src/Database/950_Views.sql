@@ -2098,10 +2098,23 @@ CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
 	[TransportJobType_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TruckManifest](
-	[Status_Id] [int] NULL,
-	[Vehicle_Index] [varchar](13) NULL
-)
+-- One row per vehicle (the truck board and the manifest's vehicle choice): its type, its driver (the
+-- vehicle master keeps the driver in Employee_Index), its limits and what its open manifests carry.
+CREATE VIEW [dbo].[VIEW_TruckManifest] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.VehicleType_Index, VT.Description AS VehicleType,
+       V.Employee_Index AS Driver_Index, D.Driver_name AS Driver_Name, ISNULL(V.status_id, 0) AS Status_Id,
+       ISNULL(V.Weight_Vehicle, 0) AS Weight_Vehicle, ISNULL(V.Volume_Vehicle, 0) AS Volume_Vehicle,
+       ISNULL(OT.Weight_OnTruck, 0) AS Weight_OnTruck, ISNULL(OT.Volume_OnTruck, 0) AS Volume_OnTruck, ISNULL(OT.Bill_OnTruck, 0) AS Bill_OnTruck,
+       CASE WHEN ISNULL(V.Weight_Vehicle, 0) > 0 THEN ISNULL(OT.Weight_OnTruck, 0) * 100.0 / V.Weight_Vehicle ELSE 0 END AS Weight_Percent,
+       CASE WHEN ISNULL(V.Volume_Vehicle, 0) > 0 THEN ISNULL(OT.Volume_OnTruck, 0) * 100.0 / V.Volume_Vehicle ELSE 0 END AS Volume_Percent
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
+LEFT JOIN ms_Driver D ON D.Driver_Index = V.Employee_Index
+LEFT JOIN (SELECT TM.Vehicle_Index, SUM(I.Weight_Shipped) AS Weight_OnTruck, SUM(I.Volume_Shipped) AS Volume_OnTruck, COUNT(*) AS Bill_OnTruck
+           FROM tb_TransportManifest TM
+           INNER JOIN tb_TransportManifestItem I ON I.TransportManifest_Index = TM.TransportManifest_Index
+           WHERE TM.Status NOT IN (-1, 2) AND ISNULL(I.Status, 0) <> -1
+           GROUP BY TM.Vehicle_Index) OT ON OT.Vehicle_Index = V.Vehicle_Index
 GO
 CREATE TABLE [dbo].[VIEW_TSS_AssignJob_Detail](
 	[DocumentPlan_No] [varchar](13) NULL,

@@ -325,6 +325,11 @@ Public Class frmTransportPOD
                 With grdSoView_Check
                     otbl_tb_TransportManifestItem.TransportManifestItem_Index = .Rows(_row).Cells("col_TransportManifestItem_Index").Value.ToString
                     otbl_tb_TransportManifestItem.TransportManifest_Index = .Rows(_row).Cells("col_TransportManifest_Index").Value.ToString
+                    If .Rows(_row).Cells("col_Time_DeliveryToDestination").Value.ToString() = "" Then
+                        otbl_tb_TransportManifestItem.Time_DeliveryToDestination = #12:00:00 AM#
+                    Else
+                        otbl_tb_TransportManifestItem.Time_DeliveryToDestination = .Rows(_row).Cells("col_Time_DeliveryToDestination").Value.ToString()
+                    End If
                     If .Rows(_row).Cells("col_Time_DocReturnedToDC").Value.ToString() = "" Then
                         ' #12:00:00 AM# is Date.MinValue in VB; this loop uses it to mean "not
                         ' entered".
@@ -351,9 +356,9 @@ Public Class frmTransportPOD
                         otbl_tb_TransportManifestItem.Time_DocConfirmedByOwner = .Rows(_row).Cells("col_Time_DocConfirmedByOwner").Value.ToString()
                     End If
 
-                    ' An empty or non-numeric mileage, or an empty problem flag, makes CInt or
-                    ' CBool throw. The catch then shows the error and nothing is saved.
-                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString())
+                    ' An empty mileage counts as 0. An empty problem flag makes CBool throw; the
+                    ' catch then shows the error and nothing is saved.
+                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(Val(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString()))
                     otbl_tb_TransportManifestItem.chk_Problem = CBool(.Rows(_row).Cells("col_chkResult").Value.ToString())
                     otbl_tb_TransportManifestItem.Comment = .Rows(_row).Cells("col_Remark").Value.ToString()
                     otbl_tb_TransportManifestItem.SalesOrder_Index = .Rows(_row).Cells("col_SalesOrder_Index").Value.ToString()

@@ -139,4 +139,26 @@ Public Class Part031Tests
         Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(folder).Single())
         Assert.Equal({"PO_No" & vbTab & "Qty", "PO1" & vbTab & "5"}, lines)
     End Sub
+    <Fact>
+    Public Sub Manifest_Add_PutsItsOrdersOnTheTruck_WithNoTimesYet()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem
+        Part030Tests.FillLine(line, temp, 4)
+        Dim order As New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}
+        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+        Part030Tests.Scalar("UPDATE tb_SalesOrder SET Status = 2, Process_Id = 10, Status_Manifest = 1 WHERE SalesOrder_Index = '" & so & "'")
+        Dim vehicle = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, Weight_Vehicle, status_id) VALUES ('" & vehicle & "', 'V1', '70-1', 5000, 0)")
+
+        ' As frmTransportLoadDoc fills them: the trip's and the drop's times are not known yet.
+        Dim header As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {
+            .TransportManifest_Date = Now, .Status = 6, .Vehicle_Index = vehicle, .Time_OutToPickup = Nothing, .Time_ReturnTruckOutGate = Nothing}
+        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {
+            .TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10, .Weight_Shipped = 1250, .Time_DeliveryToDestination = Nothing}
+        Dim index = New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, header, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+
+        Assert.Equal("6", Part030Tests.Scalar("SELECT Status_Manifest FROM tb_SalesOrder WHERE SalesOrder_Index = '" & so & "'"))
+        Assert.Equal("", Part030Tests.Scalar("SELECT Time_OutToPickup FROM tb_TransportManifest WHERE TransportManifest_Index = '" & index & "'"))
+        Assert.Equal("25", Part030Tests.Scalar("SELECT Weight_Percent FROM VIEW_TruckManifest WHERE Vehicle_Index = '" & vehicle & "'"))
+    End Sub
 End Class

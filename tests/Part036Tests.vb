@@ -162,4 +162,29 @@ Public Class Part036Tests
             Assert.NotNull(frm)
         End Using
     End Sub
+    <Fact>
+    Public Sub PickingDialog_Select_ReservesWhatItHandsBack()
+        Dim customer = NewIndex()
+        Dim balance = NewIndex()
+        InsertBalance(balance, customer, "LOC-A", 10, 2, 20)
+        Dim picked As DataTable = Nothing
+        ' On its own STA thread: an error would show a message box that no one answers.
+        Dim screen As New Threading.Thread(
+            Sub()
+                Using dlg As New WMS_STD_OUTB.frmPicking_Reserv("0019000000013") With {.Customer_Index = customer}
+                    dlg.Show()
+                    Dim dt = CType(CType(dlg.Controls.Find("grdLocationBalance", True)(0), DataGridView).DataSource, DataTable)
+                    dt.Rows(0)("chkSelect") = True
+                    dt.Rows(0)("Qty") = 4
+                    CType(dlg.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                    picked = dlg.objTmpWithDrawItem
+                End Using
+            End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the dialog stopped (an error message?)")
+
+        Assert.Equal(4.0, CDbl(picked.Rows(0)("Qty")))
+        Assert.Equal("6", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
 End Class

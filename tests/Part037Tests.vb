@@ -62,4 +62,19 @@ Public Class Part037Tests
         db.EXEC_Command()
         Assert.Equal(6, New BorrowReturnTransaction().GetRemain_BorrowLocation(lineIndex))
     End Sub
+    <Fact>
+    Public Sub SaveBorrow_WithoutANumber_TakesTheNextOfItsDocumentType_AndItsLinesHaveNothingReturned()
+        Dim first As New tb_Borrow With {.Borrow_No = "", .Borrow_Date = Now, .ExpectedReturn_Date = Now, .Customer_Index = "0010000000001",
+                                         .DocumentType_Index = "0019000000013", .Borrow_Name = "Somchai"}
+        Dim lineIndex = NewIndex()
+        Dim trans As New BorrowTransaction
+        Dim index = trans.SaveBorrow(first, {Line(lineIndex, 2)})
+        Dim no = Scalar("SELECT Borrow_No FROM tb_Borrow WHERE Borrow_Index = '" & index & "'")
+        Dim second = New BorrowTransaction().SaveBorrow(first, {Line(NewIndex(), 1)})
+
+        ' BR, year and month, four running digits (document type 13 of the script).
+        Assert.Matches("^BR" & Now.ToString("yyMM") & "\d{4}$", no)
+        Assert.Equal(CInt(no.Substring(6)) + 1, CInt(Scalar("SELECT Borrow_No FROM tb_Borrow WHERE Borrow_Index = '" & second & "'").Substring(6)))
+        Assert.Equal("0", Scalar("SELECT Return_Qty FROM tb_BorrowLocation WHERE BorrowLocation_Index = '" & lineIndex & "'"))
+    End Sub
 End Class

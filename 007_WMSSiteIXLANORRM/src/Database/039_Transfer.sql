@@ -36,6 +36,11 @@ CREATE TABLE [dbo].[tb_TransferCode](
  CONSTRAINT [PK_tb_TransferCode] PRIMARY KEY CLUSTERED ([TransferCode_Index] ASC)
 )
 GO
+-- Statuses of item-code transfer documents (Process_Id 15), as TransferCodeTransaction sets them.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (15, 1, 'Save', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (15, 2, 'Confirm', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (15, -1, 'Cancel', 3, 0)
+GO
 CREATE TABLE [dbo].[tb_TransferCodeLocation](
 	[Status] [int] NULL,
 	[To_LocationBalance_Index] [varchar](50) NULL,

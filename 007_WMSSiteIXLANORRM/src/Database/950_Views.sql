@@ -632,12 +632,20 @@ CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
 	[SalesOrder_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
-	[TransferCode_Index] [varchar](50) NULL,
-	[TFC] [varchar](100) NULL,
-	[sku_index] [varchar](50) NULL,
-	[ratio] [float] NULL
-)
+-- The lines of an item-code transfer as its confirmation (008 TransferCodeTransaction.BalTran) posts them:
+-- the line, its document, the balance it comes from, the receive date and product type, the location aliases.
+CREATE VIEW [dbo].[VIEW_TransferCodeLocation_Confirm] AS
+SELECT TCL.*, TCL.Plot AS PLot, TCL.From_LocationBalance_Index AS LocationBalance_Index,
+       TC.TransferCode_No, TC.TransferCode_Date, TC.Customer_Index, TC.DocumentType_Index,
+       O.Order_Date, P.ProductType_Index, FL.Location_Alias AS From_Location_Alias, TL.Location_Alias AS To_Location_Alias
+FROM tb_TransferCodeLocation TCL
+INNER JOIN tb_TransferCode TC ON TC.TransferCode_Index = TCL.TransferCode_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TCL.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TCL.Old_Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location FL ON FL.Location_Index = TCL.From_Location_Index
+LEFT JOIN ms_Location TL ON TL.Location_Index = TCL.To_Location_Index
+WHERE ISNULL(TCL.Status, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
 	[Order_Index] [varchar](13) NULL,

@@ -265,9 +265,11 @@ Public Class SqlServerStandInTests
 
     <Fact>
     Public Sub DateOutOfRange_GivesSqlServersError()
-        ' frmTransportLoadDoc (part 031) saves a manifest whose unset times are Nothing (0001-01-01), a statement of several packets.
-        Dim manifest As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest() With {.Time_OutToPickup = Nothing}
-        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() manifest.Insert())
+        ' A DateTime parameter of 0001-01-01 (a date left Nothing) after a statement of several packets.
+        Dim db As New DBType_SQLServer
+        db.SQLServerCommand.Parameters.Add("@d", SqlDbType.DateTime).Value = Date.MinValue
+        db.SetSQLString = "SELECT @d /* " & New String("x"c, 20000) & " */"
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() db.EXEC_Command())
         Assert.Contains("SqlDateTime overflow", ex.Message)
     End Sub
 

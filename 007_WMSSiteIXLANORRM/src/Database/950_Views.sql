@@ -632,12 +632,20 @@ CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
 	[SalesOrder_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
-	[TransferCode_Index] [varchar](50) NULL,
-	[TFC] [varchar](100) NULL,
-	[sku_index] [varchar](50) NULL,
-	[ratio] [float] NULL
-)
+-- The lines of an item-code transfer as its confirmation (008 TransferCodeTransaction.BalTran) posts them:
+-- the line, its document, the balance it comes from, the receive date and product type, the location aliases.
+CREATE VIEW [dbo].[VIEW_TransferCodeLocation_Confirm] AS
+SELECT TCL.*, TCL.Plot AS PLot, TCL.From_LocationBalance_Index AS LocationBalance_Index,
+       TC.TransferCode_No, TC.TransferCode_Date, TC.Customer_Index, TC.DocumentType_Index,
+       O.Order_Date, P.ProductType_Index, FL.Location_Alias AS From_Location_Alias, TL.Location_Alias AS To_Location_Alias
+FROM tb_TransferCodeLocation TCL
+INNER JOIN tb_TransferCode TC ON TC.TransferCode_Index = TCL.TransferCode_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TCL.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TCL.Old_Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location FL ON FL.Location_Index = TCL.From_Location_Index
+LEFT JOIN ms_Location TL ON TL.Location_Index = TCL.To_Location_Index
+WHERE ISNULL(TCL.Status, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
 	[Order_Index] [varchar](13) NULL,
@@ -2134,10 +2142,23 @@ CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
 	[TransportJobType_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TruckManifest](
-	[Status_Id] [int] NULL,
-	[Vehicle_Index] [varchar](13) NULL
-)
+-- One row per vehicle (the truck board and the manifest's vehicle choice): its type, its driver (the
+-- vehicle master keeps the driver in Employee_Index), its limits and what its open manifests carry.
+CREATE VIEW [dbo].[VIEW_TruckManifest] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.VehicleType_Index, VT.Description AS VehicleType,
+       V.Employee_Index AS Driver_Index, D.Driver_name AS Driver_Name, ISNULL(V.status_id, 0) AS Status_Id,
+       ISNULL(V.Weight_Vehicle, 0) AS Weight_Vehicle, ISNULL(V.Volume_Vehicle, 0) AS Volume_Vehicle,
+       ISNULL(OT.Weight_OnTruck, 0) AS Weight_OnTruck, ISNULL(OT.Volume_OnTruck, 0) AS Volume_OnTruck, ISNULL(OT.Bill_OnTruck, 0) AS Bill_OnTruck,
+       CASE WHEN ISNULL(V.Weight_Vehicle, 0) > 0 THEN ISNULL(OT.Weight_OnTruck, 0) * 100.0 / V.Weight_Vehicle ELSE 0 END AS Weight_Percent,
+       CASE WHEN ISNULL(V.Volume_Vehicle, 0) > 0 THEN ISNULL(OT.Volume_OnTruck, 0) * 100.0 / V.Volume_Vehicle ELSE 0 END AS Volume_Percent
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
+LEFT JOIN ms_Driver D ON D.Driver_Index = V.Employee_Index
+LEFT JOIN (SELECT TM.Vehicle_Index, SUM(I.Weight_Shipped) AS Weight_OnTruck, SUM(I.Volume_Shipped) AS Volume_OnTruck, COUNT(*) AS Bill_OnTruck
+           FROM tb_TransportManifest TM
+           INNER JOIN tb_TransportManifestItem I ON I.TransportManifest_Index = TM.TransportManifest_Index
+           WHERE TM.Status NOT IN (-1, 2) AND ISNULL(I.Status, 0) <> -1
+           GROUP BY TM.Vehicle_Index) OT ON OT.Vehicle_Index = V.Vehicle_Index
 GO
 CREATE TABLE [dbo].[VIEW_TSS_AssignJob_Detail](
 	[DocumentPlan_No] [varchar](13) NULL,

@@ -55,4 +55,21 @@ Public Class Part030Tests
         Assert.Equal("", New SOTransaction(SOTransaction.enuOperation_Type.SEARCH, order, New List(Of tb_SalesOrderItem)).SaveData())
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_SalesOrder WHERE SalesOrder_No = '" & no & "'"))
     End Sub
+
+    <Fact>
+    Public Sub ConfirmSO_ConfirmsTheOrderAndEveryLine_AndTheListShowsStatusAndQuantity()
+        Dim temp = NewIndex()
+        Dim order As New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = NewIndex(), .Customer_Index = "0010000000001", .Process_Id = 10}
+        Dim first As New tb_SalesOrderItem, second As New tb_SalesOrderItem
+        FillLine(first, temp, 3)
+        FillLine(second, temp, 4)
+        second.Item_Seq = 2
+        Dim index = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem) From {first, second}).SaveData()
+
+        Assert.True(New SOTransaction(SOTransaction.enuOperation_Type.UPDATE).Confirm_SO(index))
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_SalesOrder WHERE SalesOrder_Index = '" & index & "'"))
+        Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_SalesOrderItem WHERE SalesOrder_Index = '" & index & "' AND status <> 2"))
+        Assert.Equal("Confirmed", Scalar("SELECT Description FROM VIEW_SOView WHERE SalesOrder_Index = '" & index & "'"))
+        Assert.Equal("7", Scalar("SELECT QTY FROM VIEW_SOView WHERE SalesOrder_Index = '" & index & "'"))
+    End Sub
 End Class

@@ -234,10 +234,13 @@ Public Class frmSoView_Update
         Dim bChk As Boolean = False
         Dim i As Integer
 
+        ' The current row's tick is committed to its DataRow first, so the Select calls below see it.
+        grdSOView.EndEdit()
+        BindingContext(grdSOView.DataSource).EndCurrentEdit()
         ' The action applies to checked rows, not to the current row. At least one checkbox must
         ' be ticked.
         For i = 0 To grdSOView.Rows.Count - 1
-            If CBool(grdSOView.Rows(i).Cells("chkSelect").Value) = True Then
+            If True.Equals(grdSOView.Rows(i).Cells("chkSelect").Value) Then
                 bChk = True
             End If
         Next
@@ -364,6 +367,8 @@ Public Class frmSoView_Update
     Private Sub btnPicking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPicking.Click
         Try
             If grdSOView.Rows.Count = 0 Then Exit Sub
+            grdSOView.EndEdit()
+            BindingContext(grdSOView.DataSource).EndCurrentEdit()
 
             Dim Result() As System.Data.DataRow
             ' The first checked row whose status is not 2 or 6 stops the whole action. Only that
@@ -796,7 +801,7 @@ Public Class frmSoView_Update
         Dim i As Integer
 
         For i = 0 To grdSOView.Rows.Count - 1
-            If CBool(grdSOView.Rows(i).Cells("chkSelect").Value) = True Then
+            If True.Equals(grdSOView.Rows(i).Cells("chkSelect").Value) Then
                 bChk = True
             End If
         Next

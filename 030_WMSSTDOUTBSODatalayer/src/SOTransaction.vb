@@ -906,7 +906,7 @@ Public Class SOTransaction
             M_SQLString = M_SQLString & " , Update_date =getdate() "
             M_SQLString = M_SQLString & " , Update_by = '" & Replace(WV_UserName, "'", "''") & "' "
             M_SQLString = M_SQLString & " , Update_branch = '" & WV_Branch_ID & "' "
-            M_SQLString = M_SQLString & " WHERE SalesOrderItem_Index ='" & Replace(SalesOrder_Index, "'", "''") & "'"
+            M_SQLString = M_SQLString & " WHERE SalesOrder_Index ='" & Replace(SalesOrder_Index, "'", "''") & "'"
 
             SetSQLString = M_SQLString
             SetCommandType = enuCommandType.Text
@@ -1108,7 +1108,7 @@ Public Class SOTransaction
             '----- Update SalesOrderItem -------
             M_SQLString = "UPDATE tb_SalesOrderItem "
             M_SQLString = M_SQLString & " SET status =-1  ,cancel_date=getdate(),cancel_by='" & Replace(WV_UserName, "'", "''") & "',cancel_branch='" & WV_Branch_ID & "' "
-            M_SQLString = M_SQLString & " WHERE SalesOrderItem_Index ='" & Replace(oSaleOrder.SalesOrder_Index, "'", "''") & "'"
+            M_SQLString = M_SQLString & " WHERE SalesOrder_Index ='" & Replace(oSaleOrder.SalesOrder_Index, "'", "''") & "'"
 
             SetSQLString = M_SQLString
             SetCommandType = enuCommandType.Text

@@ -155,3 +155,12 @@ CREATE TABLE [dbo].[tb_SalesOrderItem](
  CONSTRAINT [PK_tb_SalesOrderItem] PRIMARY KEY CLUSTERED ([SalesOrderItem_Index] ASC)
 )
 GO
+-- A sales order's statuses (process 10): the list's status filter (0: all) and its status column.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 0, 'All', 0, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 1, 'New', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 2, 'Confirmed', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 3, 'Partly withdrawn', 3, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 4, 'Withdrawn', 4, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, 5, 'Closed', 5, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (10, -1, 'Cancelled', 6, 0)
+GO

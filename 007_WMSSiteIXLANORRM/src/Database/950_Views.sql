@@ -1847,14 +1847,25 @@ CREATE TABLE [dbo].[VIEW_SOLRITIX_TRPT_SumPickingList](
 	[WithDraw_Index] [varchar](13) NULL
 )
 GO
+-- One row per sales order (frmSoView_Update): its parties, status texts (processes 10 and 24) and line totals.
 CREATE VIEW [dbo].[VIEW_SOView] AS
 SELECT SO.*,
        C.Customer_Id AS Customer_Id,
        C.Customer_Name AS Customer_Name,
-       DT.Description AS DocumentType_Des
+       DT.Description AS DocumentType_Des,
+       CS.Company_Name, CSL.Shipping_Location_Name, CSL.Customer_Shipping_Location_Id AS Customer_Shipping_Location_ID,
+       PS.Description, PM.Description AS Status_Manifest_Des, CR.Description AS CarrierDES,
+       SI.QTY, SI.Weight, SI.Volume
 FROM tb_SalesOrder SO
 LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
 LEFT JOIN ms_DocumentType DT ON SO.DocumentType_Index = DT.DocumentType_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON CSL.Customer_Shipping_Location_Index = SO.Customer_Shipping_Location_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 10 AND PS.Status = SO.Status
+LEFT JOIN ms_ProcessStatus PM ON PM.Process_Id = 24 AND PM.Status = SO.Status_Manifest
+LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
+LEFT JOIN (SELECT SalesOrder_Index, SUM(Total_Qty) AS QTY, SUM(Weight) AS Weight, SUM(Volume) AS Volume
+           FROM tb_SalesOrderItem WHERE ISNULL(status, 0) <> -1 GROUP BY SalesOrder_Index) SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
 GO
 CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
 	[Customer_Index] [varchar](50) NULL,

@@ -54,4 +54,16 @@ Public Class Part028Tests
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_Reserve WHERE Reserve_No = '" & no & "'"))
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM tb_ReserveLocation WHERE Reserve_Index = '" & temp & "'"))
     End Sub
+
+    <Fact>
+    Public Sub SaveData_LineOfStockWithoutDates_IsSavedWithEmptyDates()
+        Dim temp = NewIndex()
+        Dim no = NewIndex()
+        Dim undated = Line(temp, 3)
+        undated.MfgDate = Nothing
+        undated.ExpDate = Nothing
+        Dim index = New ReserveTransaction(ReserveTransaction.enuOperation_Type.ADDNEW, Header(temp, no), New List(Of tb_ReserveLocation) From {undated}).SaveData()
+
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_ReserveLocation WHERE Reserve_Index = '" & index & "' AND MfgDate IS NULL AND ExpDate IS NULL"))
+    End Sub
 End Class

@@ -134,4 +134,30 @@ Public Class Part033Tests
         q = reserved() : q.EXEC_Command()
         Assert.Equal("0", q.GetScalarOutput)
     End Sub
+
+    <Fact>
+    Public Sub WithdrawMadeInTheList_ReservesThePickedStock_AndConfirmingTakesItOut()
+        Dim balance = NewIndex(), customer = NewIndex()
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+             " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', '0010000000007', '" & customer & "', '0010000000002', 10, 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+        Dim picking As New WMS_STD_OUTB.frmPicking_Reserv("") With {.Customer_Index = customer}
+        Dim stock = picking.GetLocationBalance("", "")
+        stock.Rows(0)("chkSelect") = True
+        stock.Rows(0)("Qty") = 4
+        Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW)
+        Dim lines = WMS_STD_OUTB_WithDraw.frmWithdrawAsset.AddPickedLines(Nothing, WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(stock))
+        Dim balanceOf = Function(column As String)
+                            Dim db As New DBType_SQLServer With {.SetSQLString = "SELECT " & column & " FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar}
+                            db.EXEC_Command()
+                            Return db.GetScalarOutput
+                        End Function
+        Assert.Equal("4", balanceOf("ReserveQty"))
+
+        Dim wth = frm.SaveWithdraw(lines, New Date(2024, 3, 2))
+        Assert.True(New WithdrawTransaction(WithdrawTransaction.enuOperation_Type.chkBarCode_WithDraw).Withdraw_Confirm(wth))
+        Assert.Equal("6", balanceOf("Qty_Bal"))
+        Assert.Equal("6", balanceOf("Qty_Item_Bal"))
+        Assert.Equal("0", balanceOf("ReserveQty"))
+        Assert.Equal("0", balanceOf("ReserveQty_Item"))
+    End Sub
 End Class

@@ -84,10 +84,14 @@ Public Class WithdrawTransaction
                     .Add("@Total_Qty", SqlDbType.Float).Value = dblTotal_Qty
                     .Add("@Weight", SqlDbType.Float).Value = dblWeight
                     .Add("@Volume", SqlDbType.Float).Value = dblVolume
+                    .Add("@Item_Qty", SqlDbType.Float).Value = Val(dr("Item_Qty").ToString)
+                    .Add("@Price", SqlDbType.Float).Value = Val(dr("Price").ToString)
                 End With
                 ExecNonQuery(" UPDATE tb_LocationBalance SET Qty_Recieve_Package = Qty_Recieve_Package - @Qty, " & _
                              " Qty_Bal = Qty_Bal - @Total_Qty, Weight_Bal = Weight_Bal - @Weight, Volume_Bal = Volume_Bal - @Volume, " & _
-                             " ReserveQty = ReserveQty - @Total_Qty, ReserveWeight = ReserveWeight - @Weight, ReserveVolume = ReserveVolume - @Volume " & _
+                             " Qty_Item_Bal = Qty_Item_Bal - @Item_Qty, OrderItem_Price_Bal = OrderItem_Price_Bal - @Price, " & _
+                             " ReserveQty = ReserveQty - @Total_Qty, ReserveWeight = ReserveWeight - @Weight, ReserveVolume = ReserveVolume - @Volume, " & _
+                             " ReserveQty_Item = ReserveQty_Item - @Item_Qty, ReserveOrderItem_Price = ReserveOrderItem_Price - @Price " & _
                              " WHERE LocationBalance_Index = @LocationBalance_Index ")
 
                 Dim objAuto As New Sy_AutoNumber

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The withdrawal list that frmMain's withdraw menu item and shortcut open. Lists tb_Withdraw by date;
-''' New opens 033's withdrawal form.
+''' New opens 033's withdrawal form, a double-click on a saved withdrawal its confirm step.
 ''' </summary>
 Public Class frmWithdrawAssetView_Update
     Inherits WMS_STD_Master.frmDocumentList_Base
@@ -13,12 +13,19 @@ Public Class frmWithdrawAssetView_Update
 
     Public Sub New()
         MyBase.New("grdWithdraw", "SELECT Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, DocumentType_Index, Ref_No1, Status FROM tb_Withdraw " &
-                   "WHERE Withdraw_Date >= @From AND Withdraw_Date < @To ORDER BY Withdraw_Date DESC, Withdraw_No DESC", "")
+                   "WHERE Withdraw_Date >= @From AND Withdraw_Date < @To ORDER BY Withdraw_Date DESC, Withdraw_No DESC", "Withdraw_Index")
         Me.Name = "frmWithdrawAssetView_Update"
         Me.Text = "Withdraw"
     End Sub
 
     Protected Overrides Sub OpenDocument(ByVal Withdraw_Index As String)
+        If Withdraw_Index <> "" Then
+            Dim frmConfirm As New WMS_STD_OUTB_WithDraw.frmWithDraw_BarcodeConfirm
+            frmConfirm.WithDraw_Index = Withdraw_Index
+            frmConfirm.WithDraw_No = grdList.CurrentRow.Cells("Withdraw_No").Value.ToString
+            frmConfirm.ShowDialog()
+            Exit Sub
+        End If
         Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW)
         frm.ShowDialog()
     End Sub

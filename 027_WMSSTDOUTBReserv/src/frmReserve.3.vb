@@ -184,7 +184,7 @@ Partial Public Class frmReserve
                 ' Each value goes through ToString and an implicit Double conversion. An empty or
                 ' non-numeric cell throws, and the rows not yet processed keep their reservations.
                 LocationBalance_Index = i("LocationBalance_Index").ToString
-                Qty = i("Total_Qty").ToString
+                Qty = i("Qty").ToString
                 Weight = i("WeightOut").ToString
                 Volume = i("VolumeOut").ToString
                 Package_Qty = i("QtyItemOut").ToString

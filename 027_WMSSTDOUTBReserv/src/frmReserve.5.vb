@@ -308,11 +308,10 @@ Partial Public Class frmReserve
                     Else
                         objReserveitems.AssetLocationBalance_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("Col_AssetLocationBalance_Index").Value)
                     End If
-                    ' CDate on an empty or DBNull cell throws, so every row needs manufacturing
-                    ' and expiry dates. The same applies to CDbl on the weight and volume cells
-                    ' above.
-                    objReserveitems.MfgDate = CDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_Mfg_Date").Value)
-                    objReserveitems.ExpDate = CDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_ExpDate").Value)
+                    ' Stock without manufacturing or expiry dates keeps the line's empty dates. CDbl on
+                    ' the weight and volume cells above throws on an empty cell.
+                    If IsDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_Mfg_Date").Value) Then objReserveitems.MfgDate = CDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_Mfg_Date").Value)
+                    If IsDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_ExpDate").Value) Then objReserveitems.ExpDate = CDate(Me.grdReserveItemLocation.Rows(icount).Cells("Col_ExpDate").Value)
                     objReserveitems.PallNo = ""
                     objReserveitems.Status = 1 'สถานะ 1 = ปกติ 0 = ยกเลิก
                     objReserveitems.Str1 = ""

@@ -352,8 +352,8 @@ Public Class ReserveTransaction
                     .Parameters.Add("@Item_Package_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.Item_Package_Index
                     .Parameters.Add("@Package_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.Package_Index
 
-                    .Parameters.Add("@MfgDate", SqlDbType.SmallDateTime).Value = _objItemReserve.MfgDate.ToString("yyyy/MM/dd")
-                    .Parameters.Add("@ExpDate", SqlDbType.SmallDateTime).Value = _objItemReserve.ExpDate.ToString("yyyy/MM/dd")
+                    .Parameters.Add("@MfgDate", SqlDbType.SmallDateTime).Value = If(_objItemReserve.MfgDate = Nothing, DBNull.Value, CObj(_objItemReserve.MfgDate.ToString("yyyy/MM/dd")))
+                    .Parameters.Add("@ExpDate", SqlDbType.SmallDateTime).Value = If(_objItemReserve.ExpDate = Nothing, DBNull.Value, CObj(_objItemReserve.ExpDate.ToString("yyyy/MM/dd")))
                     .Parameters.Add("@PallNo", SqlDbType.VarChar, 100).Value = _objItemReserve.PallNo
                     .Parameters.Add("@HandlingType_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.HandlingType_Index
                 End With
@@ -655,8 +655,8 @@ Public Class ReserveTransaction
                     .Parameters.Add("@Item_Package_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.Item_Package_Index
                     .Parameters.Add("@Package_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.Package_Index
 
-                    .Parameters.Add("@MfgDate", SqlDbType.SmallDateTime).Value = _objItemReserve.MfgDate.ToString("yyyy/MM/dd")
-                    .Parameters.Add("@ExpDate", SqlDbType.SmallDateTime).Value = _objItemReserve.ExpDate.ToString("yyyy/MM/dd")
+                    .Parameters.Add("@MfgDate", SqlDbType.SmallDateTime).Value = If(_objItemReserve.MfgDate = Nothing, DBNull.Value, CObj(_objItemReserve.MfgDate.ToString("yyyy/MM/dd")))
+                    .Parameters.Add("@ExpDate", SqlDbType.SmallDateTime).Value = If(_objItemReserve.ExpDate = Nothing, DBNull.Value, CObj(_objItemReserve.ExpDate.ToString("yyyy/MM/dd")))
                     .Parameters.Add("@PallNo", SqlDbType.VarChar, 100).Value = _objItemReserve.PallNo
                     .Parameters.Add("@HandlingType_Index", SqlDbType.VarChar, 13).Value = _objItemReserve.HandlingType_Index
                 End With

@@ -4,7 +4,9 @@ Imports System.Data.SqlClient
 ''' The withdrawal (goods issue) document that the reservation and sales-order screens open: in
 ''' ADDNEW it takes the live lines of a reservation (Reserve_Index, its number in DocumentPlan_No),
 ''' or picks the free stock for the items of the sales orders in ArrSalesOrder_Index (the stock it
-''' picks is reserved, and released again when the form closes unsaved). Save writes the withdrawal
+''' picks is reserved, and released again when the form closes unsaved); with neither, Customer and Add
+''' item pick the chosen customer's stock through the picking dialog (frmPicking_Reserv), reserved the
+''' same way. Save writes the withdrawal
 ''' (status 1) with one item and one picked location line per line; confirming it (WithdrawTransaction
 ''' .Withdraw_Confirm) then takes the reserved stock out. A withdrawal made from a reservation carries
 ''' the reservation number in SO_No, which is what keeps that reservation from being cancelled.
@@ -35,6 +37,8 @@ Public Class frmWithdrawAsset
     Friend WithEvents grdWithDrawItem As System.Windows.Forms.DataGridView
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnCustomer As System.Windows.Forms.Button
+    Friend WithEvents btnAddItem As System.Windows.Forms.Button
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type
@@ -48,7 +52,9 @@ Public Class frmWithdrawAsset
             .AllowUserToDeleteRows = False, .ReadOnly = True, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
         Me.btnSave = New Button With {.Name = "btnSave", .Text = "Save", .Location = New Point(606, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
         Me.btnExit = New Button With {.Name = "btnExit", .Text = "Exit", .Location = New Point(692, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-        Me.Controls.AddRange(New Control() {lblDocument, dtpWithdraw_Date, grdWithDrawItem, btnSave, btnExit})
+        Me.btnCustomer = New Button With {.Name = "btnCustomer", .Text = "Customer", .Location = New Point(12, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+        Me.btnAddItem = New Button With {.Name = "btnAddItem", .Text = "Add item", .Location = New Point(98, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+        Me.Controls.AddRange(New Control() {lblDocument, dtpWithdraw_Date, grdWithDrawItem, btnSave, btnExit, btnCustomer, btnAddItem})
         Me.Name = "frmWithdrawAsset"
         Me.Text = "Withdraw"
         Me.ClientSize = New Size(784, 450)
@@ -65,6 +71,8 @@ Public Class frmWithdrawAsset
             End If
             lblDocument.Text = DocumentPlan_No
             grdWithDrawItem.DataSource = _dtLines
+            btnCustomer.Visible = (Reserve_Index = "" AndAlso ArrSalesOrder_Index.Count = 0)
+            btnAddItem.Visible = btnCustomer.Visible
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -249,5 +257,69 @@ Public Class frmWithdrawAsset
             W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
+
+    Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
+        Try
+            Dim frmPopup As New WMS_STD_Master.frmCustmer_Popup
+            frmPopup.ShowDialog()
+            ' Lines already picked belong to the customer they were picked for.
+            If frmPopup.Customer_Index <> "" AndAlso (_dtLines Is Nothing OrElse _dtLines.Rows.Count = 0) Then
+                _Customer_Index = frmPopup.Customer_Index
+                lblDocument.Text = frmPopup.strCustomer_Name_Id & " " & frmPopup.customerName
+            End If
+            frmPopup.Close()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>Picks (and reserves) stock of the chosen customer; the picked rows become lines.</summary>
+    Private Sub btnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddItem.Click
+        Try
+            If _Customer_Index = "" Then
+                W_Language.W_MSG_Information("กรุณาเลือกลูกค้า")
+                Exit Sub
+            End If
+            Dim frmPick As New WMS_STD_OUTB.frmPicking_Reserv(_DocumentType_Index) With {.Customer_Index = _Customer_Index, .Customer_Name = lblDocument.Text}
+            frmPick.ShowDialog()
+            If frmPick.objTmpWithDrawItem Is Nothing Then Exit Sub
+            _dtLines = AddPickedLines(_dtLines, frmPick.objTmpWithDrawItem)
+            _PickedFromSalesOrder = True
+            grdWithDrawItem.DataSource = Nothing
+            grdWithDrawItem.DataSource = _dtLines
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reserves the rows the picking dialog handed back and adds them to the lines, with the line
+    ''' columns Save and ReleasePicked read (Total_Qty, Weight, Volume, Item_Qty, Price, Ratio).
+    ''' </summary>
+    Public Shared Function AddPickedLines(ByVal dtLines As DataTable, ByVal dtPicked As DataTable) As DataTable
+        If dtLines Is Nothing Then
+            dtLines = dtPicked.Clone
+            For Each strColumn As String In New String() {"Total_Qty", "Ratio", "Weight", "Volume", "Item_Qty", "Price"}
+                dtLines.Columns.Add(strColumn, GetType(Double))
+            Next
+        End If
+        Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING
+        For Each dr As DataRow In dtPicked.Rows
+            objPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, Val(dr("Qty").ToString), Val(dr("WeightOut").ToString), _
+                                                 Val(dr("VolumeOut").ToString), Val(dr("QtyItemOut").ToString), Val(dr("Price_Out").ToString))
+            Dim drLine As DataRow = dtLines.NewRow
+            For Each col As DataColumn In dtPicked.Columns
+                If dtLines.Columns.Contains(col.ColumnName) Then drLine(col.ColumnName) = dr(col)
+            Next
+            drLine("Total_Qty") = dr("Qty")
+            drLine("Ratio") = 1
+            drLine("Weight") = dr("WeightOut")
+            drLine("Volume") = dr("VolumeOut")
+            drLine("Item_Qty") = dr("QtyItemOut")
+            drLine("Price") = dr("Price_Out")
+            dtLines.Rows.Add(drLine)
+        Next
+        Return dtLines
+    End Function
 
 End Class

@@ -114,6 +114,9 @@ CREATE TABLE [dbo].[config_CustomSetting](
  CONSTRAINT [PK_config_CustomSetting] PRIMARY KEY CLUSTERED ([Config_Key] ASC)
 )
 GO
+-- frmMain's withdraw shortcut (btnPickingOrder) opens the withdrawal list only with this setting on.
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WITHDRAW_NEW_VERSION', N'1')
+GO
 -- The administrators' group (frmMain always opens its Setting menu) and its user admin, password admin
 -- (kept as the MD5 text the forms make of it).
 INSERT INTO se_Group (group_index, group_id, group_type, group_des, add_by, add_branch, status_id)

@@ -275,3 +275,11 @@ CREATE TABLE [dbo].[tb_ReserveLocation](
  CONSTRAINT [PK_tb_ReserveLocation] PRIMARY KEY CLUSTERED ([ReserveLocation_Index] ASC)
 )
 GO
+-- A reservation's statuses (process 17): the reserve list's status filter (0: all) and its status column.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 0, 'All', 0, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 1, 'Reserved', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 2, 'Confirmed', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 3, 'Ordered', 3, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 4, 'Complete', 4, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, -1, 'Cancelled', 5, 0)
+GO

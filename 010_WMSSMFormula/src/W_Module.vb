@@ -146,11 +146,12 @@ Public Class W_Module
         W_MD_KEY_EDIT = 1
     End Enum
     ''' <summary>
-    ''' Document bound: I inbound, O outbound.
+    ''' Document bound: I inbound, O outbound. Its one caller (frmTOItem's load) hands I on as the
+    ''' index of the item grid's first row.
     ''' </summary>
     Public Enum enmBoundType
-        I = 1
-        O = 2
+        I = 0
+        O = 1
     End Enum
 #End Region
 End Class

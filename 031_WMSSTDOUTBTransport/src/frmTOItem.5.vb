@@ -344,6 +344,8 @@ Partial Public Class frmTOItem
 
                 ' Each row gets its own combo cell because package lists differ per SKU.
                 grdSOItem.Rows(RowIndex).Cells("Col_UOM") = combo
+                ' Mono's cell collection inserts the new cell instead of replacing the old one: take that out.
+                If grdSOItem.Rows(RowIndex).Cells.Count > grdSOItem.ColumnCount Then grdSOItem.Rows(RowIndex).Cells.RemoveAt(grdSOItem.Columns("Col_UOM").Index + 1)
                 grdSOItem.Rows(RowIndex).Cells("Col_UOM").Value = dt.Rows(0)("Package_Index").ToString
 
                 Return True

@@ -703,6 +703,12 @@ Partial Class frmTOItem
         Me.btnExit.Size = New System.Drawing.Size(90, 28)
         Me.btnExit.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.Controls.Add(Me.btnExit)
+        ' The order number, customer code and document type (declared in frmTOItem.5.vb).
+        Me.lblDocumentType = New System.Windows.Forms.Label With {.Name = "lblDocumentType", .Text = "DocumentType", .Location = New System.Drawing.Point(8, 512), .Size = New System.Drawing.Size(110, 20)}
+        Me.cboDocumentType = New System.Windows.Forms.ComboBox With {.Name = "cboDocumentType", .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .Location = New System.Drawing.Point(120, 512), .Size = New System.Drawing.Size(118, 21)}
+        Me.txtSO_No = New System.Windows.Forms.TextBox With {.Name = "txtSO_No", .Location = New System.Drawing.Point(248, 512), .Size = New System.Drawing.Size(230, 20)}
+        Me.txtCustomer_Id = New System.Windows.Forms.TextBox With {.Name = "txtCustomer_Id", .Location = New System.Drawing.Point(8, 536), .Size = New System.Drawing.Size(230, 20)}
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblDocumentType, Me.cboDocumentType, Me.txtSO_No, Me.txtCustomer_Id})
         Me.ClientSize = New System.Drawing.Size(970, 864)
         Me.Name = "frmTOItem"
         Me.Text = "Transport Order"

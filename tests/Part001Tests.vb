@@ -185,4 +185,32 @@ Public Class Part001Tests
         Assert.Contains(pe.ReferenceAssembly, Function(a) a.Name = "WMSSMFormula")
     End Sub
 
+    <Fact>
+    Public Sub CalculateDate_CountsTheProductTypesItemLife_FromTheOrderDateAndBackFromTheExpiry()
+        Exec("INSERT INTO ms_ProductType (ProductType_Index, ProductType_Id, Description, itemLife_y, itemLife_m, itemLife_d, status_id) VALUES ('T001PTL', 'T001PTL', 'Milk', 1, 2, 3, 0)")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index, Product_Name_th) VALUES ('T001PRL', 'T001PTL', 'Milk')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('T001SKL', 'MILK-1', 'T001PRL')")
+        Dim calc As New CalculateDate
+        Assert.Equal(New Date(2025, 3, 13), calc.getExpDate_With_OrderDate("T001SKL", New Date(2024, 1, 10, 15, 20, 0)))
+        Assert.Equal(New Date(2024, 1, 10), calc.getMfgDate_With_ExpDate("T001SKL", New Date(2025, 3, 13)))
+    End Sub
+
+End Class
+
+''' <summary>Part 001's location queries the score screen (015 frmScore) reads.</summary>
+<Collection("Database")>
+Public Class Part001ScoreTests
+    <Fact>
+    Public Sub ScoreQueries_GiveTheRowsDepthAndLevelCounts_AndTheLocationAtADepthAndLevel()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, status_id) " &
+                          "VALUES ('T001S12','T001S12','T001SW','T001SR','L',1,1,2,0),('T001S21','T001S21','T001SW','T001SR','L',1,2,1,0)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim loc As New ms_Location
+        loc.SelectDepth_Level("T001SW", "T001SR", "1")
+        Assert.Equal("2|2", loc.DataTable.Rows(0)("NumDepth").ToString & "|" & loc.DataTable.Rows(0)("NumLevel").ToString)
+        loc.SelectViewScore("T001SW", "T001SR", "1", 2, 1)
+        Assert.Equal("T001S21", loc.DataTable.Rows(0)("Location_Index").ToString)
+    End Sub
 End Class

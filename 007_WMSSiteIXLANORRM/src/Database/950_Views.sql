@@ -469,6 +469,51 @@ CREATE TABLE [dbo].[svar_DailyBalanceBy_Location](
 	[MaxDate] [datetime] NULL
 )
 GO
+-- sp_Excel_Calc_Location_By_Customer: the space-usage report frmExcel_Calc_Location_By_Customer exports ("รายงานการใช้
+-- พื้นที่"), over the day-end balances by location: for the month @Month/@Year, or the days @Date_S to @Date_E, one row
+-- per customer (or only @Customer_Index) with the days its goods held a location, the location-days summed over
+-- them, the most locations held on one day and the locations held on an average day of the period.
+CREATE PROCEDURE [dbo].[sp_Excel_Calc_Location_By_Customer]
+	@Month int = NULL,
+	@Year int = NULL,
+	@Date_S date = NULL,
+	@Date_E date = NULL,
+	@Customer_Index varchar(13) = NULL
+AS
+SET @Date_S = ISNULL(@Date_S, DATEADD(month, (@Year - 1900) * 12 + @Month - 1, '1900-01-01'));
+SET @Date_E = ISNULL(@Date_E, DATEADD(day, -1, DATEADD(month, 1, @Date_S)));
+SELECT C.Customer_Id, C.Customer_Name, @Date_S AS Date_Start, @Date_E AS Date_End, COUNT(*) AS Days_Used,
+	SUM(D.Locations) AS Location_Days, MAX(D.Locations) AS Max_Location,
+	ROUND(SUM(D.Locations) * 1.0 / (DATEDIFF(day, @Date_S, @Date_E) + 1), 2) AS Avg_Location
+FROM (SELECT Customer_Index, add_date, COUNT(DISTINCT Location_Index) AS Locations FROM svar_DailyBalanceBy_Location
+	WHERE Sum_QtyBal > 0 AND add_date >= @Date_S AND add_date < DATEADD(day, 1, @Date_E)
+	AND (@Customer_Index IS NULL OR Customer_Index = @Customer_Index)
+	GROUP BY Customer_Index, add_date) D
+LEFT JOIN ms_Customer C ON C.Customer_Index = D.Customer_Index
+GROUP BY D.Customer_Index, C.Customer_Id, C.Customer_Name
+ORDER BY C.Customer_Id
+GO
+-- sp_Excel_Calc_Location_By_Customer_Detail: the detail sheet ("รายละเอียด") of that report for one customer: each
+-- day of the period and each location its goods held that day, with the quantity, weight and volume held.
+CREATE PROCEDURE [dbo].[sp_Excel_Calc_Location_By_Customer_Detail]
+	@Month int = NULL,
+	@Year int = NULL,
+	@Date_S date = NULL,
+	@Date_E date = NULL,
+	@Customer_Index varchar(13) = NULL
+AS
+SET @Date_S = ISNULL(@Date_S, DATEADD(month, (@Year - 1900) * 12 + @Month - 1, '1900-01-01'));
+SET @Date_E = ISNULL(@Date_E, DATEADD(day, -1, DATEADD(month, 1, @Date_S)));
+SELECT D.add_date AS Balance_Date, C.Customer_Id, C.Customer_Name, L.Location_Alias, SUM(D.Sum_QtyBal) AS Qty_Bal,
+	SUM(D.Sum_WeightBal) AS Weight_Bal, SUM(D.Sum_VolumeBal) AS Volume_Bal
+FROM svar_DailyBalanceBy_Location D
+LEFT JOIN ms_Customer C ON C.Customer_Index = D.Customer_Index
+LEFT JOIN ms_Location L ON L.Location_Index = D.Location_Index
+	WHERE D.Sum_QtyBal > 0 AND D.add_date >= @Date_S AND D.add_date < DATEADD(day, 1, @Date_E)
+	AND (@Customer_Index IS NULL OR D.Customer_Index = @Customer_Index)
+GROUP BY D.add_date, D.Customer_Index, C.Customer_Id, C.Customer_Name, D.Location_Index, L.Location_Alias
+ORDER BY D.add_date, L.Location_Alias
+GO
 CREATE TABLE [dbo].[View_Handling](
 	[status_id] [int] NULL,
 	[ServiceCharge_Index] [varchar](100) NULL,
@@ -623,6 +668,26 @@ CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
 	[Withdraw_Index] [varchar](13) NULL,
 	[Ratio] [float] NULL,
 	[Location_Index] [varchar](13) NULL
+)
+GO
+-- Finished-goods receipts read from the interface database (InventoryFR.ListInventoryFR bulk-copies them here, in
+-- the order of its SELECT, under the caller's GuID, joins them to the receipts made, and deletes them again).
+CREATE TABLE [dbo].[_TEMP_FR](
+	[GuID] [varchar](50) NOT NULL,
+	[FR_No] [varchar](50) NULL,
+	[FR_Date] [datetime] NULL,
+	[Line_No] [int] NULL,
+	[SO_No] [varchar](50) NULL,
+	[ProductType_ID] [varchar](50) NULL,
+	[ProductType_Name] [nvarchar](200) NULL,
+	[SKU_ID] [varchar](50) NULL,
+	[SKU_Name] [nvarchar](200) NULL,
+	[Lot_No] [varchar](50) NULL,
+	[MFG_Date] [datetime] NULL,
+	[EXP_Date] [datetime] NULL,
+	[Qty] [decimal](18, 4) NULL,
+	[Unit] [varchar](50) NULL,
+	[FR_Status] [varchar](50) NULL
 )
 GO
 CREATE TABLE [dbo].[config_AssetTransferLocation](
@@ -1101,14 +1166,44 @@ CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
 	[ADJUST_Update] [datetime] NULL
 )
 GO
+-- The blank (stockless) locations the pallet-slip screens reserve for pallets still to come (clsPrintBarcode:
+-- GetLocationBlank, frmUnLocationReserve), counted in one row by pallet size: a location on an upper rack level
+-- (Level above 1) is a "Hi" one, for the large pallet (400), one on the floor level a "Low" one, for the small (200).
+-- LocationAll* counts the blank locations in use (active or reserved), LocationReserve* the reserved ones
+-- (Action_Id 2) and LocationHI / LocationLOW the active ones still free to reserve.
 CREATE VIEW [dbo].[VIEW_LocationBlank] AS
-SELECT L.*,
-       W.Description AS Warehouse_Des,
-       R.Description AS Room_Des
+SELECT ISNULL(SUM(CASE WHEN L.Level > 1 AND ISNULL(L.Action_Id, 1) IN (1, 2) THEN 1 ELSE 0 END), 0) AS LocationAllHi,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND ISNULL(L.Action_Id, 1) IN (1, 2) THEN 1 ELSE 0 END), 0) AS LocationAllLow,
+	ISNULL(SUM(CASE WHEN L.Level > 1 AND L.Action_Id = 2 THEN 1 ELSE 0 END), 0) AS LocationReserveHi,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND L.Action_Id = 2 THEN 1 ELSE 0 END), 0) AS LocationReserveLow,
+	ISNULL(SUM(CASE WHEN L.Level > 1 AND ISNULL(L.Action_Id, 1) = 1 THEN 1 ELSE 0 END), 0) AS LocationHI,
+	ISNULL(SUM(CASE WHEN ISNULL(L.Level, 1) <= 1 AND ISNULL(L.Action_Id, 1) = 1 THEN 1 ELSE 0 END), 0) AS LocationLOW
 FROM ms_Location L
-LEFT JOIN ms_Warehouse W ON L.Warehouse_Index = W.Warehouse_Index
-LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index
-WHERE NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+WHERE ISNULL(L.status_id, 0) <> -1
+AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+GO
+-- sp_LocationReserv: clsPrintBarcode.FncLocationReserve(@TypePallet, @Function, @Amount). @TypePallet 0 is the large
+-- pallet (Hi, upper levels), 1 the small one (Low, floor level), as in VIEW_LocationBlank. @Function 0 reserves
+-- @Amount free blank locations of that size (Action_Id 1 -> 2, in location order), 1 gives @Amount reserved ones back
+-- (2 -> 1, the last reserved first), 2 gives back every reserved blank location of that size.
+CREATE PROCEDURE [dbo].[sp_LocationReserv]
+	@TypePallet int,
+	@Function int,
+	@Amount int
+AS
+UPDATE ms_Location SET Action_Id = 2, update_date = getdate()
+WHERE @Function = 0 AND Location_Index IN (SELECT TOP (@Amount) L.Location_Index FROM ms_Location L
+	WHERE ISNULL(L.status_id, 0) <> -1 AND ISNULL(L.Action_Id, 1) = 1 AND (CASE WHEN L.Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+	ORDER BY L.Location_Alias);
+UPDATE ms_Location SET Action_Id = 1, update_date = getdate()
+WHERE @Function = 1 AND Location_Index IN (SELECT TOP (@Amount) L.Location_Index FROM ms_Location L
+	WHERE ISNULL(L.status_id, 0) <> -1 AND L.Action_Id = 2 AND (CASE WHEN L.Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0)
+	ORDER BY L.Location_Alias DESC);
+UPDATE ms_Location SET Action_Id = 1, update_date = getdate()
+WHERE @Function = 2 AND ISNULL(status_id, 0) <> -1 AND Action_Id = 2 AND (CASE WHEN Level > 1 THEN 0 ELSE 1 END) = @TypePallet
+	AND NOT EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = ms_Location.Location_Index AND LB.Qty_Bal > 0)
 GO
 CREATE TABLE [dbo].[VIEW_LORDATIX_Balance](
 	[TotalQty] [float] NULL,
@@ -1207,9 +1302,12 @@ CREATE TABLE [dbo].[VIEW_Order_PopUp](
 	[Order_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The receive line chosen for putting away (JobOrderTransaction.getProductSelection): its SKU, lot, serial number,
+-- item status and package as the put-away dialog copies them.
+CREATE VIEW [dbo].[VIEW_OrderAllocateQty] AS
+SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, OI.Plot, OI.Lot_No, OI.Serial_No, OI.ItemStatus_Index, OI.Package_Index,
+	OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price, OI.Ratio
+FROM tb_OrderItem OI
 GO
 CREATE TABLE [dbo].[VIEW_OrderHeder](
 	[Order_Index] [varchar](13) NULL
@@ -1219,20 +1317,53 @@ CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Down](
-	[Order_Index] [varchar](13) NULL,
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The locations an order's lines were put away to (JobOrderTransaction.getProductLocation_By_OrderIndex,
+-- grdAllocate_Qty of frmJobOrderProductList): tag, location, SKU, packages, quantities, item status and pallet.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Down] AS
+SELECT OIL.Order_Index, OIL.OrderItem_Index, OIL.OrderItemLocation_Index, OIL.MixPallet, OIL.Tag_No, L.Location_Alias, S.Sku_Id,
+	P.Product_Name_th, P.Product_Name_en, T.Pallet_No AS Pallet_NO, OIL.Qty, PR.Description AS PackageRecieve, OIL.Total_Qty,
+	PS.Description AS PackageSKU, OIL.Qty_Item, OIL.OrderItem_Price, OIL.PLot AS Plot, IST.Description AS ItemStatus,
+	PT.pallet_Name AS Pallet_Name, OIL.Pallet_Qty, OIL.Ratio, OIL.Location_Index, OIL.Sku_Index
+FROM tb_OrderItemLocation OIL
+LEFT JOIN ms_Location L ON L.Location_Index = OIL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OIL.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OIL.ItemStatus_Index
+LEFT JOIN ms_PalletType PT ON PT.PalletType_Index = OIL.PalletType_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = OIL.Tag_No AND T.OrderItem_Index = OIL.OrderItem_Index
+WHERE ISNULL(OIL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Top](
-	[OrderItem_Index] [varchar](50) NULL,
-	[Total_Qty] [float] NULL
-)
+-- The receive lines of an order still to put away (JobOrderTransaction.getOrderItemDetail, grdOrderItem of
+-- frmJobOrderProductList): the line's SKU, product, packages, lot, item status and definition and its quantities; the
+-- caller subtracts what tb_OrderItemLocation already holds.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Top] AS
+SELECT OI.Order_Index, OI.OrderItem_Index, OI.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, S.Str1 AS SKU_Description,
+	OI.Str1 AS str1, OI.Str2 AS str2, OI.Str5 AS str5, OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price,
+	OI.Package_Index, PR.Description AS PackageRecieve, PS.Description AS PackageSKU, PI.Description AS Item_Package, OI.Plot AS PLot,
+	OI.ItemStatus_Index, IST.Description AS ItemStatus_Description, OI.Pallet_Qty, OI.ItemDefinition_Index, ID.ItemDefinition_Name,
+	OI.Serial_No, OI.Lot_No, OI.Ratio, OI.Seq
+FROM tb_OrderItem OI
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OI.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PI ON PI.Package_Index = OI.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_Index
+WHERE ISNULL(OI.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderTruckInDetail](
-	[Status_Id] [int] NULL,
-	[Order_Index] [varchar](13) NULL
-)
+-- The trucks and containers that brought a receive order (tb_OrderTruckIn.getOrderTruckInDetail, grdOrderTruckIn of
+-- the receive screen): container size from the container master, vehicle type from its master.
+CREATE VIEW [dbo].[VIEW_OrderTruckInDetail] AS
+SELECT TI.OrderTruckIn_index AS OrderTruckIn_Index, TI.Order_Index, TI.status_id AS Status_Id, TI.Container_Index,
+	CT.Description AS Container_Size, ISNULL(TI.Container_No, CT.Container_No) AS Container_No, TI.Driver_Name, TI.Vehicle_No,
+	VT.Description AS VehicleType, TI.VehicleType_Index, TI.Time_FinistLoad, TI.Time_InGate AS Time_Ingate, TI.Time_OutGate AS Time_Outgate,
+	TI.Time_StartLoad, TI.Transport_From, TI.Transport_To
+FROM tb_OrderTruckIn TI
+LEFT JOIN ms_Container CT ON CT.Container_Index = TI.Container_Index
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = TI.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_Orderview](
 	[Process_Id] [int] NULL
@@ -2037,32 +2168,17 @@ CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
 	[TAG_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithDraw_Item](
-	[Withdraw_Index] [varchar](13) NULL,
-	[clSku_ID] [varchar](100) NULL,
-	[Str1] [nvarchar](100) NULL,
-	[sku_Des] [nvarchar](255) NULL,
-	[Total_Qty] [float] NULL,
-	[clMfgDate] [datetime] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[clPallet_No] [varchar](100) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[ItemDefinition_Index] [varchar](50) NULL,
-	[clSku_Index] [varchar](13) NULL,
-	[clSku_Des] [varchar](100) NULL,
-	[ItemDefinition_Name_th] [nvarchar](255) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Pallet_No] [nvarchar](255) NULL,
-	[Exp_Date] [datetime] NULL,
-	[Weight] [float] NULL,
-	[clExpDate] [datetime] NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[PLot] [varchar](50) NULL,
-	[clWithdrawItem_Index] [varchar](13) NULL,
-	[Volume] [float] NULL
-)
+-- The lines of a withdrawal with their references (frmWithdraw_ItemView.Get_grdView): SKU, item definition, the
+-- line's references and note (Str1, Str2, Str5), quantities, lot, dates and the pallet its tags came from.
+CREATE VIEW [dbo].[VIEW_WithDraw_Item] AS
+SELECT WI.Withdraw_Index, WI.WithdrawItem_Index, WI.Sku_Index, S.Sku_Id, S.Str1 AS sku_Des, WI.ItemDefinition_Index,
+	ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th, WI.Str1, WI.Str2, WI.Str5, WI.Total_Qty, WI.Weight, WI.Volume, WI.PLot,
+	(SELECT MAX(T.Pallet_No) FROM tb_WithdrawItemLocation WIL INNER JOIN tb_Tag T ON T.TAG_No = WIL.Tag_No
+		WHERE WIL.WithdrawItem_Index = WI.WithdrawItem_Index) AS Pallet_No, WI.Mfg_Date, WI.Exp_Date
+FROM tb_WithdrawItem WI
+LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = WI.ItemDefinition_Index
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 CREATE VIEW [dbo].[VIEW_WithdrawItemLocation] AS
 SELECT WIL.*,

@@ -139,4 +139,19 @@ Public Class Part031Tests
         Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(folder).Single())
         Assert.Equal({"PO_No" & vbTab & "Qty", "PO1" & vbTab & "5"}, lines)
     End Sub
+
+    <Fact>
+    Public Sub TransportOrderNumber_IsMadeFromItsDocumentTypesFormat()
+        Dim docType = Part030Tests.NewIndex()
+        Dim key = "K" & docType
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_DocumentType (DocumentType_Index, Description, Process_Id, Format_Document, Format_Date, Format_Running, Sys_Key_Name) " &
+                          "VALUES ('" & docType & "', 'Delivery', 25, 'DO[Format_Date][Format_Running]', 'yyMM', '0000', '" & key & "')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value) VALUES ('" & key & "', '41')"
+        db.EXEC_Command()
+
+        Assert.Equal("DO24030042", New Sy_DocumentNumber().Auto_DocumentType_Number(docType, "", "2024-03-05"))
+    End Sub
 End Class

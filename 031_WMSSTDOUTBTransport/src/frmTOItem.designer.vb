@@ -360,6 +360,7 @@ Partial Class frmTOItem
         Me.txtDeposit_Amt.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDeposit_Amt)
         Me.txtDiscount_Amt.Name = "txtDiscount_Amt"
+        Me.txtDiscount_Amt.Text = "0.00"
         Me.txtDiscount_Amt.Location = New System.Drawing.Point(488, 190)
         Me.txtDiscount_Amt.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDiscount_Amt)

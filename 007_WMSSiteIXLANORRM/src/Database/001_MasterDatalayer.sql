@@ -734,6 +734,13 @@ CREATE TABLE [dbo].[ms_DocumentType](
 	[update_by] [nvarchar](255) NULL,
 	[update_date] [datetime] NULL,
 	[update_branch] [int] NULL,
+	-- The document numbering of the type (Sy_DocumentNumber.Auto_DocumentType_Number): Format_Document with
+	-- [Format_Date] and [Format_Running] in it, the Sy_AutoNumber key it counts on, and a running per month.
+	[Format_Date] [nvarchar](50) NULL,
+	[Format_Running] [nvarchar](50) NULL,
+	[Format_Document] [nvarchar](100) NULL,
+	[Sys_Key_Name] [varchar](100) NULL,
+	[RunningByMonth] [bit] NULL DEFAULT (0),
  CONSTRAINT [PK_ms_DocumentType] PRIMARY KEY CLUSTERED ([DocumentType_Index] ASC)
 )
 GO

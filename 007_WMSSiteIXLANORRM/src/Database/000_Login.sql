@@ -114,6 +114,9 @@ CREATE TABLE [dbo].[config_CustomSetting](
  CONSTRAINT [PK_config_CustomSetting] PRIMARY KEY CLUSTERED ([Config_Key] ASC)
 )
 GO
+-- frmMain's withdraw shortcut (btnPickingOrder) opens the withdrawal list only with this setting on.
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WITHDRAW_NEW_VERSION', N'1')
+GO
 -- Consignees belong to their customer (the customer dialog's consignee tab lists them; order screens ask the customer first).
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_CUSTOMER_CUSTOMERSHIPPING', '1')
 GO

@@ -145,7 +145,9 @@ Public Class Part033Tests
         stock.Rows(0)("chkSelect") = True
         stock.Rows(0)("Qty") = 4
         Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW)
-        Dim lines = WMS_STD_OUTB_WithDraw.frmWithdrawAsset.AddPickedLines(Nothing, WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(stock))
+        Dim picked = WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(stock)
+        WMS_STD_OUTB.frmPicking_Reserv.ReservePicked(picked)
+        Dim lines = WMS_STD_OUTB_WithDraw.frmWithdrawAsset.AddPickedLines(Nothing, picked)
         Dim balanceOf = Function(column As String)
                             Dim db As New DBType_SQLServer With {.SetSQLString = "SELECT " & column & " FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar}
                             db.EXEC_Command()

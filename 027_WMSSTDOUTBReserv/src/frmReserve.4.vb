@@ -458,12 +458,6 @@ Partial Public Class frmReserve
             If tb Is Nothing Then
                 Exit Sub
             End If
-            ' The picked stock is reserved now; closing the form unsaved gives it back (frmReserve_FormClosing).
-            Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING
-            For Each drPick As DataRow In tb.Rows
-                objPick.UPDATE_RESERVLOCATIONBALANCE(drPick("LocationBalance_Index").ToString, Val(drPick("Qty").ToString), Val(drPick("WeightOut").ToString), _
-                                                     Val(drPick("VolumeOut").ToString), Val(drPick("QtyItemOut").ToString), Val(drPick("Price_Out").ToString))
-            Next
             ' These fields are copied into every added row by setDataSoucreReserveItemLocation, so
             ' they are reset here. That keeps values from an earlier pick out of the new rows.
             _Plan_Process = 17

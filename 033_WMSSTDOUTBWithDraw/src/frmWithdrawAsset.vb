@@ -293,7 +293,7 @@ Public Class frmWithdrawAsset
     End Sub
 
     ''' <summary>
-    ''' Reserves the rows the picking dialog handed back and adds them to the lines, with the line
+    ''' Adds the rows the picking dialog handed back (and reserved) to the lines, with the line
     ''' columns Save and ReleasePicked read (Total_Qty, Weight, Volume, Item_Qty, Price, Ratio).
     ''' </summary>
     Public Shared Function AddPickedLines(ByVal dtLines As DataTable, ByVal dtPicked As DataTable) As DataTable
@@ -303,10 +303,7 @@ Public Class frmWithdrawAsset
                 dtLines.Columns.Add(strColumn, GetType(Double))
             Next
         End If
-        Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING
         For Each dr As DataRow In dtPicked.Rows
-            objPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, Val(dr("Qty").ToString), Val(dr("WeightOut").ToString), _
-                                                 Val(dr("VolumeOut").ToString), Val(dr("QtyItemOut").ToString), Val(dr("Price_Out").ToString))
             Dim drLine As DataRow = dtLines.NewRow
             For Each col As DataColumn In dtPicked.Columns
                 If dtLines.Columns.Contains(col.ColumnName) Then drLine(col.ColumnName) = dr(col)

@@ -121,6 +121,15 @@ Namespace Global.WMS_STD_OUTB
         ''' Price_Out in proportion of Qty to the balance. Throws when a quantity is above the free
         ''' stock of its row; Nothing when no row is ticked.
         ''' </summary>
+        ''' <summary>The picked share is reserved, as PICKING.fnPICKING does; the screens give it back
+        ''' when an unsaved line is deleted or the form is closed, and confirm takes it off.</summary>
+        Public Shared Sub ReservePicked(ByVal dtPicked As DataTable)
+            Dim oPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING)
+            For Each dr As DataRow In dtPicked.Rows
+                oPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, CDbl(dr("Qty")), CDbl(dr("WeightOut")), CDbl(dr("VolumeOut")), CDbl(dr("QtyItemOut")), CDbl(dr("Price_Out")))
+            Next
+        End Sub
+
         Public Shared Function GetPickedRows(ByVal dtBalance As DataTable) As DataTable
             Dim dtPick As DataTable = dtBalance.Clone
             dtPick.Columns.Remove("chkSelect")
@@ -173,12 +182,7 @@ Namespace Global.WMS_STD_OUTB
                 grdLocationBalance.EndEdit()
                 objTmpWithDrawItem = GetPickedRows(CType(grdLocationBalance.DataSource, DataTable))
                 If objTmpWithDrawItem Is Nothing Then Exit Sub
-                ' The picked share is reserved, as PICKING.fnPICKING does; the screens give it back
-                ' when an unsaved line is deleted or the form is closed, and confirm takes it off.
-                Dim oPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING)
-                For Each dr As DataRow In objTmpWithDrawItem.Rows
-                    oPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, CDbl(dr("Qty")), CDbl(dr("WeightOut")), CDbl(dr("VolumeOut")), CDbl(dr("QtyItemOut")), CDbl(dr("Price_Out")))
-                Next
+                ReservePicked(objTmpWithDrawItem)
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Catch ex As Exception

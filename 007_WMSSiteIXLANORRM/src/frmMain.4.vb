@@ -501,6 +501,24 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "ToolStripContainer_main:mnuJob_WithdrawStock_Click"
+    Private Sub mnuJob_WithdrawStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_WithdrawStock.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            ' The same count list as the stock check, opened to adjust a count's difference (frmAdjust_Show_Select).
+            Dim frm As New WMS_STD_RENLARIA_Adjust.frmAdjustView
+            frm.WithdrawStock = True
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
 #Region "ToolStripContainer_main:mnuWMS_Reserve_Click"
     Private Sub mnuWMS_Reserve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_Reserve.Click
         Try

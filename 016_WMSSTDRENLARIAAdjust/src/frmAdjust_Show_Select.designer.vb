@@ -534,7 +534,7 @@ Partial Class frmAdjust_Show_Select
         Me.Col_BtnAdj.Name = "Col_BtnAdj"
         Me.Col_BtnAdj.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.Col_BtnAdj.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.Col_BtnAdj.Visible = False
+        Me.Col_BtnAdj.Visible = True
         Me.Col_BtnAdj.Width = 50
         '
         'Col_ItemStatus_Description

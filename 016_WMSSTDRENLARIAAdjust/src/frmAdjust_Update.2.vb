@@ -113,7 +113,7 @@ Partial Public Class frmAdjust_Update
             objDataTable = objItemStatus.DataTable
             ' An extra row with index -11 is appended to the status list and then selected. The
             ' combo therefore opens on this added row rather than on the first real status.
-            Dim newRow As String() = New String() {"-11", "แสดงทุกรายการ"}
+            Dim newRow As String() = New String() {Nothing, "-11", "แสดงทุกรายการ"}
             objDataTable.Rows.Add(newRow)
             With cboItemStatus
                 .DisplayMember = "ItemStatus"
@@ -121,7 +121,7 @@ Partial Public Class frmAdjust_Update
                 .DataSource = objDataTable
                 ' This has to come after DataSource is set, or there is no row with value -11 to
                 ' select.
-                .SelectedValue = -11
+                .SelectedValue = "-11"
             End With
         Catch ex As Exception
             Throw ex

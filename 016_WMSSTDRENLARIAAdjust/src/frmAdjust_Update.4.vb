@@ -103,14 +103,14 @@ Partial Public Class frmAdjust_Update
             ' The values must follow the column order of the table the data layer returns, so
             ' "-11" lands in Room_Index and the label in Description. This adds an extra "show
             ' all" row with the sentinel value -11.
-            dt.Rows.Add(New String() {"-11", Nothing, Nothing, Nothing, Nothing, "แสดงทุกรายการ"})
+            dt.Rows.Add(New String() {"-11", Nothing, Nothing, Nothing, "แสดงทุกรายการ"})
 
             cbRoom.DisplayMember = "Description"
             cbRoom.ValueMember = "Room_Index"
             cbRoom.DataSource = dt
             ' This selects the sentinel row added above, so the room filter starts as "all" after
             ' every warehouse change.
-            cbRoom.SelectedValue = -11
+            cbRoom.SelectedValue = "-11"
         Catch ex As Exception
             Throw ex
 
@@ -128,11 +128,11 @@ Partial Public Class frmAdjust_Update
             dt = ctlObj.DataTable
             ' Here "-11" must sit in the Warehouse_Index position and the label in Description. A
             ' changed column order would put the sentinel in the wrong field.
-            dt.Rows.Add(New String() {"-11", 0, 0, 0, "แสดงทุกรายการ", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing})
+            dt.Rows.Add(New String() {"-11", 0, "แสดงทุกรายการ"})
             cbStore.DisplayMember = "Description"
             cbStore.ValueMember = "Warehouse_Index"
             cbStore.DataSource = dt
-            cbStore.SelectedValue = -11
+            cbStore.SelectedValue = "-11"
         Catch ex As Exception
             Throw ex
         Finally
@@ -153,7 +153,7 @@ Partial Public Class frmAdjust_Update
             cbProductType.DisplayMember = "Description"
             cbProductType.ValueMember = "ProductType_Index"
             cbProductType.DataSource = dt
-            cbProductType.SelectedValue = -11
+            cbProductType.SelectedValue = "-11"
         Catch ex As Exception
             Throw ex
         Finally

@@ -49,6 +49,11 @@ CREATE TABLE [dbo].[tb_AdjustItemLocation](
 	[update_by] varchar(50) NULL,
 	[update_date] datetime NULL,
 	[update_branch] int NULL,
+	[NewItem] int NULL,
+	[Old_Action_Id] int NULL,
+	[Flag_Expot] int NULL,
+	[Adjust_TimeStamp] datetime NULL,
+	[Adjust_User] nvarchar(50) NULL,
  CONSTRAINT [PK_tb_AdjustItemLocation] PRIMARY KEY CLUSTERED ([AdjustItemLocation_Index] ASC)
 )
 GO

@@ -79,3 +79,24 @@ GO
 -- The production line Adjust_Support gives the tags of a count above the book (genTag_No: its Id is a digit of the tag).
 INSERT INTO ms_ProductionLine (ProductionLine_Index, ProductionLine_Id, Description) VALUES ('0010000000000', '0', N'Adjust')
 GO
+-- The counted lines frmAdjust_Show_Select adjusts (withdraw to adjust a stock difference): book (Qty_Bal),
+-- count (QTY_COUNT), their difference (QTY_DIFF), what the tag holds now (QTY_CURRENT), whether the line is
+-- counted (adjStatus -9) and adjusted (Str3 '2').
+CREATE VIEW [dbo].[VIEW_ADJUST_SHOWALL] AS
+SELECT A.Adjust_Index, A.Adjust_No, A.Adjust_Date, AIL.AdjustItemLocation_Index, AIL.Location_Index, L.Location_Alias,
+       AIL.Tag_No, AIL.Sku_Index, S.Sku_Id, AIL.Plot AS Batch, AIL.Qty_Bal, AIL.Qty_1st_Count AS QTY_COUNT,
+       ISNULL(AIL.Qty_1st_Count, 0) - ISNULL(AIL.Qty_Bal, 0) AS QTY_DIFF,
+       (SELECT ISNULL(SUM(LB.Qty_Bal), 0) FROM tb_LocationBalance LB WHERE LB.Location_Index = AIL.Location_Index
+           AND LB.Sku_Index = AIL.Sku_Index AND ISNULL(LB.Tag_No, '') = ISNULL(AIL.Tag_No, '')) AS QTY_CURRENT,
+       S.Package_Index, PK.Description AS Package, AIL.ItemStatus_Index, IST.Description AS ITEMSTATUS,
+       AIL.Adjust_User, AIL.Adjust_TimeStamp, ISNULL(LB.ERP_Location, '') AS ERP_Location, AIL.LocationBalance_Index,
+       AIL.Status AS adjStatus, CASE AIL.Status WHEN -9 THEN N'ตรวจนับแล้ว' ELSE N'รอตรวจนับ' END AS AdjStatusDes,
+       AIL.Str3, CASE AIL.Str3 WHEN '2' THEN N'ปรับยอดแล้ว' ELSE N'' END AS AutoAdjustDes
+FROM tb_AdjustItemLocation AIL
+INNER JOIN tb_Adjust A ON A.Adjust_Index = AIL.Adjust_Index
+LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
+LEFT JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = AIL.LocationBalance_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = AIL.ItemStatus_Index
+GO

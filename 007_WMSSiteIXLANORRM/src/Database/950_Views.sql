@@ -601,29 +601,19 @@ CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
 	[ItemStatus_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
-	[Qty_Bal] [float] NULL,
-	[sKU_Index] [varchar](50) NULL,
-	[Barcode1] [nvarchar](255) NULL,
-	[Barcode2] [nvarchar](255) NULL,
-	[RFIDCode] [nvarchar](255) NULL,
-	[PLot] [varchar](50) NULL,
-	[ERP_Location] [nvarchar](100) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[TAG_NO] [varchar](50) NULL,
-	[Total_Qty] [float] NULL,
-	[TAG_Index] [varchar](50) NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[WithdrawItemLocation_Index] [varchar](13) NULL,
-	[QTY] [float] NULL,
-	[Order_Index] [varchar](13) NULL,
-	[LocationBalance_Index] [varchar](13) NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[package_Index] [varchar](13) NULL,
-	[Withdraw_Index] [varchar](13) NULL,
-	[Ratio] [float] NULL,
-	[Location_Index] [varchar](13) NULL
-)
+-- The stock a pick may still take: each location balance with its free quantity (Qty_Bal less what is
+-- reserved) as Qty_Bal / Total_Qty, in its own package (QTY) and with the tag it stands on.
+CREATE VIEW [dbo].[VIEW_WithdrawReserveLocation] AS
+SELECT LB.Qty_Bal - ISNULL(LB.ReserveQty, 0) AS Qty_Bal, LB.Sku_Index AS sKU_Index, S.Barcode1, S.Barcode2, S.RFIDCode,
+       LB.PLot, ISNULL(LB.ERP_Location, '') AS ERP_Location, LB.ItemStatus_Index, LB.Tag_No AS TAG_NO,
+       LB.Qty_Bal - ISNULL(LB.ReserveQty, 0) AS Total_Qty, ISNULL(T.TAG_Index, '') AS TAG_Index,
+       ISNULL(LB.OrderItem_Index, '') AS OrderItem_Index, CAST(NULL AS varchar(13)) AS WithdrawItemLocation_Index,
+       (LB.Qty_Bal - ISNULL(LB.ReserveQty, 0)) / ISNULL(NULLIF(LB.Ratio, 0), 1) AS QTY, LB.Order_Index,
+       LB.LocationBalance_Index, CAST(NULL AS varchar(13)) AS WithdrawItem_Index, LB.Package_Index AS package_Index,
+       CAST(NULL AS varchar(13)) AS Withdraw_Index, ISNULL(NULLIF(LB.Ratio, 0), 1) AS Ratio, LB.Location_Index
+FROM tb_LocationBalance LB
+LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = LB.Tag_No AND T.OrderItem_Index = LB.OrderItem_Index
 GO
 CREATE TABLE [dbo].[config_AssetTransferLocation](
 	[IsUse] [bit] NULL
@@ -920,10 +910,35 @@ CREATE TABLE [dbo].[VIEW_AdjustItemLocation](
 	[Adjust_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_AdjustItemLocation_Update](
-	[Location_Alias] [nvarchar](255) NULL,
-	[Adjust_Index] [varchar](13) NULL
-)
+-- The lines of a count document as the count and confirm screens show them (016 frmAdjust_Update in
+-- UPDATE mode, frmAdjust_Confirm_Update): the line with its book quantity (SUM_QTY), its count and status.
+CREATE VIEW [dbo].[VIEW_AdjustItemLocation_Update] AS
+SELECT AIL.AdjustItemLocation_Index, AIL.Adjust_Index, AIL.Tag_No, L.Location_Alias, AIL.Location_Index,
+       AIL.LocationBalance_Index, S.Sku_Id, AIL.Sku_Index, P.Product_Name_th, P.Product_Name_en,
+       IST.Description AS ItemStatus_Des, AIL.ItemStatus_Index, PT.Description AS ProductType_Des,
+       O.Order_Date, O.Order_No, AIL.Order_Index, AIL.Mfg_date AS Mfg_Date, AIL.Exp_Date, AIL.Plot, AIL.Lot_No,
+       AIL.Serial_No, AIL.Qty_Bal AS SUM_QTY, AIL.Weight_Bal AS SUM_Weight, AIL.Volume_Bal AS SUM_Volume,
+       AIL.Weight_Bal, AIL.Volume_Bal, PK.Description AS Package_sku, AIL.Qty_1st_Count,
+       AIL.Qty_1st_Count AS Count_1st_Total_Qty, AIL.Qty_2nd_Count AS Count_2nd_Total_Qty,
+       AIL.Qty_3rd_Count AS Count_3rd_Total_Qty, AIL.Weight_1st_Count AS Count_1st_Weight,
+       AIL.Weight_2nd_Count AS Count_2nd_Weight, AIL.Weight_3rd_Count AS Count_3rd_Weight,
+       AIL.Volume_1st_Count AS Count_1st_Volume, AIL.Volume_2nd_Count AS Count_2nd_Volume,
+       AIL.Volume_3rd_Count AS Count_3rd_Volume, AIL.Adjust_Qty, C.Customer_Name, AIL.Str1 AS Reference1,
+       AIL.Str2 AS Reference2, AIL.ItemComment,
+       CASE L.Action_Id WHEN 0 THEN N'ปิด' WHEN 1 THEN N'ใช้งาน' WHEN 2 THEN N'จอง' WHEN 3 THEN N'บล็อก' WHEN 4 THEN N'บล็อกเบิก' END AS Status_Th,
+       L.Action_Id, LB.ERP_Location, AIL.Adjust_User, AIL.Adjust_TimeStamp, AIL.Status AS adjustitem_status,
+       AIL.Old_Action_Id
+FROM tb_AdjustItemLocation AIL
+INNER JOIN tb_Adjust A ON A.Adjust_Index = AIL.Adjust_Index
+LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
+LEFT JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = AIL.LocationBalance_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = AIL.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN tb_Order O ON O.Order_Index = AIL.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = A.Customer_Index
 GO
 CREATE VIEW [dbo].[VIEW_Asset] AS
 SELECT AB.*,
@@ -1078,28 +1093,39 @@ CREATE TABLE [dbo].[VIEW_Location_Search](
 	[status_id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
-	[tag_no] [varchar](50) NULL,
-	[SUM_QTY] [float] NULL,
-	[Status_Th] [varchar](100) NULL,
-	[Action_Id] [int] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Location_Index] [varchar](13) NULL,
-	[Location_Alias] [nvarchar](255) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Product_Name_th] [nvarchar](255) NULL,
-	[Product_Index] [varchar](50) NULL,
-	[ProductType_Des] [nvarchar](255) NULL,
-	[Package_sku] [nvarchar](255) NULL,
-	[ProductType_Index] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[ItemStatus_Des] [nvarchar](255) NULL,
-	[Plot] [varchar](50) NULL,
-	[Warehouse_Index] [varchar](13) NULL,
-	[Room] [nvarchar](255) NULL,
-	[ADJUST_GROUP] [varchar](100) NULL,
-	[ADJUST_Update] [datetime] NULL
-)
+CREATE VIEW [dbo].[VIEW_LocationBalance_Adjust_Group_Update] AS
+SELECT LB.Tag_No AS tag_no,
+       LB.Qty_Bal AS SUM_QTY,
+       LB.Weight_Bal AS SUM_Weight,
+       LB.Volume_Bal AS SUM_Volume,
+       CASE L.Action_Id WHEN 0 THEN N'ปิด' WHEN 1 THEN N'ใช้งาน' WHEN 2 THEN N'จอง' WHEN 3 THEN N'บล็อก' WHEN 4 THEN N'บล็อกเบิก' END AS Status_Th,
+       L.Action_Id,
+       LB.Sku_Index,
+       LB.Location_Index,
+       L.Location_Alias,
+       S.Sku_Id,
+       P.Product_Name_th,
+       S.Product_Index,
+       PT.Description AS ProductType_Des,
+       PK.Description AS Package_sku,
+       P.ProductType_Index,
+       LB.ItemStatus_Index,
+       IST.Description AS ItemStatus_Des,
+       LB.PLot AS Plot,
+       LB.Customer_Index,
+       L.Warehouse_Index,
+       L.Room_Index AS Room,
+       L.Lock,
+       L.Row,
+       L.Level
+FROM tb_LocationBalance LB
+INNER JOIN ms_Location L ON LB.Location_Index = L.Location_Index
+LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
+LEFT JOIN ms_Package PK ON LB.Package_Index = PK.Package_Index
+LEFT JOIN ms_ItemStatus IST ON LB.ItemStatus_Index = IST.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
+WHERE LB.Qty_Bal > 0
 GO
 CREATE VIEW [dbo].[VIEW_LocationBlank] AS
 SELECT L.*,

@@ -78,4 +78,31 @@ Public Class Part008Tests
         Assert.Equal(newSerial & "|AS-NEW|desk", Scalar("SELECT Serial_No + '|' + Asset_No + '|' + Description FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & first & "'"))
         Assert.Equal(otherSerial, Scalar("SELECT Serial_No FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & other & "'"))
     End Sub
+
+    <Fact>
+    Public Sub StockCard_OpensAndTotalsTheCustomersMovementsBySku()
+        Dim customer = NewIndex()
+        For Each row In {"'" & NewIndex() & "', 1, 10, 0", "'" & NewIndex() & "', 2, 0, 3"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "INSERT INTO tb_Transaction (Transaction_Index, Process_Id, Qty_In, Qty_Out, Transaction_Id, Sku_Index, Tag_No, Customer_Index, Transation_Date) " &
+                              "VALUES (" & row & ", 'RC1', '0010000000007', 'TAG-1', '" & customer & "', '2024-05-02')"
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim totals As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmStockCard_V2
+                    frm.Show()
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    Dim dt = CType(GetType(frmStockCard_V2).GetMethod("Set_strSQL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing), DataTable)
+                    totals = dt.Rows.Count & "|" & frm.Controls.Find("txtSum_In", True)(0).Text & "|" & frm.Controls.Find("txtSum_Out", True)(0).Text
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("2|10|3", totals)
+    End Sub
 End Class

@@ -82,5 +82,8 @@ Partial Public Class frmStockCard_V2
     Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
 #End Region
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
 End Class

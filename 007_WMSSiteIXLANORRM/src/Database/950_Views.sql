@@ -1910,65 +1910,44 @@ CREATE TABLE [dbo].[VIEW_TAG_Header_Transfer](
 	[ProductionOrderTAG_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Tran_Card_StockCard](
-	[Transation_Date] [datetime] NULL,
-	[TAG_NO] [varchar](50) NULL,
-	[Process_Id] [int] NULL,
-	[Transaction_Id] [nvarchar](255) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Sku_name_th] [nvarchar](255) NULL,
-	[Sku_name_en] [nvarchar](255) NULL,
-	[StatusName] [nvarchar](255) NULL,
-	[Package_Name] [nvarchar](255) NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[Package_Index] [varchar](13) NULL,
-	[Plot] [varchar](50) NULL,
-	[UnitWeight_Index] [varchar](13) NULL,
-	[Unit_Volume] [float] NULL,
-	[ProductSubClass_ID] [varchar](15) NULL,
-	[ProductClass_ID] [varchar](15) NULL,
-	[ProductType_ID] [varchar](15) NULL,
-	[ProductType_Index] [varchar](50) NULL,
-	[ProductClass_Index] [varchar](13) NULL,
-	[ProductSubClass_Index] [varchar](13) NULL,
-	[DocuDes] [nvarchar](255) NULL,
-	[DocumentType_index] [varchar](13) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Ref_No3] [varchar](50) NULL,
-	[Ref_No4] [varchar](50) NULL,
-	[Invoice_In] [varchar](100) NULL,
-	[Supplier_Index] [varchar](13) NULL,
-	[Receive_Location_Name] [nvarchar](255) NULL,
-	[Company_name] [nvarchar](255) NULL,
-	[Consignee_Index] [varchar](13) NULL,
-	[Ref_No2_Out] [varchar](100) NULL,
-	[Ref_No4_Out] [varchar](100) NULL,
-	[Ref_No3_Out] [varchar](100) NULL,
-	[Company_name_out] [varchar](100) NULL,
-	[Remark] [nvarchar](255) NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[Qty_In] [float] NULL,
-	[Qty_Out] [float] NULL,
-	[Qty_Bal_Begin] [float] NULL,
-	[Qty_Bal] [float] NULL,
-	[Weight_Bal_Begin] [float] NULL,
-	[Weight_In] [float] NULL,
-	[Weight_Out] [float] NULL,
-	[Weight_Bal] [float] NULL,
-	[Volume_Bal_Begin] [float] NULL,
-	[Volume_In] [float] NULL,
-	[Volume_Out] [float] NULL,
-	[Volume_Bal] [float] NULL,
-	[OrderItem_Price_Bal_Begin] [float] NULL,
-	[OrderItem_Price_In] [float] NULL,
-	[OrderItem_Price_Out] [float] NULL,
-	[OrderItem_Price_Bal] [float] NULL,
-	[Transaction_Index] [varchar](50) NULL,
-	[Volume_Sku_Bal] [float] NULL,
-	[Qty_Sku_Bal] [float] NULL,
-	[Weight_Sku_Bal] [float] NULL
-)
+-- The stock card (008 frmStockCard_V2): one row a movement of tb_Transaction with its product, item status,
+-- document type, receive order and locations; the opening balance (..._Begin) the screen fills in itself.
+CREATE VIEW [dbo].[VIEW_Tran_Card_StockCard] AS
+SELECT TR.Transaction_Index, TR.Transation_Date, TR.Tag_No AS TAG_NO, TR.Process_Id, TR.Transaction_Id, S.Sku_Id,
+       P.Product_Name_th AS Sku_name_th, P.Product_Name_en AS Sku_name_en, IST.Description AS StatusName,
+       PK.Description AS Package_Name, TR.Sku_Index, TR.ItemStatus_Index, S.Package_Index, TR.PLot AS Plot,
+       S.UnitWeight_Index, S.Unit_Volume, CAST(NULL AS varchar(15)) AS ProductSubClass_ID,
+       CAST(NULL AS varchar(15)) AS ProductClass_ID, PT.ProductType_Id AS ProductType_ID, P.ProductType_Index,
+       S.ProductClass_Index, S.ProductSubClass_Index, DT.Description AS DocuDes, TR.DocumentType_Index AS DocumentType_index,
+       O.Ref_No1, O.Ref_No3, O.Ref_No4, O.Invoice_No AS Invoice_In, O.Supplier_Index,
+       CAST(NULL AS nvarchar(255)) AS Receive_Location_Name, C.Customer_Name AS Company_name,
+       CAST(NULL AS varchar(13)) AS Consignee_Index, CAST(NULL AS varchar(100)) AS Ref_No2_Out,
+       CAST(NULL AS varchar(100)) AS Ref_No4_Out, CAST(NULL AS varchar(100)) AS Ref_No3_Out,
+       CAST(NULL AS varchar(100)) AS Company_name_out, TR.Description AS Remark, TR.OrderItem_Index,
+       ISNULL(TR.Qty_In, 0) AS Qty_In, ISNULL(TR.Qty_Out, 0) AS Qty_Out, CAST(0 AS float) AS Qty_Bal_Begin,
+       ISNULL(TR.Qty_In, 0) - ISNULL(TR.Qty_Out, 0) AS Qty_Bal, CAST(0 AS float) AS Weight_Bal_Begin,
+       ISNULL(TR.Weight_In, 0) AS Weight_In, ISNULL(TR.Weight_Out, 0) AS Weight_Out,
+       ISNULL(TR.Weight_In, 0) - ISNULL(TR.Weight_Out, 0) AS Weight_Bal, CAST(0 AS float) AS Volume_Bal_Begin,
+       ISNULL(TR.Volume_In, 0) AS Volume_In, ISNULL(TR.Volume_Out, 0) AS Volume_Out,
+       ISNULL(TR.Volume_In, 0) - ISNULL(TR.Volume_Out, 0) AS Volume_Bal, CAST(0 AS float) AS OrderItem_Price_Bal_Begin,
+       ISNULL(TR.OrderItem_Price_In, 0) AS OrderItem_Price_In, ISNULL(TR.OrderItem_Price_Out, 0) AS OrderItem_Price_Out,
+       ISNULL(TR.OrderItem_Price_In, 0) - ISNULL(TR.OrderItem_Price_Out, 0) AS OrderItem_Price_Bal,
+       TR.Volume_Sku_Bal, TR.Qty_Sku_Bal, TR.Weight_Sku_Bal, TR.Customer_Index, C.Customer_Id AS Customer_ID,
+       C.Customer_Name, TR.Tag_No, TR.PLot, CAST(NULL AS nvarchar(255)) AS Pallet_No,
+       LF.Location_Alias AS From_Location, LT.Location_Alias AS To_Location, CAST(NULL AS varchar(100)) AS IsPick_PackRework,
+       TR.add_date AS add_Date, LB.Mfg_Date, LB.Exp_Date, S.Barcode1
+FROM tb_Transaction TR
+LEFT JOIN ms_SKU S ON S.Sku_Index = TR.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = TR.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = TR.DocumentType_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TR.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = TR.Customer_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = TR.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = TR.To_Location_Index
+LEFT JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = (SELECT MIN(B.LocationBalance_Index) FROM tb_LocationBalance B WHERE B.Tag_No = TR.Tag_No AND B.Sku_Index = TR.Sku_Index)
 GO
 CREATE TABLE [dbo].[VIEW_Tran_withdraw](
 	[Withdraw_No] [nvarchar](255) NULL

@@ -105,4 +105,29 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("2|10|3", totals)
     End Sub
+
+    <Fact>
+    Public Sub StockOnHand_OpensAndListsTheCustomersBalanceByCondition()
+        Dim customer = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, PLot, Qty_Bal) VALUES ('" & customer & "', '0010000000007', '" & customer & "', 'P1', 12)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmCheckStock_By_Condition_bak
+                    frm.Show()
+                    CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    Dim dt = frm.Query(frm.SetCondition_forSearch())
+                    found = dt.Rows.Count & "|" & dt.Rows(0)("Qty_Bal").ToString
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("1|12", found)
+    End Sub
 End Class

@@ -25,13 +25,13 @@ Public Class frmCheckStock_By_Condition_bak
             I_ms_DocumentType.getReference_Order(102)
             DT_ms_DocumentType = I_ms_DocumentType.DataTable
 
-            arrShowAll = New String(8) {}
+            arrShowAll = New String(2) {}
             arrShowAll(0) = "-11"
             Select Case WV_Language.Current_Language
                 Case W_Language.enmLanguage.Thai_Language
-                    arrShowAll(6) = "แสดงทุกรายการ"
+                    arrShowAll(1) = "แสดงทุกรายการ"
                 Case W_Language.enmLanguage.English
-                    arrShowAll(7) = "Show All"
+                    arrShowAll(2) = "Show All"
             End Select
             DT_ms_DocumentType.Rows.Add(arrShowAll)
 

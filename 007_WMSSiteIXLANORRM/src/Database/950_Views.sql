@@ -1015,34 +1015,24 @@ CREATE TABLE [dbo].[VIEW_ChargeStorageUnLoad](
 	[Customer_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Product_Name_en] [nvarchar](255) NULL,
-	[Product_Name_th] [nvarchar](255) NULL,
-	[str1] [nvarchar](100) NULL,
-	[Package_sku] [nvarchar](255) NULL,
-	[PLot] [varchar](50) NULL,
-	[PO_No] [nvarchar](255) NULL,
-	[ItemStatus_Des] [nvarchar](255) NULL,
-	[Item_Package] [varchar](100) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Ref_No2] [varchar](50) NULL,
-	[Ref_No3] [varchar](50) NULL,
-	[Ref_No4] [varchar](50) NULL,
-	[Ref_No5] [varchar](50) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[Exp_Date] [datetime] NULL,
-	[str5] [nvarchar](100) NULL,
-	[Qty_Bal] [float] NULL,
-	[Qty_Item_Bal] [float] NULL,
-	[Weight_Bal] [float] NULL,
-	[Volume_Bal] [float] NULL,
-	[OrderItem_Price_Bal] [float] NULL,
-	[Location_Alias] [nvarchar](255) NULL,
-	[Customer_Id] [nvarchar](255) NULL,
-	[Customer_Name] [nvarchar](255) NULL
-)
+-- Stock on hand by condition (008 frmCheckStock_By_Condition_bak): each location balance with its product,
+-- package, item status, receive order, location and customer, and the indexes its filters use.
+CREATE VIEW [dbo].[VIEW_CheckStock_By_Condition] AS
+SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_en, P.Product_Name_th, S.Str1 AS str1, PK.Description AS Package_sku,
+       LB.PLot, O.PO_No, IST.Description AS ItemStatus_Des, IPK.Description AS Item_Package, O.Ref_No1, O.Ref_No2,
+       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, S.Str5 AS str5, LB.Qty_Bal, LB.Qty_Item_Bal,
+       LB.Weight_Bal, LB.Volume_Bal, LB.OrderItem_Price_Bal, L.Location_Alias, C.Customer_Id, C.Customer_Name,
+       LB.Customer_Index, P.ProductType_Index, LB.ItemStatus_Index, L.Warehouse_Index, L.Room_Index,
+       O.Order_Date AS OrderDate
+FROM tb_LocationBalance LB
+LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = LB.Package_Index
+LEFT JOIN ms_Package IPK ON IPK.Package_Index = LB.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = LB.ItemStatus_Index
+LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = LB.Customer_Index
 GO
 CREATE TABLE [dbo].[VIEW_Delivery](
 	[customer_index] [varchar](50) NULL,

@@ -20,8 +20,19 @@ Public Class StoredProcedure
     Public Body As String
 End Class
 
+''' <summary>A scalar function the database script created: CREATE FUNCTION name (@param type, ...) RETURNS type AS
+''' [BEGIN] RETURN expression [END]. A call runs its expression with the parameters bound (SqlFunctions' sql_udf).</summary>
+Public Class UserFunction
+    Public Name As String
+    Public ReadOnly Parameters As New List(Of KeyValuePair(Of String, String)) ' name and type
+    Public ReturnType As String
+    Public Body As String ' the RETURN expression, T-SQL
+    Public Translated As String ' the same made SQLite's, at the first call
+End Class
+
 Public Module TSql
     Public ReadOnly Procedures As New Dictionary(Of String, StoredProcedure)(StringComparer.OrdinalIgnoreCase)
+    Public ReadOnly Functions As New Dictionary(Of String, UserFunction)(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Column names of text columns in the loaded schema (for telling string + from numeric +).</summary>
     Public ReadOnly TextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly StringFunctions As String() = {"sql_left", "sql_right", "substring", "substr", "ltrim", "rtrim", "replace", "upper", "lower", "trim"}
@@ -90,7 +101,7 @@ Public Module TSql
             Dim t = tokens(k)
             Dim isGo = t.IsWord("GO") AndAlso (k = 0 OrElse tokens(k - 1).Text.Contains(vbLf)) AndAlso (k = tokens.Count - 1 OrElse tokens(k + 1).Text.Contains(vbLf))
             Dim startsNext = depth = 0 AndAlso head <> "" AndAlso Not whole AndAlso StartsStatement(t, At(tokens, PrevSig(tokens, k)), head, body)
-            If isGo OrElse startsNext OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase)) Then
+            If isGo OrElse startsNext OrElse (t.Kind = "p"c AndAlso t.Text = ";" AndAlso Not Regex.IsMatch(current.ToString(), "^\s*CREATE\s+(PROC|FUNCTION)", RegexOptions.IgnoreCase)) Then
                 If current.ToString().Trim() <> "" Then result.Add(current.ToString())
                 current.Clear()
                 depth = 0 : head = "" : body = False : whole = False
@@ -161,11 +172,12 @@ Public Module TSql
     ''' <summary>The last part of a name such as [dbo].[name] or dbo.name at token k; k ends on what follows it.</summary>
     Private Function ObjectName(t As List(Of Token), ByRef k As Integer) As String
         Dim name = ""
+        While IsP(t, k, ".") : k = NextSig(t, k) : End While ' ..name: in the current database
         While At(t, k).Kind = "i"c
             name = t(k).Text.Trim(""""c)
             k = NextSig(t, k)
             If Not IsP(t, k, ".") Then Exit While
-            k = NextSig(t, k)
+            While IsP(t, k, ".") : k = NextSig(t, k) : End While
         End While
         Return name
     End Function
@@ -200,6 +212,23 @@ Public Module TSql
         Next
         proc.Body = Join(t.Skip(asAt + 1))
         Return proc
+    End Function
+
+    ''' <summary>CREATE FUNCTION name (@param type, ...) RETURNS type AS [BEGIN] RETURN expression [END].</summary>
+    Public Function ParseFunction(sql As String) As UserFunction
+        Dim t = Tokenize(sql)
+        Dim k = NextSig(t, NextSig(t, NextSig(t, -1)))
+        Dim fn As New UserFunction With {.Name = ObjectName(t, k)}
+        Dim returnsAt = t.FindIndex(Math.Min(k, t.Count), Function(x) x.IsWord("RETURNS"))
+        Dim asAt = If(returnsAt < 0, -1, t.FindIndex(returnsAt, Function(x) x.IsWord("AS")))
+        Dim body = Regex.Match(If(asAt < 0, "", Join(t.Skip(asAt + 1))), "^\s*(BEGIN\s+)?RETURN\b(?<e>.*?)(?(1)\bEND)[\s;]*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If fn.Name = "" OrElse Not IsP(t, k, "(") OrElse Not body.Success Then Throw New FormatException("Incorrect syntax near 'FUNCTION' (the stand-in takes a scalar function whose body is RETURN expression).")
+        For Each part In CommaList(t.GetRange(k + 1, Closing(t, k) - k - 1))
+            fn.Parameters.Add(New KeyValuePair(Of String, String)(part(0).Text, Join(part.Skip(1)).Replace(" ", "").Replace("""", "")))
+        Next
+        fn.ReturnType = Join(t.GetRange(returnsAt + 1, asAt - returnsAt - 1)).Replace(" ", "").Replace("""", "")
+        fn.Body = body.Groups("e").Value
+        Return fn
     End Function
 
     ''' <summary>The procedure an EXEC[UTE] [@status =] name [@param =] value [OUTPUT], ... statement (or a statement
@@ -279,6 +308,17 @@ Public Module TSql
                     t.RemoveAt(Closing(t, m))
                     t.RemoveAt(m)
                 End If
+            ElseIf tok.IsWord("UPDATE") AndAlso Not At(t, PrevSig(t, k)).IsWord("ON") Then
+                ' UPDATE t SET t.col = ...: SQLite takes the column without its table
+                Dim m = nx
+                While m < t.Count AndAlso Not t(m).IsWord("SET") : m = NextSig(t, m) : End While
+                Do
+                    m = NextSig(t, m)
+                    If At(t, m).Kind = "i"c AndAlso IsP(t, NextSig(t, m), ".") AndAlso IsP(t, NextSig(t, NextSig(t, NextSig(t, m))), "=") Then t.RemoveRange(m, NextSig(t, m) - m + 1)
+                    While m < t.Count AndAlso Not IsP(t, m, ",") AndAlso Not IsP(t, m, ";") AndAlso Not t(m).IsWord("FROM", "WHERE")
+                        m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1)
+                    End While
+                Loop While IsP(t, m, ",")
             ElseIf tok.IsWord("DELETE") AndAlso At(t, nx).Kind = "i"c AndAlso Not At(t, nx).IsWord("FROM") AndAlso Not At(t, NextSig(t, nx)).IsWord("FROM") Then
                 t.Insert(k + 1, New Token("i"c, " FROM")) ' T-SQL lets FROM out: DELETE Table WHERE ...
             ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK") Then
@@ -287,9 +327,13 @@ Public Module TSql
             ElseIf IsP(t, k, "(") AndAlso At(t, nx).IsWord("NOLOCK") Then
                 t.RemoveRange(k, Closing(t, k) - k + 1)
                 Continue While
-            ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") Then
+            ElseIf tok.Kind = "i"c AndAlso IsP(t, nx, "(") AndAlso Not tok.IsWord("TOP") Then
                 Dim arg = NextSig(t, nx)
-                If tok.IsWord("ISNULL") Then
+                If Functions.ContainsKey(tok.Text.Trim(""""c)) Then
+                    ' udf_X(a, b) -> sql_udf('udf_X', a, b)
+                    t.Insert(nx + 1, New Token("s"c, "'" & tok.Text.Trim(""""c) & "'" & If(IsP(t, arg, ")"), "", ",")))
+                    tok.Text = "sql_udf"
+                ElseIf tok.IsWord("ISNULL") Then
                     tok.Text = "ifnull"
                 ElseIf tok.IsWord("LEFT", "RIGHT") Then
                     tok.Text = "sql_" & tok.Text.ToLowerInvariant()
@@ -344,7 +388,45 @@ Public Module TSql
         End While
         StringConcatenation(t)
         NestedJoins(t)
+        NumberComparisons(t)
         Return Join(t)
+    End Function
+
+    ''' <summary>SQL Server compares a number with a string as numbers; SQLite does so only where a column's type says so. An
+    ''' expression compared with a number (ISNULL(x, 0) = 5, LEFT(x, 3) IN (123)), and a numeric string compared with
+    ''' ISNULL(x, number), get the CAST that makes SQLite compare them as numbers.</summary>
+    Private Sub NumberComparisons(t As List(Of Token))
+        For k = 0 To t.Count - 1
+            Dim l = PrevSig(t, k), r = NextSig(t, k)
+            If t(k).Kind = "p"c AndAlso {"=", "<>", "!=", "<", ">", "<=", ">="}.Contains(t(k).Text) AndAlso IsP(t, l, ")") Then
+                Dim number = If(IsP(t, r, "-"), NextSig(t, r), r)
+                If At(t, number).Kind = "n"c Then
+                    t(number).Text = "CAST(" & If(number = r, "", "-") & t(number).Text & " AS NUMERIC)"
+                    If number <> r Then t(r).Text = ""
+                ElseIf At(t, r).Kind = "s"c AndAlso Double.TryParse(t(r).Text.Trim("'"c), NumberStyles.Float, CultureInfo.InvariantCulture, Nothing) AndAlso
+                        At(t, PrevSig(t, Opening(t, l))).IsWord("ifnull") AndAlso At(t, PrevSig(t, l)).Kind = "n"c Then
+                    t(r).Text = "CAST(" & t(r).Text & " AS NUMERIC)"
+                End If
+            ElseIf t(k).IsWord("IN") AndAlso IsP(t, r, "(") AndAlso IsP(t, If(At(t, l).IsWord("NOT"), PrevSig(t, l), l), ")") Then
+                Dim items = t.GetRange(r + 1, Closing(t, r) - r - 1).Where(Function(x) x.Kind <> "w"c).ToList()
+                If items.Count = 0 OrElse Not items.All(Function(x) x.Kind = "n"c OrElse x.Text = "," OrElse x.Text = "-") Then Continue For
+                Dim close = If(At(t, l).IsWord("NOT"), PrevSig(t, l), l), open = Opening(t, close)
+                Dim fn = PrevSig(t, open)
+                Dim start = If(At(t, fn).Kind = "i"c AndAlso Not SegmentBreaks.Any(Function(b) t(fn).IsWord(b)), fn, open)
+                t(start).Text = "CAST(" & t(start).Text
+                t(close).Text &= " AS NUMERIC)"
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Index of the parenthesis that opens the one that closes at k.</summary>
+    Private Function Opening(tokens As List(Of Token), k As Integer) As Integer
+        Dim depth = 0
+        For m = k To 0 Step -1
+            If IsP(tokens, m, ")") Then depth += 1
+            If IsP(tokens, m, "(") Then depth -= 1 : If depth = 0 Then Return m
+        Next
+        Return 0
     End Function
 
     ''' <summary>T-SQL's "alias = expr" items of the select list of the SELECT at k become "expr AS alias".</summary>
@@ -425,6 +507,12 @@ Public Module TSql
         If k < 0 OrElse k >= t.Count Then Return False
         Dim tok = t(k)
         If tok.Kind = "s"c Then Return True
+        If Not leftSide AndAlso tok.IsWord("CASE") Then
+            ' a CASE whose first THEN gives a string
+            Dim m = k
+            While m < t.Count AndAlso Not t(m).IsWord("THEN") : m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1) : End While
+            Return IsStringOperand(t, NextSig(t, m), False)
+        End If
         If Not leftSide Then
             While tok.Kind = "i"c AndAlso IsP(t, NextSig(t, k), ".")
                 k = NextSig(t, NextSig(t, k))
@@ -463,7 +551,8 @@ Public Module TSql
     End Function
 
     ''' <summary>CREATE TABLE as SQL Server takes it, made SQLite's: types keep their names behind "sql_" (the
-    ''' stand-in reads them back for the result's column types), text compares case-blind, IDENTITY autoincrements.</summary>
+    ''' stand-in reads them back for the result's column types), text compares as SQL Server's does (SqlFunctions'
+    ''' collation sql_ci), IDENTITY autoincrements.</summary>
     Private Function CreateTable(sql As String) As String
         sql = Regex.Replace(sql, "getdate\s*\(\s*\)", NowSql, RegexOptions.IgnoreCase)
         Dim t = Tokenize(sql)
@@ -516,8 +605,8 @@ Public Module TSql
                 restText = Regex.Replace(restText, "IDENTITY\s*(\([^)]*\))?|PRIMARY\s+KEY|\bNOT\s+NULL\b|\bNULL\b", "", RegexOptions.IgnoreCase)
                 output.Add(kept(0).Text & " INTEGER PRIMARY KEY AUTOINCREMENT " & Rewrite(restText))
             Else
-                Dim collate = If(Regex.IsMatch(typeName, "char|text", RegexOptions.IgnoreCase) AndAlso Not restText.ToUpperInvariant().Contains("COLLATE"), " COLLATE NOCASE", "")
-                restText = Regex.Replace(restText, "COLLATE\s+\w+", "COLLATE NOCASE", RegexOptions.IgnoreCase)
+                Dim collate = If(Regex.IsMatch(typeName, "char|text", RegexOptions.IgnoreCase) AndAlso Not restText.ToUpperInvariant().Contains("COLLATE"), " COLLATE sql_ci", "")
+                restText = Regex.Replace(restText, "COLLATE\s+\w+", "COLLATE sql_ci", RegexOptions.IgnoreCase)
                 output.Add(kept(0).Text & " sql_" & typeName & collate & " " & Rewrite(restText))
             End If
         Next
@@ -542,6 +631,9 @@ Public Module ScriptLoader
                     If Regex.IsMatch(statement, "^\s*CREATE\s+PROC", RegexOptions.IgnoreCase) Then
                         Dim proc = TSql.ParseProcedure(statement)
                         TSql.Procedures(proc.Name) = proc
+                    ElseIf Regex.IsMatch(statement, "^\s*CREATE\s+FUNCTION", RegexOptions.IgnoreCase) Then
+                        Dim fn = TSql.ParseFunction(statement)
+                        TSql.Functions(fn.Name) = fn
                     Else
                         SqlFunctions.Exec(TSql.Translate(statement))
                     End If

@@ -1,6 +1,6 @@
 ' A plain stand-in for SQL Server for this program (not SQL Server): it listens on 127.0.0.1 and speaks the part of
 ' TDS 7.4 that Mono's System.Data.SqlClient sends (pre-login without encryption, login7, SQL batches, RPC of
-' sp_executesql and of stored procedures, transaction manager requests, attention), and hands every statement to an
+' sp_executesql and of stored procedures, transaction manager requests, attention, SqlBulkCopy's bulk load), and hands every statement to an
 ' in-memory SQLite database loaded at start from the program's database script. A stored procedure (CREATE PROCEDURE
 ' in the script or from a client) is kept by name and runs its body's statements with its parameters bound; a batch's
 ' DECLAREd variables are bound the same way in its later statements.
@@ -40,6 +40,9 @@ Public Class TdsSession
     Private ReadOnly Id As Integer
     Private PacketSize As Integer = 4096
     Private TranCount As Integer
+    Private Captured As List(Of Object()) ' the rows a procedure run by INSERT ... EXEC selects
+    Private FmtOnly As Boolean ' SET FMTONLY ON: a SELECT gives its columns and no rows
+    Private BulkTable As String ' the table of the last "insert bulk", which the bulk load message fills
     Private ReadOnly Out As New MemoryStream
     Private ReadOnly W As New BinaryWriter(Out)
 
@@ -65,6 +68,7 @@ Public Class TdsSession
                         Case &H3 : Rpc(msg)
                         Case &HE : TransactionRequest(msg)
                         Case &H6 : Done(&HFD, &H20, 0, 0)
+                        Case &H7 : BulkLoad(msg)
                         Case Else
                             ErrorToken(50000, "Unsupported TDS message type " & type)
                             Done(&HFD, 2, 0, 0)
@@ -102,7 +106,9 @@ Public Class TdsSession
         Do
             Dim head = ReadExact(8)
             If head Is Nothing Then Return Nothing
-            If first Then type = head(0) : status = head(1) : first = False
+            ' an attention in the middle of a message drops the part sent (the client stopped writing it, e.g. on a value
+            ' out of range) and is answered as an attention
+            If first OrElse head(0) = &H6 Then type = head(0) : status = head(1) : first = False : body.SetLength(0)
             Dim length = head(2) * 256 + head(3)
             If length > 8 Then
                 Dim data = ReadExact(length - 8)
@@ -289,6 +295,40 @@ Public Class TdsSession
         Done(&HFD, If(ok, 0, 2), 0, 0)
     End Sub
 
+    ' ---- SqlBulkCopy's bulk load: COLMETADATA, then a ROW per row, into the table of the last "insert bulk" ----
+
+    Private Sub BulkLoad(msg As Byte())
+        Dim r As New BinaryReader(New MemoryStream(msg))
+        Dim names As New List(Of String), infos As New List(Of Byte())
+        Dim count = 0
+        Try
+            While r.BaseStream.Position < msg.Length
+                Dim token = r.ReadByte()
+                If token = &H81 Then
+                    For i = 1 To r.ReadUInt16()
+                        r.ReadBytes(6) ' user type, flags
+                        Dim start = CInt(r.BaseStream.Position)
+                        r.ReadBytes(1 + TdsValues.InfoLength(msg(start)))
+                        infos.Add(msg.Skip(start).Take(CInt(r.BaseStream.Position) - start).ToArray())
+                        names.Add(Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2)))
+                    Next
+                ElseIf token = &HD1 Then
+                    Dim values = infos.Select(Function(info, i) New KeyValuePair(Of String, Object)("@p" & i, TdsValues.ReadParameter(r, New BinaryReader(New MemoryStream(info))))).ToList()
+                    Using cmd = Command(TSql.Translate("INSERT INTO " & BulkTable & " (" & String.Join(", ", names.Select(Function(n) "[" & n & "]")) & ") VALUES (" & String.Join(", ", values.Select(Function(v) v.Key)) & ")"), values)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    count += 1
+                Else
+                    Exit While ' DONE
+                End If
+            End While
+            Done(&HFD, &H10, 0, count)
+        Catch ex As Exception
+            ErrorToken(If(ex.Message.Contains("UNIQUE"), 2627, If(ex.Message.Contains("NOT NULL"), 515, 50000)), Regex.Replace(ex.Message, "^SQLite error\s*|\s*[\r\n]+\s*", " ").Trim())
+            Done(&HFD, 2, 0, 0)
+        End Try
+    End Sub
+
     ' ---- SQL batches and RPC ----
 
     Private Sub Rpc(msg As Byte())
@@ -365,17 +405,40 @@ Public Class TdsSession
                     End If
                     TSql.Procedures(proc.Name) = proc
                     Done(token, more, 0, 0)
-                ElseIf first = "EXEC" OrElse first = "EXECUTE" OrElse (i = 0 AndAlso (Regex.IsMatch(stmt, "^\s*[\w.\[\]""]+\s*$") OrElse TSql.Procedures.ContainsKey(first))) Then
-                    ' EXEC name ..., or a batch that starts with a procedure's name
+                ElseIf first = "EXEC" OrElse first = "EXECUTE" OrElse (i = 0 AndAlso (Regex.IsMatch(stmt, "^\s*[\w.\[\]""]+\s*$") OrElse TSql.Procedures.ContainsKey(first))) OrElse
+                        (first = "INSERT" AndAlso InsertExec.IsMatch(stmt)) Then
+                    ' EXEC name ..., a batch that starts with a procedure's name, or INSERT [INTO] table [(columns)] EXEC name ...
+                    Dim insert = InsertExec.Match(stmt)
                     Dim args As New List(Of KeyValuePair(Of String, String))
-                    Dim name = TSql.ParseExec(stmt, args)
-                    If Not RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, scope))).ToList()) Then
+                    Dim name = TSql.ParseExec(If(insert.Success, insert.Groups("e").Value, stmt), args)
+                    Dim outer = Captured, rows = If(insert.Success, New List(Of Object()), outer)
+                    Captured = rows
+                    Dim ok As Boolean
+                    Try
+                        ok = RunProcedure(name, args.Select(Function(a) New KeyValuePair(Of String, Object)(a.Key, Evaluate(a.Value, scope))).ToList())
+                    Finally
+                        Captured = outer
+                    End Try
+                    If Not ok Then
                         Done(token, If(inProc, 3, 2), 0, 0)
                         Return False
                     End If
-                    Done(token, more, 0, 0)
+                    If insert.Success Then
+                        For Each row In rows
+                            Dim values = row.Select(Function(v, n) New KeyValuePair(Of String, Object)("@p" & n, v)).ToList()
+                            Using cmd = Command(TSql.Translate("INSERT INTO " & insert.Groups("t").Value & " " & insert.Groups("c").Value & " VALUES (" & String.Join(", ", values.Select(Function(v) v.Key)) & ")"), values)
+                                cmd.ExecuteNonQuery()
+                            End Using
+                        Next
+                    End If
+                    Done(token, more Or If(insert.Success, &H10, 0), If(insert.Success, &HC3, 0), If(insert.Success, rows.Count, 0))
                 ElseIf first = "SET" AndAlso Not stmt.Contains("@") Then
-                    Done(token, more, 0, 0) ' session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                    If second = "FMTONLY" Then FmtOnly = Regex.IsMatch(stmt, "\bON\b", RegexOptions.IgnoreCase)
+                    Done(token, more, 0, 0) ' other session options (NOCOUNT, DATEFORMAT ...) have no meaning here
+                ElseIf first = "INSERT" AndAlso second = "BULK" Then
+                    ' SqlBulkCopy: insert bulk table (columns), then the rows in a bulk load message
+                    BulkTable = Regex.Match(stmt, "^\s*insert\s+bulk\s+([^\s(]+)", RegexOptions.IgnoreCase).Groups(1).Value
+                    Done(token, more, 0, 0)
                 ElseIf first = "DECLARE" Then
                     For Each v In TSql.ParseDeclare(stmt)
                         declared(v(0)) = v(1)
@@ -400,6 +463,8 @@ Public Class TdsSession
         Return True
     End Function
 
+    Private Shared ReadOnly InsertExec As New Regex("^\s*INSERT\s+(?:INTO\s+)?(?<t>[^\s(]+)\s*(?<c>\([^()]*\))?\s*(?<e>EXEC(?:UTE)?\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+
     ''' <summary>Gives a batch variable its value, converted to its declared type.</summary>
     Private Shared Sub Assign(scope As List(Of KeyValuePair(Of String, Object)), declared As Dictionary(Of String, String), name As String, value As Object)
         Dim typeText As String = Nothing
@@ -413,6 +478,12 @@ Public Class TdsSession
     ''' <summary>Runs a stored procedure's body with its parameters bound by name or by position, or their defaults.</summary>
     Private Function RunProcedure(name As String, values As List(Of KeyValuePair(Of String, Object))) As Boolean
         Dim proc As StoredProcedure = Nothing
+        If Regex.IsMatch(name, "^sp_tablecollations_\d+$", RegexOptions.IgnoreCase) AndAlso values.Count = 1 Then
+            ' SqlBulkCopy asks the collation of each column of its table (N'schema.[table]')
+            Dim table = New KeyValuePair(Of String, Object)("@table", Regex.Match(CStr(values(0).Value), "\[?([^.\[\]]+)\]?$").Groups(1).Value)
+            Return ExecuteBatch("SELECT cid + 1 AS colid, name, NULL AS tds_collation, CASE WHEN type LIKE '%char%' OR type LIKE '%text%' THEN 'Thai_CI_AS' END AS collation_name FROM pragma_table_info(@table)",
+                                New List(Of KeyValuePair(Of String, Object)) From {table}, True)
+        End If
         If Not TSql.Procedures.TryGetValue(name, proc) Then
             ErrorToken(2812, "Could not find stored procedure '" & name & "'.")
             Return False
@@ -449,6 +520,7 @@ Public Class TdsSession
     End Function
 
     Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
+        stmt = Regex.Replace(stmt, "@@trancount\b", TranCount.ToString(), RegexOptions.IgnoreCase)
         Using cmd = Command(TSql.Translate(stmt), parameters)
             Using reader = cmd.ExecuteReader()
                 If reader.FieldCount = 0 Then
@@ -463,13 +535,18 @@ Public Class TdsSession
                     columns(i) = New ResultColumn With {.Name = reader.GetName(i), .Declared = reader.GetDataTypeName(i)}
                 Next
                 Dim rows As New List(Of Object())
-                While reader.Read()
+                While Not FmtOnly AndAlso reader.Read()
                     Dim values(reader.FieldCount - 1) As Object
                     For i = 0 To reader.FieldCount - 1
                         values(i) = reader.GetValue(i)
                     Next
                     rows.Add(values)
                 End While
+                If Captured IsNot Nothing Then
+                    Captured.AddRange(rows)
+                    Done(token, more Or &H10, &HC1, rows.Count)
+                    Return
+                End If
                 For i = 0 To columns.Length - 1
                     TdsValues.DecideType(columns(i), rows, i, hints)
                 Next

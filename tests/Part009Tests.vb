@@ -121,4 +121,29 @@ Public Class Part009Tests
 
         Assert.Equal({prefix & "-1", prefix & "-1", prefix & "-2"}, result.Rows.Cast(Of DataRow).Select(Function(r) r("Location_Alias").ToString).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub StockByReceivedOrder_ListsTheOrderLineInItsPackage_AndWhatWentOutOfIt()
+        Dim ix = NewIndex()
+        For Each statement In {"INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index, Package_Index, status_id) VALUES ('" & ix & "', 'SKU-" & ix & "', '" & ix & "', '" & ix & "', 0)",
+                         "INSERT INTO ms_Product (Product_Index, Product_Name_th) VALUES ('" & ix & "', 'Item')",
+                         "INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & ix & "', 'Box')",
+                         "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 1, 0)",
+                         "INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('" & ix & "', 'RC-" & ix & "', '2024-05-02', 2)",
+                         "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Plot, ItemStatus_Index, Package_Index, Qty, Total_Qty) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 'P1', 'G1', '" & ix & "', 10, 10)",
+                         "INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('" & ix & "', 'WD-" & ix & "', '2024-05-03', 2)",
+                         "INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, Order_Index, Sku_Index, Plot, ItemStatus_Index, Qty, Total_Qty, Status) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', '" & ix & "', 'P1', 'G1', 3, 3, 2)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim stock As New CheckStock_By_Order
+
+        stock.getOrderItemDetail_By_Order(" WHERE tb_Order.Order_No like 'RC-" & ix & "%' ")
+        Assert.Equal("10|Box", stock.DataTable.Rows(0)("Total_Qty").ToString & "|" & stock.DataTable.Rows(0)("PackageRecieve").ToString)
+
+        stock.getWithdrawItemLocationDetail(ix, ix, "P1", "G1")
+        Assert.Equal("WD-" & ix & "|3", stock.DataTable.Rows(0)("Withdraw_No").ToString & "|" & stock.DataTable.Rows(0)("Total_Qty").ToString)
+    End Sub
 End Class

@@ -33,6 +33,18 @@ CREATE TABLE [dbo].[config_Reference](
 	[Seq] [int] NULL
 )
 GO
+-- The reference boxes of the stock screens: Field_Name is the column a "reference like ..." search filters on
+-- (102 stock on hand, VIEW_CheckStock_By_Condition; 104 / 105 tracking of receive orders / withdrawals;
+-- 106 stock by received order), or for the stock card (108) the movement kinds it keeps.
+INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) VALUES
+(102, 'Ref_No1', N'เลขที่อ้างอิง 1', 'Reference 1', 1), (102, 'PO_No', N'เลขที่ใบสั่งซื้อ', 'PO No', 2),
+(104, 'tb_Order.Order_No', N'เลขที่ใบรับสินค้า', 'Receive No', 1), (104, 'tb_Order.PO_No', N'เลขที่ใบสั่งซื้อ', 'PO No', 2),
+(105, 'Withdraw_No', N'เลขที่ใบเบิกสินค้า', 'Withdraw No', 1), (105, 'SO_No', N'เลขที่ใบสั่งขาย', 'SO No', 2),
+(106, 'tb_Order.Order_No', N'เลขที่ใบรับสินค้า', 'Receive No', 1), (106, 'ms_SKU.Sku_Id', N'รหัสสินค้า', 'SKU', 2),
+(106, 'tb_OrderItem.PLot', N'Lot', 'Lot', 3),
+(108, '-11', N'แสดงทุกรายการ', 'Show All', 1), (108, 'PROCESS_IN_OUT', N'รับเข้า-เบิกออก', 'Receive and withdraw', 2),
+(108, 'PROCESS_IN', N'รับเข้า', 'Receive', 3), (108, 'PROCESS_OUT', N'เบิกออก', 'Withdraw', 4)
+GO
 CREATE TABLE [dbo].[config_UserByCustomer](
 	[config_UserByCustomer_Index] [varchar](13) NULL,
 	[User_Index] [varchar](13) NULL,

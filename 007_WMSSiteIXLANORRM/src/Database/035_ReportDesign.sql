@@ -12,7 +12,7 @@ SELECT WIL.WithdrawItemLocation_Index, WIL.Withdraw_Index, WIL.WithdrawItem_Inde
 	WIL.Package_Index, PK.Description AS Sku_PackageDescription, SPK.Description AS Description,
 	WIL.ItemStatus_Index, IST.Description AS ItemStatus_Description,
 	WIL.Lot_No, WIL.Plot AS PLot, WIL.Tag_No, WIL.Serial_No, WIL.Location_Index, L.Location_Alias,
-	WI.Mfg_Date, WI.Exp_Date, WIL.add_by AS Add_By, WIL.Status
+	ISNULL(WI.Mfg_Date, LB.Mfg_Date) AS Mfg_Date, ISNULL(WI.Exp_Date, LB.Exp_Date) AS Exp_Date, WIL.add_by AS Add_By, WIL.Status
 FROM tb_WithdrawItemLocation WIL
 INNER JOIN tb_Withdraw W ON WIL.Withdraw_Index = W.Withdraw_Index
 LEFT JOIN tb_WithdrawItem WI ON WIL.WithdrawItem_Index = WI.WithdrawItem_Index
@@ -22,6 +22,7 @@ LEFT JOIN ms_Package PK ON WIL.Package_Index = PK.Package_Index
 LEFT JOIN ms_Package SPK ON SKU.Package_Index = SPK.Package_Index
 LEFT JOIN ms_ItemStatus IST ON WIL.ItemStatus_Index = IST.ItemStatus_Index
 LEFT JOIN ms_Location L ON WIL.Location_Index = L.Location_Index
+LEFT JOIN tb_LocationBalance LB ON WIL.LocationBalance_Index = LB.LocationBalance_Index
 WHERE W.Status <> -1
 GO
 

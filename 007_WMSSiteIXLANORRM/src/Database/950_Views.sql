@@ -639,12 +639,23 @@ CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
 	[ratio] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
-	[Order_Index] [varchar](13) NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Plot] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL
-)
+-- What went out of a receive order (008 frmCheckStock_By_Order's lower grid): each picked location line of a
+-- withdrawal with its document, tag, location, product, packages and item status.
+CREATE VIEW [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder] AS
+SELECT WL.Order_Index, WL.Sku_Index, WL.Plot, WL.Plot AS PLot, WL.ItemStatus_Index, W.Withdraw_Date, W.Withdraw_No,
+       PS.Description AS ProcessStatus, WL.Tag_No, L.Location_Alias, WL.WithdrawItemLocation_Index, S.Sku_Id AS SKU_Id,
+       P.Product_Name_th AS SKU_Description_th, WL.Qty, WPK.Description AS Withdraw_Package, WL.Total_Qty,
+       SPK.Description AS SKU_Package, WL.Volume, WL.Weight, IST.Description AS ItemStatus, WL.add_by AS Add_By
+FROM tb_WithdrawItemLocation WL
+INNER JOIN tb_Withdraw W ON W.Withdraw_Index = WL.Withdraw_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
+LEFT JOIN ms_Location L ON L.Location_Index = WL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = WL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package WPK ON WPK.Package_Index = WL.Package_Index
+LEFT JOIN ms_Package SPK ON SPK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = WL.ItemStatus_Index
+WHERE ISNULL(WL.Status, 0) <> -1
 GO
 -- The stock a pick may still take: each location balance with its free quantity (Qty_Bal less what is
 -- reserved) as Qty_Bal / Total_Qty, in its own package (QTY) and with the tag it stands on.

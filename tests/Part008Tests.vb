@@ -130,4 +130,38 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("1|12", found)
     End Sub
+
+    <Fact>
+    Public Sub StockAge_FindsThePalletsReceivedWithinTheAgeRange_WithTheirDaysToExpiry()
+        Dim customer = NewIndex()
+        For Each statement In {"INSERT INTO tb_Order (Order_Index, Order_No, Order_Date) VALUES ('" & customer & "', 'RC1', '" & Today.AddDays(-10).ToString("yyyy-MM-dd") & "')",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Order_Index, Qty_Bal, Mfg_Date, Exp_Date) VALUES ('" & customer & "', '0010000000007', '" & customer & "', '" & customer & "', 5, '" &
+                               Today.AddDays(-40).ToString("yyyy-MM-dd") & "', '" & Today.AddDays(30).ToString("yyyy-MM-dd") & "')"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmCheckStock_By_Age
+                    frm.Show()
+                    frm.Controls.Find("txtCustomer_Id", True)(0).Tag = customer
+                    For Each range In {"5-15", "20-30"}
+                        frm.Controls.Find("txtFromAge", True)(0).Text = range.Split("-"c)(0)
+                        frm.Controls.Find("txtToAge", True)(0).Text = range.Split("-"c)(1)
+                        Dim db As New DBType_SQLServer
+                        db.SetSQLString = frm.Set_strSQL()
+                        db.EXEC_DataAdapter()
+                        found &= String.Join(",", db.GetDataTable.AsEnumerable.Select(Function(r) r("AgeCountFromReceive").ToString & "/" & r("AgeRemain").ToString)) & ";"
+                    Next
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("10/30;;", found)
+    End Sub
 End Class

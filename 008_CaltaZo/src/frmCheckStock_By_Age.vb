@@ -71,7 +71,7 @@ Public Class frmCheckStock_By_Age
                 ' "-11" marks the "select all" row, and Set_strSQL skips the status filter for
                 ' that value. The row is added last, so selecting the last item makes it the
                 ' default.
-                dtb.Rows.Add("-11", "--- เลือกทั้งหมด ---")
+                dtb.Rows.Add(Nothing, "-11", "--- เลือกทั้งหมด ---")
                 With cboItemStatus
                     .DisplayMember = "ItemStatus"
                     .ValueMember = "ItemStatus_Index"

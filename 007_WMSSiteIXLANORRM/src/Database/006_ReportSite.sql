@@ -754,52 +754,30 @@ CREATE TABLE [dbo].[VIEW_RPT_YearlyInOut](
 	[temp_ID] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_StockAgeSummary_ByTag](
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[ItemStatus_Id] nvarchar(255) NULL,
-	[ItemStatus_Des] nvarchar(255) NULL,
-	[Qty_Recieve_Package] float NULL,
-	[Qty_Bal] float NULL,
-	[Location_Alias] nvarchar(255) NULL,
-	[Warehouse_Index] varchar(50) NULL,
-	[Room_Index] varchar(50) NULL,
-	[Mfg_Date] datetime NULL,
-	[Exp_Date] datetime NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[ProductType_Des] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Package_sku] nvarchar(255) NULL,
-	[Recive_Package] nvarchar(255) NULL,
-	[Order_Date] datetime NULL,
-	[Order_No] nvarchar(255) NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[LocationBalance_Index] varchar(50) NULL,
-	[Volume_Bal] float NULL,
-	[Weight_Bal] float NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[Order_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Serial_No] nvarchar(255) NULL,
-	[Pallet_Qty] int NULL,
-	[Product_Index] varchar(50) NULL,
-	[Location_Index] varchar(50) NULL,
-	[AgeRemain] int NULL,
-	[AgeCountFromMfg] int NULL,
-	[AgeCountFromReceive] int NULL,
-	[Pallet_No] nvarchar(255) NULL,
-	[SKU_Name_th] nvarchar(255) NULL,
-	[SKU_Name_en] nvarchar(255) NULL,
-	[AgeHalfLife] int NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Ref_No3] nvarchar(255) NULL,
-	[Price1] float NULL,
-	[SumPrice] float NULL
-)
+-- Stock age by pallet (008 frmCheckStock_By_Age, 006's expiry reports): each location balance with its product,
+-- status, package, order and location, its days left to expiry (AgeRemain), days since manufacture and since
+-- receipt, and half its shelf life (AgeHalfLife).
+CREATE VIEW [dbo].[VIEW_StockAgeSummary_ByTag] AS
+SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB.ItemStatus_Index, IST.ItemStatus_Id,
+       IST.Description AS ItemStatus_Des, LB.Qty_Recieve_Package, LB.Qty_Bal, L.Location_Alias, L.Warehouse_Index,
+       L.Room_Index, LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
+       SPK.Description AS Package_sku, PK.Description AS Recive_Package, O.Order_Date, O.Order_No, LB.Tag_No,
+       LB.LocationBalance_Index, LB.Volume_Bal, LB.Weight_Bal, LB.Lot_No, LB.Order_Index, C.Customer_Name, LB.Serial_No,
+       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, DATEDIFF(day, GETDATE(), LB.Exp_Date) AS AgeRemain,
+       DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS AgeCountFromMfg, DATEDIFF(day, O.Order_Date, GETDATE()) AS AgeCountFromReceive,
+       CAST(NULL AS nvarchar(255)) AS Pallet_No, P.Product_Name_th AS SKU_Name_th, P.Product_Name_en AS SKU_Name_en,
+       DATEDIFF(day, LB.Mfg_Date, LB.Exp_Date) / 2 AS AgeHalfLife, O.Ref_No2, O.Ref_No3, S.Price1,
+       LB.Qty_Bal * ISNULL(S.Price1, 0) AS SumPrice
+FROM tb_LocationBalance LB
+LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = LB.ItemStatus_Index
+LEFT JOIN ms_Package SPK ON SPK.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = LB.Package_Index
+LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = LB.Customer_Index
 GO
 CREATE TABLE [dbo].[VIEW_StockAge_AnalysisByMfgDate](
 	[Sku_Index] varchar(50) NULL,

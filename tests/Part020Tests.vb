@@ -165,4 +165,24 @@ Public Class Part020Tests
         Assert.True(config.getConfig_Key_USE(key))
         Assert.Equal("True", config.getConfig_Key_DEFUALT(key))
     End Sub
+
+    <Fact>
+    Public Sub DayEnd_ClosesEachDayWithTheOrderLinesBalance_AndKeepsTheLastDay()
+        Dim customer = NewKey()
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Order_Index, OrderItem_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) " &
+             "VALUES ('" & NewKey() & "', 'S1', 'O1', 'OI1', '" & customer & "', 1, '2024-03-01', 10, 0), ('" & NewKey() & "', 'S1', 'O1', 'OI1', '" & customer & "', 2, '2024-03-02', 0, 4)")
+        Dim day As New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save)
+
+        For Each d In {"2024/03/01", "2024/03/02", "2024/03/03"}
+            day.sp_Billing_DayEnd(d, customer)
+        Next
+        day.UpdateLastReCal(customer)
+
+        Dim where = " FROM svar_DailyBalance WHERE Customer_Index = '" & customer & "' AND add_date = '"
+        Assert.Equal("10|0|10", Scalar("SELECT CAST(Sum_QtyIn AS varchar(9)) + '|' + CAST(Sum_QtyOut AS varchar(9)) + '|' + CAST(Sum_QtyBal AS varchar(9))" & where & "2024-03-01'"))
+        Assert.Equal("0|4|6", Scalar("SELECT CAST(Sum_QtyIn AS varchar(9)) + '|' + CAST(Sum_QtyOut AS varchar(9)) + '|' + CAST(Sum_QtyBal AS varchar(9))" & where & "2024-03-02'"))
+        Assert.Equal("6|3", Scalar("SELECT CAST(Sum_QtyBal AS varchar(9)) + '|' + CAST(Num_Day AS varchar(9))" & where & "2024-03-03'"))
+        Assert.True(day.isExistItemInDaily("2024/03/03", customer))
+        Assert.Equal("6", Scalar("SELECT Sum_QtyBal FROM svar_LastRecalculate WHERE Customer_Index = '" & customer & "'"))
+    End Sub
 End Class

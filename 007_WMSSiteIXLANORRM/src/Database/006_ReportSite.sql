@@ -1,6 +1,8 @@
 -- Tables of part 006 (WMS_Report_Site): the report views its report screens read, as plain tables
 -- (the stand-in runs CREATE TABLE scripts only), and the receive order tables the group-by-SKU
 -- reports join. Columns as the typed DataSets and the screens' SELECT/WHERE/ORDER BY name them.
+-- Svar_DailyBalance: the day-end balance of each receive order line of a customer, one row a day, which the
+-- day-end procedures (020_Billing.sql: sp_Billing_DayEnd ...) write and the billing and report screens read.
 CREATE TABLE [dbo].[Svar_DailyBalance](
 	[add_date] datetime NULL,
 	[Customer_Index] varchar(50) NULL,
@@ -19,7 +21,21 @@ CREATE TABLE [dbo].[Svar_DailyBalance](
 	[Volume_Amount] float NULL,
 	[Sum_VolumeIn] float NULL,
 	[Sum_VolumeOut] float NULL,
-	[Sum_VolumeBal] float NULL
+	[Sum_VolumeBal] float NULL,
+	[Order_Index] varchar(13) NULL,
+	[OrderItem_Index] varchar(50) NULL,
+	[Num_Day] int NULL,
+	[Sum_QtyBal_Begin] float NULL,
+	[Sum_ItemQtyIn] float NULL,
+	[Sum_ItemQtyOut] float NULL,
+	[Sum_ItemQtyBal] float NULL,
+	[Sum_PriceIn] float NULL,
+	[Sum_PriceOut] float NULL,
+	[Sum_PriceBal] float NULL,
+	[Tax1_In] float NULL, [Tax2_In] float NULL, [Tax3_In] float NULL, [Tax4_In] float NULL, [Tax5_In] float NULL,
+	[Tax1_Out] float NULL, [Tax2_Out] float NULL, [Tax3_Out] float NULL, [Tax4_Out] float NULL, [Tax5_Out] float NULL,
+	[Charge_Status] int NULL,
+	[Check_Date] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[Temp_Date](

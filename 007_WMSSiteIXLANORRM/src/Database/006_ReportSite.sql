@@ -214,20 +214,20 @@ LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
 LEFT JOIN ms_Location LF ON LF.Location_Index = MIL.From_Location_Index
 LEFT JOIN ms_Location LT ON LT.Location_Index = MIL.To_Location_Index
 GO
-CREATE TABLE [dbo].[VIEW_OrderSummary](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Status_id] int NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Supplier_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Order_date] datetime NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL,
-	[Order_No] nvarchar(255) NULL,
-	[OrderItem_Index] varchar(50) NULL,
-	[Order_Index] varchar(50) NULL
-)
+-- The receipt summary (frmOrderSummary, dsOrderSummary): each receipt line with its receipt, customer, supplier,
+-- product, document type and status text (ms_ProcessStatus of process 1).
+CREATE VIEW [dbo].[VIEW_OrderSummary] AS
+SELECT O.*, 1 AS Process_Id, O.Status AS Status_id, OI.OrderItem_Index, OI.Sku_Index, OI.Plot, OI.ItemStatus_Index, OI.Qty,
+       OI.Total_Qty, OI.Weight, OI.Volume, C.Customer_Id, C.Customer_Name, SP.Supplier_Id, SP.Supplier_Name, S.Sku_Id,
+       P.Product_Name_th, P.Product_Name_en, DT.Description AS DocumentType_Des, PS.Seq, PS.Description
+FROM tb_Order O
+     INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+     LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = O.Supplier_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 1 AND PS.Status = O.Status
 GO
 -- Receive orders line by line with their purchase order (frmOrderWithPo, ds_OrderWithPo): the SKU, product, package,
 -- document type, supplier and the order's status as the receive process (1) names it.
@@ -328,35 +328,29 @@ CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
 	[ProductType_Index] varchar(50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_Group_LastWithdrawDate](
-	[LastWithdraw_Date] datetime NULL
-)
+-- The last day each SKU went out (frmDeadStockSummary): the latest withdrawal not cancelled.
+CREATE VIEW [dbo].[VIEW_RPT_Group_LastWithdrawDate] AS
+SELECT WI.Sku_Index, MAX(W.Withdraw_Date) AS LastWithdraw_Date
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+WHERE W.Status <> -1 AND ISNULL(WI.Status, 0) <> -1
+GROUP BY WI.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceSummary](
-	[Invoice_No] nvarchar(255) NULL,
-	[Invoice_Date] datetime NULL,
-	[Remark] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Amount] float NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Due_Date] datetime NULL,
-	[DocumentType_Id] nvarchar(255) NULL,
-	[Document_Des] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Process_Name] nvarchar(255) NULL,
-	[Credit_Term] nvarchar(255) NULL,
-	[PaymentMethod_Index] varchar(50) NULL,
-	[Paymen_Des] nvarchar(255) NULL,
-	[Status_das] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Payment_Des] nvarchar(255) NULL,
-	[Status] int NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL
-)
+-- The invoice summary (006's and 019's frmInvoieSummary): one row per invoice line (Seq, Description, Amount,
+-- ServiceCharge_Index) with its invoice's number, dates, customer, document type, payment condition and status.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceSummary] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Remark, I.Ref_No1, I.Ref_No2, II.Amount, I.Net_Amt, I.Customer_Index,
+       C.Customer_Name, C.Customer_Id, I.Due_Date, I.DocumentType_Index, DT.DocumentType_Id, DT.Description AS Document_Des,
+       DT.Process_Id, P.Process_Name, I.Credit_Term, I.PaymentMethod_Index, PT.Description AS Paymen_Des,
+       PT.Description AS Payment_Des, I.Status, PS.Description AS Status_das, II.Item_Seq AS Seq, II.Description,
+       II.ServiceCharge_Index
+FROM tb_Invoice I
+     INNER JOIN tb_InvoiceItem II ON II.Invoice_Index = I.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+     LEFT JOIN ms_Process P ON P.Process_Id = DT.Process_Id
+     LEFT JOIN tb_Invoice_PaymentType PT ON PT.PaymentType_Index = I.PaymentMethod_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 21 AND PS.Status = I.Status
 GO
 -- The daily stock movement the monthly in/out report joins to its days (frmMonthlyInOut): per customer, SKU and day,
 -- in and out and the SKU's balance at the day's end; Mon is the month's short English name the screen filters by.
@@ -390,14 +384,33 @@ CREATE TABLE [dbo].[VIEW_RPT_Packing_Summary](
 	[Packing_No] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_PaymentSummary](
-	[Payment_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Payment_No] nvarchar(255) NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Invoice_Date] datetime NULL
-)
+-- The payment summary (006's frmPaymentSummary, dsPayment): each payment with its invoice, customer, payment type
+-- and the invoice's document type.
+CREATE VIEW [dbo].[VIEW_RPT_PaymentSummary] AS
+SELECT P.Payment_No, P.Payment_Date, P.Payment_Index, P.Invoice_Index, I.Invoice_No, P.Invoice_Date, P.Payment_Amount,
+       P.Invoice_Amount, P.Customer_Index, P.address, P.tel, P.fax, P.Comment, P.add_by, P.add_date, P.add_branch,
+       P.update_by, P.status_id AS Status_id, T.Description, C.Customer_Name, C.Customer_Id, P.PaymentType_Index,
+       I.DocumentType_Index, DT.Description AS DocumentType_Des
+FROM tb_Invoice_Payment P
+     LEFT JOIN tb_Invoice I ON I.Invoice_Index = P.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
+     LEFT JOIN tb_Invoice_PaymentType T ON T.PaymentType_Index = P.PaymentType_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+GO
+-- The invoices still owing (006's frmPending_Payment, dsPayment): each billed or partly paid invoice with what is paid
+-- (Payment_Amount) and what is left (Invoice_Amount).
+CREATE VIEW [dbo].[VIEW_RPT_Pending_Payment] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Customer_Index, C.Customer_Name, C.Customer_Id, I.DocumentType_Index,
+       DT.Description AS DocumentType_Des, I.Net_Amt, I.Status AS Status_id, PS.Description,
+       (SELECT MAX(P.Payment_No) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index) AS Payment_No,
+       (SELECT MAX(P.Payment_Date) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index) AS Payment_Date,
+       ISNULL((SELECT SUM(P.Payment_Amount) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index), 0) AS Payment_Amount,
+       I.Net_Amt - ISNULL((SELECT SUM(P.Payment_Amount) FROM tb_Invoice_Payment P WHERE P.Invoice_Index = I.Invoice_Index), 0) AS Invoice_Amount
+FROM tb_Invoice I
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = I.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 21 AND PS.Status = I.Status
+WHERE I.Status IN (2, 4)
 GO
 -- SKUs holding more than their maximum (frmOrderStock, rptMaxOrder): the balance over the SKU's Max_Qty and its share.
 CREATE VIEW [dbo].[VIEW_RPT_ProductOverStock] AS
@@ -455,20 +468,17 @@ LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_In
 LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
 LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SKUDetail](
-	[Sku_Id] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Unit_Width] float NULL,
-	[Unit_Volume] float NULL,
-	[Barcode1] nvarchar(255) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[DescriptionPack] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Supplier_Id] nvarchar(255) NULL,
-	[customer_index] varchar(50) NULL,
-	[status_id] int NULL
-)
+-- The SKU register (frmReportMaster, dsMasterSku): each SKU with its product type, package, customer and supplier.
+CREATE VIEW [dbo].[VIEW_RPT_SKUDetail] AS
+SELECT S.Sku_Index, S.Sku_Id, S.Str1, S.Str2, S.Unit_Width, S.Unit_Length, S.Unit_Height, S.Unit_Weight, S.Unit_Volume,
+       S.Barcode1, S.Barcode2, P.ProductType_Index, PT.Description, PK.Description AS DescriptionPack, C.Customer_Id,
+       C.Customer_Name, SP.Supplier_Id, S.Customer_Index AS customer_index, S.status_id
+FROM ms_SKU S
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = S.Customer_Index
+     LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = S.Supplier_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SOpendingWithdraw](
 	[SalesOrder_Index] varchar(50) NULL,
@@ -675,7 +685,7 @@ FROM (SELECT T.Customer_Index, T.Sku_Index AS SKU_Index, YEAR(T.Transation_Date)
 GO
 -- Stock age by pallet (008 frmCheckStock_By_Age, 006's expiry reports): each location balance with its product,
 -- status, package, order and location, its days left to expiry (AgeRemain), days since manufacture and since
--- receipt, and half its shelf life (AgeHalfLife).
+-- receipt, and half its shelf life (AgeHalfLife); Numcount counts the tag (frmExpiredProductSummary).
 CREATE VIEW [dbo].[VIEW_StockAgeSummary_ByTag] AS
 SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB.ItemStatus_Index, IST.ItemStatus_Id,
        IST.Description AS ItemStatus_Des, LB.Qty_Recieve_Package, LB.Qty_Bal, L.Location_Alias, L.Warehouse_Index,
@@ -686,7 +696,7 @@ SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB
        DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS AgeCountFromMfg, DATEDIFF(day, O.Order_Date, GETDATE()) AS AgeCountFromReceive,
        CAST(NULL AS nvarchar(255)) AS Pallet_No, P.Product_Name_th AS SKU_Name_th, P.Product_Name_en AS SKU_Name_en,
        DATEDIFF(day, LB.Mfg_Date, LB.Exp_Date) / 2 AS AgeHalfLife, O.Ref_No2, O.Ref_No3, S.Price1,
-       LB.Qty_Bal * ISNULL(S.Price1, 0) AS SumPrice
+       LB.Qty_Bal * ISNULL(S.Price1, 0) AS SumPrice, 1 AS Numcount
 FROM tb_LocationBalance LB
 LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
 LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
@@ -947,64 +957,22 @@ CREATE TABLE [dbo].[V_RPT_Movement_Detail](
 	[Customer_Name] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[View_Tran_Card](
-	[Transaction_Index] varchar(50) NULL,
-	[Transaction_Id] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Description] nvarchar(255) NULL,
-	[ItemDefinition_Index] varchar(50) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[New_ItemStatus_Index] varchar(50) NULL,
-	[Process_Id] int NULL,
-	[Transation_Date] datetime NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[From_Location_Index] varchar(50) NULL,
-	[To_Location_Index] varchar(50) NULL,
-	[Location_Alias_To] nvarchar(255) NULL,
-	[Location_Alias_From] nvarchar(255) NULL,
-	[Qty_In] float NULL,
-	[Weight_In] float NULL,
-	[Volume_In] float NULL,
-	[Qty_Out] float NULL,
-	[Weight_Out] float NULL,
-	[Volume_Out] float NULL,
-	[Qty_Sku_Bal] float NULL,
-	[Weight_Sku_Bal] float NULL,
-	[Volume_Sku_Bal] float NULL,
-	[Qty_PLot_Bal] float NULL,
-	[Weight_PLot_Bal] float NULL,
-	[Volume_PLot_Bal] float NULL,
-	[Qty_ItemStatus_Bal] float NULL,
-	[Weight_ItemStatus_Bal] float NULL,
-	[Volume_ItemStatus_Bal] float NULL,
-	[Move_Qty] float NULL,
-	[Qty_Variance] float NULL,
-	[add_by] nvarchar(255) NULL,
-	[add_date] datetime NULL,
-	[add_branch] int NULL,
-	[update_by] datetime NULL,
-	[update_date] datetime NULL,
-	[update_branch] int NULL,
-	[Referent_1] nvarchar(255) NULL,
-	[Referent_2] nvarchar(255) NULL,
-	[Sku_name_th] nvarchar(255) NULL,
-	[Sku_name_en] nvarchar(255) NULL,
-	[StatusName] nvarchar(255) NULL,
-	[To_Location] nvarchar(255) NULL,
-	[From_Location] nvarchar(255) NULL,
-	[package_id] nvarchar(255) NULL,
-	[package_Name] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[ItemDefinition_Name1] nvarchar(255) NULL,
-	[Expr2] nvarchar(255) NULL,
-	[Expr3] nvarchar(255) NULL,
-	[DocuDes] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL
-)
+-- The stock card (frmTransaction, dsTranCard): each stock movement of tb_Transaction with its product's names,
+-- status, locations, package, item definition and document type.
+CREATE VIEW [dbo].[View_Tran_Card] AS
+SELECT T.*, P.Product_Name_th AS Sku_name_th, P.Product_Name_en AS Sku_name_en, ST.Description AS StatusName,
+       LT.Location_Alias AS To_Location, LF.Location_Alias AS From_Location, PK.Package_Id AS package_id,
+       PK.Description AS package_Name, S.Sku_Id, ID.ItemDefinition_Name AS ItemDefinition_Name1, DT.Description AS DocuDes,
+       T.Referent_1 AS Ref_No1
+FROM tb_Transaction T
+     LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_ItemStatus ST ON ST.ItemStatus_Index = T.ItemStatus_Index
+     LEFT JOIN ms_Location LT ON LT.Location_Index = T.To_Location_Index
+     LEFT JOIN ms_Location LF ON LF.Location_Index = T.From_Location_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+     LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = T.ItemDefinition_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = T.DocumentType_Index
 GO
 CREATE TABLE [dbo].[ms_ProcessStatus](
 	[Process_Id] int NULL,

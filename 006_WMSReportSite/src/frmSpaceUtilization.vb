@@ -27,7 +27,7 @@ Public Class frmSpaceUtilization
             ' Clearing first makes each call replace the rows instead of appending to them. This
             ' matters because one switch can raise CheckedChanged on more than one button.
             dtSpaceUtilization.Rows.Clear()
-            Dim clsSM As New Object()
+            Dim clsSM As New VR_SpaceUtilization()
             Dim dt As New DataTable
             If rdbQty.Checked Then
                 clsSM.GetSpaceUtiliztion("Qty")

@@ -115,6 +115,7 @@ Namespace C1.Win.C1Chart
 
         ''' <summary>Fills group 0 from the bound table: one series per numeric column, labelled by the first text column.</summary>
         Private Sub SyncBoundSeries()
+            If _boundTable Is Nothing AndAlso _dataSource IsNot Nothing Then Bind() ' a DataSet still in its designer's init gets its tables at EndInit
             If _boundTable Is Nothing Then Return
             Dim list = ChartGroups(0).ChartData.SeriesList
             If list.FilledByCode Then Return

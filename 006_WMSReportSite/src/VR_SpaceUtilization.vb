@@ -1,3 +1,5 @@
+' The space-utilisation query of the dashboard (041) and of the report form frmSpaceUtilization: it stands in this part,
+' which both reach (041 references 006).
 Imports WMS_STD_Formula.DBType_SQLServer
 Public Class VR_SpaceUtilization
     Inherits WMS_STD_Formula.DBType_SQLServer

@@ -433,7 +433,7 @@ Public Class ms_Location
     End Sub
 
     Public Sub SelectCurQtyByFloorloadLayoutIndex(ByVal Layout_Index As String)
-        Fill(" SELECT Location_Index, Location_Alias, Current_Qty, Max_Qty FROM ms_Location WHERE status_id <> -1 AND Layout_Index = @p0 ", Layout_Index)
+        Fill(" SELECT Location_Index, Location_Alias, Current_Qty, Max_Qty, Action_Id FROM ms_Location WHERE status_id <> -1 AND Layout_Index = @p0 ", Layout_Index)
     End Sub
 
     Public Sub selectLocationAliasByFloorLayoutIndex(ByVal Layout_Index As String)
@@ -493,15 +493,16 @@ Public Class ms_Location
         Return True
     End Function
 
-    ''' <summary>Summary of a room: locations, used, empty, blocked, reserved and closed.</summary>
+    ''' <summary>Summary of a room: locations, used, empty, blocked, reserved, closed and active (Action_Id); no row for a room without locations.</summary>
     Public Sub SearchLocation_Summary(ByVal Warehouse_Index As String, ByVal Room_Index As String)
         Fill(" SELECT COUNT(*) AS Num_Location, " & _
              " SUM(CASE WHEN ISNULL(Current_Qty, 0) > 0 THEN 1 ELSE 0 END) AS Num_Use, " & _
              " SUM(CASE WHEN ISNULL(Current_Qty, 0) > 0 THEN 0 ELSE 1 END) AS Num_Empty, " & _
              " SUM(CASE WHEN Action_Id IN (3, 4) THEN 1 ELSE 0 END) AS isBlock, " & _
              " SUM(CASE WHEN Action_Id = 2 THEN 1 ELSE 0 END) AS isReserv, " & _
-             " SUM(CASE WHEN Action_Id = 0 THEN 1 ELSE 0 END) AS isNonActive " & _
-             " FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 ", Warehouse_Index, Room_Index)
+             " SUM(CASE WHEN Action_Id = 0 THEN 1 ELSE 0 END) AS isNonActive, " & _
+             " SUM(CASE WHEN Action_Id = 1 THEN 1 ELSE 0 END) AS Action_Id " & _
+             " FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 GROUP BY Warehouse_Index, Room_Index ", Warehouse_Index, Room_Index)
     End Sub
 
     Private Const SQL_USED_BY_SKU As String = _
@@ -524,10 +525,10 @@ Public Class ms_Location
         Return QuotedList(_dataTable, "Customer_Index")
     End Function
 
-    ''' <summary>All other customers together, as one row named "Other".</summary>
+    ''' <summary>All other customers together, as one row named "Other" (none when no other customer's stock is in the room).</summary>
     Public Sub Search_SpacUse_ByCustomer_NotTop4(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Top4 As String)
         Fill(" SELECT 'Other' AS Customer_Name, COUNT(DISTINCT ms_Location.Location_Index) * 100.0 / " & SQL_ROOM_LOCATIONS & " AS Percent_All_Customer " & _
-             SQL_USED_BY_SKU & If(Top4 <> "", " AND ms_SKU.Customer_Index NOT IN (" & Top4 & ") ", ""), Warehouse_Index, Room_Index)
+             SQL_USED_BY_SKU & If(Top4 <> "", " AND ms_SKU.Customer_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room_Index ", Warehouse_Index, Room_Index)
     End Sub
 
     ''' <summary>The four product types using most locations (ProductType_Des, Percent_All_ProductType); returns their indexes as a quoted list.</summary>

@@ -135,7 +135,7 @@ Public Class Visual_Warehouse
         Dim sWhere As String = ""
         Try
             strSql = " select  TOP 4 * from ( select *  FROM VIEW_RPT_SpaceUsedByProductType "
-            strSql &= " WHERE Warehouse_Index = " & pWarehouse_Index & " And Room_Index = " & pRoom_Index & " "
+            strSql &= " WHERE Warehouse_Index = '" & pWarehouse_Index & "' And Room_Index = '" & pRoom_Index & "' "
             strSql &= " ) a order by Space_Count desc"
             SetSQLString = strSql
             connectDB()
@@ -171,7 +171,7 @@ Public Class Visual_Warehouse
 
             strSql = " select  TOP 4 * from ( select *  FROM VIEW_RPT_SpaceUsedByProductType "
             Dim sqlWhere As String = ""
-            sqlWhere = " WHERE Warehouse_Index = " & pWarehouse_Index & " And Room_Index = " & pRoom_Index & " "
+            sqlWhere = " WHERE Warehouse_Index = '" & pWarehouse_Index & "' And Room_Index = '" & pRoom_Index & "' "
             strSql &= sqlWhere
 
             sqlInTop4 &= sqlWhere
@@ -209,7 +209,7 @@ Public Class Visual_Warehouse
             strSql &= "                     WHERE (Qty_Bal > 0)"
             If sqlInTop4 <> "" Then strSql &= "                     AND  ProductType_Index not in (" & sqlInTop4 & ")"
             strSql &= "             GROUP BY ProductType_Index ,ProductType_Des ,Location_Index,Warehouse_Index,Room_Index) CAL"
-            strSql &= "  WHERE  Warehouse_Index = " & pWarehouse_Index & " and Room_Index = " & pRoom_Index & ""
+            strSql &= "  WHERE  Warehouse_Index = '" & pWarehouse_Index & "' and Room_Index = '" & pRoom_Index & "'"
             strSql &= "  GROUP BY Warehouse_Index, Room_Index"
 
             SetSQLString = strSql

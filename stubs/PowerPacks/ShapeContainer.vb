@@ -1,6 +1,7 @@
 ' A plain stand-in for the Visual Basic PowerPacks ShapeContainer and ShapeCollection, for this program.
 ' The container paints its shapes in order (last on top) and passes its mouse events to the topmost
-' visible, enabled shape under the pointer.
+' visible, enabled shape under the pointer. It paints only its shapes: its background is transparent and it
+' keeps behind the other controls of its parent, so they show where it lies over them.
 
 Namespace Microsoft.VisualBasic.PowerPacks
 
@@ -12,7 +13,24 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Public Sub New()
             Shapes = New ShapeCollection(Me)
-            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw, True)
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            BackColor = Color.Transparent
+        End Sub
+
+        Private _host As Control
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If _host IsNot Nothing Then RemoveHandler _host.ControlAdded, AddressOf HostControlAdded
+            _host = Parent
+            If _host IsNot Nothing Then
+                AddHandler _host.ControlAdded, AddressOf HostControlAdded
+                SendToBack()
+            End If
+        End Sub
+
+        Private Sub HostControlAdded(sender As Object, e As ControlEventArgs)
+            If e.Control IsNot Me AndAlso Parent IsNot Nothing Then SendToBack()
         End Sub
 
         Public ReadOnly Property Shapes As ShapeCollection

@@ -547,6 +547,19 @@ Public Module TSql
         For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*(?:case\s+when\b(?:(?!\bend\b).)*?\bthen\s+)?convert\s*\(\s*(?<t>\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
         Next
+        ' COUNT(...) AS alias is an int; an alias over arithmetic, SUM/AVG or a number (key "?alias") a float or an
+        ' int, for a result with no value to tell its type (so an empty result reads as the same types as a full one)
+        Dim item = "(?<=(?:\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?|,)\s*)(?<e>(?:[^(),']|'[^']*'|\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\))+?)\s+as\s+[\[""]?(?<a>\w+)[\]""]?(?=\s*(?:,|\bfrom\b|\)|$))"
+        For Each m As Match In Regex.Matches(sql, item, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim e = m.Groups("e").Value.Trim(), a = m.Groups("a").Value.ToLowerInvariant()
+            If Regex.IsMatch(e, "^count\s*\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\)$", RegexOptions.IgnoreCase) Then
+                hints(a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d+$") Then
+                hints("?" & a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d*\.\d+$|[*/]|\b(sum|avg)\s*\(", RegexOptions.IgnoreCase) AndAlso Not e.StartsWith("'") Then
+                hints("?" & a) = "float"
+            End If
+        Next
         Return hints
     End Function
 

@@ -519,6 +519,23 @@ Public Class TdsSession
         Return cmd
     End Function
 
+    ''' <summary>Adds the type hints of the views a query reads (their aliases' CAST, COUNT ...), where it has none of its own.</summary>
+    Private Sub ViewHints(stmt As String, hints As Dictionary(Of String, String))
+        Dim views As New List(Of String)
+        Using cmd = Command("SELECT name, sql FROM main.sqlite_master WHERE type = 'view'", Nothing)
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    If Regex.IsMatch(stmt, "\b(from|join)\s+(\[?dbo\]?\.)?\[?" & Regex.Escape(r.GetString(0)) & "\b", RegexOptions.IgnoreCase) Then views.Add(r.GetString(1))
+                End While
+            End Using
+        End Using
+        For Each v In views
+            For Each h In TSql.TypeHints(v)
+                If Not hints.ContainsKey(h.Key) Then hints(h.Key) = h.Value
+            Next
+        Next
+    End Sub
+
     Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
         stmt = Regex.Replace(stmt, "@@trancount\b", TranCount.ToString(), RegexOptions.IgnoreCase)
         Using cmd = Command(TSql.Translate(stmt), parameters)
@@ -531,6 +548,7 @@ Public Class TdsSession
                 End If
                 Dim columns = New ResultColumn(reader.FieldCount - 1) {}
                 Dim hints = TSql.TypeHints(stmt)
+                ViewHints(stmt, hints)
                 For i = 0 To reader.FieldCount - 1
                     columns(i) = New ResultColumn With {.Name = reader.GetName(i), .Declared = reader.GetDataTypeName(i)}
                 Next

@@ -167,6 +167,7 @@ Public Module TdsValues
                 c.Kind = "nvarchar"
             Case Else
                 c.Kind = InferKind(rows, index)
+                If hints.ContainsKey("?" & c.Name.ToLowerInvariant()) AndAlso rows.All(Function(r) r(index) Is Nothing OrElse TypeOf r(index) Is DBNull) Then c.Kind = hints("?" & c.Name.ToLowerInvariant())
         End Select
     End Sub
 

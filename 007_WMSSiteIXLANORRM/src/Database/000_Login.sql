@@ -117,6 +117,10 @@ GO
 -- The stock-age screens and reports group stock by age in days: up to interval 1, to 2, to 3, and older.
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('StockAge_Interval1', '30'), ('StockAge_Interval2', '60'), ('StockAge_Interval3', '90')
 GO
+-- The main menu's layout item and button open the warehouse dashboard (041) only when this is "1"; the dashboard
+-- reads the SKU picture folder (empty: none).
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WAREHOUSE_NEW_VERSION', '1'), ('DEFAULT_IMAGE_PATH_SKU', '')
+GO
 CREATE FUNCTION [dbo].[udf_getStockAgeInterval] (@Interval int)
 RETURNS int
 AS

@@ -33,6 +33,14 @@ CREATE TABLE [dbo].[config_Reference](
 	[Seq] [int] NULL
 )
 GO
+-- The stock search fields the dashboard and the stock screens offer (Field_Name: a column of VIEW_LocationBalance):
+-- 102 the reference numbers, 103 the other fields.
+INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) VALUES
+(102, 'Order_No', N'เลขที่ใบรับสินค้า', N'Receive No', 1), (102, 'PO_No', N'เลขที่ใบสั่งซื้อ', N'PO No', 2),
+(102, 'Ref_No1', N'เลขที่อ้างอิง 1', N'Ref No 1', 3), (102, 'Ref_No2', N'เลขที่อ้างอิง 2', N'Ref No 2', 4),
+(103, 'Tag_No', N'เลขที่แท็ก', N'Tag No', 1), (103, 'PLot', N'ล็อต', N'Lot', 2),
+(103, 'Serial_No', N'หมายเลขซีเรียล', N'Serial No', 3), (103, 'Str1', N'อื่นๆ 1', N'Other 1', 4)
+GO
 CREATE TABLE [dbo].[config_UserByCustomer](
 	[config_UserByCustomer_Index] [varchar](13) NULL,
 	[User_Index] [varchar](13) NULL,

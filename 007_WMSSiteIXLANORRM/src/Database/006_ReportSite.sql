@@ -606,14 +606,17 @@ CREATE TABLE [dbo].[VIEW_RPT_SpaceUsedByCustomer](
 	[Percent_Graph] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SpaceUsedByProductType](
-	[ProductType_Index] varchar(50) NULL,
-	[ProductType_Des] nvarchar(255) NULL,
-	[Space_Count] int NULL,
-	[Percent_Use_ProductType] decimal(18,4) NULL,
-	[Percent_All_ProductType] decimal(18,4) NULL,
-	[Percent_Graph] float NULL
-)
+-- Locations holding stock per product type and room, as shares of the used (Space_Used) and of all locations
+-- (the dashboard's product-type pie and its "Other" slice count the same way).
+CREATE VIEW [dbo].[VIEW_RPT_SpaceUsedByProductType] AS
+SELECT Warehouse_Index, Room_Index, ProductType_Index, MAX(ProductType_Des) AS ProductType_Des,
+       COUNT(DISTINCT Location_Index) AS Space_Count,
+       CAST(COUNT(DISTINCT Location_Index) AS Decimal(18, 2)) / NULLIF((SELECT CAST(COUNT(*) AS Decimal(18, 2)) FROM ms_Location WHERE Space_Used = 1), 0) * 100 AS Percent_Use_ProductType,
+       CAST(COUNT(DISTINCT Location_Index) AS Decimal(18, 2)) / NULLIF((SELECT CAST(COUNT(*) AS Decimal(18, 2)) FROM ms_Location), 0) * 100 AS Percent_All_ProductType,
+       0.0 AS Percent_Graph
+FROM VIEW_LocationBalance
+WHERE Qty_Bal > 0
+GROUP BY Warehouse_Index, Room_Index, ProductType_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SpaceUtilize_GroupByWH](
 	[Warehouse_Index] varchar(50) NULL,

@@ -124,4 +124,18 @@ Public Class Part006Tests
         Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
         Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
     End Sub
+    ''' <summary>The space-utilisation report (opened from the dashboard) charts each warehouse's used and free quantity.</summary>
+    <Fact>
+    Public Sub SpaceUtilization_ChartsEachWarehousesUsedAndFreeQuantity()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T006W1', 0, 'T006 store', 'T006W1')")
+        Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Max_Qty, Current_Qty, status_id) VALUES ('T006L1', 'T006W1', 100, 40, 0)")
+        Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Max_Qty, Current_Qty, status_id) VALUES ('T006L2', 'T006W1', 100, 100, 0)")
+        Using frm As New frmSpaceUtilization
+            ShowWithoutMessages(frm)
+            Dim chart = Find(Of C1.Win.C1Chart.C1Chart)(frm, "chartSpaceUtilization")
+            Dim row = DirectCast(chart.DataSource, DataSet).Tables(0).Select("WareHouse_Name = 'T006 store'").Single
+            Assert.Equal(140.0, CDbl(row("Use_Qty")))
+            Assert.Equal(60.0, CDbl(row("Free_Qty")))
+        End Using
+    End Sub
 End Class

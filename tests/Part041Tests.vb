@@ -92,4 +92,48 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The dashboard (main menu, layout): choosing a room draws its racks and counts its locations, used and free;
+    ''' a room without locations leaves the counters as they were. No message shows.
+    ''' </summary>
+    <Fact>
+    Public Sub Dashboard_ChoosingARoom_DrawsItsRacks_AndCountsUsedAndFreeLocations()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041DW', 0, 'T041 store', 'T041DW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041DR', 0, 'T041DW', 'R1', 'Room A', 1)")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041DE', 0, 'T041DW', 'R2', 'Room B', 2)")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index, status_id) VALUES ('T041DP', 'T041DT', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index, status_id) VALUES ('T041DS', 'T041DS', 'T041DP', 0)")
+        For k = 1 To 3
+            Exec("INSERT INTO ms_Layout (Layout_Index, ControlType, ObjectName, ObjectType, BackColor, BackGroundImageLayout, SizeWidth, SizeHeight, LocationX, LocationY, status_id, Room_Index, Warehouse_Index) " &
+                 "VALUES ('T041DL" & k & "', 'RECTANGLE', 'Rack" & k & "', 'Rack_horizontal', -16776961, 3, 150, 40, 40, " & k * 70 & ", 0, 'T041DR', 'T041DW')")
+            Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Room_Index, Layout_Index, Max_Qty, Current_Qty, Action_Id, status_id) " &
+                 "VALUES ('T041DL" & k & "', 'T041DW', 'T041DR', 'T041DL" & k & "', 100, " & If(k < 3, k * 40, 0) & ", 1, 0)")
+        Next
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041DB1', 'T041DL1', 'T041DS', 40), ('T041DB2', 'T041DL2', 'T041DS', 80)")
+        Dim messages As New List(Of String)
+        Using frm As New frmVRWH_DashBoard, closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            messages.Add(box.Text & ": " & String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+            Dim choose = Sub(room As String)
+                             DirectCast(find("cboWareHouse"), ComboBox).SelectedValue = "T041DW"
+                             DirectCast(find("cboRoom"), ComboBox).SelectedValue = room
+                             GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(find("cboRoom"), {EventArgs.Empty})
+                         End Sub
+            choose("T041DR")
+            Assert.Equal({"3", "2", "1", "3"}, {"txtLocation_Num", "txtLocation_Use", "txtLocation_Empty", "txt_Location_active"}.Select(Function(n) find(n).Text).ToArray)
+            Assert.Equal({"T041DL1", "T041DL2", "T041DL3"}, find("pnlWareHouse").Controls.OfType(Of PictureBox).Select(Function(p) p.Name).OrderBy(Function(n) n).ToArray)
+            choose("T041DE")
+            Assert.Equal("3", find("txtLocation_Num").Text)
+            Assert.Empty(find("pnlWareHouse").Controls.OfType(Of PictureBox))
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
 End Class

@@ -121,6 +121,9 @@ GO
 -- reads the SKU picture folder (empty: none).
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WAREHOUSE_NEW_VERSION', '1'), ('DEFAULT_IMAGE_PATH_SKU', '')
 GO
+-- The SKU barcode label format that 005 frmPrintBarcode prints (a file in the program's folder).
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('DEFAULT_BARCODE_SKU_TEMPLATE', 'SKU_Barcode.btw')
+GO
 CREATE FUNCTION [dbo].[udf_getStockAgeInterval] (@Interval int)
 RETURNS int
 AS

@@ -68,10 +68,9 @@ namespace SetDefaultPrinter
             dt.Columns.Add("PALLET");
             dt.Columns.Add("BOX");
             dr = dt.NewRow();
-            // Both lists must have a selection here. With no printers found, SelectedValue is
-            // null.
-            dr["PALLET"] = ComboBox1.SelectedValue.ToString();
-            dr["BOX"] = ComboBox2.SelectedValue.ToString();
+            // With no printer chosen (none found), SelectedValue is null and the printer is saved empty.
+            dr["PALLET"] = Convert.ToString(ComboBox1.SelectedValue);
+            dr["BOX"] = Convert.ToString(ComboBox2.SelectedValue);
             dt.Rows.Add(dr);
             // This overwrites ConfigPrinter.xml in the program's folder with a single row.
             dt.WriteXml(System.Windows.Forms.Application.StartupPath + "/ConfigPrinter.xml");

@@ -78,4 +78,90 @@ Public Class Part008Tests
         Assert.Equal(newSerial & "|AS-NEW|desk", Scalar("SELECT Serial_No + '|' + Asset_No + '|' + Description FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & first & "'"))
         Assert.Equal(otherSerial, Scalar("SELECT Serial_No FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & other & "'"))
     End Sub
+
+    <Fact>
+    Public Sub StockCard_OpensAndTotalsTheCustomersMovementsBySku()
+        Dim customer = NewIndex()
+        For Each row In {"'" & NewIndex() & "', 1, 10, 0", "'" & NewIndex() & "', 2, 0, 3"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "INSERT INTO tb_Transaction (Transaction_Index, Process_Id, Qty_In, Qty_Out, Transaction_Id, Sku_Index, Tag_No, Customer_Index, Transation_Date) " &
+                              "VALUES (" & row & ", 'RC1', '0010000000007', 'TAG-1', '" & customer & "', '2024-05-02')"
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim totals As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmStockCard_V2
+                    frm.Show()
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    Dim dt = CType(GetType(frmStockCard_V2).GetMethod("Set_strSQL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing), DataTable)
+                    totals = dt.Rows.Count & "|" & frm.Controls.Find("txtSum_In", True)(0).Text & "|" & frm.Controls.Find("txtSum_Out", True)(0).Text
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("2|10|3", totals)
+    End Sub
+
+    <Fact>
+    Public Sub StockOnHand_OpensAndListsTheCustomersBalanceByCondition()
+        Dim customer = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, PLot, Qty_Bal) VALUES ('" & customer & "', '0010000000007', '" & customer & "', 'P1', 12)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmCheckStock_By_Condition_bak
+                    frm.Show()
+                    CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    Dim dt = frm.Query(frm.SetCondition_forSearch())
+                    found = dt.Rows.Count & "|" & dt.Rows(0)("Qty_Bal").ToString
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("1|12", found)
+    End Sub
+
+    <Fact>
+    Public Sub StockAge_FindsThePalletsReceivedWithinTheAgeRange_WithTheirDaysToExpiry()
+        Dim customer = NewIndex()
+        For Each statement In {"INSERT INTO tb_Order (Order_Index, Order_No, Order_Date) VALUES ('" & customer & "', 'RC1', '" & Today.AddDays(-10).ToString("yyyy-MM-dd") & "')",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Order_Index, Qty_Bal, Mfg_Date, Exp_Date) VALUES ('" & customer & "', '0010000000007', '" & customer & "', '" & customer & "', 5, '" &
+                               Today.AddDays(-40).ToString("yyyy-MM-dd") & "', '" & Today.AddDays(30).ToString("yyyy-MM-dd") & "')"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmCheckStock_By_Age
+                    frm.Show()
+                    frm.Controls.Find("txtCustomer_Id", True)(0).Tag = customer
+                    For Each range In {"5-15", "20-30"}
+                        frm.Controls.Find("txtFromAge", True)(0).Text = range.Split("-"c)(0)
+                        frm.Controls.Find("txtToAge", True)(0).Text = range.Split("-"c)(1)
+                        Dim db As New DBType_SQLServer
+                        db.SetSQLString = frm.Set_strSQL()
+                        db.EXEC_DataAdapter()
+                        found &= String.Join(",", db.GetDataTable.AsEnumerable.Select(Function(r) r("AgeCountFromReceive").ToString & "/" & r("AgeRemain").ToString)) & ";"
+                    Next
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("10/30;;", found)
+    End Sub
 End Class

@@ -632,43 +632,52 @@ CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
 	[SalesOrder_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
-	[TransferCode_Index] [varchar](50) NULL,
-	[TFC] [varchar](100) NULL,
-	[sku_index] [varchar](50) NULL,
-	[ratio] [float] NULL
-)
+-- The lines of an item-code transfer as its confirmation (008 TransferCodeTransaction.BalTran) posts them:
+-- the line, its document, the balance it comes from, the receive date and product type, the location aliases.
+CREATE VIEW [dbo].[VIEW_TransferCodeLocation_Confirm] AS
+SELECT TCL.*, TCL.Plot AS PLot, TCL.From_LocationBalance_Index AS LocationBalance_Index,
+       TC.TransferCode_No, TC.TransferCode_Date, TC.Customer_Index, TC.DocumentType_Index,
+       O.Order_Date, P.ProductType_Index, FL.Location_Alias AS From_Location_Alias, TL.Location_Alias AS To_Location_Alias
+FROM tb_TransferCodeLocation TCL
+INNER JOIN tb_TransferCode TC ON TC.TransferCode_Index = TCL.TransferCode_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TCL.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TCL.Old_Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location FL ON FL.Location_Index = TCL.From_Location_Index
+LEFT JOIN ms_Location TL ON TL.Location_Index = TCL.To_Location_Index
+WHERE ISNULL(TCL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder](
-	[Order_Index] [varchar](13) NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Plot] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL
-)
+-- What went out of a receive order (008 frmCheckStock_By_Order's lower grid): each picked location line of a
+-- withdrawal with its document, tag, location, product, packages and item status.
+CREATE VIEW [dbo].[VIEW_WithdrawItemLocation_ForStockByOrder] AS
+SELECT WL.Order_Index, WL.Sku_Index, WL.Plot, WL.Plot AS PLot, WL.ItemStatus_Index, W.Withdraw_Date, W.Withdraw_No,
+       PS.Description AS ProcessStatus, WL.Tag_No, L.Location_Alias, WL.WithdrawItemLocation_Index, S.Sku_Id AS SKU_Id,
+       P.Product_Name_th AS SKU_Description_th, WL.Qty, WPK.Description AS Withdraw_Package, WL.Total_Qty,
+       SPK.Description AS SKU_Package, WL.Volume, WL.Weight, IST.Description AS ItemStatus, WL.add_by AS Add_By
+FROM tb_WithdrawItemLocation WL
+INNER JOIN tb_Withdraw W ON W.Withdraw_Index = WL.Withdraw_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
+LEFT JOIN ms_Location L ON L.Location_Index = WL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = WL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package WPK ON WPK.Package_Index = WL.Package_Index
+LEFT JOIN ms_Package SPK ON SPK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = WL.ItemStatus_Index
+WHERE ISNULL(WL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawReserveLocation](
-	[Qty_Bal] [float] NULL,
-	[sKU_Index] [varchar](50) NULL,
-	[Barcode1] [nvarchar](255) NULL,
-	[Barcode2] [nvarchar](255) NULL,
-	[RFIDCode] [nvarchar](255) NULL,
-	[PLot] [varchar](50) NULL,
-	[ERP_Location] [nvarchar](100) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[TAG_NO] [varchar](50) NULL,
-	[Total_Qty] [float] NULL,
-	[TAG_Index] [varchar](50) NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[WithdrawItemLocation_Index] [varchar](13) NULL,
-	[QTY] [float] NULL,
-	[Order_Index] [varchar](13) NULL,
-	[LocationBalance_Index] [varchar](13) NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[package_Index] [varchar](13) NULL,
-	[Withdraw_Index] [varchar](13) NULL,
-	[Ratio] [float] NULL,
-	[Location_Index] [varchar](13) NULL
-)
+-- The stock a pick may still take: each location balance with its free quantity (Qty_Bal less what is
+-- reserved) as Qty_Bal / Total_Qty, in its own package (QTY) and with the tag it stands on.
+CREATE VIEW [dbo].[VIEW_WithdrawReserveLocation] AS
+SELECT LB.Qty_Bal - ISNULL(LB.ReserveQty, 0) AS Qty_Bal, LB.Sku_Index AS sKU_Index, S.Barcode1, S.Barcode2, S.RFIDCode,
+       LB.PLot, ISNULL(LB.ERP_Location, '') AS ERP_Location, LB.ItemStatus_Index, LB.Tag_No AS TAG_NO,
+       LB.Qty_Bal - ISNULL(LB.ReserveQty, 0) AS Total_Qty, ISNULL(T.TAG_Index, '') AS TAG_Index,
+       ISNULL(LB.OrderItem_Index, '') AS OrderItem_Index, CAST(NULL AS varchar(13)) AS WithdrawItemLocation_Index,
+       (LB.Qty_Bal - ISNULL(LB.ReserveQty, 0)) / ISNULL(NULLIF(LB.Ratio, 0), 1) AS QTY, LB.Order_Index,
+       LB.LocationBalance_Index, CAST(NULL AS varchar(13)) AS WithdrawItem_Index, LB.Package_Index AS package_Index,
+       CAST(NULL AS varchar(13)) AS Withdraw_Index, ISNULL(NULLIF(LB.Ratio, 0), 1) AS Ratio, LB.Location_Index
+FROM tb_LocationBalance LB
+LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = LB.Tag_No AND T.OrderItem_Index = LB.OrderItem_Index
 GO
 -- Finished-goods receipts read from the interface database (InventoryFR.ListInventoryFR bulk-copies them here, in
 -- the order of its SELECT, under the caller's GuID, joins them to the receipts made, and deletes them again).
@@ -985,10 +994,35 @@ CREATE TABLE [dbo].[VIEW_AdjustItemLocation](
 	[Adjust_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_AdjustItemLocation_Update](
-	[Location_Alias] [nvarchar](255) NULL,
-	[Adjust_Index] [varchar](13) NULL
-)
+-- The lines of a count document as the count and confirm screens show them (016 frmAdjust_Update in
+-- UPDATE mode, frmAdjust_Confirm_Update): the line with its book quantity (SUM_QTY), its count and status.
+CREATE VIEW [dbo].[VIEW_AdjustItemLocation_Update] AS
+SELECT AIL.AdjustItemLocation_Index, AIL.Adjust_Index, AIL.Tag_No, L.Location_Alias, AIL.Location_Index,
+       AIL.LocationBalance_Index, S.Sku_Id, AIL.Sku_Index, P.Product_Name_th, P.Product_Name_en,
+       IST.Description AS ItemStatus_Des, AIL.ItemStatus_Index, PT.Description AS ProductType_Des,
+       O.Order_Date, O.Order_No, AIL.Order_Index, AIL.Mfg_date AS Mfg_Date, AIL.Exp_Date, AIL.Plot, AIL.Lot_No,
+       AIL.Serial_No, AIL.Qty_Bal AS SUM_QTY, AIL.Weight_Bal AS SUM_Weight, AIL.Volume_Bal AS SUM_Volume,
+       AIL.Weight_Bal, AIL.Volume_Bal, PK.Description AS Package_sku, AIL.Qty_1st_Count,
+       AIL.Qty_1st_Count AS Count_1st_Total_Qty, AIL.Qty_2nd_Count AS Count_2nd_Total_Qty,
+       AIL.Qty_3rd_Count AS Count_3rd_Total_Qty, AIL.Weight_1st_Count AS Count_1st_Weight,
+       AIL.Weight_2nd_Count AS Count_2nd_Weight, AIL.Weight_3rd_Count AS Count_3rd_Weight,
+       AIL.Volume_1st_Count AS Count_1st_Volume, AIL.Volume_2nd_Count AS Count_2nd_Volume,
+       AIL.Volume_3rd_Count AS Count_3rd_Volume, AIL.Adjust_Qty, C.Customer_Name, AIL.Str1 AS Reference1,
+       AIL.Str2 AS Reference2, AIL.ItemComment,
+       CASE L.Action_Id WHEN 0 THEN N'ปิด' WHEN 1 THEN N'ใช้งาน' WHEN 2 THEN N'จอง' WHEN 3 THEN N'บล็อก' WHEN 4 THEN N'บล็อกเบิก' END AS Status_Th,
+       L.Action_Id, LB.ERP_Location, AIL.Adjust_User, AIL.Adjust_TimeStamp, AIL.Status AS adjustitem_status,
+       AIL.Old_Action_Id
+FROM tb_AdjustItemLocation AIL
+INNER JOIN tb_Adjust A ON A.Adjust_Index = AIL.Adjust_Index
+LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
+LEFT JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = AIL.LocationBalance_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = AIL.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN tb_Order O ON O.Order_Index = AIL.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = A.Customer_Index
 GO
 CREATE VIEW [dbo].[VIEW_Asset] AS
 SELECT AB.*,
@@ -1065,34 +1099,24 @@ CREATE TABLE [dbo].[VIEW_ChargeStorageUnLoad](
 	[Customer_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Product_Name_en] [nvarchar](255) NULL,
-	[Product_Name_th] [nvarchar](255) NULL,
-	[str1] [nvarchar](100) NULL,
-	[Package_sku] [nvarchar](255) NULL,
-	[PLot] [varchar](50) NULL,
-	[PO_No] [nvarchar](255) NULL,
-	[ItemStatus_Des] [nvarchar](255) NULL,
-	[Item_Package] [varchar](100) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Ref_No2] [varchar](50) NULL,
-	[Ref_No3] [varchar](50) NULL,
-	[Ref_No4] [varchar](50) NULL,
-	[Ref_No5] [varchar](50) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[Exp_Date] [datetime] NULL,
-	[str5] [nvarchar](100) NULL,
-	[Qty_Bal] [float] NULL,
-	[Qty_Item_Bal] [float] NULL,
-	[Weight_Bal] [float] NULL,
-	[Volume_Bal] [float] NULL,
-	[OrderItem_Price_Bal] [float] NULL,
-	[Location_Alias] [nvarchar](255) NULL,
-	[Customer_Id] [nvarchar](255) NULL,
-	[Customer_Name] [nvarchar](255) NULL
-)
+-- Stock on hand by condition (008 frmCheckStock_By_Condition_bak): each location balance with its product,
+-- package, item status, receive order, location and customer, and the indexes its filters use.
+CREATE VIEW [dbo].[VIEW_CheckStock_By_Condition] AS
+SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_en, P.Product_Name_th, S.Str1 AS str1, PK.Description AS Package_sku,
+       LB.PLot, O.PO_No, IST.Description AS ItemStatus_Des, IPK.Description AS Item_Package, O.Ref_No1, O.Ref_No2,
+       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, S.Str5 AS str5, LB.Qty_Bal, LB.Qty_Item_Bal,
+       LB.Weight_Bal, LB.Volume_Bal, LB.OrderItem_Price_Bal, L.Location_Alias, C.Customer_Id, C.Customer_Name,
+       LB.Customer_Index, P.ProductType_Index, LB.ItemStatus_Index, L.Warehouse_Index, L.Room_Index,
+       O.Order_Date AS OrderDate
+FROM tb_LocationBalance LB
+LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = LB.Package_Index
+LEFT JOIN ms_Package IPK ON IPK.Package_Index = LB.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = LB.ItemStatus_Index
+LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = LB.Customer_Index
 GO
 CREATE TABLE [dbo].[VIEW_Delivery](
 	[customer_index] [varchar](50) NULL,
@@ -1143,28 +1167,39 @@ CREATE TABLE [dbo].[VIEW_Location_Search](
 	[status_id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_LocationBalance_Adjust_Group_Update](
-	[tag_no] [varchar](50) NULL,
-	[SUM_QTY] [float] NULL,
-	[Status_Th] [varchar](100) NULL,
-	[Action_Id] [int] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Location_Index] [varchar](13) NULL,
-	[Location_Alias] [nvarchar](255) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Product_Name_th] [nvarchar](255) NULL,
-	[Product_Index] [varchar](50) NULL,
-	[ProductType_Des] [nvarchar](255) NULL,
-	[Package_sku] [nvarchar](255) NULL,
-	[ProductType_Index] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[ItemStatus_Des] [nvarchar](255) NULL,
-	[Plot] [varchar](50) NULL,
-	[Warehouse_Index] [varchar](13) NULL,
-	[Room] [nvarchar](255) NULL,
-	[ADJUST_GROUP] [varchar](100) NULL,
-	[ADJUST_Update] [datetime] NULL
-)
+CREATE VIEW [dbo].[VIEW_LocationBalance_Adjust_Group_Update] AS
+SELECT LB.Tag_No AS tag_no,
+       LB.Qty_Bal AS SUM_QTY,
+       LB.Weight_Bal AS SUM_Weight,
+       LB.Volume_Bal AS SUM_Volume,
+       CASE L.Action_Id WHEN 0 THEN N'ปิด' WHEN 1 THEN N'ใช้งาน' WHEN 2 THEN N'จอง' WHEN 3 THEN N'บล็อก' WHEN 4 THEN N'บล็อกเบิก' END AS Status_Th,
+       L.Action_Id,
+       LB.Sku_Index,
+       LB.Location_Index,
+       L.Location_Alias,
+       S.Sku_Id,
+       P.Product_Name_th,
+       S.Product_Index,
+       PT.Description AS ProductType_Des,
+       PK.Description AS Package_sku,
+       P.ProductType_Index,
+       LB.ItemStatus_Index,
+       IST.Description AS ItemStatus_Des,
+       LB.PLot AS Plot,
+       LB.Customer_Index,
+       L.Warehouse_Index,
+       L.Room_Index AS Room,
+       L.Lock,
+       L.Row,
+       L.Level
+FROM tb_LocationBalance LB
+INNER JOIN ms_Location L ON LB.Location_Index = L.Location_Index
+LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
+LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
+LEFT JOIN ms_Package PK ON LB.Package_Index = PK.Package_Index
+LEFT JOIN ms_ItemStatus IST ON LB.ItemStatus_Index = IST.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
+WHERE LB.Qty_Bal > 0
 GO
 -- The blank (stockless) locations the pallet-slip screens reserve for pallets still to come (clsPrintBarcode:
 -- GetLocationBlank, frmUnLocationReserve), counted in one row by pallet size: a location on an upper rack level
@@ -1302,9 +1337,12 @@ CREATE TABLE [dbo].[VIEW_Order_PopUp](
 	[Order_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- One receive line with what it brought, for putting it away (JobOrderTransaction.getProductSelection).
+CREATE VIEW [dbo].[VIEW_OrderAllocateQty] AS
+SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, S.Sku_Id, OI.Lot_No, OI.PLot, OI.Serial_No, OI.ItemStatus_Index,
+       OI.Package_Index, OI.Qty, OI.Total_Qty, OI.Ratio, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price
+FROM tb_OrderItem OI
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
 GO
 CREATE TABLE [dbo].[VIEW_OrderHeder](
 	[Order_Index] [varchar](13) NULL
@@ -1314,20 +1352,53 @@ CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Down](
-	[Order_Index] [varchar](13) NULL,
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The locations an order's lines were put away to (JobOrderTransaction.getProductLocation_By_OrderIndex,
+-- grdAllocate_Qty of frmJobOrderProductList): tag, location, SKU, packages, quantities, item status and pallet.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Down] AS
+SELECT OIL.Order_Index, OIL.OrderItem_Index, OIL.OrderItemLocation_Index, OIL.MixPallet, OIL.Tag_No, L.Location_Alias, S.Sku_Id,
+	P.Product_Name_th, P.Product_Name_en, T.Pallet_No AS Pallet_NO, OIL.Qty, PR.Description AS PackageRecieve, OIL.Total_Qty,
+	PS.Description AS PackageSKU, OIL.Qty_Item, OIL.OrderItem_Price, OIL.PLot AS Plot, IST.Description AS ItemStatus,
+	PT.pallet_Name AS Pallet_Name, OIL.Pallet_Qty, OIL.Ratio, OIL.Location_Index, OIL.Sku_Index
+FROM tb_OrderItemLocation OIL
+LEFT JOIN ms_Location L ON L.Location_Index = OIL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OIL.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OIL.ItemStatus_Index
+LEFT JOIN ms_PalletType PT ON PT.PalletType_Index = OIL.PalletType_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = OIL.Tag_No AND T.OrderItem_Index = OIL.OrderItem_Index
+WHERE ISNULL(OIL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Top](
-	[OrderItem_Index] [varchar](50) NULL,
-	[Total_Qty] [float] NULL
-)
+-- The receive lines of an order still to put away (JobOrderTransaction.getOrderItemDetail, grdOrderItem of
+-- frmJobOrderProductList): the line's SKU, product, packages, lot, item status and definition and its quantities; the
+-- caller subtracts what tb_OrderItemLocation already holds.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Top] AS
+SELECT OI.Order_Index, OI.OrderItem_Index, OI.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, S.Str1 AS SKU_Description,
+	OI.Str1 AS str1, OI.Str2 AS str2, OI.Str5 AS str5, OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price,
+	OI.Package_Index, PR.Description AS PackageRecieve, PS.Description AS PackageSKU, PI.Description AS Item_Package, OI.Plot AS PLot,
+	OI.ItemStatus_Index, IST.Description AS ItemStatus_Description, OI.Pallet_Qty, OI.ItemDefinition_Index, ID.ItemDefinition_Name,
+	OI.Serial_No, OI.Lot_No, OI.Ratio, OI.Seq
+FROM tb_OrderItem OI
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OI.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PI ON PI.Package_Index = OI.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_Index
+WHERE ISNULL(OI.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderTruckInDetail](
-	[Status_Id] [int] NULL,
-	[Order_Index] [varchar](13) NULL
-)
+-- The trucks and containers that brought a receive order (tb_OrderTruckIn.getOrderTruckInDetail, grdOrderTruckIn of
+-- the receive screen): container size from the container master, vehicle type from its master.
+CREATE VIEW [dbo].[VIEW_OrderTruckInDetail] AS
+SELECT TI.OrderTruckIn_index AS OrderTruckIn_Index, TI.Order_Index, TI.status_id AS Status_Id, TI.Container_Index,
+	CT.Description AS Container_Size, ISNULL(TI.Container_No, CT.Container_No) AS Container_No, TI.Driver_Name, TI.Vehicle_No,
+	VT.Description AS VehicleType, TI.VehicleType_Index, TI.Time_FinistLoad, TI.Time_InGate AS Time_Ingate, TI.Time_OutGate AS Time_Outgate,
+	TI.Time_StartLoad, TI.Transport_From, TI.Transport_To
+FROM tb_OrderTruckIn TI
+LEFT JOIN ms_Container CT ON CT.Container_Index = TI.Container_Index
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = TI.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_Orderview](
 	[Process_Id] [int] NULL
@@ -1942,14 +2013,25 @@ CREATE TABLE [dbo].[VIEW_SOLRITIX_TRPT_SumPickingList](
 	[WithDraw_Index] [varchar](13) NULL
 )
 GO
+-- One row per sales order (frmSoView_Update): its parties, status texts (processes 10 and 24) and line totals.
 CREATE VIEW [dbo].[VIEW_SOView] AS
 SELECT SO.*,
        C.Customer_Id AS Customer_Id,
        C.Customer_Name AS Customer_Name,
-       DT.Description AS DocumentType_Des
+       DT.Description AS DocumentType_Des,
+       CS.Company_Name, CSL.Shipping_Location_Name, CSL.Customer_Shipping_Location_Id AS Customer_Shipping_Location_ID,
+       PS.Description, PM.Description AS Status_Manifest_Des, CR.Description AS CarrierDES,
+       SI.QTY, SI.Weight, SI.Volume
 FROM tb_SalesOrder SO
 LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
 LEFT JOIN ms_DocumentType DT ON SO.DocumentType_Index = DT.DocumentType_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON CSL.Customer_Shipping_Location_Index = SO.Customer_Shipping_Location_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 10 AND PS.Status = SO.Status
+LEFT JOIN ms_ProcessStatus PM ON PM.Process_Id = 24 AND PM.Status = SO.Status_Manifest
+LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
+LEFT JOIN (SELECT SalesOrder_Index, SUM(Total_Qty) AS QTY, SUM(Weight) AS Weight, SUM(Volume) AS Volume
+           FROM tb_SalesOrderItem WHERE ISNULL(status, 0) <> -1 GROUP BY SalesOrder_Index) SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
 GO
 CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
 	[Customer_Index] [varchar](50) NULL,
@@ -1979,65 +2061,44 @@ CREATE TABLE [dbo].[VIEW_TAG_Header_Transfer](
 	[ProductionOrderTAG_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Tran_Card_StockCard](
-	[Transation_Date] [datetime] NULL,
-	[TAG_NO] [varchar](50) NULL,
-	[Process_Id] [int] NULL,
-	[Transaction_Id] [nvarchar](255) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[Sku_name_th] [nvarchar](255) NULL,
-	[Sku_name_en] [nvarchar](255) NULL,
-	[StatusName] [nvarchar](255) NULL,
-	[Package_Name] [nvarchar](255) NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[Package_Index] [varchar](13) NULL,
-	[Plot] [varchar](50) NULL,
-	[UnitWeight_Index] [varchar](13) NULL,
-	[Unit_Volume] [float] NULL,
-	[ProductSubClass_ID] [varchar](15) NULL,
-	[ProductClass_ID] [varchar](15) NULL,
-	[ProductType_ID] [varchar](15) NULL,
-	[ProductType_Index] [varchar](50) NULL,
-	[ProductClass_Index] [varchar](13) NULL,
-	[ProductSubClass_Index] [varchar](13) NULL,
-	[DocuDes] [nvarchar](255) NULL,
-	[DocumentType_index] [varchar](13) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Ref_No3] [varchar](50) NULL,
-	[Ref_No4] [varchar](50) NULL,
-	[Invoice_In] [varchar](100) NULL,
-	[Supplier_Index] [varchar](13) NULL,
-	[Receive_Location_Name] [nvarchar](255) NULL,
-	[Company_name] [nvarchar](255) NULL,
-	[Consignee_Index] [varchar](13) NULL,
-	[Ref_No2_Out] [varchar](100) NULL,
-	[Ref_No4_Out] [varchar](100) NULL,
-	[Ref_No3_Out] [varchar](100) NULL,
-	[Company_name_out] [varchar](100) NULL,
-	[Remark] [nvarchar](255) NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[Qty_In] [float] NULL,
-	[Qty_Out] [float] NULL,
-	[Qty_Bal_Begin] [float] NULL,
-	[Qty_Bal] [float] NULL,
-	[Weight_Bal_Begin] [float] NULL,
-	[Weight_In] [float] NULL,
-	[Weight_Out] [float] NULL,
-	[Weight_Bal] [float] NULL,
-	[Volume_Bal_Begin] [float] NULL,
-	[Volume_In] [float] NULL,
-	[Volume_Out] [float] NULL,
-	[Volume_Bal] [float] NULL,
-	[OrderItem_Price_Bal_Begin] [float] NULL,
-	[OrderItem_Price_In] [float] NULL,
-	[OrderItem_Price_Out] [float] NULL,
-	[OrderItem_Price_Bal] [float] NULL,
-	[Transaction_Index] [varchar](50) NULL,
-	[Volume_Sku_Bal] [float] NULL,
-	[Qty_Sku_Bal] [float] NULL,
-	[Weight_Sku_Bal] [float] NULL
-)
+-- The stock card (008 frmStockCard_V2): one row a movement of tb_Transaction with its product, item status,
+-- document type, receive order and locations; the opening balance (..._Begin) the screen fills in itself.
+CREATE VIEW [dbo].[VIEW_Tran_Card_StockCard] AS
+SELECT TR.Transaction_Index, TR.Transation_Date, TR.Tag_No AS TAG_NO, TR.Process_Id, TR.Transaction_Id, S.Sku_Id,
+       P.Product_Name_th AS Sku_name_th, P.Product_Name_en AS Sku_name_en, IST.Description AS StatusName,
+       PK.Description AS Package_Name, TR.Sku_Index, TR.ItemStatus_Index, S.Package_Index, TR.PLot AS Plot,
+       S.UnitWeight_Index, S.Unit_Volume, CAST(NULL AS varchar(15)) AS ProductSubClass_ID,
+       CAST(NULL AS varchar(15)) AS ProductClass_ID, PT.ProductType_Id AS ProductType_ID, P.ProductType_Index,
+       S.ProductClass_Index, S.ProductSubClass_Index, DT.Description AS DocuDes, TR.DocumentType_Index AS DocumentType_index,
+       O.Ref_No1, O.Ref_No3, O.Ref_No4, O.Invoice_No AS Invoice_In, O.Supplier_Index,
+       CAST(NULL AS nvarchar(255)) AS Receive_Location_Name, C.Customer_Name AS Company_name,
+       CAST(NULL AS varchar(13)) AS Consignee_Index, CAST(NULL AS varchar(100)) AS Ref_No2_Out,
+       CAST(NULL AS varchar(100)) AS Ref_No4_Out, CAST(NULL AS varchar(100)) AS Ref_No3_Out,
+       CAST(NULL AS varchar(100)) AS Company_name_out, TR.Description AS Remark, TR.OrderItem_Index,
+       ISNULL(TR.Qty_In, 0) AS Qty_In, ISNULL(TR.Qty_Out, 0) AS Qty_Out, CAST(0 AS float) AS Qty_Bal_Begin,
+       ISNULL(TR.Qty_In, 0) - ISNULL(TR.Qty_Out, 0) AS Qty_Bal, CAST(0 AS float) AS Weight_Bal_Begin,
+       ISNULL(TR.Weight_In, 0) AS Weight_In, ISNULL(TR.Weight_Out, 0) AS Weight_Out,
+       ISNULL(TR.Weight_In, 0) - ISNULL(TR.Weight_Out, 0) AS Weight_Bal, CAST(0 AS float) AS Volume_Bal_Begin,
+       ISNULL(TR.Volume_In, 0) AS Volume_In, ISNULL(TR.Volume_Out, 0) AS Volume_Out,
+       ISNULL(TR.Volume_In, 0) - ISNULL(TR.Volume_Out, 0) AS Volume_Bal, CAST(0 AS float) AS OrderItem_Price_Bal_Begin,
+       ISNULL(TR.OrderItem_Price_In, 0) AS OrderItem_Price_In, ISNULL(TR.OrderItem_Price_Out, 0) AS OrderItem_Price_Out,
+       ISNULL(TR.OrderItem_Price_In, 0) - ISNULL(TR.OrderItem_Price_Out, 0) AS OrderItem_Price_Bal,
+       TR.Volume_Sku_Bal, TR.Qty_Sku_Bal, TR.Weight_Sku_Bal, TR.Customer_Index, C.Customer_Id AS Customer_ID,
+       C.Customer_Name, TR.Tag_No, TR.PLot, CAST(NULL AS nvarchar(255)) AS Pallet_No,
+       LF.Location_Alias AS From_Location, LT.Location_Alias AS To_Location, CAST(NULL AS varchar(100)) AS IsPick_PackRework,
+       TR.add_date AS add_Date, LB.Mfg_Date, LB.Exp_Date, S.Barcode1
+FROM tb_Transaction TR
+LEFT JOIN ms_SKU S ON S.Sku_Index = TR.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = TR.ItemStatus_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = TR.DocumentType_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TR.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = TR.Customer_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = TR.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = TR.To_Location_Index
+LEFT JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = (SELECT MIN(B.LocationBalance_Index) FROM tb_LocationBalance B WHERE B.Tag_No = TR.Tag_No AND B.Sku_Index = TR.Sku_Index)
 GO
 CREATE TABLE [dbo].[VIEW_Tran_withdraw](
 	[Withdraw_No] [nvarchar](255) NULL
@@ -2098,10 +2159,23 @@ CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
 	[TransportJobType_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TruckManifest](
-	[Status_Id] [int] NULL,
-	[Vehicle_Index] [varchar](13) NULL
-)
+-- One row per vehicle (the truck board and the manifest's vehicle choice): its type, its driver (the
+-- vehicle master keeps the driver in Employee_Index), its limits and what its open manifests carry.
+CREATE VIEW [dbo].[VIEW_TruckManifest] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.VehicleType_Index, VT.Description AS VehicleType,
+       V.Employee_Index AS Driver_Index, D.Driver_name AS Driver_Name, ISNULL(V.status_id, 0) AS Status_Id,
+       ISNULL(V.Weight_Vehicle, 0) AS Weight_Vehicle, ISNULL(V.Volume_Vehicle, 0) AS Volume_Vehicle,
+       ISNULL(OT.Weight_OnTruck, 0) AS Weight_OnTruck, ISNULL(OT.Volume_OnTruck, 0) AS Volume_OnTruck, ISNULL(OT.Bill_OnTruck, 0) AS Bill_OnTruck,
+       CASE WHEN ISNULL(V.Weight_Vehicle, 0) > 0 THEN ISNULL(OT.Weight_OnTruck, 0) * 100.0 / V.Weight_Vehicle ELSE 0 END AS Weight_Percent,
+       CASE WHEN ISNULL(V.Volume_Vehicle, 0) > 0 THEN ISNULL(OT.Volume_OnTruck, 0) * 100.0 / V.Volume_Vehicle ELSE 0 END AS Volume_Percent
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
+LEFT JOIN ms_Driver D ON D.Driver_Index = V.Employee_Index
+LEFT JOIN (SELECT TM.Vehicle_Index, SUM(I.Weight_Shipped) AS Weight_OnTruck, SUM(I.Volume_Shipped) AS Volume_OnTruck, COUNT(*) AS Bill_OnTruck
+           FROM tb_TransportManifest TM
+           INNER JOIN tb_TransportManifestItem I ON I.TransportManifest_Index = TM.TransportManifest_Index
+           WHERE TM.Status NOT IN (-1, 2) AND ISNULL(I.Status, 0) <> -1
+           GROUP BY TM.Vehicle_Index) OT ON OT.Vehicle_Index = V.Vehicle_Index
 GO
 CREATE TABLE [dbo].[VIEW_TSS_AssignJob_Detail](
 	[DocumentPlan_No] [varchar](13) NULL,
@@ -2121,32 +2195,17 @@ CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
 	[TAG_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithDraw_Item](
-	[Withdraw_Index] [varchar](13) NULL,
-	[clSku_ID] [varchar](100) NULL,
-	[Str1] [nvarchar](100) NULL,
-	[sku_Des] [nvarchar](255) NULL,
-	[Total_Qty] [float] NULL,
-	[clMfgDate] [datetime] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[clPallet_No] [varchar](100) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[ItemDefinition_Index] [varchar](50) NULL,
-	[clSku_Index] [varchar](13) NULL,
-	[clSku_Des] [varchar](100) NULL,
-	[ItemDefinition_Name_th] [nvarchar](255) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Pallet_No] [nvarchar](255) NULL,
-	[Exp_Date] [datetime] NULL,
-	[Weight] [float] NULL,
-	[clExpDate] [datetime] NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[PLot] [varchar](50) NULL,
-	[clWithdrawItem_Index] [varchar](13) NULL,
-	[Volume] [float] NULL
-)
+-- The lines of a withdrawal with their references (frmWithdraw_ItemView.Get_grdView): SKU, item definition, the
+-- line's references and note (Str1, Str2, Str5), quantities, lot, dates and the pallet its tags came from.
+CREATE VIEW [dbo].[VIEW_WithDraw_Item] AS
+SELECT WI.Withdraw_Index, WI.WithdrawItem_Index, WI.Sku_Index, S.Sku_Id, S.Str1 AS sku_Des, WI.ItemDefinition_Index,
+	ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th, WI.Str1, WI.Str2, WI.Str5, WI.Total_Qty, WI.Weight, WI.Volume, WI.PLot,
+	(SELECT MAX(T.Pallet_No) FROM tb_WithdrawItemLocation WIL INNER JOIN tb_Tag T ON T.TAG_No = WIL.Tag_No
+		WHERE WIL.WithdrawItem_Index = WI.WithdrawItem_Index) AS Pallet_No, WI.Mfg_Date, WI.Exp_Date
+FROM tb_WithdrawItem WI
+LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = WI.ItemDefinition_Index
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 CREATE VIEW [dbo].[VIEW_WithdrawItemLocation] AS
 SELECT WIL.*,

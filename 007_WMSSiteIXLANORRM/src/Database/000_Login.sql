@@ -123,6 +123,13 @@ GO
 -- The stock-age screens and reports group stock by age in days: up to interval 1, to 2, to 3, and older.
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('StockAge_Interval1', '30'), ('StockAge_Interval2', '60'), ('StockAge_Interval3', '90')
 GO
+-- The main menu's layout item and button open the warehouse dashboard (041) only when this is "1"; the dashboard
+-- reads the SKU picture folder (empty: none).
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WAREHOUSE_NEW_VERSION', '1'), ('DEFAULT_IMAGE_PATH_SKU', '')
+GO
+-- The SKU barcode label format that 005 frmPrintBarcode prints (a file in the program's folder).
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('DEFAULT_BARCODE_SKU_TEMPLATE', 'SKU_Barcode.btw')
+GO
 -- Receiving makes one tag per line when a line's location is given at the save (1, frmTag_Main's NormalGen), so
 -- the line is put away there and becomes stock; 0 would put nothing away.
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('AUTO_GENTAG', '1')

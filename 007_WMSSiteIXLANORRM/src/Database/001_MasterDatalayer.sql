@@ -45,6 +45,11 @@ INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Descriptio
 (108, '-11', N'แสดงทุกรายการ', 'Show All', 1), (108, 'PROCESS_IN_OUT', N'รับเข้า-เบิกออก', 'Receive and withdraw', 2),
 (108, 'PROCESS_IN', N'รับเข้า', 'Receive', 3), (108, 'PROCESS_OUT', N'เบิกออก', 'Withdraw', 4)
 GO
+-- 103: the other stock search fields the dashboard (041) offers, columns of VIEW_LocationBalance.
+INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) VALUES
+(103, 'Tag_No', N'เลขที่แท็ก', N'Tag No', 1), (103, 'PLot', N'ล็อต', N'Lot', 2),
+(103, 'Serial_No', N'หมายเลขซีเรียล', N'Serial No', 3), (103, 'Str1', N'อื่นๆ 1', N'Other 1', 4)
+GO
 CREATE TABLE [dbo].[config_UserByCustomer](
 	[config_UserByCustomer_Index] [varchar](13) NULL,
 	[User_Index] [varchar](13) NULL,

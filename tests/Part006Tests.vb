@@ -40,10 +40,14 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub OrderSummary_TheScreensQuery_ViewerShowsTheLiveReceiptsOfTheRange()
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006I1', 'T006-1', '2031-03-10 09:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006I2', 'T006-2', '2031-03-15 23:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006I3', 'T006-3', '2031-03-16 00:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006I4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006-1', '2031-03-10 09:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I1', 'T006O1')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006-2', '2031-03-15 23:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I2', 'T006O2')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006-3', '2031-03-16 00:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I3', 'T006O3')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I4', 'T006O4')")
         Using screen As New frmOrderSummary
             Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 3, 10)
             Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 3, 15)

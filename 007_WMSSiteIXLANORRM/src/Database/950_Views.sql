@@ -46,7 +46,8 @@ SELECT LB.*,
        R.Description AS Room_Des,
        C.Customer_Id,
        W.Description AS Warehouse_Des,
-       L.Location_Id AS Location_Id
+       L.Location_Id AS Location_Id,
+       L.Layout_Index
 FROM tb_LocationBalance LB
 LEFT JOIN ms_Location L ON LB.Location_Index = L.Location_Index
 LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index

@@ -165,6 +165,47 @@ Public Class Part020Tests
         Assert.True(config.getConfig_Key_USE(key))
         Assert.Equal("True", config.getConfig_Key_DEFUALT(key))
     End Sub
+
+    ''' <summary>The storage charge of an invoice's withdrawals, day by day (getReport_StorageCharge_WithDraw runs
+    ''' spCalculateRateDaily_WithDraw for each withdrawn item): the customer's rate tier for the quantity, times the
+    ''' quantity and the days kept after the free days, never below the tier's minimum.</summary>
+    <Fact>
+    Public Sub StorageChargeOfWithdrawals_UsesTheRateTierAndTheDaysAfterTheFreeOnes()
+        Dim t = "T20W" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Exec("INSERT INTO svar_StorageCharge (StorageCharge_Index, Customer_Index, QtyStart, QtyEnd, Rate, Minimumrate, Unit_Index, FreeDay, status_id) VALUES " &
+             "('" & t & "1', '" & t & "', '0', '100', 2, 50, '1', 5, 0), ('" & t & "2', '" & t & "', '101', '', 1.5, 0, '1', 5, 0)")
+        Exec("INSERT INTO VIEW_STORAGECHARGE_WITHDRAW (Invoice_Index_StorageCharge, NumDay, WithDraw_Index, Order_date, WithDraw_No, WithDraw_date, Customer_Index, OrderItem_Index, Total_Qty, Weight, Volume) VALUES " &
+             "(NULL, 20, '" & t & "A', '2030-03-01', '" & t & "A', '2030-03-21', '" & t & "', 'I1', 20, 2, 1), (NULL, 20, '" & t & "B', '2030-03-01', '" & t & "B', '2030-03-21', '" & t & "', 'I2', 150, 2, 1), " &
+             "(NULL, 6, '" & t & "C', '2030-03-15', '" & t & "C', '2030-03-21', '" & t & "', 'I3', 1, 1, 1)")
+        Try
+            Call New svar_StorageCharge().getReport_StorageCharge_WithDraw("")
+            Assert.Equal("600", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "A'"))
+            Assert.Equal("3375", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "B'"))
+            Assert.Equal("50", Scalar("SELECT RateTotal FROM tmp_RPT_STORAGECHARGE_WITHDRAW WHERE WithDraw_No = '" & t & "C'"))
+        Finally
+            Exec("DELETE FROM VIEW_STORAGECHARGE_WITHDRAW WHERE Customer_Index = '" & t & "'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DayEnd_ClosesEachDayWithTheOrderLinesBalance_AndKeepsTheLastDay()
+        Dim customer = NewKey()
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Order_Index, OrderItem_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) " &
+             "VALUES ('" & NewKey() & "', 'S1', 'O1', 'OI1', '" & customer & "', 1, '2024-03-01', 10, 0), ('" & NewKey() & "', 'S1', 'O1', 'OI1', '" & customer & "', 2, '2024-03-02', 0, 4)")
+        Dim day As New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save)
+
+        For Each d In {"2024/03/01", "2024/03/02", "2024/03/03"}
+            day.sp_Billing_DayEnd(d, customer)
+        Next
+        day.UpdateLastReCal(customer)
+
+        Dim where = " FROM svar_DailyBalance WHERE Customer_Index = '" & customer & "' AND add_date = '"
+        Assert.Equal("10|0|10", Scalar("SELECT CAST(Sum_QtyIn AS varchar(9)) + '|' + CAST(Sum_QtyOut AS varchar(9)) + '|' + CAST(Sum_QtyBal AS varchar(9))" & where & "2024-03-01'"))
+        Assert.Equal("0|4|6", Scalar("SELECT CAST(Sum_QtyIn AS varchar(9)) + '|' + CAST(Sum_QtyOut AS varchar(9)) + '|' + CAST(Sum_QtyBal AS varchar(9))" & where & "2024-03-02'"))
+        Assert.Equal("6|3", Scalar("SELECT CAST(Sum_QtyBal AS varchar(9)) + '|' + CAST(Num_Day AS varchar(9))" & where & "2024-03-03'"))
+        Assert.True(day.isExistItemInDaily("2024/03/03", customer))
+        Assert.Equal("6", Scalar("SELECT Sum_QtyBal FROM svar_LastRecalculate WHERE Customer_Index = '" & customer & "'"))
+    End Sub
 End Class
 
 ''' <summary>Part 020 billing jobs of issues 31 and 33: an invoice numbered from its document type and read back

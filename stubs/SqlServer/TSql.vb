@@ -172,11 +172,12 @@ Public Module TSql
     ''' <summary>The last part of a name such as [dbo].[name] or dbo.name at token k; k ends on what follows it.</summary>
     Private Function ObjectName(t As List(Of Token), ByRef k As Integer) As String
         Dim name = ""
+        While IsP(t, k, ".") : k = NextSig(t, k) : End While ' ..name: in the current database
         While At(t, k).Kind = "i"c
             name = t(k).Text.Trim(""""c)
             k = NextSig(t, k)
             If Not IsP(t, k, ".") Then Exit While
-            k = NextSig(t, k)
+            While IsP(t, k, ".") : k = NextSig(t, k) : End While
         End While
         Return name
     End Function
@@ -545,6 +546,19 @@ Public Module TSql
         ' and a select list's "alias = convert(type, ...)", also when a CASE's first branch is such a convert
         For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*(?:case\s+when\b(?:(?!\bend\b).)*?\bthen\s+)?convert\s*\(\s*(?<t>\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
+        Next
+        ' COUNT(...) AS alias is an int; an alias over arithmetic, SUM/AVG or a number (key "?alias") a float or an
+        ' int, for a result with no value to tell its type (so an empty result reads as the same types as a full one)
+        Dim item = "(?<=(?:\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?|,)\s*)(?<e>(?:[^(),']|'[^']*'|\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\))+?)\s+as\s+[\[""]?(?<a>\w+)[\]""]?(?=\s*(?:,|\bfrom\b|\)|$))"
+        For Each m As Match In Regex.Matches(sql, item, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim e = m.Groups("e").Value.Trim(), a = m.Groups("a").Value.ToLowerInvariant()
+            If Regex.IsMatch(e, "^count\s*\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\)$", RegexOptions.IgnoreCase) Then
+                hints(a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d+$") Then
+                hints("?" & a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d*\.\d+$|[*/]|\b(sum|avg)\s*\(", RegexOptions.IgnoreCase) AndAlso Not e.StartsWith("'") Then
+                hints("?" & a) = "float"
+            End If
         Next
         Return hints
     End Function

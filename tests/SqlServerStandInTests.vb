@@ -261,6 +261,10 @@ Public Class SqlServerStandInTests
         db.SetSQLString = "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Str1, Qty) VALUES ('" & index & "', '0123', NULL)"
         db.EXEC_Command()
         Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_WithdrawItem WHERE WithdrawItem_Index = '" & index & "' AND ISNULL(Qty, 0) = '0' AND LTRIM(Str1) IN (123, 7)"))
+        ' A view's CAST(... AS int) column against quoted numbers, as the expiry report filters its days left.
+        db.SetSQLString = "INSERT INTO tb_LocationBalance (LocationBalance_Index, Qty_Bal, Exp_Date) VALUES ('" & index & "', 1, DATEADD(day, 10, GETDATE()))"
+        db.EXEC_Command()
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM VIEW_StockAgeSummary_ByTag WHERE LocationBalance_Index = '" & index & "' AND AgeRemain BETWEEN '0' AND '15'"))
     End Sub
 
     <Fact>

@@ -348,15 +348,19 @@ Public Module TSql
                     t.RemoveRange(arg, comma - arg)
                     t.Insert(arg, New Token("s"c, "'" & typeText & "'"))
                 ElseIf tok.IsWord("CAST") Then
-                    ' CAST(expr AS type) -> convert('type', expr)
+                    ' CAST(expr AS type) -> convert('type', expr), but for the integer types
                     Dim close = Closing(t, nx)
                     Dim asAt = -1, m = arg
                     While m < close
                         If t(m).IsWord("AS") Then asAt = m
                         m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1)
                     End While
-                    If asAt > 0 Then
-                        Dim typeText = Join(t.GetRange(asAt + 1, close - asAt - 1)).Replace(" ", "").Replace("""", "")
+                    Dim typeText = If(asAt > 0, Join(t.GetRange(asAt + 1, close - asAt - 1)).Replace(" ", "").Replace("""", ""), "")
+                    If {"int", "bigint", "smallint", "tinyint"}.Contains(typeText.ToLowerInvariant()) Then
+                        ' SQLite's own CAST to INTEGER: a view's column so made compares with '15' as a number.
+                        t.RemoveRange(asAt + 1, close - asAt - 1)
+                        t.InsertRange(asAt + 1, {New Token("w"c, " "), New Token("i"c, "INTEGER")})
+                    ElseIf asAt > 0 Then
                         t.RemoveRange(asAt, close - asAt)
                         t.InsertRange(arg, {New Token("s"c, "'" & typeText & "'"), New Token("p"c, ","), New Token("w"c, " ")})
                         tok.Text = "convert"

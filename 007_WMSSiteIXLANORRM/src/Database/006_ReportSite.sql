@@ -695,7 +695,7 @@ SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB
        L.Room_Index, LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
        SPK.Description AS Package_sku, PK.Description AS Recive_Package, O.Order_Date, O.Order_No, LB.Tag_No,
        LB.LocationBalance_Index, LB.Volume_Bal, LB.Weight_Bal, LB.Lot_No, LB.Order_Index, C.Customer_Name, LB.Serial_No,
-       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, DATEDIFF(day, GETDATE(), LB.Exp_Date) AS AgeRemain,
+       LB.Pallet_Qty, S.Product_Index, LB.Location_Index, CAST(DATEDIFF(day, GETDATE(), LB.Exp_Date) AS int) AS AgeRemain,
        DATEDIFF(day, LB.Mfg_Date, GETDATE()) AS AgeCountFromMfg, DATEDIFF(day, O.Order_Date, GETDATE()) AS AgeCountFromReceive,
        CAST(NULL AS nvarchar(255)) AS Pallet_No, P.Product_Name_th AS SKU_Name_th, P.Product_Name_en AS SKU_Name_en,
        DATEDIFF(day, LB.Mfg_Date, LB.Exp_Date) / 2 AS AgeHalfLife, O.Ref_No2, O.Ref_No3, S.Price1,

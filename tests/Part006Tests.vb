@@ -81,7 +81,8 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub ReportQuery_NamesTheTableTheViewerChecks()
-        Exec("INSERT INTO VIEW_WithDrawSummary (Withdraw_No) VALUES ('T006W1')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('T006W1', 'T006W1', 1)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Status) VALUES ('T006WI1', 'T006W1', 1)")
         Dim ds = New Report_Basic_Data().Report_WithDrawSummary("SELECT * FROM VIEW_WithdrawSummary WHERE Withdraw_No = 'T006W1'")
         Assert.Equal(1, ds.Tables("VIEW_WithDrawSummary").Rows.Count)
     End Sub

@@ -160,4 +160,23 @@ Public Class Part033Tests
         Assert.Equal("0", balanceOf("ReserveQty"))
         Assert.Equal("0", balanceOf("ReserveQty_Item"))
     End Sub
+
+    <Fact>
+    Public Sub WithdrawFromSalesOrder_Saved_BooksTheQuantityOnTheOrderLines_AndTheOrderIsWithdrawn()
+        Dim so = NewIndex(), customer = NewIndex()
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+             " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & NewIndex() & "', '0010000000007', '" & customer & "', '0010000000002', 10, 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+        Exec("INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, Customer_Index, Status, Process_Id) VALUES ('" & so & "', 'SO" & so & "', '" & customer & "', 2, 10)")
+        Exec("INSERT INTO tb_SalesOrderItem (SalesOrderItem_Index, SalesOrder_Index, Sku_Index, Package_Index, Qty, Total_Qty, status) VALUES ('" & NewIndex() & "', '" & so & "', '0010000000007', '0010000000002', 3, 3, 2)")
+
+        Dim frm As New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW)
+        frm.ArrSalesOrder_Index.Add(so)
+        frm.SaveWithdraw(frm.PickSalesOrders(frm.ArrSalesOrder_Index), New Date(2024, 3, 2))
+        Dim db As New DBType_SQLServer With {.SetSQLString = "SELECT Status FROM tb_SalesOrder WHERE SalesOrder_Index = '" & so & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar}
+        db.EXEC_Command()
+        Assert.Equal("4", db.GetScalarOutput)
+        db.SetSQLString = "SELECT COUNT(*) FROM VIEW_RPT_SOpendingWithdraw WHERE SalesOrder_Index = '" & so & "'"
+        db.EXEC_Command()
+        Assert.Equal("0", db.GetScalarOutput)
+    End Sub
 End Class

@@ -187,6 +187,8 @@ Public Class frmReportViewerMain
                     End If
                 Case "rptStockOnHand"
                     CrystalReportViewer1.ReportSource = rpt
+                Case "14" ' frmDailyDelivery: the report master loads VIEW_Delivery by the query
+                    CrystalReportViewer1.ReportSource = rpt
                 Case "rptStockOnHand_Eng"
                     CrystalReportViewer1.ReportSource = rpt
                 Case "rptOrderSummary"

@@ -8,7 +8,8 @@ Imports System.Data.SqlClient
 ''' item pick the chosen customer's stock through the picking dialog (frmPicking_Reserv), reserved the
 ''' same way. Save writes the withdrawal
 ''' (status 1) with one item and one picked location line per line; confirming it (WithdrawTransaction
-''' .Withdraw_Confirm) then takes the reserved stock out. A withdrawal made from a reservation carries
+''' .Withdraw_Confirm) then takes the reserved stock out. Lines picked for sales orders are booked as
+''' withdrawn on their order lines, and each order becomes partly (3) or wholly withdrawn (4). A withdrawal made from a reservation carries
 ''' the reservation number in SO_No, which is what keeps that reservation from being cancelled.
 ''' </summary>
 Public Class frmWithdrawAsset
@@ -224,6 +225,20 @@ Public Class frmWithdrawAsset
                                    "        LocationBalance_Index, Location_Index, Serial_No, Qty, Package_Index, Total_Qty, Weight, Volume, Pallet_Qty, Item_Qty, Price, Status, add_by, add_date, add_branch) " & _
                                    " VALUES (@WithdrawItemLocation_Index, @Withdraw_Index, @WithdrawItem_Index, @Order_Index, @Sku_Index, @Lot_No, @PLot, @ItemStatus_Index, @Tag_No, " & _
                                    "        @LocationBalance_Index, @Location_Index, @Serial_No, @Qty, @Package_Index, @Total_Qty, @Weight, @Volume, @Pallet_Qty, @Item_Qty, @Price, 1, @add_by, GETDATE(), @add_branch) "
+                oDB.EXEC_Command()
+                ' A line picked for a sales order counts as withdrawn on its order line.
+                If ArrSalesOrder_Index.Count > 0 Then
+                    oDB.SetSQLString = " UPDATE tb_SalesOrderItem SET Qty_WithDraw = ISNULL(Qty_WithDraw, 0) + @Qty, Total_Qty_Withdraw = ISNULL(Total_Qty_Withdraw, 0) + @Total_Qty " & _
+                                       " WHERE SalesOrderItem_Index = @DocumentPlanItem_Index "
+                    oDB.EXEC_Command()
+                End If
+            Next
+            ' Each sales order is then withdrawn (4) when none of its live lines has more to withdraw, else partly (3).
+            For Each strSalesOrder_Index As String In ArrSalesOrder_Index
+                oDB.SQLServerCommand.Parameters.Clear()
+                oDB.SQLServerCommand.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = strSalesOrder_Index
+                oDB.SetSQLString = " UPDATE tb_SalesOrder SET Status = CASE WHEN EXISTS (SELECT 1 FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index " & _
+                                   " AND ISNULL(status, 0) <> -1 AND ISNULL(Total_Qty_Withdraw, 0) < Total_Qty) THEN 3 ELSE 4 END WHERE SalesOrder_Index = @SalesOrder_Index "
                 oDB.EXEC_Command()
             Next
             tx.Commit()

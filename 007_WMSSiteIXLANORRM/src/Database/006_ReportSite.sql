@@ -454,65 +454,40 @@ CREATE TABLE [dbo].[VIEW_RPT_SKUDetail](
 	[status_id] int NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SOpendingWithdraw](
-	[SalesOrder_Index] varchar(50) NULL,
-	[SalesOrder_No] nvarchar(255) NULL,
-	[SalesOrder_Date] datetime NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[Qty] float NULL,
-	[Weight] float NULL,
-	[Volume] float NULL,
-	[Customer_Shipping_Index] varchar(50) NULL,
-	[Company_Name] nvarchar(255) NULL,
-	[Status] int NULL,
-	[SalesOrderItem_Index] varchar(50) NULL,
-	[Remark] nvarchar(255) NULL,
-	[Ref1] nvarchar(255) NULL,
-	[add_by] nvarchar(255) NULL,
-	[Description] nvarchar(255) NULL,
-	[DocType] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[CustomerTitle] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL
-)
+-- One row per line of a live sales order (process 10) not yet all withdrawn: Qty is what is still to withdraw
+-- (frmSOpendingWithdraw).
+CREATE VIEW [dbo].[VIEW_RPT_SOpendingWithdraw] AS
+SELECT SO.SalesOrder_Index, SO.SalesOrder_No, SO.SalesOrder_Date, S.Sku_Id, SI.Sku_Index, S.Str1, SI.Total_Qty,
+       SI.Total_Qty - ISNULL(SI.Total_Qty_Withdraw, 0) AS Qty, SI.Weight, SI.Volume, SO.Customer_Shipping_Index, CS.Company_Name,
+       SO.Status, SI.SalesOrderItem_Index, SO.Remark, SO.Str1 AS Ref1, SO.add_by, PK.Description, DT.Description AS DocType,
+       CS.Title, SO.Customer_Index, C.Title AS CustomerTitle, C.Customer_Name
+FROM tb_SalesOrder SO
+     INNER JOIN tb_SalesOrderItem SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = SI.Sku_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = SI.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = SO.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = SO.DocumentType_Index
+WHERE SO.Process_Id = 10 AND SO.Status IN (1, 2, 3) AND ISNULL(SI.status, 0) <> -1
+      AND ISNULL(SI.Total_Qty_Withdraw, 0) < SI.Total_Qty
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SaleOrderSummay](
-	[SalesOrder_Index] varchar(50) NULL,
-	[SalesOrder_No] nvarchar(255) NULL,
-	[SalesOrder_Date] datetime NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[Qty] float NULL,
-	[Weight] float NULL,
-	[Volume] float NULL,
-	[Customer_Shipping_Index] varchar(50) NULL,
-	[Company_Name] nvarchar(255) NULL,
-	[Status] int NULL,
-	[SalesOrderItem_Index] varchar(50) NULL,
-	[Remark] nvarchar(255) NULL,
-	[Ref1] nvarchar(255) NULL,
-	[add_by] nvarchar(255) NULL,
-	[Description] nvarchar(255) NULL,
-	[DocType] nvarchar(255) NULL,
-	[Status_So_Desc] nvarchar(255) NULL,
-	[Process_Id] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_ShippingTitle] nvarchar(255) NULL,
-	[Status_Manifest_Desc] nvarchar(255) NULL,
-	[Status_id] int NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL
-)
+-- One row per sales-order line with its order, parties, SKU and status texts (frmSaleOrderSummay).
+CREATE VIEW [dbo].[VIEW_RPT_SaleOrderSummay] AS
+SELECT SO.SalesOrder_Index, SO.SalesOrder_No, SO.SalesOrder_Date, S.Sku_Id, SI.Sku_Index, S.Str1, SI.Total_Qty, SI.Qty, SI.Weight, SI.Volume,
+       SO.Customer_Shipping_Index, CS.Company_Name, SO.Status, SI.SalesOrderItem_Index, SO.Remark, SO.Str1 AS Ref1, SO.add_by,
+       PK.Description, DT.Description AS DocType, PS.Description AS Status_So_Desc, SO.Process_Id, C.Customer_Id, C.Customer_Name,
+       C.Title, SO.Customer_Index, CS.Title AS Customer_ShippingTitle, PM.Description AS Status_Manifest_Desc, SO.Status_Id,
+       SO.DocumentType_Index, SI.ItemStatus_Index, P.ProductType_Index
+FROM tb_SalesOrder SO
+     INNER JOIN tb_SalesOrderItem SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = SI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = SI.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = SO.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = SO.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = SO.Process_Id AND PS.Status = SO.Status
+     LEFT JOIN ms_ProcessStatus PM ON PM.Process_Id = 24 AND PM.Status = SO.Status_Manifest
 GO
 -- The locations each customer's stock takes (Report_Basic_Data.ReportSpaceUsedByCustomer): locations holding its
 -- stock, that count against all locations and against the locations all customers use.
@@ -604,40 +579,24 @@ LEFT JOIN ms_ItemStatus ISO ON ISO.ItemStatus_Index = TSL.Old_ItemStatus_Index
 LEFT JOIN ms_ItemStatus ISN ON ISN.ItemStatus_Index = TSL.New_ItemStatus_Index
 LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 5 AND PS.Status = TS.Status
 GO
-CREATE TABLE [dbo].[VIEW_RPT_WithdrawGroupByProduct](
-	[Withdraw_No] nvarchar(255) NULL,
-	[Withdraw_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Withdraw_Index] varchar(50) NULL,
-	[SKU_Index] varchar(50) NULL,
-	[Qty] float NULL,
-	[Total_Qty] float NULL,
-	[ItemStatus_Index] varchar(50) NULL,
-	[Mfg_Date] datetime NULL,
-	[Exp_Date] datetime NULL,
-	[Lot_No] nvarchar(255) NULL,
-	[PLot] nvarchar(255) NULL,
-	[ItemDefinition_Index] varchar(50) NULL,
-	[ReceiptPackage] nvarchar(255) NULL,
-	[Package_Index] varchar(50) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[SKU_Id] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[Pallet_No] nvarchar(255) NULL,
-	[Volume] float NULL,
-	[ItemStatus] nvarchar(255) NULL,
-	[CustomerName] nvarchar(255) NULL,
-	[Doc] nvarchar(255) NULL,
-	[ItemDefinition_Name] nvarchar(255) NULL,
-	[ItemDefinition_Name_th] nvarchar(255) NULL,
-	[SKUPackage] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Model_Des] nvarchar(255) NULL,
-	[Status] int NULL
-)
+-- One row per withdrawal line with its product, package and item status (frmWithdrawGroupByProduct).
+CREATE VIEW [dbo].[VIEW_RPT_WithdrawGroupByProduct] AS
+SELECT W.Withdraw_No, W.Withdraw_Date, W.Customer_Index, W.Ref_No1, W.Ref_No2, W.Withdraw_Index, WI.Sku_Index AS SKU_Index, WI.Qty,
+       WI.Total_Qty, WI.ItemStatus_Index, WI.Mfg_Date, WI.Exp_Date, WI.Lot_No, WI.PLot, WI.ItemDefinition_Index,
+       PK.Description AS ReceiptPackage, WI.Package_Index, S.Str1, S.Str2, S.Sku_Id AS SKU_Id, WI.Weight, WI.Str1 AS Pallet_No,
+       WI.Volume, IST.Description AS ItemStatus, C.Customer_Name AS CustomerName, DT.Description AS Doc, ID.ItemDefinition_Name,
+       ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th, SP.Description AS SKUPackage, C.Customer_Id,
+       CAST(NULL AS nvarchar(255)) AS Model_Des, W.Status
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = WI.Package_Index
+     LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+     LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = WI.ItemStatus_Index
+     LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = WI.ItemDefinition_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 -- The monthly stock movement the yearly in/out report joins to its months (frmYearly_In_Out, RPT_In_Out): per
 -- customer, SKU and month, in and out and the SKU's balance at the month's end.
@@ -814,75 +773,42 @@ LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
 LEFT JOIN ms_Package WP ON WP.Package_Index = WIL.Package_Index
 LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawSummary](
-	[WithdrawItem_Index] varchar(50) NULL,
-	[Withdraw_Index] varchar(50) NULL,
-	[Withdraw_No] nvarchar(255) NULL,
-	[Withdraw_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[sku_des] nvarchar(255) NULL,
-	[qty_sku] float NULL,
-	[sku_package] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Status] int NULL,
-	[DocType] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[StaDes] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[PLot] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[Volume] float NULL,
-	[Model_Des] nvarchar(255) NULL,
-	[Company_Name] nvarchar(255) NULL,
-	[Process_Id] nvarchar(255) NULL,
-	[Status_id] int NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Seq] int NULL
-)
+-- One row per withdrawal line with its withdrawal, customer, SKU and status (frmWithdrawSummary).
+CREATE VIEW [dbo].[VIEW_WithdrawSummary] AS
+SELECT WI.WithdrawItem_Index, W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, W.Customer_Index, C.Customer_Name, WI.Sku_Index,
+       S.Sku_Id, S.Str1 AS sku_des, WI.Total_Qty AS qty_sku, SP.Description AS sku_package, WI.Qty, PK.Description, W.Status,
+       DT.Description AS DocType, P.Product_Name_th, P.Product_Name_en, PS.Description AS StaDes, WI.Weight, WI.PLot, W.Str1,
+       C.Customer_Id, W.Ref_No1, W.Ref_No2, WI.Volume, CAST(NULL AS nvarchar(255)) AS Model_Des, CS.Company_Name, 2 AS Process_Id,
+       WI.Status AS Status_id, W.DocumentType_Index, WI.Seq
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = WI.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = W.Customer_Shipping_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_WithdrawWithInvoice](
-	[WithdrawItem_Index] varchar(50) NULL,
-	[Withdraw_Index] varchar(50) NULL,
-	[Withdraw_No] nvarchar(255) NULL,
-	[Withdraw_Date] datetime NULL,
-	[Customer_Index] varchar(50) NULL,
-	[Customer_Name] nvarchar(255) NULL,
-	[Sku_Index] varchar(50) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[sku_des] nvarchar(255) NULL,
-	[qty_sku] float NULL,
-	[sku_package] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Status] int NULL,
-	[DocType] nvarchar(255) NULL,
-	[Product_Name_th] nvarchar(255) NULL,
-	[Product_Name_en] nvarchar(255) NULL,
-	[StaDes] nvarchar(255) NULL,
-	[Weight] float NULL,
-	[PLot] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Ref_No2] nvarchar(255) NULL,
-	[ProcessStatusDES] nvarchar(255) NULL,
-	[Process_Id] int NULL,
-	[Comment] nvarchar(255) NULL,
-	[SO_No] nvarchar(255) NULL,
-	[Invoice_No] nvarchar(255) NULL,
-	[Qty_Sku_Bal] float NULL,
-	[Status_id] int NULL,
-	[DocumentType_Index] varchar(50) NULL,
-	[Seq] int NULL
-)
+-- One row per withdrawal line with its withdrawal's sales order and invoice numbers (frmWithdrawWithInvoice).
+CREATE VIEW [dbo].[VIEW_WithdrawWithInvoice] AS
+SELECT WI.WithdrawItem_Index, W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, W.Customer_Index, C.Customer_Name, WI.Sku_Index,
+       S.Sku_Id, S.Str1 AS sku_des, WI.Total_Qty AS qty_sku, SP.Description AS sku_package, WI.Qty, PK.Description, W.Status,
+       DT.Description AS DocType, P.Product_Name_th, P.Product_Name_en, PS.Description AS StaDes, WI.Weight, WI.PLot, W.Str1,
+       C.Customer_Id, W.Ref_No1, W.Ref_No2, PS.Description AS ProcessStatusDES, 2 AS Process_Id, W.Comment, W.SO_No, W.Invoice_No,
+       WI.Total_Qty AS Qty_Sku_Bal, WI.Status AS Status_id, W.DocumentType_Index, WI.Seq
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_Package SP ON SP.Package_Index = S.Package_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = WI.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index
+     LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 -- A month's stock movement by day (frm_Mounth_Sku, frm_Mounth_Customer): per customer, SKU and day, what came in and
 -- went out and the SKU's balance after the day's last transaction.

@@ -88,3 +88,8 @@ ALTER TABLE [dbo].[config_TagBarcode] ADD [TEMPLATE_Name] nvarchar(255) NULL
 GO
 ALTER TABLE [dbo].[config_TagBarcode] ADD [IsUse] int NULL
 GO
+-- A withdrawal's statuses (process 2): the withdrawal reports' status lists and status columns.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (2, 1, 'New', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (2, 2, 'Confirmed', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (2, -1, 'Cancelled', 3, 0)
+GO

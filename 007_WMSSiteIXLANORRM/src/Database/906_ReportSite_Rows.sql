@@ -78,3 +78,7 @@ INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTab
 ('rptWELROTRA_Monthly_Report', 'WMS_Report_Site', 73, 'dsWELROTRA_Monthly_Report', 'VIEW_Audit_Log', '', 'rptWELROTRA_Monthly_Report.rpt', N'rptWELROTRA_Monthly_Report', 0, 0),
 ('rptProductDeliveryReport', 'WMS_Report_Site', 74, 'dsProductDeliveryReport', 'VIEW_Audit_Log', '', 'rptProductDeliveryReport.rpt', N'rptProductDeliveryReport', 0, 0)
 GO
+-- The daily delivery report (frmDailyDelivery opens it by the name 14) over VIEW_Delivery.
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('14', 'WMS_Report_Site', 75, '', '', 'VIEW_Delivery', 'rptDailyDelivery.rpt', N'rptDailyDelivery', 0, 0)
+GO

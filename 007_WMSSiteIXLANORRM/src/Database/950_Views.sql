@@ -1094,10 +1094,18 @@ CREATE TABLE [dbo].[VIEW_CheckStock_By_Condition](
 	[Customer_Name] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Delivery](
-	[customer_index] [varchar](50) NULL,
-	[Withdraw_No] [nvarchar](255) NULL
-)
+-- One row per line of a live withdrawal with its customer, consignee and SKU (frmDailyDelivery, report 14).
+CREATE VIEW [dbo].[VIEW_Delivery] AS
+SELECT W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, W.Customer_Index AS customer_index, C.Customer_Id, C.Customer_Name,
+       CS.Company_Name, CS.Address, W.SO_No, W.Invoice_No, W.Status, S.Sku_Id, S.Str1 AS Sku_Description, WI.Qty, WI.Total_Qty,
+       PK.Description AS Package, WI.Weight, WI.Volume
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = WI.Package_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = W.Customer_Shipping_Index
+WHERE W.Status <> -1 AND ISNULL(WI.Status, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_DeliveryNote](
 	[withdraw_index] [varchar](13) NULL,

@@ -71,8 +71,8 @@ Public Class frmDailyDelivery
         Dim Where_D As String = ""
         strsql = "   SELECT    * "
         strsql += "   FROM     VIEW_Delivery "
-        Date1 = Me.dtStartDate.Text.ToString
-        Date2 = Me.dtEndDate.Text.ToString
+        Date1 = Format(Me.dtStartDate.Value, "MM/dd/yyyy")
+        Date2 = Format(Me.dtEndDate.Value, "MM/dd/yyyy")
 
         Where_D = "   Withdraw_Date BETWEEN '" & Date1 & "' AND '" & Date2 & "'"
 

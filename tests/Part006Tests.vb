@@ -40,10 +40,14 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub OrderSummary_TheScreensQuery_ViewerShowsTheLiveReceiptsOfTheRange()
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006I1', 'T006-1', '2031-03-10 09:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006I2', 'T006-2', '2031-03-15 23:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006I3', 'T006-3', '2031-03-16 00:00:00', 1)")
-        Exec("INSERT INTO VIEW_OrderSummary (Order_Index, OrderItem_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006I4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006-1', '2031-03-10 09:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I1', 'T006O1')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O2', 'T006-2', '2031-03-15 23:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I2', 'T006O2')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O3', 'T006-3', '2031-03-16 00:00:00', 1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I3', 'T006O3')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O4', 'T006-4', '2031-03-12 00:00:00', -1)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index) VALUES ('T006I4', 'T006O4')")
         Using screen As New frmOrderSummary
             Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 3, 10)
             Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 3, 15)
@@ -124,5 +128,19 @@ Public Class Part006Tests
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K2', 'PK2')")
         Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
         Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
+    End Sub
+    ''' <summary>The space-utilisation report (opened from the dashboard) charts each warehouse's used and free quantity.</summary>
+    <Fact>
+    Public Sub SpaceUtilization_ChartsEachWarehousesUsedAndFreeQuantity()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T006W1', 0, 'T006 store', 'T006W1')")
+        Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Max_Qty, Current_Qty, status_id) VALUES ('T006L1', 'T006W1', 100, 40, 0)")
+        Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Max_Qty, Current_Qty, status_id) VALUES ('T006L2', 'T006W1', 100, 100, 0)")
+        Using frm As New frmSpaceUtilization
+            ShowWithoutMessages(frm)
+            Dim chart = Find(Of C1.Win.C1Chart.C1Chart)(frm, "chartSpaceUtilization")
+            Dim row = DirectCast(chart.DataSource, DataSet).Tables(0).Select("WareHouse_Name = 'T006 store'").Single
+            Assert.Equal(140.0, CDbl(row("Use_Qty")))
+            Assert.Equal(60.0, CDbl(row("Free_Qty")))
+        End Using
     End Sub
 End Class

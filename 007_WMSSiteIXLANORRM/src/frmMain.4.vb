@@ -414,6 +414,10 @@ Partial Public Class frmMain
             ToolStripContainer_main.Visible = False
 
             Dim frm As New WMS_STD_OUTB_Transport.frmTransportLoadDoc(WMS_STD_OUTB_Transport.frmTransportLoadDoc.Manifest_Mode.ADD)
+            ' A manifest begun from the menu carries no orders yet: the truck-load list's columns, no rows.
+            Dim oTruckLoad As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest(WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest.enuOperation_Type.SEARCH)
+            oTruckLoad.getSO_Totruck(" AND 1 = 0 ", 0, "", False)
+            frm.dataTable = oTruckLoad.DataTable
 
             frm.MdiParent = Me
             frm.Show()
@@ -492,6 +496,24 @@ Partial Public Class frmMain
 
             Dim frm As New WMS_STD_RENLARIA_Adjust.frmAdjustView
 
+            frm.MdiParent = Me
+            frm.Show()
+
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "ToolStripContainer_main:mnuJob_WithdrawStock_Click"
+    Private Sub mnuJob_WithdrawStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_WithdrawStock.Click
+        Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            ' The same count list as the stock check, opened to adjust a count's difference (frmAdjust_Show_Select).
+            Dim frm As New WMS_STD_RENLARIA_Adjust.frmAdjustView
+            frm.WithdrawStock = True
             frm.MdiParent = Me
             frm.Show()
 
@@ -845,7 +867,7 @@ Partial Public Class frmMain
             Call CloseAllChildForm()
             ToolStripContainer_main.Visible = False
 
-            Dim frm As New BelvaLia.frmServiceCharge_Main
+            Dim frm As New BelvaLia.frmMemoView
 
             frm.MdiParent = Me
             frm.Show()

@@ -343,9 +343,7 @@ Partial Public Class frmTOItem
                 combo.DataSource = dt
 
                 ' Each row gets its own combo cell because package lists differ per SKU.
-                grdSOItem.Rows(RowIndex).Cells("Col_UOM") = combo
-                ' Mono's cell collection inserts the new cell instead of replacing the old one: take that out.
-                If grdSOItem.Rows(RowIndex).Cells.Count > grdSOItem.ColumnCount Then grdSOItem.Rows(RowIndex).Cells.RemoveAt(grdSOItem.Columns("Col_UOM").Index + 1)
+                WMS_SM_Formula.W_Function.SetGridCell(grdSOItem.Rows(RowIndex), "Col_UOM", combo)
                 grdSOItem.Rows(RowIndex).Cells("Col_UOM").Value = dt.Rows(0)("Package_Index").ToString
 
                 Return True

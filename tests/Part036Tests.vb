@@ -187,4 +187,15 @@ Public Class Part036Tests
         Assert.Equal(4.0, CDbl(picked.Rows(0)("Qty")))
         Assert.Equal("6", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
     End Sub
+
+    <Fact>
+    Public Sub PickingDialog_ListsTheStockOfTheCustomersReceipts()
+        Dim customer = NewIndex(), order = NewIndex(), balance = NewIndex()
+        Execute("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & order & "', 'RC" & order & "', '2024-02-01', '" & customer & "', 2)")
+        Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Qty_Bal, ReserveQty, Weight_Bal, Volume_Bal) VALUES ('" &
+                balance & "', '" & order & "', 'LOC-A', '0010000000007', 7, 0, 0, 0)")
+
+        Dim dlg As New WMS_STD_OUTB.frmPicking_Reserv("0010000000050") With {.Customer_Index = customer}
+        Assert.Equal(balance, dlg.GetLocationBalance("", "").Rows(0)("LocationBalance_Index").ToString)
+    End Sub
 End Class

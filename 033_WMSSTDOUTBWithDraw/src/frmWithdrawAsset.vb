@@ -8,7 +8,8 @@ Imports System.Data.SqlClient
 ''' item pick the chosen customer's stock through the picking dialog (frmPicking_Reserv), reserved the
 ''' same way. Save writes the withdrawal
 ''' (status 1) with one item and one picked location line per line; confirming it (WithdrawTransaction
-''' .Withdraw_Confirm) then takes the reserved stock out. A withdrawal made from a reservation carries
+''' .Withdraw_Confirm) then takes the reserved stock out. Lines picked for sales orders are booked as
+''' withdrawn on their order lines, and each order becomes partly (3) or wholly withdrawn (4). A withdrawal made from a reservation carries
 ''' the reservation number in SO_No, which is what keeps that reservation from being cancelled.
 ''' </summary>
 Public Class frmWithdrawAsset
@@ -111,7 +112,7 @@ Public Class frmWithdrawAsset
     End Function
 
     ''' <summary>
-    ''' Picks (and reserves) the customer's free stock for every live item of the sales orders; the
+    ''' Picks (and reserves) the customer's free stock (its own or that of its receipts) for every live item of the sales orders; the
     ''' header is taken from the first order. An item the stock cannot cover is picked as far as it goes.
     ''' </summary>
     Public Function PickSalesOrders(ByVal pSalesOrder_Index As List(Of String)) As DataTable
@@ -127,7 +128,7 @@ Public Class frmWithdrawAsset
             End If
             For Each drItem As DataRow In Fill(" SELECT * FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index AND ISNULL(status, 0) <> -1 ", "@SalesOrder_Index", strSalesOrder_Index).Rows
                 Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.WITHDRAW, drItem("Sku_Index").ToString, drItem("Package_Index").ToString, _
-                                                                 Val(drItem("Qty").ToString), " AND Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "' ", drItem("ItemStatus_Index").ToString)
+                                                                 Val(drItem("Qty").ToString), " AND (Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "' OR Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "')) ", drItem("ItemStatus_Index").ToString)
                 Dim dtPick As DataTable = objPick.fnPICKING()
                 If Not dtPick.Columns.Contains("DocumentPlan_Index") Then dtPick.Columns.Add("DocumentPlan_Index", GetType(String))
                 If Not dtPick.Columns.Contains("DocumentPlanItem_Index") Then dtPick.Columns.Add("DocumentPlanItem_Index", GetType(String))
@@ -225,6 +226,20 @@ Public Class frmWithdrawAsset
                                    " VALUES (@WithdrawItemLocation_Index, @Withdraw_Index, @WithdrawItem_Index, @Order_Index, @Sku_Index, @Lot_No, @PLot, @ItemStatus_Index, @Tag_No, " & _
                                    "        @LocationBalance_Index, @Location_Index, @Serial_No, @Qty, @Package_Index, @Total_Qty, @Weight, @Volume, @Pallet_Qty, @Item_Qty, @Price, 1, @add_by, GETDATE(), @add_branch) "
                 oDB.EXEC_Command()
+                ' A line picked for a sales order counts as withdrawn on its order line.
+                If ArrSalesOrder_Index.Count > 0 Then
+                    oDB.SetSQLString = " UPDATE tb_SalesOrderItem SET Qty_WithDraw = ISNULL(Qty_WithDraw, 0) + @Qty, Total_Qty_Withdraw = ISNULL(Total_Qty_Withdraw, 0) + @Total_Qty " & _
+                                       " WHERE SalesOrderItem_Index = @DocumentPlanItem_Index "
+                    oDB.EXEC_Command()
+                End If
+            Next
+            ' Each sales order is then withdrawn (4) when none of its live lines has more to withdraw, else partly (3).
+            For Each strSalesOrder_Index As String In ArrSalesOrder_Index
+                oDB.SQLServerCommand.Parameters.Clear()
+                oDB.SQLServerCommand.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = strSalesOrder_Index
+                oDB.SetSQLString = " UPDATE tb_SalesOrder SET Status = CASE WHEN EXISTS (SELECT 1 FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index " & _
+                                   " AND ISNULL(status, 0) <> -1 AND ISNULL(Total_Qty_Withdraw, 0) < Total_Qty) THEN 3 ELSE 4 END WHERE SalesOrder_Index = @SalesOrder_Index "
+                oDB.EXEC_Command()
             Next
             tx.Commit()
             Return strWithdraw_Index
@@ -238,7 +253,7 @@ Public Class frmWithdrawAsset
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value)
+            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value.Date)
             W_Language.W_MSG_Information_ByIndex(1)
             Me.Close()
         Catch ex As Exception

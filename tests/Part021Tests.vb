@@ -69,4 +69,39 @@ Public Class Part021Tests
         End Using
     End Sub
 
+
+    <Fact>
+    Public Sub PackingScreen_TakesTheKitsBomLines_EachInItsOwnPackage()
+        Dim ix = NewIndex()
+        For Each statement In {"INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & ix & "', 'Box')",
+                               "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Unit_Weight, status_id) VALUES ('" & ix & "', 'KIT-" & ix & "', 'Kit', '" & ix & "', 5, 0), ('C" & ix & "', 'PART-" & ix & "', 'Part', '" & ix & "', 1, 0)",
+                               "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & ix & "', 'C" & ix & "', '" & ix & "', 1, 0)",
+                               "INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, Status_id) VALUES ('" & ix & "', '" & ix & "', 0)",
+                               "INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty, Status_Id) VALUES ('" & ix & "', '" & ix & "', 'C" & ix & "', 3, 0)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim line As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmPacking_V2
+                    frm.Show()
+                    Dim sku = frm.Controls.Find("txtSku_Id", True)(0)
+                    sku.Text = "KIT-" & ix
+                    sku.Tag = ix
+                    GetType(frmPacking_V2).GetMethod("getSkuDetail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {ix})
+                    frm.Controls.Find("txtNumproduct", True)(0).Text = "2"
+                    CType(frm.Controls.Find("btnBom", True)(0), Button).PerformClick()
+                    Dim row = CType(frm.Controls.Find("grdItem", True)(0), DataGridView).Rows(0)
+                    line = row.Cells.Count & "|" & String.Join("|", {"ColSKU_Id", "ColQty", "ColUnit", "ColSku_Index"}.Select(Function(c) Convert.ToString(row.Cells(c).Value)))
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("13|PART-" & ix & "|6|" & ix & "|C" & ix, line)
+    End Sub
 End Class

@@ -81,4 +81,26 @@ Public Class Part022Tests
         Assert.True(trans.isItemLocation(kept.OrderItem_Index))
     End Sub
 
+
+    <Fact>
+    Public Sub PackingJob_LoadsWithItsCustomerAndLines_AndIsOfferedToReceiveUntilReceived()
+        Dim ix = NewIndex()
+        For Each statement In {"INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & ix & "', 'C-" & ix & "', 'Buyer')",
+                               "INSERT INTO tb_Packing (Packing_Index, Packing_No, Customer_Index, Status, Qty_Product) VALUES ('" & ix & "', 'PK-" & ix & "', '" & ix & "', 4, 5)",
+                               "INSERT INTO tb_PackingItem (PackingItem_Index, Packing_Index, Sku_Index, Qty) VALUES ('" & ix & "', '" & ix & "', '0010000000007', 10)",
+                               "INSERT INTO tb_Order (Order_Index, Status) VALUES ('" & ix & "', 1)",
+                               "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, DocumentPlan_Index, Plan_Process, Total_Qty) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 7, 2)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim packing As New ml_tb_Packing
+
+        packing.getView_Packing_Header(ix, "")
+        Assert.Equal("Buyer", packing.DataTable.Rows(0)("Customer_Name").ToString)
+        packing.getView_Packing_Detail(ix)
+        Assert.Equal("10|0", packing.DataTable.Rows(0)("Qty").ToString & "|" & packing.DataTable.Rows(0)("Qty_WithDraw").ToString)
+        Assert.Equal("2|3", Scalar("SELECT CAST(Qty_Receive AS varchar(9)) + '|' + CAST(Qty_Bal AS varchar(9)) FROM VIEW_Packing_Popup WHERE Packing_Index = '" & ix & "'"))
+    End Sub
 End Class

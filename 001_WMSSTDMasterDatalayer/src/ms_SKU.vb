@@ -75,7 +75,7 @@ Public Class ms_SKU
     Private Const SKU_VIEW As String = _
         " (SELECT ms_SKU.*, ms_Product.Product_Id, ms_Product.Product_Name_th, ms_Product.Product_Name_en, " & _
         " ms_Product.ProductType_Index, ms_ProductType.ProductType_Id, ms_ProductType.Description AS ProductType, " & _
-        " ms_Package.Description AS Package " & _
+        " ms_Package.Description AS Package, ms_SKU.Unit_Weight AS UnitWeight " & _
         " FROM ms_SKU LEFT JOIN ms_Product ON ms_SKU.Product_Index = ms_Product.Product_Index " & _
         " LEFT JOIN ms_ProductType ON ms_Product.ProductType_Index = ms_ProductType.ProductType_Index " & _
         " LEFT JOIN ms_Package ON ms_SKU.Package_Index = ms_Package.Package_Index " & _

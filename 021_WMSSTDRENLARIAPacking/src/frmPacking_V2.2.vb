@@ -273,7 +273,7 @@ Partial Public Class frmPacking_V2
             End If
 
             If dt.Rows.Count > 0 Then
-                Dim CC As New DataGridViewComboBoxCell
+                Dim CC As DataGridViewComboBoxCell = CType(grdItem.Rows(RowIndex).Cells("ColUnit"), DataGridViewComboBoxCell)
 
                 With CC
                     .DisplayMember = "Package"
@@ -281,9 +281,8 @@ Partial Public Class frmPacking_V2
                     .DataSource = dt
                 End With
 
-                ' Replacing the cell gives this row its own unit list, separate from the list
-                ' bound to the column.
-                grdItem.Rows(RowIndex).Cells("ColUnit") = CC
+                ' The row's own unit cell gets this SKU's list, separate from the list bound to the
+                ' column (it is not replaced: Mono's cell collection inserts on assignment).
                 ' Returns 1 when the row got a list. Returns -1 when the SKU has no packages
                 ' or the lookup failed, and a failure has already been shown to the user.
                 Return 1

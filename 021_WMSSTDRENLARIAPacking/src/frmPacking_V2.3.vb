@@ -55,8 +55,10 @@ Partial Public Class frmPacking_V2
                 txtValumeZ.Text = Format(dtStatus.Rows(0).Item("VolumeZ"), "0.0000")
                 txtValume.Text = Format(dtStatus.Rows(0).Item("Volume"), "0.0000")
                 txtTotalValue.Text = dtStatus.Rows(0).Item("Product_Value").ToString
-                DtpMfgDate.Text = dtStatus.Rows(0).Item("Mfg_Date").ToString
-                DtpExpDate.Text = dtStatus.Rows(0).Item("Exp_Date").ToString
+                ' The dates go in as dates, not as text (Mono's picker reads a text day-first date as
+                ' month-first); a job saved without them leaves the pickers as they are.
+                If Not IsDBNull(dtStatus.Rows(0).Item("Mfg_Date")) Then DtpMfgDate.Value = dtStatus.Rows(0).Item("Mfg_Date")
+                If Not IsDBNull(dtStatus.Rows(0).Item("Exp_Date")) Then DtpExpDate.Value = dtStatus.Rows(0).Item("Exp_Date")
                 txtLot.Text = dtStatus.Rows(0).Item("Plot").ToString
                 ' getPackage replaces the combo's DataSource, so it must run before SelectedValue
                 ' is set. Otherwise the selection would be made against the previous SKU's package
@@ -499,10 +501,10 @@ Partial Public Class frmPacking_V2
             Sku_Id = ""
             ColName = dgList.Columns(e.ColumnIndex).Name
 
-            ' Only edits to the SKU code column trigger a lookup. Writing ColSKU_Id inside
-            ' getSKU_Detail can raise this event again for the same row.
+            ' Only edits to the SKU code column trigger a lookup. getSKU_Detail writes ColSKU_Id
+            ' only when it changes, so its write does not raise this event without end.
             If ColName = "ColSKU_Id" Then
-                Sku_Id = grdItem.Rows(e.RowIndex).Cells("ColSKU_Id").Value.ToString
+                Sku_Id = CStr(grdItem.Rows(e.RowIndex).Cells("ColSKU_Id").Value)
                 getSKU_Detail(Sku_Id, e.RowIndex)
 
             End If
@@ -552,7 +554,7 @@ Partial Public Class frmPacking_V2
                 grdItem.Rows(RowIndex).Cells("ColProductName").Value = dtSKU.Rows(0)("Str1").ToString
                 grdItem.Rows(RowIndex).Cells("ColSku_Index").Value = dtSKU.Rows(0)("SKU_Index").ToString
                 grdItem.Rows(RowIndex).Cells("ColSKU_Id").Tag = dtSKU.Rows(0)("SKU_Index").ToString
-                grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value = dtSKU.Rows(0)("SKU_Id").ToString
+                If CStr(grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value) <> dtSKU.Rows(0)("SKU_Id").ToString Then grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value = dtSKU.Rows(0)("SKU_Id").ToString
                 ' The package index is kept in the Tag and the package name in the Value.
                 grdItem.Rows(RowIndex).Cells("ColSku_Package").Tag = dtSKU.Rows(0)("Package_Index").ToString
                 grdItem.Rows(RowIndex).Cells("ColSku_Package").Value = dtSKU.Rows(0)("Package").ToString
@@ -575,7 +577,7 @@ Partial Public Class frmPacking_V2
 
                 Sku_index = grdItem.Rows(RowIndex).Cells("ColIndex").Value
                 grdItem.Rows(RowIndex).Cells("ColSKU_Id").Tag = ""
-                grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value = ""
+                If CStr(grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value) <> "" Then grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColDetailNo").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColSku_Index").Value = ""
             End If

@@ -113,13 +113,19 @@ FROM tb_Packing P
      LEFT JOIN ms_Package PK ON PK.Package_Index = P.Package_Index
 WHERE ISNULL(P.status_id, 0) <> -1
 GO
--- One packing job's header with its product and package, as packing-to-order loads it into an order line.
+-- One packing job's header with its product, package, document type and customer, as the packing screen and
+-- packing-to-order load it.
 CREATE VIEW [dbo].[VIEW_Packing_Header] AS
-SELECT P.*, S.Sku_Id, PR.Product_Name_th AS Product_Name_Th, PK.Description AS Package
+SELECT P.*, S.Sku_Id, PR.Product_Name_th AS Product_Name_Th, PK.Description AS Package, DT.Description,
+       C.Customer_Id, C.Customer_Name
 FROM tb_Packing P
      LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index
      LEFT JOIN ms_Product PR ON PR.Product_Index = S.Product_Index
      LEFT JOIN ms_Package PK ON PK.Package_Index = P.Package_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = P.DocumentType_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
+GO
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (7, 0, 'All', 0, 0)
 GO
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (7, 1, 'Save', 1, 0)
 GO
@@ -128,4 +134,9 @@ GO
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (7, 3, 'Receive', 3, 0)
 GO
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (7, -1, 'Cancel', 4, 0)
+GO
+-- The packing slip the packing list prints (frmPackingView lists process 7's reports; Report_Customize.Report_Packing
+-- hands it dsPacking with VIEW_rptPacking's rows of the chosen packing).
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('Packing', 'WMS_STD_RENLARIA_Report', 1, 'dsPacking', 'VIEW_rptPacking', 'VIEW_rptPacking', 'rptPacking.rpt', N'ใบประกอบสินค้า', 7, 1)
 GO

@@ -1360,39 +1360,44 @@ CREATE TABLE [dbo].[VIEW_Orderview](
 	[Process_Id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Packing_Detail](
-	[Packing_Index] [varchar](13) NULL
-)
+-- The component lines of a packing job (frmPacking_V2) with their product and package, and what has been
+-- withdrawn for each line so far (withdraw lines planned from it: tb_WithdrawItem.DocumentPlanItem_Index).
+CREATE VIEW [dbo].[VIEW_Packing_Detail] AS
+SELECT PI.*, S.Sku_Id, P.Product_Name_th, PK.Description AS Package,
+       (SELECT ISNULL(SUM(WI.Total_Qty), 0) FROM tb_WithdrawItem WI
+        WHERE WI.DocumentPlanItem_Index = PI.PackingItem_Index AND ISNULL(WI.Status, 0) <> -1) AS Qty_WithDraw
+FROM tb_PackingItem PI
+LEFT JOIN ms_SKU S ON S.Sku_Index = PI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = PI.Package_Index
+WHERE ISNULL(PI.Status_Id, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_Packing_Order](
-	[Packing_Index] [varchar](13) NULL
-)
+-- A packing job as the receive screen takes it in (plan from packing, 004 frmDeposit_WMS): its header with the
+-- product and what is still to receive of it (Qty_Bal: made less received on orders planned from it).
+CREATE VIEW [dbo].[VIEW_Packing_Order] AS
+SELECT P.*, S.Sku_Id, PR.Product_Name_th, PK.Description AS Package,
+       P.Qty_Product - (SELECT ISNULL(SUM(OI.Total_Qty), 0) FROM tb_OrderItem OI INNER JOIN tb_Order O ON O.Order_Index = OI.Order_Index
+        WHERE OI.DocumentPlan_Index = P.Packing_Index AND OI.Plan_Process = 7 AND ISNULL(O.Status, 0) <> -1) AS Qty_Bal
+FROM tb_Packing P
+LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index
+LEFT JOIN ms_Product PR ON PR.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = P.Package_Index
+WHERE ISNULL(P.status_id, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_Packing_Popup](
-	[status] [int] NULL,
-	[Packing_Index] [varchar](13) NULL,
-	[Qty_Bal] [float] NULL,
-	[col_Name_Th] [varchar](100) NULL,
-	[sku_Id] [nvarchar](255) NULL,
-	[Package] [nvarchar](255) NULL,
-	[col_QtyRemain] [float] NULL,
-	[col_PackingBom_Item] [varchar](100) NULL,
-	[col_Name_eng] [varchar](100) NULL,
-	[Name_th] [varchar](100) NULL,
-	[col_Weight] [float] NULL,
-	[col_PackingBom_ID] [varchar](100) NULL,
-	[Qty_Product] [float] NULL,
-	[col_Qty] [float] NULL,
-	[Name_eng] [varchar](100) NULL,
-	[col_Qty_Receive] [float] NULL,
-	[col_PackingBom_Index] [varchar](13) NULL,
-	[Qty_Receive] [float] NULL,
-	[Packing_No] [varchar](50) NULL,
-	[Weight] [float] NULL,
-	[col_Volume] [float] NULL,
-	[col_PackingBom_ItemPkg] [varchar](100) NULL,
-	[Volume] [float] NULL
-)
+-- The packing jobs the receive screen's packing popup (004 frmPackingBom_Popup) offers: each with its product,
+-- package, quantity made, received so far (Qty_Receive) and still to receive (Qty_Bal).
+CREATE VIEW [dbo].[VIEW_Packing_Popup] AS
+SELECT P.Packing_Index, P.Packing_No, P.Status AS status, P.Customer_Index, S.Sku_Id AS sku_Id, PR.Product_Name_th AS Name_th,
+       PR.Product_Name_en AS Name_eng, PK.Description AS Package, P.Qty_Product, P.Weight, P.Volume,
+       (SELECT ISNULL(SUM(OI.Total_Qty), 0) FROM tb_OrderItem OI INNER JOIN tb_Order O ON O.Order_Index = OI.Order_Index
+        WHERE OI.DocumentPlan_Index = P.Packing_Index AND OI.Plan_Process = 7 AND ISNULL(O.Status, 0) <> -1) AS Qty_Receive,
+       P.Qty_Product - (SELECT ISNULL(SUM(OI.Total_Qty), 0) FROM tb_OrderItem OI INNER JOIN tb_Order O ON O.Order_Index = OI.Order_Index
+        WHERE OI.DocumentPlan_Index = P.Packing_Index AND OI.Plan_Process = 7 AND ISNULL(O.Status, 0) <> -1) AS Qty_Bal
+FROM tb_Packing P
+LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index
+LEFT JOIN ms_Product PR ON PR.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = P.Package_Index
+WHERE ISNULL(P.status_id, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_PackingBom](
 	[PackingBom_Index] [varchar](13) NULL,

@@ -124,4 +124,20 @@ Public Class Part006Tests
         Dim ds = New Form_Report.Report_Packing().Create_PackingDS("T006K1")
         Assert.Equal(1, ds.Tables("VIEW_rptPacking").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub PackingAndBomReports_ListTheComponentLinesOfTheJobAndOfTheKitsBom()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index) VALUES ('T006K', 'T006-KIT', 'Kit', 'T006PC'), ('T006P', 'T006-PART', 'Part', 'T006PC')")
+        Exec("INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index) VALUES ('T006B', 'T006K')")
+        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty) VALUES ('T006BI', 'T006B', 'T006P', 3)")
+        Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No, Packing_Date, Customer_Index, Sku_Index, Status, Qty_Product) VALUES ('T006PK', 'T006-PK', '2024-04-02', 'T006PC', 'T006K', 2, 2)")
+        Exec("INSERT INTO tb_PackingItem (PackingItem_Index, Packing_Index, Sku_Index, Qty) VALUES ('T006PI', 'T006PK', 'T006P', 6)")
+        Dim report As New Report_Basic_Data
+
+        Dim bom = report.Report_BOM_Summary("SELECT * FROM VIEW_RPT_BOM_Summary WHERE Customer_Index = 'T006PC'").Tables("VIEW_RPT_BOM_Summary")
+        Dim packing = report.Report_Packing_Summary("SELECT * FROM VIEW_RPT_Packing_Summary WHERE Customer_index = 'T006PC'").Tables("VIEW_RPT_Packing_Summary")
+
+        Assert.Equal("T006-KIT|T006-PART|3", String.Join("|", bom.Rows(0)("Sku_Id_Bom"), bom.Rows(0)("Sku_Id"), bom.Rows(0)("Qty")))
+        Assert.Equal("T006-PK|T006-KIT|T006-PART|6", String.Join("|", packing.Rows(0)("Packing_No"), packing.Rows(0)("Sku_Id"), packing.Rows(0)("SKU_IdItem"), packing.Rows(0)("QtyItem")))
+    End Sub
 End Class

@@ -387,18 +387,19 @@ CREATE TABLE [dbo].[VIEW_RPT_AdjustSummary](
 	[Customer_Index] varchar(50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_BOM_Summary](
-	[Sku_Id_Bom] nvarchar(255) NULL,
-	[skuDes_Bom] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[PackingBom_Index] varchar(50) NULL,
-	[Pack_Sku] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL
-)
+-- The bill-of-materials report (frmBOM_Summary): each component line of a kit's BOM with the kit (Sku_Id_Bom,
+-- skuDes_Bom, its package Pack_Sku, customer and product type) and the component (Sku_Id, Str1, Qty, package).
+CREATE VIEW [dbo].[VIEW_RPT_BOM_Summary] AS
+SELECT KS.Sku_Id AS Sku_Id_Bom, KS.Str1 AS skuDes_Bom, BI.Qty, IPK.Description, S.Sku_Id, S.Str1, B.PackingBom_Index,
+       KPK.Description AS Pack_Sku, KS.Customer_Index, KP.ProductType_Index
+FROM tb_PackingBom B
+INNER JOIN tb_PackingBomItem BI ON BI.PackingBom_Index = B.PackingBom_Index
+LEFT JOIN ms_SKU KS ON KS.Sku_Index = B.Sku_Index
+LEFT JOIN ms_Product KP ON KP.Product_Index = KS.Product_Index
+LEFT JOIN ms_Package KPK ON KPK.Package_Index = ISNULL(B.Package_Index, KS.Package_Index)
+LEFT JOIN ms_SKU S ON S.Sku_Index = BI.Sku_Index
+LEFT JOIN ms_Package IPK ON IPK.Package_Index = ISNULL(BI.Package_Index, S.Package_Index)
+WHERE ISNULL(B.Status_id, 0) <> -1 AND ISNULL(BI.Status_Id, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
 	[Customer_Index] varchar(50) NULL,
@@ -444,17 +445,34 @@ CREATE TABLE [dbo].[VIEW_RPT_MonthlyInOut](
 	[temp_ID] nvarchar(255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_Packing_Summary](
-	[Process_Id] nvarchar(255) NULL,
-	[Status] int NULL,
-	[Packing_date] datetime NULL,
-	[Customer_index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL,
-	[Seq] int NULL,
-	[Description] nvarchar(255) NULL,
-	[Customer_ID] nvarchar(255) NULL,
-	[Packing_No] nvarchar(255) NULL
-)
+-- The packing report (frmPacking_Summary): each component line of a packing job with the job's header (kit,
+-- quantities, work costs, document type, customer, status) and the line's product, package and item status.
+CREATE VIEW [dbo].[VIEW_RPT_Packing_Summary] AS
+SELECT P.Packing_Index, PI.PackingItem_Index, P.Packing_No, P.Packing_Date AS Packing_date, P.Process_Id, P.Status AS status,
+       P.comment, P.Qty_Product, P.Weight, P.Weight_Sum, P.VolumeX, P.VolumeY, P.VolumeZ, P.Volume, P.Cost,
+       CAST(NULL AS datetime) AS Round, CAST(NULL AS datetime) AS Start_Load_Time, CAST(NULL AS datetime) AS End_Load_Time,
+       CAST(NULL AS datetime) AS Leave_Time, CAST(NULL AS datetime) AS Destination_In, CAST(NULL AS datetime) AS Destination_Out,
+       CAST(NULL AS datetime) AS Return_Time, P.Cost_Time_Total, P.House_Peremployee_Total, P.Employee_Total, P.House_Total,
+       P.Cost_Worktotal, P.Cost_Perwork, P.Type_Work, P.Qty_Work, S.Sku_Id, PK.Description, P.Package_Index, P.Sku_Index,
+       P.DocumentType_Index, DT.Description AS DocumentType, P.Customer_Index, C.Customer_Name, PI.Qty AS QtyItem,
+       PI.comment AS CommentItem, IS2.Sku_Id AS SKU_IdItem, IP.Product_Name_th AS ProductItem, PR.Product_Name_th AS Product,
+       IPK.Description AS PackageItem, IST.Description AS ItemStatusItem, PI.PLot, C.Customer_Id, P.Ref_No1, P.Ref_No2,
+       (SELECT ISNULL(SUM(WI.Total_Qty), 0) FROM tb_WithdrawItem WI
+        WHERE WI.DocumentPlanItem_Index = PI.PackingItem_Index AND ISNULL(WI.Status, 0) <> -1) AS Qty_WithDraw,
+       PS.Description AS DesStatus, PS.Seq, PR.ProductType_Index
+FROM tb_Packing P
+LEFT JOIN tb_PackingItem PI ON PI.Packing_Index = P.Packing_Index AND ISNULL(PI.Status_Id, 0) <> -1
+LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index
+LEFT JOIN ms_Product PR ON PR.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = P.Package_Index
+LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = P.DocumentType_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
+LEFT JOIN ms_SKU IS2 ON IS2.Sku_Index = PI.Sku_Index
+LEFT JOIN ms_Product IP ON IP.Product_Index = IS2.Product_Index
+LEFT JOIN ms_Package IPK ON IPK.Package_Index = PI.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = PI.ItemStatus_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 7 AND PS.Status = P.Status
+WHERE ISNULL(P.status_id, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_RPT_PaymentSummary](
 	[Payment_Date] datetime NULL,

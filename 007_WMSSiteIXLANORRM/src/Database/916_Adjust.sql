@@ -79,6 +79,8 @@ GO
 -- The production line Adjust_Support gives the tags of a count above the book (genTag_No: its Id is a digit of the tag).
 INSERT INTO ms_ProductionLine (ProductionLine_Index, ProductionLine_Id, Description) VALUES ('0010000000000', '0', N'Adjust')
 GO
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('ProductionLine_Index', '0010000000000', 1)
+GO
 -- The counted lines frmAdjust_Show_Select adjusts (withdraw to adjust a stock difference): book (Qty_Bal),
 -- count (QTY_COUNT), their difference (QTY_DIFF), what the tag holds now (QTY_CURRENT), whether the line is
 -- counted (adjStatus -9) and adjusted (Str3 '2').

@@ -46,7 +46,8 @@ SELECT LB.*,
        R.Description AS Room_Des,
        C.Customer_Id,
        W.Description AS Warehouse_Des,
-       L.Location_Id AS Location_Id
+       L.Location_Id AS Location_Id,
+       L.Layout_Index
 FROM tb_LocationBalance LB
 LEFT JOIN ms_Location L ON LB.Location_Index = L.Location_Index
 LEFT JOIN ms_SKU S ON LB.Sku_Index = S.Sku_Index
@@ -321,7 +322,7 @@ CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
 	[Description] [nvarchar](255) NULL,
 	[Process_Id] [int] NULL,
 	[status_id] [int] NULL,
-	[Format_Date] [datetime] NULL,
+	[Format_Date] [varchar](50) NULL,
 	[Format_Running] [varchar](100) NULL,
 	[Format_Document] [varchar](100) NULL,
 	[Sys_Key_Name] [varchar](100) NULL,
@@ -354,6 +355,11 @@ CREATE TABLE [dbo].[ms_DocumentType_PrintPallet](
 	[ProductionOrderTAG_Index] [varchar](50) NULL,
 	[DUPDOC] [varchar](100) NULL
 )
+GO
+-- The numbering of the invoice and memo document types (020_Billing.sql), which part 010's Sy_AutoyyyyMM_PrintPallet
+-- reads by the document type's index: running numbers kept in Sy_AutoNumber under Sys_Key_Name.
+INSERT INTO ms_DocumentType_PrintPallet (DocumentTypePrintPallet_Index, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, Reset_Running_By) VALUES ('0210000000001', N'ใบแจ้งหนี้', 21, 0, 'yyMM', '0000', 'INV[Format_Date][Format_Running]', 'Invoice_No', 'M')
+INSERT INTO ms_DocumentType_PrintPallet (DocumentTypePrintPallet_Index, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, Reset_Running_By) VALUES ('2010000000001', N'บันทึกค่าบริการ', 201, 0, 'yyMM', '0000', 'MM[Format_Date][Format_Running]', 'Memo_Id', 'M')
 GO
 CREATE TABLE [dbo].[ms_Shift](
 	[status_id] [int] NULL
@@ -514,49 +520,23 @@ LEFT JOIN ms_Location L ON L.Location_Index = D.Location_Index
 GROUP BY D.add_date, D.Customer_Index, C.Customer_Id, C.Customer_Name, D.Location_Index, L.Location_Alias
 ORDER BY D.add_date, L.Location_Alias
 GO
-CREATE TABLE [dbo].[View_Handling](
-	[status_id] [int] NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[ServiceCharge_Id] [varchar](100) NULL,
-	[ServiceCharge_desc] [nvarchar](500) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
-	[Container_Index] [varchar](100) NULL,
-	[Container_desc] [nvarchar](500) NULL,
-	[VehicleType_Index] [varchar](13) NULL,
-	[VehicleType_desc] [nvarchar](500) NULL,
-	[Type] [varchar](100) NULL,
-	[Type_Id] [int] NULL,
-	[Type_desc] [nvarchar](500) NULL,
-	[Type_Index] [varchar](100) NULL,
-	[DocumentRef] [varchar](100) NULL,
-	[Description] [nvarchar](255) NULL,
-	[Remark] [nvarchar](255) NULL,
-	[RatePerItem] [float] NULL,
-	[Total_Qty] [float] NULL,
-	[Weight] [float] NULL,
-	[Volume] [float] NULL,
-	[Charge_Value] [float] NULL,
-	[Rate] [float] NULL,
-	[Amount] [float] NULL,
-	[Pallet] [int] NULL,
-	[MinimumRate] [float] NULL,
-	[RT] [float] NULL,
-	[Memo_Id] [varchar](100) NULL,
-	[Memo_Date] [datetime] NULL,
-	[Memo_Index] [varchar](100) NULL,
-	[Memo_Item_Index] [varchar](100) NULL,
-	[Seq] [int] NULL,
-	[Str1] [nvarchar](100) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Str3] [nvarchar](100) NULL,
-	[Str4] [nvarchar](100) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[Str6] [nvarchar](100) NULL,
-	[ServiceFee_Unit_Index] [varchar](100) NULL,
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceHandling] [varchar](100) NULL
-)
+-- A customer's rates (020's svar_Handling.getServiceHandling / SelectServiceName: the rate, invoice and memo screens),
+-- with the names of their service charge, group, document type, unit, currency, product, container, vehicle and handling type.
+CREATE VIEW [dbo].[View_Handling] AS
+SELECT H.*, SC.ServiceCharge_Id, SC.Description AS ServiceCharge_desc, SC.Description AS ServiceCharge_Name,
+       SCG.Description AS ServiceChargeGroup_desc, DT.Description AS DocumentType_desc, U.ServiceGroup_Id AS UnitType,
+       U.Description AS UnitName, CU.Description AS Currency_Name, PT.ProductType_Id, CT.Description AS Container_desc,
+       VT.Description AS VehicleType_desc, HT.Type_Index AS Type_Id, HT.Type AS Type_Desc, HT.Type AS HandlingType_Desc
+FROM svar_Handling H
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = H.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = H.ServiceChargeGroup_Index
+     LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = H.DocumentType_Index
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = H.ServiceFee_Unit_Index
+     LEFT JOIN svms_Currency CU ON CU.Currency_Index = H.Currency_Index
+     LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = H.ProductType_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = H.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = H.VehicleType_Index
+     LEFT JOIN svar_HandlingType_Charge HT ON HT.Type_Index = H.HandlingType_Index
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_VR] AS
 SELECT LB.*,
@@ -590,31 +570,22 @@ SELECT PO.*,
 FROM tb_ProductionOrder PO
 LEFT JOIN ms_SKU S ON PO.Sku_Index = S.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceDraftDebitNote](
-	[Invoice_Date] [datetime] NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[Company_Name] [nvarchar](255) NULL,
-	[Customer_Name] [nvarchar](255) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[Service_Charge_desc] [float] NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[ServiceChargeGroup_desc] [nvarchar](500) NULL,
-	[Qty] [float] NULL,
-	[Weight] [float] NULL,
-	[Volume] [float] NULL,
-	[Pallet] [int] NULL,
-	[Charge_Value] [float] NULL,
-	[Amount] [float] NULL,
-	[AmountItem] [float] NULL,
-	[Discount_Amt] [float] NULL,
-	[UnitPrice] [float] NULL,
-	[Invoice_Index] [varchar](100) NULL,
-	[MinimumRate] [float] NULL,
-	[Flo5] [float] NULL,
-	[Str10] [nvarchar](2000) NULL,
-	[MinimumCharge] [float] NULL,
-	[Invoice_No] [nvarchar](255) NULL
-)
+-- The draft debit note of part 025's Loading_Report_Customize and 020's Report_Customize_Invoice: one row per
+-- invoice line, with its invoice's header, customer, ship-to, service charge and group.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceDraftDebitNote] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Due_Date, I.Tax_No, I.Ref_No1, I.Ref_No2, I.Credit_Term, I.Exchange_Rate,
+       I.Payment_Ref, I.FullPaid_Date, I.Discount_Percent, I.Discount_Amt, I.Deposit_Amt, I.Total_Amt, I.VAT_Percent, I.VAT, I.Net_Amt,
+       I.Billing_Address, I.Billing_Tel, I.Billing_Fax, I.Shipping_Address, I.Shipping_Tel, I.Shipping_Fax, I.Customer_Shipping_Index,
+       I.Customer_Index, I.PaymentMethod_Index, I.Status, I.Flo5, I.Str10, S.Company_Name, C.Customer_Name,
+       II.Item_Seq AS InvoiceItem, II.ServiceCharge_Index, SC.Description AS Service_Charge_desc, II.ServiceChargeGroup_Index,
+       SCG.Description AS ServiceChargeGroup_desc, II.Qty, II.Weight, II.Volume, II.Flo3 AS Pallet, II.Flo5 AS Charge_Value,
+       II.UnitPrice, II.Amount, II.Amount AS AmountItem, II.Flo4 AS MinimumRate, II.Flo4 AS MinimumCharge
+FROM tb_Invoice I
+     INNER JOIN tb_InvoiceItem II ON II.Invoice_Index = I.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_Customer_Shipping S ON S.Customer_Shipping_Index = I.Customer_Shipping_Index
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Update](
 	[Invoice_Index] [varchar](100) NULL
@@ -632,12 +603,20 @@ CREATE TABLE [dbo].[VIEW_SO_Auto_Withdraw](
 	[SalesOrder_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TransferCodeLocation_Confirm](
-	[TransferCode_Index] [varchar](50) NULL,
-	[TFC] [varchar](100) NULL,
-	[sku_index] [varchar](50) NULL,
-	[ratio] [float] NULL
-)
+-- The lines of an item-code transfer as its confirmation (008 TransferCodeTransaction.BalTran) posts them:
+-- the line, its document, the balance it comes from, the receive date and product type, the location aliases.
+CREATE VIEW [dbo].[VIEW_TransferCodeLocation_Confirm] AS
+SELECT TCL.*, TCL.Plot AS PLot, TCL.From_LocationBalance_Index AS LocationBalance_Index,
+       TC.TransferCode_No, TC.TransferCode_Date, TC.Customer_Index, TC.DocumentType_Index,
+       O.Order_Date, P.ProductType_Index, FL.Location_Alias AS From_Location_Alias, TL.Location_Alias AS To_Location_Alias
+FROM tb_TransferCodeLocation TCL
+INNER JOIN tb_TransferCode TC ON TC.TransferCode_Index = TCL.TransferCode_Index
+LEFT JOIN tb_Order O ON O.Order_Index = TCL.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = TCL.Old_Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Location FL ON FL.Location_Index = TCL.From_Location_Index
+LEFT JOIN ms_Location TL ON TL.Location_Index = TCL.To_Location_Index
+WHERE ISNULL(TCL.Status, 0) <> -1
 GO
 -- What went out of a receive order (008 frmCheckStock_By_Order's lower grid): each picked location line of a
 -- withdrawal with its document, tag, location, product, packages and item status.
@@ -1329,9 +1308,12 @@ CREATE TABLE [dbo].[VIEW_Order_PopUp](
 	[Order_No] [nvarchar](255) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderAllocateQty](
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- One receive line with what it brought, for putting it away (JobOrderTransaction.getProductSelection).
+CREATE VIEW [dbo].[VIEW_OrderAllocateQty] AS
+SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, S.Sku_Id, OI.Lot_No, OI.PLot, OI.Serial_No, OI.ItemStatus_Index,
+       OI.Package_Index, OI.Qty, OI.Total_Qty, OI.Ratio, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price
+FROM tb_OrderItem OI
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
 GO
 CREATE TABLE [dbo].[VIEW_OrderHeder](
 	[Order_Index] [varchar](13) NULL
@@ -1341,20 +1323,53 @@ CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Down](
-	[Order_Index] [varchar](13) NULL,
-	[OrderItem_Index] [varchar](50) NULL
-)
+-- The locations an order's lines were put away to (JobOrderTransaction.getProductLocation_By_OrderIndex,
+-- grdAllocate_Qty of frmJobOrderProductList): tag, location, SKU, packages, quantities, item status and pallet.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Down] AS
+SELECT OIL.Order_Index, OIL.OrderItem_Index, OIL.OrderItemLocation_Index, OIL.MixPallet, OIL.Tag_No, L.Location_Alias, S.Sku_Id,
+	P.Product_Name_th, P.Product_Name_en, T.Pallet_No AS Pallet_NO, OIL.Qty, PR.Description AS PackageRecieve, OIL.Total_Qty,
+	PS.Description AS PackageSKU, OIL.Qty_Item, OIL.OrderItem_Price, OIL.PLot AS Plot, IST.Description AS ItemStatus,
+	PT.pallet_Name AS Pallet_Name, OIL.Pallet_Qty, OIL.Ratio, OIL.Location_Index, OIL.Sku_Index
+FROM tb_OrderItemLocation OIL
+LEFT JOIN ms_Location L ON L.Location_Index = OIL.Location_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OIL.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OIL.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OIL.ItemStatus_Index
+LEFT JOIN ms_PalletType PT ON PT.PalletType_Index = OIL.PalletType_Index
+LEFT JOIN tb_Tag T ON T.TAG_No = OIL.Tag_No AND T.OrderItem_Index = OIL.OrderItem_Index
+WHERE ISNULL(OIL.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderPutAway_Top](
-	[OrderItem_Index] [varchar](50) NULL,
-	[Total_Qty] [float] NULL
-)
+-- The receive lines of an order still to put away (JobOrderTransaction.getOrderItemDetail, grdOrderItem of
+-- frmJobOrderProductList): the line's SKU, product, packages, lot, item status and definition and its quantities; the
+-- caller subtracts what tb_OrderItemLocation already holds.
+CREATE VIEW [dbo].[VIEW_OrderPutAway_Top] AS
+SELECT OI.Order_Index, OI.OrderItem_Index, OI.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, S.Str1 AS SKU_Description,
+	OI.Str1 AS str1, OI.Str2 AS str2, OI.Str5 AS str5, OI.Qty, OI.Total_Qty, OI.Weight, OI.Volume, OI.Item_Qty, OI.OrderItem_Price,
+	OI.Package_Index, PR.Description AS PackageRecieve, PS.Description AS PackageSKU, PI.Description AS Item_Package, OI.Plot AS PLot,
+	OI.ItemStatus_Index, IST.Description AS ItemStatus_Description, OI.Pallet_Qty, OI.ItemDefinition_Index, ID.ItemDefinition_Name,
+	OI.Serial_No, OI.Lot_No, OI.Ratio, OI.Seq
+FROM tb_OrderItem OI
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PR ON PR.Package_Index = OI.Package_Index
+LEFT JOIN ms_Package PS ON PS.Package_Index = S.Package_Index
+LEFT JOIN ms_Package PI ON PI.Package_Index = OI.Item_Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = OI.ItemDefinition_Index
+WHERE ISNULL(OI.Status, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_OrderTruckInDetail](
-	[Status_Id] [int] NULL,
-	[Order_Index] [varchar](13) NULL
-)
+-- The trucks and containers that brought a receive order (tb_OrderTruckIn.getOrderTruckInDetail, grdOrderTruckIn of
+-- the receive screen): container size from the container master, vehicle type from its master.
+CREATE VIEW [dbo].[VIEW_OrderTruckInDetail] AS
+SELECT TI.OrderTruckIn_index AS OrderTruckIn_Index, TI.Order_Index, TI.status_id AS Status_Id, TI.Container_Index,
+	CT.Description AS Container_Size, ISNULL(TI.Container_No, CT.Container_No) AS Container_No, TI.Driver_Name, TI.Vehicle_No,
+	VT.Description AS VehicleType, TI.VehicleType_Index, TI.Time_FinistLoad, TI.Time_InGate AS Time_Ingate, TI.Time_OutGate AS Time_Outgate,
+	TI.Time_StartLoad, TI.Transport_From, TI.Transport_To
+FROM tb_OrderTruckIn TI
+LEFT JOIN ms_Container CT ON CT.Container_Index = TI.Container_Index
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = TI.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_Orderview](
 	[Process_Id] [int] NULL
@@ -1928,12 +1943,11 @@ CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
 	[ServiceChargeGroup_Index] [varchar](100) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_ServiceChargeGroup](
-	[status_id] [int] NULL,
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[IsActiveGroup] [bit] NULL
-)
+-- A customer's service-charge groups (020's svar_ServiceChargeGroup.SearchData_Click: the rate, invoice and memo screens).
+CREATE VIEW [dbo].[VIEW_ServiceChargeGroup] AS
+SELECT G.*, SC.ServiceCharge_Id, SC.Description AS ServiceCharge_desc
+FROM svar_ServiceChargeGroup G
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = G.ServiceCharge_Index
 GO
 CREATE TABLE [dbo].[VIEW_SHARP_Adjust_Detail](
 	[Adjust_Index] [varchar](13) NULL,
@@ -1974,14 +1988,25 @@ CREATE TABLE [dbo].[VIEW_SOLRITIX_TRPT_SumPickingList](
 	[WithDraw_Index] [varchar](13) NULL
 )
 GO
+-- One row per sales order (frmSoView_Update): its parties, status texts (processes 10 and 24) and line totals.
 CREATE VIEW [dbo].[VIEW_SOView] AS
 SELECT SO.*,
        C.Customer_Id AS Customer_Id,
        C.Customer_Name AS Customer_Name,
-       DT.Description AS DocumentType_Des
+       DT.Description AS DocumentType_Des,
+       CS.Company_Name, CSL.Shipping_Location_Name, CSL.Customer_Shipping_Location_Id AS Customer_Shipping_Location_ID,
+       PS.Description, PM.Description AS Status_Manifest_Des, CR.Description AS CarrierDES,
+       SI.QTY, SI.Weight, SI.Volume
 FROM tb_SalesOrder SO
 LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
 LEFT JOIN ms_DocumentType DT ON SO.DocumentType_Index = DT.DocumentType_Index
+LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = SO.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON CSL.Customer_Shipping_Location_Index = SO.Customer_Shipping_Location_Index
+LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 10 AND PS.Status = SO.Status
+LEFT JOIN ms_ProcessStatus PM ON PM.Process_Id = 24 AND PM.Status = SO.Status_Manifest
+LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
+LEFT JOIN (SELECT SalesOrder_Index, SUM(Total_Qty) AS QTY, SUM(Weight) AS Weight, SUM(Volume) AS Volume
+           FROM tb_SalesOrderItem WHERE ISNULL(status, 0) <> -1 GROUP BY SalesOrder_Index) SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
 GO
 CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
 	[Customer_Index] [varchar](50) NULL,
@@ -2109,10 +2134,23 @@ CREATE TABLE [dbo].[VIEW_TransportPaymentPerDropItem](
 	[TransportJobType_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_TruckManifest](
-	[Status_Id] [int] NULL,
-	[Vehicle_Index] [varchar](13) NULL
-)
+-- One row per vehicle (the truck board and the manifest's vehicle choice): its type, its driver (the
+-- vehicle master keeps the driver in Employee_Index), its limits and what its open manifests carry.
+CREATE VIEW [dbo].[VIEW_TruckManifest] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.VehicleType_Index, VT.Description AS VehicleType,
+       V.Employee_Index AS Driver_Index, D.Driver_name AS Driver_Name, ISNULL(V.status_id, 0) AS Status_Id,
+       ISNULL(V.Weight_Vehicle, 0) AS Weight_Vehicle, ISNULL(V.Volume_Vehicle, 0) AS Volume_Vehicle,
+       ISNULL(OT.Weight_OnTruck, 0) AS Weight_OnTruck, ISNULL(OT.Volume_OnTruck, 0) AS Volume_OnTruck, ISNULL(OT.Bill_OnTruck, 0) AS Bill_OnTruck,
+       CASE WHEN ISNULL(V.Weight_Vehicle, 0) > 0 THEN ISNULL(OT.Weight_OnTruck, 0) * 100.0 / V.Weight_Vehicle ELSE 0 END AS Weight_Percent,
+       CASE WHEN ISNULL(V.Volume_Vehicle, 0) > 0 THEN ISNULL(OT.Volume_OnTruck, 0) * 100.0 / V.Volume_Vehicle ELSE 0 END AS Volume_Percent
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
+LEFT JOIN ms_Driver D ON D.Driver_Index = V.Employee_Index
+LEFT JOIN (SELECT TM.Vehicle_Index, SUM(I.Weight_Shipped) AS Weight_OnTruck, SUM(I.Volume_Shipped) AS Volume_OnTruck, COUNT(*) AS Bill_OnTruck
+           FROM tb_TransportManifest TM
+           INNER JOIN tb_TransportManifestItem I ON I.TransportManifest_Index = TM.TransportManifest_Index
+           WHERE TM.Status NOT IN (-1, 2) AND ISNULL(I.Status, 0) <> -1
+           GROUP BY TM.Vehicle_Index) OT ON OT.Vehicle_Index = V.Vehicle_Index
 GO
 CREATE TABLE [dbo].[VIEW_TSS_AssignJob_Detail](
 	[DocumentPlan_No] [varchar](13) NULL,
@@ -2132,32 +2170,17 @@ CREATE TABLE [dbo].[VIEW_WELVOLOR_TagBarcode](
 	[TAG_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_WithDraw_Item](
-	[Withdraw_Index] [varchar](13) NULL,
-	[clSku_ID] [varchar](100) NULL,
-	[Str1] [nvarchar](100) NULL,
-	[sku_Des] [nvarchar](255) NULL,
-	[Total_Qty] [float] NULL,
-	[clMfgDate] [datetime] NULL,
-	[Sku_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[clPallet_No] [varchar](100) NULL,
-	[Mfg_Date] [datetime] NULL,
-	[ItemDefinition_Index] [varchar](50) NULL,
-	[clSku_Index] [varchar](13) NULL,
-	[clSku_Des] [varchar](100) NULL,
-	[ItemDefinition_Name_th] [nvarchar](255) NULL,
-	[Str2] [nvarchar](100) NULL,
-	[Pallet_No] [nvarchar](255) NULL,
-	[Exp_Date] [datetime] NULL,
-	[Weight] [float] NULL,
-	[clExpDate] [datetime] NULL,
-	[WithdrawItem_Index] [varchar](50) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[PLot] [varchar](50) NULL,
-	[clWithdrawItem_Index] [varchar](13) NULL,
-	[Volume] [float] NULL
-)
+-- The lines of a withdrawal with their references (frmWithdraw_ItemView.Get_grdView): SKU, item definition, the
+-- line's references and note (Str1, Str2, Str5), quantities, lot, dates and the pallet its tags came from.
+CREATE VIEW [dbo].[VIEW_WithDraw_Item] AS
+SELECT WI.Withdraw_Index, WI.WithdrawItem_Index, WI.Sku_Index, S.Sku_Id, S.Str1 AS sku_Des, WI.ItemDefinition_Index,
+	ID.ItemDefinition_Name_Th AS ItemDefinition_Name_th, WI.Str1, WI.Str2, WI.Str5, WI.Total_Qty, WI.Weight, WI.Volume, WI.PLot,
+	(SELECT MAX(T.Pallet_No) FROM tb_WithdrawItemLocation WIL INNER JOIN tb_Tag T ON T.TAG_No = WIL.Tag_No
+		WHERE WIL.WithdrawItem_Index = WI.WithdrawItem_Index) AS Pallet_No, WI.Mfg_Date, WI.Exp_Date
+FROM tb_WithdrawItem WI
+LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+LEFT JOIN ms_ItemDefinition ID ON ID.ItemDefinition_Index = WI.ItemDefinition_Index
+WHERE ISNULL(WI.Status, 0) <> -1
 GO
 CREATE VIEW [dbo].[VIEW_WithdrawItemLocation] AS
 SELECT WIL.*,

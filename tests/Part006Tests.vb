@@ -131,15 +131,15 @@ Public Class Part006Tests
 
     <Fact>
     Public Sub PackingAndBomReports_ListTheComponentLinesOfTheJobAndOfTheKitsBom()
-        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index) VALUES ('T006K', 'T006-KIT', 'Kit', 'T006PC'), ('T006P', 'T006-PART', 'Part', 'T006PC')")
-        Exec("INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index) VALUES ('T006B', 'T006K')")
-        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty) VALUES ('T006BI', 'T006B', 'T006P', 3)")
-        Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No, Packing_Date, Customer_Index, Sku_Index, Status, Qty_Product) VALUES ('T006PK', 'T006-PK', '2024-04-02', 'T006PC', 'T006K', 2, 2)")
-        Exec("INSERT INTO tb_PackingItem (PackingItem_Index, Packing_Index, Sku_Index, Qty) VALUES ('T006PI', 'T006PK', 'T006P', 6)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index) VALUES ('T006BK', 'T006-KIT', 'Kit', 'T006BC'), ('T006BP', 'T006-PART', 'Part', 'T006BC')")
+        Exec("INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index) VALUES ('T006B', 'T006BK')")
+        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty) VALUES ('T006BI', 'T006B', 'T006BP', 3)")
+        Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No, Packing_Date, Customer_Index, Sku_Index, Status, Qty_Product) VALUES ('T006BJ', 'T006-PK', '2024-04-02', 'T006BC', 'T006BK', 2, 2)")
+        Exec("INSERT INTO tb_PackingItem (PackingItem_Index, Packing_Index, Sku_Index, Qty) VALUES ('T006BL', 'T006BJ', 'T006BP', 6)")
         Dim report As New Report_Basic_Data
 
-        Dim bom = report.Report_BOM_Summary("SELECT * FROM VIEW_RPT_BOM_Summary WHERE Customer_Index = 'T006PC'").Tables("VIEW_RPT_BOM_Summary")
-        Dim packing = report.Report_Packing_Summary("SELECT * FROM VIEW_RPT_Packing_Summary WHERE Customer_index = 'T006PC'").Tables("VIEW_RPT_Packing_Summary")
+        Dim bom = report.Report_BOM_Summary("SELECT * FROM VIEW_RPT_BOM_Summary WHERE Customer_Index = 'T006BC'").Tables("VIEW_RPT_BOM_Summary")
+        Dim packing = report.Report_Packing_Summary("SELECT * FROM VIEW_RPT_Packing_Summary WHERE Customer_index = 'T006BC'").Tables("VIEW_RPT_Packing_Summary")
 
         Assert.Equal("T006-KIT|T006-PART|3", String.Join("|", bom.Rows(0)("Sku_Id_Bom"), bom.Rows(0)("Sku_Id"), bom.Rows(0)("Qty")))
         Assert.Equal("T006-PK|T006-KIT|T006-PART|6", String.Join("|", packing.Rows(0)("Packing_No"), packing.Rows(0)("Sku_Id"), packing.Rows(0)("SKU_IdItem"), packing.Rows(0)("QtyItem")))

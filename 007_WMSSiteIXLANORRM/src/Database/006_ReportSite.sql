@@ -147,36 +147,17 @@ LEFT JOIN ms_Package PK ON PK.Package_Index = POI.Package_Index
 LEFT JOIN tb_Order O ON O.PO_No = PO.PurchaseOrder_No AND O.Status <> -1
 LEFT JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index AND OI.Sku_Index = POI.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_Master_Vehicle](
-	[Vehicle_Index] varchar(50) NULL,
-	[Vehicle_Id] nvarchar(255) NULL,
-	[Vehicle_No] nvarchar(255) NULL,
-	[Employee_Index] varchar(50) NULL,
-	[VehicleType_Index] varchar(50) NULL,
-	[Weight_Vehicle] float NULL,
-	[pallet_Vehicle] int NULL,
-	[Volume_Vehicle] float NULL,
-	[Vehicle_Date] datetime NULL,
-	[Vehicle_color] nvarchar(255) NULL,
-	[Vehicle_Brand] nvarchar(255) NULL,
-	[Vehicle_Model] nvarchar(255) NULL,
-	[Vehicle_year] int NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[Str3] nvarchar(255) NULL,
-	[Str4] nvarchar(255) NULL,
-	[Str5] nvarchar(255) NULL,
-	[comment] nvarchar(255) NULL,
-	[add_by] nvarchar(255) NULL,
-	[add_date] datetime NULL,
-	[add_branch] int NULL,
-	[update_by] datetime NULL,
-	[update_date] datetime NULL,
-	[update_branch] int NULL,
-	[status_id] int NULL,
-	[VehicleType] nvarchar(255) NULL
-)
+-- The vehicle register (frmReportMaster's fifth report, "select * from VIEW_MS_Vehicle where status_id <> -1", read into
+-- dsVehicle's VIEW_Master_Vehicle): each vehicle with its type's name. A vehicle belongs to no customer, so the
+-- report's customer filter keeps none.
+CREATE VIEW [dbo].[VIEW_MS_Vehicle] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.Employee_Index, V.VehicleType_Index, V.Weight_Vehicle, V.pallet_Vehicle,
+	V.Volume_Vehicle, V.Vehicle_Date, V.Vehicle_color, V.Vehicle_Brand, V.Vehicle_Model, V.Vehicle_Year AS Vehicle_year,
+	CAST(NULL AS nvarchar(255)) AS Ref_No1, V.str1 AS Str1, V.str2 AS Str2, V.str3 AS Str3, V.str4 AS Str4, V.str5 AS Str5, V.comment,
+	V.Add_by AS add_by, V.add_date, V.Add_branch AS add_branch, V.Update_by AS update_by, V.update_date, V.update_branch, V.status_id,
+	VT.Description AS VehicleType, CAST(NULL AS varchar(13)) AS Customer_Index
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_MonthlyInOut](
 	[Customer_Index] varchar(50) NULL,
@@ -308,18 +289,20 @@ LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
 LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
 LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = A.DocumentType_Index
 GO
-CREATE TABLE [dbo].[VIEW_RPT_BOM_Summary](
-	[Sku_Id_Bom] nvarchar(255) NULL,
-	[skuDes_Bom] nvarchar(255) NULL,
-	[Qty] float NULL,
-	[Description] nvarchar(255) NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[PackingBom_Index] varchar(50) NULL,
-	[Pack_Sku] nvarchar(255) NULL,
-	[Customer_Index] varchar(50) NULL,
-	[ProductType_Index] varchar(50) NULL
-)
+-- The bills of materials (frmBOM_Summary, rptBOM_Summary): one row per component of a BOM, with the BOM's SKU, its
+-- description and package, the component's SKU, description, quantity and package; the BOM SKU's customer and
+-- product type are the report's filters.
+CREATE VIEW [dbo].[VIEW_RPT_BOM_Summary] AS
+SELECT SB.Sku_Id AS Sku_Id_Bom, SB.Str1 AS skuDes_Bom, BI.Qty, PKI.Description, SI.Sku_Id, SI.Str1, B.PackingBom_Index,
+	PKB.Description AS Pack_Sku, SB.Customer_Index, P.ProductType_Index
+FROM tb_PackingBom B
+INNER JOIN tb_PackingBomItem BI ON BI.PackingBom_Index = B.PackingBom_Index
+LEFT JOIN ms_SKU SB ON SB.Sku_Index = B.Sku_Index
+LEFT JOIN ms_Package PKB ON PKB.Package_Index = B.Package_Index
+LEFT JOIN ms_SKU SI ON SI.Sku_Index = BI.Sku_Index
+LEFT JOIN ms_Package PKI ON PKI.Package_Index = BI.Package_Index
+LEFT JOIN ms_Product P ON P.Product_Index = SB.Product_Index
+WHERE ISNULL(B.Status_id, 0) <> -1 AND ISNULL(BI.Status_Id, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
 	[Customer_Index] varchar(50) NULL,

@@ -930,20 +930,16 @@ CREATE TABLE [dbo].[V_LocationBalance](
 	[Qty_Bal] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_3PL_TructIn_Report](
-	[Transport_From] [varchar](50) NULL,
-	[Order_Index] [varchar](13) NULL,
-	[Transport_To] [varchar](50) NULL,
-	[Vehicle_No] [varchar](50) NULL,
-	[Truck_Size] [varchar](100) NULL,
-	[Driver_Name] [nvarchar](255) NULL,
-	[Time_InGate] [varchar](50) NULL,
-	[Time_OutGate] [varchar](50) NULL,
-	[Time_StartLoad] [varchar](50) NULL,
-	[Time_FinistLoad] [varchar](50) NULL,
-	[Container_No] [varchar](13) NULL,
-	[Container_Size] [varchar](100) NULL
-)
+-- The trucks that brought a receive order, as the bonded receipt note prints them (Loading_Report_Bond.GetTransport_From_Report
+-- and the other Get*_Report of type 0): truck size is the vehicle type, container size the container's description.
+CREATE VIEW [dbo].[VIEW_3PL_TructIn_Report] AS
+SELECT TI.Order_Index, TI.Transport_From, TI.Transport_To, TI.Vehicle_No, VT.Description AS Truck_Size, TI.Driver_Name,
+	TI.Time_InGate, TI.Time_OutGate, TI.Time_StartLoad, TI.Time_FinistLoad, ISNULL(TI.Container_No, CT.Container_No) AS Container_No,
+	CT.Description AS Container_Size
+FROM tb_OrderTruckIn TI
+LEFT JOIN ms_Container CT ON CT.Container_Index = TI.Container_Index
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = TI.VehicleType_Index
+WHERE ISNULL(TI.status_id, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_3PL_TructOut_Report](
 	[Transport_From] [varchar](50) NULL,
@@ -1458,10 +1454,26 @@ CREATE TABLE [dbo].[VIEW_PurchaseOrderHeader](
 	[PurchaseOrder_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_ReceiptNote](
-	[Order_Index] [varchar](13) NULL,
-	[Invoice_No] [nvarchar](255) NULL
-)
+-- The bonded receipt note (frmReportMain_Bond, RECEIVE_NOTE_BOND; Loading_Report_Bond.Report_ReceiptNote and
+-- Report_ReceiptNote_GetInvoice): one row per receive line with its order, customer, supplier, SKU, quantities and
+-- the invoice it came in on (the line's, else the order's).
+CREATE VIEW [dbo].[VIEW_ReceiptNote] AS
+SELECT O.Order_Index, O.Order_No, O.Order_Date, O.Ref_No1, O.Ref_No2, O.Comment, C.Customer_Id, C.Customer_Name, SP.Supplier_Name,
+	ISNULL(OI.Invoice_No, O.Invoice_No) AS Invoice_No, OI.Declaration_No, OI.OrderItem_Index, OI.Seq, S.Sku_Id, P.Product_Name_th,
+	P.Product_Name_en, OI.Plot, OI.Lot_No, OI.Qty, PK.Description AS Package, OI.Total_Qty, OI.Weight, OI.Volume, OI.Mfg_Date, OI.Exp_date,
+	IST.Description AS ItemStatus
+FROM tb_Order O
+INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = O.Supplier_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = OI.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+WHERE ISNULL(OI.Status, 0) <> -1
+GO
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('RECEIVE_NOTE_BOND', 'WMS_ZENVERO_Receive', 1, 'dsReceiptNote', 'VIEW_ReceiptNote', 'VIEW_ReceiptNote', 'rptReceiptNote_Bond.rpt', N'ใบรับสินค้า (คลังทัณฑ์บน)', 1, 0)
 GO
 CREATE TABLE [dbo].[VIEW_Reserve_Auto_Withdraw](
 	[Reserve_Index] [varchar](13) NULL

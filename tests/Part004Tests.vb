@@ -139,4 +139,31 @@ Public Class Part004Tests
         Dim row = report.Report_Movement_Bal_Report("SELECT * FROM VIEW_RPT_Bonded_Movement_Bal_Output WHERE Sku_Index = '" & t & "'").Tables("VIEW_RPT_Bonded_Movement_Bal_Output").Rows(0)
         Assert.Equal({"10", "4", "3", "11", "5.5"}, {CStr(row("Qty_BF")), CStr(row("Qty_In")), CStr(row("Qty_Out")), CStr(row("Qty_Bal")), CStr(row("Weight_Bal"))})
     End Sub
+    ''' <summary>The bonded receipt note (frmDeposit_WMS's print in bonded mode opens frmReportMain_Bond, RECEIVE_NOTE_BOND):
+    ''' the order's lines, their invoices and the truck that brought them.</summary>
+    <Fact>
+    Public Sub BondedReceiptNote_ShowsTheLinesInvoicesAndTruck()
+        Dim order = NewOrder(5, 7)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "UPDATE tb_OrderItem SET Invoice_No = 'INV-' + CAST(Seq AS varchar(5)) WHERE Order_Index = '" & order.Order_Index & "'"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO tb_OrderTruckIn (status_id, OrderTruckIn_index, Order_Index, Transport_From, Vehicle_No, Driver_Name) VALUES (0, '" & order.Order_Index & "', '" & order.Order_Index & "', 'Port', '70-1', 'Somchai')"
+        db.EXEC_Command()
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing, rows As Integer
+        Dim screen As New Threading.Thread(Sub()
+                                               Using frm As New WMS_ZENVERO_Receive.frmReportMain_Bond With {.Document_Index = "'" & order.Order_Index & "'", .Report_Id = "RECEIVE_NOTE_BOND"}
+                                                   frm.Show()
+                                                   Dim viewer = DirectCast(frm.Controls.Find("CrystalReportViewer1", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer)
+                                                   rpt = DirectCast(viewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                                                   rows = viewer.Controls.OfType(Of DataGridView).First.Rows.Count
+                                               End Using
+                                           End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the report stopped on a message")
+        Assert.Equal(2, rows)
+        Assert.Equal("INV-1,INV-2", rpt.DataDefinition.ParameterFields("strInvoice_In").CurrentValue)
+        Assert.Equal("Port", rpt.DataDefinition.ParameterFields("strTransport_From").CurrentValue)
+        Assert.Equal("Somchai", rpt.DataDefinition.ParameterFields("strDriver_Name").CurrentValue)
+    End Sub
 End Class

@@ -147,7 +147,7 @@ Partial Public Class frmDeposit_WMS
                     Select Case cboPrint.SelectedIndex   '1 = RECEIVE_NOTE
                         Case 1
                             Dim objRP_Bond_Recive_Note As New frmReportMain_Bond
-                            objRP_Bond_Recive_Note.Document_Index = _order_index
+                            objRP_Bond_Recive_Note.Document_Index = "'" & Replace(_order_index, "'", "''") & "'"
                             objRP_Bond_Recive_Note.Report_Id = "RECEIVE_NOTE_BOND"
                             objRP_Bond_Recive_Note.ShowDialog()
 

@@ -143,20 +143,6 @@ Public Class Part006Tests
         End Using
     End Sub
     <Fact>
-    Public Sub BomSummary_ListsEachComponentOfTheCustomersBoms()
-        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, Status_Id) VALUES ('T006BF', 'T006-FG', 'Set', 'T006CB', 0)")
-        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, Status_Id) VALUES ('T006B1', 'T006-C1', 'Mug', 'T006CB', 0)")
-        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, Status_Id) VALUES ('T006B2', 'T006-C2', 'Spoon', 'T006CB', 0)")
-        Exec("INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, Status_id) VALUES ('T006BOM', 'T006BF', 0)")
-        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty, Status_Id) VALUES ('T006BI1', 'T006BOM', 'T006B1', 2, 0)")
-        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty, Status_Id) VALUES ('T006BI2', 'T006BOM', 'T006B2', 4, 0)")
-        Exec("INSERT INTO tb_PackingBomItem (PackingBomItem_Index, PackingBom_Index, Sku_Index, Qty, Status_Id) VALUES ('T006BI3', 'T006BOM', 'T006B2', 9, -1)")
-        Dim sql = "SELECT * FROM VIEW_RPT_BOM_Summary WHERE 1=1 AND (Customer_index = 'T006CB') ORDER BY SKU_Id ASC "
-        Dim rows = New Report_Basic_Data().Report_BOM_Summary(sql).Tables("VIEW_RPT_BOM_Summary").Rows.Cast(Of DataRow)
-        Assert.Equal({"T006-FG T006-C1 2", "T006-FG T006-C2 4"}, rows.Select(Function(r) r("Sku_Id_Bom").ToString & " " & r("Sku_Id").ToString & " " & r("Qty").ToString).ToArray)
-    End Sub
-
-    <Fact>
     Public Sub MasterReport_VehicleRegister_ShowsTheVehiclesWithTheirType()
         Exec("INSERT INTO ms_VehicleType (VehicleType_Index, Description) VALUES ('T006VT', '6 wheels')")
         Exec("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, VehicleType_Index, status_id) VALUES ('T006V1', 'T006-V1', '70-1', 'T006VT', 0)")

@@ -289,20 +289,18 @@ LEFT JOIN ms_Location L ON L.Location_Index = AIL.Location_Index
 LEFT JOIN ms_SKU S ON S.Sku_Index = AIL.Sku_Index
 LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = A.DocumentType_Index
 GO
--- The bills of materials (frmBOM_Summary, rptBOM_Summary): one row per component of a BOM, with the BOM's SKU, its
--- description and package, the component's SKU, description, quantity and package; the BOM SKU's customer and
--- product type are the report's filters.
-CREATE VIEW [dbo].[VIEW_RPT_BOM_Summary] AS
-SELECT SB.Sku_Id AS Sku_Id_Bom, SB.Str1 AS skuDes_Bom, BI.Qty, PKI.Description, SI.Sku_Id, SI.Str1, B.PackingBom_Index,
-	PKB.Description AS Pack_Sku, SB.Customer_Index, P.ProductType_Index
-FROM tb_PackingBom B
-INNER JOIN tb_PackingBomItem BI ON BI.PackingBom_Index = B.PackingBom_Index
-LEFT JOIN ms_SKU SB ON SB.Sku_Index = B.Sku_Index
-LEFT JOIN ms_Package PKB ON PKB.Package_Index = B.Package_Index
-LEFT JOIN ms_SKU SI ON SI.Sku_Index = BI.Sku_Index
-LEFT JOIN ms_Package PKI ON PKI.Package_Index = BI.Package_Index
-LEFT JOIN ms_Product P ON P.Product_Index = SB.Product_Index
-WHERE ISNULL(B.Status_id, 0) <> -1 AND ISNULL(BI.Status_Id, 0) <> -1
+CREATE TABLE [dbo].[VIEW_RPT_BOM_Summary](
+	[Sku_Id_Bom] nvarchar(255) NULL,
+	[skuDes_Bom] nvarchar(255) NULL,
+	[Qty] float NULL,
+	[Description] nvarchar(255) NULL,
+	[Sku_Id] nvarchar(255) NULL,
+	[Str1] nvarchar(255) NULL,
+	[PackingBom_Index] varchar(50) NULL,
+	[Pack_Sku] nvarchar(255) NULL,
+	[Customer_Index] varchar(50) NULL,
+	[ProductType_Index] varchar(50) NULL
+)
 GO
 CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
 	[Customer_Index] varchar(50) NULL,

@@ -160,6 +160,22 @@ Public Class Part006Tests
             Assert.Equal(60.0, CDbl(row("Free_Qty")))
         End Using
     End Sub
+    <Fact>
+    Public Sub MasterReport_VehicleRegister_ShowsTheVehiclesWithTheirType()
+        Exec("INSERT INTO ms_VehicleType (VehicleType_Index, Description) VALUES ('T006VT', '6 wheels')")
+        Exec("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, VehicleType_Index, status_id) VALUES ('T006V1', 'T006-V1', '70-1', 'T006VT', 0)")
+        Exec("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, VehicleType_Index, status_id) VALUES ('T006V2', 'T006-V2', '70-2', 'T006VT', -1)")
+        Using screen As New frmReportMaster
+            Using viewer As New frmReportViewerMain
+                viewer.Report_Name = "4"
+                viewer.Document_Index = screen.Set_strSQL("VIEW_MS_Vehicle") & " AND Vehicle_Id LIKE 'T006%'"
+                ShowWithoutMessages(viewer)
+                Assert.Equal({"T006-V1"}, Shown(viewer, "Vehicle_Id"))
+                Assert.Equal({"6 wheels"}, Shown(viewer, "VehicleType"))
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>Part 006 report screens of issue 31: the stock card and stock-age reports read the movements and balances

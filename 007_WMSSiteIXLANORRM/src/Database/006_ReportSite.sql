@@ -147,36 +147,17 @@ LEFT JOIN ms_Package PK ON PK.Package_Index = POI.Package_Index
 LEFT JOIN tb_Order O ON O.PO_No = PO.PurchaseOrder_No AND O.Status <> -1
 LEFT JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index AND OI.Sku_Index = POI.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_Master_Vehicle](
-	[Vehicle_Index] varchar(50) NULL,
-	[Vehicle_Id] nvarchar(255) NULL,
-	[Vehicle_No] nvarchar(255) NULL,
-	[Employee_Index] varchar(50) NULL,
-	[VehicleType_Index] varchar(50) NULL,
-	[Weight_Vehicle] float NULL,
-	[pallet_Vehicle] int NULL,
-	[Volume_Vehicle] float NULL,
-	[Vehicle_Date] datetime NULL,
-	[Vehicle_color] nvarchar(255) NULL,
-	[Vehicle_Brand] nvarchar(255) NULL,
-	[Vehicle_Model] nvarchar(255) NULL,
-	[Vehicle_year] int NULL,
-	[Ref_No1] nvarchar(255) NULL,
-	[Str1] nvarchar(255) NULL,
-	[Str2] nvarchar(255) NULL,
-	[Str3] nvarchar(255) NULL,
-	[Str4] nvarchar(255) NULL,
-	[Str5] nvarchar(255) NULL,
-	[comment] nvarchar(255) NULL,
-	[add_by] nvarchar(255) NULL,
-	[add_date] datetime NULL,
-	[add_branch] int NULL,
-	[update_by] datetime NULL,
-	[update_date] datetime NULL,
-	[update_branch] int NULL,
-	[status_id] int NULL,
-	[VehicleType] nvarchar(255) NULL
-)
+-- The vehicle register (frmReportMaster's fifth report, "select * from VIEW_MS_Vehicle where status_id <> -1", read into
+-- dsVehicle's VIEW_Master_Vehicle): each vehicle with its type's name. A vehicle belongs to no customer, so the
+-- report's customer filter keeps none.
+CREATE VIEW [dbo].[VIEW_MS_Vehicle] AS
+SELECT V.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id, V.Vehicle_No, V.Employee_Index, V.VehicleType_Index, V.Weight_Vehicle, V.pallet_Vehicle,
+	V.Volume_Vehicle, V.Vehicle_Date, V.Vehicle_color, V.Vehicle_Brand, V.Vehicle_Model, V.Vehicle_Year AS Vehicle_year,
+	CAST(NULL AS nvarchar(255)) AS Ref_No1, V.str1 AS Str1, V.str2 AS Str2, V.str3 AS Str3, V.str4 AS Str4, V.str5 AS Str5, V.comment,
+	V.Add_by AS add_by, V.add_date, V.Add_branch AS add_branch, V.Update_by AS update_by, V.update_date, V.update_branch, V.status_id,
+	VT.Description AS VehicleType, CAST(NULL AS varchar(13)) AS Customer_Index
+FROM ms_Vehicle V
+LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = V.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_MonthlyInOut](
 	[Customer_Index] varchar(50) NULL,

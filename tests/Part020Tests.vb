@@ -205,6 +205,11 @@ Public Class Part020Tests
         Assert.Equal("6|3", Scalar("SELECT CAST(Sum_QtyBal AS varchar(9)) + '|' + CAST(Num_Day AS varchar(9))" & where & "2024-03-03'"))
         Assert.True(day.isExistItemInDaily("2024/03/03", customer))
         Assert.Equal("6", Scalar("SELECT Sum_QtyBal FROM svar_LastRecalculate WHERE Customer_Index = '" & customer & "'"))
+
+        ' NewRecal (frmNewLastRecal) back to the 2nd: the later day goes, the 2nd is the last day again.
+        day.SetLastRecal(New Date(2024, 3, 2), customer)
+        Assert.False(day.isExistItemInDaily("2024/03/03", customer))
+        Assert.True(day.isExistItemInDaily("2024/03/02", customer))
     End Sub
 End Class
 

@@ -35,9 +35,21 @@ Public Module SqlFunctions
         Return Nothing
     End Function
 
+    ''' <summary>A date written as text (yyyy-MM-dd, yyyy/MM/dd, dd/MM/yyyy, with or without a time), which SQL Server
+    ''' converts when it meets a date column.</summary>
+    Public ReadOnly DateWritten As New Regex("^\s*(\d{4}[-/]\d{1,2}[-/]\d{1,2}|\d{1,2}/\d{1,2}/\d{4})(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*$")
+
+    ''' <summary>A date written as text becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
+    Public Function NormalizeDateText(text As String) As String
+        If Not DateWritten.IsMatch(text) Then Return text
+        Dim d = ParseDate(text)
+        Return If(d Is Nothing, text, DateText(CDate(d)))
+    End Function
+
     ''' <summary>A parameter value as SQLite keeps it.</summary>
     Public Function ToSqlite(v As Object) As Object
         If TypeOf v Is DateTime Then Return DateText(CDate(v))
+        If TypeOf v Is String Then Return NormalizeDateText(CStr(v))
         If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
         If TypeOf v Is Decimal OrElse TypeOf v Is Single Then Return Convert.ToDouble(v)
         If TypeOf v Is Integer OrElse TypeOf v Is Short OrElse TypeOf v Is Byte Then Return Convert.ToInt64(v)

@@ -262,12 +262,10 @@ Public Module TSql
         Return result
     End Function
 
-    ''' <summary>A date written in the statement becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
+    ''' <summary>A date written in the statement becomes the form the database keeps dates in.</summary>
     Private Function NormalizeDateLiteral(literal As String) As String
         Dim inner = literal.Substring(1, literal.Length - 2)
-        If Not Regex.IsMatch(inner, "^\s*(\d{4}[-/]\d{1,2}[-/]\d{1,2}|\d{1,2}/\d{1,2}/\d{4})(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*$") Then Return literal
-        Dim d = SqlFunctions.ParseDate(inner)
-        Return If(d Is Nothing, literal, "'" & SqlFunctions.DateText(CDate(d)) & "'")
+        Return If(SqlFunctions.DateWritten.IsMatch(inner), "'" & SqlFunctions.NormalizeDateText(inner) & "'", literal)
     End Function
 
     ''' <summary>Rewrites one T-SQL statement into SQLite.</summary>

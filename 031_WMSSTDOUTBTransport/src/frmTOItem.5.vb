@@ -343,7 +343,7 @@ Partial Public Class frmTOItem
                 combo.DataSource = dt
 
                 ' Each row gets its own combo cell because package lists differ per SKU.
-                grdSOItem.Rows(RowIndex).Cells("Col_UOM") = combo
+                WMS_SM_Formula.W_Function.SetGridCell(grdSOItem.Rows(RowIndex), "Col_UOM", combo)
                 grdSOItem.Rows(RowIndex).Cells("Col_UOM").Value = dt.Rows(0)("Package_Index").ToString
 
                 Return True

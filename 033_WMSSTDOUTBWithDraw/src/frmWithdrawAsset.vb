@@ -4,9 +4,12 @@ Imports System.Data.SqlClient
 ''' The withdrawal (goods issue) document that the reservation and sales-order screens open: in
 ''' ADDNEW it takes the live lines of a reservation (Reserve_Index, its number in DocumentPlan_No),
 ''' or picks the free stock for the items of the sales orders in ArrSalesOrder_Index (the stock it
-''' picks is reserved, and released again when the form closes unsaved). Save writes the withdrawal
+''' picks is reserved, and released again when the form closes unsaved); with neither, Customer and Add
+''' item pick the chosen customer's stock through the picking dialog (frmPicking_Reserv), reserved the
+''' same way. Save writes the withdrawal
 ''' (status 1) with one item and one picked location line per line; confirming it (WithdrawTransaction
-''' .Withdraw_Confirm) then takes the reserved stock out. A withdrawal made from a reservation carries
+''' .Withdraw_Confirm) then takes the reserved stock out. Lines picked for sales orders are booked as
+''' withdrawn on their order lines, and each order becomes partly (3) or wholly withdrawn (4). A withdrawal made from a reservation carries
 ''' the reservation number in SO_No, which is what keeps that reservation from being cancelled.
 ''' </summary>
 Public Class frmWithdrawAsset
@@ -35,6 +38,8 @@ Public Class frmWithdrawAsset
     Friend WithEvents grdWithDrawItem As System.Windows.Forms.DataGridView
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnCustomer As System.Windows.Forms.Button
+    Friend WithEvents btnAddItem As System.Windows.Forms.Button
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type)
         objStatus = Operation_Type
@@ -48,7 +53,9 @@ Public Class frmWithdrawAsset
             .AllowUserToDeleteRows = False, .ReadOnly = True, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
         Me.btnSave = New Button With {.Name = "btnSave", .Text = "Save", .Location = New Point(606, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
         Me.btnExit = New Button With {.Name = "btnExit", .Text = "Exit", .Location = New Point(692, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-        Me.Controls.AddRange(New Control() {lblDocument, dtpWithdraw_Date, grdWithDrawItem, btnSave, btnExit})
+        Me.btnCustomer = New Button With {.Name = "btnCustomer", .Text = "Customer", .Location = New Point(12, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+        Me.btnAddItem = New Button With {.Name = "btnAddItem", .Text = "Add item", .Location = New Point(98, 410), .Size = New Size(80, 28), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+        Me.Controls.AddRange(New Control() {lblDocument, dtpWithdraw_Date, grdWithDrawItem, btnSave, btnExit, btnCustomer, btnAddItem})
         Me.Name = "frmWithdrawAsset"
         Me.Text = "Withdraw"
         Me.ClientSize = New Size(784, 450)
@@ -65,6 +72,8 @@ Public Class frmWithdrawAsset
             End If
             lblDocument.Text = DocumentPlan_No
             grdWithDrawItem.DataSource = _dtLines
+            btnCustomer.Visible = (Reserve_Index = "" AndAlso ArrSalesOrder_Index.Count = 0)
+            btnAddItem.Visible = btnCustomer.Visible
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -103,7 +112,7 @@ Public Class frmWithdrawAsset
     End Function
 
     ''' <summary>
-    ''' Picks (and reserves) the customer's free stock for every live item of the sales orders; the
+    ''' Picks (and reserves) the customer's free stock (its own or that of its receipts) for every live item of the sales orders; the
     ''' header is taken from the first order. An item the stock cannot cover is picked as far as it goes.
     ''' </summary>
     Public Function PickSalesOrders(ByVal pSalesOrder_Index As List(Of String)) As DataTable
@@ -119,7 +128,7 @@ Public Class frmWithdrawAsset
             End If
             For Each drItem As DataRow In Fill(" SELECT * FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index AND ISNULL(status, 0) <> -1 ", "@SalesOrder_Index", strSalesOrder_Index).Rows
                 Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.WITHDRAW, drItem("Sku_Index").ToString, drItem("Package_Index").ToString, _
-                                                                 Val(drItem("Qty").ToString), " AND Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "' ", drItem("ItemStatus_Index").ToString)
+                                                                 Val(drItem("Qty").ToString), " AND (Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "' OR Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "')) ", drItem("ItemStatus_Index").ToString)
                 Dim dtPick As DataTable = objPick.fnPICKING()
                 If Not dtPick.Columns.Contains("DocumentPlan_Index") Then dtPick.Columns.Add("DocumentPlan_Index", GetType(String))
                 If Not dtPick.Columns.Contains("DocumentPlanItem_Index") Then dtPick.Columns.Add("DocumentPlanItem_Index", GetType(String))
@@ -217,6 +226,20 @@ Public Class frmWithdrawAsset
                                    " VALUES (@WithdrawItemLocation_Index, @Withdraw_Index, @WithdrawItem_Index, @Order_Index, @Sku_Index, @Lot_No, @PLot, @ItemStatus_Index, @Tag_No, " & _
                                    "        @LocationBalance_Index, @Location_Index, @Serial_No, @Qty, @Package_Index, @Total_Qty, @Weight, @Volume, @Pallet_Qty, @Item_Qty, @Price, 1, @add_by, GETDATE(), @add_branch) "
                 oDB.EXEC_Command()
+                ' A line picked for a sales order counts as withdrawn on its order line.
+                If ArrSalesOrder_Index.Count > 0 Then
+                    oDB.SetSQLString = " UPDATE tb_SalesOrderItem SET Qty_WithDraw = ISNULL(Qty_WithDraw, 0) + @Qty, Total_Qty_Withdraw = ISNULL(Total_Qty_Withdraw, 0) + @Total_Qty " & _
+                                       " WHERE SalesOrderItem_Index = @DocumentPlanItem_Index "
+                    oDB.EXEC_Command()
+                End If
+            Next
+            ' Each sales order is then withdrawn (4) when none of its live lines has more to withdraw, else partly (3).
+            For Each strSalesOrder_Index As String In ArrSalesOrder_Index
+                oDB.SQLServerCommand.Parameters.Clear()
+                oDB.SQLServerCommand.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = strSalesOrder_Index
+                oDB.SetSQLString = " UPDATE tb_SalesOrder SET Status = CASE WHEN EXISTS (SELECT 1 FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index " & _
+                                   " AND ISNULL(status, 0) <> -1 AND ISNULL(Total_Qty_Withdraw, 0) < Total_Qty) THEN 3 ELSE 4 END WHERE SalesOrder_Index = @SalesOrder_Index "
+                oDB.EXEC_Command()
             Next
             tx.Commit()
             Return strWithdraw_Index
@@ -230,7 +253,7 @@ Public Class frmWithdrawAsset
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value)
+            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value.Date)
             W_Language.W_MSG_Information_ByIndex(1)
             Me.Close()
         Catch ex As Exception
@@ -249,5 +272,66 @@ Public Class frmWithdrawAsset
             W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
+
+    Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
+        Try
+            Dim frmPopup As New WMS_STD_Master.frmCustmer_Popup
+            frmPopup.ShowDialog()
+            ' Lines already picked belong to the customer they were picked for.
+            If frmPopup.Customer_Index <> "" AndAlso (_dtLines Is Nothing OrElse _dtLines.Rows.Count = 0) Then
+                _Customer_Index = frmPopup.Customer_Index
+                lblDocument.Text = frmPopup.strCustomer_Name_Id & " " & frmPopup.customerName
+            End If
+            frmPopup.Close()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>Picks (and reserves) stock of the chosen customer; the picked rows become lines.</summary>
+    Private Sub btnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddItem.Click
+        Try
+            If _Customer_Index = "" Then
+                W_Language.W_MSG_Information("กรุณาเลือกลูกค้า")
+                Exit Sub
+            End If
+            Dim frmPick As New WMS_STD_OUTB.frmPicking_Reserv(_DocumentType_Index) With {.Customer_Index = _Customer_Index, .Customer_Name = lblDocument.Text}
+            frmPick.ShowDialog()
+            If frmPick.objTmpWithDrawItem Is Nothing Then Exit Sub
+            _dtLines = AddPickedLines(_dtLines, frmPick.objTmpWithDrawItem)
+            _PickedFromSalesOrder = True
+            grdWithDrawItem.DataSource = Nothing
+            grdWithDrawItem.DataSource = _dtLines
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds the rows the picking dialog handed back (and reserved) to the lines, with the line
+    ''' columns Save and ReleasePicked read (Total_Qty, Weight, Volume, Item_Qty, Price, Ratio).
+    ''' </summary>
+    Public Shared Function AddPickedLines(ByVal dtLines As DataTable, ByVal dtPicked As DataTable) As DataTable
+        If dtLines Is Nothing Then
+            dtLines = dtPicked.Clone
+            For Each strColumn As String In New String() {"Total_Qty", "Ratio", "Weight", "Volume", "Item_Qty", "Price"}
+                dtLines.Columns.Add(strColumn, GetType(Double))
+            Next
+        End If
+        For Each dr As DataRow In dtPicked.Rows
+            Dim drLine As DataRow = dtLines.NewRow
+            For Each col As DataColumn In dtPicked.Columns
+                If dtLines.Columns.Contains(col.ColumnName) Then drLine(col.ColumnName) = dr(col)
+            Next
+            drLine("Total_Qty") = dr("Qty")
+            drLine("Ratio") = 1
+            drLine("Weight") = dr("WeightOut")
+            drLine("Volume") = dr("VolumeOut")
+            drLine("Item_Qty") = dr("QtyItemOut")
+            drLine("Price") = dr("Price_Out")
+            dtLines.Rows.Add(drLine)
+        Next
+        Return dtLines
+    End Function
 
 End Class

@@ -172,11 +172,12 @@ Public Module TSql
     ''' <summary>The last part of a name such as [dbo].[name] or dbo.name at token k; k ends on what follows it.</summary>
     Private Function ObjectName(t As List(Of Token), ByRef k As Integer) As String
         Dim name = ""
+        While IsP(t, k, ".") : k = NextSig(t, k) : End While ' ..name: in the current database
         While At(t, k).Kind = "i"c
             name = t(k).Text.Trim(""""c)
             k = NextSig(t, k)
             If Not IsP(t, k, ".") Then Exit While
-            k = NextSig(t, k)
+            While IsP(t, k, ".") : k = NextSig(t, k) : End While
         End While
         Return name
     End Function
@@ -261,12 +262,10 @@ Public Module TSql
         Return result
     End Function
 
-    ''' <summary>A date written in the statement becomes the form the database keeps dates in (yyyy-MM-dd HH:mm:ss.fff).</summary>
+    ''' <summary>A date written in the statement becomes the form the database keeps dates in.</summary>
     Private Function NormalizeDateLiteral(literal As String) As String
         Dim inner = literal.Substring(1, literal.Length - 2)
-        If Not Regex.IsMatch(inner, "^\s*(\d{4}[-/]\d{1,2}[-/]\d{1,2}|\d{1,2}/\d{1,2}/\d{4})(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*$") Then Return literal
-        Dim d = SqlFunctions.ParseDate(inner)
-        Return If(d Is Nothing, literal, "'" & SqlFunctions.DateText(CDate(d)) & "'")
+        Return If(SqlFunctions.DateWritten.IsMatch(inner), "'" & SqlFunctions.NormalizeDateText(inner) & "'", literal)
     End Function
 
     ''' <summary>Rewrites one T-SQL statement into SQLite.</summary>
@@ -347,15 +346,19 @@ Public Module TSql
                     t.RemoveRange(arg, comma - arg)
                     t.Insert(arg, New Token("s"c, "'" & typeText & "'"))
                 ElseIf tok.IsWord("CAST") Then
-                    ' CAST(expr AS type) -> convert('type', expr)
+                    ' CAST(expr AS type) -> convert('type', expr), but for the integer types
                     Dim close = Closing(t, nx)
                     Dim asAt = -1, m = arg
                     While m < close
                         If t(m).IsWord("AS") Then asAt = m
                         m = If(IsP(t, m, "("), Closing(t, m) + 1, m + 1)
                     End While
-                    If asAt > 0 Then
-                        Dim typeText = Join(t.GetRange(asAt + 1, close - asAt - 1)).Replace(" ", "").Replace("""", "")
+                    Dim typeText = If(asAt > 0, Join(t.GetRange(asAt + 1, close - asAt - 1)).Replace(" ", "").Replace("""", ""), "")
+                    If {"int", "bigint", "smallint", "tinyint"}.Contains(typeText.ToLowerInvariant()) Then
+                        ' SQLite's own CAST to INTEGER: a view's column so made compares with '15' as a number.
+                        t.RemoveRange(asAt + 1, close - asAt - 1)
+                        t.InsertRange(asAt + 1, {New Token("w"c, " "), New Token("i"c, "INTEGER")})
+                    ElseIf asAt > 0 Then
                         t.RemoveRange(asAt, close - asAt)
                         t.InsertRange(arg, {New Token("s"c, "'" & typeText & "'"), New Token("p"c, ","), New Token("w"c, " ")})
                         tok.Text = "convert"
@@ -545,6 +548,19 @@ Public Module TSql
         ' and a select list's "alias = convert(type, ...)", also when a CASE's first branch is such a convert
         For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*(?:case\s+when\b(?:(?!\bend\b).)*?\bthen\s+)?convert\s*\(\s*(?<t>\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
+        Next
+        ' COUNT(...) AS alias is an int; an alias over arithmetic, SUM/AVG or a number (key "?alias") a float or an
+        ' int, for a result with no value to tell its type (so an empty result reads as the same types as a full one)
+        Dim item = "(?<=(?:\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?|,)\s*)(?<e>(?:[^(),']|'[^']*'|\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\))+?)\s+as\s+[\[""]?(?<a>\w+)[\]""]?(?=\s*(?:,|\bfrom\b|\)|$))"
+        For Each m As Match In Regex.Matches(sql, item, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim e = m.Groups("e").Value.Trim(), a = m.Groups("a").Value.ToLowerInvariant()
+            If Regex.IsMatch(e, "^count\s*\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\)$", RegexOptions.IgnoreCase) Then
+                hints(a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d+$") Then
+                hints("?" & a) = "int"
+            ElseIf Regex.IsMatch(e, "^-?\d*\.\d+$|[*/]|\b(sum|avg)\s*\(", RegexOptions.IgnoreCase) AndAlso Not e.StartsWith("'") Then
+                hints("?" & a) = "float"
+            End If
         Next
         Return hints
     End Function

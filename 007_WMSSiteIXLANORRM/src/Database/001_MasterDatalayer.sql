@@ -33,6 +33,23 @@ CREATE TABLE [dbo].[config_Reference](
 	[Seq] [int] NULL
 )
 GO
+-- The reference boxes of the stock screens: Field_Name is the column a "reference like ..." search filters on
+-- (102 stock on hand, VIEW_CheckStock_By_Condition; 104 / 105 tracking of receive orders / withdrawals;
+-- 106 stock by received order), or for the stock card (108) the movement kinds it keeps.
+INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) VALUES
+(102, 'Ref_No1', N'เลขที่อ้างอิง 1', 'Reference 1', 1), (102, 'PO_No', N'เลขที่ใบสั่งซื้อ', 'PO No', 2),
+(104, 'tb_Order.Order_No', N'เลขที่ใบรับสินค้า', 'Receive No', 1), (104, 'tb_Order.PO_No', N'เลขที่ใบสั่งซื้อ', 'PO No', 2),
+(105, 'Withdraw_No', N'เลขที่ใบเบิกสินค้า', 'Withdraw No', 1), (105, 'SO_No', N'เลขที่ใบสั่งขาย', 'SO No', 2),
+(106, 'tb_Order.Order_No', N'เลขที่ใบรับสินค้า', 'Receive No', 1), (106, 'ms_SKU.Sku_Id', N'รหัสสินค้า', 'SKU', 2),
+(106, 'tb_OrderItem.PLot', N'Lot', 'Lot', 3),
+(108, '-11', N'แสดงทุกรายการ', 'Show All', 1), (108, 'PROCESS_IN_OUT', N'รับเข้า-เบิกออก', 'Receive and withdraw', 2),
+(108, 'PROCESS_IN', N'รับเข้า', 'Receive', 3), (108, 'PROCESS_OUT', N'เบิกออก', 'Withdraw', 4)
+GO
+-- 103: the other stock search fields the dashboard (041) offers, columns of VIEW_LocationBalance.
+INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) VALUES
+(103, 'Tag_No', N'เลขที่แท็ก', N'Tag No', 1), (103, 'PLot', N'ล็อต', N'Lot', 2),
+(103, 'Serial_No', N'หมายเลขซีเรียล', N'Serial No', 3), (103, 'Str1', N'อื่นๆ 1', N'Other 1', 4)
+GO
 CREATE TABLE [dbo].[config_UserByCustomer](
 	[config_UserByCustomer_Index] [varchar](13) NULL,
 	[User_Index] [varchar](13) NULL,
@@ -728,6 +745,10 @@ CREATE TABLE [dbo].[ms_DocumentType](
 	[Process_Id] [int] NULL,
 	[DocumentType_Id] [nvarchar](255) NULL,
 	[Zone_Index] [varchar](13) NULL,
+	[Format_Date] [varchar](20) NULL,
+	[Format_Running] [varchar](20) NULL,
+	[Format_Document] [varchar](100) NULL,
+	[Sys_Key_Name] [varchar](50) NULL,
 	[add_by] [nvarchar](255) NULL,
 	[add_date] [datetime] NULL DEFAULT (getdate()),
 	[add_branch] [int] NULL,
@@ -736,6 +757,20 @@ CREATE TABLE [dbo].[ms_DocumentType](
 	[update_branch] [int] NULL,
  CONSTRAINT [PK_ms_DocumentType] PRIMARY KEY CLUSTERED ([DocumentType_Index] ASC)
 )
+GO
+-- Document types whose documents are numbered by 010's Sy_DocumentNumber: Format_Document with its
+-- [Format_Date] (a date pattern) and [Format_Running] (as many digits as Format_Running has), the running
+-- number kept in Sy_AutoNumber under Sys_Key_Name. Receive (1), adjust (4), borrow (13), return (14).
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000001', 'RC', N'รับสินค้า', 1, 0, 'yyMM', '0000', 'RC[Format_Date][Format_Running]', 'Order_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000004', 'AJ', N'ปรับปรุงสินค้า', 4, 0, 'yyMM', '0000', 'AJ[Format_Date][Format_Running]', 'Adjust_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000013', 'BR', N'ยืมสินค้า', 13, 0, 'yyMM', '0000', 'BR[Format_Date][Format_Running]', 'Borrow_No', 'admin')
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000014', 'RT', N'คืนสินค้า', 14, 0, 'yyMM', '0000', 'RT[Format_Date][Format_Running]', 'BorrowReturn_No', 'admin')
+-- Item-code transfers (15) are numbered TRC + year + running by their data layer.
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000015', 'TRC', N'โอนรหัสสินค้า', 15, 0, 'admin')
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Order_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Adjust_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Borrow_No', '0', 1)
+INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('BorrowReturn_No', '0', 1)
 GO
 CREATE TABLE [dbo].[ms_DocumentType_ItemStatus](
 	[DocumentType_ItemStatus_index] [int] IDENTITY(1,1) NOT NULL,

@@ -6,11 +6,11 @@ CREATE TABLE [dbo].[tb_LocationBalance](
 	[Qty_Bal] [float] NULL,
 	[Weight_Bal] [float] NULL,
 	[Volume_Bal] [float] NULL,
-	[ReserveQty] [float] NULL,
-	[ReserveWeight] [float] NULL,
-	[ReserveVolume] [float] NULL,
-	[ReserveQty_Item] [float] NULL,
-	[ReserveOrderItem_Price] [float] NULL,
+	[ReserveQty] [float] NULL DEFAULT (0),
+	[ReserveWeight] [float] NULL DEFAULT (0),
+	[ReserveVolume] [float] NULL DEFAULT (0),
+	[ReserveQty_Item] [float] NULL DEFAULT (0),
+	[ReserveOrderItem_Price] [float] NULL DEFAULT (0),
 	[LocationBalance_Index] [varchar](13) NOT NULL,
 	[Location_Index] [varchar](13) NULL,
 	[Tag_No] [varchar](50) NULL,
@@ -274,4 +274,12 @@ CREATE TABLE [dbo].[tb_ReserveLocation](
 	[Package_Index] [varchar](13) NULL,
  CONSTRAINT [PK_tb_ReserveLocation] PRIMARY KEY CLUSTERED ([ReserveLocation_Index] ASC)
 )
+GO
+-- A reservation's statuses (process 17): the reserve list's status filter (0: all) and its status column.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 0, 'All', 0, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 1, 'Reserved', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 2, 'Confirmed', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 3, 'Ordered', 3, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, 4, 'Complete', 4, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (17, -1, 'Cancelled', 5, 0)
 GO

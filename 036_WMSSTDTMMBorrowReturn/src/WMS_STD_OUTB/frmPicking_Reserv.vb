@@ -72,7 +72,7 @@ Namespace Global.WMS_STD_OUTB
         End Sub
 
         ''' <summary>
-        ''' The customer's balances with free stock, as rows the item grids of the outbound screens
+        ''' The customer's balances with free stock (a receipt's stock is its customer's), as rows the item grids of the outbound screens
         ''' take (names as their columns' DataPropertyName), plus chkSelect and Qty (the free stock)
         ''' for the user to pick.
         ''' </summary>
@@ -90,7 +90,8 @@ Namespace Global.WMS_STD_OUTB
                                    "      LEFT JOIN ms_Location l ON l.Location_Index = lb.Location_Index " & _
                                    "      LEFT JOIN ms_ItemStatus st ON st.ItemStatus_Index = lb.ItemStatus_Index " & _
                                    "      LEFT JOIN ms_Package pk ON pk.Package_Index = lb.Package_Index " & _
-                                   " WHERE lb.Customer_Index = @Customer_Index AND lb.Qty_Bal - lb.ReserveQty > 0 "
+                                   " WHERE (lb.Customer_Index = @Customer_Index OR lb.Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = @Customer_Index)) " & _
+                                   "   AND lb.Qty_Bal - lb.ReserveQty > 0 "
             With oDB.SQLServerCommand.Parameters
                 .Clear()
                 .Add("@Customer_Index", SqlDbType.VarChar, 13).Value = Customer_Index
@@ -121,6 +122,15 @@ Namespace Global.WMS_STD_OUTB
         ''' Price_Out in proportion of Qty to the balance. Throws when a quantity is above the free
         ''' stock of its row; Nothing when no row is ticked.
         ''' </summary>
+        ''' <summary>The picked share is reserved, as PICKING.fnPICKING does; the screens give it back
+        ''' when an unsaved line is deleted or the form is closed, and confirm takes it off.</summary>
+        Public Shared Sub ReservePicked(ByVal dtPicked As DataTable)
+            Dim oPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING)
+            For Each dr As DataRow In dtPicked.Rows
+                oPick.UPDATE_RESERVLOCATIONBALANCE(dr("LocationBalance_Index").ToString, CDbl(dr("Qty")), CDbl(dr("WeightOut")), CDbl(dr("VolumeOut")), CDbl(dr("QtyItemOut")), CDbl(dr("Price_Out")))
+            Next
+        End Sub
+
         Public Shared Function GetPickedRows(ByVal dtBalance As DataTable) As DataTable
             Dim dtPick As DataTable = dtBalance.Clone
             dtPick.Columns.Remove("chkSelect")
@@ -173,6 +183,7 @@ Namespace Global.WMS_STD_OUTB
                 grdLocationBalance.EndEdit()
                 objTmpWithDrawItem = GetPickedRows(CType(grdLocationBalance.DataSource, DataTable))
                 If objTmpWithDrawItem Is Nothing Then Exit Sub
+                ReservePicked(objTmpWithDrawItem)
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Catch ex As Exception

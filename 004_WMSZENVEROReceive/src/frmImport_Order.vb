@@ -92,7 +92,6 @@ Public Class frmImport_Order
     Private Sub btnImport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImport.Click
         Try
             Dim strF_FileName As String
-            Dim lngP_FileName As Integer
             Dim c_TranferData_Log As tb_TransferData_Log
             Dim dt_TranferData_Log As DataTable
 
@@ -110,11 +109,8 @@ Public Class frmImport_Order
             End If
 
             strF_FileName = txtFilePath.Text.Trim
-            ' This takes the part after the last backslash. For "C:\in\a.xls" the reversed text
-            ' has "\" at 6, so Mid starts at 11 - 6 + 2 = 7 and gives "a.xls". With no backslash,
-            ' InStr returns 0 and the result is "".
-            lngP_FileName = InStr(1, StrReverse(strF_FileName), "\")
-            _FileName = Mid$(strF_FileName, Len(strF_FileName) - lngP_FileName + 2)
+            ' The file's bare name: "C:\in\a.xls" (or "/in/a.xls" where "/" parts folders) gives "a.xls".
+            _FileName = IO.Path.GetFileName(strF_FileName)
 
             c_TranferData_Log = New tb_TransferData_Log
             ' Re-imports are blocked by bare file name only. A same-named file from another folder
@@ -136,21 +132,20 @@ Public Class frmImport_Order
 
     Sub LoadDataFromFile(ByVal pstrFileName As String, ByVal pstrWorkSheet As String)
         Try
-            ' HDR=Yes treats the first sheet row as headers. IMEX=1 reads mixed-type columns as
-            ' text. Jet 4.0 reads the .xls format that the dialog filters for.
-            Dim strConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pstrFileName & ";Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1"";"
-
             If pstrFileName = "" Or pstrWorkSheet = "" Then Exit Sub
 
-            Dim Cnn As OleDb.OleDbConnection = New OleDb.OleDbConnection(strConnectionString)
-            Dim Adp As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter()
             Dim ds As DataTable = New DataTable()
 
-            With Adp
-                ' A worksheet is queried as a table named after the sheet with a trailing "$".
-                .SelectCommand = New OleDb.OleDbCommand("SELECT * FROM [" & pstrWorkSheet & "$] ", Cnn)
-                .Fill(ds)
-            End With
+            ' The named worksheet of the .xls file (ExcelDataReader): its first row is the header row, each later row
+            ' one data row, an empty cell DBNull.
+            Using Sheet = ExcelDataReader.ExcelReaderFactory.CreateBinaryReader(IO.File.OpenRead(pstrFileName))
+                While Sheet.Name <> pstrWorkSheet AndAlso Sheet.NextResult() : End While
+                If Sheet.Name <> pstrWorkSheet OrElse Not Sheet.Read() Then Throw New ArgumentException("Work Sheet " & pstrWorkSheet)
+                For c As Integer = 0 To Sheet.FieldCount - 1 : ds.Columns.Add() : Next
+                While Sheet.Read()
+                    ds.Rows.Add(Enumerable.Range(0, Sheet.FieldCount).Select(Function(c) Sheet.GetValue(c)).ToArray())
+                End While
+            End Using
 
             With ds
                 ' Columns are addressed by position, and each RemoveAt shifts the later columns

@@ -439,15 +439,21 @@ WHERE ISNULL(S.status_id, 0) <> -1 AND ISNULL(S.Min_Qty, 0) > 0
 GROUP BY S.Sku_Index, S.Sku_Id, P.Product_Name_th, PK.Description, S.Max_Qty, S.Min_Qty, P.ProductType_Index, S.Customer_Index
 HAVING SUM(ISNULL(LB.Qty_Bal, 0)) < S.Min_Qty
 GO
-CREATE TABLE [dbo].[VIEW_RPT_PurchaseOrderSummay](
-	[Status] int NULL,
-	[PurchaseOrder_Date] datetime NULL,
-	[Supplier_Index] varchar(50) NULL,
-	[PurchaseOrder_No] nvarchar(255) NULL,
-	[SKU_ID] nvarchar(255) NULL,
-	[Supplier_Name] nvarchar(255) NULL,
-	[Qty] float NULL
-)
+-- Purchase order lines with their order, SKU, package and supplier (frmPurchaseOrderSummay, frmPoPendingReceive:
+-- Status 2 is a confirmed order; Received_Qty is what has come in of the line, Qty_Remain what has not).
+CREATE VIEW [dbo].[VIEW_RPT_PurchaseOrderSummay] AS
+SELECT PO.PurchaseOrder_Index, PO.PurchaseOrder_No, PO.PurchaseOrder_Date, PO.Expected_Delivery_Date, PO.Supplier_Index, PO.Status,
+	PO.Remark, PO.add_date, PO.add_by, PO.update_date, PO.PurchaseOrder_No AS DocNo, CAST(NULL AS nvarchar(100)) AS Docfer,
+	POI.Sku_Index, S.Sku_Id AS SKU_ID, S.Str1, PK.Description AS Package, PK.Description, POI.Ratio, POI.Total_Qty, POI.Qty,
+	ISNULL(POI.Received_Qty, 0) AS Received_Qty, POI.Qty - ISNULL(POI.Received_Qty, 0) AS Qty_Remain,
+	SP.Supplier_Name, SP.Supplier_Id, SP.title AS Title, RL.Receive_Location_Name AS Shipping_Location_Name
+FROM tb_PurchaseOrder PO
+INNER JOIN tb_PurchaseOrderItem POI ON POI.PurchaseOrder_Index = PO.PurchaseOrder_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = POI.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = POI.Package_Index
+LEFT JOIN ms_Supplier SP ON SP.Supplier_Index = PO.Supplier_Index
+LEFT JOIN ms_Customer_Receive_Location RL ON RL.Customer_Receive_Location_Index = PO.Customer_Receive_Location_Index
+WHERE ISNULL(POI.Status, 0) <> -1
 GO
 -- Goods received line by line (frmRecGroupByProduct, dsRecGroupByProduct): the SKU, its package, item status and
 -- item definition, the lot and dates, with the order's document type.

@@ -166,4 +166,15 @@ Public Class Part004Tests
         Assert.Equal("Port", rpt.DataDefinition.ParameterFields("strTransport_From").CurrentValue)
         Assert.Equal("Somchai", rpt.DataDefinition.ParameterFields("strDriver_Name").CurrentValue)
     End Sub
+    <Fact>
+    Public Sub ImportOrders_ReadsTheNamedSheetOfAnXlsFile_IntoTheColumnsTheSaveReads()
+        Using screen As New WMS_ZENVERO_Receive.frmImport_Order
+            screen.LoadDataFromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "import_orders.xls"), "Orders")
+            Dim rows = CType(screen.Controls.Find("grdPreviewData", True)(0), DataGridView).DataSource.Rows
+            Assert.Equal(2, rows.Count)
+            Assert.Equal("Customer Two", rows(1)("Customer").ToString)
+            Assert.Equal("Dock 5", rows(0)("Delivery_Adress").ToString)
+            Assert.Equal(3.0, CDbl(rows(0)("Qty")))
+        End Using
+    End Sub
 End Class

@@ -234,4 +234,17 @@ Public Class Part006ReportViewTests
             Assert.False(viewer.Visible)
         End Using
     End Sub
+    <Fact>
+    Public Sub PendingReceiptReport_ListsTheConfirmedOrdersLinesNotYetReceived()
+        Exec("INSERT INTO tb_PurchaseOrder (PurchaseOrder_Index, PurchaseOrder_No, PurchaseOrder_Date, Supplier_Index, Status) VALUES ('T006PO', 'T006-PO', '2031-05-02', 'T006SP', 2)")
+        Exec("INSERT INTO tb_PurchaseOrderItem (PurchaseOrderItem_Index, PurchaseOrder_Index, Sku_Index, Qty, Received_Qty) VALUES ('T006PI1', 'T006PO', 'T006K', 20, 5)")
+        Exec("INSERT INTO tb_PurchaseOrderItem (PurchaseOrderItem_Index, PurchaseOrder_Index, Sku_Index, Qty, Received_Qty) VALUES ('T006PI2', 'T006PO', 'T006K', 8, 8)")
+        Using screen As New frmPoPendingReceive
+            screen.Controls.Find("cboStartDate", True).OfType(Of DateTimePicker).First.Value = New Date(2031, 5, 1)
+            screen.Controls.Find("cboEndDate", True).OfType(Of DateTimePicker).First.Value = New Date(2031, 5, 31)
+            Dim rows = New Report_Basic_Data().Report_PoPendingReceive(screen.Set_strSQL()).Tables("VIEW_PoPendingReceive").Rows
+            Assert.Equal(1, rows.Count)
+            Assert.Equal(15.0, CDbl(rows(0)("Qty_Remain")))
+        End Using
+    End Sub
 End Class

@@ -210,4 +210,20 @@ Public Class Part012Tests
             Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         End Using
     End Sub
+    <Fact>
+    Public Sub AConfirmedNotice_IsOpenForReceiving_WithItsHeaderAndTheLinesLeftToReceive()
+        Dim header = SaveNew(Today, Line(1, 10), Line(2, 4))
+        Dim trans As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.Update, Nothing, Nothing)
+        Assert.True(trans.Confirm(header.AdvanceShipNotice_Index))
+
+        Dim plan As New WMS_ZENVERO_Receive.ml_Receive_ASN
+        Assert.False(plan.CheckGetASNReceive(header.AdvanceShipNotice_No))
+        plan.getAdvanceShipNotice_No(header.AdvanceShipNotice_No)
+        Assert.Equal(New Double() {20, 8}, plan.DataTable.Rows.Cast(Of DataRow).OrderBy(Function(r) CInt(r("Item_Seq"))).Select(Function(r) CDbl(r("Weight_Bal"))).ToArray)
+        plan.getVIEW_ASN_ReceivedHeader(" AND AdvanceShipNotice_Index = '" & header.AdvanceShipNotice_Index & "'")
+        Assert.Equal(header.Remark, plan.DataTable.Rows(0)("Comment").ToString)
+
+        plan.UpdateStatusReceive(header.AdvanceShipNotice_No, WMS_STD_Master.invDocument_Status.GR_Checked)
+        Assert.True(plan.CheckGetASNReceive(header.AdvanceShipNotice_No))
+    End Sub
 End Class

@@ -225,3 +225,7 @@ CREATE VIEW [dbo].[VIEW_OrderAllocateQtyDetail] AS
 SELECT A.OrderItem_Index, A.Sku_Index, S.Sku_Id, A.Qty, A.Ratio, A.Total_Qty, A.Item_Qty, A.Computer_Name
 FROM temp_Allocate_Qty A LEFT OUTER JOIN ms_SKU S ON A.Sku_Index = S.Sku_Index
 GO
+-- The receiving form's print list (Process_Id 1): the receipt note.
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('rptReceiptNote', 'WMS_ZENVERO_Receive', 1, 'dsReceiptNote', 'VIEW_ReceiptNote', 'VIEW_ReceiptNote', 'rptReceiptNote.rpt', N'ใบรับสินค้า', 1, 1)
+GO

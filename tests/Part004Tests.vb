@@ -177,4 +177,50 @@ Public Class Part004Tests
             Assert.Equal(3.0, CDbl(rows(0)("Qty")))
         End Using
     End Sub
+
+    ''' <summary>Runs the action on its own STA thread: the screen shows its errors in a message box, where a stop
+    ''' can't hold the tests.</summary>
+    Private Shared Sub OnScreen(action As Action)
+        Dim failure As Exception = Nothing
+        Dim screen As New Threading.Thread(
+            Sub()
+                Try
+                    action()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingForm_FillsALineTypedOnItsNewRow_WithTheLinesOwnPackageCell()
+        Dim sku = "T004S" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('T004IS', 'G4', 'Good', 0)",
+                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('T004DT', '!004', 'Receive', 1, 'T004IS', 0)",
+                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('T004DT', 'T004IS', 1, 0)",
+                         "INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, Dimension_Wd, Dimension_Len, Dimension_Hi, status_id) VALUES ('T004PK', 'P4', 'Piece', 1, 1, 1, 1, 0)",
+                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Item_Package_index, Unit_Weight, Unit_Volume, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 'T004PK', 'T004PK', 1, 1, 0)",
+                         "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & sku & "', '" & sku & "', 'T004PK', 1, 0)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        OnScreen(Sub()
+                     Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
+                         frm.Show()
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+                         grd.BeginEdit(True)
+                         grd.EditingControl.Text = sku
+                         grd.EndEdit()
+                         Application.DoEvents()
+                         Assert.Equal(sku, CStr(grd.Rows(0).Cells("col_SKU_Index").Value))
+                         Assert.Equal("T004PK", CStr(grd.Rows(0).Cells("cbo_Receive_Package").Value))
+                         Assert.Equal(grd.Columns.Count, grd.Rows(0).Cells.Count)
+                     End Using
+                 End Sub)
+    End Sub
 End Class

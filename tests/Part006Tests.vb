@@ -235,3 +235,114 @@ Public Class Part006ReportViewTests
         End Using
     End Sub
 End Class
+
+''' <summary>Part 006 stock, audit and register reports of issue 31 (job 5): the rows each screen's query gives the viewer.</summary>
+<Collection("Database")>
+Public Class Part006StockReportTests
+
+    Private Shared Sub Exec(ByVal ParamArray statements As String())
+        For Each statement In statements
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
+        Return DirectCast(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    Private Shared Function Key() As String
+        Return "T6" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    Private Shared Function Ago(ByVal days As Integer) As String
+        Return Date.Today.AddDays(-days).ToString("yyyy-MM-dd")
+    End Function
+
+    <Fact>
+    Public Sub DailyBalance_OpensWithTheDayBeforesBalance_AndAddsTheRangesMovements()
+        Dim k = Key()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & k & "', '" & k & "', 'Alpha')",
+             "INSERT INTO ms_brand (brand_Index, brand_Id, Description) VALUES ('" & k & "', 'B1', 'Acme')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, Brand_Index) VALUES ('" & k & "', '" & k & "', 'Rice', '" & k & "', '" & k & "')",
+             "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Plot, Exp_date, Status) VALUES ('" & k & "', '" & k & "', '" & k & "', 'L1', '2031-06-30', 2)",
+             "INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, Sku_Index, Sku_ID, OrderItem_Index, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES " &
+             "('2031-05-01', '" & k & "', '" & k & "', '" & k & "', '" & k & "', '" & k & "', 100, 0, 100), ('2031-05-02', '" & k & "', '" & k & "', '" & k & "', '" & k & "', '" & k & "', 0, 30, 70), " &
+             "('2031-05-03', '" & k & "', '" & k & "', '" & k & "', '" & k & "', '" & k & "', 5, 0, 75)")
+        Using screen As New frmInOutDailyBalance
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 5, 2)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 5, 3)
+            Find(Of CheckBox)(screen, "chkSKU").Checked = True
+            Find(Of TextBox)(screen, "txtStartSKU").Text = k
+            Find(Of TextBox)(screen, "txtEndSKU").Text = k
+            Dim row = New Report_Basic_Data().ReportInventory_Report(screen.Set_strSQL()).Tables("VIEW_WELROTRA_Inventory_Report").Rows(0)
+            Assert.Equal("100|5|30|75|Acme|Alpha", String.Join("|", row("Qty_Bal_Begin"), row("Sum_QtyIn"), row("Sum_QtyOut"), row("Sum_QtyBal"), row("Brand_Des"), row("Customer_Name")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AgingAnalysis_PutsTheStockInTheAgeBandsOfTheSettings()
+        Dim k = Key()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('" & k & "', '" & k & "', '" & k & "')",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & k & "1', '" & Ago(10) & "', '" & k & "', 2), ('" & k & "2', '" & Ago(45) & "', '" & k & "', 2)",
+             "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Customer_Index, Qty_Bal) VALUES ('" & k & "1', '" & k & "', '" & k & "1', '" & k & "', 7), ('" & k & "2', '" & k & "', '" & k & "2', '" & k & "', 3)")
+        Dim intervals As New GarteMex.CheckStock_By_Order
+        intervals.getLocation_Interval()
+        Assert.Equal("30|60|90", String.Join("|", intervals.GetDataTable.Rows(0).ItemArray))
+        Dim row = New Report_Basic_Data().Report_Analysis("SELECT * FROM VIEW_StockAge_AnalysisByOrderDate WHERE SumQty_Bal > 0 AND (Customer_index = '" & k & "')").Tables("dtAnalysis").Rows(0)
+        Assert.Equal("10|7|3|0|0", String.Join("|", row("SumQty_Bal"), row("Qty_Interval1"), row("Qty_Interval2"), row("Qty_Interval3"), row("Qty_Interval4")))
+    End Sub
+
+    <Fact>
+    Public Sub NoTransaction_ListsStockNotWithdrawnInTheMonths_NotTheSkuWithdrawnLately()
+        Dim k = Key()
+        Exec("INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & k & "', 'Box')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Package_Index) VALUES ('" & k & "A', '" & k & "A', '" & k & "'), ('" & k & "B', '" & k & "B', '" & k & "')",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & k & "', '" & Ago(200) & "', '" & k & "', 2)",
+             "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Qty_Bal) VALUES ('" & k & "A', '" & k & "A', '" & k & "', 5), ('" & k & "B', '" & k & "B', '" & k & "', 8)",
+             "INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Status) VALUES ('" & k & "', '" & Ago(5) & "', 2)",
+             "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Status) VALUES ('" & k & "', '" & k & "', '" & k & "A', 2)")
+        Using screen As New frmDeadStockSummary
+            Find(Of ComboBox)(screen, "cboMonthNoMove").SelectedIndex = 0
+            Dim rows = New Report_Basic_Data().Report_NoTransation(screen.Set_strSQL()).Tables("VIEW_NoTransation").Select("Sku_Index LIKE '" & k & "%'")
+            Assert.Equal(k & "B|8", rows.Single()("Sku_Index").ToString & "|" & rows.Single()("Qty_Bal").ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AuditReport_ShowsAnEntryTheProgramWrote_WithItsKindAndUser()
+        Dim entry As New Sy_Audit_Log With {.Event_Date = New Date(2031, 2, 3, 10, 0, 0), .Description = "T006 closing", .user_index = "0010000000001", .userName = "admin"}
+        entry.Insert(Sy_Audit_Log.Log_Type.Closing_Data)
+        Dim rows = New Report_Basic_Data().Report_Audit_Log(" and (Log_Date between   '2031/02/03' and '2031/02/03 23:59:00') and Log_Type_Id ='1006' ").Tables("VIEW_Audit_Log").Rows
+        Assert.Equal("T006 closing|Closing Data|admin|Administrator", String.Join("|", rows(0)("Description"), rows(0)("Log_Type"), rows(0)("userName"), rows(0)("group_des")))
+    End Sub
+
+    <Fact>
+    Public Sub RecGroupBySkuInEnglish_ShowsTheReceiptsPerSku()
+        Dim k = Key()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id) VALUES ('" & k & "', '" & k & "')",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Status) VALUES ('" & k & "', '2032-01-05', 1)",
+             "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty) VALUES ('" & k & "', '" & k & "', '" & k & "', 4, 4)")
+        Using viewer As New frmReportViewerMain With {.Report_Name = "rptRecGroupBySKU_Eng", .PDateDiff = 1, .StrOrderBy = "",
+                .ParameterRPT_1 = "05/01/2032", .ParameterRPT_2 = "05/01/2032", .ParameterRPT_3 = "All ", .ParameterRPT_4 = "", .ParameterCusName = "All "}
+            viewer.Document_Index = " AND ((O.Order_Date >= '01/05/2032 00:00:00') AND (O.Order_Date < '01/06/2032  00:00:00'))"
+            viewer.Show()
+            Dim grid = Find(Of Control)(viewer, "CrystalReportViewer1").Controls.OfType(Of DataGridView).First
+            Assert.Equal(k & "|4", grid.Rows(0).Cells("Sku_Id").Value.ToString & "|" & grid.Rows(0).Cells("Total_Qty").Value.ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SkuRegister_ListsTheSkusWithTheirCustomerAndPackage()
+        Dim k = Key()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Name) VALUES ('" & k & "', 'Beta')",
+             "INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & k & "', 'Crate')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index, Package_Index, status_id) VALUES ('" & k & "', '" & k & "', '" & k & "', '" & k & "', 0)")
+        Using screen As New frmReportMaster
+            Dim row = New Report_Basic_Data().Report_Master(screen.Set_strSQL("VIEW_RPT_SKUDetail"), "dsMasterSku", "VIEW_RPT_SKUDetail").Tables(0).Select("Sku_Index = '" & k & "'").Single()
+            Assert.Equal("Beta|Crate", row("Customer_Name").ToString & "|" & row("DescriptionPack").ToString)
+        End Using
+    End Sub
+End Class

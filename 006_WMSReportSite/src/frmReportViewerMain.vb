@@ -532,9 +532,10 @@ Public Class frmReportViewerMain
                         CrystalReportViewer1.ReportSource = rpt
                     End If
                 Case "rptRecGroupBySKU_Eng"
-                    ' Unlike rptRecGroupBySKU, this Case keeps the definition loaded from the
-                    ' report master and does not call SetDataSource.
+                    ' Unlike rptRecGroupBySKU, this Case takes its definition from the report master,
+                    ' with the rows fetched here (its filter starts with AND, so none was loaded above).
                     mDS = objReportQuery.Report_getOrderBySku(_Document_Index, PDateDiff, StrOrderBy)
+                    rpt = oconfig_Report.GetReportInfo_ReportMaster(Report_Name, mDS.Tables("dtOrder"))
                     If mDS.Tables("dtOrder").Rows.Count = 0 Then
                         W_Language.W_MSG_Information_ByIndex(300038)
                         Me.Close()

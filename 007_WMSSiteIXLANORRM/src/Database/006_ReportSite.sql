@@ -303,12 +303,17 @@ LEFT JOIN ms_SKU S ON S.Sku_Index = BI.Sku_Index
 LEFT JOIN ms_Package IPK ON IPK.Package_Index = ISNULL(BI.Package_Index, S.Package_Index)
 WHERE ISNULL(B.Status_id, 0) <> -1 AND ISNULL(BI.Status_Id, 0) <> -1
 GO
-CREATE TABLE [dbo].[VIEW_RPT_DailyBalance_AfterJoin](
-	[Customer_Index] varchar(50) NULL,
-	[Brand_Index] varchar(50) NULL,
-	[Sku_ID] nvarchar(255) NULL,
-	[ProductType_Index] varchar(50) NULL
-)
+-- The day-end balances with their names (frmInOutDailyBalance, frmWELROTRA_Monthly): each svar_DailyBalance row with
+-- its customer, brand, product type (Description), SKU name and package.
+CREATE VIEW [dbo].[VIEW_RPT_DailyBalance_AfterJoin] AS
+SELECT DB.*, C.Customer_Id, C.Customer_Name, B.brand_Id AS Brand_Id, B.Description AS Brand_Des, PT.ProductType_Id AS ProductType_ID,
+	PT.Description, S.Str1 AS SKU_Name_th, PK.Description AS Package_sku
+FROM svar_DailyBalance DB
+LEFT JOIN ms_Customer C ON C.Customer_Index = DB.Customer_Index
+LEFT JOIN ms_brand B ON B.brand_Index = DB.Brand_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = DB.ProductType_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = DB.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
 GO
 -- The last day each SKU went out (frmDeadStockSummary): the latest withdrawal not cancelled.
 CREATE VIEW [dbo].[VIEW_RPT_Group_LastWithdrawDate] AS

@@ -1036,12 +1036,15 @@ GO
 -- every movement of tb_Transaction up to that day (balance before the day, in and out on the day, balance after), one
 -- row a line into svar_DailyBalance (Num_Day: the day of storage, counted from the receive date). sp_Billing_DayEnd
 -- also sets the amounts charged by (Qty_Amount, Weight_Amount, Volume_Amount: what is stored); sp_Billing_DayEndNoRate,
--- for a customer without a storage rate (009 tb_Transaction.sp_Billing_DayEnd), leaves them 0. The _Customer ones
--- (020 tb_Transaction.sp_Billing_DayEnd) close one customer. A day closed again is written afresh.
-CREATE PROCEDURE [dbo].[sp_Billing_DayEnd]
-	@Transaction_Date varchar(50)
+-- for a customer without a storage rate (009 tb_Transaction.sp_Billing_DayEnd), leaves them 0 (@Rate 0). The _Customer ones
+-- (020 tb_Transaction.sp_Billing_DayEnd) close one customer, the others every customer (NULL). A day closed again is
+-- written afresh.
+CREATE PROCEDURE [dbo].[sp_Billing_DayEnd_Customer]
+	@Transaction_Date varchar(50),
+	@Customer_Index varchar(50),
+	@Rate int = 1
 AS
-DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Date);
+DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Date) AND (@Customer_Index IS NULL OR Customer_Index = @Customer_Index);
 INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductType_Index, Sku_Index, Sku_ID, Order_Index, OrderItem_Index,
 	Num_Day, Sum_QtyBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
 	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
@@ -1049,9 +1052,9 @@ INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductTyp
 SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), T.Order_Index, T.OrderItem_Index,
 	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
 	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
-	SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
-	SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_Out, 0) ELSE 0 END), SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)),
-	SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),
+	@Rate * SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
+	@Rate * SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_Out, 0) ELSE 0 END), SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)),
+	@Rate * SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),
 	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_Item_In, 0) - ISNULL(T.Qty_Item_Out, 0)),
 	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_Out, 0) ELSE 0 END), SUM(ISNULL(T.OrderItem_Price_In, 0) - ISNULL(T.OrderItem_Price_Out, 0)),
 	0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0
@@ -1059,90 +1062,27 @@ FROM tb_Transaction T
 LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
 LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
 LEFT JOIN tb_Order O ON O.Order_Index = T.Order_Index
-WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1
+WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND (@Customer_Index IS NULL OR T.Customer_Index = @Customer_Index)
 GROUP BY T.Customer_Index, T.Sku_Index, T.Order_Index, T.OrderItem_Index
 HAVING SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END) <> 0
 GO
-CREATE PROCEDURE [dbo].[sp_Billing_DayEnd_Customer]
-	@Transaction_Date varchar(50),
-	@Customer_Index varchar(50)
+CREATE PROCEDURE [dbo].[sp_Billing_DayEnd]
+	@Transaction_Date varchar(50)
 AS
-DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Date) AND Customer_Index = @Customer_Index;
-INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductType_Index, Sku_Index, Sku_ID, Order_Index, OrderItem_Index,
-	Num_Day, Sum_QtyBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
-	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
-	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status)
-SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), T.Order_Index, T.OrderItem_Index,
-	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
-	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
-	SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
-	SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_Out, 0) ELSE 0 END), SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)),
-	SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),
-	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_Item_In, 0) - ISNULL(T.Qty_Item_Out, 0)),
-	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_Out, 0) ELSE 0 END), SUM(ISNULL(T.OrderItem_Price_In, 0) - ISNULL(T.OrderItem_Price_Out, 0)),
-	0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0
-FROM tb_Transaction T
-LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
-LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
-LEFT JOIN tb_Order O ON O.Order_Index = T.Order_Index
-WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND T.Customer_Index = @Customer_Index
-GROUP BY T.Customer_Index, T.Sku_Index, T.Order_Index, T.OrderItem_Index
-HAVING SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END) <> 0
+EXEC sp_Billing_DayEnd_Customer @Transaction_Date, NULL
 GO
 CREATE PROCEDURE [dbo].[sp_Billing_DayEndNoRate]
 	@Transaction_Date varchar(50)
 AS
-DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Date);
-INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductType_Index, Sku_Index, Sku_ID, Order_Index, OrderItem_Index,
-	Num_Day, Sum_QtyBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
-	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
-	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status)
-SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), T.Order_Index, T.OrderItem_Index,
-	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
-	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
-	0, SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
-	0, SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_Out, 0) ELSE 0 END), SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)),
-	0, SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),
-	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_Item_In, 0) - ISNULL(T.Qty_Item_Out, 0)),
-	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_Out, 0) ELSE 0 END), SUM(ISNULL(T.OrderItem_Price_In, 0) - ISNULL(T.OrderItem_Price_Out, 0)),
-	0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0
-FROM tb_Transaction T
-LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
-LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
-LEFT JOIN tb_Order O ON O.Order_Index = T.Order_Index
-WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1
-GROUP BY T.Customer_Index, T.Sku_Index, T.Order_Index, T.OrderItem_Index
-HAVING SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END) <> 0
+EXEC sp_Billing_DayEnd_Customer @Transaction_Date, NULL, 0
 GO
 -- Day-end by location: each location's balance of a customer at the end of @Transaction_Date into
 -- svar_DailyBalanceBy_Location (goods in on To_Location_Index, out from From_Location_Index).
-CREATE PROCEDURE [dbo].[sp_PreviousDailyLocation_DayEnd]
-	@Transaction_Date varchar(50)
-AS
-DELETE FROM svar_DailyBalanceBy_Location WHERE add_date = CONVERT(datetime, @Transaction_Date);
-INSERT INTO svar_DailyBalanceBy_Location (Location_Index, add_date, Customer_Index, Sum_QtyIn, Total_Qty_In, Sum_WeightIn, Weight_In,
-	Sum_VolumeIn, Volume_In, Sum_QtyOut, Total_Qty_Out, Sum_WeightOut, Weight_Out, Sum_VolumeOut, Volume_Out, Sum_QtyBal, Total_Qty_Bal,
-	Sum_WeightBal, Weight_Bal, Sum_VolumeBal, Volume_Bal, Qty_Amount, Weight_Amount, Volume_Amount)
-SELECT M.Location_Index, CONVERT(datetime, @Transaction_Date), M.Customer_Index, SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_In ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_In ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Weight_In ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Weight_In ELSE 0 END),
-	SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Volume_In ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Volume_In ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_Out ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_Out ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Weight_Out ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Weight_Out ELSE 0 END),
-	SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Volume_Out ELSE 0 END), SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Volume_Out ELSE 0 END), SUM(M.Qty_In - M.Qty_Out), SUM(M.Qty_In - M.Qty_Out), SUM(M.Weight_In - M.Weight_Out),
-	SUM(M.Weight_In - M.Weight_Out), SUM(M.Volume_In - M.Volume_Out), SUM(M.Volume_In - M.Volume_Out), SUM(M.Qty_In - M.Qty_Out),
-	SUM(M.Weight_In - M.Weight_Out), SUM(M.Volume_In - M.Volume_Out)
-FROM (SELECT T.To_Location_Index AS Location_Index, T.Customer_Index, T.Transation_Date, ISNULL(T.Qty_In, 0) AS Qty_In, 0 AS Qty_Out,
-		ISNULL(T.Weight_In, 0) AS Weight_In, 0 AS Weight_Out, ISNULL(T.Volume_In, 0) AS Volume_In, 0 AS Volume_Out
-	FROM tb_Transaction T WHERE T.To_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1
-	UNION ALL
-	SELECT T.From_Location_Index, T.Customer_Index, T.Transation_Date, 0, ISNULL(T.Qty_Out, 0), 0, ISNULL(T.Weight_Out, 0), 0,
-		ISNULL(T.Volume_Out, 0)
-	FROM tb_Transaction T WHERE T.From_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1) M
-GROUP BY M.Location_Index, M.Customer_Index
-HAVING SUM(M.Qty_In - M.Qty_Out) <> 0 OR SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_In ELSE 0 END) <> 0 OR SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_Out ELSE 0 END) <> 0
-GO
 CREATE PROCEDURE [dbo].[sp_PreviousDailyLocation_DayEnd_Customer]
 	@Transaction_Date varchar(50),
 	@Customer_Index varchar(50)
 AS
-DELETE FROM svar_DailyBalanceBy_Location WHERE add_date = CONVERT(datetime, @Transaction_Date) AND Customer_Index = @Customer_Index;
+DELETE FROM svar_DailyBalanceBy_Location WHERE add_date = CONVERT(datetime, @Transaction_Date) AND (@Customer_Index IS NULL OR Customer_Index = @Customer_Index);
 INSERT INTO svar_DailyBalanceBy_Location (Location_Index, add_date, Customer_Index, Sum_QtyIn, Total_Qty_In, Sum_WeightIn, Weight_In,
 	Sum_VolumeIn, Volume_In, Sum_QtyOut, Total_Qty_Out, Sum_WeightOut, Weight_Out, Sum_VolumeOut, Volume_Out, Sum_QtyBal, Total_Qty_Bal,
 	Sum_WeightBal, Weight_Bal, Sum_VolumeBal, Volume_Bal, Qty_Amount, Weight_Amount, Volume_Amount)
@@ -1153,11 +1093,16 @@ SELECT M.Location_Index, CONVERT(datetime, @Transaction_Date), M.Customer_Index,
 	SUM(M.Weight_In - M.Weight_Out), SUM(M.Volume_In - M.Volume_Out)
 FROM (SELECT T.To_Location_Index AS Location_Index, T.Customer_Index, T.Transation_Date, ISNULL(T.Qty_In, 0) AS Qty_In, 0 AS Qty_Out,
 		ISNULL(T.Weight_In, 0) AS Weight_In, 0 AS Weight_Out, ISNULL(T.Volume_In, 0) AS Volume_In, 0 AS Volume_Out
-	FROM tb_Transaction T WHERE T.To_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND T.Customer_Index = @Customer_Index
+	FROM tb_Transaction T WHERE T.To_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND (@Customer_Index IS NULL OR T.Customer_Index = @Customer_Index)
 	UNION ALL
 	SELECT T.From_Location_Index, T.Customer_Index, T.Transation_Date, 0, ISNULL(T.Qty_Out, 0), 0, ISNULL(T.Weight_Out, 0), 0,
 		ISNULL(T.Volume_Out, 0)
-	FROM tb_Transaction T WHERE T.From_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND T.Customer_Index = @Customer_Index) M
+	FROM tb_Transaction T WHERE T.From_Location_Index IS NOT NULL AND T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND (@Customer_Index IS NULL OR T.Customer_Index = @Customer_Index)) M
 GROUP BY M.Location_Index, M.Customer_Index
 HAVING SUM(M.Qty_In - M.Qty_Out) <> 0 OR SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_In ELSE 0 END) <> 0 OR SUM(CASE WHEN M.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN M.Qty_Out ELSE 0 END) <> 0
+GO
+CREATE PROCEDURE [dbo].[sp_PreviousDailyLocation_DayEnd]
+	@Transaction_Date varchar(50)
+AS
+EXEC sp_PreviousDailyLocation_DayEnd_Customer @Transaction_Date, NULL
 GO

@@ -450,7 +450,7 @@ Public Class frmOrderBarcode
                         .ValueMember = "Package_Index"
                         .DataSource = odt
                     End With
-                    grdSku_Detail.Rows(e.RowIndex).Cells("CBO_PACKAGE") = oCbo
+                    W_Function.SetGridCell(grdSku_Detail.Rows(e.RowIndex), "CBO_PACKAGE", oCbo)
             End Select
         Catch ex As Exception
             Throw ex

@@ -171,7 +171,7 @@ Public Class frmOrderItemSku
             PackageComboBox.ValueMember = "Package_Index"
             PackageComboBox.DataSource = DT_Sku
             ' Each row gets its own combo cell, so every row lists only the units of its own SKU.
-            grd_OrderItemSku.Rows(RowIndex).Cells("cl_Package") = PackageComboBox
+            W_Function.SetGridCell(grd_OrderItemSku.Rows(RowIndex), "cl_Package", PackageComboBox)
 
         Catch ex As Exception
             Throw ex

@@ -229,3 +229,12 @@ GO
 INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
 ('rptReceiptNote', 'WMS_ZENVERO_Receive', 1, 'dsReceiptNote', 'VIEW_ReceiptNote', 'VIEW_ReceiptNote', 'rptReceiptNote.rpt', N'ใบรับสินค้า', 1, 1)
 GO
+-- The document statuses of a receipt (process 1) for the screens' status filters: saved (1), put away in part (4)
+-- or whole (5) by JobOrderTransaction, received into stock (2, the posting), cancelled (-1).
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, 0, 'All', 0, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, 1, 'New', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, 4, 'Partly put away', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, 5, 'Put away', 3, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, 2, 'Received', 4, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (1, -1, 'Cancelled', 5, 0)
+GO

@@ -164,4 +164,32 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("10/30;;", found)
     End Sub
+    <Fact>
+    Public Sub StockOnHand_ListsAReceiptsBalanceUnderItsOrdersCustomer_AndSumsIt()
+        Dim customer = NewIndex()
+        For Each statement In {"INSERT INTO tb_Order (Order_Index, Order_No, Customer_Index) VALUES ('" & customer & "', 'RC2', '" & customer & "')",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, PLot, Qty_Bal, Volume_Bal) VALUES ('" & customer & "', '0010000000007', '" & customer & "', 'P1', 7, 0)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmCheckStock_By_Condition_bak
+                    frm.Show()
+                    CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    frm.Load_Grd(frm.SetCondition_forSearch())
+                    frm.Get_SumData()
+                    found = frm.Controls.Find("txtSumQty", True)(0).Text & "|" & frm.Controls.Find("txtPackage", True)(0).Text
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("7|0.00", found)
+    End Sub
 End Class

@@ -315,4 +315,24 @@ Public Class Part015MasterDataTests
         End Using
         Assert.Equal({"0"}, Rows("SELECT COUNT(*) FROM se_menuItem_Setting WHERE group_index = '0010000000000' AND Visible = 0"))
     End Sub
+    <Fact>
+    Public Sub NewUnitSkuAndLocation_StartWithZeroMeasures_AsTheReceiptReadsThem()
+        Using frm As New frmPackage
+            frm.Field("Package_Id").Text = "T015ZPK"
+            Assert.True(frm.SaveRecord())
+        End Using
+        Using frm As New frmProductSKU_Des
+            frm.Show()
+            frm.Field("Sku_Id").Text = "T015ZSKU"
+            Assert.True(frm.SaveRecord())
+        End Using
+        Using frm As New frmLocation_Des("ตำแหน่ง", "ms_Location", "Location_Index", {"Location_Alias", "ตำแหน่ง", "Max_Qty", "จำนวนสูงสุด"})
+            frm.Field("Location_Alias").Text = "T015ZL"
+            frm.Field("Max_Qty").Text = "10"
+            Assert.True(frm.SaveRecord())
+        End Using
+        Assert.Equal({"0|0|0"}, Rows("SELECT Dimension_Hi, Dimension_Wd, Dimension_Len FROM ms_Package WHERE Package_Id = 'T015ZPK'"))
+        Assert.Equal({"0"}, Rows("SELECT Unit_Volume FROM ms_SKU WHERE Sku_Id = 'T015ZSKU'"))
+        Assert.Equal({"T015ZL|0|0|0|0"}, Rows("SELECT Location_Id, Current_Qty, Current_Volume, Current_Weight, Pallet_Current FROM ms_Location WHERE Location_Alias = 'T015ZL'"))
+    End Sub
 End Class

@@ -117,7 +117,7 @@ Partial Class frmItem_Package_PopUp
         '
         'col_Package_Id
         '
-        Me.col_Package_Id.DataPropertyName = "Description"
+        Me.col_Package_Id.DataPropertyName = "Package_Id"
         Me.col_Package_Id.HeaderText = "รหัสหน่วยสินค้า"
         Me.col_Package_Id.Name = "col_Package_Id"
         Me.col_Package_Id.ReadOnly = True

@@ -23,6 +23,7 @@ Public Class frmPackage
 
     Public Overrides Function SaveRecord() As Boolean
         FixedValues("isItem_Package") = isItem_Package
+        If SaveType = 0 Then FixedValues("Dimension_Hi") = 0 : FixedValues("Dimension_Wd") = 0 : FixedValues("Dimension_Len") = 0
         If Not MyBase.SaveRecord() Then Return False
         If isItem_Package = 1 AndAlso Sku_Index <> "" Then
             Dim objDB As New DBType_SQLServer

@@ -1071,9 +1071,9 @@ GO
 CREATE VIEW [dbo].[VIEW_CheckStock_By_Condition] AS
 SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_en, P.Product_Name_th, S.Str1 AS str1, PK.Description AS Package_sku,
        LB.PLot, O.PO_No, IST.Description AS ItemStatus_Des, IPK.Description AS Item_Package, O.Ref_No1, O.Ref_No2,
-       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, S.Str5 AS str5, LB.Qty_Bal, LB.Qty_Item_Bal,
+       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, S.Str5 AS str5, LB.Qty_Bal, ISNULL(LB.Qty_Item_Bal, 0) AS Qty_Item_Bal,
        LB.Weight_Bal, LB.Volume_Bal, LB.OrderItem_Price_Bal, L.Location_Alias, C.Customer_Id, C.Customer_Name,
-       LB.Customer_Index, P.ProductType_Index, LB.ItemStatus_Index, L.Warehouse_Index, L.Room_Index,
+       ISNULL(LB.Customer_Index, O.Customer_Index) AS Customer_Index, P.ProductType_Index, LB.ItemStatus_Index, L.Warehouse_Index, L.Room_Index,
        O.Order_Date AS OrderDate
 FROM tb_LocationBalance LB
 LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
@@ -1083,7 +1083,7 @@ LEFT JOIN ms_Package PK ON PK.Package_Index = LB.Package_Index
 LEFT JOIN ms_Package IPK ON IPK.Package_Index = LB.Item_Package_Index
 LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = LB.ItemStatus_Index
 LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
-LEFT JOIN ms_Customer C ON C.Customer_Index = LB.Customer_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = ISNULL(LB.Customer_Index, O.Customer_Index)
 GO
 -- One row per line of a live withdrawal with its customer, consignee and SKU (frmDailyDelivery, report 14).
 CREATE VIEW [dbo].[VIEW_Delivery] AS

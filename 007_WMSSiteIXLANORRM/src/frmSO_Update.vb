@@ -106,6 +106,8 @@ Public Class frmSO_Update
 
     Private Sub grdSOItem_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdSOItem.CellValueChanged
         If e.RowIndex < 0 OrElse grdSOItem.Columns(e.ColumnIndex).Name <> "Col_SKU_ID" Then Exit Sub
+        ' Mono raises this for an edit of the grid's new row before it adds the row: handled again once it is in.
+        If e.RowIndex = grdSOItem.NewRowIndex AndAlso grdSOItem.IsCurrentCellInEditMode Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf grdSOItem_CellValueChanged), sender, e) : Exit Sub
         Try
             Dim row As DataGridViewRow = grdSOItem.Rows(e.RowIndex)
             Dim objSKU As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.View)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Add / edit dialog of a product (ms_SKU) with its customer, its base unit (Package_Index) and its
+''' Add / edit dialog of a product (ms_SKU) with its customer, its base unit (Package_Index), its product group, barcode and its
 ''' units with their ratio to the base unit (ms_SKURatio, the base unit itself ratio 1); the item
 ''' package (Item_Package_index) is chosen in frmItem_Package_PopUp. SaveType 1 edits the product of Sku_Index.
 ''' </summary>
@@ -20,8 +20,9 @@ Public Class frmProductSKU_Des
     Private ReadOnly _Removed As New List(Of String)
 
     Public Sub New()
-        MyBase.New("สินค้า", "ms_SKU", "Sku_Index", "Sku_Id", "รหัสสินค้า", "Str1", "ชื่อสินค้า", "Str2", "ชื่อสินค้า (อังกฤษ)", "Customer_Index", "ลูกค้า", "Package_Index", "หน่วยหลัก")
+        MyBase.New("สินค้า", "ms_SKU", "Sku_Index", "Sku_Id", "รหัสสินค้า", "Str1", "ชื่อสินค้า", "Str2", "ชื่อสินค้า (อังกฤษ)", "Customer_Index", "ลูกค้า", "Package_Index", "หน่วยหลัก", "Product_Index", "กลุ่มสินค้า", "Barcode1", "บาร์โค้ด")
         UseList("Customer_Index", "SELECT Customer_Index, Customer_Name FROM ms_Customer WHERE ISNULL(status_id, 0) <> -1 ORDER BY Customer_Id")
+        UseList("Product_Index", "SELECT Product_Index, Product_Name_th FROM ms_Product WHERE ISNULL(status_id, 0) <> -1 ORDER BY Product_Id")
         UseList("Package_Index", UNIT_SQL)
         Dim y As Integer = btnSave.Top - 8
         btnItemPackage.SetBounds(12, y, 130, 24) : btnItemPackage.Text = "หน่วยบรรจุ..." : btnItemPackage.Name = "btnItemPackage"

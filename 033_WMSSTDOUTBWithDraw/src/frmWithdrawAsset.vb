@@ -253,7 +253,7 @@ Public Class frmWithdrawAsset
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value.Date)
+            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value)
             W_Language.W_MSG_Information_ByIndex(1)
             Me.Close()
         Catch ex As Exception

@@ -149,4 +149,34 @@ Public Class Part027Tests
         Assert.Equal("old", Scalar("SELECT Column_Text_Eng FROM config_DataGridColumn WHERE Column_Name = '" & control & "' AND Form_Name = 'frmReserve'"))
     End Sub
 
+    <Fact>
+    Public Sub Reserve_APickedLineDeletedBeforeSaving_GivesItsHeldStockBack()
+        Dim balance = NewIndex(), customer = NewIndex()
+        Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+                " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', '0010000000007', '" & customer & "', '0010000000002', 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+        Dim picking As New WMS_STD_OUTB.frmPicking_Reserv("") With {.Customer_Index = customer}
+        Dim stock = picking.GetLocationBalance("", "")
+        stock.Rows(0)("chkSelect") = True
+        stock.Rows(0)("Qty") = 3
+        Dim picked = WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(stock)
+        WMS_STD_OUTB.frmPicking_Reserv.ReservePicked(picked)
+        Assert.Equal("3", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+        Dim shown As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Using edit As New frmReserve(frmReserve.enuOperation_Type.ADDNEW)
+                    edit.Show()
+                    edit.GetType().GetMethod("setDataSoucreReserveItemLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edit, {picked})
+                    Dim grid = CType(edit.Controls.Find("grdReserveItemLocation", True)(0), DataGridView)
+                    shown = grid.Rows(0).Cells("Col_Qty_sku").Value.ToString & "|" & edit.Controls.Find("txtSumQty", True)(0).Text
+                    grid.CurrentCell = grid.Rows(0).Cells("col_Location_Alias")
+                    edit.GetType().GetMethod("btnDelete_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edit, {Nothing, EventArgs.Empty})
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("3|3", shown)
+        Assert.Equal("0", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+    End Sub
 End Class

@@ -315,7 +315,7 @@ Public Class frmWithdrawAsset
         If dtLines Is Nothing Then
             dtLines = dtPicked.Clone
             For Each strColumn As String In New String() {"Total_Qty", "Ratio", "Weight", "Volume", "Item_Qty", "Price"}
-                dtLines.Columns.Add(strColumn, GetType(Double))
+                If Not dtLines.Columns.Contains(strColumn) Then dtLines.Columns.Add(strColumn, GetType(Double))
             Next
         End If
         For Each dr As DataRow In dtPicked.Rows

@@ -8,7 +8,7 @@ Namespace Global.WMS_STD_OUTB
     ''' one receive order (chkOrder_No / txtOrder_No) or SKU. The user ticks rows and types the
     ''' quantity to take; Select hands the ticked rows back in objTmpWithDrawItem with Qty and the
     ''' weight, volume, item quantity and price of that quantity (WeightOut, VolumeOut, QtyItemOut,
-    ''' Price_Out). objTmpWithDrawItem stays Nothing when the dialog is closed without a pick.
+    ''' Price_Out) and the quantity in the SKU's own unit (Total_Qty). objTmpWithDrawItem stays Nothing when the dialog is closed without a pick.
     ''' </summary>
     Public Class frmPicking_Reserv
         Inherits System.Windows.Forms.Form
@@ -79,7 +79,8 @@ Namespace Global.WMS_STD_OUTB
         Public Function GetLocationBalance(ByVal pstrSku_Id As String, ByVal pstrOrder_No As String) As DataTable
             Dim oDB As New WMS_SM_Formula.DBType_SQLServer
             Dim strSQL As String = " SELECT lb.LocationBalance_Index, lb.Location_Index, l.Location_Alias, lb.Sku_Index, s.Sku_Id, s.Str1 AS Sku_Description, " & _
-                                   "        p.Product_Name_th, lb.Package_Index, pk.Description AS Package_sku, lb.Item_Package_Index, " & _
+                                   "        p.Product_Name_th, lb.Package_Index, pk.Description AS Package_sku, pk.Description, lb.Item_Package_Index, " & _
+                                   "        s.Package_Index AS Sku_Package_Index, spk.Description AS Sku_PackageDescription, " & _
                                    "        lb.ItemStatus_Index, st.Description AS ItemStatus_Description, lb.Order_Index, lb.OrderItem_Index, " & _
                                    "        lb.Tag_No, lb.Lot_No, lb.PLot AS Plot, lb.Serial_No, lb.Mfg_Date, lb.Exp_Date, lb.PalletType_Index, lb.Pallet_Qty, " & _
                                    "        lb.Customer_Index, lb.Qty_Bal, lb.Qty_Bal - lb.ReserveQty AS Qty_Free, lb.Weight_Bal, lb.Volume_Bal, " & _
@@ -90,6 +91,7 @@ Namespace Global.WMS_STD_OUTB
                                    "      LEFT JOIN ms_Location l ON l.Location_Index = lb.Location_Index " & _
                                    "      LEFT JOIN ms_ItemStatus st ON st.ItemStatus_Index = lb.ItemStatus_Index " & _
                                    "      LEFT JOIN ms_Package pk ON pk.Package_Index = lb.Package_Index " & _
+                                   "      LEFT JOIN ms_Package spk ON spk.Package_Index = s.Package_Index " & _
                                    " WHERE (lb.Customer_Index = @Customer_Index OR lb.Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = @Customer_Index)) " & _
                                    "   AND lb.Qty_Bal - lb.ReserveQty > 0 "
             With oDB.SQLServerCommand.Parameters
@@ -134,7 +136,7 @@ Namespace Global.WMS_STD_OUTB
         Public Shared Function GetPickedRows(ByVal dtBalance As DataTable) As DataTable
             Dim dtPick As DataTable = dtBalance.Clone
             dtPick.Columns.Remove("chkSelect")
-            For Each col As String In New String() {"WeightOut", "VolumeOut", "QtyItemOut", "Price_Out"}
+            For Each col As String In New String() {"WeightOut", "VolumeOut", "QtyItemOut", "Price_Out", "Total_Qty"}
                 dtPick.Columns.Add(col, GetType(Double))
             Next
             For Each dr As DataRow In dtBalance.Rows
@@ -150,6 +152,7 @@ Namespace Global.WMS_STD_OUTB
                 Next
                 Dim dblPart As Double = 0
                 If Val(dr("Qty_Bal").ToString) > 0 Then dblPart = dblQty / Val(dr("Qty_Bal").ToString)
+                drPick("Total_Qty") = dblQty
                 drPick("WeightOut") = Val(dr("Weight_Bal").ToString) * dblPart
                 drPick("VolumeOut") = Val(dr("Volume_Bal").ToString) * dblPart
                 drPick("QtyItemOut") = Val(dr("Qty_Item_Bal").ToString) * dblPart

@@ -358,4 +358,27 @@ Public Class Part006StockReportTests
             Assert.Equal("Beta|Crate", row("Customer_Name").ToString & "|" & row("DescriptionPack").ToString)
         End Using
     End Sub
+    <Fact>
+    Public Sub DailyBalance_ReportsTheDayEndOfAReceiptAndAWithdrawalThroughTheirTag()
+        Dim k = Key()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & k & "', '" & k & "', 'Alpha')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index) VALUES ('" & k & "', '" & k & "', 'Rice', '" & k & "')",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & k & "', '2031-05-01', '" & k & "', 2)",
+             "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Plot, Exp_date) VALUES ('" & k & "', '" & k & "', '" & k & "', '', '2031-06-30')",
+             "INSERT INTO tb_LocationBalance (LocationBalance_Index, Tag_No, Order_Index, OrderItem_Index, Sku_Index, Qty_Bal) VALUES ('" & k & "', '" & k & "', '" & k & "', '" & k & "', '" & k & "', 70)",
+             "INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Tag_No, Order_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) VALUES " &
+             "('" & k & "1', '" & k & "', '" & k & "', NULL, '" & k & "', 1, '2031-05-01 09:00', 100, NULL), ('" & k & "2', '" & k & "', '" & k & "', '" & k & "', '" & k & "', 2, '2031-05-02 10:00', NULL, 30)")
+        Dim dayEnd As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.C_Operation_Save)
+        dayEnd.sp_Billing_DayEnd("2031/05/01", k)
+        dayEnd.sp_Billing_DayEnd("2031/05/02", k)
+        Using screen As New frmInOutDailyBalance
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 5, 2)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 5, 2)
+            Find(Of CheckBox)(screen, "chkSKU").Checked = True
+            Find(Of TextBox)(screen, "txtStartSKU").Text = k
+            Find(Of TextBox)(screen, "txtEndSKU").Text = k
+            Dim row = New Report_Basic_Data().ReportInventory_Report(screen.Set_strSQL()).Tables("VIEW_WELROTRA_Inventory_Report").Rows(0)
+            Assert.Equal("100|0|30|70|Alpha", String.Join("|", row("Qty_Bal_Begin"), row("Sum_QtyIn"), row("Sum_QtyOut"), row("Sum_QtyBal"), row("Customer_Name")))
+        End Using
+    End Sub
 End Class

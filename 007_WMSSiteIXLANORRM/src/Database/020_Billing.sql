@@ -1038,7 +1038,7 @@ GO
 -- also sets the amounts charged by (Qty_Amount, Weight_Amount, Volume_Amount: what is stored); sp_Billing_DayEndNoRate,
 -- for a customer without a storage rate (009 tb_Transaction.sp_Billing_DayEnd), leaves them 0 (@Rate 0). The _Customer ones
 -- (020 tb_Transaction.sp_Billing_DayEnd) close one customer, the others every customer (NULL). A day closed again is
--- written afresh.
+-- written afresh. A movement that names no receive line (a receipt's or withdrawal's) takes its tag's balance line.
 CREATE PROCEDURE [dbo].[sp_Billing_DayEnd_Customer]
 	@Transaction_Date varchar(50),
 	@Customer_Index varchar(50),
@@ -1049,7 +1049,7 @@ INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductTyp
 	Num_Day, Sum_QtyBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
 	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
 	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status)
-SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), T.Order_Index, T.OrderItem_Index,
+SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), ISNULL(T.Order_Index, TG.Order_Index), ISNULL(T.OrderItem_Index, TG.OrderItem_Index),
 	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
 	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
 	@Rate * SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
@@ -1061,9 +1061,10 @@ SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index
 FROM tb_Transaction T
 LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
 LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
-LEFT JOIN tb_Order O ON O.Order_Index = T.Order_Index
+LEFT JOIN (SELECT Tag_No, MAX(Order_Index) AS Order_Index, MAX(OrderItem_Index) AS OrderItem_Index FROM tb_LocationBalance WHERE ISNULL(Tag_No, '') <> '' GROUP BY Tag_No) TG ON TG.Tag_No = T.Tag_No
+LEFT JOIN tb_Order O ON O.Order_Index = ISNULL(T.Order_Index, TG.Order_Index)
 WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND (@Customer_Index IS NULL OR T.Customer_Index = @Customer_Index)
-GROUP BY T.Customer_Index, T.Sku_Index, T.Order_Index, T.OrderItem_Index
+GROUP BY T.Customer_Index, T.Sku_Index, ISNULL(T.Order_Index, TG.Order_Index), ISNULL(T.OrderItem_Index, TG.OrderItem_Index)
 HAVING SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END) <> 0
 GO
 CREATE PROCEDURE [dbo].[sp_Billing_DayEnd]

@@ -91,7 +91,7 @@ CREATE TABLE [dbo].[tb_Packing_WorkTime](
  CONSTRAINT [PK_tb_Packing_WorkTime] PRIMARY KEY CLUSTERED ([Packing_WorkTime_Index] ASC)
 )
 GO
-ALTER TABLE [dbo].[tb_OrderItem] ADD [Status] int NULL
+ALTER TABLE [dbo].[tb_OrderItem] ADD [Status] int NULL DEFAULT (1)
 GO
 ALTER TABLE [dbo].[tb_OrderItem] ADD [add_by] varchar(50) NULL
 GO

@@ -150,33 +150,42 @@ Public Class Part027Tests
     End Sub
 
     <Fact>
-    Public Sub Reserve_APickedLineDeletedBeforeSaving_GivesItsHeldStockBack()
-        Dim balance = NewIndex(), customer = NewIndex()
-        Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
-                " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', '0010000000007', '" & customer & "', '0010000000002', 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+    Public Sub Reserve_APickedLineDeletedBeforeSaving_GivesItsHeldStockBackOnce()
+        Dim customer = NewIndex(), balances = {NewIndex(), NewIndex()}
+        For Each balance In balances
+            Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+                    " ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) VALUES ('" & balance & "', '0010000000007', '" & customer & "', '0010000000002', 10, 20, 0, 10, 0, 0, 0, 0, 0, 0)")
+        Next
         Dim picking As New WMS_STD_OUTB.frmPicking_Reserv("") With {.Customer_Index = customer}
         Dim stock = picking.GetLocationBalance("", "")
-        stock.Rows(0)("chkSelect") = True
-        stock.Rows(0)("Qty") = 3
+        For Each r As DataRow In stock.Rows
+            r("chkSelect") = True
+            r("Qty") = 3
+        Next
         Dim picked = WMS_STD_OUTB.frmPicking_Reserv.GetPickedRows(stock)
         WMS_STD_OUTB.frmPicking_Reserv.ReservePicked(picked)
-        Assert.Equal("3", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
-        Dim shown As String = ""
+        Dim reserved = Function(balance As String) Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'")
+        Dim shown As String = "", deleted As String = ""
         Dim screen As New Threading.Thread(
             Sub()
                 Using edit As New frmReserve(frmReserve.enuOperation_Type.ADDNEW)
                     edit.Show()
+                    edit.GetType().GetField("_NewItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(edit, 1)
                     edit.GetType().GetMethod("setDataSoucreReserveItemLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edit, {picked})
                     Dim grid = CType(edit.Controls.Find("grdReserveItemLocation", True)(0), DataGridView)
-                    shown = grid.Rows(0).Cells("Col_Qty_sku").Value.ToString & "|" & edit.Controls.Find("txtSumQty", True)(0).Text
-                    grid.CurrentCell = grid.Rows(0).Cells("col_Location_Alias")
+                    shown = grid.Rows(1).Cells("Col_Qty_sku").Value.ToString & "|" & edit.Controls.Find("txtSumQty", True)(0).Text
+                    grid.CurrentCell = grid.Rows(1).Cells("col_Location_Alias")
+                    Dim second = picked.Rows(1)("LocationBalance_Index").ToString
                     edit.GetType().GetMethod("btnDelete_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edit, {Nothing, EventArgs.Empty})
+                    deleted = reserved(second)
+                    edit.GetType().GetMethod("frmReserve_FormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edit, {Nothing, New FormClosingEventArgs(CloseReason.UserClosing, False)})
                 End Using
             End Sub)
         screen.SetApartmentState(Threading.ApartmentState.STA)
         screen.Start()
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
-        Assert.Equal("3|3", shown)
-        Assert.Equal("0", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+        Assert.Equal("3|6", shown)
+        Assert.Equal("0", deleted)
+        Assert.Equal({"0", "0"}, balances.Select(reserved).ToArray)
     End Sub
 End Class

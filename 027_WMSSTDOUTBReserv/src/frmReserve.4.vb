@@ -569,7 +569,8 @@ Partial Public Class frmReserve
                 oReserve_WithdrawLocationLayer = New WMS_STD_OUTB_Reserv_Datalayer.ml_Reserve_WithdrawItemLocation
                 oReserve_WithdrawLocationLayer.delete_ReserveItem(strReserv_ID)
             End If
-            grdReserveItemLocation.Rows.RemoveAt(grdReserveItemLocation.CurrentRow.Index)
+            ' The line goes from the bound table too (Mono's RemoveAt leaves it there, and closing would give its stock back again).
+            CType(grdReserveItemLocation.CurrentRow.DataBoundItem, DataRowView).Delete()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try

@@ -109,6 +109,8 @@ Public Class frmTransportBillLoad
             grdSO.EndEdit()
             Dim dt As DataTable = CType(grdSO.DataSource, DataTable)
             If dt Is Nothing Then Exit Sub
+            ' The current row's tick is committed to its DataRow, so the Select below sees it.
+            BindingContext(dt).EndCurrentEdit()
             Dim rows() As DataRow = dt.Select("chkSelect = True")
             If rows.Length = 0 Then
                 W_Language.W_MSG_Information_ByIndex(W_Language.W_MSG_INFORMATIONType.MSG_I_NoDataToProcess)

@@ -308,6 +308,13 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuJob_ItemStatusTransfer_Click"
     Private Sub mnuJob_ItemStatusTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuJob_ItemStatusTransfer.Click
         Try
+            Call CloseAllChildForm()
+            ToolStripContainer_main.Visible = False
+
+            Dim frm As New CaltaZo.frmMovement_TAG
+
+            frm.MdiParent = Me
+            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

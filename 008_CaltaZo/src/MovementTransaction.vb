@@ -227,7 +227,7 @@ Public Class MovementTransaction
                 With SQLServerCommand
                     .Parameters.Clear()
                     .Parameters.Add("@MovementItemLocation_Index", SqlDbType.VarChar, 13).Value = objItemLocation.MovementItemLocation_Index
-                    .Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = _NewMovement_Index
+                    .Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = objItemLocation.Movement_Index
                     .Parameters.Add("@Sku_Index", SqlDbType.VarChar, 13).Value = objItemLocation.Sku_Index
                     .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = objItemLocation.Order_Index
                     .Parameters.Add("@ItemStatus_Index", SqlDbType.VarChar, 13).Value = objItemLocation.ItemStatus_Index

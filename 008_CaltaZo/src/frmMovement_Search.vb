@@ -35,10 +35,10 @@ Public Class frmMovement_Search
             ldt_ItemStatus = ldb_ItemStatus.DataTable
 
             'เพิ่มแสดงทุกรายการ
-            Dim strItemStatus(1) As String
+            Dim strItemStatus(2) As String
             ' "-11" marks the all-statuses row. getInventory_For_Movement skips the status filter
             ' when it is selected.
-            strItemStatus(0) = "-11" : strItemStatus(1) = "แสดงทุกรายการ"
+            strItemStatus(0) = "แสดงทุกรายการ" : strItemStatus(1) = "-11" : strItemStatus(2) = "แสดงทุกรายการ"
             ldt_ItemStatus.Rows.Add(strItemStatus)
 
             cboItemStatus.DisplayMember = "ItemStatus"
@@ -47,7 +47,7 @@ Public Class frmMovement_Search
 
             ' The sentinel row must be in the table before binding, or this selection finds
             ' nothing.
-            cboItemStatus.SelectedValue = -11
+            cboItemStatus.SelectedValue = "-11"
 
         Catch ex As Exception
             Throw ex
@@ -242,7 +242,7 @@ Public Class frmMovement_Search
             cbProductType.DisplayMember = "Description"
             cbProductType.ValueMember = "ProductType_Index"
             cbProductType.DataSource = ldt_ProductType
-            cbProductType.SelectedValue = -11
+            cbProductType.SelectedValue = "-11"
 
         Catch ex As Exception
             Throw ex

@@ -206,7 +206,7 @@ Public Class frmMovement_TAG
                     If grdMovementItemLocation.Rows(intRow).Cells("clReference2").Value Is Nothing Then
                         .Str2 = ""
                     Else
-                        .Str2 = grdMovementItemLocation.Rows(intRow).Cells("clReference2").Value
+                        .Str2 = grdMovementItemLocation.Rows(intRow).Cells("clReference2").Value.ToString
                     End If
 
                 End With

@@ -1,8 +1,16 @@
 -- Tables and views the program's screens read that no other script creates. A view stands over the existing
 -- tables where its meaning is plain from its name and the columns its readers use; the others are plain tables
 -- with the columns their readers name (empty until the program or an import fills them).
+-- A balance's customer is its own (an owner transfer sets it) or else its receipt's: a receipt's put-away and a
+-- movement's split leave tb_LocationBalance.Customer_Index empty.
 CREATE VIEW [dbo].[VIEW_LocationBalance] AS
-SELECT LB.*,
+SELECT LB.Qty_Recieve_Package, LB.Qty_Bal, LB.Weight_Bal, LB.Volume_Bal, LB.ReserveQty, LB.ReserveWeight, LB.ReserveVolume,
+       LB.ReserveQty_Item, LB.ReserveOrderItem_Price, LB.LocationBalance_Index, LB.Location_Index, LB.Tag_No, LB.Sku_Index,
+       LB.Order_Index, LB.OrderItem_Index, LB.Lot_No, LB.PLot, LB.ItemStatus_Index, LB.Serial_No, LB.PalletType_Index,
+       LB.Pallet_Qty, LB.Ratio, LB.Qty_Item_Begin, LB.OrderItem_Price_Begin, LB.Qty_Item_Bal, LB.OrderItem_Price_Bal,
+       LB.Location_Index_Begin, LB.Qty_Bal_Begin, LB.Weight_Bal_Begin, LB.Volume_Bal_Begin, LB.Mfg_Date, LB.Exp_Date,
+       LB.IsMfg_Date, LB.IsExp_Date, LB.Package_Index, LB.add_by, LB.add_branch, LB.MixPallet, LB.Item_Package_Index,
+       LB.ERP_Location, ISNULL(LB.Customer_Index, O.Customer_Index) AS Customer_Index,
        S.Sku_Id,
        P.Product_Name_Th,
        P.Product_Name_en,
@@ -55,8 +63,8 @@ LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
 LEFT JOIN ms_Package PK ON LB.Package_Index = PK.Package_Index
 LEFT JOIN ms_ItemStatus IST ON LB.ItemStatus_Index = IST.ItemStatus_Index
 LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
-LEFT JOIN ms_Customer C ON LB.Customer_Index = C.Customer_Index
 LEFT JOIN tb_Order O ON LB.Order_Index = O.Order_Index
+LEFT JOIN ms_Customer C ON ISNULL(LB.Customer_Index, O.Customer_Index) = C.Customer_Index
 LEFT JOIN ms_PalletType PLT ON LB.PalletType_Index = PLT.PalletType_Index
 LEFT JOIN ms_Supplier SP ON O.Supplier_Index = SP.Supplier_Index
 LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index

@@ -876,25 +876,22 @@ LEFT JOIN ms_Province PR ON PR.Province_index = C.province_Index
 LEFT JOIN ms_Country CO ON CO.Country_Index = C.str3
 LEFT JOIN ms_Employee E ON E.Employee_Index = PW.Str1
 GO
-CREATE TABLE [dbo].[V_RPT_Movement_Detail](
-	[Movement_Index] varchar(50) NULL,
-	[Movement_No] nvarchar(255) NULL,
-	[Movement_Date] datetime NULL,
-	[Sku_Id] nvarchar(255) NULL,
-	[Sku_Description] nvarchar(255) NULL,
-	[Plot] nvarchar(255) NULL,
-	[Serial_No] nvarchar(255) NULL,
-	[ItemStatus_Description] nvarchar(255) NULL,
-	[Total_Qty] float NULL,
-	[Package_Description] nvarchar(255) NULL,
-	[From_Location] nvarchar(255) NULL,
-	[To_Location] nvarchar(255) NULL,
-	[Tag_No] nvarchar(255) NULL,
-	[Order_No] nvarchar(255) NULL,
-	[Customer_Id] nvarchar(255) NULL,
-	[Title] nvarchar(255) NULL,
-	[Customer_Name] nvarchar(255) NULL
-)
+-- A movement document's lines for its print-out (frmMovement_TAG's MOV_PrintOut, dsMovement): the SKU, status,
+-- quantity, package and the locations it moved from and to, with the receipt and customer (lines not cancelled).
+CREATE VIEW [dbo].[V_RPT_Movement_Detail] AS
+SELECT M.Movement_Index, M.Movement_No, M.Movement_Date, S.Sku_Id, S.Str1 AS Sku_Description, MIL.Plot, MIL.Serial_No,
+	IST.Description AS ItemStatus_Description, MIL.Total_Qty, PK.Description AS Package_Description, LF.Location_Alias AS From_Location,
+	LT.Location_Alias AS To_Location, MIL.Tag_No, O.Order_No, C.Customer_Id, C.Title, C.Customer_Name
+FROM tb_Movement M
+INNER JOIN tb_MovementItemLocation MIL ON MIL.Movement_Index = M.Movement_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = MIL.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = S.Package_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = MIL.ItemStatus_Index
+LEFT JOIN ms_Location LF ON LF.Location_Index = MIL.From_Location_Index
+LEFT JOIN ms_Location LT ON LT.Location_Index = MIL.To_Location_Index
+LEFT JOIN tb_Order O ON O.Order_Index = MIL.Order_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = M.Customer_Index
+WHERE ISNULL(MIL.Status, 0) <> -1
 GO
 -- The stock card (frmTransaction, dsTranCard): each stock movement of tb_Transaction with its product's names,
 -- status, locations, package, item definition and document type.

@@ -82,3 +82,7 @@ GO
 INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
 ('14', 'WMS_Report_Site', 75, '', '', 'VIEW_Delivery', 'rptDailyDelivery.rpt', N'rptDailyDelivery', 0, 0)
 GO
+-- The movement document's print-out (frmMovement_TAG opens it by this name, "And Movement_Index = ...").
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('MOV_PrintOut', 'CaltaZo', 1, 'dsMovement', 'V_RPT_Movement_Detail', 'V_RPT_Movement_Detail', 'MOV_PrintOut.rpt', N'ใบย้ายสินค้า', 3, 0)
+GO

@@ -164,4 +164,70 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("10/30;;", found)
     End Sub
+
+    ''' <summary>A customer's receipt (its balances carry no Customer_Index, as a put-away leaves them) of two tags at one location, two free locations.</summary>
+    Private Shared Function NewMovementStock() As String
+        Dim k = NewIndex().Substring(0, 11)
+        For Each statement In {"INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('" & k & "', '" & k & "', 'Mover', 0)",
+                               "INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description) VALUES ('" & k & "', 0, '1', 'R', 'Room')",
+                               "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Max_Qty, Current_Qty, Current_Weight, Current_Volume, status_id) VALUES ('" & k & "A', '" & k & "A', '1', '" & k & "', 0, 15, 0, 0, 0), ('" & k & "B', '" & k & "B', '1', '" & k & "', 0, 0, 0, 0, 0), ('" & k & "C', '" & k & "C', '1', '" & k & "', 0, 0, 0, 0, 0)",
+                               "INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & k & "', 'RC" & k & "', '2024-05-02', '" & k & "', 2)",
+                               "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Tag_No, Sku_Index, Order_Index, PLot, ItemStatus_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Recieve_Package, Ratio) VALUES " &
+                               "('" & k & "1', '" & k & "A', '" & k & "1', '0010000000007', '" & k & "', 'P1', '0010000000003', 10, 0, 0, 10, 1), ('" & k & "2', '" & k & "A', '" & k & "2', '0010000000008', '" & k & "', 'P2', '0010000000003', 5, 0, 0, 5, 1)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        Return k
+    End Function
+
+    <Fact>
+    Public Sub SaveMovement_MovesOneTagWholeAndSplitsPartOfTheOther()
+        Dim k = NewMovementStock()
+        Dim header As New tb_Movement With {.Movement_Index = "T" & k, .Customer_Index = k, .Ref_No1 = "REF"}
+        Dim lines = {New tb_MovementItemLocation With {.MovementItemLocation_Index = k & "1", .Movement_Index = "T" & k, .Sku_Index = "0010000000007", .Order_Index = k, .Tag_No = k & "1",
+                                                      .Plot = "P1", .ItemStatus_Index = "0010000000003", .Total_Qty = 10, .From_Location_Index = k & "A", .To_Location_Index = k & "B"},
+                     New tb_MovementItemLocation With {.MovementItemLocation_Index = k & "2", .Movement_Index = "T" & k, .Sku_Index = "0010000000008", .Order_Index = k, .Tag_No = k & "2",
+                                                      .Plot = "P2", .ItemStatus_Index = "0010000000003", .Total_Qty = 2, .From_Location_Index = k & "A", .To_Location_Index = k & "C"}}
+
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it (the movement date goes as dd/MM/yyyy)
+        Dim index As String
+        Try
+            index = New MovementTransaction().SaveMovement(header, lines)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        Assert.Equal("2|REF", Scalar("SELECT CAST(Status AS varchar(5)) + '|' + Ref_No1 FROM tb_Movement WHERE Movement_Index = '" & index & "'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_MovementItemLocation WHERE Status = 2 AND Movement_Index = '" & index & "'"))
+        Assert.Equal(k & "B", Scalar("SELECT Location_Index FROM tb_LocationBalance WHERE Tag_No = '" & k & "1'"))
+        Assert.Equal("3", Scalar("SELECT Qty_Bal FROM tb_LocationBalance WHERE Tag_No = '" & k & "2' AND Location_Index = '" & k & "A'"))
+        Assert.Equal("2", Scalar("SELECT Qty_Bal FROM tb_LocationBalance WHERE Tag_No = '" & k & "2-I' AND Location_Index = '" & k & "C'"))
+        Assert.Equal("3|10|2", Scalar("SELECT CAST(SUM(CASE WHEN Location_Index = '" & k & "A' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "B' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "C' THEN Current_Qty ELSE 0 END) AS varchar(9)) FROM ms_Location WHERE Room_Index = '" & k & "'"))
+        Assert.Equal("4|12|12", Scalar("SELECT CAST(COUNT(*) AS varchar(5)) + '|' + CAST(SUM(Qty_In) AS varchar(9)) + '|' + CAST(SUM(Qty_Out) AS varchar(9)) FROM tb_Transaction WHERE Process_Id = 3 AND Customer_Index = '" & k & "'"))
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM VIEW_MovementSummary WHERE Movement_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub MovementSearch_ListsTheCustomersReceiptStock_UnderEveryStatusAndType()
+        Dim k = NewMovementStock()
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Using frm As New frmMovement_Search
+                    frm.Show()
+                    CType(frm.Controls.Find("cbStore", True)(0), ComboBox).SelectedValue = "1"
+                    CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).SelectedValue = k
+                    frm.Controls.Find("txtCustomer_Id", True)(0).Text = k
+                    frm.Controls.Find("txtCustomer_Id", True)(0).Tag = k
+                    CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                    Dim grid = CType(frm.Controls.Find("grdInventory", True)(0), DataGridView)
+                    found = String.Join(",", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Tag_No").Value.ToString & "/" & r.Cells("Qty_Bal").Value.ToString))
+                End Using
+            End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal(k & "1/10," & k & "2/5", found)
+    End Sub
 End Class

@@ -253,7 +253,7 @@ Public Class frmWithdrawAsset
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value.Date)
+            Withdraw_Index = SaveWithdraw(_dtLines, dtpWithdraw_Date.Value)
             W_Language.W_MSG_Information_ByIndex(1)
             Me.Close()
         Catch ex As Exception
@@ -315,7 +315,7 @@ Public Class frmWithdrawAsset
         If dtLines Is Nothing Then
             dtLines = dtPicked.Clone
             For Each strColumn As String In New String() {"Total_Qty", "Ratio", "Weight", "Volume", "Item_Qty", "Price"}
-                dtLines.Columns.Add(strColumn, GetType(Double))
+                If Not dtLines.Columns.Contains(strColumn) Then dtLines.Columns.Add(strColumn, GetType(Double))
             Next
         End If
         For Each dr As DataRow In dtPicked.Rows

@@ -112,7 +112,7 @@ Public Class frmWithdrawAsset
     End Function
 
     ''' <summary>
-    ''' Picks (and reserves) the customer's free stock (its own or that of its receipts) for every live item of the sales orders; the
+    ''' Picks (and reserves) the customer's free stock (VIEW_LocationBalance's: its own or that of its receipts) for every live item of the sales orders; the
     ''' header is taken from the first order. An item the stock cannot cover is picked as far as it goes.
     ''' </summary>
     Public Function PickSalesOrders(ByVal pSalesOrder_Index As List(Of String)) As DataTable
@@ -128,7 +128,7 @@ Public Class frmWithdrawAsset
             End If
             For Each drItem As DataRow In Fill(" SELECT * FROM tb_SalesOrderItem WHERE SalesOrder_Index = @SalesOrder_Index AND ISNULL(status, 0) <> -1 ", "@SalesOrder_Index", strSalesOrder_Index).Rows
                 Dim objPick As New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.WITHDRAW, drItem("Sku_Index").ToString, drItem("Package_Index").ToString, _
-                                                                 Val(drItem("Qty").ToString), " AND (Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "' OR Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "')) ", drItem("ItemStatus_Index").ToString)
+                                                                 Val(drItem("Qty").ToString), " AND LocationBalance_Index IN (SELECT LocationBalance_Index FROM VIEW_LocationBalance WHERE Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "') ", drItem("ItemStatus_Index").ToString)
                 Dim dtPick As DataTable = objPick.fnPICKING()
                 If Not dtPick.Columns.Contains("DocumentPlan_Index") Then dtPick.Columns.Add("DocumentPlan_Index", GetType(String))
                 If Not dtPick.Columns.Contains("DocumentPlanItem_Index") Then dtPick.Columns.Add("DocumentPlanItem_Index", GetType(String))

@@ -1074,24 +1074,19 @@ CREATE TABLE [dbo].[VIEW_ChargeStorageUnLoad](
 	[Customer_Index] [varchar](50) NULL
 )
 GO
--- Stock on hand by condition (008 frmCheckStock_By_Condition_bak): each location balance with its product,
--- package, item status, receive order, location and customer, and the indexes its filters use.
+-- Stock on hand by condition (008 frmCheckStock_By_Condition_bak): each location balance of VIEW_LocationBalance (its
+-- customer as that view gives it) with its product, package, item status, receive order, location and the indexes its filters use.
 CREATE VIEW [dbo].[VIEW_CheckStock_By_Condition] AS
-SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_en, P.Product_Name_th, S.Str1 AS str1, PK.Description AS Package_sku,
-       LB.PLot, O.PO_No, IST.Description AS ItemStatus_Des, IPK.Description AS Item_Package, O.Ref_No1, O.Ref_No2,
-       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, S.Str5 AS str5, LB.Qty_Bal, ISNULL(LB.Qty_Item_Bal, 0) AS Qty_Item_Bal,
-       LB.Weight_Bal, LB.Volume_Bal, LB.OrderItem_Price_Bal, L.Location_Alias, C.Customer_Id, C.Customer_Name,
-       ISNULL(LB.Customer_Index, O.Customer_Index) AS Customer_Index, P.ProductType_Index, LB.ItemStatus_Index, L.Warehouse_Index, L.Room_Index,
-       O.Order_Date AS OrderDate
-FROM tb_LocationBalance LB
-LEFT JOIN ms_Location L ON L.Location_Index = LB.Location_Index
+SELECT LB.Sku_Index, LB.Sku_Id, LB.Product_Name_en, LB.Product_Name_Th AS Product_Name_th, S.Str1 AS str1, LB.Package_sku,
+       LB.PLot, O.PO_No, LB.ItemStatus_Des, IPK.Description AS Item_Package, O.Ref_No1, O.Ref_No2,
+       O.Ref_No3, O.Ref_No4, O.Ref_No5, LB.Mfg_Date, LB.Exp_Date, LB.str5, LB.Qty_Bal, ISNULL(LB.Qty_Item_Bal, 0) AS Qty_Item_Bal,
+       LB.Weight_Bal, LB.Volume_Bal, LB.OrderItem_Price_Bal, LB.Location_Alias, LB.Customer_Id, LB.Customer_Name,
+       LB.Customer_Index, LB.ProductType_Index, LB.ItemStatus_Index, LB.Warehouse_Index, LB.Room_Index,
+       LB.Order_Date AS OrderDate
+FROM VIEW_LocationBalance LB
 LEFT JOIN ms_SKU S ON S.Sku_Index = LB.Sku_Index
-LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
-LEFT JOIN ms_Package PK ON PK.Package_Index = LB.Package_Index
 LEFT JOIN ms_Package IPK ON IPK.Package_Index = LB.Item_Package_Index
-LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = LB.ItemStatus_Index
 LEFT JOIN tb_Order O ON O.Order_Index = LB.Order_Index
-LEFT JOIN ms_Customer C ON C.Customer_Index = ISNULL(LB.Customer_Index, O.Customer_Index)
 GO
 -- One row per line of a live withdrawal with its customer, consignee and SKU (frmDailyDelivery, report 14).
 CREATE VIEW [dbo].[VIEW_Delivery] AS

@@ -72,7 +72,7 @@ Namespace Global.WMS_STD_OUTB
         End Sub
 
         ''' <summary>
-        ''' The customer's balances with free stock (a receipt's stock is its customer's), as rows the item grids of the outbound screens
+        ''' The customer's balances with free stock (VIEW_LocationBalance: a receipt's stock is its customer's), as rows the item grids of the outbound screens
         ''' take (names as their columns' DataPropertyName), plus chkSelect and Qty (the free stock)
         ''' for the user to pick.
         ''' </summary>
@@ -85,15 +85,14 @@ Namespace Global.WMS_STD_OUTB
                                    "        lb.Tag_No, lb.Lot_No, lb.PLot AS Plot, lb.Serial_No, lb.Mfg_Date, lb.Exp_Date, lb.PalletType_Index, lb.Pallet_Qty, " & _
                                    "        lb.Customer_Index, lb.Qty_Bal, lb.Qty_Bal - lb.ReserveQty AS Qty_Free, lb.Weight_Bal, lb.Volume_Bal, " & _
                                    "        lb.Qty_Item_Bal, lb.OrderItem_Price_Bal " & _
-                                   " FROM tb_LocationBalance lb " & _
+                                   " FROM VIEW_LocationBalance lb " & _
                                    "      LEFT JOIN ms_SKU s ON s.Sku_Index = lb.Sku_Index " & _
                                    "      LEFT JOIN ms_Product p ON p.Product_Index = s.Product_Index " & _
                                    "      LEFT JOIN ms_Location l ON l.Location_Index = lb.Location_Index " & _
                                    "      LEFT JOIN ms_ItemStatus st ON st.ItemStatus_Index = lb.ItemStatus_Index " & _
                                    "      LEFT JOIN ms_Package pk ON pk.Package_Index = lb.Package_Index " & _
                                    "      LEFT JOIN ms_Package spk ON spk.Package_Index = s.Package_Index " & _
-                                   " WHERE (lb.Customer_Index = @Customer_Index OR lb.Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = @Customer_Index)) " & _
-                                   "   AND lb.Qty_Bal - lb.ReserveQty > 0 "
+                                   " WHERE lb.Customer_Index = @Customer_Index AND lb.Qty_Bal - lb.ReserveQty > 0 "
             With oDB.SQLServerCommand.Parameters
                 .Clear()
                 .Add("@Customer_Index", SqlDbType.VarChar, 13).Value = Customer_Index

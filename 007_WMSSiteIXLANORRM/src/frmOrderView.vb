@@ -16,8 +16,10 @@ Public Class frmOrderView
     Public _ReceiveType As Receive_Mode = Receive_Mode.GENERAL_RECEIVE
 
     Public Sub New()
-        MyBase.New("grdOrder", "SELECT Order_Index, Order_No, Order_Date, Customer_Index, DocumentType_Index, Status FROM tb_Order " &
-                   "WHERE Order_Date >= @From AND Order_Date < @To ORDER BY Order_Date DESC, Order_No DESC", "Order_Index")
+        MyBase.New("grdOrder", "SELECT O.Order_Index, O.Order_No, O.Order_Date, C.Customer_Name, DT.Description AS DocumentType, PS.Description AS Status FROM tb_Order O " &
+                   "LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = O.DocumentType_Index " &
+                   "LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 1 AND PS.Status = O.Status " &
+                   "WHERE O.Order_Date >= @From AND O.Order_Date < @To ORDER BY O.Order_Date DESC, O.Order_No DESC", "Order_Index")
         Me.Name = "frmOrderView"
         Me.Text = "Receive Order"
     End Sub

@@ -12,8 +12,10 @@ Public Class frmWithdrawAssetView_Update
     Public _withdrawType As Withdraw_Mode = Withdraw_Mode.GENERAL_WITHDRAW
 
     Public Sub New()
-        MyBase.New("grdWithdraw", "SELECT Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, DocumentType_Index, Ref_No1, Status FROM tb_Withdraw " &
-                   "WHERE Withdraw_Date >= @From AND Withdraw_Date < @To ORDER BY Withdraw_Date DESC, Withdraw_No DESC", "Withdraw_Index")
+        MyBase.New("grdWithdraw", "SELECT W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, C.Customer_Name, DT.Description AS DocumentType, W.Ref_No1, PS.Description AS Status FROM tb_Withdraw W " &
+                   "LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index " &
+                   "LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 2 AND PS.Status = W.Status " &
+                   "WHERE W.Withdraw_Date >= @From AND W.Withdraw_Date < @To ORDER BY W.Withdraw_Date DESC, W.Withdraw_No DESC", "Withdraw_Index")
         Me.Name = "frmWithdrawAssetView_Update"
         Me.Text = "Withdraw"
     End Sub

@@ -59,6 +59,21 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub SaveData_ANewLineReceivedFromAnAsnLine_CountsAsReceivedThereOnce()
+        Dim asnItem As String = "N" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_AdvanceShipNoticeItem (AdvanceShipNoticeItem_Index, Qty, Received_Qty, Status) VALUES ('" & asnItem & "', 10, 0, 1)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim order As New tb_Order With {.Order_No = "RC" & asnItem, .Order_Date = Today, .Customer_Index = "0010000000001"}
+        Dim items As New List(Of tb_OrderItem) From {New tb_OrderItem With {.Sku_Index = "SKU0", .Qty = 4, .Ratio = 1, .Total_Qty = 4,
+            .Plan_Process = WMS_ZENVERO_Receive.ml_Receive_ASN.enuPlanStatusASN.Process, .DocumentPlanItem_Index = asnItem}}
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.ADDNEW, order, items, New List(Of tb_PalletType_History)).SaveData()
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.UPDATE, order, items, New List(Of tb_PalletType_History)).SaveData()
+        Assert.Equal("4", Scalar("SELECT Received_Qty FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNoticeItem_Index = '" & asnItem & "'"))
+    End Sub
+
+    <Fact>
     Public Sub Tags_AreMadeForUntaggedLinesOnly_AndCountAgainstTheLinesBalance()
         Dim order = NewOrder(4, 6)
         Dim tag As New tb_TAG(tb_TAG.enuOperation_Type.SEARCH)

@@ -38,8 +38,8 @@ Partial Public Class frmDeposit_WMS
                     .Rows(i).Cells("col_Palletqty").Value = odtPalletType.Rows(i)("PalletQTY").ToString
                 End With
             Next
-            ' Only the first pallet row gets a used count of "0".
-            grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
+            ' Only the first pallet row gets a used count of "0"; with no pallet type there is no row.
+            If grdPallet.Rows.Count > 0 Then grdPallet.Rows(0).Cells("col_UsePallet").Value = "0"
         Catch ex As Exception
             Throw (ex)
         Finally

@@ -426,6 +426,8 @@ Partial Public Class frmDeposit_WMS
                 .ValueMember = "ItemStatus_Index"
                 .DataSource = dtt
             End With
+            ' Under Mono the grid has no new row yet when Load asks for row 0.
+            If RowIndex >= grdOrderItem.Rows.Count Then Exit Sub
 
             OBJitem.SearchDocumentType(Me.cboDocumentType.SelectedValue)
             dtbResult2 = New DataTable

@@ -152,6 +152,7 @@ Partial Public Class OrderTransaction
                     EXEC_Command()
                     If Val(GetScalarOutput) = 0 Then
                         ExecRow(InsertSQL("tb_OrderItem", tb_OrderItem.Columns, "add_by", "add_date", "add_branch"), Item, tb_OrderItem.Columns, "@add_by", WV_UserName, "@add_date", Now, "@add_branch", WV_Branch_ID)
+                        UPDATE_RECEIVE_PLANRECEIVE(Item, Transaction)
                     Else
                         ExecRow(UpdateSQL("tb_OrderItem", "OrderItem_Index", tb_OrderItem.Columns, "update_by", "update_date", "update_branch"), Item, tb_OrderItem.Columns, "@update_by", WV_UserName, "@update_date", Now, "@update_branch", WV_Branch_ID)
                     End If

@@ -1,5 +1,5 @@
 ' OrderTransaction's part in the receive plans (the purchase order, ASN or shipment a line was
-' received from, told by the line's Plan_Process): a line taken off a receive gives its plan back.
+' received from, told by the line's Plan_Process): a new line counts as received there, a line taken off a receive gives its plan back.
 Namespace Global.WMS_STD_INB_Receive_Datalayer
 
 Partial Public Class OrderTransaction
@@ -41,6 +41,18 @@ Partial Public Class OrderTransaction
                 Exit Sub
         End Select
         ExecPlan(strSQL, Trans, "@Status", CInt(ml_Receive_PO.enuPlanStatus.DOWNMODE), "@Index", Item.DocumentPlan_Index)
+    End Sub
+
+    ' A new line received from a purchase order or ASN line adds what it brought to that line's received quantities.
+    Public Sub UPDATE_RECEIVE_PLANRECEIVE(ByVal Item As tb_OrderItem, ByVal Trans As SqlClient.SqlTransaction)
+        If Item.DocumentPlanItem_Index = "" Then Exit Sub
+        If Item.Plan_Process = ml_Receive_PO.enuPlanStatus.PROCESS Then
+            ExecPlan(" UPDATE tb_PurchaseOrderItem SET Received_Qty = ISNULL(Received_Qty, 0) + @Qty, Total_Received_Qty = ISNULL(Total_Received_Qty, 0) + @Total_Qty, " & _
+                     " Received_Weight = ISNULL(Received_Weight, 0) + @Weight, Received_Volume = ISNULL(Received_Volume, 0) + @Volume WHERE PurchaseOrderItem_Index = @Index ", Trans,
+                     "@Qty", Item.Qty, "@Total_Qty", Item.Total_Qty, "@Weight", Item.Weight, "@Volume", Item.Volume, "@Index", Item.DocumentPlanItem_Index)
+        ElseIf Item.Plan_Process = WMS_ZENVERO_Receive.ml_Receive_ASN.enuPlanStatusASN.Process Then
+            ExecPlan(" UPDATE tb_AdvanceShipNoticeItem SET Received_Qty = ISNULL(Received_Qty, 0) + @Qty WHERE AdvanceShipNoticeItem_Index = @Index ", Trans, "@Qty", Item.Qty, "@Index", Item.DocumentPlanItem_Index)
+        End If
     End Sub
 
     ' A deleted line's quantities go back to the purchase order line it was received from.

@@ -59,6 +59,23 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub SaveData_AnUpdate_KeepsTheOrdersStatus()
+        Dim order = NewOrder(5)
+        Dim db As New DBType_SQLServer With {.SetSQLString = "UPDATE tb_Order SET Status = 2 WHERE Order_Index = '" & order.Order_Index & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+        db.EXEC_Command()
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.UPDATE, order, New List(Of tb_OrderItem), New List(Of tb_PalletType_History)).SaveData()
+        Assert.Equal("2", Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveData_ANewOrderWithNoNumber_GetsOneFromItsDocumentType_AndStartsNew()
+        Dim order As New tb_Order With {.Order_Date = Today, .Customer_Index = "0010000000001", .DocumentType_Index = "0019000000001"}
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_OrderItem), New List(Of tb_PalletType_History)).SaveData()
+        Assert.StartsWith("RC" & Now.ToString("yyMM"), order.Order_No)
+        Assert.Equal("1", Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'"))
+    End Sub
+
+    <Fact>
     Public Sub SaveData_ANewLineReceivedFromAnAsnLine_CountsAsReceivedThereOnce()
         Dim asnItem As String = "N" & Guid.NewGuid().ToString("N").Substring(0, 12)
         Dim db As New DBType_SQLServer

@@ -133,7 +133,9 @@ Partial Public Class frmDeposit_WMS
                         .Rows(Row_Count).Cells("col_Seq").Value = (odt_Table.Rows(Row_Count).Item("Seq").ToString())
                     End If
                     ' Col_location is written only when the putaway confirm setting is on.
-                    ' Otherwise the new row's cell is left as added.
+                    ' Otherwise the new row's cell is left as added, and its Tag keeps the
+                    ' stored location for the save.
+                    .Rows(Row_Count).Cells("Col_location").Tag = odt_Table.Rows(Row_Count).Item("Str4").ToString
                     If _USE_PUTAWAY_BTNCONFIRM = True Then
                         If Not (odt_Table.Rows(Row_Count).Item("Str4").ToString = "") Then
                             .Rows(Row_Count).Cells("Col_location").Value = (odt_Table.Rows(Row_Count).Item("Str4").ToString())

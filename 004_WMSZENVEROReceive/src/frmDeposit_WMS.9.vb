@@ -368,6 +368,7 @@ Partial Public Class frmDeposit_WMS
                         _OrderItem.Pallet_Qty = .Rows(_rowding).Cells("col_Pallet_Qty").Value
                     End If
                     If grdOrderItem.Rows(_rowding).Cells("Col_location").Value Is Nothing = True Then
+                        _OrderItem.Str4 = .Rows(_rowding).Cells("Col_location").Tag & ""
                     Else
                         _LocationID = .Rows(_rowding).Cells("Col_location").Value
                         _OrderItem.Str4 = .Rows(_rowding).Cells("Col_location").Value.ToString

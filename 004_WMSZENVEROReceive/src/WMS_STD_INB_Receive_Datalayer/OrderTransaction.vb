@@ -70,7 +70,7 @@ Partial Public Class OrderTransaction
         _OrderItemSkus = OrderItemSkus
     End Sub
 
-    Private Shared ReadOnly OrderColumns() As String = {"Order_Index", "Consignee_Index", "Order_No", "Order_Date", "Order_Time", "Departure_Date", "Arrival_Date", "Ref_No1", "Ref_No2", "Ref_No3", "Ref_No4", "Ref_No5", "Lot_No", "Customer_Index", "Supplier_Index", "Department_Index", "DocumentType_Index", "Status", "Comment", "Str1", "Str2", "Str3", "Str4", "Str5", "Str6", "Str7", "Str8", "Str9", "Str10", "Flo1", "Flo2", "Flo3", "Flo4", "Flo5", "ASN_No", "Invoice_No", "PO_No", "Checker_Name", "ApprovedBy_Name", "HandlingType_Index", "Vassel_Name", "Flight_No", "Vehicle_No", "Transport_by", "Origin_Port_Id", "Origin_Country_Id", "Destination_Port_Id", "Destination_Country_Id", "Terminal_Id", "Receive_Type"}
+    Private Shared ReadOnly OrderColumns() As String = {"Order_Index", "Consignee_Index", "Order_No", "Order_Date", "Order_Time", "Departure_Date", "Arrival_Date", "Ref_No1", "Ref_No2", "Ref_No3", "Ref_No4", "Ref_No5", "Lot_No", "Customer_Index", "Supplier_Index", "Department_Index", "DocumentType_Index", "Comment", "Str1", "Str2", "Str3", "Str4", "Str5", "Str6", "Str7", "Str8", "Str9", "Str10", "Flo1", "Flo2", "Flo3", "Flo4", "Flo5", "ASN_No", "Invoice_No", "PO_No", "Checker_Name", "ApprovedBy_Name", "HandlingType_Index", "Vassel_Name", "Flight_No", "Vehicle_No", "Transport_by", "Origin_Port_Id", "Origin_Country_Id", "Destination_Port_Id", "Destination_Country_Id", "Terminal_Id", "Receive_Type"}
 
     Private Function IsAdd() As Boolean
         Return _Operation < enuOperation_Type.UPDATE
@@ -114,12 +114,14 @@ Partial Public Class OrderTransaction
 
     ''' <summary>
     ''' Saves the order, its lines and pallets in one transaction and gives the order's index
-    ''' ("" when nothing was saved). A new order gets its index here; a line without an index gets one.
+    ''' ("" when nothing was saved). A new order gets its index here, a number from its document type when
+    ''' it has none, and status 1 (new); an update keeps the status. A line without an index gets one.
     ''' </summary>
     Public Function SaveData() As String
         If _Order Is Nothing Then Return ""
         Dim AutoNumber As New Sy_AutoNumber
         If _Order.Order_Index = "" Then _Order.Order_Index = AutoNumber.getSys_Value("Order_Index")
+        If IsAdd() AndAlso _Order.Order_No = "" Then _Order.Order_No = New Sy_DocumentNumber().Auto_DocumentType_Number(_Order.DocumentType_Index, "")
         If _OrderItems IsNot Nothing Then
             For Each Item As tb_OrderItem In _OrderItems
                 If Item.OrderItem_Index = "" Then Item.OrderItem_Index = AutoNumber.getSys_Value("OrderItem_Index")
@@ -138,7 +140,7 @@ Partial Public Class OrderTransaction
             SQLServerCommand.Transaction = Transaction
 
             If IsAdd() Then
-                ExecRow(InsertSQL("tb_Order", OrderColumns, "add_by", "add_date", "add_branch"), _Order, OrderColumns, "@add_by", WV_UserName, "@add_date", Now, "@add_branch", WV_Branch_ID)
+                ExecRow(InsertSQL("tb_Order", OrderColumns, "Status", "add_by", "add_date", "add_branch"), _Order, OrderColumns, "@Status", 1, "@add_by", WV_UserName, "@add_date", Now, "@add_branch", WV_Branch_ID)
             Else
                 ExecRow(UpdateSQL("tb_Order", "Order_Index", OrderColumns, "update_by", "update_date", "update_branch"), _Order, OrderColumns, "@update_by", WV_UserName, "@update_date", Now, "@update_branch", WV_Branch_ID)
             End If

@@ -117,7 +117,7 @@ Public Class Part001Tests
     <Fact>
     Public Sub Sku_AutoInsert_AddsProductPackageAndRatio_Once()
         Dim sku As New ms_SKU(ms_SKU.enuOperation_Type.Inbound)
-        Assert.True(sku.AutoInsertSKU("T001SKU", "Sku one", "T001BOX", 1, "", "T001BC", "", 0, "", 0, 0, 0, ""))
+        Assert.True(sku.AutoInsertSKU("T001SKU", "Sku one", "T001BOX", 6, "", "T001BC", "", 0, "", 0, 0, 0, ""))
         Assert.False(sku.AutoInsertSKU("T001SKU", "Sku one", "T001BOX", 1, "", "", "", 0, "", 0, 0, 0, ""))
         sku.getSKU_Detail_BySKU_ID("T001SKU")
         Dim row = sku.DataTable.Rows(0)
@@ -126,6 +126,7 @@ Public Class Part001Tests
         Assert.Equal(1, sku.DataTable.Rows.Count)
         sku.getSKU_Detail_ByCode("T001BC", "", "", "")
         Assert.Equal("T001SKU", sku.DataTable.Rows(0)("Sku_Id").ToString)
+        Assert.Equal(6.0, CDbl(sku.DataTable.Rows(0)("Ratio")))
     End Sub
 
     <Fact>

@@ -200,9 +200,10 @@ Public Class ms_SKU
         getSKU_Detail(Sku_Id)
     End Sub
 
-    ''' <summary>The SKU with this barcode (Barcode1, Barcode2 or its ID), with the caller's conditions.</summary>
+    ''' <summary>The SKU with this barcode (Barcode1, Barcode2 or its ID) and the ratio of its own package, with the caller's conditions.</summary>
     Public Sub getSKU_Detail_ByCode(ByVal Barcode As String, ByVal Package_Index As String, ByVal Customer_Index As String, ByVal strWhere As String)
-        Fill(" SELECT * FROM " & SKU_VIEW & " WHERE (Barcode1 = @p0 OR Barcode2 = @p0 OR Sku_Id = @p0) " & _
+        Fill(" SELECT *, (SELECT TOP 1 Ratio FROM ms_SKURatio R WHERE R.Sku_Index = ms_Sku.Sku_Index AND R.Package_Index = ms_Sku.Package_Index AND R.status_id <> -1) AS Ratio " & _
+             " FROM " & SKU_VIEW & " WHERE (Barcode1 = @p0 OR Barcode2 = @p0 OR Sku_Id = @p0) " & _
              " AND (@p1 = '' OR Package_Index = @p1) AND (@p2 = '' OR Customer_Index = @p2) " & strWhere, Barcode, Package_Index, Customer_Index)
     End Sub
 

@@ -86,6 +86,20 @@ Public Class Part014Tests
     End Sub
 
     <Fact>
+    Public Sub Captions_AreThoseOfTheSameNamedControlsOnPart004sReceiveForm()
+        OnScreen(Sub()
+                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW), model As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
+                         Assert.Equal(model.Text, frm.Text)
+                         For Each name As String In {"lblOrder_No", "btnSave", "tbpOrderItem", "grbPrintReport"}
+                             Assert.Equal(model.Controls.Find(name, True)(0).Text, frm.Controls.Find(name, True)(0).Text)
+                         Next
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Assert.Equal(CType(model.Controls.Find("grdOrderItem", True)(0), DataGridView).Columns("col_Qty").HeaderText, grd.Columns("col_Qty").HeaderText)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TypedNumbers_AreReformattedOnce()
         OnScreen(Sub()
                      Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW)

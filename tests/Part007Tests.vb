@@ -466,4 +466,19 @@ Public Class Part007MainWindowTests
         Assert.True(loginVisible)
         Assert.False(mainOpen)
     End Sub
+
+    <Fact>
+    Public Sub UpdateInvoice_ListsTheSalesOrdersLinesWithTheirSkuAndPackage()
+        Dim order = "U" & Guid.NewGuid().ToString("N").Substring(0, 12), sku = "U" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        For Each statement In {"INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1) VALUES ('" & sku & "', 'SKU-U', 'Apple')",
+                         "INSERT INTO ms_Package (Package_Index, Package_Id) VALUES ('" & sku & "', 'BOX')",
+                         "INSERT INTO tb_SalesOrderItem (SalesOrderItem_Index, SalesOrder_Index, Sku_Index, Package_Index, Qty, Remark, status) VALUES ('" & sku & "', '" & order & "', '" & sku & "', '" & sku & "', 3, 'late', 1)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim row = New ms_UpdateInvoice().SelectDataSaleOrder(order).Tables(0).Rows(0)
+        Assert.Equal("SKU-U|Apple|3|BOX|late", String.Join("|", row("Sku_Id"), row("Str1"), row("Qty"), row("Package_Id"), row("Remark")))
+    End Sub
 End Class

@@ -259,4 +259,35 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("7|0.00", found)
     End Sub
+
+    <Fact>
+    Public Sub StockCardNotPutAway_ListsWhatOfAReceiptsLinesIsStillToPutAway()
+        Dim customer = NewIndex(), order = NewIndex(), whole = NewIndex(), part = NewIndex()
+        For Each statement In {"INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & order & "', 'RC-NP', '2024-05-02', '" & customer & "', 1)",
+                         "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Total_Qty, Status) VALUES ('" & whole & "', '" & order & "', '0010000000007', 5, 1)",
+                         "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Total_Qty, Status) VALUES ('" & part & "', '" & order & "', '0010000000007', 7, 1)",
+                         "INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, OrderItem_Index, Order_Index, Total_Qty, Status) VALUES ('" & NewIndex() & "', '" & whole & "', '" & order & "', 5, 1)",
+                         "INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, OrderItem_Index, Order_Index, Total_Qty, Status) VALUES ('" & NewIndex() & "', '" & part & "', '" & order & "', 3, 1)"}
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = statement
+            db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+            db.EXEC_Command()
+        Next
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmStockCard_V2
+                    frm.Show()
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    GetType(frmStockCard_V2).GetMethod("getOrderNotPutaway", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+                    Dim grid = CType(frm.Controls.Find("grdOrder", True)(0), DataGridView)
+                    found = grid.Rows.Count & "|" & grid.Rows(0).Cells("ColOrder_No").Value & "|" & grid.Rows(0).Cells("ColQty").Value
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("1|RC-NP|4", found)
+    End Sub
 End Class

@@ -87,4 +87,15 @@ Public Class Part017Tests
         Assert.True(trans.CheckAutoAdjust(lines(1).AdjustItemLocation_Index))
     End Sub
 
+    <Fact>
+    Public Sub getPurchaseOrderHeader_GivesThePurchaseOrdersDocumentType()
+        Dim po = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_PurchaseOrder (PurchaseOrder_Index, PurchaseOrder_No, DocumentType_Index) VALUES ('" & po & "', 'PO-1', '0019000000001')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Dim trans As New AdjustTransaction_Update(AdjustTransaction_Update.enuOperation_Type.Search)
+        trans.getPurchaseOrderHeader(po)
+        Assert.Equal("0019000000001", trans.DataTable.Rows(0)("DocumentType_Index").ToString)
+    End Sub
 End Class

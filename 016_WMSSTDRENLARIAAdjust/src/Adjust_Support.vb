@@ -411,7 +411,7 @@ Public Class Adjust_Support
             Plan_Process = 0
 
             objAdjust.getPurchaseOrderHeader("0000000000000")
-            pdtPurchaseOrder = objAdjust.GetDataTable
+            pdtPurchaseOrder = objAdjust.DataTable
             If pdtPurchaseOrder.Rows.Count > 0 Then
                 Dim ObjDocType As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.Search)
                 ObjDocType.SearchDocumentType(pdtPurchaseOrder.Rows(0).Item("DocumentType_Index").ToString)

@@ -204,39 +204,24 @@ CREATE TABLE [dbo].[tb_TransferStatusLocation](
 	[DocumentPlanItem_Index] [varchar](13) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Tran_Order](
-	[Customer_Index] [varchar](50) NULL,
-	[Sku_Id] [nvarchar](255) NULL,
-	[ProductType_Index] [varchar](50) NULL,
-	[PLot] [varchar](50) NULL,
-	[ItemStatus_Index] [varchar](50) NULL,
-	[Order_Date] [datetime] NULL,
-	[IsPick_PackRework] [varchar](100) NULL,
-	[Order_No] [nvarchar](255) NULL,
-	[OrderItem_Index] [varchar](50) NULL,
-	[Col_ProGroup2] [varchar](100) NULL,
-	[ColLot] [varchar](100) NULL,
-	[ProductType_ID] [varchar](15) NULL,
-	[Total_Qty] [float] NULL,
-	[ColExp] [varchar](100) NULL,
-	[DesSta] [varchar](100) NULL,
-	[Ref_No1] [nvarchar](255) NULL,
-	[ColStatus] [varchar](100) NULL,
-	[ColQty] [float] NULL,
-	[Mfg_Date] [datetime] NULL,
-	[col_Ref_No1_Receive] [varchar](100) NULL,
-	[ColDes] [varchar](100) NULL,
-	[ColOrder_Date] [datetime] NULL,
-	[ColOrder_No] [varchar](100) NULL,
-	[ColUnit] [varchar](100) NULL,
-	[Description] [nvarchar](255) NULL,
-	[ColSku_Id] [varchar](100) NULL,
-	[str1] [nvarchar](100) NULL,
-	[Exp_Date] [datetime] NULL,
-	[ColPalletNo] [varchar](100) NULL,
-	[Str5] [nvarchar](100) NULL,
-	[ColMfg] [varchar](100) NULL
-)
+-- The stock card's not-put-away tab (008 frmStockCard_V2.getOrderNotPutaway): receive lines of orders not cancelled
+-- with what is still to put away (the line's total less what tb_OrderItemLocation holds of it).
+CREATE VIEW [dbo].[VIEW_Tran_Order] AS
+SELECT O.Customer_Index, S.Sku_Id, P.ProductType_Index, OI.Plot AS PLot, OI.ItemStatus_Index, O.Order_Date,
+       CAST(NULL AS varchar(100)) AS IsPick_PackRework, O.Order_No, OI.OrderItem_Index, PT.ProductType_Id AS ProductType_ID,
+       OI.Total_Qty - ISNULL((SELECT SUM(OIL.Total_Qty) FROM tb_OrderItemLocation OIL WHERE OIL.OrderItem_Index = OI.OrderItem_Index
+                              AND ISNULL(OIL.Status, 0) <> -1), 0) AS Total_Qty,
+       IST.Description AS DesSta, O.Ref_No1, OI.Mfg_Date, PK.Description, S.Str1 AS str1, OI.Exp_date AS Exp_Date, OI.Str5
+FROM tb_OrderItem OI
+JOIN tb_Order O ON O.Order_Index = OI.Order_Index
+LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+LEFT JOIN ms_ProductType PT ON PT.ProductType_Index = P.ProductType_Index
+LEFT JOIN ms_ItemStatus IST ON IST.ItemStatus_Index = OI.ItemStatus_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = OI.Package_Index
+WHERE ISNULL(O.Status, 0) <> -1 AND ISNULL(OI.Status, 0) <> -1
+  AND OI.Total_Qty > ISNULL((SELECT SUM(OIL.Total_Qty) FROM tb_OrderItemLocation OIL WHERE OIL.OrderItem_Index = OI.OrderItem_Index
+                             AND ISNULL(OIL.Status, 0) <> -1), 0)
 GO
 CREATE TABLE [dbo].[ms_Branch](
 	[ReadyToUpdate] [datetime] NULL
@@ -1127,9 +1112,13 @@ CREATE TABLE [dbo].[VIEW_HandlingDetail](
 	[ServiceGroup_Id] [varchar](100) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_IXLANOR_UPDATEINVOICE](
-	[SalesOrder_Index] [varchar](13) NULL
-)
+-- A sales order's lines as the reference-number update takes them (007 frmUpdateRefno1, from the sales-order list).
+CREATE VIEW [dbo].[VIEW_IXLANOR_UPDATEINVOICE] AS
+SELECT SOI.SalesOrder_Index, SOI.SalesOrderItem_Index, S.Sku_Id, S.Str1, SOI.Qty, PK.Package_Id, SOI.ERP_Location, SOI.Remark
+FROM tb_SalesOrderItem SOI
+LEFT JOIN ms_SKU S ON S.Sku_Index = SOI.Sku_Index
+LEFT JOIN ms_Package PK ON PK.Package_Index = SOI.Package_Index
+WHERE ISNULL(SOI.status, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_LOADCHARGE_WITHDRAW](
 	[Invoice_Index_LoadCharge] [float] NULL,
@@ -1466,9 +1455,11 @@ CREATE TABLE [dbo].[VIEW_PRT_Attachment](
 	[Attach_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_PurchaseOrderHeader](
-	[PurchaseOrder_Index] [varchar](13) NULL
-)
+-- A purchase order's header (017 AdjustTransaction_Update.getPurchaseOrderHeader: the receipt withdraw-to-adjust makes
+-- takes its document type).
+CREATE VIEW [dbo].[VIEW_PurchaseOrderHeader] AS
+SELECT PO.PurchaseOrder_Index, PO.PurchaseOrder_No, PO.PurchaseOrder_Date, PO.Customer_Index, PO.Supplier_Index, PO.DocumentType_Index
+FROM tb_PurchaseOrder PO
 GO
 -- The bonded receipt note (frmReportMain_Bond, RECEIVE_NOTE_BOND; Loading_Report_Bond.Report_ReceiptNote and
 -- Report_ReceiptNote_GetInvoice): one row per receive line with its order, customer, supplier, SKU, quantities and

@@ -211,6 +211,19 @@ Public Class Part020Tests
         Assert.False(day.isExistItemInDaily("2024/03/03", customer))
         Assert.True(day.isExistItemInDaily("2024/03/02", customer))
     End Sub
+
+    <Fact>
+    Public Sub MemoSkuLines_ReadWithTheColumnsTheMemoScreenFiltersAndShows()
+        Dim key = NewKey()
+        Dim item As New tb_MemoItem With {.Memo_Index = key, .Memo_Item_Index = NewKey(), .ServiceCharge_Index = "SC1", .Flo4 = 7, .start_date = Date.Today, .end_date = Date.Today}
+        Dim detail As New tb_MemoItemDetail With {.Memo_Index = key, .Memo_Item_Index = item.Memo_Item_Index, .ServiceCharge_Index = "SC1", .Process_Id = 1, .DocumentPlan_Index = "D1", .Total_Qty = 3}
+        Call New MemoTransaction(MemoTransaction.enuOperation_Type.Save, New tb_MemoHeader With {.Memo_Index = key, .Memo_Date = Date.Today}, New List(Of tb_MemoItem) From {item}, New List(Of tb_MemoItemDetail) From {detail}).SaveData()
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE)
+        memo.GET_MemoItemDetailItem(" Where Memo_Index ='" & key & "' ")
+        Dim rows = memo.DataTable.Select("DocumentPlan_Index='D1' AND Process_Id =1 AND ServiceCharge_Index ='SC1' ")
+        Assert.Equal(7.0, CDbl(rows.Single()("RatePerItem")))
+    End Sub
 End Class
 
 ''' <summary>Part 020 billing jobs of issues 31 and 33: an invoice numbered from its document type and read back

@@ -972,6 +972,16 @@ FROM tb_MemoItem MI
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = MI.ServiceCharge_Index
      LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = MI.ServiceChargeGroup_Index
 GO
+-- A memo's SKU lines with their SKU, product names, unit and their item's rate (frmMemoMain's grdMemoSkuDetail).
+CREATE VIEW [dbo].[VIEW_Memo_ItemDetail_Item] AS
+SELECT D.*, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, PK.Description AS Package_Desc, MI.Flo4 AS RatePerItem,
+       D.Total_Qty * S.Unit_Weight AS Weight, D.Total_Qty * S.Unit_Volume AS Volume
+FROM tb_MemoItemDetail D
+     LEFT JOIN tb_MemoItem MI ON MI.Memo_Item_Index = D.Memo_Item_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = D.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+     LEFT JOIN ms_Package PK ON PK.Package_Index = D.Package_Index
+GO
 -- An invoice's lines with their service charge, group and memo (frmInvoice).
 CREATE VIEW [dbo].[VIEW_InvoiceItem] AS
 SELECT II.*, II.Qty AS Total_Qty, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,

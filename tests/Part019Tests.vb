@@ -79,4 +79,17 @@ Public Class Part019Tests
 
         Assert.Equal(newStatus, Scalar("SELECT Status FROM tb_Invoice WHERE Invoice_Index = '" & invoiceIndex & "'"))
     End Sub
+
+    <Fact>
+    Public Sub PaymentView_ShowsWhatWasLeftAfterThatPayment()
+        Dim invoice = NewKey()
+        Exec("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Invoice_Date, Net_Amt, Status) VALUES ('" & invoice & "', 'T019P', '2026-12-01', 300, 3)")
+        Exec("INSERT INTO tb_Invoice_Payment (Payment_Index, Payment_No, Payment_Date, Invoice_Index, Invoice_Date, Payment_Amount, Invoice_Amount, status_id) VALUES ('" & invoice & "1', 'T019P1', '2026-12-01', '" & invoice & "', '2026-12-01', 100, 200, 0), ('" & invoice & "2', 'T019P2', '2026-12-02', '" & invoice & "', '2026-12-01', 200, 0, 0)")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Using frm As New frmPayment With {.SaveType = 1, .Payment_index = invoice & "1"}
+            frm.Show()
+            Assert.Equal(200.0, CDbl(frm.Controls.Find("txtInvoice_Amount", True)(0).Text))
+        End Using
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+    End Sub
 End Class

@@ -86,7 +86,6 @@ Public Class frmPayment
                     ' SelectedValue in getDetailPayment can match a row in the list.
                     getPaymentType()
                     getDetailPayment(_Payment_index)
-                    Sum_Payment_Amount(_Invoice_index)
                     ' In update mode the form is view-only, because the save button is hidden.
                     btnSave.Visible = False
             End Select

@@ -2146,7 +2146,8 @@ LEFT JOIN ms_District ON L.District_Index = ms_District.District_Index
 LEFT JOIN ms_Province ON L.Province_Index = ms_Province.Province_Index
 GO
 CREATE VIEW [dbo].[VIEW_LORDATIX_ProductionLine_Load] AS
-SELECT P.*, ms_Plant.Plant_Id, ms_Plant.Description AS Plant_Name, ms_Location.Location_Alias
+SELECT P.*, P.Description AS ProductionLine_Des, ms_Plant.Plant_Id, ms_Plant.Description AS Plant_Name, ms_Plant.Description AS Plant_Des,
+       ms_Location.Location_Alias
 FROM ms_ProductionLine P
 LEFT JOIN ms_Plant ON P.Plant_Index = ms_Plant.Plant_Index
 LEFT JOIN ms_Location ON P.Location_Index = ms_Location.Location_Index

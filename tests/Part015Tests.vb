@@ -335,4 +335,24 @@ Public Class Part015MasterDataTests
         Assert.Equal({"0"}, Rows("SELECT Unit_Volume FROM ms_SKU WHERE Sku_Id = 'T015ZSKU'"))
         Assert.Equal({"T015ZL|0|0|0|0"}, Rows("SELECT Location_Id, Current_Qty, Current_Volume, Current_Weight, Pallet_Current FROM ms_Location WHERE Location_Alias = 'T015ZL'"))
     End Sub
+    <Fact>
+    Public Sub ProductionLineDialog_EditShowsItsDescriptionPlantAndDepartment()
+        Exec("INSERT INTO ms_Plant (Plant_Index, Plant_Id, Description, status_id) VALUES ('T015PLP', 'P1', 'Plant One', 0)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, status_id) VALUES ('T015PLL', 'T015PLL', 0)")
+        Call New WMS_STD_Master_Datalayer.ms_ProductionLine(WMS_STD_Master_Datalayer.ms_ProductionLine.enuOperation_Type.ADDNEW).SaveData("", "T015PLN", "Line Two", "T015PLP", "T015PLL", "Packing")
+        Using frm As New frmProductionLine With {.SaveType = 1, .ProductionLine_Index = Rows("SELECT ProductionLine_Index FROM ms_ProductionLine WHERE ProductionLine_Id = 'T015PLN'")(0)}
+            Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+            Assert.Equal({"Line Two", "Plant One", "Packing"}, {Find(Of TextBox)(frm, "txtDes").Text, Find(Of TextBox)(frm, "txtPlant_Des").Text, Find(Of TextBox)(frm, "txtDepartment_DES").Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PermissionScreen_TicksTheSavedRights()
+        Using frm As New frmMainAuthority
+            ClosingMessages(frm, AddressOf frm.Show)
+            Dim saved = Rows("SELECT menuItem_index FROM se_menuItem_Setting WHERE group_index = '0010000000000' AND warehouse_index = '1' AND Enable = 1")(0)
+            Dim right = Find(Of DataGridView)(frm, "grdMenu").Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("menuItem_index").Value.ToString = saved)
+            Assert.Equal(True, right.Cells("Enable").FormattedValue)
+        End Using
+    End Sub
 End Class

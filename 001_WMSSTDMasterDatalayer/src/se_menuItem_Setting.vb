@@ -253,7 +253,10 @@ Public Class se_menuItem_Setting
             SetSQLString = strSQL
             connectDB()
             EXEC_DataAdapter()
-            _dataTable = GetDataTable
+            ' Enable as Boolean, which the rights screen's check column ticks.
+            _dataTable = GetDataTable.Clone
+            _dataTable.Columns("Enable").DataType = GetType(Boolean)
+            _dataTable.Load(GetDataTable.CreateDataReader)
 
         Catch ex As Exception
             Throw ex

@@ -188,10 +188,10 @@ Partial Class frmMainAuthority
         '
         Me.Enable.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.[None]
         Me.Enable.DataPropertyName = "Enable"
-        Me.Enable.FalseValue = "0"
+        Me.Enable.FalseValue = False
         Me.Enable.HeaderText = "ใช้งาน"
         Me.Enable.Name = "Enable"
-        Me.Enable.TrueValue = "1"
+        Me.Enable.TrueValue = True
         Me.Enable.Width = 50
         '
         'menuItem_Th

@@ -495,7 +495,7 @@ Public Class frmMemoView
             btnConfirm.Enabled = False
             btnCancel.Enabled = False
 
-            If grdMemoItem.Rows.Count > 0 Then
+            If grdMemoItem.CurrentRow IsNot Nothing Then
                 ' Status 1 enables every action, status 3 allows edit and cancel but not confirm,
                 ' status 0 allows only add. btnAdd is never disabled here, and an empty grid
                 ' leaves only btnAdd unchanged.

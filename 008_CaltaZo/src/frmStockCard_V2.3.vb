@@ -332,7 +332,7 @@ Partial Public Class frmStockCard_V2
         Try
             strSQL = ""
 
-            strSQL = "SELECT ms_SKU.Sku_Index, ms_SKU.UnitWeight_Index As UnitWeight, ms_Package.Description, ms_Product.Product_Name_th, "
+            strSQL = "SELECT ms_SKU.Sku_Index, ms_SKU.Unit_Weight As UnitWeight, ms_Package.Description, ms_Product.Product_Name_th, "
             strSQL += "       ms_SKU.Product_Index, ms_SKU.Str1 As SKU_Name_Thai, ms_SKU.Sku_Id, ms_Product.Product_Id, ms_ProductType.Description AS ProductType_Description,ms_ProductType.ProductType_Id "
             strSQL += "FROM ms_SKU LEFT OUTER JOIN "
             strSQL += "     ms_Product ON ms_SKU.Product_Index = ms_Product.Product_Index LEFT OUTER JOIN "

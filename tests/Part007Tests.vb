@@ -51,6 +51,15 @@ Public Class Part007Tests
     End Sub
 
     <Fact>
+    Public Sub ReportsItemsWithNoScreen_ShipHidden_TheJoinedOnesShown()
+        Dim menu As New WMS_STD_Master_Datalayer.se_menuItem_Setting(WMS_STD_Master_Datalayer.se_menuItem_Setting.enuOperation_Type.SEARCH)
+        menu.SelectAllMenuByGroup(AdminGroup)
+        ' The Visible frmMain's Internal_Enable_Menu gives each item.
+        Assert.False(CBool(menu.DataTable.Select("menuItem_Name = 'mnuReports_Bonded2'")(0)("Visible")))
+        Assert.True(CBool(menu.DataTable.Select("menuItem_Name = 'mnuReports_Withdraw_SummaryPicking'")(0)("Visible")))
+    End Sub
+
+    <Fact>
     Public Sub MenuItems_OfLandedParts_OpenTheirForms()
         Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
         ' Menu item -> the form it opens: basic data and settings (015, modal dialogs), a report (006, MDI child), the sales-order list (MDI child).

@@ -1,6 +1,7 @@
 ''' <summary>
-''' The report menu's items: each opens its report screen of part 006 (WMS_Report_Site) as a child
-''' window through ShowReport, in the order the other menu items in frmMain.4.vb follow.
+''' The report menu's items: each opens its report screen of part 006 (WMS_Report_Site), 008 or 035 as a child
+''' window through ShowReport, in the order the other menu items in frmMain.4.vb follow; 035's graph viewer,
+''' which closes itself in its Load when it finds nothing, opens as a dialog (ShowDialogOf).
 ''' </summary>
 Partial Class frmMain
 
@@ -72,7 +73,7 @@ Partial Class frmMain
     End Sub
 
     Private Sub mnuReports_Location_SummaryAdjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Location_SummaryAdjust.Click
-        ShowReport(Function() New WMS_Report_Site.frmAdjustSummary)
+        ShowReport(Function() New WMS_Report_Site.frmAdjustConfirmSummary)
     End Sub
 
     Private Sub mnuReports_Location_SummaryWarehouse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Location_SummaryWarehouse.Click
@@ -169,5 +170,53 @@ Partial Class frmMain
 
     Private Sub mnuReports_Activity_Bom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Activity_Bom.Click
         ShowReport(Function() New WMS_Report_Site.frmBOM_Summary)
+    End Sub
+
+    Private Sub mnuReports_Order_SummaryOrderBySupplier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Order_SummaryOrderBySupplier.Click
+        ShowReport(Function() New WMS_Report_Site.frmOrderWithPo)
+    End Sub
+
+    Private Sub mnuReports_Order_SummaryPutAway_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Order_SummaryPutAway.Click
+        ShowReport(Function() New WMS_Report_Site.frmDepositReport)
+    End Sub
+
+    Private Sub mnuReports_Withdraw_SummaryPicking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Withdraw_SummaryPicking.Click
+        ShowReport(Function() New WMS_Report_Site.frmWithdrawLocation)
+    End Sub
+
+    Private Sub mnuReports_Location_SummaryStockTake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Location_SummaryStockTake.Click
+        ShowReport(Function() New WMS_Report_Site.frmAdjustSummary)
+    End Sub
+
+    Private Sub mnuReports_Stock_StockCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Stock_StockCard.Click
+        ShowReport(Function() New CaltaZo.frmStockCard_V2)
+    End Sub
+
+    Private Sub mnuReports_3PL_PriceSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_3PL_PriceSummary.Click
+        ShowReport(Function() New WMS_Report_Site.frmStockPriceSummary)
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite1.Click
+        ShowReport(Function() New WMS_STD_REPORT_Design.frmRPTInventory_Aging_Popup)
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite2.Click
+        ShowReport(Function() New WMS_STD_REPORT_Design.frmSkuExpireDate)
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite3.Click
+        ShowReport(Function() New WMS_STD_REPORT_Design.frmInventoryByProductGroup)
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite4.Click
+        ShowDialogOf(Function() New WMS_STD_REPORT_Design.frmReportViewerMain_Graph With {.Report_Name = "rptInventoryByGrade", .Document_Index = ""})
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite6.Click
+        ShowDialogOf(Function() New WMS_STD_REPORT_Design.frmReportViewerMain_Graph With {.Report_Name = "rptSpaceUtilizationbyProductGrade", .Document_Index = ""})
+    End Sub
+
+    Private Sub mnuReports_Special_PerSite7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite7.Click
+        ShowReport(Function() New WMS_STD_REPORT_Design.frmAverageAgingReportbyProductGroup)
     End Sub
 End Class

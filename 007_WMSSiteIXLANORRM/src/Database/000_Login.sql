@@ -389,6 +389,17 @@ INSERT INTO se_menuItem (menuItem_index, menuItem_id, menuItem_Name, menuItem_Th
 ('0010000000235', '235', 'mnuSetting_GeneralSetup2', N'กำหนดคะแนนตำแหน่งจัดเก็บ', N'Location Scores'),
 ('0010000000236', '236', 'tsmi_ShortcutMenu', N'tsmi_ShortcutMenu', N'tsmi_ShortcutMenu')
 GO
+-- Reports items with no report screen in any part (README names them; frmMain's Internal_Enable_Menu hides an item
+-- whose se_menuItem.Visible is 0), with the four groups all of whose items are among them.
+UPDATE se_menuItem SET Visible = 0 WHERE menuItem_Name IN ('mnuReports_Serial', 'mnuReports_FZ_Airport', 'mnuReports_FZ_Generic', 'mnuReports_Bonded',
+'mnuReports_3PL_SummaryStorageFee', 'mnuReports_3PL_SummaryHandlingFee', 'mnuReports_3PL_SummaryStuff', 'mnuReports_3PL_SummaryPackingFee',
+'mnuReports_3PL_SummaryServiceFee', 'mnuReports_Recive_Bond', 'mnuReports_Bonded2', 'mnuReports_Bonded3', 'mnuReports_Bonded4', 'mnuReports_Bonded5',
+'mnuReports_Bonded6', 'mnuReports_Bonded7', 'mnuReports_Bonded8', 'mnuReports_FZ_Airport1', 'mnuReports_FZ_Airport2', 'mnuReports_FZ_Airport3',
+'mnuReports_FZ_Airport4', 'mnuReports_FZ_Airport5', 'mnuReports_FZ_Generic1', 'mnuReports_FZ_Generic2', 'mnuReports_FZ_Generic3',
+'mnuReports_FZ_Generic4', 'mnuReports_FZ_Generic5', 'mnuReports_Serial1', 'mnuReports_Serial2', 'mnuReports_Serial3', 'mnuReports_Serial4',
+'mnuReports_Serial5', 'mnuReports_Special_PerSite5', 'mnuReports_Special_PerSite8', 'mnuReports_Special_PerSite9', 'mnuReports_Special_PerSite10',
+'mnuReports_Stat_LocationInUseByZone', 'mnuReports_Stock_Value3', 'mnuReports_Stock_Value4', 'mnuReports_Stock_Value5')
+GO
 INSERT INTO se_menuItem_Setting (group_index, menuItem_index, warehouse_index, Enable, Visible, add_by, add_branch, status_id)
 SELECT '0010000000000', menuItem_index, '1', 1, 1, 'admin', 1, 0 FROM se_menuItem
 GO

@@ -65,4 +65,22 @@ Public Class Part035Tests
         Assert.Equal("TRUCK-1", row("Truck_No").ToString)
         Assert.Equal(3.0, CDbl(row("Total_Qty")))
     End Sub
+    ''' <summary>The stock-by-product-group graph (mnuReports_Special_PerSite3) filtered by its ticked customer.</summary>
+    <Fact>
+    Public Sub InventoryByProductGroup_FiltersByTheTickedCustomer()
+        Exec("INSERT INTO ms_ProductType (ProductType_Index, Description) VALUES ('T035PT', 'Graph type')")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index) VALUES ('T035PR', 'T035PT')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('T035G', 'T035-G', 'T035PR')")
+        Exec("INSERT INTO ms_ItemStatus (ItemStatus_Index, Description) VALUES ('T035IS', 'Good')")
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Name) VALUES ('T035GC', 'Graph customer'), ('T035XC', 'Other customer')")
+        Exec("INSERT INTO tb_Order (Order_Index, Customer_Index) VALUES ('T035GO', 'T035GC'), ('T035GX', 'T035XC')")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, ItemStatus_Index, Qty_Bal, Volume_Bal) VALUES ('T035GB', 'T035G', 'T035GO', 'T035IS', 7, 1), ('T035GY', 'T035G', 'T035GX', 'T035IS', 5, 1)")
+        Using frm As New frmInventoryByProductGroup
+            CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("cbCustomer", True)(0), ComboBox).DataSource = New List(Of String) From {"T035GC"}
+            Dim condition = CStr(GetType(frmInventoryByProductGroup).GetMethod("ConditionQuery", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim row = New Repor_Customize_Graph().Report_InventoryByProductGroup("", condition).Tables(0).Rows.Cast(Of DataRow).Single
+            Assert.Equal(7.0, CDbl(row("Qty_bal")))
+        End Using
+    End Sub
 End Class

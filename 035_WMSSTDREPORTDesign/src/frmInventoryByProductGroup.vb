@@ -48,14 +48,11 @@ Public Class frmInventoryByProductGroup
             If Me.chkCustomer.Checked Then 'ลูกค้า
                 ' Single quotes in the value are doubled so it stays inside the quoted SQL
                 ' literal.
-                _str &= " ms_Customer.Customer_Index = '" & Replace(Convert.ToString(cbCustomer.SelectedValue), "'", "''") & "'"
+                _str &= " AND ms_Customer.Customer_Index = '" & Replace(Convert.ToString(cbCustomer.SelectedValue), "'", "''") & "'"
             End If
 
             If Me.chkItemStatus.Checked Then 'สถานะ
-                If Not String.IsNullOrEmpty(_str) Then
-                    _str &= " AND "
-                End If
-                _str &= " ms_ItemStatus.ItemStatus_Index = '" & Replace(Convert.ToString(cboItemStatus.SelectedValue), "'", "''") & "'"
+                _str &= " AND ms_ItemStatus.ItemStatus_Index = '" & Replace(Convert.ToString(cboItemStatus.SelectedValue), "'", "''") & "'"
             End If
 
             If grdProducttype_Type.RowCount > 0 Then 'ประเภทสินค้า

@@ -107,6 +107,20 @@ Public Class Part008Tests
     End Sub
 
     <Fact>
+    Public Sub StockCard_ShowsTheSearchedSkusUnitWeight()
+        Dim sku = NewIndex()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Unit_Weight) VALUES ('" & sku & "', 'W-" & sku & "', 'Weighed', 2.5)"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+        Using frm As New frmStockCard_V2
+            frm.Controls.Find("txtSKUID", True)(0).Text = "W-" & sku
+            GetType(frmStockCard_V2).GetMethod("getSukDetail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+            Assert.Equal("2.5000", frm.Controls.Find("txtUnitWeight", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StockOnHand_OpensAndListsTheCustomersBalanceByCondition()
         Dim customer = NewIndex()
         Dim db As New DBType_SQLServer

@@ -226,4 +226,19 @@ Public Class Part012Tests
         plan.UpdateStatusReceive(header.AdvanceShipNotice_No, WMS_STD_Master.invDocument_Status.GR_Checked)
         Assert.True(plan.CheckGetASNReceive(header.AdvanceShipNotice_No))
     End Sub
+
+    <Fact>
+    Public Sub ASNScreen_TakesATypedReceiveLocationOfTheCustomer()
+        Dim customer = NewIndex()
+        Execute("INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, Receive_Location_Name, status_id) VALUES ('" & customer & "', 'RL1', '" & customer & "', 'Dock 1', 0)")
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            screen.Customer_Index = customer
+            screen.Controls.Find("txtCustomer_Receive_Location_ID", True)(0).Text = "RL1"
+            GetType(WMS_STD_INB_ASN.frmASN).GetMethod("SearchSource", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, Nothing)
+            Assert.Equal("Dock 1", screen.Controls.Find("txtCustomer_Receive_Location_Name", True)(0).Text)
+            Assert.Equal(customer, screen.Customer_Receive_Location)
+        End Using
+    End Sub
 End Class

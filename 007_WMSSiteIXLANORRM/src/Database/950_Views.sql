@@ -1296,11 +1296,10 @@ CREATE TABLE [dbo].[VIEW_MoveHeader](
 	[Movement_Index] [varchar](50) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_MS_Shipping_Location](
-	[Customer_Index] [varchar](50) NULL,
-	[status_id] [int] NULL,
-	[Customer_Receive_Location_Id] [nvarchar](255) NULL
-)
+-- The customer's receive locations the ASN screen looks up by the typed ID (frmASN getSource_Search).
+CREATE VIEW [dbo].[VIEW_MS_Shipping_Location] AS
+SELECT Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, Receive_Location_Name, status_id
+FROM ms_Customer_Receive_Location
 GO
 CREATE TABLE [dbo].[VIEW_MS_SKU_Detail](
 	[sKU_Index] [varchar](50) NULL

@@ -241,4 +241,19 @@ Public Class Part012Tests
             Assert.Equal(customer, screen.Customer_Receive_Location)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ASNScreen_ALineOf10At10_KeepsUnitPrice10_ForAnAmountOf100()
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            Dim grid = CType(screen.Controls.Find("dgvASNItem", True)(0), DataGridView)
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells("col_Price_Per_Unit").Value = "10.00"
+            row.Cells("ColQty").Value = "10"
+            GetType(WMS_STD_INB_ASN.frmASN).GetMethod("dgvASNItem_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {grid, New DataGridViewCellEventArgs(grid.Columns("ColQty").Index, row.Index)})
+            Assert.Equal(10.0, CDbl(row.Cells("ColUnitPrice").Value))
+            Assert.Equal(100.0, CDbl(row.Cells("ColAmount").Value))
+        End Using
+    End Sub
 End Class

@@ -59,9 +59,7 @@ Partial Public Class frmASN
                     dgvASNItem.Rows(RowIndex).Cells("ColWeight").Value = (CDbl(NetThis * dgvASNItem.Rows(RowIndex).Cells("col_Weight_Per_Unit").Value)).ToString("#,##0.0000")
                     dgvASNItem.Rows(RowIndex).Cells("Col_Netweight").Value = (CDbl(NetThis * dgvASNItem.Rows(RowIndex).Cells("col_Weight_Per_Unit").Value)).ToString("#,##0.0000")
                     dgvASNItem.Rows(RowIndex).Cells("ColVolume").Value = (CDbl(NetThis * dgvASNItem.Rows(RowIndex).Cells("col_Volume_Per_Unit").Value)).ToString("#,##0.0000")
-                    ' This cell receives the line price, quantity times per-unit price, with two
-                    ' decimals. For example, 10 × 12.50 gives "125.00".
-                    dgvASNItem.Rows(RowIndex).Cells("ColUnitPrice").Value = (CDbl(NetThis * dgvASNItem.Rows(RowIndex).Cells("col_Price_Per_Unit").Value)).ToString("#,##0.00")
+                    dgvASNItem.Rows(RowIndex).Cells("ColUnitPrice").Value = (CDbl(dgvASNItem.Rows(RowIndex).Cells("col_Price_Per_Unit").Value)).ToString("#,##0.00")
                 Else
                     dgvASNItem.Rows(RowIndex).Cells("ColWeight").Value = (CDbl(0)).ToString("#,##0.0000")
                     dgvASNItem.Rows(RowIndex).Cells("Col_Netweight").Value = (CDbl(0)).ToString("#,##0.0000")

@@ -44,10 +44,10 @@ Partial Public Class frmASN
                      If IsNumeric(.Cells("ColQty").Value) = True Then
 
                         Dim U As Double
-                        ' Each per-unit column that holds a number is multiplied by this quantity
-                        ' and written with four decimals. Example: 0.25 per unit times 12 gives
-                        ' "3.0000". A per-unit cell that is empty or not numeric leaves its target
-                        ' cell unchanged.
+                        ' Each per-unit weight or volume that holds a number is multiplied by this
+                        ' quantity and written with four decimals (0.25 per unit times 12 gives
+                        ' "3.0000"); the unit price is copied. A per-unit cell that is empty or not
+                        ' numeric leaves its target cell unchanged.
                         U = CDbl(.Cells("ColQty").Value)
                         If IsNumeric(.Cells("col_Weight_Per_Unit").Value) = True Then
                            .Cells("Col_Netweight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * U).ToString("#,##0.0000")
@@ -60,7 +60,7 @@ Partial Public Class frmASN
                            .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * U).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Price_Per_Unit").Value) = True Then
-                           .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value * U).ToString("#,##0.0000")
+                           .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value).ToString("#,##0.0000")
                         End If
                      End If
 
@@ -93,7 +93,7 @@ Partial Public Class frmASN
                            .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * V).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Price_Per_Unit").Value) = True Then
-                           .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value * V).ToString("#,##0.0000")
+                           .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value).ToString("#,##0.0000")
                         End If
                      End If
 

@@ -238,4 +238,23 @@ Public Class Part004Tests
                      End Using
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ReceiptAgainstAPlan_OffersThePlans_AndTheCustomersConfirmedPurchaseOrderWithItsLines()
+        Dim refs As New ms_DocumentType(ms_DocumentType.enuOperation_Type.LOADED)
+        refs.getProcess_Reference(1)
+        Assert.Equal(New Integer() {9, 7, 16}, refs.DataTable.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("Ref_Process_Id"))).ToArray)
+
+        Dim ix = "P" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        For Each Statement As String In {"INSERT INTO tb_PurchaseOrder (PurchaseOrder_Index, PurchaseOrder_No, Customer_Index, Status) VALUES ('" & ix & "1', '" & ix & "-1', '" & ix & "', 2), ('" & ix & "2', '" & ix & "-2', '" & ix & "', 1)",
+                                         "INSERT INTO tb_PurchaseOrderItem (PurchaseOrderItem_Index, PurchaseOrder_Index, Sku_Index, Qty, Received_Qty) VALUES ('" & ix & "1', '" & ix & "1', 'SKU0', 10, 4)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        Dim po As New ml_Receive_PO
+        po.getPopUp_POSearch(" AND Customer_Index = '" & ix & "'")
+        Assert.Equal({ix & "-1"}, po.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("PurchaseOrder_No").ToString).ToArray)
+        po.GetPOItem(ix & "-1")
+        Assert.Equal(6.0, CDbl(po.DataTable.Rows(0)("Total_Qty")))
+    End Sub
 End Class

@@ -152,13 +152,13 @@ Public Class frmPackingBom_Popup
         Try
 
             If grdPackingBom_Item.Rows.Count > 0 Then
-                ' The form is hidden, not disposed, so the caller can still read the chosen
-                ' values.
+                ' Closing ends the dialog (Mono's does not end on hiding); the caller still
+                ' reads the chosen values.
                 _Packing_Index = grdPackingBom_Item.Rows(grdPackingBom_Item.CurrentRow.Index).Cells("col_PackingBom_Index").Value.ToString
 
                 _Packing_ID = grdPackingBom_Item.Rows(grdPackingBom_Item.CurrentRow.Index).Cells("col_PackingBom_ID").Value.ToString
             End If
-            Me.Visible = False
+            Me.Close()
 
 
         Catch ex As Exception
@@ -179,7 +179,7 @@ Public Class frmPackingBom_Popup
 
                 _Packing_ID = grdPackingBom_Item.Rows(grdPackingBom_Item.CurrentRow.Index).Cells("col_PackingBom_ID").Value.ToString
             End If
-            Me.Visible = False
+            Me.Close()
 
 
         Catch ex As Exception

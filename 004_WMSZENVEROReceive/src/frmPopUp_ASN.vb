@@ -137,7 +137,7 @@ Public Class frmPopUp_ASN
                 _Supplier_Name = grdPopupList.CurrentRow.Cells("col_Supplier_Name").Value.ToString()
                 _Supplier_Index = grdPopupList.CurrentRow.Cells("col_Supplier_Index").Value.ToString()
             End If
-            Me.Visible = False
+            Me.Close()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
@@ -163,7 +163,7 @@ Public Class frmPopUp_ASN
                 _Supplier_Name = grdPopupList.CurrentRow.Cells("col_Supplier_Name").Value.ToString()
                 _Supplier_Index = grdPopupList.CurrentRow.Cells("col_Supplier_Index").Value.ToString()
             End If
-            Me.Visible = False
+            Me.Close()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try

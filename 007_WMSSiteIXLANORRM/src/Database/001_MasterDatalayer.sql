@@ -25,6 +25,11 @@ CREATE TABLE [dbo].[config_Process_Reference](
 	[Seq] [int] NULL
 )
 GO
+-- The plans a receipt (process 1) is made from, the receiving form's plan combo (cboPlanReceive): purchase order (9),
+-- packing job (7), ASN (16).
+INSERT INTO config_Process_Reference (Process_Id, Ref_Process_Id, Description_th, Description_en, Seq) VALUES
+(1, 9, N'ใบสั่งซื้อ', 'PO', 1), (1, 7, N'ใบประกอบสินค้า', 'PACK', 2), (1, 16, N'แจ้งรับสินค้าล่วงหน้า', 'ASN', 3)
+GO
 CREATE TABLE [dbo].[config_Reference](
 	[Process_Id] [int] NULL,
 	[Field_Name] [nvarchar](255) NULL,

@@ -102,11 +102,14 @@ CREATE TABLE [dbo].[tb_AdvanceShipNoticeItem](
 )
 GO
 -- The lines of the confirmed notices with their header's transport fields and what is left to receive (the
--- line's weight, volume and net weight in proportion); the line's location (Str4) and pallet number (Str5).
+-- line's weight, volume and net weight in proportion); the line's location (Str4) and pallet number (Str5). The
+-- port, country and terminal indexes 004's plan loader reads are not kept on a notice (only their IDs): NULL.
 CREATE VIEW [dbo].[VIEW_ASN_Received] AS
 SELECT I.*, H.AdvanceShipNotice_No, H.AdvanceShipNotice_Date, H.Customer_Index, H.Supplier_Index, H.Status AS ASN_Status,
        H.Vassel_Name, H.Flight_No, H.Transport_by, H.Origin_Port_Id, H.Destination_Port_Id, H.Origin_Country_Id,
        H.Destination_Country_Id, H.Terminal_Id, H.Departure_Date, H.Arrival_Date,
+       CAST(NULL AS varchar(13)) AS Origin_Port_Index, CAST(NULL AS varchar(13)) AS Destination_Port_Index, CAST(NULL AS varchar(13)) AS Origin_Country_Index,
+       CAST(NULL AS varchar(13)) AS Destination_Country_Index, CAST(NULL AS varchar(13)) AS Terminal_Index,
        SKU.Sku_Id, PK.Description AS Package_Des, I.Qty - ISNULL(I.Received_Qty, 0) AS Qty_Bal,
        I.Str4 AS Location_Alias, I.Str5 AS Pallet_No,
        ISNULL(I.Weight, 0) * (I.Qty - ISNULL(I.Received_Qty, 0)) / I.Qty AS Weight_Bal,

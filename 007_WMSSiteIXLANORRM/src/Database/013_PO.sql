@@ -56,6 +56,7 @@ CREATE TABLE [dbo].[tb_PurchaseOrder](
 	[cancel_date] [datetime] NULL,
 	[cancel_branch] [int] NULL,
 	[Status] [int] NULL,
+	[StatusReceive] [int] NULL DEFAULT (0),
 	[status_id] [int] NULL DEFAULT 0,
  CONSTRAINT [PK_tb_PurchaseOrder] PRIMARY KEY CLUSTERED ([PurchaseOrder_Index] ASC)
 )

@@ -114,10 +114,12 @@ FROM tb_Packing P
 WHERE ISNULL(P.status_id, 0) <> -1
 GO
 -- One packing job's header with its product, package, document type and customer, as the packing screen and
--- packing-to-order load it.
+-- packing-to-order load it, and what is still to receive of it (Qty_Bal, as VIEW_Packing_Order: the receiving form).
 CREATE VIEW [dbo].[VIEW_Packing_Header] AS
 SELECT P.*, S.Sku_Id, PR.Product_Name_th AS Product_Name_Th, PK.Description AS Package, DT.Description,
-       C.Customer_Id, C.Customer_Name
+       C.Customer_Id, C.Customer_Name,
+       P.Qty_Product - (SELECT ISNULL(SUM(OI.Total_Qty), 0) FROM tb_OrderItem OI INNER JOIN tb_Order O ON O.Order_Index = OI.Order_Index
+        WHERE OI.DocumentPlan_Index = P.Packing_Index AND OI.Plan_Process = 7 AND ISNULL(O.Status, 0) <> -1) AS Qty_Bal
 FROM tb_Packing P
      LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index
      LEFT JOIN ms_Product PR ON PR.Product_Index = S.Product_Index

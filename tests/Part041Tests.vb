@@ -136,4 +136,37 @@ Public Class Part041Tests
         Assert.Empty(messages)
     End Sub
 
+    ''' <summary>The dashboard's rack detail opens on the rack's lock with no message; a stocked location's state list offers only active and blocked, and saving keeps the locations' place in the rack.</summary>
+    <Fact>
+    Public Sub RackDetail_OpensOnTheLock_AndAStockedLocationOffersOnlyActiveOrBlocked()
+        For Each rl In {"11", "12", "21", "22"}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+                 "VALUES ('T041K" & rl & "', 'T041K-" & rl & "', 'T041KW', 'T041KR', 'T041KL', 'T041K', '" & rl(0) & "', 1, " & rl(1) & ", 100, " & If(rl = "11", 15, 0) & ", 1, 2, 0)")
+        Next
+        Dim messages As New List(Of String)
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041K", .WhDepth = "1", .WhLayoutIndex = "T041KL", .WareHouseIndex = "T041KW", .WhRoomIndex = "T041KR"},
+              closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            CType(frm.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+            Dim grid = CType(frm.Controls.Find("grdLocationType", True)(0), DataGridView)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, 0)})
+            Dim stocked = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("col_Alias").Value) = "T041K-11")
+            Dim states = CType(CType(stocked.Cells("col_Action_Id"), DataGridViewComboBoxCell).DataSource, DataTable)
+            Assert.Equal({1, 3}, states.AsEnumerable.Select(Function(r) CInt(r("Action_Id"))).ToArray)
+            stocked.Cells("col_Action_Id").Value = 3
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.Controls.Find("btnSave", True)(0), {EventArgs.Empty})
+        End Using
+        Dim saved As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.SEARCH)
+        saved.SelectLocation("T041KW", "T041KR", "T041K")
+        Assert.Equal({"11 3", "12 1", "21 1", "22 1"}, saved.GetDataTable.AsEnumerable.Select(Function(r) r("Row").ToString & r("Level").ToString & " " & r("Action_Id").ToString).ToArray)
+        Assert.Equal({"Information"}, messages)
+    End Sub
+
 End Class

@@ -324,7 +324,7 @@ Public Class ms_Location
     Public Sub SelectLocationType(ByVal strWhere As String)
         Fill(" SELECT * FROM (SELECT 0 AS Action_Id, N'ปิด' AS Status_Th, 'Close' AS Status_En " & _
              " UNION ALL SELECT 1, N'ใช้งาน', 'Active' UNION ALL SELECT 2, N'จอง', 'Reserve' " & _
-             " UNION ALL SELECT 3, N'บล็อก', 'Block' UNION ALL SELECT 4, N'บล็อกเบิก', 'Block withdraw') s WHERE 1 = 1 " & strWhere & _
+             " UNION ALL SELECT 3, N'บล็อก', 'Block' UNION ALL SELECT 4, N'บล็อกเบิก', 'Block withdraw') s " & strWhere & _
              " ORDER BY Action_Id ")
     End Sub
 
@@ -381,7 +381,7 @@ Public Class ms_Location
     End Sub
 
     Public Sub Select3dMaxToBeRackByLock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String)
-        Fill(" SELECT MAX(Depth) AS MaxDepth, MAX(Level) AS MaxLevel FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index)
+        Fill(" SELECT MAX(CAST(Row AS int)) AS MaxRow, MAX(Depth) AS MaxDepth, MAX(Level) AS MaxLevel FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index)
     End Sub
 
     Public Sub SelectRowToBeRackByLock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String)
@@ -614,9 +614,11 @@ Public Class ms_Location
         Return True
     End Function
 
-    ''' <summary>Writes this location back by Location_Index.</summary>
+    ''' <summary>Writes back by Location_Index what the rack detail's setting grid holds (alias, lock, maxima, type, zone, state, score).</summary>
     Public Function UpdateSingle() As Boolean
-        UpdateLocation(Me)
+        Execute(" UPDATE ms_Location SET Location_Alias = @p1, Lock = @p2, Max_Qty = @p3, Max_Volume = @p4, Max_Weight = @p5, Max_Pallet = @p6, LocationType_Index = @p7, " & _
+                " Zone_Index = @p8, Action_Id = @p9, score = @p10, update_by = @p11, update_date = getdate() WHERE Location_Index = @p0 ", _
+                Location_Index, Location_Alias, Lock, Max_Qty, Max_Volume, Max_Weight, Max_Pallet, LocationType_Index, Zone_Index, Action_Id, score, W_Module.WV_UserName)
         Return True
     End Function
 

@@ -169,4 +169,32 @@ Public Class Part041Tests
         Assert.Equal({"Information"}, messages)
     End Sub
 
+    ''' <summary>The dashboard's SKU filter: with Sku ticked, its button opens the product list and the SKU picked there fills the filter.</summary>
+    <Fact>
+    Public Sub Dashboard_SkuButton_FillsTheFilterWithThePickedSku()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T041S1', 'T041-S1', 'One', 0), ('T041S2', 'T041-S2', 'Two', 0)")
+        Dim others As New List(Of String)
+        Using frm As New frmVRWH_DashBoard, picker As New Timer With {.Interval = 1500}
+            AddHandler picker.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            If TypeOf box Is WMS_STD_Master.frmProduct_Popup Then
+                                                Dim list = CType(box.Controls.Find("grdPopupList", True)(0), DataGridView)
+                                                list.CurrentCell = list.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Sku_Id").Value) = "T041-S2").Cells("Sku_Id")
+                                                CType(box.Controls.Find("btn_select", True)(0), Button).PerformClick()
+                                            Else
+                                                others.Add(box.Text)
+                                                box.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            picker.Start()
+            frm.Show()
+            CType(frm.Controls.Find("chkSku", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("btnSku", True)(0), Button).PerformClick()
+            Dim filter = frm.Controls.Find("txtSKUID", True)(0)
+            Assert.Equal({"T041-S2", "T041S2"}, {filter.Text, CStr(filter.Tag)})
+        End Using
+        Assert.Empty(others)
+    End Sub
+
 End Class

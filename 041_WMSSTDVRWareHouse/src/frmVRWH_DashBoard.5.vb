@@ -355,7 +355,7 @@ Partial Public Class frmVRWH_DashBoard
     Private Sub btnSku_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSku.Click
 
         Try
-            Dim pfrm_Sku As Object = New Object
+            Dim pfrm_Sku As Object = New frmProduct_Popup_VR
             pfrm_Sku.ShowDialog()
             pfrm_Sku.Close()
             txtSKUID.Text = pfrm_Sku.Sku_ID

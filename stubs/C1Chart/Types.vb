@@ -105,7 +105,7 @@ Namespace C1.Win.C1Chart
 
     Public Class SymbolStyle
         Public Property Color As Color = Color.Empty
-        Public Property Shape As SymbolShapeEnum = SymbolShapeEnum.None
+        Public Property Shape As SymbolShapeEnum = SymbolShapeEnum.Box
     End Class
 
     ''' <summary>The points of a series; Length sets how many there are.</summary>

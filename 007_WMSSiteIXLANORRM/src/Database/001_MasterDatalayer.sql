@@ -1067,6 +1067,7 @@ CREATE TABLE [dbo].[ms_Location](
 	[Customer_Index] [varchar](13) NULL,
 	[add_branch] [int] NULL,
 	[update_branch] [int] NULL,
+	[isNotStorageCharge] [bit] NULL,
  CONSTRAINT [PK_ms_Location] PRIMARY KEY CLUSTERED ([Location_Index] ASC)
 )
 GO

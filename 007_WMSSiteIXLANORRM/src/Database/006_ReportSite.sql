@@ -26,6 +26,8 @@ CREATE TABLE [dbo].[Svar_DailyBalance](
 	[OrderItem_Index] varchar(50) NULL,
 	[Num_Day] int NULL,
 	[Sum_QtyBal_Begin] float NULL,
+	[Sum_WeightBal_Begin] float NULL,
+	[Sum_VolumeBal_Begin] float NULL,
 	[Sum_ItemQtyIn] float NULL,
 	[Sum_ItemQtyOut] float NULL,
 	[Sum_ItemQtyBal] float NULL,

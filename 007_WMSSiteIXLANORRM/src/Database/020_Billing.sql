@@ -898,6 +898,8 @@ CREATE TABLE [dbo].[svar_LastRecalculate](
 	[OrderItem_Index] varchar(50) NULL,
 	[Num_Day] int NULL,
 	[Sum_QtyBal_Begin] float NULL,
+	[Sum_WeightBal_Begin] float NULL,
+	[Sum_VolumeBal_Begin] float NULL,
 	[Sum_ItemQtyIn] float NULL,
 	[Sum_ItemQtyOut] float NULL,
 	[Sum_ItemQtyBal] float NULL,
@@ -963,23 +965,38 @@ CREATE TABLE [dbo].[svar_HandlingType_Charge](
 )
 GO
 -- A memo's items with their service charge and group (frmMemoMain), and the quantities, rate and process its Str10
--- and Flo1..Flo10 hold as frmMemoMain saves them.
+-- and Flo1..Flo10 hold as frmMemoMain saves them; with the memo's number and date and the names of its SKU (Type_Index),
+-- container, vehicle and handling type (also the empty template MemoTransaction.AutoCreateMEMO fills).
 CREATE VIEW [dbo].[VIEW_MEMO_Item] AS
 SELECT MI.*, MI.status_id AS status, SC.ServiceCharge_Id, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
        MI.Str10 AS DocumentPlan_Index, MI.Flo1 AS Qty, MI.Flo2 AS Weight, MI.Flo3 AS Volume, MI.Flo4 AS RatePerItem, MI.Flo5 AS Charge_Value,
-       MI.Flo6 AS Pallet, MI.Flo7 AS MinimumRate, MI.Flo8 AS RT, MI.Flo10 AS Process_Id
+       MI.Flo6 AS Pallet, MI.Flo7 AS MinimumRate, MI.Flo8 AS RT, MI.Flo10 AS Process_Id,
+       MI.Flo1 AS Total_Qty, MH.Memo_Id, MH.Memo_Date, S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, CT.Description AS Container_desc,
+       VT.Description AS VehicleType_desc, HT.Type AS HandlingType_Desc
 FROM tb_MemoItem MI
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = MI.ServiceCharge_Index
      LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = MI.ServiceChargeGroup_Index
+     LEFT JOIN tb_MemoHeader MH ON MH.Memo_Index = MI.Memo_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = MI.Type_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = MI.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = MI.VehicleType_Index
+     LEFT JOIN svar_HandlingType_Charge HT ON HT.Type_Index = MI.HandlingType_Index
 GO
--- An invoice's lines with their service charge, group and memo (frmInvoice).
+-- An invoice's lines with their service charge, group and memo (frmInvoice), and the names of their SKU (Type_Index),
+-- container, vehicle and handling type.
 CREATE VIEW [dbo].[VIEW_InvoiceItem] AS
 SELECT II.*, II.Qty AS Total_Qty, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
-       MH.Memo_Id, MH.Memo_Date, II.Flo5 AS Charge_Value, II.Flo4 AS MinimumRate, II.Flo3 AS Pallet, II.Flo2 AS RT, 0 AS NewRow
+       MH.Memo_Id, MH.Memo_Date, II.Flo5 AS Charge_Value, II.Flo4 AS MinimumRate, II.Flo3 AS Pallet, II.Flo2 AS RT, 0 AS NewRow,
+       S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, CT.Description AS Container_desc, VT.Description AS VehicleType_desc,
+       HT.Type AS HandlingType_Desc
 FROM tb_InvoiceItem II
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
      LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
      LEFT JOIN tb_MemoHeader MH ON MH.Memo_Index = II.Memo_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = II.Type_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = II.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = II.VehicleType_Index
+     LEFT JOIN svar_HandlingType_Charge HT ON HT.Type_Index = II.HandlingType_Index
 GO
 -- The provisional running numbers of part 010's Sy_Temp_AutoNumber (frmInvoice keys a new invoice by one, "T...",
 -- until InvTransaction gives it its Sy_AutoNumber index on saving).
@@ -1046,12 +1063,14 @@ CREATE PROCEDURE [dbo].[sp_Billing_DayEnd_Customer]
 AS
 DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Date) AND (@Customer_Index IS NULL OR Customer_Index = @Customer_Index);
 INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductType_Index, Sku_Index, Sku_ID, Order_Index, OrderItem_Index,
-	Num_Day, Sum_QtyBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
+	Num_Day, Sum_QtyBal_Begin, Sum_WeightBal_Begin, Sum_VolumeBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
 	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
 	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status)
 SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), ISNULL(T.Order_Index, TG.Order_Index), ISNULL(T.OrderItem_Index, TG.OrderItem_Index),
 	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
 	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0) ELSE 0 END),
+	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0) ELSE 0 END),
 	@Rate * SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)),
 	@Rate * SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Weight_Out, 0) ELSE 0 END), SUM(ISNULL(T.Weight_In, 0) - ISNULL(T.Weight_Out, 0)),
 	@Rate * SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),

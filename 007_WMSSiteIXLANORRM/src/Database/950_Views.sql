@@ -1322,9 +1322,47 @@ SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, S.Sku_Id, OI.Lot_No, OI
 FROM tb_OrderItem OI
      LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_OrderHeder](
-	[Order_Index] [varchar](13) NULL
-)
+-- A receipt with its customer's name (019's frmInvoiceBegin_Popup list, 020's svar_Handling.getOrderHeader).
+CREATE VIEW [dbo].[VIEW_OrderHeder] AS
+SELECT O.*, C.Customer_Id, C.Customer_Name
+FROM tb_Order O
+     LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+GO
+-- A withdrawal with its customer's name (frmInvoiceBegin_Popup's list; svar_Handling / tb_Withdraw
+-- SearchData_WithDrawAssetHeader).
+CREATE VIEW [dbo].[VIEW_WithDrawView] AS
+SELECT W.*, C.Customer_Id, C.Customer_Name
+FROM tb_Withdraw W
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+GO
+CREATE VIEW [dbo].[VIEW_WithDrawAssetHeader] AS
+SELECT * FROM VIEW_WithDrawView
+GO
+-- A receipt's / a withdrawal's lines as the handling charge counts them (MemoTransaction.AutoCreateMEMO through
+-- svar_Handling.SelectSumDocument): quantity, weight, volume, pallets and revenue ton (the larger of tonnes and volume).
+CREATE VIEW [dbo].[VIEW_Document_Order] AS
+SELECT O.Order_Index AS DocumentPlan_Index, O.Order_No AS DocumentPlan_No, O.Customer_Index, O.DocumentType_Index,
+       OI.Sku_Index, S.ProductClass_Index, P.ProductType_Index, O.Ref_No1, O.Ref_No2, O.Ref_No3, O.Ref_No4, O.Ref_No5,
+       CAST(NULL AS varchar(13)) AS Container_Index, CAST(NULL AS varchar(13)) AS VehicleType_Index, OI.HandlingType_Index,
+       OI.Total_Qty, OI.Weight, OI.Volume, ISNULL(OI.Pallet_Qty, 0) AS Pallet,
+       CASE WHEN ISNULL(OI.Weight, 0) / 1000 > ISNULL(OI.Volume, 0) THEN ISNULL(OI.Weight, 0) / 1000 ELSE ISNULL(OI.Volume, 0) END AS RT
+FROM tb_Order O
+     INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+WHERE ISNULL(OI.Status, 1) <> -1
+GO
+CREATE VIEW [dbo].[VIEW_Document_Withdraw] AS
+SELECT W.Withdraw_Index AS DocumentPlan_Index, W.Withdraw_No AS DocumentPlan_No, W.Customer_Index, W.DocumentType_Index,
+       WI.Sku_Index, S.ProductClass_Index, P.ProductType_Index, W.Ref_No1, W.Ref_No2, W.Ref_No3, W.Ref_No4, W.Ref_No5,
+       CAST(NULL AS varchar(13)) AS Container_Index, CAST(NULL AS varchar(13)) AS VehicleType_Index, WI.HandlingType_Index,
+       WI.Total_Qty, WI.Weight, WI.Volume, 0 AS Pallet,
+       CASE WHEN ISNULL(WI.Weight, 0) / 1000 > ISNULL(WI.Volume, 0) THEN ISNULL(WI.Weight, 0) / 1000 ELSE ISNULL(WI.Volume, 0) END AS RT
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+WHERE ISNULL(WI.Status, 1) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
@@ -1961,10 +1999,13 @@ CREATE TABLE [dbo].[VIEW_Search_2D](
 	[status_id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL
-)
+-- A customer's storage rates by group (the rate screen's storage tab, svar_StorageCharge.getViewStorageFee): the group
+-- is kept in Str2; with the group's and the unit's names.
+CREATE VIEW [dbo].[VIEW_ServiceCharge_Storage] AS
+SELECT SC.*, SC.Str2 AS ServiceChargeGroup_Index, G.Description AS ServiceChargeGroup_desc, U.Description AS Unit
+FROM svar_StorageCharge SC
+     LEFT JOIN svar_ServiceChargeGroup G ON G.ServiceChargeGroup_Index = SC.Str2
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = SC.ServiceFee_Unit_Index
 GO
 -- A customer's service-charge groups (020's svar_ServiceChargeGroup.SearchData_Click: the rate, invoice and memo screens).
 CREATE VIEW [dbo].[VIEW_ServiceChargeGroup] AS
@@ -2031,10 +2072,13 @@ LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
 LEFT JOIN (SELECT SalesOrder_Index, SUM(Total_Qty) AS QTY, SUM(Weight) AS Weight, SUM(Volume) AS Volume
            FROM tb_SalesOrderItem WHERE ISNULL(status, 0) <> -1 GROUP BY SalesOrder_Index) SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
 GO
-CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL
-)
+-- The locations a customer rents at a fixed rate, by group (the rate screen's storage tab, grdLocation), with their alias,
+-- the group's name and the rental unit (Str1).
+CREATE VIEW [dbo].[VIEW_StorageCharge_LocationServiceCharge] AS
+SELECT LS.*, L.Location_Alias, G.Description AS ServiceChargeGroup_desc, LS.Str1 AS ServiceFee_Unit_Index
+FROM ms_LocationServiceCharge LS
+     LEFT JOIN ms_Location L ON L.Location_Index = LS.Location_Index
+     LEFT JOIN svar_ServiceChargeGroup G ON G.ServiceChargeGroup_Index = LS.ServiceChargeGroup_Index
 GO
 CREATE TABLE [dbo].[VIEW_STORAGECHARGE_WITHDRAW](
 	[Invoice_Index_StorageCharge] [float] NULL,

@@ -333,3 +333,61 @@ Public Class Part020BillingJobTests
         Assert.Equal("50", Scalar("SELECT Total_Amount FROM VIEW_Memo_View WHERE Memo_Index = '" & header.Memo_Index & "'"))
     End Sub
 End Class
+
+''' <summary>Part 020 jobs of issue 40: an invoice's storage charge loads the day-end balance of the stock moved, and its
+''' handling lines take a receipt's quantity at the customer's rate.</summary>
+<Collection("Database")>
+Public Class Part020InvoiceChargeTests
+
+    Private Shared Sub Exec(sql As String)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = sql
+        db.EXEC_Command()
+    End Sub
+
+    ''' <summary>A customer with one receipt (status 2) of 10 pieces of a SKU, received on 2030-05-01 into a location.</summary>
+    Private Shared Function Receipt() As String
+        Dim k = "4" & Guid.NewGuid().ToString("N").Substring(0, 11)
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & k & "C', 'C" & k & "', 'Cust')")
+        Exec("INSERT INTO ms_Product (Product_Index, Product_Id) VALUES ('" & k & "P', 'P" & k & "')")
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description) VALUES ('" & k & "K', 'PCS', 'Piece')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Customer_Index, Product_Index, Sku_Id, Package_Index) VALUES ('" & k & "S', '" & k & "C', '" & k & "P', 'S" & k & "', '" & k & "K')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "O', 'RC" & k & "', '2030-05-01', '" & k & "C', '0019000000001', 2)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume, Package_Index) VALUES ('" & k & "I', '" & k & "O', '" & k & "S', 10, 10, 50, 1, '" & k & "K')")
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Process_Id, Transation_Date, To_Location_Index, Customer_Index, Order_Index, OrderItem_Index, Qty_In, Weight_In, Volume_In) " &
+             "VALUES ('" & k & "T', '" & k & "S', 1, '2030-05-01', '" & k & "L', '" & k & "C', '" & k & "O', '" & k & "I', 10, 50, 1)")
+        Return k
+    End Function
+
+    <Fact>
+    Public Sub StorageCharge_LoadsEachDayEndsBalance_WithItsWeightAndVolumeBroughtForward()
+        Dim k = Receipt()
+        Dim dayEnd As New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save)
+        dayEnd.sp_Billing_DayEnd("2030/05/01", k & "C")
+        dayEnd.sp_Billing_DayEnd("2030/05/02", k & "C")
+
+        Dim daily As New svar_TransactionLocationBillingDaily
+        daily.getDataDailyBalance(" AND svdb.Customer_Index = '" & k & "C'", 0, False, "", False)
+        Dim rows = daily.DataTable.Rows
+        Assert.Equal(2, rows.Count)
+        Assert.Equal(10.0, CDbl(rows(0)("Total_Qty_In")))
+        Assert.Equal(50.0, CDbl(rows(1)("Weight_BF")))
+        Assert.Equal(10.0, CDbl(rows(1)("Total_Qty_Charge")))
+    End Sub
+
+    <Fact>
+    Public Sub HandlingOfAReceipt_IsItsQuantityAtTheCustomersRate()
+        Dim k = Receipt()
+        Exec("INSERT INTO svar_Service_Charge (ServiceCharge_Index, ServiceCharge_Id, Description, DEFAULT_Process_Id, status_id) VALUES ('" & k & "V', 'HIN', 'Handling-In', '1', 1)")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'In', 0, 1)")
+        Exec("INSERT INTO svar_Handling (Handling_Index, ServiceCharge_Index, Customer_Index, DocumentType_Index, Process_Id, Rate, Minimumrate, ServiceFee_Unit_Index, ServiceChargeGroup_Index, IsAuto, IsActive, IsOverflow, IsFraction, IsHandlingType) " &
+             "VALUES ('" & k & "H', '" & k & "V', '" & k & "C', '0019000000001', 1, 5, 0, '1', '" & k & "G', 1, 1, 0, 0, 0)")
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.Create)
+        Assert.Equal("PASS", memo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.Accept, k & "O", MemoTransaction.enuOperation_Process.Order, ""))
+        Dim line = memo.DataTable.Rows(0)
+        Assert.Equal(10.0, CDbl(line("Total_Qty")))
+        Assert.Equal(50.0, CDbl(line("Amount")))
+        Assert.Equal("RC" & k, line("DocumentPlan_No").ToString)
+    End Sub
+End Class

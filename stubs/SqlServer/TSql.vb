@@ -549,6 +549,10 @@ Public Module TSql
         For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*(?:case\s+when\b(?:(?!\bend\b).)*?\bthen\s+)?convert\s*\(\s*(?<t>\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             hints(m.Groups("a").Value.ToLowerInvariant()) = m.Groups("t").Value.ToLowerInvariant()
         Next
+        ' a select list's "alias = number" (Co_chk=1) is an int, so an empty result reads as a full one
+        For Each m As Match In Regex.Matches(sql, "(?:\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?|,)\s*[\[""]?(?<a>\w+)[\]""]?\s*=\s*-?\d+\s*(?=,|\bfrom\b)", RegexOptions.IgnoreCase)
+            hints("?" & m.Groups("a").Value.ToLowerInvariant()) = "int"
+        Next
         ' COUNT(...) AS alias is an int; an alias over arithmetic, SUM/AVG or a number (key "?alias") a float or an
         ' int, for a result with no value to tell its type (so an empty result reads as the same types as a full one)
         Dim item = "(?<=(?:\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?|,)\s*)(?<e>(?:[^(),']|'[^']*'|\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\))+?)\s+as\s+[\[""]?(?<a>\w+)[\]""]?(?=\s*(?:,|\bfrom\b|\)|$))"

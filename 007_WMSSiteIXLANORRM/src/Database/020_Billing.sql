@@ -965,13 +965,13 @@ CREATE TABLE [dbo].[svar_HandlingType_Charge](
 )
 GO
 -- A memo's items with their service charge and group (frmMemoMain), and the quantities, rate and process its Str10
--- and Flo1..Flo10 hold as frmMemoMain saves them; with the memo's number and date and the names of its SKU (Type_Index),
+-- and Flo1..Flo10 hold as frmMemoMain saves them; with the memo's number, date and customer and the names of its SKU (Type_Index),
 -- container, vehicle and handling type (also the empty template MemoTransaction.AutoCreateMEMO fills).
 CREATE VIEW [dbo].[VIEW_MEMO_Item] AS
 SELECT MI.*, MI.status_id AS status, SC.ServiceCharge_Id, SC.Description AS Servicecharge_desc, SCG.Description AS ServiceChargeGroup_desc,
        MI.Str10 AS DocumentPlan_Index, MI.Flo1 AS Qty, MI.Flo2 AS Weight, MI.Flo3 AS Volume, MI.Flo4 AS RatePerItem, MI.Flo5 AS Charge_Value,
        MI.Flo6 AS Pallet, MI.Flo7 AS MinimumRate, MI.Flo8 AS RT, MI.Flo10 AS Process_Id,
-       MI.Flo1 AS Total_Qty, MH.Memo_Id, MH.Memo_Date, S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, CT.Description AS Container_desc,
+       MI.Flo1 AS Total_Qty, MH.Memo_Id, MH.Memo_Date, MH.Customer_Index, S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, CT.Description AS Container_desc,
        VT.Description AS VehicleType_desc, HT.Type AS HandlingType_Desc
 FROM tb_MemoItem MI
      LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = MI.ServiceCharge_Index

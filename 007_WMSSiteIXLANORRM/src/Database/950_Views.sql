@@ -1140,10 +1140,15 @@ CREATE TABLE [dbo].[VIEW_LOADCHARGE_WITHDRAW](
 	[Minimumrate] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Location_Search](
-	[Co_chk] [varchar](100) NULL,
-	[status_id] [int] NULL
-)
+-- Locations with their warehouse, room and zone names (019's frmLocation_Popup, the rate screen's rented locations;
+-- ml_Datalayer_Popup.getLocation_case adds the tick column Co_chk itself).
+CREATE VIEW [dbo].[VIEW_Location_Search] AS
+SELECT L.Location_Index, L.Location_Alias, L.Warehouse_Index, W.Description AS Warehouse_Name, L.Room_Index AS Room,
+       R.Description AS Room_Name, L.Lock, L.Zone_Index, Z.Description AS Zone_Name, L.status_id
+FROM ms_Location L
+     LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index
+     LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index
+     LEFT JOIN ms_Zone Z ON Z.Zone_Index = L.Zone_Index
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_Adjust_Group_Update] AS
 SELECT LB.Tag_No AS tag_no,
@@ -1641,27 +1646,30 @@ CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge](
 	[Volume] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Data](
-	[Item_Seq] [int] NULL,
-	[InvoiceOtherCharge_Index] [varchar](100) NULL,
-	[Invoice_Index] [varchar](100) NULL,
-	[Type] [varchar](100) NULL,
-	[Weight] [float] NULL,
-	[Charge_Value] [float] NULL,
-	[Pallet] [int] NULL,
-	[Amount] [float] NULL,
-	[Container_Index] [varchar](100) NULL,
-	[RT] [float] NULL,
-	[Transaction_Date] [datetime] NULL,
-	[UnitPrice] [float] NULL,
-	[VehicleType_Index] [varchar](13) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[AmountItem] [float] NULL,
-	[Type_Index] [varchar](100) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[Qty] [float] NULL,
-	[Volume] [float] NULL
-)
+-- An invoice's lines for its other-charge tab (frmInvoice's btn_show_OC, tb_InvoiceOtherCharge.Search_InvoiceOtherCharge):
+-- each line on the day of its memo (else the invoice's), with the invoice's period, customer and ship-to, and the names
+-- of its charge, group, SKU (Type_Index), container and vehicle.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceOtherCharge_Data] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Start_Date, I.End_Date, I.Customer_Index, C.Customer_Name,
+       I.Customer_Shipping_Index, CS.Company_Name, ISNULL(MH.Memo_Date, I.Invoice_Date) AS Transaction_Date,
+       II.ServiceCharge_Index, SC.Description AS Servicecharge_desc, II.ServiceChargeGroup_Index,
+       SCG.Description AS ServiceChargeGroup_desc, II.ServiceCharge_Type, II.Charge_Status, II.Status, II.UnitPrice,
+       II.Flo4 AS MinimumCharge, II.Flo5 AS Charge_Value, II.Amount, II.Amount AS AmountItem, II.Qty, II.Qty AS Total_Qty,
+       II.Weight, II.Volume, II.Flo2 AS RT, II.Flo3 AS Pallet, II.Description, II.Remark, II.DocumentRef, II.Type,
+       II.Type_Index, S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, II.Container_Index, CT.Description AS Container_desc,
+       II.VehicleType_Index, VT.Description AS VehicleType_desc, II.Memo_Index, II.Memo_Item_Index, II.SKU_Index AS Sku_Index,
+       SK.Sku_Id, CAST(NULL AS varchar(100)) AS ServiceFee_Unit_Index
+FROM tb_InvoiceItem II
+     INNER JOIN tb_Invoice I ON I.Invoice_Index = II.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = I.Customer_Shipping_Index
+     LEFT JOIN tb_MemoHeader MH ON MH.Memo_Index = II.Memo_Index
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = II.Type_Index
+     LEFT JOIN ms_SKU SK ON SK.Sku_Index = II.SKU_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = II.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = II.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_LORDATIX_PALLET_TAG](
 	[TAG_Index] [varchar](50) NULL
@@ -1699,9 +1707,16 @@ CREATE TABLE [dbo].[VIEW_RPT_TMSO_Tracking](
 	[SalesOrder_Date] [datetime] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_TransactionLocationBillingDaily](
-	[Invoice_Index] [varchar](100) NULL
-)
+-- An invoice's storage charge day by day (frmInvoice's storage tab, tb_InvoiceItem.getServiceCharge_Invoice): the
+-- days frmStorageChargeDaily_Calculate saved, with the names of their units.
+CREATE VIEW [dbo].[VIEW_RPT_TransactionLocationBillingDaily] AS
+SELECT T.*, U.Description AS Unit, UO.Description AS OverFlow_Rental_Unit_desc, UC.Description AS OverFlow_Rental_Unit_Charge_desc,
+       UB.Description AS Booking_Rental_Unit_desc
+FROM svar_TransactionLocationBillingDaily T
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = T.ServiceFee_Unit_Index
+     LEFT JOIN svms_ServiceFee_Unit UO ON UO.ServiceFee_Unit_Index = T.OverFlow_Rental_Unit_Index
+     LEFT JOIN svms_ServiceFee_Unit UC ON UC.ServiceFee_Unit_Index = T.OverFlow_Rental_Unit_Charge_Index
+     LEFT JOIN svms_ServiceFee_Unit UB ON UB.ServiceFee_Unit_Index = T.Booking_Rental_Unit_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_TransportSOTrip_2](
 	[Postcode] [nvarchar](255) NULL,

@@ -405,6 +405,24 @@ Public Class Part007Tests
     End Sub
 End Class
 
+''' <summary>Part 007's reference-number update of a sales order (frmUpdateRefno1, from the sales-order list): its
+''' lines with their SKU, package and ERP location, from VIEW_IXLANOR_UPDATEINVOICE.</summary>
+<Collection("Database")>
+Public Class Part007UpdateRefNoTests
+    <Fact>
+    Public Sub SalesOrderLines_ShowTheirSkuPackageAndErpLocation()
+        Dim k = "7" & Guid.NewGuid().ToString("N").Substring(0, 11)
+        Dim db As New WMS_STD_Formula.DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1) VALUES ('" & k & "S', 'S" & k & "', 'Widget'); " &
+            "INSERT INTO ms_Package (Package_Index, Package_Id) VALUES ('" & k & "K', 'PCS'); " &
+            "INSERT INTO tb_SalesOrderItem (SalesOrderItem_Index, SalesOrder_Index, Sku_Index, Package_Index, Qty, ERP_Location) VALUES ('" & k & "I', '" & k & "O', '" & k & "S', '" & k & "K', 3, 'ERP-1')"
+        db.EXEC_Command()
+        Dim lines = New ms_UpdateInvoice().SelectDataSaleOrder(k & "O").Tables(0)
+        Assert.Equal(1, lines.Rows.Count)
+        Assert.Equal("S" & k & "|Widget|3|PCS|ERP-1", String.Join("|", {lines.Rows(0)("Sku_Id"), lines.Rows(0)("Str1"), lines.Rows(0)("Qty"), lines.Rows(0)("Package_Id"), lines.Rows(0)("ERP_Location")}))
+    End Sub
+End Class
+
 ''' <summary>Part 007's main window: its language items and its log-off button.</summary>
 <Collection("Database")>
 Public Class Part007MainWindowTests

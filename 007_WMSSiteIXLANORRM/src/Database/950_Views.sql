@@ -1127,9 +1127,13 @@ CREATE TABLE [dbo].[VIEW_HandlingDetail](
 	[ServiceGroup_Id] [varchar](100) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_IXLANOR_UPDATEINVOICE](
-	[SalesOrder_Index] [varchar](13) NULL
-)
+-- A sales order's lines for the reference-number update (007's frmUpdateRefno1, from the sales-order list): the
+-- SKU's code and name, the quantity, the package code, the ERP location and the line's remark.
+CREATE VIEW [dbo].[VIEW_IXLANOR_UPDATEINVOICE] AS
+SELECT SOI.SalesOrderItem_Index, SOI.SalesOrder_Index, S.Sku_Id, S.Str1, SOI.Qty, P.Package_Id, SOI.ERP_Location, SOI.Remark
+FROM tb_SalesOrderItem SOI
+     LEFT JOIN ms_SKU S ON S.Sku_Index = SOI.Sku_Index
+     LEFT JOIN ms_Package P ON P.Package_Index = SOI.Package_Index
 GO
 CREATE TABLE [dbo].[VIEW_LOADCHARGE_WITHDRAW](
 	[Invoice_Index_LoadCharge] [float] NULL,

@@ -1132,10 +1132,15 @@ CREATE TABLE [dbo].[VIEW_LOADCHARGE_WITHDRAW](
 	[Minimumrate] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_Location_Search](
-	[Co_chk] [varchar](100) NULL,
-	[status_id] [int] NULL
-)
+-- Locations with their warehouse, room and zone names (019's frmLocation_Popup, the rate screen's rented locations;
+-- ml_Datalayer_Popup.getLocation_case adds the tick column Co_chk itself).
+CREATE VIEW [dbo].[VIEW_Location_Search] AS
+SELECT L.Location_Index, L.Location_Alias, L.Warehouse_Index, W.Description AS Warehouse_Name, L.Room_Index AS Room,
+       R.Description AS Room_Name, L.Lock, L.Zone_Index, Z.Description AS Zone_Name, L.status_id
+FROM ms_Location L
+     LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index
+     LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index
+     LEFT JOIN ms_Zone Z ON Z.Zone_Index = L.Zone_Index
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_Adjust_Group_Update] AS
 SELECT LB.Tag_No AS tag_no,
@@ -1313,9 +1318,47 @@ SELECT OI.OrderItem_Index, OI.Order_Index, OI.Sku_Index, S.Sku_Id, OI.Lot_No, OI
 FROM tb_OrderItem OI
      LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
 GO
-CREATE TABLE [dbo].[VIEW_OrderHeder](
-	[Order_Index] [varchar](13) NULL
-)
+-- A receipt with its customer's name (019's frmInvoiceBegin_Popup list, 020's svar_Handling.getOrderHeader).
+CREATE VIEW [dbo].[VIEW_OrderHeder] AS
+SELECT O.*, C.Customer_Id, C.Customer_Name
+FROM tb_Order O
+     LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
+GO
+-- A withdrawal with its customer's name (frmInvoiceBegin_Popup's list; svar_Handling / tb_Withdraw
+-- SearchData_WithDrawAssetHeader).
+CREATE VIEW [dbo].[VIEW_WithDrawView] AS
+SELECT W.*, C.Customer_Id, C.Customer_Name
+FROM tb_Withdraw W
+     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+GO
+CREATE VIEW [dbo].[VIEW_WithDrawAssetHeader] AS
+SELECT * FROM VIEW_WithDrawView
+GO
+-- A receipt's / a withdrawal's lines as the handling charge counts them (MemoTransaction.AutoCreateMEMO through
+-- svar_Handling.SelectSumDocument): quantity, weight, volume, pallets and revenue ton (the larger of tonnes and volume).
+CREATE VIEW [dbo].[VIEW_Document_Order] AS
+SELECT O.Order_Index AS DocumentPlan_Index, O.Order_No AS DocumentPlan_No, O.Customer_Index, O.DocumentType_Index,
+       OI.Sku_Index, S.ProductClass_Index, P.ProductType_Index, O.Ref_No1, O.Ref_No2, O.Ref_No3, O.Ref_No4, O.Ref_No5,
+       CAST(NULL AS varchar(13)) AS Container_Index, CAST(NULL AS varchar(13)) AS VehicleType_Index, OI.HandlingType_Index,
+       OI.Total_Qty, OI.Weight, OI.Volume, ISNULL(OI.Pallet_Qty, 0) AS Pallet,
+       CASE WHEN ISNULL(OI.Weight, 0) / 1000 > ISNULL(OI.Volume, 0) THEN ISNULL(OI.Weight, 0) / 1000 ELSE ISNULL(OI.Volume, 0) END AS RT
+FROM tb_Order O
+     INNER JOIN tb_OrderItem OI ON OI.Order_Index = O.Order_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = OI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+WHERE ISNULL(OI.Status, 1) <> -1
+GO
+CREATE VIEW [dbo].[VIEW_Document_Withdraw] AS
+SELECT W.Withdraw_Index AS DocumentPlan_Index, W.Withdraw_No AS DocumentPlan_No, W.Customer_Index, W.DocumentType_Index,
+       WI.Sku_Index, S.ProductClass_Index, P.ProductType_Index, W.Ref_No1, W.Ref_No2, W.Ref_No3, W.Ref_No4, W.Ref_No5,
+       CAST(NULL AS varchar(13)) AS Container_Index, CAST(NULL AS varchar(13)) AS VehicleType_Index, WI.HandlingType_Index,
+       WI.Total_Qty, WI.Weight, WI.Volume, 0 AS Pallet,
+       CASE WHEN ISNULL(WI.Weight, 0) / 1000 > ISNULL(WI.Volume, 0) THEN ISNULL(WI.Weight, 0) / 1000 ELSE ISNULL(WI.Volume, 0) END AS RT
+FROM tb_Withdraw W
+     INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = WI.Sku_Index
+     LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
+WHERE ISNULL(WI.Status, 1) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_OrderItem_ForMovement_Pioneer](
 	[OrderItem_Index] [varchar](50) NULL
@@ -1598,27 +1641,30 @@ CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge](
 	[Volume] [float] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_InvoiceOtherCharge_Data](
-	[Item_Seq] [int] NULL,
-	[InvoiceOtherCharge_Index] [varchar](100) NULL,
-	[Invoice_Index] [varchar](100) NULL,
-	[Type] [varchar](100) NULL,
-	[Weight] [float] NULL,
-	[Charge_Value] [float] NULL,
-	[Pallet] [int] NULL,
-	[Amount] [float] NULL,
-	[Container_Index] [varchar](100) NULL,
-	[RT] [float] NULL,
-	[Transaction_Date] [datetime] NULL,
-	[UnitPrice] [float] NULL,
-	[VehicleType_Index] [varchar](13) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL,
-	[AmountItem] [float] NULL,
-	[Type_Index] [varchar](100) NULL,
-	[ServiceCharge_Index] [varchar](100) NULL,
-	[Qty] [float] NULL,
-	[Volume] [float] NULL
-)
+-- An invoice's lines for its other-charge tab (frmInvoice's btn_show_OC, tb_InvoiceOtherCharge.Search_InvoiceOtherCharge):
+-- each line on the day of its memo (else the invoice's), with the invoice's period, customer and ship-to, and the names
+-- of its charge, group, SKU (Type_Index), container and vehicle.
+CREATE VIEW [dbo].[VIEW_RPT_InvoiceOtherCharge_Data] AS
+SELECT I.Invoice_Index, I.Invoice_No, I.Invoice_Date, I.Start_Date, I.End_Date, I.Customer_Index, C.Customer_Name,
+       I.Customer_Shipping_Index, CS.Company_Name, ISNULL(MH.Memo_Date, I.Invoice_Date) AS Transaction_Date,
+       II.ServiceCharge_Index, SC.Description AS Servicecharge_desc, II.ServiceChargeGroup_Index,
+       SCG.Description AS ServiceChargeGroup_desc, II.ServiceCharge_Type, II.Charge_Status, II.Status, II.UnitPrice,
+       II.Flo4 AS MinimumCharge, II.Flo5 AS Charge_Value, II.Amount, II.Amount AS AmountItem, II.Qty, II.Qty AS Total_Qty,
+       II.Weight, II.Volume, II.Flo2 AS RT, II.Flo3 AS Pallet, II.Description, II.Remark, II.DocumentRef, II.Type,
+       II.Type_Index, S.Sku_Id AS Type_Id, S.Str1 AS Type_Desc, II.Container_Index, CT.Description AS Container_desc,
+       II.VehicleType_Index, VT.Description AS VehicleType_desc, II.Memo_Index, II.Memo_Item_Index, II.SKU_Index AS Sku_Index,
+       SK.Sku_Id, CAST(NULL AS varchar(100)) AS ServiceFee_Unit_Index
+FROM tb_InvoiceItem II
+     INNER JOIN tb_Invoice I ON I.Invoice_Index = II.Invoice_Index
+     LEFT JOIN ms_Customer C ON C.Customer_Index = I.Customer_Index
+     LEFT JOIN ms_Customer_Shipping CS ON CS.Customer_Shipping_Index = I.Customer_Shipping_Index
+     LEFT JOIN tb_MemoHeader MH ON MH.Memo_Index = II.Memo_Index
+     LEFT JOIN svar_Service_Charge SC ON SC.ServiceCharge_Index = II.ServiceCharge_Index
+     LEFT JOIN svar_ServiceChargeGroup SCG ON SCG.ServiceChargeGroup_Index = II.ServiceChargeGroup_Index
+     LEFT JOIN ms_SKU S ON S.Sku_Index = II.Type_Index
+     LEFT JOIN ms_SKU SK ON SK.Sku_Index = II.SKU_Index
+     LEFT JOIN ms_Container CT ON CT.Container_Index = II.Container_Index
+     LEFT JOIN ms_VehicleType VT ON VT.VehicleType_Index = II.VehicleType_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_LORDATIX_PALLET_TAG](
 	[TAG_Index] [varchar](50) NULL
@@ -1656,9 +1702,16 @@ CREATE TABLE [dbo].[VIEW_RPT_TMSO_Tracking](
 	[SalesOrder_Date] [datetime] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_TransactionLocationBillingDaily](
-	[Invoice_Index] [varchar](100) NULL
-)
+-- An invoice's storage charge day by day (frmInvoice's storage tab, tb_InvoiceItem.getServiceCharge_Invoice): the
+-- days frmStorageChargeDaily_Calculate saved, with the names of their units.
+CREATE VIEW [dbo].[VIEW_RPT_TransactionLocationBillingDaily] AS
+SELECT T.*, U.Description AS Unit, UO.Description AS OverFlow_Rental_Unit_desc, UC.Description AS OverFlow_Rental_Unit_Charge_desc,
+       UB.Description AS Booking_Rental_Unit_desc
+FROM svar_TransactionLocationBillingDaily T
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = T.ServiceFee_Unit_Index
+     LEFT JOIN svms_ServiceFee_Unit UO ON UO.ServiceFee_Unit_Index = T.OverFlow_Rental_Unit_Index
+     LEFT JOIN svms_ServiceFee_Unit UC ON UC.ServiceFee_Unit_Index = T.OverFlow_Rental_Unit_Charge_Index
+     LEFT JOIN svms_ServiceFee_Unit UB ON UB.ServiceFee_Unit_Index = T.Booking_Rental_Unit_Index
 GO
 CREATE TABLE [dbo].[VIEW_RPT_TransportSOTrip_2](
 	[Postcode] [nvarchar](255) NULL,
@@ -1956,10 +2009,13 @@ CREATE TABLE [dbo].[VIEW_Search_2D](
 	[status_id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_ServiceCharge_Storage](
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL
-)
+-- A customer's storage rates by group (the rate screen's storage tab, svar_StorageCharge.getViewStorageFee): the group
+-- is kept in Str2; with the group's and the unit's names.
+CREATE VIEW [dbo].[VIEW_ServiceCharge_Storage] AS
+SELECT SC.*, SC.Str2 AS ServiceChargeGroup_Index, G.Description AS ServiceChargeGroup_desc, U.Description AS Unit
+FROM svar_StorageCharge SC
+     LEFT JOIN svar_ServiceChargeGroup G ON G.ServiceChargeGroup_Index = SC.Str2
+     LEFT JOIN svms_ServiceFee_Unit U ON U.ServiceFee_Unit_Index = SC.ServiceFee_Unit_Index
 GO
 -- A customer's service-charge groups (020's svar_ServiceChargeGroup.SearchData_Click: the rate, invoice and memo screens).
 CREATE VIEW [dbo].[VIEW_ServiceChargeGroup] AS
@@ -2026,10 +2082,13 @@ LEFT JOIN ms_Carrier CR ON CR.Carrier_Index = SO.Carrier_Index
 LEFT JOIN (SELECT SalesOrder_Index, SUM(Total_Qty) AS QTY, SUM(Weight) AS Weight, SUM(Volume) AS Volume
            FROM tb_SalesOrderItem WHERE ISNULL(status, 0) <> -1 GROUP BY SalesOrder_Index) SI ON SI.SalesOrder_Index = SO.SalesOrder_Index
 GO
-CREATE TABLE [dbo].[VIEW_StorageCharge_LocationServiceCharge](
-	[Customer_Index] [varchar](50) NULL,
-	[ServiceChargeGroup_Index] [varchar](100) NULL
-)
+-- The locations a customer rents at a fixed rate, by group (the rate screen's storage tab, grdLocation), with their alias,
+-- the group's name and the rental unit (Str1).
+CREATE VIEW [dbo].[VIEW_StorageCharge_LocationServiceCharge] AS
+SELECT LS.*, L.Location_Alias, G.Description AS ServiceChargeGroup_desc, LS.Str1 AS ServiceFee_Unit_Index
+FROM ms_LocationServiceCharge LS
+     LEFT JOIN ms_Location L ON L.Location_Index = LS.Location_Index
+     LEFT JOIN svar_ServiceChargeGroup G ON G.ServiceChargeGroup_Index = LS.ServiceChargeGroup_Index
 GO
 CREATE TABLE [dbo].[VIEW_STORAGECHARGE_WITHDRAW](
 	[Invoice_Index_StorageCharge] [float] NULL,

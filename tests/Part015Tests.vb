@@ -316,7 +316,7 @@ Public Class Part015MasterDataTests
         Assert.Equal({"0"}, Rows("SELECT COUNT(*) FROM se_menuItem_Setting WHERE group_index = '0010000000000' AND Visible = 0"))
     End Sub
     <Fact>
-    Public Sub NewUnitSkuAndLocation_StartWithZeroMeasures_AsTheReceiptReadsThem()
+    Public Sub NewUnitSkuAndLocation_StartWithZeroMeasuresAndPrice_AsTheReceiptAndDeliveryOrderReadThem()
         Using frm As New frmPackage
             frm.Field("Package_Id").Text = "T015ZPK"
             Assert.True(frm.SaveRecord())
@@ -332,7 +332,7 @@ Public Class Part015MasterDataTests
             Assert.True(frm.SaveRecord())
         End Using
         Assert.Equal({"0|0|0"}, Rows("SELECT Dimension_Hi, Dimension_Wd, Dimension_Len FROM ms_Package WHERE Package_Id = 'T015ZPK'"))
-        Assert.Equal({"0"}, Rows("SELECT Unit_Volume FROM ms_SKU WHERE Sku_Id = 'T015ZSKU'"))
+        Assert.Equal({"0|0"}, Rows("SELECT Unit_Volume, Price1 FROM ms_SKU WHERE Sku_Id = 'T015ZSKU'"))
         Assert.Equal({"T015ZL|0|0|0|0"}, Rows("SELECT Location_Id, Current_Qty, Current_Volume, Current_Weight, Pallet_Current FROM ms_Location WHERE Location_Alias = 'T015ZL'"))
     End Sub
 End Class

@@ -176,4 +176,51 @@ Public Class Part031Tests
 
         Assert.Equal("DO24030042", New Sy_DocumentNumber().Auto_DocumentType_Number(docType, "", "2024-03-05"))
     End Sub
+
+    ''' <summary>Runs action while the message boxes it opens over frm are closed as they come.</summary>
+    Private Shared Sub MessagesClosed(frm As Form, action As Action)
+        Using closer As New Timer With {.Interval = 300}
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList.ForEach(Sub(f) f.Close())
+            closer.Start()
+            action()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryOrderForm_FillsALineTypedOnItsNewRow()
+        Dim sku = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Price1, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 2, 0)")
+        Using frm As New frmTOItem With {.objStatus = frmTOItem.enuOperation_Type.Create}
+            Dim grd = CType(frm.Controls.Find("grdSOItem", True)(0), DataGridView)
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    grd.CurrentCell = grd.Rows(0).Cells("Col_SKU_ID")
+                                    grd.BeginEdit(True)
+                                    grd.EditingControl.Text = sku
+                                    grd.EndEdit()
+                                    Application.DoEvents()
+                                End Sub)
+            Assert.Equal("Item|2.00", grd.Rows(0).Cells("Col_Description").Value & "|" & grd.Rows(0).Cells("Col_Unit_Price").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryConfirmation_RefusesADropWithNoMileage()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem
+        Part030Tests.FillLine(line, temp, 4)
+        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10}
+        Call New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+        Dim mileage = "SELECT Mile_AtDestination FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & item.TransportManifestItem_Index & "'"
+        Part030Tests.Scalar("UPDATE tb_TransportManifestItem SET Mile_AtDestination = NULL, chk_Problem = 0 WHERE TransportManifestItem_Index = '" & item.TransportManifestItem_Index & "'")
+        Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Data)
+        oTM.getTransportManifest_DeliveryRrsult(" AND SalesOrder_Index = '" & so & "'", "5", "")
+        Using frm As New frmTransportPOD
+            frm.Show()
+            CType(frm.Controls.Find("grdSoView_Check", True)(0), DataGridView).DataSource = oTM.DataTable
+            MessagesClosed(frm, Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
+        End Using
+        Assert.Equal("", Part030Tests.Scalar(mileage))
+    End Sub
 End Class

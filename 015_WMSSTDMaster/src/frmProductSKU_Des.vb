@@ -117,7 +117,7 @@ Public Class frmProductSKU_Des
 
     ''' <summary>Saves the product, then its units: the base unit ratio 1, the listed ones with their ratio.</summary>
     Public Overrides Function SaveRecord() As Boolean
-        If SaveType = 0 Then FixedValues("Unit_Volume") = 0
+        If SaveType = 0 Then FixedValues("Unit_Volume") = 0 : FixedValues("Price1") = 0
         If Not MyBase.SaveRecord() Then Return False
         Dim strBase As String = Field("Package_Index").Text
         If strBase <> "" AndAlso _dtUnit.Select("Package_Index = '" & strBase.Replace("'", "''") & "'").Length = 0 Then

@@ -306,6 +306,8 @@ Partial Public Class frmTOItem
         ElseIf e.RowIndex <= -1 Then
             Exit Sub
         End If
+        ' Mono raises this for an edit of the grid's new row before it adds the row: handled again once it is in.
+        If e.RowIndex = grdSOItem.NewRowIndex AndAlso grdSOItem.IsCurrentCellInEditMode Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf grdSOItem_CellValueChanged), sender, e) : Exit Sub
         Dim mstrSKU_ID As String = ""
         Dim mdblAmount As Double = 0.0
         Dim mdblQty As Double = 0.0

@@ -356,9 +356,9 @@ Public Class frmTransportPOD
                         otbl_tb_TransportManifestItem.Time_DocConfirmedByOwner = .Rows(_row).Cells("col_Time_DocConfirmedByOwner").Value.ToString()
                     End If
 
-                    ' An empty mileage counts as 0. An empty problem flag makes CBool throw; the
-                    ' catch then shows the error and nothing is saved.
-                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(Val(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString()))
+                    ' An empty or non-numeric mileage, or an empty problem flag, makes CInt or
+                    ' CBool throw. The catch then shows the error and nothing is saved.
+                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString())
                     otbl_tb_TransportManifestItem.chk_Problem = CBool(.Rows(_row).Cells("col_chkResult").Value.ToString())
                     otbl_tb_TransportManifestItem.Comment = .Rows(_row).Cells("col_Remark").Value.ToString()
                     otbl_tb_TransportManifestItem.SalesOrder_Index = .Rows(_row).Cells("col_SalesOrder_Index").Value.ToString()

@@ -275,17 +275,26 @@ CREATE VIEW [dbo].[VIEW_RPT_SODetail] AS
 SELECT SOI.*,
        S.Sku_Id AS Sku_Id,
        S.Str1 AS Sku_Description,
-       PK.Description AS Package_Des
+       PK.Description AS Package_Des,
+       S.Str1 AS Sku_Des, PT.Description AS Producttype
 FROM tb_SalesOrderItem SOI
 LEFT JOIN ms_SKU S ON SOI.Sku_Index = S.Sku_Index
 LEFT JOIN ms_Package PK ON SOI.Package_Index = PK.Package_Index
+LEFT JOIN ms_Product P ON S.Product_Index = P.Product_Index
+LEFT JOIN ms_ProductType PT ON P.ProductType_Index = PT.ProductType_Index
 GO
 CREATE VIEW [dbo].[VIEW_TO_Header] AS
 SELECT SO.*,
        C.Customer_Id AS Customer_Id,
-       C.Customer_Name AS Customer_Name
+       C.Customer_Name AS Customer_Name,
+       C.Address, C.Tel, C.Fax, CR.Carrier_Id, CR.Description AS DesCar, CS.Str1 AS Company_ID, CS.Company_Name,
+       CSL.Shipping_Location_Name, CS.TransportRegion_Index, D.Department_Id, D.Description AS Department_Desc
 FROM tb_SalesOrder SO
 LEFT JOIN ms_Customer C ON SO.Customer_Index = C.Customer_Index
+LEFT JOIN ms_Carrier CR ON SO.Carrier_Index = CR.Carrier_Index
+LEFT JOIN ms_Customer_Shipping CS ON SO.Customer_Shipping_Index = CS.Customer_Shipping_Index
+LEFT JOIN ms_Customer_Shipping_Location CSL ON SO.Customer_Shipping_Location_Index = CSL.Customer_Shipping_Location_Index
+LEFT JOIN ms_Department D ON SO.Department_Index = D.Department_Index
 GO
 CREATE TABLE [dbo].[VIEW_TransportCharge_ByFuelRate_CBM_Top](
 	[SalesOrder_Date] [datetime] NULL,

@@ -381,4 +381,19 @@ Public Class Part006StockReportTests
             Assert.Equal("100|0|30|70|Alpha", String.Join("|", row("Qty_Bal_Begin"), row("Sum_QtyIn"), row("Sum_QtyOut"), row("Sum_QtyBal"), row("Customer_Name")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DailyDelivery_ListsTheWithdrawalsOfItsEndDate_TakenAtAnyTimeOfDay()
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('T006DD', 'T006-DD', '2031-04-15 16:45:00', 1)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index) VALUES ('T006DDI', 'T006DD')")
+        Using screen As New frmDailyDelivery
+            screen.Show()
+            Find(Of CheckBox)(screen, "CheckBox1").Checked = True
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 4, 15)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 4, 15)
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-DD"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Withdraw_No").ToString).ToArray)
+        End Using
+    End Sub
 End Class

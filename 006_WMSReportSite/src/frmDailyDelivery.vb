@@ -72,7 +72,7 @@ Public Class frmDailyDelivery
         strsql = "   SELECT    * "
         strsql += "   FROM     VIEW_Delivery "
         Date1 = Format(Me.dtStartDate.Value, "MM/dd/yyyy")
-        Date2 = Format(Me.dtEndDate.Value, "MM/dd/yyyy")
+        Date2 = Format(Me.dtEndDate.Value, "MM/dd/yyyy") & " 23:59:59"
 
         Where_D = "   Withdraw_Date BETWEEN '" & Date1 & "' AND '" & Date2 & "'"
 

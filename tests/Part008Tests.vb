@@ -259,4 +259,24 @@ Public Class Part008Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("7|0.00", found)
     End Sub
+
+    <Fact>
+    Public Sub StockByOrder_ClosesWithALineAndItsWithdrawalShown()
+        Dim order = NewIndex()
+        Scalar("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('" & order & "', 'W1', '2031-04-15', 1)")
+        Scalar("INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, Order_Index, Sku_Index, Plot, ItemStatus_Index, Qty) VALUES ('" & order & "', '" & order & "', '" & order & "', 'S1', '', 'IS1', 2)")
+        Dim frm As New frmCheckStock_By_Order
+        frm.Show()
+        Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+        grd.Rows.Add()
+        grd.Rows(0).Cells("Order_Index").Value = order
+        grd.Rows(0).Cells("Sku_Index").Value = "S1"
+        grd.Rows(0).Cells("PLot").Value = ""
+        grd.Rows(0).Cells("ItemStatus_Index").Tag = "IS1"
+        grd.Rows.Add()
+        grd.CurrentCell = grd.Rows(1).Cells("Order_No")
+        grd.CurrentCell = grd.Rows(0).Cells("Order_No")
+        Assert.Equal(1, CType(frm.Controls.Find("grdWithdrawItemLocation", True)(0), DataGridView).Rows.Count)
+        frm.Dispose()
+    End Sub
 End Class

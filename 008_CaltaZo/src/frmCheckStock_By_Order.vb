@@ -85,7 +85,7 @@ Public Class frmCheckStock_By_Order
     Private Sub getWithdrawItemLocationDetail()
         Dim clsWithdrawItemLocation As New CheckStock_By_Order
         Dim dt As New DataTable
-        If grdOrderItem.CurrentRow Is Nothing Then
+        If grdOrderItem.CurrentRow Is Nothing OrElse Disposing Then
             Exit Sub
         End If
         Dim sOrder_Index As String = grdOrderItem.CurrentRow.Cells("Order_Index").Value

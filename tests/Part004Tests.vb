@@ -120,7 +120,7 @@ Public Class Part004Tests
 
         Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE).SaveData(order.Order_Index)
         Assert.Equal("2", status())
-        Assert.Equal("10", Scalar("SELECT SUM(Qty_Bal) FROM tb_LocationBalance WHERE Order_Index = '" & order.Order_Index & "' AND Location_Index = 'NOLOC'"))
+        Assert.Equal("10", Scalar("SELECT SUM(Qty_Bal) FROM tb_LocationBalance WHERE Order_Index = '" & order.Order_Index & "' AND Location_Index = 'NOLOC' AND Lot_No = '' AND Serial_No = ''"))
         Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_Transaction WHERE Transaction_Id = '" & order.Order_No & "'"))
     End Sub
 

@@ -25,6 +25,51 @@ Public Class Part019Tests
         Return Guid.NewGuid().ToString("N").Substring(0, 12)
     End Function
 
+    ''' <summary>Runs a screen's action with every message box it shows answered Yes / OK.</summary>
+    Private Shared Sub Answered(action As Action)
+        Using answer As New Timer With {.Interval = 300}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                            box.Controls.OfType(Of Button).First(Function(b) {"Yes", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                                        Next
+                                    End Sub
+            answer.Start()
+            action()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigBillingInvoice_SavesAValueTypedInItsGrid()
+        Dim key = "A_" & NewKey()
+        Exec("INSERT INTO config_Invoice (Config_Key, Config_Value) VALUES ('" & key & "', 'False')")
+        Answered(Sub()
+                     Using dialog As New frmConfigBillingInvoice
+                         dialog.Show()
+                         Dim grid = CType(dialog.Controls.Find("grdConfig", True)(0), DataGridView)
+                         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Config_Key").Value.ToString = key).Cells("Config_Value")
+                         grid.BeginEdit(True)
+                         grid.EditingControl.Text = "True"
+                         CType(dialog.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                     End Using
+                 End Sub)
+        Assert.True(New config_Invoice().getConfig_Key_USE(key))
+    End Sub
+
+    <Fact>
+    Public Sub MemoConfirm_MakesTheMemoReadyToInvoice()
+        Dim memo = NewKey()
+        Dim item As New tb_MemoItem With {.Memo_Index = memo, .Memo_Item_Index = NewKey(), .ServiceCharge_Index = "SC1", .Amount = 50, .start_date = Date.Today, .end_date = Date.Today}
+        memo = New MemoTransaction(MemoTransaction.enuOperation_Type.Save, New tb_MemoHeader With {.Memo_Index = memo, .Memo_Id = "M" & memo.Substring(0, 8), .Memo_Date = Date.Today, .Customer_Index = "C1"},
+                                   New List(Of tb_MemoItem) From {item}, New List(Of tb_MemoItemDetail)).SaveData()
+        Answered(Sub()
+                     Using frm As New frmMemoMain With {.SaveType = 1, .Memo_Index = memo}
+                         frm.Show()
+                         CType(frm.Controls.Find("btnConfrim", True)(0), Button).PerformClick()
+                     End Using
+                 End Sub)
+        Assert.Equal("3", Scalar("SELECT status_id FROM tb_MemoHeader WHERE Memo_Index = '" & memo & "'"))
+    End Sub
+
     <Fact>
     Public Sub ConfigBillingInvoice_SavesTheEditedValue_WhichConfigInvoiceThenReads()
         Dim key = "USE_T_" & NewKey()

@@ -178,12 +178,11 @@ Partial Public Class frmMemoMain
 
         Try
             If W_Language.W_MSG_Confirm("ท่านต้องการยืนยันเอกสารเลขที่ " & txtMemoID.Text & " ใช่หรือไม่ ") = System.Windows.Forms.DialogResult.Yes Then
-                If objMemo.UDATE_STATUS(_Memo_Index, MemoTransaction.enuOperation_Type.UPDATE) = True Then
+                If objMemo.UDATE_STATUS(_Memo_Index, 3) = True Then
                     W_Language.W_MSG_Information("ยืนยันรายการเรียบร้อยแล้ว")
-                    ' _Status holds MemoTransaction operation codes as memo state: UPDATE means
-                    ' confirmed, CANCEL means cancelled, SEARCH means reset. It changes only after
-                    ' the database update reports success.
-                    _Status = MemoTransaction.enuOperation_Type.UPDATE
+                    ' A confirmed memo has status 3, the status the invoice picks memos by. _Status
+                    ' changes only after the database update reports success.
+                    _Status = 3
                     ManageButtom()
                 Else
                     W_Language.W_MSG_Information("ไม่สามารถยืนยันรายการได้ ระบบทำงานผิดพลาด")

@@ -785,6 +785,9 @@ CREATE TABLE [dbo].[config_Invoice](
 	[Description] [nvarchar](500) NULL
 )
 GO
+-- The invoice's memo mode, which its settings dialog switches: True shows btnSelectMemo in place of btnbeginDoucument.
+INSERT INTO config_Invoice (Config_Key, Config_Value, Description) VALUES ('USE_SERVICECHARGE_MEMO', 'False', N'Memo')
+GO
 CREATE TABLE [dbo].[svar_TransactionLocationBilling](
 	[TransactionLocationBillingDaily_Index] [varchar](100) NULL,
 	[Invoice_Index] [varchar](100) NULL,

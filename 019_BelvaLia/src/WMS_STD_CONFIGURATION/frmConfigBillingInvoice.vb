@@ -102,6 +102,7 @@ Namespace Global.WMS_STD_CONFIGURATION
         Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
             Try
                 grdConfig.EndEdit()
+                BindingContext(grdConfig.DataSource).EndCurrentEdit()
                 SaveConfig(CType(grdConfig.DataSource, DataTable))
                 W_Language.W_MSG_Information_ByIndex("1")
             Catch ex As Exception

@@ -403,4 +403,18 @@ Public Class Part020InvoiceChargeTests
         Assert.Equal(50.0, CDbl(line("Amount")))
         Assert.Equal("RC" & k, line("DocumentPlan_No").ToString)
     End Sub
+
+    <Fact>
+    Public Sub HandlingOfAConfirmedWithdrawal_IsItsQuantityAtTheCustomersRate()
+        Dim k = Receipt()
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, Status) VALUES ('" & k & "W', 'WTH" & k & "', '2030-05-02', '" & k & "C', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty, Weight, Volume) VALUES ('" & k & "X', '" & k & "W', '" & k & "S', 6, 30, 0)")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Out', 0, 1)")
+        Exec("INSERT INTO svar_Handling (Handling_Index, ServiceCharge_Index, Customer_Index, DocumentType_Index, Process_Id, Rate, Minimumrate, ServiceFee_Unit_Index, ServiceChargeGroup_Index, IsAuto, IsActive, IsOverflow, IsFraction, IsHandlingType) " &
+             "VALUES ('" & k & "H', '" & k & "V', '" & k & "C', '', 2, 3, 0, '1', '" & k & "G', 1, 1, 0, 0, 0)")
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.Create)
+        Assert.Equal("PASS", memo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.Accept, k & "W", MemoTransaction.enuOperation_Process.WithDraw, ""))
+        Assert.Equal(18.0, CDbl(memo.DataTable.Rows(0)("Amount")))
+    End Sub
 End Class

@@ -130,6 +130,9 @@ GO
 -- The SKU barcode label format that 005 frmPrintBarcode prints (a file in the program's folder).
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('DEFAULT_BARCODE_SKU_TEMPLATE', 'SKU_Barcode.btw')
 GO
+-- Ctrl+Shift+C opens a screen's settings dialog (e.g. the invoice list's, which switches memo invoicing on).
+INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_WINDOWNS_CONFIG', '1')
+GO
 -- Receiving makes one tag per line when a line's location is given at the save (1, frmTag_Main's NormalGen), so
 -- the line is put away there and becomes stock; 0 would put nothing away.
 INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('AUTO_GENTAG', '1')

@@ -249,15 +249,12 @@ CREATE TABLE [dbo].[VIEW_Cal_StockCard](
 	[ItemStatus_Index] [varchar](50) NULL
 )
 GO
--- Purchase-order lines by order number and SKU code with what is still to receive (the receive screens' PO check,
--- CheckPO_use); File_Status 1: the order is confirmed (Status 2).
-CREATE VIEW [dbo].[VIEW_PurchaseOrder] AS
-SELECT PO.PurchaseOrder_Index, PO.PurchaseOrder_No AS PurchaseOrder_Number, POI.PurchaseOrderItem_Index, S.Sku_Id AS Item_Number,
-       POI.Qty, POI.Received_Qty, POI.Qty - ISNULL(POI.Received_Qty, 0) AS Remain_Qty, CASE WHEN PO.Status = 2 THEN 1 ELSE 0 END AS File_Status
-FROM tb_PurchaseOrder PO
-INNER JOIN tb_PurchaseOrderItem POI ON POI.PurchaseOrder_Index = PO.PurchaseOrder_Index
-LEFT JOIN ms_SKU S ON S.Sku_Index = POI.Sku_Index
-WHERE ISNULL(PO.status_id, 0) <> -1 AND ISNULL(POI.status_id, 0) <> -1
+CREATE TABLE [dbo].[VIEW_PurchaseOrder](
+	[File_Status] [varchar](100) NULL,
+	[PurchaseOrder_Number] [varchar](100) NULL,
+	[Item_Number] [varchar](100) NULL,
+	[Remain_Qty] [float] NULL
+)
 GO
 CREATE VIEW [dbo].[VIEW_RPT_SODetail] AS
 SELECT SOI.*,

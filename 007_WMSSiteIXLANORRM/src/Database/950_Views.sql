@@ -1330,15 +1330,13 @@ SELECT O.*, C.Customer_Id, C.Customer_Name
 FROM tb_Order O
      LEFT JOIN ms_Customer C ON C.Customer_Index = O.Customer_Index
 GO
--- A withdrawal with its customer's name (frmInvoiceBegin_Popup's list; svar_Handling / tb_Withdraw
--- SearchData_WithDrawAssetHeader).
+-- A withdrawal with its customer's name, as VIEW_WithdrawPopUp gives it (frmInvoiceBegin_Popup's list; svar_Handling /
+-- tb_Withdraw SearchData_WithDrawAssetHeader).
 CREATE VIEW [dbo].[VIEW_WithDrawView] AS
-SELECT W.*, C.Customer_Id, C.Customer_Name
-FROM tb_Withdraw W
-     LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index
+SELECT * FROM VIEW_WithdrawPopUp
 GO
 CREATE VIEW [dbo].[VIEW_WithDrawAssetHeader] AS
-SELECT * FROM VIEW_WithDrawView
+SELECT * FROM VIEW_WithdrawPopUp
 GO
 -- A receipt's / a withdrawal's lines as the handling charge counts them (MemoTransaction.AutoCreateMEMO through
 -- svar_Handling.SelectSumDocument): quantity, weight, volume, pallets and revenue ton (the larger of tonnes and volume).

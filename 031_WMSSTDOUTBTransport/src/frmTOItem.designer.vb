@@ -224,48 +224,48 @@ Partial Class frmTOItem
         Me.col_DocumentProcess = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.SuspendLayout()
         Me.lblExRate.Name = "lblExRate"
-        Me.lblExRate.Location = New System.Drawing.Point(8, 8)
+        Me.lblExRate.Location = New System.Drawing.Point(8, 320)
         Me.lblExRate.Text = "ExRate"
         Me.lblExRate.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblExRate)
         Me.txtExRate.Name = "txtExRate"
-        Me.txtExRate.Location = New System.Drawing.Point(248, 8)
+        Me.txtExRate.Location = New System.Drawing.Point(248, 320)
         Me.txtExRate.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtExRate)
         Me.cboCurrency.Name = "cboCurrency"
-        Me.cboCurrency.Location = New System.Drawing.Point(488, 8)
+        Me.cboCurrency.Location = New System.Drawing.Point(728, 320)
         Me.cboCurrency.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboCurrency.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboCurrency)
         Me.txtShip_Fax.Name = "txtShip_Fax"
-        Me.txtShip_Fax.Location = New System.Drawing.Point(728, 8)
+        Me.txtShip_Fax.Location = New System.Drawing.Point(728, 112)
         Me.txtShip_Fax.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtShip_Fax)
         Me.txtShip_Address.Name = "txtShip_Address"
-        Me.txtShip_Address.Location = New System.Drawing.Point(8, 34)
+        Me.txtShip_Address.Location = New System.Drawing.Point(488, 86)
         Me.txtShip_Address.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtShip_Address)
         Me.txtShip_Phone.Name = "txtShip_Phone"
-        Me.txtShip_Phone.Location = New System.Drawing.Point(248, 34)
+        Me.txtShip_Phone.Location = New System.Drawing.Point(248, 112)
         Me.txtShip_Phone.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtShip_Phone)
         Me.lblConsignee.Name = "lblConsignee"
-        Me.lblConsignee.Location = New System.Drawing.Point(488, 34)
+        Me.lblConsignee.Location = New System.Drawing.Point(8, 60)
         Me.lblConsignee.Text = "Consignee"
         Me.lblConsignee.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblConsignee)
         Me.lblShip_Fax.Name = "lblShip_Fax"
-        Me.lblShip_Fax.Location = New System.Drawing.Point(728, 34)
+        Me.lblShip_Fax.Location = New System.Drawing.Point(488, 112)
         Me.lblShip_Fax.Text = "Ship_Fax"
         Me.lblShip_Fax.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblShip_Fax)
         Me.btnConsignee.Name = "btnConsignee"
-        Me.btnConsignee.Location = New System.Drawing.Point(8, 60)
+        Me.btnConsignee.Location = New System.Drawing.Point(728, 60)
         Me.btnConsignee.Text = "Consignee"
         Me.btnConsignee.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.btnConsignee)
         Me.lblShip_Phone.Name = "lblShip_Phone"
-        Me.lblShip_Phone.Location = New System.Drawing.Point(248, 60)
+        Me.lblShip_Phone.Location = New System.Drawing.Point(8, 112)
         Me.lblShip_Phone.Text = "Ship_Phone"
         Me.lblShip_Phone.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblShip_Phone)
@@ -274,48 +274,48 @@ Partial Class frmTOItem
         Me.txtConsignee_Name.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtConsignee_Name)
         Me.txtConsignee_Id.Name = "txtConsignee_Id"
-        Me.txtConsignee_Id.Location = New System.Drawing.Point(728, 60)
+        Me.txtConsignee_Id.Location = New System.Drawing.Point(248, 60)
         Me.txtConsignee_Id.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtConsignee_Id)
         Me.lblCurrency1.Name = "lblCurrency1"
-        Me.lblCurrency1.Location = New System.Drawing.Point(8, 86)
+        Me.lblCurrency1.Location = New System.Drawing.Point(488, 320)
         Me.lblCurrency1.Text = "Currency1"
         Me.lblCurrency1.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblCurrency1)
         Me.txtSubtotal.Name = "txtSubtotal"
-        Me.txtSubtotal.Location = New System.Drawing.Point(248, 86)
+        Me.txtSubtotal.Location = New System.Drawing.Point(728, 346)
         Me.txtSubtotal.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtSubtotal)
         Me.lblPercent2.Name = "lblPercent2"
-        Me.lblPercent2.Location = New System.Drawing.Point(488, 86)
+        Me.lblPercent2.Location = New System.Drawing.Point(488, 398)
         Me.lblPercent2.Text = "Percent2"
         Me.lblPercent2.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblPercent2)
         Me.chkVAT.Name = "chkVAT"
-        Me.chkVAT.Location = New System.Drawing.Point(728, 86)
+        Me.chkVAT.Location = New System.Drawing.Point(8, 398)
         Me.chkVAT.Text = "VAT"
         Me.chkVAT.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.chkVAT)
         Me.dtpSO_Date.Name = "dtpSO_Date"
-        Me.dtpSO_Date.Location = New System.Drawing.Point(8, 112)
+        Me.dtpSO_Date.Location = New System.Drawing.Point(8, 536)
         Me.dtpSO_Date.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.dtpSO_Date)
         Me.dtpDue_Date.Name = "dtpDue_Date"
-        Me.dtpDue_Date.Location = New System.Drawing.Point(248, 112)
+        Me.dtpDue_Date.Location = New System.Drawing.Point(248, 536)
         Me.dtpDue_Date.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.dtpDue_Date)
         Me.lblCarrier.Name = "lblCarrier"
-        Me.lblCarrier.Location = New System.Drawing.Point(488, 112)
+        Me.lblCarrier.Location = New System.Drawing.Point(8, 138)
         Me.lblCarrier.Text = "Carrier"
         Me.lblCarrier.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblCarrier)
         Me.btnCarrier.Name = "btnCarrier"
-        Me.btnCarrier.Location = New System.Drawing.Point(728, 112)
+        Me.btnCarrier.Location = New System.Drawing.Point(728, 138)
         Me.btnCarrier.Text = "Carrier"
         Me.btnCarrier.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.btnCarrier)
         Me.txtCarrier_Name.Name = "txtCarrier_Name"
-        Me.txtCarrier_Name.Location = New System.Drawing.Point(8, 138)
+        Me.txtCarrier_Name.Location = New System.Drawing.Point(488, 138)
         Me.txtCarrier_Name.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCarrier_Name)
         Me.txtCarrier_ID.Name = "txtCarrier_ID"
@@ -323,212 +323,212 @@ Partial Class frmTOItem
         Me.txtCarrier_ID.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCarrier_ID)
         Me.lblReservedLocation.Name = "lblReservedLocation"
-        Me.lblReservedLocation.Location = New System.Drawing.Point(488, 138)
+        Me.lblReservedLocation.Location = New System.Drawing.Point(8, 86)
         Me.lblReservedLocation.Text = "ReservedLocation"
         Me.lblReservedLocation.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblReservedLocation)
         Me.btnCustomer_Shipping_Location.Name = "btnCustomer_Shipping_Location"
-        Me.btnCustomer_Shipping_Location.Location = New System.Drawing.Point(728, 138)
+        Me.btnCustomer_Shipping_Location.Location = New System.Drawing.Point(728, 86)
         Me.btnCustomer_Shipping_Location.Text = "Customer_Shipping_Location"
         Me.btnCustomer_Shipping_Location.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.btnCustomer_Shipping_Location)
         Me.txtShipping_Location_ID.Name = "txtShipping_Location_ID"
-        Me.txtShipping_Location_ID.Location = New System.Drawing.Point(8, 164)
+        Me.txtShipping_Location_ID.Location = New System.Drawing.Point(248, 86)
         Me.txtShipping_Location_ID.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtShipping_Location_ID)
         Me.chkDiscount.Name = "chkDiscount"
-        Me.chkDiscount.Location = New System.Drawing.Point(248, 164)
+        Me.chkDiscount.Location = New System.Drawing.Point(8, 372)
         Me.chkDiscount.Text = "Discount"
         Me.chkDiscount.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.chkDiscount)
         Me.txtReserve_NO.Name = "txtReserve_NO"
-        Me.txtReserve_NO.Location = New System.Drawing.Point(488, 164)
+        Me.txtReserve_NO.Location = New System.Drawing.Point(248, 294)
         Me.txtReserve_NO.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtReserve_NO)
         Me.lblDistributionCenter.Name = "lblDistributionCenter"
-        Me.lblDistributionCenter.Location = New System.Drawing.Point(728, 164)
+        Me.lblDistributionCenter.Location = New System.Drawing.Point(8, 216)
         Me.lblDistributionCenter.Text = "DistributionCenter"
         Me.lblDistributionCenter.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblDistributionCenter)
         Me.btnSearchCustomer.Name = "btnSearchCustomer"
-        Me.btnSearchCustomer.Location = New System.Drawing.Point(8, 190)
+        Me.btnSearchCustomer.Location = New System.Drawing.Point(8, 8)
         Me.btnSearchCustomer.Text = "SearchCustomer"
         Me.btnSearchCustomer.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.btnSearchCustomer)
         Me.txtDeposit_Amt.Name = "txtDeposit_Amt"
-        Me.txtDeposit_Amt.Location = New System.Drawing.Point(248, 190)
+        Me.txtDeposit_Amt.Location = New System.Drawing.Point(728, 372)
         Me.txtDeposit_Amt.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDeposit_Amt)
         Me.txtDiscount_Amt.Name = "txtDiscount_Amt"
         Me.txtDiscount_Amt.Text = "0.00"
-        Me.txtDiscount_Amt.Location = New System.Drawing.Point(488, 190)
+        Me.txtDiscount_Amt.Location = New System.Drawing.Point(248, 372)
         Me.txtDiscount_Amt.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDiscount_Amt)
         Me.txtDiscount_Percent.Name = "txtDiscount_Percent"
-        Me.txtDiscount_Percent.Location = New System.Drawing.Point(728, 190)
+        Me.txtDiscount_Percent.Location = New System.Drawing.Point(488, 372)
         Me.txtDiscount_Percent.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDiscount_Percent)
         Me.txtNet_Amt.Name = "txtNet_Amt"
-        Me.txtNet_Amt.Location = New System.Drawing.Point(8, 216)
+        Me.txtNet_Amt.Location = New System.Drawing.Point(8, 424)
         Me.txtNet_Amt.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtNet_Amt)
         Me.txtVAT.Name = "txtVAT"
-        Me.txtVAT.Location = New System.Drawing.Point(248, 216)
+        Me.txtVAT.Location = New System.Drawing.Point(248, 398)
         Me.txtVAT.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtVAT)
         Me.txtVAT_Percent.Name = "txtVAT_Percent"
-        Me.txtVAT_Percent.Location = New System.Drawing.Point(488, 216)
+        Me.txtVAT_Percent.Location = New System.Drawing.Point(728, 398)
         Me.txtVAT_Percent.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtVAT_Percent)
         Me.txtCustomer_Name.Name = "txtCustomer_Name"
-        Me.txtCustomer_Name.Location = New System.Drawing.Point(728, 216)
+        Me.txtCustomer_Name.Location = New System.Drawing.Point(488, 8)
         Me.txtCustomer_Name.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCustomer_Name)
         Me.txtCustomer_Address.Name = "txtCustomer_Address"
-        Me.txtCustomer_Address.Location = New System.Drawing.Point(8, 242)
+        Me.txtCustomer_Address.Location = New System.Drawing.Point(248, 34)
         Me.txtCustomer_Address.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCustomer_Address)
         Me.txtCustomer_Phone.Name = "txtCustomer_Phone"
-        Me.txtCustomer_Phone.Location = New System.Drawing.Point(248, 242)
+        Me.txtCustomer_Phone.Location = New System.Drawing.Point(728, 8)
         Me.txtCustomer_Phone.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCustomer_Phone)
         Me.txtCustomer_Fax.Name = "txtCustomer_Fax"
-        Me.txtCustomer_Fax.Location = New System.Drawing.Point(488, 242)
+        Me.txtCustomer_Fax.Location = New System.Drawing.Point(488, 34)
         Me.txtCustomer_Fax.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCustomer_Fax)
         Me.cboConditionPay.Name = "cboConditionPay"
-        Me.cboConditionPay.Location = New System.Drawing.Point(728, 242)
+        Me.cboConditionPay.Location = New System.Drawing.Point(488, 346)
         Me.cboConditionPay.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboConditionPay.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboConditionPay)
         Me.txtUser.Name = "txtUser"
-        Me.txtUser.Location = New System.Drawing.Point(8, 268)
+        Me.txtUser.Location = New System.Drawing.Point(728, 294)
         Me.txtUser.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtUser)
         Me.txtRemark.Name = "txtRemark"
-        Me.txtRemark.Location = New System.Drawing.Point(248, 268)
+        Me.txtRemark.Location = New System.Drawing.Point(248, 424)
         Me.txtRemark.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtRemark)
         Me.txtCreditTerm.Name = "txtCreditTerm"
-        Me.txtCreditTerm.Location = New System.Drawing.Point(488, 268)
+        Me.txtCreditTerm.Location = New System.Drawing.Point(728, 34)
         Me.txtCreditTerm.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtCreditTerm)
         Me.txtRef1.Name = "txtRef1"
-        Me.txtRef1.Location = New System.Drawing.Point(728, 268)
+        Me.txtRef1.Location = New System.Drawing.Point(488, 424)
         Me.txtRef1.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtRef1)
         Me.txtRef2.Name = "txtRef2"
-        Me.txtRef2.Location = New System.Drawing.Point(8, 294)
+        Me.txtRef2.Location = New System.Drawing.Point(728, 424)
         Me.txtRef2.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtRef2)
         Me.lblSubRoute.Name = "lblSubRoute"
-        Me.lblSubRoute.Location = New System.Drawing.Point(248, 294)
+        Me.lblSubRoute.Location = New System.Drawing.Point(488, 242)
         Me.lblSubRoute.Text = "SubRoute"
         Me.lblSubRoute.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblSubRoute)
         Me.cboDistributionCenter.Name = "cboDistributionCenter"
-        Me.cboDistributionCenter.Location = New System.Drawing.Point(488, 294)
+        Me.cboDistributionCenter.Location = New System.Drawing.Point(248, 216)
         Me.cboDistributionCenter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboDistributionCenter.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboDistributionCenter)
         Me.cboSubRoute.Name = "cboSubRoute"
-        Me.cboSubRoute.Location = New System.Drawing.Point(728, 294)
+        Me.cboSubRoute.Location = New System.Drawing.Point(728, 242)
         Me.cboSubRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboSubRoute.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboSubRoute)
         Me.dtpTime_DocPickup.Name = "dtpTime_DocPickup"
-        Me.dtpTime_DocPickup.Location = New System.Drawing.Point(8, 320)
+        Me.dtpTime_DocPickup.Location = New System.Drawing.Point(248, 190)
         Me.dtpTime_DocPickup.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.dtpTime_DocPickup)
         Me.lblTime_DocPickup.Name = "lblTime_DocPickup"
-        Me.lblTime_DocPickup.Location = New System.Drawing.Point(248, 320)
+        Me.lblTime_DocPickup.Location = New System.Drawing.Point(8, 190)
         Me.lblTime_DocPickup.Text = "Time_DocPickup"
         Me.lblTime_DocPickup.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblTime_DocPickup)
         Me.lblRoute.Name = "lblRoute"
-        Me.lblRoute.Location = New System.Drawing.Point(488, 320)
+        Me.lblRoute.Location = New System.Drawing.Point(8, 242)
         Me.lblRoute.Text = "Route"
         Me.lblRoute.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblRoute)
         Me.cboRoute.Name = "cboRoute"
-        Me.cboRoute.Location = New System.Drawing.Point(728, 320)
+        Me.cboRoute.Location = New System.Drawing.Point(248, 242)
         Me.cboRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRoute.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboRoute)
         Me.lblDepartment.Name = "lblDepartment"
-        Me.lblDepartment.Location = New System.Drawing.Point(8, 346)
+        Me.lblDepartment.Location = New System.Drawing.Point(8, 164)
         Me.lblDepartment.Text = "Department"
         Me.lblDepartment.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblDepartment)
         Me.txtDepartment_Id.Name = "txtDepartment_Id"
-        Me.txtDepartment_Id.Location = New System.Drawing.Point(248, 346)
+        Me.txtDepartment_Id.Location = New System.Drawing.Point(248, 164)
         Me.txtDepartment_Id.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDepartment_Id)
         Me.txtDepartment_Name.Name = "txtDepartment_Name"
-        Me.txtDepartment_Name.Location = New System.Drawing.Point(488, 346)
+        Me.txtDepartment_Name.Location = New System.Drawing.Point(488, 164)
         Me.txtDepartment_Name.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtDepartment_Name)
         Me.btnSeachDepartment.Name = "btnSeachDepartment"
-        Me.btnSeachDepartment.Location = New System.Drawing.Point(728, 346)
+        Me.btnSeachDepartment.Location = New System.Drawing.Point(728, 164)
         Me.btnSeachDepartment.Text = "SeachDepartment"
         Me.btnSeachDepartment.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.btnSeachDepartment)
         Me.cboVehicleType.Name = "cboVehicleType"
-        Me.cboVehicleType.Location = New System.Drawing.Point(8, 372)
+        Me.cboVehicleType.Location = New System.Drawing.Point(728, 190)
         Me.cboVehicleType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboVehicleType.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboVehicleType)
         Me.lblVehicleType.Name = "lblVehicleType"
-        Me.lblVehicleType.Location = New System.Drawing.Point(248, 372)
+        Me.lblVehicleType.Location = New System.Drawing.Point(488, 190)
         Me.lblVehicleType.Text = "VehicleType"
         Me.lblVehicleType.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblVehicleType)
         Me.lblDistrict.Name = "lblDistrict"
-        Me.lblDistrict.Location = New System.Drawing.Point(488, 372)
+        Me.lblDistrict.Location = New System.Drawing.Point(488, 268)
         Me.lblDistrict.Text = "District"
         Me.lblDistrict.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblDistrict)
         Me.cboDistrict.Name = "cboDistrict"
-        Me.cboDistrict.Location = New System.Drawing.Point(728, 372)
+        Me.cboDistrict.Location = New System.Drawing.Point(728, 268)
         Me.cboDistrict.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboDistrict.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboDistrict)
         Me.lblProvince.Name = "lblProvince"
-        Me.lblProvince.Location = New System.Drawing.Point(8, 398)
+        Me.lblProvince.Location = New System.Drawing.Point(8, 268)
         Me.lblProvince.Text = "Province"
         Me.lblProvince.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblProvince)
         Me.cboProvince.Name = "cboProvince"
-        Me.cboProvince.Location = New System.Drawing.Point(248, 398)
+        Me.cboProvince.Location = New System.Drawing.Point(248, 268)
         Me.cboProvince.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboProvince.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboProvince)
         Me.chkUrgentJob.Name = "chkUrgentJob"
-        Me.chkUrgentJob.Location = New System.Drawing.Point(488, 398)
+        Me.chkUrgentJob.Location = New System.Drawing.Point(488, 294)
         Me.chkUrgentJob.Text = "UrgentJob"
         Me.chkUrgentJob.Size = New System.Drawing.Size(230, 22)
         Me.Controls.Add(Me.chkUrgentJob)
         Me.cboRegion.Name = "cboRegion"
-        Me.cboRegion.Location = New System.Drawing.Point(728, 398)
+        Me.cboRegion.Location = New System.Drawing.Point(728, 216)
         Me.cboRegion.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRegion.Size = New System.Drawing.Size(230, 21)
         Me.Controls.Add(Me.cboRegion)
         Me.lblRegion.Name = "lblRegion"
-        Me.lblRegion.Location = New System.Drawing.Point(8, 424)
+        Me.lblRegion.Location = New System.Drawing.Point(488, 216)
         Me.lblRegion.Text = "Region"
         Me.lblRegion.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblRegion)
         Me.lblReserve_NO.Name = "lblReserve_NO"
-        Me.lblReserve_NO.Location = New System.Drawing.Point(248, 424)
+        Me.lblReserve_NO.Location = New System.Drawing.Point(8, 294)
         Me.lblReserve_NO.Text = "Reserve_NO"
         Me.lblReserve_NO.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.lblReserve_NO)
         Me.txtTotal.Name = "txtTotal"
-        Me.txtTotal.Location = New System.Drawing.Point(488, 424)
+        Me.txtTotal.Location = New System.Drawing.Point(248, 346)
         Me.txtTotal.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.txtTotal)
         Me.Label1.Name = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(728, 424)
+        Me.Label1.Location = New System.Drawing.Point(8, 346)
         Me.Label1.Text = "el1"
         Me.Label1.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.Label1)
@@ -553,46 +553,46 @@ Partial Class frmTOItem
         Me.Controls.Add(Me.grbPrintReport)
         Me.gbPODAdditionalInfo.Name = "gbPODAdditionalInfo"
         Me.gbPODAdditionalInfo.Location = New System.Drawing.Point(488, 456)
-        Me.gbPODAdditionalInfo.Size = New System.Drawing.Size(470, 100)
+        Me.gbPODAdditionalInfo.Size = New System.Drawing.Size(470, 122)
         Me.lxlPODDoc_Description1.Name = "lxlPODDoc_Description1"
         Me.lxlPODDoc_Description1.Location = New System.Drawing.Point(8, 18)
         Me.lxlPODDoc_Description1.Size = New System.Drawing.Size(220, 20)
         Me.lxlPODDoc_Description1.Text = "PODDoc_Description1"
         Me.gbPODAdditionalInfo.Controls.Add(Me.lxlPODDoc_Description1)
         Me.lblPODRemark1.Name = "lblPODRemark1"
-        Me.lblPODRemark1.Location = New System.Drawing.Point(238, 18)
+        Me.lblPODRemark1.Location = New System.Drawing.Point(8, 38)
         Me.lblPODRemark1.Size = New System.Drawing.Size(220, 20)
         Me.lblPODRemark1.Text = "PODRemark1"
         Me.gbPODAdditionalInfo.Controls.Add(Me.lblPODRemark1)
         Me.txtPODRemark1.Name = "txtPODRemark1"
-        Me.txtPODRemark1.Location = New System.Drawing.Point(8, 38)
+        Me.txtPODRemark1.Location = New System.Drawing.Point(238, 38)
         Me.txtPODRemark1.Size = New System.Drawing.Size(220, 20)
         Me.gbPODAdditionalInfo.Controls.Add(Me.txtPODRemark1)
         Me.lblPODDoc_Copy1.Name = "lblPODDoc_Copy1"
-        Me.lblPODDoc_Copy1.Location = New System.Drawing.Point(238, 38)
+        Me.lblPODDoc_Copy1.Location = New System.Drawing.Point(8, 58)
         Me.lblPODDoc_Copy1.Size = New System.Drawing.Size(220, 20)
         Me.lblPODDoc_Copy1.Text = "PODDoc_Copy1"
         Me.gbPODAdditionalInfo.Controls.Add(Me.lblPODDoc_Copy1)
         Me.txtPODDoc_Copy1.Name = "txtPODDoc_Copy1"
-        Me.txtPODDoc_Copy1.Location = New System.Drawing.Point(8, 58)
+        Me.txtPODDoc_Copy1.Location = New System.Drawing.Point(238, 58)
         Me.txtPODDoc_Copy1.Size = New System.Drawing.Size(220, 20)
         Me.gbPODAdditionalInfo.Controls.Add(Me.txtPODDoc_Copy1)
         Me.lblPODDoc_Copy2.Name = "lblPODDoc_Copy2"
-        Me.lblPODDoc_Copy2.Location = New System.Drawing.Point(238, 58)
+        Me.lblPODDoc_Copy2.Location = New System.Drawing.Point(8, 78)
         Me.lblPODDoc_Copy2.Size = New System.Drawing.Size(220, 20)
         Me.lblPODDoc_Copy2.Text = "PODDoc_Copy2"
         Me.gbPODAdditionalInfo.Controls.Add(Me.lblPODDoc_Copy2)
         Me.txtPODDoc_Copy2.Name = "txtPODDoc_Copy2"
-        Me.txtPODDoc_Copy2.Location = New System.Drawing.Point(8, 78)
+        Me.txtPODDoc_Copy2.Location = New System.Drawing.Point(238, 78)
         Me.txtPODDoc_Copy2.Size = New System.Drawing.Size(220, 20)
         Me.gbPODAdditionalInfo.Controls.Add(Me.txtPODDoc_Copy2)
         Me.lblPODDoc_Copy3.Name = "lblPODDoc_Copy3"
-        Me.lblPODDoc_Copy3.Location = New System.Drawing.Point(238, 78)
+        Me.lblPODDoc_Copy3.Location = New System.Drawing.Point(8, 98)
         Me.lblPODDoc_Copy3.Size = New System.Drawing.Size(220, 20)
         Me.lblPODDoc_Copy3.Text = "PODDoc_Copy3"
         Me.gbPODAdditionalInfo.Controls.Add(Me.lblPODDoc_Copy3)
         Me.txtPODDoc_Copy3.Name = "txtPODDoc_Copy3"
-        Me.txtPODDoc_Copy3.Location = New System.Drawing.Point(8, 98)
+        Me.txtPODDoc_Copy3.Location = New System.Drawing.Point(238, 98)
         Me.txtPODDoc_Copy3.Size = New System.Drawing.Size(220, 20)
         Me.gbPODAdditionalInfo.Controls.Add(Me.txtPODDoc_Copy3)
         Me.Controls.Add(Me.gbPODAdditionalInfo)
@@ -674,8 +674,8 @@ Partial Class frmTOItem
         Me.tbpWithdraw_Remain.Text = "Remaining"
         Me.tbpWithdraw_Remain.Controls.Add(Me.grdSORemain)
         Me.tbcSO.Name = "tbcSO"
-        Me.tbcSO.Location = New System.Drawing.Point(8, 562)
-        Me.tbcSO.Size = New System.Drawing.Size(950, 260)
+        Me.tbcSO.Location = New System.Drawing.Point(8, 582)
+        Me.tbcSO.Size = New System.Drawing.Size(950, 240)
         Me.tbcSO.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         Me.tbcSO.Controls.Add(Me.tbpPO)
         Me.tbcSO.Controls.Add(Me.tbpWithdraw_Remain)
@@ -708,7 +708,7 @@ Partial Class frmTOItem
         Me.lblDocumentType = New System.Windows.Forms.Label With {.Name = "lblDocumentType", .Text = "DocumentType", .Location = New System.Drawing.Point(8, 512), .Size = New System.Drawing.Size(110, 20)}
         Me.cboDocumentType = New System.Windows.Forms.ComboBox With {.Name = "cboDocumentType", .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .Location = New System.Drawing.Point(120, 512), .Size = New System.Drawing.Size(118, 21)}
         Me.txtSO_No = New System.Windows.Forms.TextBox With {.Name = "txtSO_No", .Location = New System.Drawing.Point(248, 512), .Size = New System.Drawing.Size(230, 20)}
-        Me.txtCustomer_Id = New System.Windows.Forms.TextBox With {.Name = "txtCustomer_Id", .Location = New System.Drawing.Point(8, 536), .Size = New System.Drawing.Size(230, 20)}
+        Me.txtCustomer_Id = New System.Windows.Forms.TextBox With {.Name = "txtCustomer_Id", .Location = New System.Drawing.Point(248, 8), .Size = New System.Drawing.Size(230, 20)}
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblDocumentType, Me.cboDocumentType, Me.txtSO_No, Me.txtCustomer_Id})
         Me.ClientSize = New System.Drawing.Size(970, 864)
         Me.Name = "frmTOItem"

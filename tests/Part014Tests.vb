@@ -86,12 +86,15 @@ Public Class Part014Tests
     End Sub
 
     <Fact>
-    Public Sub Captions_AreThoseOfTheSameNamedControlsOnPart004sReceiveForm()
+    Public Sub CaptionsAndPlaces_AreThoseOfTheSameNamedControlsOnPart004sReceiveForm()
         OnScreen(Sub()
                      Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW), model As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
                          Assert.Equal(model.Text, frm.Text)
-                         For Each name As String In {"lblOrder_No", "btnSave", "tbpOrderItem", "grbPrintReport"}
-                             Assert.Equal(model.Controls.Find(name, True)(0).Text, frm.Controls.Find(name, True)(0).Text)
+                         For Each name As String In {"lblOrder_No", "txtOrder_No", "btnSave", "tbpOrderItem", "grbPrintReport", "lblSupplier_Index"}
+                             Dim mine = frm.Controls.Find(name, True)(0), theirs = model.Controls.Find(name, True)(0)
+                             Assert.Equal(theirs.Text, mine.Text)
+                             Assert.Equal(theirs.Bounds, mine.Bounds)
+                             Assert.Equal(theirs.Parent.Name, mine.Parent.Name)
                          Next
                          Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
                          Assert.Equal(CType(model.Controls.Find("grdOrderItem", True)(0), DataGridView).Columns("col_Qty").HeaderText, grd.Columns("col_Qty").HeaderText)

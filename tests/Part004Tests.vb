@@ -257,6 +257,29 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub ReceivingForm_AReopenedReceipt_KeepsEachLinesOwnWeightAndAmount()
+        Dim ix = "T" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
+                                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
+                                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        Dim order As New tb_Order With {.Order_No = ix, .Order_Date = New Date(2024, 5, 2), .Customer_Index = "0010000000001", .DocumentType_Index = ix}
+        Dim items As New List(Of tb_OrderItem) From {
+            New tb_OrderItem With {.Sku_Index = "SKU0", .Package_Index = "0010000000001", .Qty = 10, .Ratio = 1, .Total_Qty = 10, .Weight_Per_Pck = 1, .Weight = 10, .Price_Per_Pck = 5, .OrderItem_Price = 50, .Seq = 1},
+            New tb_OrderItem With {.Sku_Index = "SKU1", .Package_Index = "0010000000001", .Qty = 24, .Ratio = 1, .Total_Qty = 24, .Weight_Per_Pck = 2, .Weight = 48, .Price_Per_Pck = 7, .OrderItem_Price = 168, .Seq = 2}}
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.ADDNEW, order, items, New List(Of tb_PalletType_History)).SaveData()
+        OnScreen(Sub()
+                     Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.UPDATE, order.Order_Index)
+                         frm.Show()
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Assert.Equal({"10|50.00", "48|168.00"}, {0, 1}.Select(Function(i) grd.Rows(i).Cells("col_Weight").Value & "|" & grd.Rows(i).Cells("col_ItemPrice").Value).ToArray)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReceiptAgainstAPlan_OffersThePlans_AndTheCustomersConfirmedPurchaseOrderWithItsLines()
         Dim refs As New ms_DocumentType(ms_DocumentType.enuOperation_Type.LOADED)
         refs.getProcess_Reference(1)

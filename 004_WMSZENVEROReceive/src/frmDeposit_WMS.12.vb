@@ -298,7 +298,8 @@ Partial Public Class frmDeposit_WMS
 
     End Function
     ' CBM total
-    Public Function Calculate_CBM_Total() As Double
+    Public Function Calculate_CBM_Total(Optional ByVal iRow As Integer = -1) As Double
+        Dim Row As DataGridViewRow = If(iRow < 0, grdOrderItem.CurrentRow, grdOrderItem.Rows(iRow))
 
         Dim Width As Double
         Dim [Long] As Double
@@ -309,20 +310,20 @@ Partial Public Class frmDeposit_WMS
 
         Try
 
-            Width = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOrderItem.CurrentRow.Cells("col_Width_PerPackage").Value, GetType(Double))
+            Width = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Row.Cells("col_Width_PerPackage").Value, GetType(Double))
 
-            [Long] = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOrderItem.CurrentRow.Cells("col_Long_PerPackage").Value, GetType(Double))
+            [Long] = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Row.Cells("col_Long_PerPackage").Value, GetType(Double))
 
-            Heigh = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOrderItem.CurrentRow.Cells("col_Height_PerPackage").Value, GetType(Double))
+            Heigh = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Row.Cells("col_Height_PerPackage").Value, GetType(Double))
 
-            Ratio = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOrderItem.CurrentRow.Cells("col_DimensionRatio").Value, GetType(Double))
+            Ratio = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Row.Cells("col_DimensionRatio").Value, GetType(Double))
 
             ' Ratio divides the product of the three dimensions once. For example 50 x 40 x 30
             ' with a Ratio of 1000 gives 60 per package, and 10 packages give 600.
             CBM = (Width * [Long] * Heigh) / Ratio
 
 
-            Qty = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOrderItem.CurrentRow.Cells("col_Qty").Value, GetType(Double))
+            Qty = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Row.Cells("col_Qty").Value, GetType(Double))
 
             ' Rounding happens after multiplying by the package count, so the total can differ
             ' from a rounded per-package volume times the count.
@@ -405,16 +406,17 @@ Partial Public Class frmDeposit_WMS
 
     End Function
     ' Net Weight
-    Public Function Calculate_Net_Pck() As Double
+    Public Function Calculate_Net_Pck(Optional ByVal iRow As Integer = -1) As Double
+        Dim Row As DataGridViewRow = If(iRow < 0, grdOrderItem.CurrentRow, grdOrderItem.Rows(iRow))
 
         Dim Item_Qty As Double
         Dim Qty_PerPck As Double
 
         Try
 
-            Item_Qty = grdOrderItem.CurrentRow.Cells("col_Qty").Value
+            Item_Qty = Row.Cells("col_Qty").Value
 
-            Qty_PerPck = grdOrderItem.CurrentRow.Cells("col_Weight_PerPackage").Value
+            Qty_PerPck = Row.Cells("col_Weight_PerPackage").Value
 
             ' Per-package weight times package count, for example 2.5 x 10 = 25.
             Return Qty_PerPck * Item_Qty
@@ -427,7 +429,8 @@ Partial Public Class frmDeposit_WMS
 
     End Function
     ' Price
-    Public Function Calculate_PRICE_TOTAL() As Double
+    Public Function Calculate_PRICE_TOTAL(Optional ByVal iRow As Integer = -1) As Double
+        Dim Row As DataGridViewRow = If(iRow < 0, grdOrderItem.CurrentRow, grdOrderItem.Rows(iRow))
 
         Dim Item_Qty As Double
         Dim Qty_PerPck As Double
@@ -436,10 +439,10 @@ Partial Public Class frmDeposit_WMS
 
         Try
 
-            Item_Qty = grdOrderItem.CurrentRow.Cells("col_Qty").Value
+            Item_Qty = Row.Cells("col_Qty").Value
 
 
-            PRICE_PerPck = grdOrderItem.CurrentRow.Cells("col_ItemPrice_PerPackage").Value
+            PRICE_PerPck = Row.Cells("col_ItemPrice_PerPackage").Value
 
             ' Per-package price times package count, for example 150 x 10 = 1500.
             Calculate_PRICE_TOTAL = Item_Qty * PRICE_PerPck
@@ -484,7 +487,8 @@ Partial Public Class frmDeposit_WMS
 
     End Function
     ' CBM
-    Public Function Calculate_CBM() As Double
+    Public Function Calculate_CBM(Optional ByVal iRow As Integer = -1) As Double
+        Dim Row As DataGridViewRow = If(iRow < 0, grdOrderItem.CurrentRow, grdOrderItem.Rows(iRow))
 
         Dim Width As Double
         Dim [Long] As Double
@@ -494,13 +498,13 @@ Partial Public Class frmDeposit_WMS
 
         Try
 
-            Width = grdOrderItem.CurrentRow.Cells("col_Width_PerPackage").Value
+            Width = Row.Cells("col_Width_PerPackage").Value
 
-            [Long] = grdOrderItem.CurrentRow.Cells("col_Long_PerPackage").Value
+            [Long] = Row.Cells("col_Long_PerPackage").Value
 
-            Heigh = grdOrderItem.CurrentRow.Cells("col_Height_PerPackage").Value
+            Heigh = Row.Cells("col_Height_PerPackage").Value
 
-            Ratio = grdOrderItem.CurrentRow.Cells("col_DimensionRatio").Value
+            Ratio = Row.Cells("col_DimensionRatio").Value
 
             CBM = (Width * [Long] * Heigh) / Ratio
 

@@ -70,10 +70,10 @@ Partial Public Class frmDeposit_WMS
                 End If
 
                 ' These run after the ratio and dimensions of the row have been written.
-                grdOrderItem.Rows(e.RowIndex).Cells("col_Volume_PerPackage").Value = Calculate_CBM().ToString
-                grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value = Calculate_CBM_Total().ToString
-                grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value = Calculate_Net_Pck.ToString
-                grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value = Calculate_PRICE_TOTAL.ToString
+                grdOrderItem.Rows(e.RowIndex).Cells("col_Volume_PerPackage").Value = Calculate_CBM(e.RowIndex).ToString
+                grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value = Calculate_CBM_Total(e.RowIndex).ToString
+                grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value = Calculate_Net_Pck(e.RowIndex).ToString
+                grdOrderItem.Rows(e.RowIndex).Cells("col_ItemPrice").Value = Calculate_PRICE_TOTAL(e.RowIndex).ToString
                 ' Qty per package is Item_Qty divided by Qty, e.g. 24 items over 4 packages gives
                 ' 6. It is only set when both are numeric and above zero, so a zero Qty never
                 ' divides; otherwise the cell keeps its previous value.

@@ -143,11 +143,22 @@ Public Class W_Function
     ''' </summary>
     ''' <summary>Puts Cell in place of the row's cell in the named column (a row's own list in a combo column). Mono's
     ''' cell collection inserts on an indexed set, shifting the later cells one column on, so the old cell is then
-    ''' taken out.</summary>
+    ''' taken out. The grid's combo cells then keep the picked item's value (ComboValuePicked).</summary>
     Public Shared Sub SetGridCell(ByVal Row As System.Windows.Forms.DataGridViewRow, ByVal ColumnName As String, ByVal Cell As System.Windows.Forms.DataGridViewCell)
         Dim i As Integer = Row.DataGridView.Columns(ColumnName).Index
         Row.Cells(i) = Cell
         If Row.Cells.Count > Row.DataGridView.Columns.Count Then Row.Cells.RemoveAt(i + 1)
+        RemoveHandler Row.DataGridView.CellValueChanged, AddressOf ComboValuePicked
+        AddHandler Row.DataGridView.CellValueChanged, AddressOf ComboValuePicked
+    End Sub
+
+    ''' <summary>Mono commits a combo cell edited by hand with its editing combo's text (it raises no CellParsing), e.g.
+    ''' a package's name: the cell takes the picked item's value (the package's index) in its place.</summary>
+    Private Shared Sub ComboValuePicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        Dim Grid As System.Windows.Forms.DataGridView = sender
+        Dim Combo = TryCast(Grid.EditingControl, System.Windows.Forms.DataGridViewComboBoxEditingControl)
+        If Combo Is Nothing OrElse Combo.ValueMember = "" OrElse Combo.SelectedValue Is Nothing OrElse Grid.CurrentCellAddress <> New System.Drawing.Point(e.ColumnIndex, e.RowIndex) Then Exit Sub
+        If Not Combo.SelectedValue.Equals(Grid.CurrentCell.Value) Then Grid.CurrentCell.Value = Combo.SelectedValue
     End Sub
 
     Public Shared Function ThaiBaht(ByVal pAmount As Double) As String

@@ -197,4 +197,40 @@ Public Class Part041Tests
         Assert.Empty(others)
     End Sub
 
+    ''' <summary>The rack detail's 2D view puts each bin at its row and level (rows run backwards when the rack is set so), and its depth box shows the depth.</summary>
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub RackDetail2D_PutsEachBinAtItsRowAndLevel(ByVal sort As Integer)
+        For Each rl In {"11", "12", "21", "22"}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, Sort, status_id) " &
+                 "VALUES ('T041P" & sort & rl & "', 'P-" & rl & "', 'T041PW', 'T041PR', 'T041PL" & sort & "', 'T041P" & sort & "', '" & rl(0) & "', 1, " & rl(1) & ", 100, 0, 1, 2, " & sort & ", 0)")
+        Next
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041P" & sort, .WhDepth = "1", .WhLayoutIndex = "T041PL" & sort, .WareHouseIndex = "T041PW", .WhRoomIndex = "T041PR"}
+            frm.Show()
+            Dim bins = CType(frm.Controls.Find("ShapeContainer", True)(0), Microsoft.VisualBasic.PowerPacks.ShapeContainer).Shapes.OfType(Of ucBin2D).Where(Function(b) b.Location_Index <> "").ToDictionary(Function(b) b.Row & b.Level, Function(b) b.Location)
+            Assert.Equal(bins("11").Y, bins("21").Y)
+            Assert.Equal(bins("12").Y, bins("22").Y)
+            Assert.True(bins("12").Y < bins("11").Y)
+            Assert.Equal(bins("11").X, bins("12").X)
+            Assert.Equal(sort = 0, bins("11").X < bins("21").X)
+            Assert.Equal("1", CType(frm.Controls.Find("tsMenu2D", True)(0), ToolStrip).Items("tscbo").Text)
+        End Using
+    End Sub
+
+    ''' <summary>The rack detail's setting grid names each location's warehouse and room.</summary>
+    <Fact>
+    Public Sub RackDetailSettingGrid_NamesTheWarehouseAndRoom()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041NW', 0, 'North store', 'NW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041NR', 0, 'T041NW', 'NR', 'Cold room', 1)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+             "VALUES ('T041N1', 'N-11', 'T041NW', 'T041NR', 'T041NL', 'T041N', '1', 1, 1, 100, 0, 1, 1, 0)")
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041N", .WhDepth = "1", .WhLayoutIndex = "T041NL", .WareHouseIndex = "T041NW", .WhRoomIndex = "T041NR"}
+            frm.Show()
+            CType(frm.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+            Dim row = CType(frm.Controls.Find("grdLocationType", True)(0), DataGridView).Rows(0)
+            Assert.Equal({"North store", "Cold room"}, {row.Cells("col_WareHouse").FormattedValue, row.Cells("col_Room").FormattedValue})
+        End Using
+    End Sub
+
 End Class

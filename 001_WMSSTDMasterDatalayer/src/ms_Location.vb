@@ -300,8 +300,13 @@ Public Class ms_Location
         Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 " & strWhere & " ORDER BY Location_Alias ")
     End Sub
 
+    ''' <summary>A location of a warehouse room (@p0, @p1) with the names of both, as the rack detail's setting grid shows them.</summary>
+    Private Const WithNames As String = " SELECT L.*, W.Description AS Warehouse_Name, R.Description AS Room_Name FROM ms_Location L " & _
+        " LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index " & _
+        " WHERE L.status_id <> -1 AND L.Warehouse_Index = @p0 AND L.Room_Index = @p1 "
+
     Public Sub SelectLocation(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Lock = @p2 " & _
+        Fill(WithNames & " AND Lock = @p2 " & _
              " ORDER BY Row, Depth, Level ", Warehouse_Index, Room_Index, Lock)
     End Sub
 
@@ -400,10 +405,10 @@ Public Class ms_Location
         Select2DToBeRackByDepthV2(Lock, Depth, Room_Index, Warehouse_Index, True)
     End Sub
 
-    ''' <summary>One depth of a rack, rows ascending or descending.</summary>
+    ''' <summary>One depth of a rack, level by level, rows ascending or descending.</summary>
     Public Sub Select2DToBeRackByDepthV2(ByVal Lock As String, ByVal Depth As Object, ByVal Room_Index As String, ByVal Warehouse_Index As String, ByVal SortAsc As Boolean)
         Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Depth = @p1 AND Room_Index = @p2 AND Warehouse_Index = @p3 " & _
-             " ORDER BY Row " & If(SortAsc, "ASC", "DESC") & ", Level ", Lock, CInt(Depth), Room_Index, Warehouse_Index)
+             " ORDER BY Level, CAST(Row AS int) " & If(SortAsc, "ASC", "DESC"), Lock, CInt(Depth), Room_Index, Warehouse_Index)
     End Sub
 
     ''' <summary>False when the rack's rows are set (Update_Sort) to run backwards.</summary>
@@ -417,7 +422,7 @@ Public Class ms_Location
     End Sub
 
     Public Sub SelectLocationLayoutIndex(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Layout_Index As String)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Layout_Index = @p2 ORDER BY Row, Depth, Level ", Warehouse_Index, Room_Index, Layout_Index)
+        Fill(WithNames & " AND Layout_Index = @p2 ORDER BY Row, Depth, Level ", Warehouse_Index, Room_Index, Layout_Index)
     End Sub
 
     Public Sub SelectLocationLock(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String)
@@ -425,11 +430,11 @@ Public Class ms_Location
     End Sub
 
     Public Sub SelectLocationLockByDepth(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String, ByVal Depth As Object)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Lock = @p2 AND Depth = @p3 ORDER BY Row, Level ", Warehouse_Index, Room_Index, Lock, CInt(Depth))
+        Fill(WithNames & " AND Lock = @p2 AND Depth = @p3 ORDER BY Row, Level ", Warehouse_Index, Room_Index, Lock, CInt(Depth))
     End Sub
 
     Public Sub SelectLocationLockByRow(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String, ByVal Row As Object)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Lock = @p2 AND Row = @p3 ORDER BY Depth, Level ", Warehouse_Index, Room_Index, Lock, CStr(Row))
+        Fill(WithNames & " AND Lock = @p2 AND Row = @p3 ORDER BY Depth, Level ", Warehouse_Index, Room_Index, Lock, CStr(Row))
     End Sub
 
     Public Sub SelectCurQtyByFloorloadLayoutIndex(ByVal Layout_Index As String)

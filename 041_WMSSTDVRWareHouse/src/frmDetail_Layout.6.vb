@@ -215,7 +215,7 @@ Partial Public Class frmDetail_Layout
         If tscbo.Items.Count > 0 Then
             ' WhDepth is 1-based and the combo index is 0-based; for example, depth 3 selects
             ' index 2. A WhDepth above the item count throws.
-            tscbo.SelectedIndex = CInt(WhDepth) - 1
+            tscbo.ComboBox.SelectedIndex = CInt(WhDepth) - 1
 
         End If
 

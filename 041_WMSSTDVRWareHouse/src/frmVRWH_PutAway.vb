@@ -526,7 +526,7 @@ Public Class frmVRWH_PutAway
                 ' The index is WhDepth - 1, which assumes depths are listed 1, 2, 3… in order. For
                 ' example, WhDepth "2" selects the second item. CInt throws if WhDepth is not
                 ' numeric.
-                tscbo.SelectedIndex = CInt(WhDepth) - 1
+                tscbo.ComboBox.SelectedIndex = CInt(WhDepth) - 1
             End If
         Catch ex As Exception
             Throw ex

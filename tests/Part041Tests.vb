@@ -169,6 +169,31 @@ Public Class Part041Tests
         Assert.Equal({"Information"}, messages)
     End Sub
 
+    ''' <summary>The rack detail (2D): the mouse over a bin shows it in the selected-bin boxes, and a click lists only that location's stock.</summary>
+    <Fact>
+    Public Sub RackDetail_PointingAtABinShowsIt_AndClickingListsItsStock()
+        For Each rl In {"11", "12", "21", "22"}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+                 "VALUES ('T041H" & rl & "', 'T041H-" & rl & "', 'T041HW', 'T041HR', 'T041HL', 'T041H', '" & rl(0) & "', 1, " & rl(1) & ", 100, " & If(rl(0) = rl(1), 30, 0) & ", 1, 1, 0)")
+        Next
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, status_id) VALUES ('T041HS', 'T041H-S', 0)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041HB1', 'T041H11', 'T041HS', 30), ('T041HB2', 'T041H22', 'T041HS', 60)")
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041H", .WhDepth = "1", .WhLayoutIndex = "T041HL", .WareHouseIndex = "T041HW", .WhRoomIndex = "T041HR"}
+            frm.Show()
+            Dim panel = CType(frm.Controls.Find("SplitContainer1", True)(0), SplitContainer).Panel1
+            Dim bin = panel.Controls.OfType(Of Microsoft.VisualBasic.PowerPacks.ShapeContainer).SelectMany(Function(c) c.Shapes.OfType(Of ucBin2D)).Single(Function(b) b.Location_Index = "T041H22")
+            Dim p = bin.Parent.Location + New Size(bin.Location) + New Size(bin.Width \ 2, bin.Height \ 2)
+            Dim target = panel.GetChildAtPoint(p)
+            Dim at As New MouseEventArgs(MouseButtons.Left, 1, p.X - target.Left, p.Y - target.Top, 0)
+            For Each handler In {"OnMouseMove", "OnMouseDown", "OnMouseClick"}
+                GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {at})
+            Next
+            Assert.Equal("T041H-22", frm.Controls.Find("txtLocation_alias", True)(0).Text)
+            Dim grid = CType(frm.Controls.Find("dgwDetailItem", True)(0), DataGridView)
+            Assert.Equal({60.0}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CDbl(r.Cells("Qty_Bal").Value)).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The dashboard's SKU filter: with Sku ticked, its button opens the product list and the SKU picked there fills the filter.</summary>
     <Fact>
     Public Sub Dashboard_SkuButton_FillsTheFilterWithThePickedSku()

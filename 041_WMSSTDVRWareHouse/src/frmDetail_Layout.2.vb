@@ -34,16 +34,7 @@ Partial Public Class frmDetail_Layout
         ' Any mode other than Floor takes the two-dimensional bin path.
         If AppMode <> Mode.Floor Then
             Bin_SetSelect2D()
-            ShapeContainer = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
-            ShapeContainer.Parent = SplitContainer1.Panel1
-            ShapeContainer.Location = New System.Drawing.Point(0, 0)
-            ShapeContainer.Margin = New System.Windows.Forms.Padding(0)
-            ShapeContainer.Name = "ShapeContainer"
-            ' Sized to Panel1 as it is at load time; no Dock or Anchor is set here, so the shape
-            ' area keeps that size.
-            ShapeContainer.Size = New System.Drawing.Size(SplitContainer1.Panel1.Width, SplitContainer1.Panel1.Height)
-            ShapeContainer.TabIndex = 0
-            ShapeContainer.TabStop = False
+            ShapeContainer = ShapeContainer1
             ' This toggles the designer's collapsed state rather than setting it, so the result
             ' depends on how Panel2 starts.
             SplitContainer1.Panel2Collapsed = Not SplitContainer1.Panel2Collapsed

@@ -75,9 +75,9 @@ Partial Public Class frmDetail_Layout
 #Region "Declare Variable"
 
     ''' <summary>
-    ''' This field is separate from ShapeContainer1 and is not WithEvents, so no Handles clause can
-    ''' bind to it. Its events need AddHandler. Inside this class the bare name ShapeContainer means
-    ''' this field, so the type must stay fully qualified.
+    ''' Outside Floor mode the load points this field at the designer's ShapeContainer1. It is not
+    ''' WithEvents, so no Handles clause can bind to it. Its events need AddHandler. Inside this
+    ''' class the bare name ShapeContainer means this field, so the type must stay fully qualified.
     ''' </summary>
     Private ShapeContainer As Microsoft.VisualBasic.PowerPacks.ShapeContainer
     ''' <summary>

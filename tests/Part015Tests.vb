@@ -333,7 +333,7 @@ Public Class Part015MasterDataTests
         End Using
         Assert.Equal({"0|0|0"}, Rows("SELECT Dimension_Hi, Dimension_Wd, Dimension_Len FROM ms_Package WHERE Package_Id = 'T015ZPK'"))
         Assert.Equal({"0|0"}, Rows("SELECT Unit_Volume, Price1 FROM ms_SKU WHERE Sku_Id = 'T015ZSKU'"))
-        Assert.Equal({"T015ZL|0|0|0|0"}, Rows("SELECT Location_Id, Current_Qty, Current_Volume, Current_Weight, Pallet_Current FROM ms_Location WHERE Location_Alias = 'T015ZL'"))
+        Assert.Equal({"T015ZL|0|0|0|0|1"}, Rows("SELECT Location_Id, Current_Qty, Current_Volume, Current_Weight, Pallet_Current, Action_Id FROM ms_Location WHERE Location_Alias = 'T015ZL'"))
     End Sub
     <Fact>
     Public Sub ProductionLineDialog_EditShowsItsDescriptionPlantAndDepartment()

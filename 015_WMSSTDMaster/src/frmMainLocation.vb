@@ -23,13 +23,14 @@ Public Class frmLocation_Des
         UseList("LocationType_Index", "SELECT LocationType_Index, Description FROM ms_LocationType WHERE ISNULL(Status_Id, 0) <> -1 ORDER BY LocationType_Id")
     End Sub
 
-    ''' <summary>A new location starts empty (its current quantity, volume, weight and pallets 0), its ID its alias.</summary>
+    ''' <summary>A new location starts empty (its current quantity, volume, weight and pallets 0) and active (Action_Id 1), its ID its alias.</summary>
     Public Overrides Function SaveRecord() As Boolean
         If SaveType = 0 Then
             For Each col As String In New String() {"Current_Qty", "Current_Volume", "Current_Weight", "Pallet_Current"}
                 FixedValues(col) = 0
             Next
             FixedValues("Location_Id") = Field("Location_Alias").Text.Trim
+            FixedValues("Action_Id") = 1
         End If
         Return MyBase.SaveRecord()
     End Function

@@ -233,7 +233,7 @@ Public Class Part041Tests
         Next
         Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041P" & sort, .WhDepth = "1", .WhLayoutIndex = "T041PL" & sort, .WareHouseIndex = "T041PW", .WhRoomIndex = "T041PR"}
             frm.Show()
-            Dim bins = CType(frm.Controls.Find("ShapeContainer", True)(0), Microsoft.VisualBasic.PowerPacks.ShapeContainer).Shapes.OfType(Of ucBin2D).Where(Function(b) b.Location_Index <> "").ToDictionary(Function(b) b.Row & b.Level, Function(b) b.Location)
+            Dim bins = CType(frm.Controls.Find("ShapeContainer1", True)(0), Microsoft.VisualBasic.PowerPacks.ShapeContainer).Shapes.OfType(Of ucBin2D).Where(Function(b) b.Location_Index <> "").ToDictionary(Function(b) b.Row & b.Level, Function(b) b.Location)
             Assert.Equal(bins("11").Y, bins("21").Y)
             Assert.Equal(bins("12").Y, bins("22").Y)
             Assert.True(bins("12").Y < bins("11").Y)

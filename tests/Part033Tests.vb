@@ -181,4 +181,16 @@ Public Class Part033Tests
         db.EXEC_Command()
         Assert.Equal("0", db.GetScalarOutput)
     End Sub
+
+    <Fact>
+    Public Sub WithdrawEnteredByHand_CarriesAWithdrawProcessDocumentType()
+        Dim lines As New DataTable
+        lines.Columns.Add("Sku_Index") : lines.Columns.Add("Total_Qty", GetType(Double))
+        lines.Rows.Add("0010000000007", 4)
+        Dim wth = New WMS_STD_OUTB_WithDraw.frmWithdrawAsset(WMS_STD_OUTB_WithDraw.frmWithdrawAsset.enuOperation_Type.ADDNEW).SaveWithdraw(lines, New Date(2024, 3, 2))
+        Dim db As New DBType_SQLServer With {.SetSQLString = "SELECT DT.Process_Id FROM tb_Withdraw W INNER JOIN ms_DocumentType DT ON DT.DocumentType_Index = W.DocumentType_Index " &
+                                             "WHERE W.Withdraw_Index = '" & wth & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.Scalar}
+        db.EXEC_Command()
+        Assert.Equal("2", db.GetScalarOutput)
+    End Sub
 End Class

@@ -770,6 +770,8 @@ INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, P
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000004', 'AJ', N'ปรับปรุงสินค้า', 4, 0, 'yyMM', '0000', 'AJ[Format_Date][Format_Running]', 'Adjust_No', 'admin')
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000013', 'BR', N'ยืมสินค้า', 13, 0, 'yyMM', '0000', 'BR[Format_Date][Format_Running]', 'Borrow_No', 'admin')
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, add_by) VALUES ('0019000000014', 'RT', N'คืนสินค้า', 14, 0, 'yyMM', '0000', 'RT[Format_Date][Format_Running]', 'BorrowReturn_No', 'admin')
+-- Withdrawals (2) are numbered WTH + running by their form (033 frmWithdrawAsset), which takes this type when none is given.
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000002', 'WTH', N'เบิกสินค้า', 2, 0, 'admin')
 -- Item-code transfers (15) are numbered TRC + year + running by their data layer.
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000015', 'TRC', N'โอนรหัสสินค้า', 15, 0, 'admin')
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Order_No', '0', 1)

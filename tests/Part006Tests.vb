@@ -160,6 +160,23 @@ Public Class Part006Tests
             Assert.Equal(60.0, CDbl(row("Free_Qty")))
         End Using
     End Sub
+
+    ''' <summary>The stock-age chart (opened from the inventory menu) puts a customer's SKU in the age bands of its receipts.</summary>
+    <Fact>
+    Public Sub StockAgeChart_PutsTheCustomersStockInTheAgeBandsOfItsReceipts()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T006SC', 'T006SC', 'T006 aged', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('T006SK', 'T006-AGED', 'T006SC')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('T006SO1', DATEADD(day, -10, GETDATE()), 'T006SC', 2), ('T006SO2', DATEADD(day, -45, GETDATE()), 'T006SC', 2)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Customer_Index, Qty_Bal) VALUES ('T006SB1', 'T006SK', 'T006SO1', 'T006SC', 7), ('T006SB2', 'T006SK', 'T006SO2', 'T006SC', 3)")
+        Using frm As New frmStockAge_Analysis
+            ShowWithoutMessages(frm)
+            Find(Of CheckBox)(frm, "chkCustomer").Checked = True
+            Find(Of ComboBox)(frm, "cboCustomer").SelectedValue = "T006SC"
+            Find(Of Button)(frm, "OK").PerformClick()
+            Dim row = DirectCast(Find(Of C1.Win.C1Chart.C1Chart)(frm, "chartStockAge").DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow).Single
+            Assert.Equal("T006-AGED|7|3|0|0", String.Join("|", row("SKU_ID"), row("QTY_Interval1"), row("QTY_Interval2"), row("QTY_Interval3"), row("QTY_Interval4")))
+        End Using
+    End Sub
     <Fact>
     Public Sub MasterReport_VehicleRegister_ShowsTheVehiclesWithTheirType()
         Exec("INSERT INTO ms_VehicleType (VehicleType_Index, Description) VALUES ('T006VT', '6 wheels')")

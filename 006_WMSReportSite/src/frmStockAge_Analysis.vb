@@ -64,7 +64,7 @@ Public Class frmStockAge_Analysis
             Dim sOrder As String = ""
             Dim sCriteria As String = ""
             Dim sSort As String = ""
-            Dim oService As Object = New Object
+            Dim oService As Object = New StockAge_Analysis
             Dim dt As DataTable = New DataTable
 
             Dim STR_Top As String = ""
@@ -94,14 +94,14 @@ Public Class frmStockAge_Analysis
 
             Select Case cboOrderBy.SelectedIndex
                 Case 0
-                    sCriteria = " DESC"
-                Case 1
                     sCriteria = " ASC"
+                Case 1
+                    sCriteria = " DESC"
             End Select
 
             If rdbOrderDate.Checked Then
                 ' Clause order matters: filter, then sort column, then direction. With no
-                ' customer, sort 0 and order 0, the string is " ORDER BY SKU_ID DESC".
+                ' customer, sort 0 and order 0, the string is " ORDER BY SKU_ID ASC".
                 oService.GetStockAgeAnalysisByOrderDate(STR_Top, sOrder & sSort & sCriteria)
             Else
                 oService.GetStockAgeAnalysisByMfgDate(STR_Top, sOrder & sSort & sCriteria)

@@ -77,9 +77,11 @@ FROM tb_BorrowReturnLocation BRL
      LEFT JOIN ms_Location TL ON TL.Location_Index = BRL.To_Location_Index
      LEFT JOIN ms_ItemStatus OS ON OS.ItemStatus_Index = BRL.Old_ItemStatus_Index
 GO
--- Asset balances with their location balance (serial numbers still in stock).
+-- Asset balances with their location balance (serial numbers still in stock): the stock-by-location screen (008
+-- frmAssetLocation) sums their quantity, weight and volume per balance, frmAssetManagement lists their numbers.
 CREATE VIEW [dbo].[VIEW_AssetLocationBalance] AS
 SELECT A.AssetLocationBalance_Index, A.Asset_No, A.Serial_No AS AssetSerial_No, A.Qty_Bal - A.ReserveQty AS Asset_Qty_Free,
+       A.Serial_No, A.Description, A.Status, A.Qty_Bal, A.Weight_Bal, A.Volume_Bal,
        LB.LocationBalance_Index, LB.Location_Index, L.Location_Alias, LB.Sku_Index, S.Sku_Id, LB.Customer_Index, LB.ItemStatus_Index
 FROM tb_AssetLocationBalance A
      INNER JOIN tb_LocationBalance LB ON LB.LocationBalance_Index = A.LocationBalance_Index

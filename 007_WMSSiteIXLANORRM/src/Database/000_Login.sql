@@ -403,6 +403,12 @@ UPDATE se_menuItem SET Visible = 0 WHERE menuItem_Name IN ('mnuReports_Serial', 
 'mnuReports_Serial5', 'mnuReports_Special_PerSite5', 'mnuReports_Special_PerSite8', 'mnuReports_Special_PerSite9', 'mnuReports_Special_PerSite10',
 'mnuReports_Stat_LocationInUseByZone', 'mnuReports_Stock_Value3', 'mnuReports_Stock_Value4', 'mnuReports_Stock_Value5')
 GO
+-- Other main-menu items with no screen in any part (README names them), with the QC group both of whose items are
+-- among them.
+UPDATE se_menuItem SET Visible = 0 WHERE menuItem_Name IN ('mnuJob_QCProcess', 'mnuJob_QCOrder', 'mnuJob_QCCertificate',
+'mnuJob_Import_Withdraw', 'mnuJob_Import_XML', 'mnuJob_SyncData', 'mnuRegister_Sync_Data', 'mnuOrdering_PurchaseOrder', 'mnuOrdering_Costing',
+'mnuAccount_ServiceReport1', 'mnuAccount_ServiceReport2', 'mnuReports_InventoryQtyItemStatus')
+GO
 INSERT INTO se_menuItem_Setting (group_index, menuItem_index, warehouse_index, Enable, Visible, add_by, add_branch, status_id)
 SELECT '0010000000000', menuItem_index, '1', 1, 1, 'admin', 1, 0 FROM se_menuItem
 GO

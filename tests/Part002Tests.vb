@@ -26,7 +26,7 @@ Public Class Part002Tests
         db.EXEC_Command()
     End Sub
 
-    ''' <summary>A withdrawal (status 1) of 4 picked from a balance of 10 that holds the 4 reserved.</summary>
+    ''' <summary>A withdrawal (status 1) of 4 picked from a balance of 10 that holds the 4 reserved, in a location (the balance's index) holding 10.</summary>
     Private Shared Function PickedWithdrawal(ByRef balance As String, ByRef sku As String) As String
         Dim wth = NewIndex()
         balance = NewIndex()
@@ -38,8 +38,9 @@ Public Class Part002Tests
              "VALUES ('" & wth & "', 'WN" & wth & "', '2024-03-01', '0010000000001', '0010000000050', 1)")
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Qty, Total_Qty, Status) " &
              "VALUES ('" & NewIndex() & "', '" & wth & "', '" & sku & "', 4, 4, 1)")
-        Exec("INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, Sku_Index, LocationBalance_Index, Qty, Total_Qty, Weight, Volume, Status) " &
-             "VALUES ('" & NewIndex() & "', '" & wth & "', '" & sku & "', '" & balance & "', 4, 4, 8, 0.4, 1)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Current_Qty, Current_Weight, Current_Volume) VALUES ('" & balance & "', 'L" & balance & "', 10, 20, 1)")
+        Exec("INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, Sku_Index, LocationBalance_Index, Location_Index, Qty, Total_Qty, Weight, Volume, Status) " &
+             "VALUES ('" & NewIndex() & "', '" & wth & "', '" & sku & "', '" & balance & "', '" & balance & "', 4, 4, 8, 0.4, 1)")
         Return wth
     End Function
 
@@ -52,6 +53,7 @@ Public Class Part002Tests
 
         Assert.Equal("6", Scalar("SELECT Qty_Bal FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
         Assert.Equal("0", Scalar("SELECT ReserveQty FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+        Assert.Equal("6|12", Scalar("SELECT CAST(Current_Qty AS varchar(20)) + '|' + CAST(Current_Weight AS varchar(20)) FROM ms_Location WHERE Location_Index = '" & balance & "'"))
         Assert.Equal("2", Scalar("SELECT Status FROM tb_Withdraw WHERE Withdraw_Index = '" & wth & "'"))
         Assert.Equal("4", Scalar("SELECT SUM(Qty_Out) FROM tb_Transaction WHERE Transaction_Id = 'WN" & wth & "'"))
     End Sub

@@ -93,6 +93,10 @@ Public Class WithdrawTransaction
                              " ReserveQty = ReserveQty - @Total_Qty, ReserveWeight = ReserveWeight - @Weight, ReserveVolume = ReserveVolume - @Volume, " & _
                              " ReserveQty_Item = ReserveQty_Item - @Item_Qty, ReserveOrderItem_Price = ReserveOrderItem_Price - @Price " & _
                              " WHERE LocationBalance_Index = @LocationBalance_Index ")
+                ' The location holds that much less, as a receipt's put-away adds it.
+                SQLServerCommand.Parameters.Add("@Location_Index", SqlDbType.VarChar, 13).Value = dr("Location_Index").ToString
+                ExecNonQuery(" UPDATE ms_Location SET Current_Qty = Current_Qty - @Total_Qty, Current_Weight = Current_Weight - @Weight, Current_Volume = Current_Volume - @Volume " & _
+                             " WHERE Location_Index = @Location_Index ")
 
                 Dim objAuto As New Sy_AutoNumber
                 With SQLServerCommand.Parameters

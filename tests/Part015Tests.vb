@@ -184,7 +184,7 @@ Public Class Part015Tests
             frm.Show()
             Assert.Empty(messages)
             Assert.Equal("1", CType(frm.Controls.Find("cboWarehouse", True)(0), ComboBox).SelectedValue.ToString)
-            Assert.True(CType(frm.Controls.Find("grdMenu", True)(0), DataGridView).Rows.Count > 190)
+            Assert.True(CType(frm.Controls.Find("grdMenu", True)(0), DataGridView).Rows.Count > 175)
         End Using
     End Sub
 

@@ -444,6 +444,22 @@ Public Class Part007MainWindowTests
         Assert.Equal("งานประจำวัน", thai)
     End Sub
     <Fact>
+    Public Sub ManagementReportItem_ShowsTheLauncherInAChildWindow()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        Dim launchers As Integer = -1
+        Dim opening As New Threading.Thread(
+            Sub()
+                Using frm As New frmMain
+                    Item(frm, "mnuReports_ManagementReport").PerformClick()
+                    launchers = frm.MdiChildren.Single().Controls.OfType(Of WMS_STD_REPORT_Design.ucManagementReport_Menu).Count
+                End Using
+            End Sub) With {.IsBackground = True}
+        opening.SetApartmentState(Threading.ApartmentState.STA)
+        opening.Start()
+        Assert.True(opening.Join(60000), "the menu item stopped (an error message?)")
+        Assert.Equal(1, launchers)
+    End Sub
+    <Fact>
     Public Sub LogOff_AnsweredYes_BringsTheSignInBackWithoutEndingTheProgram()
         Dim loginVisible As Boolean = False, mainOpen As Boolean = True
         Dim database As String = W_Module.WV_ConnectionString

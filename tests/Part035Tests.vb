@@ -65,6 +65,19 @@ Public Class Part035Tests
         Assert.Equal("TRUCK-1", row("Truck_No").ToString)
         Assert.Equal(3.0, CDbl(row("Total_Qty")))
     End Sub
+    ''' <summary>The delivery tracking report (management report's Delivery KPI): the customer's sales order with the date
+    ''' of the withdrawal picked for it.</summary>
+    <Fact>
+    Public Sub DeliveryTracking_ListsTheSalesOrder_WithItsWithdrawalDate()
+        Exec("INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, SalesOrder_Date, Customer_Index, Process_Id, Status) VALUES ('T035SO', 'T035-SO', '2031-06-01', 'T035TC', 10, 2)")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Customer_Index, Status) VALUES ('T035TW', 'T035-TW', '2031-06-02 09:00:00', 'T035TC', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, DocumentPlan_Index) VALUES ('T035TI', 'T035TW', 'T035S', 'T035SO')")
+        Dim ds = New Loading_Report_TM().Report_TMSO_Tracking(" AND Process_ID = 10 AND Customer_index ='T035TC'", "")
+        Dim row = ds.Tables("VIEW_RPT_TMSO_Tracking").Rows.Cast(Of DataRow).Single
+        Assert.Equal("T035-SO", row("SalesOrder_No").ToString)
+        Assert.Equal(New Date(2031, 6, 2, 9, 0, 0), CDate(row("Withdraw_Date")))
+    End Sub
+
     ''' <summary>The stock-by-product-group graph (mnuReports_Special_PerSite3) filtered by its ticked customer.</summary>
     <Fact>
     Public Sub InventoryByProductGroup_FiltersByTheTickedCustomer()

@@ -226,12 +226,6 @@ Partial Public Class frmMain
             WMS_STD_Master.W_Language.W_MSG_Error(Exp.Message)
         End Try
     End Sub
-    Private Sub mnuReports_ManagementReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_ManagementReport.Click
-        Try
-        Catch Exp As Exception
-            WMS_STD_Master.W_Language.W_MSG_Error(Exp.Message)
-        End Try
-    End Sub
     '#End Region
 
     '#End Region

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The report menu's items: each opens its report screen of part 006 (WMS_Report_Site), 008 or 035 as a child
-''' window through ShowReport, in the order the other menu items in frmMain.4.vb follow; 035's graph viewer,
-''' which closes itself in its Load when it finds nothing, opens as a dialog (ShowDialogOf).
+''' window through ShowReport (035's management-report launcher, a UserControl, in a plain window), in the order
+''' the other menu items in frmMain.4.vb follow; 035's graph viewer, which closes itself in its Load when it finds
+''' nothing, opens as a dialog (ShowDialogOf).
 ''' </summary>
 Partial Class frmMain
 
@@ -218,5 +219,13 @@ Partial Class frmMain
 
     Private Sub mnuReports_Special_PerSite7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite7.Click
         ShowReport(Function() New WMS_STD_REPORT_Design.frmAverageAgingReportbyProductGroup)
+    End Sub
+
+    Private Sub mnuReports_ManagementReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_ManagementReport.Click
+        ShowReport(Function()
+                       Dim frm As New Form With {.Text = mnuReports_ManagementReport.Text, .AutoSize = True}
+                       frm.Controls.Add(New WMS_STD_REPORT_Design.ucManagementReport_Menu)
+                       Return frm
+                   End Function)
     End Sub
 End Class

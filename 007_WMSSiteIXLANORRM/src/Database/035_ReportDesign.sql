@@ -1,4 +1,4 @@
--- Part 035 (report designer screens): the views its searches read.
+-- Part 035 (report designer screens): the views its searches read, the settings and report rows its report screens need.
 
 -- Withdrawn items with their withdrawal, SKU, package, status and location
 -- (035 frmTracking "withdraw" search, 002 tb_WithdrawItem.SearchWithDrawAssetItemLocation).
@@ -39,4 +39,20 @@ LEFT JOIN ms_Customer_Shipping CS ON W.Customer_Shipping_Index = CS.Customer_Shi
 LEFT JOIN ms_SKU SKU ON WIL.Sku_Index = SKU.Sku_Index
 LEFT JOIN ms_Product P ON SKU.Product_Index = P.Product_Index
 WHERE W.Status <> -1 AND WIL.Serial_No IS NOT NULL AND WIL.Serial_No <> ''
+GO
+
+-- The receipts that count as new stock in the no-receiving report (035 frmNoReceivingItemSummary, its Process_ID 1):
+-- the receive document type.
+CREATE TABLE [dbo].[config_Rpt_NoMovement](
+	[Process_ID] [int] NULL,
+	[DocumentType_Index] [varchar](13) NULL
+)
+GO
+INSERT INTO config_Rpt_NoMovement (Process_ID, DocumentType_Index) VALUES (1, '0019000000001')
+GO
+-- The delivery reports frmReportViewerMain_TM loads by name (Process_Id 0 and not visible: no print menu lists them).
+INSERT INTO config_Report (Report_Name, Report_Group, Seq, DataSet_Name, DataTable_Name, View_Name, Report_Path, Description, Process_Id, IsVisible) VALUES
+('TMSO_DELIVERYTRACKING', 'WMS_STD_REPORT_Design', 1, 'dsTMSO', 'VIEW_RPT_TMSO_Tracking', 'VIEW_RPT_TMSO_Tracking', 'rptTMSO_DeliveryTracking.rpt', N'TMSO_DELIVERYTRACKING', 0, 0),
+('TMSO_MANIFESTTRACKING', 'WMS_STD_REPORT_Design', 2, 'dsTMSO', 'VIEW_RPT_TMSO_Tracking', 'VIEW_RPT_TMSO_Tracking', 'rptTMSO_ManifestTracking.rpt', N'TMSO_MANIFESTTRACKING', 0, 0),
+('TMSO_SUMMARY', 'WMS_STD_REPORT_Design', 3, 'dsTMSO', 'VIEW_RPT_TMSO_Summary', 'VIEW_RPT_SHARP_TMSO_Summary', 'rptTMSO_Summary.rpt', N'TMSO_SUMMARY', 0, 0)
 GO

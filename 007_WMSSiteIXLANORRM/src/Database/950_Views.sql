@@ -1688,11 +1688,15 @@ CREATE TABLE [dbo].[VIEW_RPT_SHARP_SpaceUtilizationbyProductGroupAndGrade](
 	[ProductType] [varchar](100) NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_SHARP_TMSO_Summary](
-	[SalesOrder_Date] [datetime] NULL,
-	[SalesOrder_No] [nvarchar](255) NULL,
-	[VIEW_RPT_TMSO_Summary] [varchar](100) NULL
-)
+-- The delivery summary (035 frmTMSO_Summary, filtered by order date, expected delivery, consignee and despatch status):
+-- each live sales or transport order with its delivery status, delivery time and the trip that carries it.
+CREATE VIEW [dbo].[VIEW_RPT_SHARP_TMSO_Summary] AS
+SELECT D.*, SO.Time_DeliveryToDestination, TM.TransportManifest_No, TM.Vehicle_License_No AS Vehicle_No
+FROM VIEW_SalesOrder_DeliveryResult D
+INNER JOIN tb_SalesOrder SO ON SO.SalesOrder_Index = D.SalesOrder_Index
+LEFT JOIN tb_TransportManifestItem I ON I.SalesOrder_Index = D.SalesOrder_Index AND ISNULL(I.Status, 0) <> -1
+LEFT JOIN tb_TransportManifest TM ON TM.TransportManifest_Index = I.TransportManifest_Index
+WHERE ISNULL(SO.Status, 0) <> -1
 GO
 CREATE TABLE [dbo].[VIEW_RPT_SOREPORT](
 	[SalesOrder_Index] [varchar](13) NULL
@@ -1702,9 +1706,16 @@ CREATE TABLE [dbo].[VIEW_RPT_SoSearch](
 	[Process_Id] [int] NULL
 )
 GO
-CREATE TABLE [dbo].[VIEW_RPT_TMSO_Tracking](
-	[SalesOrder_Date] [datetime] NULL
-)
+-- Delivery and document-return times against their plan (035 frmTMSO_DeliveryTracking_Withdraw: sales orders, process
+-- 10; frmTMSO_ManifestTracking: transport orders, 25): each live order with its customer, consignee, expected and actual
+-- delivery and document times, and the date of the last withdrawal picked for it.
+CREATE VIEW [dbo].[VIEW_RPT_TMSO_Tracking] AS
+SELECT T.*, SO.Time_DocPickup, SO.Time_DeliveryToDestination, SO.Time_DocReturnedToOwner, SO.Time_DocConfirmedByOwner,
+       (SELECT MAX(W.Withdraw_Date) FROM tb_Withdraw W WHERE W.Status <> -1 AND W.Withdraw_Index IN
+               (SELECT WI.Withdraw_Index FROM tb_WithdrawItem WI WHERE WI.DocumentPlan_Index = T.SalesOrder_Index)) AS Withdraw_Date
+FROM VIEW_SalesOrder_DeliveryResult T
+INNER JOIN tb_SalesOrder SO ON SO.SalesOrder_Index = T.SalesOrder_Index
+WHERE ISNULL(SO.Status, 0) <> -1
 GO
 -- An invoice's storage charge day by day (frmInvoice's storage tab, tb_InvoiceItem.getServiceCharge_Invoice): the
 -- days frmStorageChargeDaily_Calculate saved, with the names of their units.

@@ -122,6 +122,20 @@ Public Class Part006Tests
         Assert.Equal(3.0, CDbl(first("Sum_Qty_Out")))
     End Sub
 
+    ''' <summary>The year view of the month-year balance (management report): each month's in and out summed over its
+    ''' days, its balance the last day's.</summary>
+    <Fact>
+    Public Sub SummaryInOut_YearView_SumsEachMonthsDays_AndEndsOnItsLastBalance()
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2032-03-01', 'T006Y1', 1, 5, 0, 5)")
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2032-03-02', 'T006Y1', 1, 2, 3, 4)")
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2032-04-01', 'T006Y1', 1, 0, 1, 3)")
+        Dim inOut As New RPT_In_Out
+        inOut.GetQtyIN_IN_OUT_CrossTab(New Date(2032, 1, 1), "1", " AND Customer_Index = 'T006Y1'", "", "QTY", 1, 1, "YEAR")
+        Dim grid = inOut.DataTable
+        Assert.Equal({7.0, 3.0, 4.0}, {CDbl(grid.Rows(0)("Col_3")), CDbl(grid.Rows(1)("Col_3")), CDbl(grid.Rows(2)("Col_3"))})
+        Assert.Equal(3.0, CDbl(grid.Rows(2)("Col_4")))
+    End Sub
+
     <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")

@@ -87,8 +87,6 @@ Public Class RPT_In_Out
         Dim j As Integer = 0
         Dim strCol As String = ""
         Try
-            Dim tmpStr As String
-            tmpStr = pstrWHERE
             Select Case SelectReportBy.ToUpper
                 Case "YEAR"
                     j = 12
@@ -117,64 +115,28 @@ Public Class RPT_In_Out
                         Case "QTY"
                             Dim QtyIn As Double 'แถวที่ 1
                             Dim QtyOut As Double 'แถวที่ 2
-                            Dim dblSumSKU As Double 'แถวที่ 3
                             QtyIn = _dataTable.Rows(i).Item("Sum_Qty_In").ToString
                             QtyOut = _dataTable.Rows(i).Item("Sum_Qty_Out").ToString
-                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = QtyIn
-                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = QtyOut
+                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += QtyIn
+                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += QtyOut
 
-                            If i = 0 Then
-
-                                dblSumSKU = 0
-                                dblSumSKU = GetLastBalance(CDate(strYear.Year & "/" & strMonth & "/01"), tmpStr, pstrRequest)
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dblSumSKU
-                            Else
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i - 1).Item(strCol).ToString) + (QtyIn - QtyOut)
-                            End If
-                            Dim d As Double = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString())
-                            If d = 0 Then
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = QtyIn
-                            End If
+                            dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = _dataTable.Rows(i).Item("Sum_QtyBal")
                         Case "Weight"
                             Dim WeightIn As Double 'แถวที่ 1
                             Dim WeightOut As Double 'แถวที่ 2
-                            Dim dblSumSKU As Double 'แถวที่ 3
                             WeightIn = _dataTable.Rows(i).Item("Sum_Weight_In").ToString
                             WeightOut = _dataTable.Rows(i).Item("Sum_Weight_Out").ToString
-                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = WeightIn
-                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = WeightOut
-                            If i = 0 Then
-
-                                dblSumSKU = 0
-                                dblSumSKU = GetLastBalance(CDate(strYear.Year & "/" & strMonth & "/01"), tmpStr, pstrRequest)
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dblSumSKU
-                            Else
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i - 1).Item(strCol).ToString) + (WeightIn - WeightOut)
-                            End If
-                            Dim d As Double = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString())
-                            If d = 0 Then
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = WeightIn
-                            End If
+                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += WeightIn
+                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += WeightOut
+                            dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = _dataTable.Rows(i).Item("Sum_WeightBal")
                         Case "Vol"
                             Dim VolumeIn As Double 'แถวที่ 1
                             Dim VolumeOut As Double 'แถวที่ 2
-                            Dim dblSumSKU As Double 'แถวที่ 3
                             VolumeIn = _dataTable.Rows(i).Item("Sum_Volume_In").ToString
                             VolumeOut = _dataTable.Rows(i).Item("Sum_Volume_Out").ToString
-                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = VolumeIn
-                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = VolumeOut
-                            If i = 0 Then
-
-                                dblSumSKU = 0
-                                dblSumSKU = GetLastBalance(CDate(strYear.Year & "/" & strMonth & "/01"), tmpStr, pstrRequest)
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dblSumSKU
-                            Else
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i - 1).Item(strCol).ToString) + (VolumeIn - VolumeOut)
-                            End If
-                            Dim d As Double = dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString())
-                            If d = 0 Then
-                                dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = VolumeIn
-                            End If
+                            dt_CrossTab.Rows(0).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += VolumeIn
+                            dt_CrossTab.Rows(1).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) += VolumeOut
+                            dt_CrossTab.Rows(2).Item("Col_" & _dataTable.Rows(i).Item(strCol).ToString()) = _dataTable.Rows(i).Item("Sum_VolumeBal")
                     End Select
                 End With
 

@@ -12,8 +12,8 @@ Public Class frmSummaryInOut
 #Region "Event control"
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         Try
-            ' Reset on every click because Display switches the thread culture to th-TH for month
-            ' names and leaves it set.
+            ' Display works in en-GB and switches the thread culture to th-TH for its Thai month names;
+            ' en-GB (the program's, set by frmMain) is put back after it for the screens opened next.
             Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-GB")
             If rdbMonthly.Checked = True Then
                 Display("MONTH")
@@ -27,6 +27,7 @@ Public Class frmSummaryInOut
             Else
                 ChartSummaryInOut.ChartGroups.Group0.ChartType = Chart2DTypeEnum.XYPlot
             End If
+            Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-GB")
         Catch ex As Exception
             W_MSG_Error(ex.ToString())
         End Try

@@ -337,6 +337,12 @@ Public Module TSql
                     tok.Text = "sql_" & tok.Text.ToLowerInvariant()
                 ElseIf tok.IsWord("DATEADD", "DATEDIFF", "DATEPART", "DATENAME") AndAlso At(t, arg).Kind = "i"c Then
                     t(arg) = New Token("s"c, "'" & t(arg).Text.ToLowerInvariant() & "'")
+                    If tok.IsWord("DATEDIFF") Then
+                        ' DATEDIFF is an int: CAST(... AS INTEGER) makes it compare with '1' as a number, as SQL Server does.
+                        t.Insert(Closing(t, nx) + 1, New Token("i"c, " AS INTEGER)"))
+                        t.InsertRange(k, {New Token("i"c, "CAST"), New Token("p"c, "(")})
+                        k += 2
+                    End If
                 ElseIf tok.IsWord("CONVERT") Then
                     ' CONVERT(type, expr[, style]) -> convert('type', expr[, style])
                     Dim comma = arg

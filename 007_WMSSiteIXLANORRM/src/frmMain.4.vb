@@ -146,13 +146,7 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:btnTransferOrder_Click"
     Private Sub btnTransferOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransferOrder.Click
         Try
-            Call CloseAllChildForm()
-            ToolStripContainer_main.Visible = False
-
-            Dim frm As New CaltaZo.frmMovement_TAG
-
-            frm.MdiParent = Me
-            frm.Show()
+            ShowReport(Function() New CaltaZo.frmMovement_TAG)
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -180,13 +174,7 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:btnStockCount_Click"
     Private Sub btnStockCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStockCount.Click
         Try
-            Call CloseAllChildForm()
-            ToolStripContainer_main.Visible = False
-
-            Dim frm As New WMS_SM_VR_WareHouse.frmVRWH_DashBoard_Print
-
-            frm.MdiParent = Me
-            frm.Show()
+            ShowReport(Function() New WMS_SM_VR_WareHouse.frmVRWH_DashBoard_Print)
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -671,13 +659,7 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuWMS_SpaceUtilization_Click"
     Private Sub mnuWMS_SpaceUtilization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWMS_SpaceUtilization.Click
         Try
-            Call CloseAllChildForm()
-            ToolStripContainer_main.Visible = False
-
-            Dim frm As New WMS_Report_Site.frmSpaceUtilization
-
-            frm.MdiParent = Me
-            frm.Show()
+            ShowReport(Function() New WMS_Report_Site.frmSpaceUtilization)
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.ToString)
@@ -724,18 +706,7 @@ Partial Public Class frmMain
 
 #Region "ToolStripContainer_main:mnuInventory_StockByLocation_Click"
     Private Sub mnuInventory_StockByLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInventory_StockByLocation.Click
-        Try
-            Call CloseAllChildForm()
-            ToolStripContainer_main.Visible = False
-
-            Dim frm As New CaltaZo.frmAssetLocation
-
-            frm.MdiParent = Me
-            frm.Show()
-
-        Catch ex As Exception
-            W_Language.W_MSG_Error(ex.Message)
-        End Try
+        ShowReport(Function() New CaltaZo.frmAssetLocation)
     End Sub
 #End Region
 
@@ -776,13 +747,7 @@ Partial Public Class frmMain
 #Region "ToolStripContainer_main:mnuInventory_GraphStockAgeAnalysis_Click"
     Private Sub mnuInventory_GraphStockAgeAnalysis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInventory_GraphStockAgeAnalysis.Click
         Try
-            Call CloseAllChildForm()
-            ToolStripContainer_main.Visible = False
-
-            Dim frm As New WMS_Report_Site.frmStockAge_Analysis
-
-            frm.MdiParent = Me
-            frm.Show()
+            ShowReport(Function() New WMS_Report_Site.frmStockAge_Analysis)
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.ToString)

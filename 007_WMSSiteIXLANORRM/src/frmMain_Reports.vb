@@ -6,6 +6,7 @@
 ''' </summary>
 Partial Class frmMain
 
+    ''' <summary>Opens the screen as the only child window (frmMain.4.vb's single-screen items call it too).</summary>
     Private Sub ShowReport(ByVal newForm As Func(Of Form))
         Try
             Call CloseAllChildForm()

@@ -167,9 +167,11 @@ Public Class frmWithdrawAsset
         Dim strWithdraw_Index As String = objAuto.getSys_Value("Withdraw_Index")
         Dim strWithdraw_No As String = New Sy_DocumentNumber().getAuto_DocumentNumber("WTH", "Withdraw_No", "tb_Withdraw")
         ' With none from a sales order or reservation (entered by hand) it takes the first document type of the withdraw process, as the receipt takes its process's first.
-        Dim objDocType As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.LOADED)
-        objDocType.getDocumentType(2)
-        If _DocumentType_Index = "" AndAlso objDocType.DataTable.Rows.Count > 0 Then _DocumentType_Index = objDocType.DataTable.Rows(0)("DocumentType_Index").ToString
+        If _DocumentType_Index = "" Then
+            Dim objDocType As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.LOADED)
+            objDocType.getDocumentType(2)
+            If objDocType.DataTable.Rows.Count > 0 Then _DocumentType_Index = objDocType.DataTable.Rows(0)("DocumentType_Index").ToString
+        End If
         Dim lstItem_Index As New List(Of String)
         Dim lstLocation_Index As New List(Of String)
         For i As Integer = 0 To dtLines.Rows.Count - 1

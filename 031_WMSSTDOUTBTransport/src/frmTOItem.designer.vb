@@ -529,7 +529,6 @@ Partial Class frmTOItem
         Me.Controls.Add(Me.txtTotal)
         Me.Label1.Name = "Label1"
         Me.Label1.Location = New System.Drawing.Point(8, 346)
-        Me.Label1.Text = "el1"
         Me.Label1.Size = New System.Drawing.Size(230, 20)
         Me.Controls.Add(Me.Label1)
         Me.grbPrintReport.Name = "grbPrintReport"

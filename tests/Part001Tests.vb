@@ -105,6 +105,14 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub OtherProductTypes_OfARoomWithNoStock_GiveNoRow()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, status_id) VALUES ('T001OT', 'T001-OT', 'T001OW', 'T001OR', 0)")
+        Dim loc As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
+        loc.SearchLocation_Summary_ProductType_NoTop4("T001OW", "T001OR", loc.SearchLocation_Summary_ProductType_Top4("T001OW", "T001OR"))
+        Assert.Equal(0, loc.GetDataTable.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Score_IsSavedOnEveryLocationOfTheList()
         Dim list As New List(Of ms_Location) From {NewLocation("T001-S1", "T001L3", 5)}
         Call New ms_Location(ms_Location.enuOperation_Type.Insert, list).Insert()

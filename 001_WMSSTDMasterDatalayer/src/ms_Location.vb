@@ -549,7 +549,7 @@ Public Class ms_Location
     Public Sub SearchLocation_Summary_ProductType_NoTop4(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Top4 As String)
         Fill(" SELECT 'Other' AS ProductType_Des, COUNT(DISTINCT ms_Location.Location_Index) * 100.0 / " & SQL_ROOM_LOCATIONS & " AS Percent_All_ProductType " & _
              SQL_USED_BY_SKU.Replace("WHERE", "INNER JOIN ms_Product ON ms_SKU.Product_Index = ms_Product.Product_Index WHERE") & _
-             If(Top4 <> "", " AND ms_Product.ProductType_Index NOT IN (" & Top4 & ") ", ""), Warehouse_Index, Room_Index)
+             If(Top4 <> "", " AND ms_Product.ProductType_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room_Index ", Warehouse_Index, Room_Index)
     End Sub
 
     Private Shared Function QuotedList(ByVal dt As DataTable, ByVal column As String) As String

@@ -42,6 +42,26 @@ Public Class Part035Tests
         Assert.Equal("PL-9", row("str4").ToString)
     End Sub
 
+    ''' <summary>The tracking screen's withdrawal search shows the lines' weight under Net.Wt and their volume under Volume, totals too.</summary>
+    <Fact>
+    Public Sub Tracking_WithdrawSearch_ShowsWeightAndVolumeInTheirOwnColumns()
+        InsertMasters()
+        InsertWithdrawal("T035W", 1)
+        Exec("UPDATE tb_WithdrawItemLocation SET Weight = 10, Volume = 0.1 WHERE WithdrawItemLocation_Index = 'T035WL1'")
+        Exec("UPDATE tb_WithdrawItemLocation SET Weight = 28, Volume = 0.28 WHERE WithdrawItemLocation_Index = 'T035WL2'")
+        Using frm As New frmTracking
+            GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+            CType(frm.Controls.Find("cboDocType", True)(0), ComboBox).SelectedIndex = 1
+            frm.Controls.Find("txtDocType", True)(0).Text = "T035W-WD"
+            GetType(frmTracking).GetMethod("btnSearch_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+            Dim row = CType(frm.Controls.Find("grdWithdrawItemLocation", True)(0), DataGridView).Rows(0)
+            Assert.Equal(38.0, CDbl(row.Cells("OutWeight").Value))
+            Assert.Equal(0.38, CDbl(row.Cells("OutVolume").Value))
+            Assert.Equal("38.0000", frm.Controls.Find("txtSumNet_Wt", True)(0).Text)
+            Assert.Equal("0.3800", frm.Controls.Find("txtSumVolume", True)(0).Text)
+        End Using
+    End Sub
+
     ''' <summary>A cancelled withdrawal is not tracked.</summary>
     <Fact>
     Public Sub Tracking_WithdrawSearch_LeavesOutACancelledWithdrawal()

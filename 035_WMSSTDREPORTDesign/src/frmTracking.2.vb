@@ -376,8 +376,8 @@ Partial Public Class frmTracking
                     .Rows(i).Cells("OutQty").Value = dt.Rows(i)("Qty").ToString
                     .Rows(i).Cells("OutWithdraw_Package").Value = dt.Rows(i)("Sku_PackageDescription").ToString
                     .Rows(i).Cells("OutTotalQty").Value = dt.Rows(i)("Total_Qty").ToString
-                    .Rows(i).Cells("OutVolume").Value = dt.Rows(i)("WeightOut").ToString
-                    .Rows(i).Cells("OutWeight").Value = dt.Rows(i)("VolumeOut").ToString
+                    .Rows(i).Cells("OutVolume").Value = dt.Rows(i)("VolumeOut").ToString
+                    .Rows(i).Cells("OutWeight").Value = dt.Rows(i)("WeightOut").ToString
                     .Rows(i).Cells("OutItemStatus").Value = dt.Rows(i)("ItemStatus_Description").ToString
                     .Rows(i).Cells("OutWithdrawItemLocation_Add_By").Value = dt.Rows(i)("Add_By").ToString
                     .Rows(i).Cells("OutMfg_Date").Value = Format(CDate(dt.Rows(i)("Mfg_Date")), "dd/MM/yyyy").ToString

@@ -78,6 +78,23 @@ Public Class Part035Tests
         Assert.Equal(New Date(2031, 6, 2, 9, 0, 0), CDate(row("Withdraw_Date")))
     End Sub
 
+    ''' <summary>The transport summary (btnMgntTP3): its status list offers the transport status a manifest gives its orders,
+    ''' and the summary filtered by it lists the order under that status's name.</summary>
+    <Fact>
+    Public Sub TransportSummary_StatusList_OffersTheStatusAManifestGivesItsOrders()
+        Exec("INSERT INTO tb_SalesOrder (SalesOrder_Index, SalesOrder_No, SalesOrder_Date, Process_Id, Status, Status_Manifest) VALUES ('T035MS', 'T035-MS', '2031-07-01', 10, 2, 1)")
+        Dim item As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifestItem(WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = "T035MI", .SalesOrder_Index = "T035MS", .Process_Id = 10}
+        Dim header As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest(WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}
+        Call New WMS_STD_OUTB_Transport_Datalayer.ManifestTransaction(WMS_STD_OUTB_Transport_Datalayer.ManifestTransaction.enuOperation_Type.Add, header, New List(Of WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifestItem) From {item}).SaveData()
+        Using frm As New frmTMSO_Summary
+            frm.Show()
+            Dim status = CType(frm.Controls.Find("cboDocumentStatus", True)(0), ComboBox)
+            status.SelectedValue = header.Status
+            Dim row = New Loading_Report_TM().Report_TMSO_Summary(" AND SalesOrder_No = 'T035-MS' AND Status_Manifest = '" & CStr(status.SelectedValue) & "'").Tables(0).Rows.Cast(Of DataRow).Single
+            Assert.Equal(status.Text, row("Status_Manifest_Desc").ToString)
+        End Using
+    End Sub
+
     ''' <summary>The stock-by-product-group graph (mnuReports_Special_PerSite3) filtered by its ticked customer.</summary>
     <Fact>
     Public Sub InventoryByProductGroup_FiltersByTheTickedCustomer()

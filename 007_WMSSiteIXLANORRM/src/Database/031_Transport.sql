@@ -40,6 +40,16 @@ INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status
 GO
 INSERT INTO config_TransportDespatchStatus (Status, Description, Despatch_Status, DespatchDc_Status, DeliveryResult_Status) VALUES (7, 'Returned, waiting for a truck', 1, 1, 0)
 GO
+-- A sales order's transport statuses (process 24, Status_Manifest as above): the transport summary's status filter and
+-- the status text of the sales-order views.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 1, 'Waiting for truck', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 2, 'Waiting for redelivery', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 3, 'Loaded, loading not confirmed', 3, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 4, 'Not delivered', 4, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 5, 'Delivered', 5, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 6, 'On the truck', 6, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 7, 'Returned, waiting for a truck', 7, 0)
+GO
 CREATE TABLE [dbo].[svms_TransportFuelPriceCalendar](
 	[TransportFuelPriceCalendar_Index] varchar(13) NOT NULL,
 	[Setup_Year] int NULL,

@@ -50,6 +50,9 @@ INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) V
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 6, 'On the truck', 6, 0)
 INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (24, 7, 'Returned, waiting for a truck', 7, 0)
 GO
+-- The truck-load form takes a new manifest's index from this key.
+INSERT INTO Sy_Temp_AutoNumber (Sys_Key, Sys_Value) VALUES ('TransportManifest_Index', 'T000000000000')
+GO
 CREATE TABLE [dbo].[svms_TransportFuelPriceCalendar](
 	[TransportFuelPriceCalendar_Index] varchar(13) NOT NULL,
 	[Setup_Year] int NULL,

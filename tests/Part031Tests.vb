@@ -73,6 +73,24 @@ Public Class Part031Tests
     End Sub
 
     <Fact>
+    Public Sub TruckLoadForm_TwoNewManifests_AreBothSaved()
+        Dim indexes As New List(Of String)
+        For i = 1 To 2
+            Using frm As New frmTransportLoadDoc(frmTransportLoadDoc.Manifest_Mode.ADD)
+                Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
+                oTM.getSO_Totruck(" AND 1 = 0 ", 0, "", False)
+                frm.dataTable = oTM.DataTable
+                MessagesClosed(frm, Sub()
+                                        frm.Show()
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    End Sub)
+                indexes.Add(frm.TransportManifest_Index)
+            End Using
+        Next
+        Assert.Equal("2", Part030Tests.Scalar("SELECT COUNT(*) FROM tb_TransportManifest WHERE TransportManifest_Index IN ('" & indexes(0) & "', '" & indexes(1) & "')"))
+    End Sub
+
+    <Fact>
     Public Sub MoveItem_PutsTheItemOnTheOtherManifest()
         Dim itemIndex As String = ""
         SaveManifest(itemIndex)

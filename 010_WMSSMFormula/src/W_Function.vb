@@ -143,13 +143,31 @@ Public Class W_Function
     ''' </summary>
     ''' <summary>Puts Cell in place of the row's cell in the named column (a row's own list in a combo column). Mono's
     ''' cell collection inserts on an indexed set, shifting the later cells one column on, so the old cell is then
-    ''' taken out. The grid's combo cells then keep the picked item's value (ComboValuePicked).</summary>
+    ''' taken out. The grid's combo cells then keep the picked item's value (ComboValuePicked) and show the item's
+    ''' text (ComboItemText).</summary>
     Public Shared Sub SetGridCell(ByVal Row As System.Windows.Forms.DataGridViewRow, ByVal ColumnName As String, ByVal Cell As System.Windows.Forms.DataGridViewCell)
         Dim i As Integer = Row.DataGridView.Columns(ColumnName).Index
         Row.Cells(i) = Cell
         If Row.Cells.Count > Row.DataGridView.Columns.Count Then Row.Cells.RemoveAt(i + 1)
         RemoveHandler Row.DataGridView.CellValueChanged, AddressOf ComboValuePicked
         AddHandler Row.DataGridView.CellValueChanged, AddressOf ComboValuePicked
+        RemoveHandler Row.DataGridView.CellFormatting, AddressOf ComboItemText
+        AddHandler Row.DataGridView.CellFormatting, AddressOf ComboItemText
+    End Sub
+
+    ''' <summary>Mono paints a combo cell's value (e.g. a package's index): the grid's combo cells show the item's
+    ''' DisplayMember text instead; the value stays. Mono gives a combo column's list only to the rows added after it
+    ''' is set: a row already there takes the column's list here.</summary>
+    Private Shared Sub ComboItemText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+        Dim Cell = If(e.RowIndex < 0, Nothing, TryCast(sender.Rows(e.RowIndex).Cells(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxCell))
+        Dim Column = TryCast(sender.Columns(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxColumn)
+        If Cell Is Nothing Then Exit Sub
+        If Cell.DataSource Is Nothing AndAlso Column IsNot Nothing Then Cell.DisplayMember = Column.DisplayMember : Cell.ValueMember = Column.ValueMember : Cell.DataSource = Column.DataSource
+        If Cell.DataSource Is Nothing OrElse Cell.ValueMember = "" Then Exit Sub
+        For Each Item In System.Windows.Forms.ListBindingHelper.GetList(Cell.DataSource)
+            Dim Props = System.ComponentModel.TypeDescriptor.GetProperties(Item)
+            If Object.Equals(e.Value, Props(Cell.ValueMember).GetValue(Item)) Then e.Value = Props(Cell.DisplayMember).GetValue(Item) : e.FormattingApplied = True : Exit Sub
+        Next
     End Sub
 
     ''' <summary>Mono commits a combo cell edited by hand with its editing combo's text (it raises no CellParsing), e.g.

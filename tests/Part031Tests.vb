@@ -223,7 +223,7 @@ Public Class Part031Tests
     End Sub
 
     <Fact>
-    Public Sub DeliveryOrderForm_APackagePickedInALinesCombo_IsThePackagesIndex()
+    Public Sub DeliveryOrderForm_APackagePickedInALinesCombo_IsThePackagesIndex_ShownByItsName()
         Dim sku = Part030Tests.NewIndex()
         Dim box = Part030Tests.NewIndex()
         Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Price1, Package_Index, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 2, '" & sku & "', 0)")
@@ -245,26 +245,7 @@ Public Class Part031Tests
                                     grd.EndEdit()
                                 End Sub)
             Assert.Equal(box, grd.Rows(0).Cells("Col_UOM").Value)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub DeliveryOrderForm_ALinesPackageCell_ShowsThePackagesName()
-        Dim sku = Part030Tests.NewIndex()
-        Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Price1, Package_Index, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 2, '" & sku & "', 0)")
-        Part030Tests.Scalar("INSERT INTO ms_Package (Package_Index, Package_Id, Description, status_id) VALUES ('" & sku & "', 'PCS', 'Piece', 0)")
-        Part030Tests.Scalar("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & sku & "', '" & sku & "', '" & sku & "', 1, 0)")
-        Using frm As New frmTOItem With {.objStatus = frmTOItem.enuOperation_Type.Create}
-            Dim grd = CType(frm.Controls.Find("grdSOItem", True)(0), DataGridView)
-            MessagesClosed(frm, Sub()
-                                    frm.Show()
-                                    grd.CurrentCell = grd.Rows(0).Cells("Col_SKU_ID")
-                                    grd.BeginEdit(True)
-                                    grd.EditingControl.Text = sku
-                                    grd.EndEdit()
-                                    Application.DoEvents()
-                                End Sub)
-            Assert.Equal("Piece", grd.Rows(0).Cells("Col_UOM").FormattedValue)
+            Assert.Equal("BOX", grd.Rows(0).Cells("Col_UOM").FormattedValue)
         End Using
     End Sub
 

@@ -159,8 +159,9 @@ Public Class W_Function
     ''' DisplayMember text instead; the value stays. Mono gives a combo column's list only to the rows added after it
     ''' is set: a row already there takes the column's list here.</summary>
     Private Shared Sub ComboItemText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
-        Dim Cell = If(e.RowIndex < 0, Nothing, TryCast(sender.Rows(e.RowIndex).Cells(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxCell))
-        Dim Column = TryCast(sender.Columns(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxColumn)
+        Dim Grid As System.Windows.Forms.DataGridView = sender
+        Dim Cell = If(e.RowIndex < 0, Nothing, TryCast(Grid.Rows(e.RowIndex).Cells(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxCell))
+        Dim Column = TryCast(Grid.Columns(e.ColumnIndex), System.Windows.Forms.DataGridViewComboBoxColumn)
         If Cell Is Nothing Then Exit Sub
         If Cell.DataSource Is Nothing AndAlso Column IsNot Nothing Then Cell.DisplayMember = Column.DisplayMember : Cell.ValueMember = Column.ValueMember : Cell.DataSource = Column.DataSource
         If Cell.DataSource Is Nothing OrElse Cell.ValueMember = "" Then Exit Sub

@@ -106,7 +106,7 @@ Public Class Part001Tests
 
     <Fact>
     Public Sub OtherProductTypes_OfARoomWithNoStock_GiveNoRow()
-        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, status_id) VALUES ('T001OT', 'T001-OT', 'T001OW', 'T001OR', 0)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, status_id) VALUES ('T001OT', 'T001-OT', 'T001OW', 'T001OR', 0)")
         Dim loc As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
         loc.SearchLocation_Summary_ProductType_NoTop4("T001OW", "T001OR", loc.SearchLocation_Summary_ProductType_Top4("T001OW", "T001OR"))
         Assert.Equal(0, loc.GetDataTable.Rows.Count)
@@ -212,7 +212,7 @@ Public Class Part001ScoreTests
     <Fact>
     Public Sub ScoreQueries_GiveTheRowsDepthAndLevelCounts_AndTheLocationAtADepthAndLevel()
         Dim db As New DBType_SQLServer
-        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, status_id) " &
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Row, Depth, Level, status_id) " &
                           "VALUES ('T001S12','T001S12','T001SW','T001SR','L',1,1,2,0),('T001S21','T001S21','T001SW','T001SR','L',1,2,1,0)"
         db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
         db.EXEC_Command()

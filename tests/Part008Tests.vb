@@ -184,7 +184,7 @@ Public Class Part008Tests
         Dim k = NewIndex().Substring(0, 11)
         For Each statement In {"INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('" & k & "', '" & k & "', 'Mover', 0)",
                                "INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description) VALUES ('" & k & "', 0, '1', 'R', 'Room')",
-                               "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Max_Qty, Current_Qty, Current_Weight, Current_Volume, status_id) VALUES ('" & k & "A', '" & k & "A', '1', '" & k & "', 0, 15, 0, 0, 0), ('" & k & "B', '" & k & "B', '1', '" & k & "', 0, 0, 0, 0, 0), ('" & k & "C', '" & k & "C', '1', '" & k & "', 0, 0, 0, 0, 0)",
+                               "INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Max_Qty, Current_Qty, Current_Weight, Current_Volume, status_id) VALUES ('" & k & "A', '" & k & "A', '1', '" & k & "', 0, 15, 0, 0, 0), ('" & k & "B', '" & k & "B', '1', '" & k & "', 0, 0, 0, 0, 0), ('" & k & "C', '" & k & "C', '1', '" & k & "', 0, 0, 0, 0, 0)",
                                "INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & k & "', 'RC" & k & "', '2024-05-02', '" & k & "', 2)",
                                "INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Tag_No, Sku_Index, Order_Index, PLot, ItemStatus_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Recieve_Package, Ratio) VALUES " &
                                "('" & k & "1', '" & k & "A', '" & k & "1', '0010000000007', '" & k & "', 'P1', '0010000000003', 10, 0, 0, 10, 1), ('" & k & "2', '" & k & "A', '" & k & "2', '0010000000008', '" & k & "', 'P2', '0010000000003', 5, 0, 0, 5, 1)"}
@@ -217,7 +217,7 @@ Public Class Part008Tests
         Assert.Equal(k & "B", Scalar("SELECT Location_Index FROM tb_LocationBalance WHERE Tag_No = '" & k & "1'"))
         Assert.Equal("3", Scalar("SELECT Qty_Bal FROM tb_LocationBalance WHERE Tag_No = '" & k & "2' AND Location_Index = '" & k & "A'"))
         Assert.Equal("2", Scalar("SELECT Qty_Bal FROM tb_LocationBalance WHERE Tag_No = '" & k & "2-I' AND Location_Index = '" & k & "C'"))
-        Assert.Equal("3|10|2", Scalar("SELECT CAST(SUM(CASE WHEN Location_Index = '" & k & "A' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "B' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "C' THEN Current_Qty ELSE 0 END) AS varchar(9)) FROM ms_Location WHERE Room_Index = '" & k & "'"))
+        Assert.Equal("3|10|2", Scalar("SELECT CAST(SUM(CASE WHEN Location_Index = '" & k & "A' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "B' THEN Current_Qty ELSE 0 END) AS varchar(9)) + '|' + CAST(SUM(CASE WHEN Location_Index = '" & k & "C' THEN Current_Qty ELSE 0 END) AS varchar(9)) FROM ms_Location WHERE Room = '" & k & "'"))
         Assert.Equal("4|12|12", Scalar("SELECT CAST(COUNT(*) AS varchar(5)) + '|' + CAST(SUM(Qty_In) AS varchar(9)) + '|' + CAST(SUM(Qty_Out) AS varchar(9)) FROM tb_Transaction WHERE Process_Id = 3 AND Customer_Index = '" & k & "'"))
         Assert.Equal("2", Scalar("SELECT COUNT(*) FROM VIEW_MovementSummary WHERE Movement_Index = '" & index & "'"))
     End Sub

@@ -27,7 +27,7 @@ Public Class Part011Tests
         Execute("INSERT INTO ms_Warehouse (Warehouse_Index, Warehouse_Id, Description, status_id) VALUES ('P011WH0000001', '!011', N'Dashboard', 0)")
         Execute("INSERT INTO ms_Room (Room_Index, Warehouse_Index, Room_Id, Description, Seq, status_id) VALUES ('P011RM0000001', 'P011WH0000001', 'R1', N'Room 1', 1, 0)")
         For Each location In {"'P011LC0000001', 'A1', 5, 1", "'P011LC0000002', 'A2', 0, 0"}
-            Execute("INSERT INTO ms_Location (Location_Index, Location_Id, Current_Qty, Action_Id, Warehouse_Index, Room_Index, status_id) VALUES (" & location & ", 'P011WH0000001', 'P011RM0000001', 0)")
+            Execute("INSERT INTO ms_Location (Location_Index, Location_Id, Current_Qty, Action_Id, Warehouse_Index, Room, status_id) VALUES (" & location & ", 'P011WH0000001', 'P011RM0000001', 0)")
         Next
         ' The stock on A1: one SKU of one product type and customer.
         Execute("INSERT INTO ms_Product (Product_Index, ProductType_Index, Product_Id, Product_Name_th, Product_Name_en) VALUES ('P011PD0000001', 'P011PT0000001', 'PD1', N'Product', N'Product')")

@@ -133,4 +133,19 @@ Public Class Part035Tests
             Assert.Equal(7.0, CDbl(row("Qty_bal")))
         End Using
     End Sub
+
+    ''' <summary>Space Usage by Bay (the management launcher's btnMgntWH1) for one room: a row per bay (lock) of that room with its pallets used and free.</summary>
+    <Fact>
+    Public Sub SpaceUsageByBay_ListsTheRoomsBays_WithPalletsUsedAndFree()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Max_Pallet, status_id) VALUES ('T035B1', 'B-1', 'T035W', 'T035R1', 'T035BA', 2, 0), " &
+             "('T035B2', 'B-2', 'T035W', 'T035R1', 'T035BA', 2, 0), ('T035B3', 'B-3', 'T035W', 'T035R1', 'T035BB', 3, 0), ('T035B4', 'B-4', 'T035W', 'T035R2', 'T035BC', 5, 0)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Tag_No, Qty_Bal) VALUES ('T035BL1', 'T035B1', 'T035-T1', 4), ('T035BL4', 'T035B4', 'T035-T4', 6)")
+        Using frm As New frmSpaceUtilization_By_LocationRack2
+            CType(frm.Controls.Find("chkStore", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource = New List(Of String) From {"T035R1"}
+            Dim condition = CStr(GetType(frmSpaceUtilization_By_LocationRack2).GetMethod("ConditionQueryString", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim rows = New Repor_Customize_Graph().Report_SpaceUtilization_By_LocationRack2("", condition).Tables(0).Rows.Cast(Of DataRow)
+            Assert.Equal({"T035BA 1 4 3", "T035BB 0 3 3"}, rows.Select(Function(r) String.Join(" ", {"Lock", "Count_tag", "Max_Pallet", "FreeBin"}.Select(Function(c) r(c).ToString))).ToArray)
+        End Using
+    End Sub
 End Class

@@ -106,7 +106,7 @@ Public Class Part041Tests
         For k = 1 To 3
             Exec("INSERT INTO ms_Layout (Layout_Index, ControlType, ObjectName, ObjectType, BackColor, BackGroundImageLayout, SizeWidth, SizeHeight, LocationX, LocationY, status_id, Room_Index, Warehouse_Index) " &
                  "VALUES ('T041DL" & k & "', 'RECTANGLE', 'Rack" & k & "', 'Rack_horizontal', -16776961, 3, 150, 40, 40, " & k * 70 & ", 0, 'T041DR', 'T041DW')")
-            Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Room_Index, Layout_Index, Max_Qty, Current_Qty, Action_Id, status_id) " &
+            Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Room, Layout_Index, Max_Qty, Current_Qty, Action_Id, status_id) " &
                  "VALUES ('T041DL" & k & "', 'T041DW', 'T041DR', 'T041DL" & k & "', 100, " & If(k < 3, k * 40, 0) & ", 1, 0)")
         Next
         Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041DB1', 'T041DL1', 'T041DS', 40), ('T041DB2', 'T041DL2', 'T041DS', 80)")
@@ -140,7 +140,7 @@ Public Class Part041Tests
     <Fact>
     Public Sub RackDetail_OpensOnTheLock_AndAStockedLocationOffersOnlyActiveOrBlocked()
         For Each rl In {"11", "12", "21", "22"}
-            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
                  "VALUES ('T041K" & rl & "', 'T041K-" & rl & "', 'T041KW', 'T041KR', 'T041KL', 'T041K', '" & rl(0) & "', 1, " & rl(1) & ", 100, " & If(rl = "11", 15, 0) & ", 1, 2, 0)")
         Next
         Dim messages As New List(Of String)
@@ -173,7 +173,7 @@ Public Class Part041Tests
     <Fact>
     Public Sub RackDetail_PointingAtABinShowsIt_AndClickingListsItsStock()
         For Each rl In {"11", "12", "21", "22"}
-            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
                  "VALUES ('T041H" & rl & "', 'T041H-" & rl & "', 'T041HW', 'T041HR', 'T041HL', 'T041H', '" & rl(0) & "', 1, " & rl(1) & ", 100, " & If(rl(0) = rl(1), 30, 0) & ", 1, 1, 0)")
         Next
         Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, status_id) VALUES ('T041HS', 'T041H-S', 0)")
@@ -228,7 +228,7 @@ Public Class Part041Tests
     <InlineData(1)>
     Public Sub RackDetail2D_PutsEachBinAtItsRowAndLevel(ByVal sort As Integer)
         For Each rl In {"11", "12", "21", "22"}
-            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, Sort, status_id) " &
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, Sort, status_id) " &
                  "VALUES ('T041P" & sort & rl & "', 'P-" & rl & "', 'T041PW', 'T041PR', 'T041PL" & sort & "', 'T041P" & sort & "', '" & rl(0) & "', 1, " & rl(1) & ", 100, 0, 1, 2, " & sort & ", 0)")
         Next
         Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041P" & sort, .WhDepth = "1", .WhLayoutIndex = "T041PL" & sort, .WareHouseIndex = "T041PW", .WhRoomIndex = "T041PR"}
@@ -248,7 +248,7 @@ Public Class Part041Tests
     Public Sub RackDetailSettingGrid_NamesTheWarehouseAndRoom()
         Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041NW', 0, 'North store', 'NW')")
         Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041NR', 0, 'T041NW', 'NR', 'Cold room', 1)")
-        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
              "VALUES ('T041N1', 'N-11', 'T041NW', 'T041NR', 'T041NL', 'T041N', '1', 1, 1, 100, 0, 1, 1, 0)")
         Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041N", .WhDepth = "1", .WhLayoutIndex = "T041NL", .WareHouseIndex = "T041NW", .WhRoomIndex = "T041NR"}
             frm.Show()
@@ -256,6 +256,41 @@ Public Class Part041Tests
             Dim row = CType(frm.Controls.Find("grdLocationType", True)(0), DataGridView).Rows(0)
             Assert.Equal({"North store", "Cold room"}, {row.Cells("col_WareHouse").FormattedValue, row.Cells("col_Room").FormattedValue})
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The dashboard's block dialog (เบิก/ห้ามเบิก) lists the rack's locations of its lock and level with their warehouse and room
+    ''' names, ticked when blocked; Save blocks a ticked one and frees an unticked one.
+    ''' </summary>
+    <Fact>
+    Public Sub BlockDialog_ListsTheRacksLocations_TickedWhenBlocked_AndSaveSetsEachRow()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041CW', 0, 'Config store', 'CW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041CR', 0, 'T041CW', 'CR', 'Config room', 1)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Action_Id, status_id) VALUES " &
+             "('T041C1', 'C-11', 'T041CW', 'T041CR', 'T041CL', 'T041C', '1', 1, 1, 3, 0), ('T041C2', 'C-21', 'T041CW', 'T041CR', 'T041CL', 'T041C', '2', 1, 1, 1, 0), " &
+             "('T041C3', 'C-12', 'T041CW', 'T041CR', 'T041CL', 'T041C', '1', 1, 2, 1, 0)")
+        Dim messages As New List(Of String)
+        Using frm As New frmVRWH_DashBoadConfig(frmVRWH_DashBoadConfig.enuOperation_Type.Block) With {.Layout_Index = "T041CL", .WareHouse_Index = "T041CW", .Room_Index = "T041CR"},
+              closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Dim grid = CType(frm.Controls.Find("grdLocation", True)(0), DataGridView)
+            Assert.Equal({"C-11 Config store Config room True", "C-21 Config store Config room False"},
+                         grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {"col_Location_Alias", "col_Warehouse", "col_Room", "chkSelect"}.Select(Function(c) r.Cells(c).Value.ToString))).ToArray)
+            grid.Rows(0).Cells("chkSelect").Value = False
+            grid.Rows(1).Cells("chkSelect").Value = True
+            CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        End Using
+        Dim saved As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.SEARCH)
+        saved.SearchLocation_Layout("T041CL")
+        Assert.Equal({"C-11 1", "C-12 1", "C-21 3"}, saved.GetDataTable.AsEnumerable.Select(Function(r) r("Location_Alias").ToString & " " & r("Action_Id").ToString).ToArray)
+        Assert.Equal({WMS_STD_Master.W_Language.GetMessage("1")(0)}, messages)
     End Sub
 
 End Class

@@ -133,7 +133,7 @@ Public Class ms_Location
         End Set
     End Property
 
-    ''' <summary>The room index (ms_Location.Room_Index).</summary>
+    ''' <summary>The room index (ms_Location.Room).</summary>
     Public Property Room() As String
         Get
             Return _Room
@@ -302,8 +302,8 @@ Public Class ms_Location
 
     ''' <summary>A location of a warehouse room (@p0, @p1) with the names of both, as the rack detail's setting grid shows them.</summary>
     Private Const WithNames As String = " SELECT L.*, W.Description AS Warehouse_Name, R.Description AS Room_Name FROM ms_Location L " & _
-        " LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index " & _
-        " WHERE L.status_id <> -1 AND L.Warehouse_Index = @p0 AND L.Room_Index = @p1 "
+        " LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index LEFT JOIN ms_Room R ON R.Room_Index = L.Room " & _
+        " WHERE L.status_id <> -1 AND L.Warehouse_Index = @p0 AND L.Room = @p1 "
 
     Public Sub SelectLocation(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String)
         Fill(WithNames & " AND Lock = @p2 " & _
@@ -314,9 +314,11 @@ Public Class ms_Location
         Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Layout_Index = @p0 ORDER BY Row, Depth, Level ", Layout_Index)
     End Sub
 
-    ''' <summary>Locations in the given state (Action_Id), with the caller's conditions.</summary>
+    ''' <summary>The locations the caller's conditions select, with their warehouse and room names (WareName, Roomname); chkSelect ticks those in the given state (Action_Id).</summary>
     Public Sub Search_DataAllLocation_ByConfig(ByVal strWhere As String, ByVal Active As enuOperation_Active)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Action_Id = @p0 " & strWhere & " ORDER BY Location_Alias ", CInt(Active))
+        Fill(" SELECT * FROM (SELECT CAST(CASE WHEN L.Action_Id = @p0 THEN 1 ELSE 0 END AS bit) AS chkSelect, L.*, W.Description AS WareName, R.Description AS Roomname " & _
+             " FROM ms_Location L LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index LEFT JOIN ms_Room R ON R.Room_Index = L.Room) A " & _
+             " WHERE status_id <> -1 " & strWhere & " ORDER BY Location_Alias ", CInt(Active))
     End Sub
 
     ''' <summary>Locations in one state (Action_Id).</summary>
@@ -338,7 +340,7 @@ Public Class ms_Location
     End Sub
 
     Public Sub Search_Lock(ByVal Warehouse_Index As String, ByVal Room_Index As String)
-        Fill(" SELECT DISTINCT Lock FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 ORDER BY Lock ", Warehouse_Index, Room_Index)
+        Fill(" SELECT DISTINCT Lock FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 ORDER BY Lock ", Warehouse_Index, Room_Index)
     End Sub
 
     Public Sub SelectLock(ByVal Warehouse_Index As String, ByVal Room_Index As String)
@@ -346,20 +348,20 @@ Public Class ms_Location
     End Sub
 
     Public Sub Search_Level(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String)
-        Fill(" SELECT DISTINCT Level FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Lock = @p2 ORDER BY Level ", Warehouse_Index, Room_Index, Lock)
+        Fill(" SELECT DISTINCT Level FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 AND Lock = @p2 ORDER BY Level ", Warehouse_Index, Room_Index, Lock)
     End Sub
 
     Public Sub SelectRow(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Lock As String)
-        Fill(" SELECT DISTINCT Row FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Lock = @p2 ORDER BY Row ", Warehouse_Index, Room_Index, Lock)
+        Fill(" SELECT DISTINCT Row FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 AND Lock = @p2 ORDER BY Row ", Warehouse_Index, Room_Index, Lock)
     End Sub
 
     Public Sub SelectDepth_Level(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Row As String)
-        Fill(" SELECT MAX(Depth) AS NumDepth, MAX(Level) AS NumLevel FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 AND Row = @p2 ", Warehouse_Index, Room_Index, Row)
+        Fill(" SELECT MAX(Depth) AS NumDepth, MAX(Level) AS NumLevel FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 AND Row = @p2 ", Warehouse_Index, Room_Index, Row)
     End Sub
 
     ''' <summary>The location at one depth and level of a row (with its score).</summary>
     Public Sub SelectViewScore(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Row As String, ByVal Depth As Integer, ByVal Level As Integer)
-        Fill(" SELECT Location_Index, Location_Alias, Score FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 " & _
+        Fill(" SELECT Location_Index, Location_Alias, Score FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 " & _
              " AND Row = @p2 AND Depth = @p3 AND Level = @p4 ", Warehouse_Index, Room_Index, Row, Depth, Level)
     End Sub
 #End Region
@@ -386,19 +388,19 @@ Public Class ms_Location
     End Sub
 
     Public Sub Select3dMaxToBeRackByLock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String)
-        Fill(" SELECT MAX(CAST(Row AS int)) AS MaxRow, MAX(Depth) AS MaxDepth, MAX(Level) AS MaxLevel FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index)
+        Fill(" SELECT MAX(CAST(Row AS int)) AS MaxRow, MAX(Depth) AS MaxDepth, MAX(Level) AS MaxLevel FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index)
     End Sub
 
     Public Sub SelectRowToBeRackByLock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String)
-        Fill(" SELECT DISTINCT Row FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ORDER BY Row ", Lock, Room_Index, Warehouse_Index)
+        Fill(" SELECT DISTINCT Row FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room = @p1 AND Warehouse_Index = @p2 ORDER BY Row ", Lock, Room_Index, Warehouse_Index)
     End Sub
 
     Public Sub SelectDepthToBeRackByLock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String)
-        Fill(" SELECT DISTINCT Depth FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ORDER BY Depth ", Lock, Room_Index, Warehouse_Index)
+        Fill(" SELECT DISTINCT Depth FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room = @p1 AND Warehouse_Index = @p2 ORDER BY Depth ", Lock, Room_Index, Warehouse_Index)
     End Sub
 
     Public Sub Select2DToBeRackByRow(ByVal Lock As String, ByVal Row As Object, ByVal Room_Index As String, ByVal Warehouse_Index As String)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Row = @p1 AND Room_Index = @p2 AND Warehouse_Index = @p3 ORDER BY Depth, Level ", Lock, CStr(Row), Room_Index, Warehouse_Index)
+        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Row = @p1 AND Room = @p2 AND Warehouse_Index = @p3 ORDER BY Depth, Level ", Lock, CStr(Row), Room_Index, Warehouse_Index)
     End Sub
 
     Public Sub Select2DToBeRackByDepth(ByVal Lock As String, ByVal Depth As Object, ByVal Room_Index As String, ByVal Warehouse_Index As String)
@@ -407,13 +409,13 @@ Public Class ms_Location
 
     ''' <summary>One depth of a rack, level by level, rows ascending or descending.</summary>
     Public Sub Select2DToBeRackByDepthV2(ByVal Lock As String, ByVal Depth As Object, ByVal Room_Index As String, ByVal Warehouse_Index As String, ByVal SortAsc As Boolean)
-        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Depth = @p1 AND Room_Index = @p2 AND Warehouse_Index = @p3 " & _
+        Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Depth = @p1 AND Room = @p2 AND Warehouse_Index = @p3 " & _
              " ORDER BY Level, CAST(Row AS int) " & If(SortAsc, "ASC", "DESC"), Lock, CInt(Depth), Room_Index, Warehouse_Index)
     End Sub
 
     ''' <summary>False when the rack's rows are set (Update_Sort) to run backwards.</summary>
     Public Function getSortAsc_Lock(ByVal Lock As String, ByVal Room_Index As String, ByVal Warehouse_Index As String) As Boolean
-        Return ScalarInt(" SELECT ISNULL(MAX(Sort), 0) FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room_Index = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index) = 0
+        Return ScalarInt(" SELECT ISNULL(MAX(Sort), 0) FROM ms_Location WHERE status_id <> -1 AND Lock = @p0 AND Room = @p1 AND Warehouse_Index = @p2 ", Lock, Room_Index, Warehouse_Index) = 0
     End Function
 
     ''' <summary>Sets the row order of the locations of a layout (True: backwards).</summary>
@@ -507,16 +509,16 @@ Public Class ms_Location
              " SUM(CASE WHEN Action_Id = 2 THEN 1 ELSE 0 END) AS isReserv, " & _
              " SUM(CASE WHEN Action_Id = 0 THEN 1 ELSE 0 END) AS isNonActive, " & _
              " SUM(CASE WHEN Action_Id = 1 THEN 1 ELSE 0 END) AS Action_Id " & _
-             " FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1 GROUP BY Warehouse_Index, Room_Index ", Warehouse_Index, Room_Index)
+             " FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1 GROUP BY Warehouse_Index, Room ", Warehouse_Index, Room_Index)
     End Sub
 
     Private Const SQL_USED_BY_SKU As String = _
         " FROM tb_LocationBalance INNER JOIN ms_Location ON tb_LocationBalance.Location_Index = ms_Location.Location_Index " & _
         " INNER JOIN ms_SKU ON tb_LocationBalance.Sku_Index = ms_SKU.Sku_Index " & _
-        " WHERE tb_LocationBalance.Qty_Bal > 0 AND ms_Location.Warehouse_Index = @p0 AND ms_Location.Room_Index = @p1 "
+        " WHERE tb_LocationBalance.Qty_Bal > 0 AND ms_Location.Warehouse_Index = @p0 AND ms_Location.Room = @p1 "
 
     Private Const SQL_ROOM_LOCATIONS As String = _
-        " NULLIF((SELECT COUNT(*) FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room_Index = @p1), 0) "
+        " NULLIF((SELECT COUNT(*) FROM ms_Location WHERE status_id <> -1 AND Warehouse_Index = @p0 AND Room = @p1), 0) "
 
     ''' <summary>
     ''' The four customers using most locations of the room (Customer_Name, Percent_All_Customer);
@@ -533,7 +535,7 @@ Public Class ms_Location
     ''' <summary>All other customers together, as one row named "Other" (none when no other customer's stock is in the room).</summary>
     Public Sub Search_SpacUse_ByCustomer_NotTop4(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Top4 As String)
         Fill(" SELECT 'Other' AS Customer_Name, COUNT(DISTINCT ms_Location.Location_Index) * 100.0 / " & SQL_ROOM_LOCATIONS & " AS Percent_All_Customer " & _
-             SQL_USED_BY_SKU & If(Top4 <> "", " AND ms_SKU.Customer_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room_Index ", Warehouse_Index, Room_Index)
+             SQL_USED_BY_SKU & If(Top4 <> "", " AND ms_SKU.Customer_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room ", Warehouse_Index, Room_Index)
     End Sub
 
     ''' <summary>The four product types using most locations (ProductType_Des, Percent_All_ProductType); returns their indexes as a quoted list.</summary>
@@ -549,7 +551,7 @@ Public Class ms_Location
     Public Sub SearchLocation_Summary_ProductType_NoTop4(ByVal Warehouse_Index As String, ByVal Room_Index As String, ByVal Top4 As String)
         Fill(" SELECT 'Other' AS ProductType_Des, COUNT(DISTINCT ms_Location.Location_Index) * 100.0 / " & SQL_ROOM_LOCATIONS & " AS Percent_All_ProductType " & _
              SQL_USED_BY_SKU.Replace("WHERE", "INNER JOIN ms_Product ON ms_SKU.Product_Index = ms_Product.Product_Index WHERE") & _
-             If(Top4 <> "", " AND ms_Product.ProductType_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room_Index ", Warehouse_Index, Room_Index)
+             If(Top4 <> "", " AND ms_Product.ProductType_Index NOT IN (" & Top4 & ") ", "") & " GROUP BY ms_Location.Warehouse_Index, ms_Location.Room ", Warehouse_Index, Room_Index)
     End Sub
 
     Private Shared Function QuotedList(ByVal dt As DataTable, ByVal column As String) As String
@@ -603,7 +605,7 @@ Public Class ms_Location
     Public Function Insert() As Boolean
         For Each obj As ms_Location In _objLocationList
             obj.Location_Index = New Sy_AutoNumber().getSys_Value("Location_Index")
-            Execute(" INSERT INTO ms_Location (Location_Index, Location_Id, Location_Alias, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, " & _
+            Execute(" INSERT INTO ms_Location (Location_Index, Location_Id, Location_Alias, Warehouse_Index, Room, Lock, Row, Depth, Level, " & _
                     " LocationType_Index, Zone_Index, Layout_Index, Max_Qty, Max_Volume, Max_Weight, Max_Pallet, Action_Id, " & _
                     " Current_Qty, Current_Volume, Current_Weight, Pallet_Current, status_id, add_by, add_date) " & _
                     " VALUES (@p0, @p1, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, 0, 0, 0, 0, 0, @p16, getdate()) ", Values(obj))
@@ -628,7 +630,7 @@ Public Class ms_Location
     End Function
 
     Private Sub UpdateLocation(ByVal obj As ms_Location)
-        Execute(" UPDATE ms_Location SET Location_Alias = @p1, Warehouse_Index = @p2, Room_Index = @p3, Lock = @p4, Row = @p5, Depth = @p6, " & _
+        Execute(" UPDATE ms_Location SET Location_Alias = @p1, Warehouse_Index = @p2, Room = @p3, Lock = @p4, Row = @p5, Depth = @p6, " & _
                 " Level = @p7, LocationType_Index = @p8, Zone_Index = @p9, Layout_Index = @p10, Max_Qty = @p11, Max_Volume = @p12, " & _
                 " Max_Weight = @p13, Max_Pallet = @p14, Action_Id = @p15, update_by = @p16, update_date = getdate() " & _
                 " WHERE Location_Index = @p0 ", Values(obj))
@@ -661,10 +663,10 @@ Public Class ms_Location
         Dim newLayout As String = New Sy_AutoNumber().getSys_Value("Layout_Index")
         Fill(" SELECT * FROM ms_Location WHERE status_id <> -1 AND Layout_Index = @p0 ", Layout_Index)
         For Each dr As DataRow In _dataTable.Copy.Rows
-            Execute(" INSERT INTO ms_Location (Location_Index, Location_Id, Location_Alias, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, " & _
+            Execute(" INSERT INTO ms_Location (Location_Index, Location_Id, Location_Alias, Warehouse_Index, Room, Lock, Row, Depth, Level, " & _
                     " LocationType_Index, Zone_Index, Layout_Index, Max_Qty, Max_Volume, Max_Weight, Max_Pallet, Action_Id, " & _
                     " Current_Qty, Current_Volume, Current_Weight, Pallet_Current, status_id, add_by, add_date) " & _
-                    " SELECT @p1, @p2, @p2, Warehouse_Index, Room_Index, Lock, Row, Depth, Level, LocationType_Index, Zone_Index, @p3, " & _
+                    " SELECT @p1, @p2, @p2, Warehouse_Index, Room, Lock, Row, Depth, Level, LocationType_Index, Zone_Index, @p3, " & _
                     " Max_Qty, Max_Volume, Max_Weight, Max_Pallet, 1, 0, 0, 0, 0, 0, @p4, getdate() FROM ms_Location WHERE Location_Index = @p0 ", _
                     dr("Location_Index").ToString, New Sy_AutoNumber().getSys_Value("Location_Index"), dr("Location_Alias").ToString & "-" & Count, newLayout, W_Module.WV_UserName)
         Next

@@ -3,7 +3,7 @@ Public Class frmMainLocation
     Inherits frmMasterList_Base
 
     Public Sub New()
-        MyBase.New("ตำแหน่งจัดเก็บ", "ms_Location", "Location_Index", "Location_Alias", "ตำแหน่ง", "Warehouse_Index", "คลังสินค้า", "Room_Index", "ห้อง", "Lock", "ล็อค", "Row", "แถว", "Depth", "ลึก", "Level", "ชั้น", "Zone_Index", "โซน", "LocationType_Index", "ประเภทตำแหน่ง", "Max_Qty", "จำนวนสูงสุด", "Max_Weight", "น้ำหนักสูงสุด", "Max_Volume", "ปริมาตรสูงสุด", "Max_Pallet", "พาเลทสูงสุด")
+        MyBase.New("ตำแหน่งจัดเก็บ", "ms_Location", "Location_Index", "Location_Alias", "ตำแหน่ง", "Warehouse_Index", "คลังสินค้า", "Room", "ห้อง", "Lock", "ล็อค", "Row", "แถว", "Depth", "ลึก", "Level", "ชั้น", "Zone_Index", "โซน", "LocationType_Index", "ประเภทตำแหน่ง", "Max_Qty", "จำนวนสูงสุด", "Max_Weight", "น้ำหนักสูงสุด", "Max_Volume", "ปริมาตรสูงสุด", "Max_Pallet", "พาเลทสูงสุด")
     End Sub
 
     Protected Overrides Function NewEditForm() As Form
@@ -18,7 +18,7 @@ Public Class frmLocation_Des
     Public Sub New(ByVal pTitle As String, ByVal pTable As String, ByVal pIndexColumn As String, ByVal pFields As String())
         MyBase.New(pTitle, pTable, pIndexColumn, pFields)
         UseList("Warehouse_Index", "SELECT Warehouse_Index, Description FROM ms_Warehouse WHERE ISNULL(status_id, 0) <> -1 ORDER BY Warehouse_Id")
-        UseList("Room_Index", "SELECT Room_Index, Description FROM ms_Room WHERE ISNULL(status_id, 0) <> -1 ORDER BY Room_Id")
+        UseList("Room", "SELECT Room_Index, Description FROM ms_Room WHERE ISNULL(status_id, 0) <> -1 ORDER BY Room_Id")
         UseList("Zone_Index", "SELECT Zone_Index, Description FROM ms_Zone WHERE ISNULL(Status_Id, 0) <> -1 ORDER BY Zone_Id")
         UseList("LocationType_Index", "SELECT LocationType_Index, Description FROM ms_LocationType WHERE ISNULL(Status_Id, 0) <> -1 ORDER BY LocationType_Id")
     End Sub

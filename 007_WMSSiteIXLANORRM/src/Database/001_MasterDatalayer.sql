@@ -1047,7 +1047,7 @@ CREATE TABLE [dbo].[ms_Location](
 	[Location_Alias] [varchar](50) NULL,
 	[Location_Id] [nvarchar](255) NULL,
 	[Warehouse_Index] [varchar](13) NULL,
-	[Room_Index] [varchar](13) NULL,
+	[Room] [varchar](13) NULL,
 	[Lock] [nvarchar](255) NULL,
 	[Row] [nvarchar](255) NULL,
 	[Depth] [int] NULL,

@@ -124,7 +124,7 @@ GO
 -- the receive order's status as the receive process (1) names it, the location's warehouse, room, zone and type.
 CREATE VIEW [dbo].[VIEW_DepositReport] AS
 SELECT 1 AS Process_Id, O.Status, PS.Status_id, O.Customer_Index, C.Customer_Id, C.Customer_Name, L.Warehouse_Index,
-	L.Room_Index AS Room, L.Zone_Index, L.LocationType_Index, O.Order_Date, PS.Seq, PS.Description, L.Room_Index, O.Order_No,
+	L.Room, L.Zone_Index, L.LocationType_Index, O.Order_Date, PS.Seq, PS.Description, L.Room AS Room_Index, O.Order_No,
 	OI.OrderItem_Index, O.Order_Index, OIL.Tag_No, L.Location_Alias, S.Sku_Id, S.Str1 AS Sku_Name_th, S.Str2 AS Sku_Name_en,
 	OIL.PLot, OIL.Qty, OIL.Total_Qty, OIL.Weight, OIL.Volume
 FROM tb_Order O
@@ -186,8 +186,8 @@ GO
 CREATE VIEW [dbo].[VIEW_MovementSummary] AS
 SELECT MIL.MovementItemLocation_Index, M.Movement_Index, M.Movement_No, M.Movement_Date, M.Customer_Index, C.Customer_Id, C.Title,
 	C.Customer_Name, MIL.Sku_Index, S.Sku_Id, S.Str1 AS sku_des, MIL.Lot_No, MIL.Plot, MIL.Tag_No, MIL.Total_Qty,
-	MIL.From_Location_Index, MIL.To_Location_Index, M.Status, LF.Warehouse_Index AS Warehouse_IndexFrom, LF.Room_Index AS RoomFrom,
-	LT.Warehouse_Index AS Warehouse_IndexTo, LT.Room_Index AS RoomTo, M.Ref_No1 AS ref1, M.Str1 AS ref2, P.Product_Name_th,
+	MIL.From_Location_Index, MIL.To_Location_Index, M.Status, LF.Warehouse_Index AS Warehouse_IndexFrom, LF.Room AS RoomFrom,
+	LT.Warehouse_Index AS Warehouse_IndexTo, LT.Room AS RoomTo, M.Ref_No1 AS ref1, M.Str1 AS ref2, P.Product_Name_th,
 	P.Product_Name_en, LF.Location_Alias AS LocationOld, LT.Location_Alias AS LocationNew, S.Str1 AS Sku_name_th, S.Str2 AS Sku_name_en
 FROM tb_Movement M
 INNER JOIN tb_MovementItemLocation MIL ON MIL.Movement_Index = M.Movement_Index
@@ -554,14 +554,14 @@ GROUP BY Warehouse_Index, Room_Index, ProductType_Index
 GO
 -- Space used by warehouse and room (frmLocationWareHouse, frmBar_SpaceUsedByWH): locations, those holding stock, share used.
 CREATE VIEW [dbo].[VIEW_RPT_SpaceUtilize_GroupByWH] AS
-SELECT L.Warehouse_Index, W.Description AS WareName, L.Room_Index AS Room, R.Description AS RooMName, COUNT(*) AS Space_Count,
+SELECT L.Warehouse_Index, W.Description AS WareName, L.Room, R.Description AS RooMName, COUNT(*) AS Space_Count,
 	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) AS Space_Used,
 	SUM(CASE WHEN EXISTS (SELECT 1 FROM tb_LocationBalance LB WHERE LB.Location_Index = L.Location_Index AND LB.Qty_Bal > 0) THEN 1 ELSE 0 END) * 100.0 / COUNT(*) AS Percent_Used
 FROM ms_Location L
 LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index
-LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index
+LEFT JOIN ms_Room R ON R.Room_Index = L.Room
 WHERE ISNULL(L.status_id, 0) <> -1
-GROUP BY L.Warehouse_Index, W.Description, L.Room_Index, R.Description
+GROUP BY L.Warehouse_Index, W.Description, L.Room, R.Description
 GO
 -- Space used by zone (frmLocationByZone, rptLocation_Zone): locations, those holding stock, share used.
 CREATE VIEW [dbo].[VIEW_RPT_SpaceUtilize_GroupByZone] AS
@@ -605,8 +605,8 @@ GO
 -- the old and new item status and the locations it left and went to, with the SKU's customer.
 CREATE VIEW [dbo].[VIEW_RPT_TransferSummary] AS
 SELECT 5 AS Process_Id, TS.Status, PS.Status_id, TS.TransferStatus_Date, S.Customer_Index, TSL.Old_ItemStatus_Index AS ItemStatus_IndexOld,
-	TSL.New_ItemStatus_Index AS ItemStatus_IndexNew, LF.Warehouse_Index AS Warehouse_IndexOld, LF.Room_Index AS RoomOld,
-	LT.Warehouse_Index AS Warehouse_IndexNew, LT.Room_Index AS RoomNew, LF.Location_Alias AS LocationOld, LT.Location_Alias AS LocationNew,
+	TSL.New_ItemStatus_Index AS ItemStatus_IndexNew, LF.Warehouse_Index AS Warehouse_IndexOld, LF.Room AS RoomOld,
+	LT.Warehouse_Index AS Warehouse_IndexNew, LT.Room AS RoomNew, LF.Location_Alias AS LocationOld, LT.Location_Alias AS LocationNew,
 	NULL AS DocumentType_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, TSL.Plot AS PLot, TSL.Str1 AS ref1, TSL.Str2 AS ref2,
 	PS.Description, TS.TransferStatus_No, TSL.TransferStatusLocation_Index, TSL.Tag_No, TSL.Total_Qty, ISO.Description AS ItemStatus_Old,
 	ISN.Description AS ItemStatus_New
@@ -663,7 +663,7 @@ GO
 CREATE VIEW [dbo].[VIEW_StockAgeSummary_ByTag] AS
 SELECT LB.Sku_Index, S.Sku_Id, P.Product_Name_th, P.Product_Name_en, LB.PLot, LB.ItemStatus_Index, IST.ItemStatus_Id,
        IST.Description AS ItemStatus_Des, LB.Qty_Recieve_Package, LB.Qty_Bal, L.Location_Alias, L.Warehouse_Index,
-       L.Room_Index, LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
+       L.Room AS Room_Index, LB.Mfg_Date, LB.Exp_Date, P.ProductType_Index, PT.Description AS ProductType_Des, LB.Customer_Index,
        SPK.Description AS Package_sku, PK.Description AS Recive_Package, O.Order_Date, O.Order_No, LB.Tag_No,
        LB.LocationBalance_Index, LB.Volume_Bal, LB.Weight_Bal, LB.Lot_No, LB.Order_Index, C.Customer_Name, LB.Serial_No,
        LB.Pallet_Qty, S.Product_Index, LB.Location_Index, CAST(DATEDIFF(day, GETDATE(), LB.Exp_Date) AS int) AS AgeRemain,
@@ -776,8 +776,8 @@ GO
 -- The goods taken out, one row per withdrawal line and location it was picked from (frmWithdrawLocation,
 -- rptWithdrawLocation, dsWithdrawLocation): the withdrawal's status as the withdraw process (2) names it.
 CREATE VIEW [dbo].[VIEW_WithdrawLocation] AS
-SELECT 2 AS Process_Id, W.Status, PS.Status_id, W.Customer_Index, L.Warehouse_Index, L.Room_Index AS Room, L.Zone_Index,
-	L.LocationType_Index, W.Withdraw_Date, PS.Seq, PS.Description, L.Room_Index, W.Withdraw_No, WIL.WithdrawItemLocation_Index,
+SELECT 2 AS Process_Id, W.Status, PS.Status_id, W.Customer_Index, L.Warehouse_Index, L.Room, L.Zone_Index,
+	L.LocationType_Index, W.Withdraw_Date, PS.Seq, PS.Description, L.Room AS Room_Index, W.Withdraw_No, WIL.WithdrawItemLocation_Index,
 	WIL.WithdrawItem_Index, W.Withdraw_Index, C.Customer_Id, C.Title, C.Customer_Name, WIL.Sku_Index, S.Sku_Id, S.Str1 AS sku_des,
 	WIL.ItemStatus_Index, IST.ItemStatus_Id, IST.Description AS StaDes, WIL.Lot_No, WIL.Plot, WIL.Tag_No, WIL.Location_Index,
 	L.Location_Id, L.Location_Alias, SP.Description AS SkuPack, WIL.Qty AS Qty_WithLocation, WIL.Total_Qty AS Qty_Sub,

@@ -26,7 +26,7 @@ SELECT LB.Qty_Recieve_Package, LB.Qty_Bal, LB.Weight_Bal, LB.Volume_Bal, LB.Rese
        P.ProductType_Index,
        PT.Description AS ProductType_Des,
        L.Warehouse_Index,
-       L.Room_Index,
+       L.Room AS Room_Index,
        L.status_id AS status_Location,
        L.Action_Id,
        O.Order_Date,
@@ -67,7 +67,7 @@ LEFT JOIN tb_Order O ON LB.Order_Index = O.Order_Index
 LEFT JOIN ms_Customer C ON ISNULL(LB.Customer_Index, O.Customer_Index) = C.Customer_Index
 LEFT JOIN ms_PalletType PLT ON LB.PalletType_Index = PLT.PalletType_Index
 LEFT JOIN ms_Supplier SP ON O.Supplier_Index = SP.Supplier_Index
-LEFT JOIN ms_Room R ON L.Room_Index = R.Room_Index
+LEFT JOIN ms_Room R ON L.Room = R.Room_Index
 LEFT JOIN ms_Warehouse W ON L.Warehouse_Index = W.Warehouse_Index
 GO
 CREATE TABLE [dbo].[tb_AssetTransaction](
@@ -1141,11 +1141,11 @@ GO
 -- Locations with their warehouse, room and zone names (019's frmLocation_Popup, the rate screen's rented locations;
 -- ml_Datalayer_Popup.getLocation_case adds the tick column Co_chk itself).
 CREATE VIEW [dbo].[VIEW_Location_Search] AS
-SELECT L.Location_Index, L.Location_Alias, L.Warehouse_Index, W.Description AS Warehouse_Name, L.Room_Index AS Room,
+SELECT L.Location_Index, L.Location_Alias, L.Warehouse_Index, W.Description AS Warehouse_Name, L.Room,
        R.Description AS Room_Name, L.Lock, L.Zone_Index, Z.Description AS Zone_Name, L.status_id
 FROM ms_Location L
      LEFT JOIN ms_Warehouse W ON W.Warehouse_Index = L.Warehouse_Index
-     LEFT JOIN ms_Room R ON R.Room_Index = L.Room_Index
+     LEFT JOIN ms_Room R ON R.Room_Index = L.Room
      LEFT JOIN ms_Zone Z ON Z.Zone_Index = L.Zone_Index
 GO
 CREATE VIEW [dbo].[VIEW_LocationBalance_Adjust_Group_Update] AS
@@ -1169,7 +1169,7 @@ SELECT LB.Tag_No AS tag_no,
        LB.PLot AS Plot,
        LB.Customer_Index,
        L.Warehouse_Index,
-       L.Room_Index AS Room,
+       L.Room,
        L.Lock,
        L.Row,
        L.Level

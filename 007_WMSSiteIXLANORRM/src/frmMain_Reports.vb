@@ -222,6 +222,10 @@ Partial Class frmMain
         ShowReport(Function() New WMS_STD_REPORT_Design.frmAverageAgingReportbyProductGroup)
     End Sub
 
+    Private Sub mnuReports_Special_PerSite8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_Special_PerSite8.Click
+        ShowReport(Function() New WMS_STD_REPORT_Design.frmSpaceUtilization_By_LocationRack2)
+    End Sub
+
     Private Sub mnuReports_ManagementReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReports_ManagementReport.Click
         ShowReport(Function()
                        Dim frm As New Form With {.Text = mnuReports_ManagementReport.Text, .AutoSize = True}

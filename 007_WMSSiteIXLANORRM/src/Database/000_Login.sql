@@ -400,7 +400,7 @@ UPDATE se_menuItem SET Visible = 0 WHERE menuItem_Name IN ('mnuReports_Serial', 
 'mnuReports_Bonded6', 'mnuReports_Bonded7', 'mnuReports_Bonded8', 'mnuReports_FZ_Airport1', 'mnuReports_FZ_Airport2', 'mnuReports_FZ_Airport3',
 'mnuReports_FZ_Airport4', 'mnuReports_FZ_Airport5', 'mnuReports_FZ_Generic1', 'mnuReports_FZ_Generic2', 'mnuReports_FZ_Generic3',
 'mnuReports_FZ_Generic4', 'mnuReports_FZ_Generic5', 'mnuReports_Serial1', 'mnuReports_Serial2', 'mnuReports_Serial3', 'mnuReports_Serial4',
-'mnuReports_Serial5', 'mnuReports_Special_PerSite5', 'mnuReports_Special_PerSite8', 'mnuReports_Special_PerSite9', 'mnuReports_Special_PerSite10',
+'mnuReports_Serial5', 'mnuReports_Special_PerSite5', 'mnuReports_Special_PerSite9', 'mnuReports_Special_PerSite10',
 'mnuReports_Stat_LocationInUseByZone', 'mnuReports_Stock_Value3', 'mnuReports_Stock_Value4', 'mnuReports_Stock_Value5')
 GO
 -- Other main-menu items with no screen in any part (README names them), with the QC group both of whose items are

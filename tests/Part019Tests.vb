@@ -137,4 +137,12 @@ Public Class Part019Tests
         End Using
         Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
+    <Fact>
+    Public Sub ServiceRate_ProductConditionList_OffersTheFourTypesItsAddButtonOpens()
+        Using screen As New frmServiceCharge_Config
+            screen.Show()
+            Dim types = CType(CType(screen.Controls.Find("cboSkuType_Handling", True)(0), ComboBox).DataSource, DataTable)
+            Assert.Equal({"PRODUCTCLASS", "PACKAGE", "PRODUCT", "PRODUCTTYPE"}, types.Rows.Cast(Of DataRow).Select(Function(r) r("Type_Index").ToString).ToArray)
+        End Using
+    End Sub
 End Class

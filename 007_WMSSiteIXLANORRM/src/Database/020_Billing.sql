@@ -967,6 +967,12 @@ CREATE TABLE [dbo].[svar_HandlingType_Charge](
 	[status_id] [int] NULL
 )
 GO
+-- The product conditions of a rate (frmServiceCharge_Config's handling and storage tabs): each Type_Index opens its popup.
+INSERT INTO svar_HandlingType_Charge (Type_Index, Type, Seq, status_id) VALUES ('PRODUCTCLASS', N'Product class', 1, 0)
+INSERT INTO svar_HandlingType_Charge (Type_Index, Type, Seq, status_id) VALUES ('PACKAGE', N'Package', 2, 0)
+INSERT INTO svar_HandlingType_Charge (Type_Index, Type, Seq, status_id) VALUES ('PRODUCT', N'Product', 3, 0)
+INSERT INTO svar_HandlingType_Charge (Type_Index, Type, Seq, status_id) VALUES ('PRODUCTTYPE', N'Product type', 4, 0)
+GO
 -- A memo's items with their service charge and group (frmMemoMain), and the quantities, rate and process its Str10
 -- and Flo1..Flo10 hold as frmMemoMain saves them; with the memo's number, date and customer and the names of its SKU (Type_Index),
 -- container, vehicle and handling type (also the empty template MemoTransaction.AutoCreateMEMO fills).

@@ -427,4 +427,18 @@ Public Class Part006StockReportTests
             Assert.Equal({"T006-DD"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Withdraw_No").ToString).ToArray)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub InvoiceSummary_ShowsTheInvoicesProcessName()
+        Exec("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Invoice_Date, DocumentType_Index, Status) VALUES ('T006IV', 'T006-IV', '2031-07-01', '0210000000001', 1)")
+        Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, Item_Seq, Amount) VALUES ('T006IVI', 'T006IV', 1, 10)")
+        Using screen As New frmInvoieSummary
+            screen.Show()
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 7, 1)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 7, 1)
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-IV Invoice"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Invoice_No").ToString & " " & r("Process_Name").ToString).ToArray)
+        End Using
+    End Sub
 End Class

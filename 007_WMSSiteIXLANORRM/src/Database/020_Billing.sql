@@ -1066,6 +1066,18 @@ INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES (
 INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Withdraw', 2, 0, 1)
 INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Transfer', 5, 0, 1)
 INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Packing', 7, 0, 1)
+-- The other processes whose documents carry their Process_Id (document types, statuses); useCharge 0 keeps them off
+-- the rate and memo screens' lists.
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Adjust', 4, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Sales order', 10, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Borrow', 13, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Return', 14, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Item-code transfer', 15, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('ASN', 16, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Reservation', 17, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Invoice', 21, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Transport', 24, 0, 0)
+INSERT INTO ms_Process (Process_Name, Process_Id, status_id, useCharge) VALUES ('Memo', 201, 0, 0)
 GO
 
 -- Day-end: the balance of each receive order line of a customer at the end of @Transaction_Date ('yyyy/MM/dd'), from

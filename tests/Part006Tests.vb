@@ -441,4 +441,21 @@ Public Class Part006StockReportTests
             Assert.Equal({"T006-IV Invoice"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Invoice_No").ToString & " " & r("Process_Name").ToString).ToArray)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TransferSummary_StatusBox_ListsTheTransferStatusesAndFindsTheConfirmedTransfer()
+        Exec("INSERT INTO tb_TransferStatus (TransferStatus_Index, TransferStatus_No, TransferStatus_Date, Status) VALUES ('T006TS1', 'T006-TS1', '2031-06-10', 1), ('T006TS2', 'T006-TS2', '2031-06-10', 2)")
+        Exec("INSERT INTO tb_TransferStatusLocation (TransferStatusLocation_Index, TransferStatus_Index) VALUES ('T006TL1', 'T006TS1'), ('T006TL2', 'T006TS2')")
+        Using screen As New frmTransferSummary
+            screen.Show()
+            Assert.Equal("0019000000005", Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue)
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 6, 10)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 6, 10)
+            Find(Of CheckBox)(screen, "chkStatus").Checked = True
+            Find(Of ComboBox)(screen, "cboStatus").SelectedIndex = 1
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-TS2 Confirm"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("TransferStatus_No").ToString & " " & r("Description").ToString).ToArray)
+        End Using
+    End Sub
 End Class

@@ -61,6 +61,11 @@ CREATE TABLE [dbo].[tb_TransferStatus](
  CONSTRAINT [PK_tb_TransferStatus] PRIMARY KEY CLUSTERED ([TransferStatus_Index] ASC)
 )
 GO
+-- Statuses of item-status transfer documents (Process_Id 5), as 008 TransferStatusTransaction sets them.
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (5, 1, 'Save', 1, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (5, 2, 'Confirm', 2, 0)
+INSERT INTO ms_ProcessStatus (Process_Id, Status, Description, Seq, Status_id) VALUES (5, -1, 'Cancel', 3, 0)
+GO
 CREATE TABLE [dbo].[tb_Adjust](
 	[Adjust_Index] [varchar](13) NOT NULL,
 	[Adjust_No] [varchar](50) NULL,

@@ -347,6 +347,21 @@ Public Class Part015MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub DistributionCentreDialog_EditShowsEachCentresCountry_AndSavingKeepsIt()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015CJP','JP','JAPAN',0),('T015CCN','CN','CHINA',0)")
+        For Each country In {"T015CJP", "T015CCN"}
+            Call New WMS_STD_Master_Datalayer.ms_DistributionCenter(0).SaveData("", "T015DC" & country, "Centre", "", "", "", "", "", "", "", "", "", "Prov", "City", "", "", "", country)
+            Dim index = Rows("SELECT DistributionCenter_Index FROM ms_DistributionCenter WHERE DistributionCenter_Id = 'T015DC" & country & "'")(0)
+            Using frm As New frmDistributionCenter With {.SaveType = 1, .DistributionCenter_Index = index}
+                Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+                Assert.Equal({country, "Prov", "City"}, {Find(Of ComboBox)(frm, "cboCountry").SelectedValue.ToString, Find(Of TextBox)(frm, "txtProvince").Text, Find(Of TextBox)(frm, "txtCity").Text})
+                ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+            End Using
+            Assert.Equal({country & "|Prov|City"}, Rows("SELECT Str3, Str4, Str5 FROM ms_DistributionCenter WHERE DistributionCenter_Index = '" & index & "'"))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub PermissionScreen_TicksTheSavedRights()
         Using frm As New frmMainAuthority
             ClosingMessages(frm, AddressOf frm.Show)

@@ -40,7 +40,7 @@ Public Class ms_DistributionCenter
     End Sub
 
     Public Sub SelectFor_EditData_Click(ByVal DistributionCenter_Index As String)
-        _dataTable = FillTable(" SELECT D.*, ms_Country.Country_Code FROM ms_DistributionCenter D LEFT JOIN ms_Country ON D.Str3 = ms_Country.Country_Index " & _
+        _dataTable = FillTable(" SELECT D.*, D.Str3 AS Country_Index FROM ms_DistributionCenter D " & _
                                " WHERE D.DistributionCenter_Index = @p0 ", DistributionCenter_Index)
     End Sub
 
@@ -50,7 +50,7 @@ Public Class ms_DistributionCenter
 
     ''' <summary>
     ''' Adds the distribution center when Index is empty, else updates it. The country is kept in
-    ''' Str3, the city and province texts in Str4 and Str5.
+    ''' Str3, the province and city texts in Str4 and Str5.
     ''' </summary>
     Public Function SaveData(ByVal Index As String, ByVal Id As String, ByVal Description As String, ByVal Address As String, _
                              ByVal District_Index As String, ByVal Province_Index As String, ByVal Postcode As String, _
@@ -60,7 +60,7 @@ Public Class ms_DistributionCenter
         Dim isNew As Boolean = (Index = "")
         If isNew Then Index = New Sy_AutoNumber().getSys_Value("DistributionCenter_Index")
         Dim values() As Object = {Index, Id, Description, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, _
-                                  Email, Remark, City, Province, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
+                                  Email, Remark, Province, City, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
         If isNew Then
             ExecSql(" INSERT INTO ms_DistributionCenter (DistributionCenter_Index, DistributionCenter_Id, Description, Address, District_Index, " & _
                     " Province_Index, Postcode, Tel, Fax, Mobile, Email, Remark, Str4, Str5, Contact_Person1, Contact_Person2, Contact_Person3, Str3, " & _

@@ -362,6 +362,20 @@ Public Class Part015MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub ItemDefinitionDialog_EditShowsEachDefinitionsProcess_AndSavingKeepsIt()
+        Exec("INSERT INTO ms_ItemDefinition (ItemDefinition_Index, ItemDefinition_Id, ItemDefinition_Name, Process_Id, status_id) VALUES ('T015ID2','T015ID2','Def 2',2,0),('T015ID5','T015ID5','Def 5',5,0)")
+        For Each process In {"2", "5"}
+            Using frm As New frmItemDefinition With {.SaveType = 1, .ItemDefinition_Index = "T015ID" & process}
+                frm.Show()
+                Assert.Equal(process, Find(Of ComboBox)(frm, "cboProcess").SelectedValue.ToString)
+                Find(Of TextBox)(frm, "txtName").Text = "Edited"
+                ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+            End Using
+            Assert.Equal({"Edited|" & process}, Rows("SELECT ItemDefinition_Name, Process_Id FROM ms_ItemDefinition WHERE ItemDefinition_Index = 'T015ID" & process & "'"))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub PermissionScreen_TicksTheSavedRights()
         Using frm As New frmMainAuthority
             ClosingMessages(frm, AddressOf frm.Show)

@@ -183,6 +183,28 @@ Public Class Part012Tests
     End Sub
 
     <Fact>
+    Public Sub ASNViewPrint_OffersZATTACHED5_WhichLoadsTheTickedLinesOfTheChosenNotice()
+        Dim sku = NewIndex()
+        Execute("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1) VALUES ('" & sku & "', 'S" & sku & "', N'Soap')")
+        Dim first = Line(1, 10), second = Line(2, 5), other = Line(1, 7)
+        first.Sku_Index = sku : second.Sku_Index = sku : other.Sku_Index = sku
+        Dim header = SaveNew(Today, first, second)
+        SaveNew(Today, other)
+        Dim report As String
+        Using screen As New WMS_STD_INB_ASN.frmASNview
+            screen.Show()
+            report = CType(screen.Controls.Find("cboPrint", True)(0), ComboBox).SelectedValue.ToString
+        End Using
+        Assert.Equal("ZATTACHED5", report)
+
+        ' The clause frmASN_SelectItemPrint gives the report for the ticked lines, sorted by sequence.
+        Dim rpt = New WMS_STD_Master.config_Report().GetReportInfo(report, "And Order_Index ='" & header.AdvanceShipNotice_Index & "'  AND  ( Sku_Id = N'S" & sku & "')    Order by Seq ASC  ")
+        Dim rows = CType(rpt.GetType().GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(rpt), DataTable)
+        Assert.Equal(New Double() {10, 5}, rows.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Qty"))).ToArray)
+        Assert.Equal(header.AdvanceShipNotice_No, rows.Rows(0)("AdvanceShipNotice_No").ToString)
+    End Sub
+
+    <Fact>
     Public Sub ASNViewScreen_ListsTheNoticeOfTheDayOnOpening()
         Dim header = SaveNew(Today, Line(1, 3))
         Using screen As New WMS_STD_INB_ASN.frmASNview

@@ -83,6 +83,37 @@ Public Class Part006Tests
         Assert.Equal(100.0, CDbl(rows.Last()("Aggr_Value_Percent")))
     End Sub
 
+    ''' <summary>Two customers' ABC runs from the screen, one after the other: each viewer shows the SKUs of its own run
+    ''' (the viewer makes the report before its ABC case runs the procedure that fills the table the report reads).</summary>
+    <Fact>
+    Public Sub ABCAnalysis_TwoCustomersRunsOneAfterTheOther_EachViewerShowsItsOwnSkus()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T006R1', 'T006R1', 'T006 first', 0), ('T006R2', 'T006R2', 'T006 second', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('T006RS1', 'T006-R1', 'T006R1'), ('T006RS2', 'T006-R2', 'T006R2')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006RW1', '2033-02-03', 'T006R1', 2), ('T006RW2', '2033-02-04', 'T006R2', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006RI1', 'T006RW1', 'T006RS1', 10), ('T006RI2', 'T006RW2', 'T006RS2', 6)")
+        Using screen As New frmABCAnalysis
+            ShowWithoutMessages(screen)
+            Find(Of DateTimePicker)(screen, "cboStartDate").Value = New Date(2033, 2, 1)
+            Find(Of DateTimePicker)(screen, "cboEndDate").Value = New Date(2033, 2, 28)
+            Find(Of CheckBox)(screen, "chkCustomer").Checked = True
+            Dim seen As New List(Of String)
+            For Each customer In {"T006R1", "T006R2"}
+                Find(Of ComboBox)(screen, "cboCustomer").SelectedValue = customer
+                Using closer As New Timer With {.Interval = 1000}
+                    AddHandler closer.Tick, Sub()
+                                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
+                                                    seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
+                                                    f.Close()
+                                                Next
+                                            End Sub
+                    closer.Start()
+                    Find(Of Button)(screen, "btnOK").PerformClick()
+                End Using
+            Next
+            Assert.Equal({"T006-R1", "T006-R2"}, seen.ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ReportQuery_NamesTheTableTheViewerChecks()
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('T006W1', 'T006W1', 1)")

@@ -146,19 +146,39 @@ Public Class config_Report
         Return NewReport(LoadConfig(pstrReport_Name), pDataSource)
     End Function
 
-    ''' <summary>The report of the given name, with the rows of a SELECT (String) or a DataTable.</summary>
+    ''' <summary>The report of the given name, with a DataTable, or with the rows of a SELECT (String) read when the report is shown.</summary>
     Public Function GetReportInfo_ReportMaster(ByVal pstrReport_Name As String, ByVal pSource As Object) As ReportDocument
-        Dim dt As DataTable
-        If TypeOf pSource Is DataTable Then
-            dt = DirectCast(pSource, DataTable)
-        Else
+        Dim rows As Object = pSource
+        If Not TypeOf pSource Is DataTable Then
             ' A caller's clause (" and ...", the audit log) keeps the rows of the report's view.
             Dim strSQL As String = CStr(pSource)
             If Not strSQL.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then strSQL = "SELECT * FROM " & LoadConfig(pstrReport_Name)("View_Name").ToString & " WHERE 1=1 " & strSQL
-            dt = getTableFromReader(strSQL)
+            ' The viewer makes the report before its case fills what the SELECT reads (sp_Gen_ABC_ValueReport).
+            rows = New ShownRows(strSQL)
         End If
-        Return NewReport(LoadConfig(pstrReport_Name), dt)
+        Return NewReport(LoadConfig(pstrReport_Name), rows)
     End Function
+
+    ''' <summary>The rows of a SELECT, read each time the report bound to them is shown or printed.</summary>
+    Private Class ShownRows
+        Implements System.ComponentModel.IListSource
+
+        Private ReadOnly _strSQL As String
+
+        Public Sub New(ByVal pstrSQL As String)
+            _strSQL = pstrSQL
+        End Sub
+
+        Public ReadOnly Property ContainsListCollection As Boolean Implements System.ComponentModel.IListSource.ContainsListCollection
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Function GetList() As IList Implements System.ComponentModel.IListSource.GetList
+            Return New config_Report().getTableFromReader(_strSQL).DefaultView
+        End Function
+    End Class
 
     Private Function LoadConfig(ByVal pstrReport_Name As String) As DataRow
         GetDataConfigReport(pstrReport_Name, "")

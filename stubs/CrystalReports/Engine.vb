@@ -17,6 +17,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Private ReadOnly _subreports As New Dictionary(Of String, ReportDocument)(StringComparer.OrdinalIgnoreCase)
         Private _fileName As String = ""
         Private _data As DataTable
+        Private _rows As IListSource
 
         ''' <summary>The layout file given to Load.</summary>
         Friend ReadOnly Property FileName As String
@@ -30,8 +31,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _fileName = If(filename, "")
         End Sub
 
-        ''' <summary>Takes the report's data: a DataSet (its first table is shown), a DataTable or a DataView.</summary>
+        ''' <summary>Takes the report's data: a DataSet (its first table is shown), a DataTable, a DataView, or a list
+        ''' source whose list (a DataView) is read each time the report is shown or printed, as a report reads its
+        ''' database then.</summary>
         Public Sub SetDataSource(dataSource As Object)
+            _rows = Nothing
             If TypeOf dataSource Is DataSet Then
                 Dim ds = DirectCast(dataSource, DataSet)
                 _data = If(ds.Tables.Count > 0, ds.Tables(0), Nothing)
@@ -39,8 +43,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
                 _data = DirectCast(dataSource, DataTable)
             ElseIf TypeOf dataSource Is DataView Then
                 _data = DirectCast(dataSource, DataView).ToTable()
+            ElseIf TypeOf dataSource Is IListSource Then
+                _data = Nothing
+                _rows = DirectCast(dataSource, IListSource)
             Else
-                Throw New ArgumentException("The report data source must be a DataSet, DataTable or DataView.", NameOf(dataSource))
+                Throw New ArgumentException("The report data source must be a DataSet, DataTable, DataView or list source.", NameOf(dataSource))
             End If
         End Sub
 
@@ -111,9 +118,10 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End Get
         End Property
 
-        ''' <summary>The data set by the code (the first table of the data source), or Nothing.</summary>
+        ''' <summary>The data set by the code (the first table of the data source; a list source's rows as read now), or Nothing.</summary>
         Friend ReadOnly Property Data As DataTable
             Get
+                If _rows IsNot Nothing Then Return DirectCast(_rows.GetList(), DataView).Table
                 Return _data
             End Get
         End Property
@@ -124,9 +132,10 @@ Namespace CrystalDecisions.CrystalReports.Engine
             For Each p As ParameterFieldDefinition In _dataDefinition.ParameterFields
                 lines.Add(p.Name & ": " & Convert.ToString(p.CurrentValue))
             Next
-            If _data IsNot Nothing Then
-                lines.Add(String.Join(vbTab, _data.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)))
-                For Each row As DataRow In _data.Rows
+            Dim rows = Data
+            If rows IsNot Nothing Then
+                lines.Add(String.Join(vbTab, rows.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)))
+                For Each row As DataRow In rows.Rows
                     lines.Add(String.Join(vbTab, row.ItemArray.Select(Function(v) Convert.ToString(v))))
                 Next
             End If

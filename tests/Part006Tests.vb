@@ -413,6 +413,51 @@ Public Class Part006StockReportTests
         End Using
     End Sub
 
+    ''' <summary>Stat In/Out after the day-end: the item-status filter and, on the in graph, the document-type filter
+    ''' keep the receipts whose line has that status or whose receipt has that type.</summary>
+    <Fact>
+    Public Sub SummaryInOut_FiltersTheDayEndByTheLinesItemStatus_AndByTheReceiptsDocumentType()
+        Dim k = Key()
+        Exec("INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, status_id) VALUES ('" & k & "H', 'Hold', 0), ('" & k & "G', 'Good', 0)",
+             "INSERT INTO ms_DocumentType (DocumentType_Index, Description, Process_Id, status_id) VALUES ('" & k & "A', 'Receive A', 1, 0), ('" & k & "B', 'Receive B', 1, 0)",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "A', '2033-06-01', '" & k & "', '" & k & "A', 2), ('" & k & "B', '2033-06-02', '" & k & "', '" & k & "B', 2)",
+             "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, ItemStatus_Index) VALUES ('" & k & "A', '" & k & "A', '" & k & "', '" & k & "H'), ('" & k & "B', '" & k & "B', '" & k & "', '" & k & "G')",
+             "INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Order_Index, OrderItem_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) VALUES " &
+             "('" & k & "A', '" & k & "', '" & k & "A', '" & k & "A', '" & k & "', 1, '2033-06-01 09:00', 10, 0), ('" & k & "B', '" & k & "', '" & k & "B', '" & k & "B', '" & k & "', 1, '2033-06-02 09:00', 7, 0)")
+        Dim dayEnd As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.C_Operation_Save)
+        dayEnd.sp_Billing_DayEnd("2033/06/01", k)
+        dayEnd.sp_Billing_DayEnd("2033/06/02", k)
+        Dim messages As New List(Of String)
+        Using screen As New frmSummaryInOut, closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot screen AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            screen.Show()
+            Find(Of DateTimePicker)(screen, "DateMonth").Value = New Date(2033, 6, 1)
+            Find(Of DateTimePicker)(screen, "DateYear").Value = New Date(2033, 6, 1)
+            Dim inOnDays = Function() As String
+                               Find(Of Button)(screen, "OK").PerformClick()
+                               Dim row = Find(Of DataGridView)(screen, "grdSummaryInOut").Rows(0)
+                               Return row.Cells(0).Value.ToString & "|" & row.Cells(1).Value.ToString
+                           End Function
+            Find(Of CheckBox)(screen, "chkStatus").Checked = True
+            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "H"
+            Assert.Equal("10|0", inOnDays())
+            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "G"
+            Assert.Equal("0|7", inOnDays())
+            Find(Of CheckBox)(screen, "chkStatus").Checked = False
+            Find(Of ComboBox)(screen, "cboShowGraph").SelectedIndex = 1
+            Find(Of CheckBox)(screen, "chkDocumentType").Checked = True
+            Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue = k & "B"
+            Assert.Equal("0|7", inOnDays())
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
     <Fact>
     Public Sub DailyDelivery_ListsTheWithdrawalsOfItsEndDate_TakenAtAnyTimeOfDay()
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('T006DD', 'T006-DD', '2031-04-15 16:45:00', 1)")

@@ -29,6 +29,26 @@ Public Class Part015Tests
         Assert.False(New config_Report With {.Report_Name = "T015_none"}.Update())
     End Sub
 
+    ''' <summary>Stock Blocking Control searched by a receipt's number: the grid lists that receipt's blocked lot
+    ''' (as a return receipt saves it) with the number and the SKU's name.</summary>
+    <Fact>
+    Public Sub BlockedLots_SearchByReceiptNumber_ListsItsLotWithTheSkusName()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T015BS', 'T015-BS', 'Jasmine rice', 0)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No) VALUES ('T015BO1', 'RC-T015-1'), ('T015BO2', 'RC-T015-2')")
+        For Each order In {"T015BO1", "T015BO2"}
+            Dim block As New WMS_STD_Master_Datalayer.ms_Withdraw_Block_CustomerLot(WMS_STD_Master_Datalayer.ms_Withdraw_Block_CustomerLot.enuOperation_Type.ADDNEW)
+            block.SaveData("", "T015BC", "T015BS", "", "LOT-" & order, order, "", "", Today)
+        Next
+        Using frm As New frmMainWithdraw_Block_CustomerLot
+            frm.Show()
+            frm.Controls.Find("txtOrder", True)(0).Text = "RC-T015-2"
+            frm.GetSearchBlockLot()
+            Dim grid = CType(frm.Controls.Find("grdBlock_Lot", True)(0), DataGridView)
+            Assert.Equal({"RC-T015-2|Jasmine rice|LOT-T015BO2"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                         Select(Function(r) r.Cells("col_Order").Value.ToString & "|" & r.Cells("col_sku").Value.ToString & "|" & r.Cells("col_Plot").Value.ToString).ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ConfigReport_GetReportInfo_UnknownNameThrows()
         Assert.Throws(Of Exception)(Function() New config_Report().GetReportInfo("T015_missing"))

@@ -136,6 +136,38 @@ Public Class Part041Tests
         Assert.Empty(messages)
     End Sub
 
+    ''' <summary>The dashboard's search by the other field "อื่นๆ 1" (config_Reference 103, Str1) lists the room's stock
+    ''' whose SKU's Str1 starts with the text typed, with no message.</summary>
+    <Fact>
+    Public Sub Dashboard_SearchByOther1_ListsTheStockWhoseSkuStr1StartsWithTheText()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041QW', 0, 'T041 other', 'T041QW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041QR', 0, 'T041QW', 'Q1', 'Room Q', 1)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Max_Qty, Action_Id, status_id) VALUES ('T041QL', 'Q-01', 'T041QW', 'T041QR', 100, 1, 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T041Q1', 'T041-Q1', 'Jasmine rice', 0), ('T041Q2', 'T041-Q2', 'Sticky rice', 0)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041QB1', 'T041QL', 'T041Q1', 5), ('T041QB2', 'T041QL', 'T041Q2', 8)")
+        Dim messages As New List(Of String)
+        Using frm As New frmVRWH_DashBoard, closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+            DirectCast(find("cboWareHouse"), ComboBox).SelectedValue = "T041QW"
+            DirectCast(find("cboRoom"), ComboBox).SelectedValue = "T041QR"
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(find("cboRoom"), {EventArgs.Empty})
+            DirectCast(find("chkOther1"), CheckBox).Checked = True
+            DirectCast(find("cboOther1"), ComboBox).SelectedValue = "Str1"
+            find("txtOther1").Text = "Jas"
+            DirectCast(find("btnSearch"), Button).PerformClick()
+            Assert.Equal({"T041-Q1"}, DirectCast(find("grdProductList"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Sku_Id").Value.ToString).ToArray)
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
     ''' <summary>The dashboard's rack detail opens on the rack's lock with no message; a stocked location's state list offers only active and blocked, and saving keeps the locations' place in the rack.</summary>
     <Fact>
     Public Sub RackDetail_OpensOnTheLock_AndAStockedLocationOffersOnlyActiveOrBlocked()

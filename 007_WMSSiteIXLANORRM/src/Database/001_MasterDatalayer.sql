@@ -2160,12 +2160,17 @@ FROM ms_ProductionLine P
 LEFT JOIN ms_Plant ON P.Plant_Index = ms_Plant.Plant_Index
 LEFT JOIN ms_Location ON P.Location_Index = ms_Location.Location_Index
 GO
+-- The blocked lots (015 frmMainWithdraw_Block_CustomerLot): each block row with its customer, consignee, the SKU's
+-- code and name (Str1) and the number of the receipt it came from (Order_No; a return receipt saves its lines here).
 CREATE VIEW [dbo].[VIEW_MS_WithdrawBlockLot_MainLoad] AS
-SELECT W.*, ms_Customer.Customer_Name, ms_SKU.Sku_Id, CS.Company_Name
+SELECT W.Withdraw_Block_CustomerLot_Index, W.Customer_Index, W.Sku_Index, W.PLot, W.Order_Index, W.Status_id, W.Description,
+       W.Customer_Shipping_Index, W.SalesOrder_Index, W.Mfg_Date, ms_Customer.Customer_Name, ms_SKU.Sku_Id, ms_SKU.Str1,
+       CS.Company_Name, O.Order_No
 FROM ms_Withdraw_Block_CustomerLot W
 LEFT JOIN ms_Customer ON W.Customer_Index = ms_Customer.Customer_Index
 LEFT JOIN ms_SKU ON W.Sku_Index = ms_SKU.Sku_Index
 LEFT JOIN ms_Customer_Shipping CS ON W.Customer_Shipping_Index = CS.Customer_Shipping_Index
+LEFT JOIN tb_Order O ON W.Order_Index = O.Order_Index
 WHERE W.Status_id <> -1
 GO
 CREATE VIEW [dbo].[VIEW_PalletType_History] AS

@@ -2,7 +2,8 @@
 -- (the stand-in runs CREATE TABLE scripts only), and the receive order tables the group-by-SKU
 -- reports join. Columns as the typed DataSets and the screens' SELECT/WHERE/ORDER BY name them.
 -- Svar_DailyBalance: the day-end balance of each receive order line of a customer, one row a day, which the
--- day-end procedures (020_Billing.sql: sp_Billing_DayEnd ...) write and the billing and report screens read.
+-- day-end procedures (020_Billing.sql: sp_Billing_DayEnd ...) write and the billing and report screens read; with the
+-- line's item status and its receipt's document type (the Stat In/Out report's filters).
 CREATE TABLE [dbo].[Svar_DailyBalance](
 	[add_date] datetime NULL,
 	[Customer_Index] varchar(50) NULL,
@@ -37,7 +38,9 @@ CREATE TABLE [dbo].[Svar_DailyBalance](
 	[Tax1_In] float NULL, [Tax2_In] float NULL, [Tax3_In] float NULL, [Tax4_In] float NULL, [Tax5_In] float NULL,
 	[Tax1_Out] float NULL, [Tax2_Out] float NULL, [Tax3_Out] float NULL, [Tax4_Out] float NULL, [Tax5_Out] float NULL,
 	[Charge_Status] int NULL,
-	[Check_Date] datetime NULL
+	[Check_Date] datetime NULL,
+	[ItemStatus_Index] varchar(50) NULL,
+	[DocumentType_Index] varchar(13) NULL
 )
 GO
 CREATE TABLE [dbo].[Temp_Date](

@@ -912,7 +912,9 @@ CREATE TABLE [dbo].[svar_LastRecalculate](
 	[Tax1_In] float NULL, [Tax2_In] float NULL, [Tax3_In] float NULL, [Tax4_In] float NULL, [Tax5_In] float NULL,
 	[Tax1_Out] float NULL, [Tax2_Out] float NULL, [Tax3_Out] float NULL, [Tax4_Out] float NULL, [Tax5_Out] float NULL,
 	[Charge_Status] int NULL,
-	[Check_Date] datetime NULL
+	[Check_Date] datetime NULL,
+	[ItemStatus_Index] varchar(50) NULL,
+	[DocumentType_Index] varchar(13) NULL
 )
 GO
 -- Statuses of invoices (Process_Id 21: 0 lists all, then as InvTransaction, confirm and frmPayment set them) and of
@@ -1069,6 +1071,7 @@ GO
 -- for a customer without a storage rate (009 tb_Transaction.sp_Billing_DayEnd), leaves them 0 (@Rate 0). The _Customer ones
 -- (020 tb_Transaction.sp_Billing_DayEnd) close one customer, the others every customer (NULL). A day closed again is
 -- written afresh. A movement that names no receive line (a receipt's or withdrawal's) takes its tag's balance line.
+-- Each row keeps its receive line's item status and its receipt's document type.
 CREATE PROCEDURE [dbo].[sp_Billing_DayEnd_Customer]
 	@Transaction_Date varchar(50),
 	@Customer_Index varchar(50),
@@ -1078,7 +1081,7 @@ DELETE FROM svar_DailyBalance WHERE add_date = CONVERT(datetime, @Transaction_Da
 INSERT INTO svar_DailyBalance (add_date, Customer_Index, Brand_Index, ProductType_Index, Sku_Index, Sku_ID, Order_Index, OrderItem_Index,
 	Num_Day, Sum_QtyBal_Begin, Sum_WeightBal_Begin, Sum_VolumeBal_Begin, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal, Weight_Amount, Sum_WeightIn, Sum_WeightOut, Sum_WeightBal,
 	Volume_Amount, Sum_VolumeIn, Sum_VolumeOut, Sum_VolumeBal, Sum_ItemQtyIn, Sum_ItemQtyOut, Sum_ItemQtyBal, Sum_PriceIn, Sum_PriceOut,
-	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status)
+	Sum_PriceBal, Tax1_In, Tax2_In, Tax3_In, Tax4_In, Tax5_In, Tax1_Out, Tax2_Out, Tax3_Out, Tax4_Out, Tax5_Out, Charge_Status, ItemStatus_Index, DocumentType_Index)
 SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index), MAX(P.ProductType_Index), T.Sku_Index, MAX(S.Sku_Id), ISNULL(T.Order_Index, TG.Order_Index), ISNULL(T.OrderItem_Index, TG.OrderItem_Index),
 	DATEDIFF(day, MIN(ISNULL(O.Order_Date, T.Transation_Date)), CONVERT(datetime, @Transaction_Date)) + 1,
 	SUM(CASE WHEN T.Transation_Date < CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0) ELSE 0 END),
@@ -1089,12 +1092,13 @@ SELECT CONVERT(datetime, @Transaction_Date), T.Customer_Index, MAX(S.Brand_Index
 	@Rate * SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Volume_Out, 0) ELSE 0 END), SUM(ISNULL(T.Volume_In, 0) - ISNULL(T.Volume_Out, 0)),
 	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Item_Out, 0) ELSE 0 END), SUM(ISNULL(T.Qty_Item_In, 0) - ISNULL(T.Qty_Item_Out, 0)),
 	SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_In, 0) ELSE 0 END), SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.OrderItem_Price_Out, 0) ELSE 0 END), SUM(ISNULL(T.OrderItem_Price_In, 0) - ISNULL(T.OrderItem_Price_Out, 0)),
-	0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0
+	0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, MAX(OI.ItemStatus_Index), MAX(O.DocumentType_Index)
 FROM tb_Transaction T
 LEFT JOIN ms_SKU S ON S.Sku_Index = T.Sku_Index
 LEFT JOIN ms_Product P ON P.Product_Index = S.Product_Index
 LEFT JOIN (SELECT Tag_No, MAX(Order_Index) AS Order_Index, MAX(OrderItem_Index) AS OrderItem_Index FROM tb_LocationBalance WHERE ISNULL(Tag_No, '') <> '' GROUP BY Tag_No) TG ON TG.Tag_No = T.Tag_No
 LEFT JOIN tb_Order O ON O.Order_Index = ISNULL(T.Order_Index, TG.Order_Index)
+LEFT JOIN tb_OrderItem OI ON OI.OrderItem_Index = ISNULL(T.OrderItem_Index, TG.OrderItem_Index)
 WHERE T.Transation_Date < DATEADD(day, 1, CONVERT(datetime, @Transaction_Date)) AND ISNULL(T.Status_Id, 0) <> -1 AND (@Customer_Index IS NULL OR T.Customer_Index = @Customer_Index)
 GROUP BY T.Customer_Index, T.Sku_Index, ISNULL(T.Order_Index, TG.Order_Index), ISNULL(T.OrderItem_Index, TG.OrderItem_Index)
 HAVING SUM(ISNULL(T.Qty_In, 0) - ISNULL(T.Qty_Out, 0)) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_In, 0) ELSE 0 END) <> 0 OR SUM(CASE WHEN T.Transation_Date >= CONVERT(datetime, @Transaction_Date) THEN ISNULL(T.Qty_Out, 0) ELSE 0 END) <> 0

@@ -2,7 +2,8 @@
 -- tables where its meaning is plain from its name and the columns its readers use; the others are plain tables
 -- with the columns their readers name (empty until the program or an import fills them).
 -- A balance's customer is its own (an owner transfer sets it) or else its receipt's: a receipt's put-away and a
--- movement's split leave tb_LocationBalance.Customer_Index empty.
+-- movement's split leave tb_LocationBalance.Customer_Index empty. Str1 is the SKU's (its name), which the dashboard's
+-- other search field "อื่นๆ 1" (config_Reference 103) filters on.
 CREATE VIEW [dbo].[VIEW_LocationBalance] AS
 SELECT LB.Qty_Recieve_Package, LB.Qty_Bal, LB.Weight_Bal, LB.Volume_Bal, LB.ReserveQty, LB.ReserveWeight, LB.ReserveVolume,
        LB.ReserveQty_Item, LB.ReserveOrderItem_Price, LB.LocationBalance_Index, LB.Location_Index, LB.Tag_No, LB.Sku_Index,
@@ -12,6 +13,7 @@ SELECT LB.Qty_Recieve_Package, LB.Qty_Bal, LB.Weight_Bal, LB.Volume_Bal, LB.Rese
        LB.IsMfg_Date, LB.IsExp_Date, LB.Package_Index, LB.add_by, LB.add_branch, LB.MixPallet, LB.Item_Package_Index,
        LB.ERP_Location, ISNULL(LB.Customer_Index, O.Customer_Index) AS Customer_Index,
        S.Sku_Id,
+       S.Str1,
        P.Product_Name_Th,
        P.Product_Name_en,
        PK.Description AS Package_sku,

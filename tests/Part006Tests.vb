@@ -419,7 +419,7 @@ Public Class Part006StockReportTests
     Public Sub SummaryInOut_FiltersTheDayEndByTheLinesItemStatus_AndByTheReceiptsDocumentType()
         Dim k = Key()
         Exec("INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, status_id) VALUES ('" & k & "H', 'Hold', 0), ('" & k & "G', 'Good', 0)",
-             "INSERT INTO ms_DocumentType (DocumentType_Index, Description, Process_Id, status_id) VALUES ('" & k & "A', 'Receive A', 1, 0), ('" & k & "B', 'Receive B', 1, 0)",
+             "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id) VALUES ('" & k & "A', '" & k & "A', 'Receive A', 1, 0), ('" & k & "B', '" & k & "B', 'Receive B', 1, 0)",
              "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "A', '2033-06-01', '" & k & "', '" & k & "A', 2), ('" & k & "B', '2033-06-02', '" & k & "', '" & k & "B', 2)",
              "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, ItemStatus_Index) VALUES ('" & k & "A', '" & k & "A', '" & k & "', '" & k & "H'), ('" & k & "B', '" & k & "B', '" & k & "', '" & k & "G')",
              "INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Order_Index, OrderItem_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) VALUES " &

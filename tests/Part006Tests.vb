@@ -83,6 +83,37 @@ Public Class Part006Tests
         Assert.Equal(100.0, CDbl(rows.Last()("Aggr_Value_Percent")))
     End Sub
 
+    ''' <summary>Two customers' ABC runs from the screen, one after the other: each viewer shows the SKUs of its own run
+    ''' (the viewer makes the report before its ABC case runs the procedure that fills the table the report reads).</summary>
+    <Fact>
+    Public Sub ABCAnalysis_TwoCustomersRunsOneAfterTheOther_EachViewerShowsItsOwnSkus()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T006R1', 'T006R1', 'T006 first', 0), ('T006R2', 'T006R2', 'T006 second', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('T006RS1', 'T006-R1', 'T006R1'), ('T006RS2', 'T006-R2', 'T006R2')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006RW1', '2033-02-03', 'T006R1', 2), ('T006RW2', '2033-02-04', 'T006R2', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006RI1', 'T006RW1', 'T006RS1', 10), ('T006RI2', 'T006RW2', 'T006RS2', 6)")
+        Using screen As New frmABCAnalysis
+            ShowWithoutMessages(screen)
+            Find(Of DateTimePicker)(screen, "cboStartDate").Value = New Date(2033, 2, 1)
+            Find(Of DateTimePicker)(screen, "cboEndDate").Value = New Date(2033, 2, 28)
+            Find(Of CheckBox)(screen, "chkCustomer").Checked = True
+            Dim seen As New List(Of String)
+            For Each customer In {"T006R1", "T006R2"}
+                Find(Of ComboBox)(screen, "cboCustomer").SelectedValue = customer
+                Using closer As New Timer With {.Interval = 1000}
+                    AddHandler closer.Tick, Sub()
+                                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
+                                                    seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
+                                                    f.Close()
+                                                Next
+                                            End Sub
+                    closer.Start()
+                    Find(Of Button)(screen, "btnOK").PerformClick()
+                End Using
+            Next
+            Assert.Equal({"T006-R1", "T006-R2"}, seen.ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ReportQuery_NamesTheTableTheViewerChecks()
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('T006W1', 'T006W1', 1)")
@@ -413,6 +444,51 @@ Public Class Part006StockReportTests
         End Using
     End Sub
 
+    ''' <summary>Stat In/Out after the day-end: the item-status filter and, on the in graph, the document-type filter
+    ''' keep the receipts whose line has that status or whose receipt has that type.</summary>
+    <Fact>
+    Public Sub SummaryInOut_FiltersTheDayEndByTheLinesItemStatus_AndByTheReceiptsDocumentType()
+        Dim k = Key()
+        Exec("INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, status_id) VALUES ('" & k & "H', 'Hold', 0), ('" & k & "G', 'Good', 0)",
+             "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id) VALUES ('" & k & "A', '" & k & "A', 'Receive A', 1, 0), ('" & k & "B', '" & k & "B', 'Receive B', 1, 0)",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "A', '2033-06-01', '" & k & "', '" & k & "A', 2), ('" & k & "B', '2033-06-02', '" & k & "', '" & k & "B', 2)",
+             "INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, ItemStatus_Index) VALUES ('" & k & "A', '" & k & "A', '" & k & "', '" & k & "H'), ('" & k & "B', '" & k & "B', '" & k & "', '" & k & "G')",
+             "INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Order_Index, OrderItem_Index, Customer_Index, Process_Id, Transation_Date, Qty_In, Qty_Out) VALUES " &
+             "('" & k & "A', '" & k & "', '" & k & "A', '" & k & "A', '" & k & "', 1, '2033-06-01 09:00', 10, 0), ('" & k & "B', '" & k & "', '" & k & "B', '" & k & "B', '" & k & "', 1, '2033-06-02 09:00', 7, 0)")
+        Dim dayEnd As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.C_Operation_Save)
+        dayEnd.sp_Billing_DayEnd("2033/06/01", k)
+        dayEnd.sp_Billing_DayEnd("2033/06/02", k)
+        Dim messages As New List(Of String)
+        Using screen As New frmSummaryInOut, closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot screen AndAlso f.Modal).ToList
+                                            messages.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            screen.Show()
+            Find(Of DateTimePicker)(screen, "DateMonth").Value = New Date(2033, 6, 1)
+            Find(Of DateTimePicker)(screen, "DateYear").Value = New Date(2033, 6, 1)
+            Dim inOnDays = Function() As String
+                               Find(Of Button)(screen, "OK").PerformClick()
+                               Dim row = Find(Of DataGridView)(screen, "grdSummaryInOut").Rows(0)
+                               Return row.Cells(0).Value.ToString & "|" & row.Cells(1).Value.ToString
+                           End Function
+            Find(Of CheckBox)(screen, "chkStatus").Checked = True
+            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "H"
+            Assert.Equal("10|0", inOnDays())
+            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "G"
+            Assert.Equal("0|7", inOnDays())
+            Find(Of CheckBox)(screen, "chkStatus").Checked = False
+            Find(Of ComboBox)(screen, "cboShowGraph").SelectedIndex = 1
+            Find(Of CheckBox)(screen, "chkDocumentType").Checked = True
+            Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue = k & "B"
+            Assert.Equal("0|7", inOnDays())
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
     <Fact>
     Public Sub DailyDelivery_ListsTheWithdrawalsOfItsEndDate_TakenAtAnyTimeOfDay()
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('T006DD', 'T006-DD', '2031-04-15 16:45:00', 1)")
@@ -425,6 +501,37 @@ Public Class Part006StockReportTests
             Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
             db.EXEC_DataAdapter()
             Assert.Equal({"T006-DD"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Withdraw_No").ToString).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceSummary_ShowsTheInvoicesProcessName()
+        Exec("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Invoice_Date, DocumentType_Index, Status) VALUES ('T006IV', 'T006-IV', '2031-07-01', '0210000000001', 1)")
+        Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, Item_Seq, Amount) VALUES ('T006IVI', 'T006IV', 1, 10)")
+        Using screen As New frmInvoieSummary
+            screen.Show()
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 7, 1)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 7, 1)
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-IV Invoice"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Invoice_No").ToString & " " & r("Process_Name").ToString).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferSummary_StatusBox_ListsTheTransferStatusesAndFindsTheConfirmedTransfer()
+        Exec("INSERT INTO tb_TransferStatus (TransferStatus_Index, TransferStatus_No, TransferStatus_Date, Status) VALUES ('T006TS1', 'T006-TS1', '2031-06-10', 1), ('T006TS2', 'T006-TS2', '2031-06-10', 2)")
+        Exec("INSERT INTO tb_TransferStatusLocation (TransferStatusLocation_Index, TransferStatus_Index) VALUES ('T006TL1', 'T006TS1'), ('T006TL2', 'T006TS2')")
+        Using screen As New frmTransferSummary
+            screen.Show()
+            Assert.Equal("0019000000005", Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue)
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 6, 10)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 6, 10)
+            Find(Of CheckBox)(screen, "chkStatus").Checked = True
+            Find(Of ComboBox)(screen, "cboStatus").SelectedIndex = 1
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-TS2 Confirm"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("TransferStatus_No").ToString & " " & r("Description").ToString).ToArray)
         End Using
     End Sub
 End Class

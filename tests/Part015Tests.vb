@@ -29,6 +29,26 @@ Public Class Part015Tests
         Assert.False(New config_Report With {.Report_Name = "T015_none"}.Update())
     End Sub
 
+    ''' <summary>Stock Blocking Control searched by a receipt's number: the grid lists that receipt's blocked lot
+    ''' (as a return receipt saves it) with the number and the SKU's name.</summary>
+    <Fact>
+    Public Sub BlockedLots_SearchByReceiptNumber_ListsItsLotWithTheSkusName()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T015BS', 'T015-BS', 'Jasmine rice', 0)")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No) VALUES ('T015BO1', 'RC-T015-1'), ('T015BO2', 'RC-T015-2')")
+        For Each order In {"T015BO1", "T015BO2"}
+            Dim block As New WMS_STD_Master_Datalayer.ms_Withdraw_Block_CustomerLot(WMS_STD_Master_Datalayer.ms_Withdraw_Block_CustomerLot.enuOperation_Type.ADDNEW)
+            block.SaveData("", "T015BC", "T015BS", "", "LOT-" & order, order, "", "", Today)
+        Next
+        Using frm As New frmMainWithdraw_Block_CustomerLot
+            frm.Show()
+            frm.Controls.Find("txtOrder", True)(0).Text = "RC-T015-2"
+            frm.GetSearchBlockLot()
+            Dim grid = CType(frm.Controls.Find("grdBlock_Lot", True)(0), DataGridView)
+            Assert.Equal({"RC-T015-2|Jasmine rice|LOT-T015BO2"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                         Select(Function(r) r.Cells("col_Order").Value.ToString & "|" & r.Cells("col_sku").Value.ToString & "|" & r.Cells("col_Plot").Value.ToString).ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ConfigReport_GetReportInfo_UnknownNameThrows()
         Assert.Throws(Of Exception)(Function() New config_Report().GetReportInfo("T015_missing"))
@@ -344,6 +364,35 @@ Public Class Part015MasterDataTests
             Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
             Assert.Equal({"Line Two", "Plant One", "Packing"}, {Find(Of TextBox)(frm, "txtDes").Text, Find(Of TextBox)(frm, "txtPlant_Des").Text, Find(Of TextBox)(frm, "txtDepartment_DES").Text})
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub DistributionCentreDialog_EditShowsEachCentresCountry_AndSavingKeepsIt()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015CJP','JP','JAPAN',0),('T015CCN','CN','CHINA',0)")
+        For Each country In {"T015CJP", "T015CCN"}
+            Call New WMS_STD_Master_Datalayer.ms_DistributionCenter(0).SaveData("", "T015DC" & country, "Centre", "", "", "", "", "", "", "", "", "", "Prov", "City", "", "", "", country)
+            Dim index = Rows("SELECT DistributionCenter_Index FROM ms_DistributionCenter WHERE DistributionCenter_Id = 'T015DC" & country & "'")(0)
+            Using frm As New frmDistributionCenter With {.SaveType = 1, .DistributionCenter_Index = index}
+                Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+                Assert.Equal({country, "Prov", "City"}, {Find(Of ComboBox)(frm, "cboCountry").SelectedValue.ToString, Find(Of TextBox)(frm, "txtProvince").Text, Find(Of TextBox)(frm, "txtCity").Text})
+                ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+            End Using
+            Assert.Equal({country & "|Prov|City"}, Rows("SELECT Str3, Str4, Str5 FROM ms_DistributionCenter WHERE DistributionCenter_Index = '" & index & "'"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ItemDefinitionDialog_EditShowsEachDefinitionsProcess_AndSavingKeepsIt()
+        Exec("INSERT INTO ms_ItemDefinition (ItemDefinition_Index, ItemDefinition_Id, ItemDefinition_Name, Process_Id, status_id) VALUES ('T015ID2','T015ID2','Def 2',2,0),('T015ID5','T015ID5','Def 5',5,0)")
+        For Each process In {"2", "5"}
+            Using frm As New frmItemDefinition With {.SaveType = 1, .ItemDefinition_Index = "T015ID" & process}
+                frm.Show()
+                Assert.Equal(process, Find(Of ComboBox)(frm, "cboProcess").SelectedValue.ToString)
+                Find(Of TextBox)(frm, "txtName").Text = "Edited"
+                ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+            End Using
+            Assert.Equal({"Edited|" & process}, Rows("SELECT ItemDefinition_Name, Process_Id FROM ms_ItemDefinition WHERE ItemDefinition_Index = 'T015ID" & process & "'"))
+        Next
     End Sub
 
     <Fact>

@@ -142,7 +142,7 @@ Public Class Part041Tests
     Public Sub Dashboard_SearchByOther1_ListsTheStockWhoseSkuStr1StartsWithTheText()
         Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041QW', 0, 'T041 other', 'T041QW')")
         Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041QR', 0, 'T041QW', 'Q1', 'Room Q', 1)")
-        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room_Index, Max_Qty, Action_Id, status_id) VALUES ('T041QL', 'Q-01', 'T041QW', 'T041QR', 100, 1, 0)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Max_Qty, Action_Id, status_id) VALUES ('T041QL', 'Q-01', 'T041QW', 'T041QR', 100, 1, 0)")
         Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T041Q1', 'T041-Q1', 'Jasmine rice', 0), ('T041Q2', 'T041-Q2', 'Sticky rice', 0)")
         Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041QB1', 'T041QL', 'T041Q1', 5), ('T041QB2', 'T041QL', 'T041Q2', 8)")
         Dim messages As New List(Of String)

@@ -99,13 +99,15 @@ ALTER TABLE [dbo].[tb_OrderItem] ADD [add_date] datetime NULL
 GO
 ALTER TABLE [dbo].[tb_OrderItem] ADD [add_branch] int NULL
 GO
--- The packing jobs as the packing screens list them (status name, product, package, document type).
+-- The packing jobs as the packing screens list them (status name, customer, references, product, package,
+-- document type).
 CREATE VIEW [dbo].[VIEW_PackingView] AS
-SELECT P.Packing_Index, P.Packing_No, P.Packing_date, P.Status, P.Customer_Index, P.DocumentType_Index,
-       DT.Description AS Document, PS.Description, S.Sku_Id, P.Sku_Index, PR.Product_Name_th, P.Package_Index,
+SELECT P.Packing_Index, P.Packing_No, P.Packing_date, P.Status, P.Customer_Index, C.Customer_Name, P.Ref_No1, P.Ref_No2,
+       P.DocumentType_Index, DT.Description AS Document, PS.Description, S.Sku_Id, P.Sku_Index, PR.Product_Name_th, P.Package_Index,
        PK.Description AS PackageDesc, P.Qty_Product, P.Qty_Product AS Received_Qty, P.Qty_Product AS Qty_Receive,
        P.PLot, P.Weight, P.Weight_Sum, P.Volume, P.comment, P.add_by
 FROM tb_Packing P
+     LEFT JOIN ms_Customer C ON C.Customer_Index = P.Customer_Index
      LEFT JOIN ms_DocumentType DT ON DT.DocumentType_Index = P.DocumentType_Index
      LEFT JOIN ms_ProcessStatus PS ON PS.Process_Id = 7 AND PS.Status = P.Status
      LEFT JOIN ms_SKU S ON S.Sku_Index = P.Sku_Index

@@ -358,14 +358,26 @@ SELECT T.SalesOrder_Index, T.SalesOrder_No, T.SalesOrder_Date, T.Expected_Delive
        (SELECT COUNT(*) FROM tb_Withdraw W WHERE W.Status = 2 AND W.Withdraw_Index IN (SELECT WI.Withdraw_Index FROM tb_WithdrawItem WI WHERE WI.DocumentPlan_Index = T.SalesOrder_Index)) AS Count_Withdraw_Comple
 FROM VIEW_SO_TruckLoad T
 GO
--- Manifests (trips) with their status as Status_Id and the number of live items. tb_TransportManifest
--- stores no sub-manifest flag (its Insert writes none), so every trip is a main manifest here.
+-- Manifests (trips) with their status as Status_Id, the header as the truck-load form loads it back, its
+-- vehicle, customer, first driver and truck staff (x_TransportManifest_Driver), and the number, weight and
+-- volume of its live items. tb_TransportManifest stores no sub-manifest flag and no worker count (its Insert
+-- writes neither), so every trip is a main manifest here and Worker is 0, as VIEW_SO_TruckLoad gives it.
 CREATE VIEW [dbo].[VIEW_TransportManifest_Summary] AS
-SELECT TM.TransportManifest_Index, TM.TransportManifest_No, TM.TransportManifest_Date, TM.Vehicle_Index, TM.Vehicle_License_No,
-       TM.Route_Index, TM.SubRoute_Index, TM.Customer_Index, TM.Transport_From, TM.Transport_To,
-       0 AS IsSubmanifest, TM.Status AS Status_Id,
-       (SELECT COUNT(*) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Bill_Sum
+SELECT TM.TransportManifest_Index, TM.TransportManifest_No, TM.TransportManifest_Date, TM.Vehicle_Index, V.Vehicle_ID AS Vehicle_Id,
+       TM.Vehicle_License_No, TM.VehicleType_Index, TM.Tail_License_No, TM.Trip_Sequence, TM.Trip_Description,
+       TM.Route_Index, TM.SubRoute_Index, TM.DistributionCenter_Index, TM.TransportJobType_Index, TM.HandlingType_Index,
+       TM.IsMultiDrop, TM.Has_PickupReturnItem, TM.IsContainerHaulage, TM.Has_Backhaul,
+       TM.Container_No1, TM.Container_Size_Index1, TM.ContainerSeal_No1, TM.Container_No2, TM.Container_Size_Index2, TM.ContainerSeal_No2,
+       TM.Booking_No, TM.Comment, TM.Customer_Index, C.Customer_Id, C.Customer_Name, TM.Transport_From, TM.Transport_To,
+       (SELECT TOP 1 D.Driver_Index FROM x_TransportManifest_Driver D WHERE D.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(D.isSubDriver, 0) = 0 ORDER BY D.Seq) AS Driver_Index,
+       (SELECT TOP 1 D.Driver_Index FROM x_TransportManifest_Driver D WHERE D.TransportManifest_Index = TM.TransportManifest_Index AND D.isSubDriver = 1 ORDER BY D.Seq) AS TruckStaff_Index,
+       0 AS Worker, 0 AS IsSubmanifest, TM.Status AS Status_Id,
+       (SELECT COUNT(*) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Bill_Sum,
+       (SELECT ISNULL(SUM(I.Weight_Shipped), 0) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Weight,
+       (SELECT ISNULL(SUM(I.Volume_Shipped), 0) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Volume
 FROM tb_TransportManifest TM
+LEFT JOIN ms_Vehicle V ON V.Vehicle_Index = TM.Vehicle_Index
+LEFT JOIN ms_Customer C ON C.Customer_Index = TM.Customer_Index
 GO
 -- Sales orders with their delivery status text (the delivery-result screens).
 CREATE VIEW [dbo].[VIEW_SalesOrder_DeliveryResult] AS

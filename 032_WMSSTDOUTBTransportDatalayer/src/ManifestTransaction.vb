@@ -40,7 +40,8 @@ Public Class ManifestTransaction
     End Sub
 
     ''' <summary>
-    ''' Add inserts the header and its items; Update rewrites the header and replaces its items.
+    ''' Add inserts the header and its items; Update rewrites the header and adds its items to those
+    ''' already on it (the truck-load form's orders for a vehicle whose open manifest it took).
     ''' Returns the manifest index, or "" for any other operation type.
     ''' </summary>
     Public Function SaveData() As String
@@ -59,7 +60,6 @@ Public Class ManifestTransaction
                 _objTransportManifest.Insert()
             Case enuOperation_Type.Update
                 _objTransportManifest.Update()
-                DeleteItems(_objTransportManifest.TransportManifest_Index, "")
             Case Else
                 Return ""
         End Select

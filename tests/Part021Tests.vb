@@ -19,9 +19,9 @@ Public Class Part021Tests
     End Function
 
     ''' <summary>Saves a new packing job of one line and one work round; gives its index.</summary>
-    Private Shared Function SavePacking(packingNo As String) As String
+    Private Shared Function SavePacking(packingNo As String, Optional customer As String = "0010000000001", Optional ref As String = "") As String
         Dim header As New tb_Packing With {.Packing_Index = NewIndex(), .Packing_No = packingNo, .Packing_date = New Date(2024, 3, 1),
-            .Customer_Index = "0010000000001", .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Qty_Product = 12,
+            .Customer_Index = customer, .Ref_No2 = ref, .Sku_Index = "0010000000007", .Package_Index = "0010000000002", .Qty_Product = 12,
             .MfgDate = "2024-03-01", .ExpDate = "2025-03-01"}
         Dim item As New tb_PackingItem With {.PackingItem_Index = NewIndex(), .Sku_Index = "0010000000008", .Package_Index = "0010000000002", .Qty = 24}
         Dim work As New tb_Packing_WorkTime With {.Packing_WorkTime_Index = NewIndex(), .Work_Round = 1, .Employee_num = 2}
@@ -69,6 +69,25 @@ Public Class Part021Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RepackageList_FindsAJobByItsCustomersName_AndByItsReference()
+        Dim customer = NewIndex()
+        Scalar("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('" & customer & "', '" & customer & "', 'Name " & customer & "', 0)")
+        Dim mine = SavePacking(NewIndex(), customer, "R" & customer)
+        SavePacking(NewIndex())
+        Using frm As New frmPackingView
+            Dim found = Function(radio As String, key As String)
+                            CType(frm.Controls.Find(radio, True)(0), RadioButton).Checked = True
+                            frm.Controls.Find("txtKeySearch", True)(0).Text = key
+                            Part031Tests.MessagesClosed(frm, Sub() CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick())
+                            Dim grid = CType(CType(frm.Controls.Find("grdPackingItem", True)(0), DataGridView).DataSource, DataTable)
+                            Return String.Join(",", grid.AsEnumerable().Select(Function(r) r("Packing_Index").ToString()))
+                        End Function
+            frm.Show()
+            Assert.Equal(mine, found("rdbCustomer", "Name " & customer))
+            Assert.Equal(mine, found("rdbReference", "R" & customer))
+        End Using
+    End Sub
 
     <Fact>
     Public Sub PackingScreen_TakesTheKitsBomLines_EachInItsOwnPackage()

@@ -91,6 +91,36 @@ Public Class Part031Tests
     End Sub
 
     <Fact>
+    Public Sub TruckLoadForm_AVehiclesOpenManifest_IsLoadedWithItsFigures_AndKeepsItsOrdersWhenSaved()
+        Dim header As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {
+            .TransportManifest_Date = Now, .Status = 6, .Vehicle_Index = Part030Tests.NewIndex(), .Comment = "first"}
+        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {
+            .TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = Part030Tests.NewIndex(), .Process_Id = 10, .Weight_Shipped = 12.5, .Volume_Shipped = 0.5}
+        Dim index = New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, header, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it (the date goes back as dd/MM/yyyy)
+        Try
+            Using frm As New frmTransportLoadDoc(frmTransportLoadDoc.Manifest_Mode.ADD)
+                Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
+                oTM.getSO_Totruck(" AND 1 = 0 ", 0, "", False)
+                frm.dataTable = oTM.DataTable
+                ' As picking the vehicle does once message 100034 is answered Yes; then Save.
+                MessagesClosed(frm, Sub()
+                                        frm.Show()
+                                        frm.TransportManifest_Index = index
+                                        GetType(frmTransportLoadDoc).GetMethod("LoadVehicleTransportManifest", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {index})
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    End Sub, DialogResult.Yes)
+                Assert.Equal("12.5000|0.5000|1|first", String.Join("|", {"txtWeight_OnTruck", "txtVolume_OnTruck", "txtSumDoc_OnTruck", "txtComment"}.Select(Function(c) frm.Controls.Find(c, True)(0).Text)))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(item.TransportManifestItem_Index, Part030Tests.Scalar("SELECT TransportManifestItem_Index FROM tb_TransportManifestItem WHERE TransportManifest_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
     Public Sub MoveItem_PutsTheItemOnTheOtherManifest()
         Dim itemIndex As String = ""
         SaveManifest(itemIndex)
@@ -195,10 +225,12 @@ Public Class Part031Tests
         Assert.Equal("DO24030042", New Sy_DocumentNumber().Auto_DocumentType_Number(docType, "", "2024-03-05"))
     End Sub
 
-    ''' <summary>Runs action while the message boxes it opens over frm are closed as they come.</summary>
-    Private Shared Sub MessagesClosed(frm As Form, action As Action)
+    ''' <summary>Runs action while the message boxes it opens over frm are closed as they come, or given
+    ''' answer where one is given.</summary>
+    Friend Shared Sub MessagesClosed(frm As Form, action As Action, Optional answer As DialogResult = DialogResult.None)
         Using closer As New Timer With {.Interval = 300}
-            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList.ForEach(Sub(f) f.Close())
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList.ForEach(
+                Sub(f) If answer = DialogResult.None Then f.Close() Else f.DialogResult = answer)
             closer.Start()
             action()
         End Using

@@ -458,33 +458,28 @@ Public Class Part006StockReportTests
         Dim dayEnd As New BelvaLia_Datalayer.tb_Transaction(BelvaLia_Datalayer.tb_Transaction.enuOperation_Type.C_Operation_Save)
         dayEnd.sp_Billing_DayEnd("2033/06/01", k)
         dayEnd.sp_Billing_DayEnd("2033/06/02", k)
-        Dim messages As New List(Of String)
-        Using screen As New frmSummaryInOut, closer As New Timer With {.Interval = 1500}
-            AddHandler closer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot screen AndAlso f.Modal).ToList
-                                            messages.Add(box.Text)
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            screen.Show()
-            Find(Of DateTimePicker)(screen, "DateMonth").Value = New Date(2033, 6, 1)
-            Find(Of DateTimePicker)(screen, "DateYear").Value = New Date(2033, 6, 1)
-            Dim inOnDays = Function() As String
-                               Find(Of Button)(screen, "OK").PerformClick()
-                               Dim row = Find(Of DataGridView)(screen, "grdSummaryInOut").Rows(0)
-                               Return row.Cells(0).Value.ToString & "|" & row.Cells(1).Value.ToString
-                           End Function
-            Find(Of CheckBox)(screen, "chkStatus").Checked = True
-            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "H"
-            Assert.Equal("10|0", inOnDays())
-            Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "G"
-            Assert.Equal("0|7", inOnDays())
-            Find(Of CheckBox)(screen, "chkStatus").Checked = False
-            Find(Of ComboBox)(screen, "cboShowGraph").SelectedIndex = 1
-            Find(Of CheckBox)(screen, "chkDocumentType").Checked = True
-            Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue = k & "B"
-            Assert.Equal("0|7", inOnDays())
+        Dim messages As List(Of String)
+        Using screen As New frmSummaryInOut
+            messages = Part015MasterDataTests.ClosingMessages(screen, Sub()
+                screen.Show()
+                Find(Of DateTimePicker)(screen, "DateMonth").Value = New Date(2033, 6, 1)
+                Find(Of DateTimePicker)(screen, "DateYear").Value = New Date(2033, 6, 1)
+                Dim inOnDays = Function() As String
+                                   Find(Of Button)(screen, "OK").PerformClick()
+                                   Dim row = Find(Of DataGridView)(screen, "grdSummaryInOut").Rows(0)
+                                   Return row.Cells(0).Value.ToString & "|" & row.Cells(1).Value.ToString
+                               End Function
+                Find(Of CheckBox)(screen, "chkStatus").Checked = True
+                Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "H"
+                Assert.Equal("10|0", inOnDays())
+                Find(Of ComboBox)(screen, "cboItemStatus").SelectedValue = k & "G"
+                Assert.Equal("0|7", inOnDays())
+                Find(Of CheckBox)(screen, "chkStatus").Checked = False
+                Find(Of ComboBox)(screen, "cboShowGraph").SelectedIndex = 1
+                Find(Of CheckBox)(screen, "chkDocumentType").Checked = True
+                Find(Of ComboBox)(screen, "cboDocumentType").SelectedValue = k & "B"
+                Assert.Equal("0|7", inOnDays())
+            End Sub)
         End Using
         Assert.Empty(messages)
     End Sub

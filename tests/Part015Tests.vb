@@ -233,7 +233,7 @@ Public Class Part015MasterDataTests
     End Function
 
     ''' <summary>Runs the action while a timer closes any message box it shows; returns the boxes' captions.</summary>
-    Private Shared Function ClosingMessages(ByVal frm As Form, ByVal action As Action) As List(Of String)
+    Friend Shared Function ClosingMessages(ByVal frm As Form, ByVal action As Action) As List(Of String)
         Dim messages As New List(Of String)
         Using closer As New Timer With {.Interval = 200}
             AddHandler closer.Tick, Sub()

@@ -145,25 +145,20 @@ Public Class Part041Tests
         Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Max_Qty, Action_Id, status_id) VALUES ('T041QL', 'Q-01', 'T041QW', 'T041QR', 100, 1, 0)")
         Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('T041Q1', 'T041-Q1', 'Jasmine rice', 0), ('T041Q2', 'T041-Q2', 'Sticky rice', 0)")
         Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041QB1', 'T041QL', 'T041Q1', 5), ('T041QB2', 'T041QL', 'T041Q2', 8)")
-        Dim messages As New List(Of String)
-        Using frm As New frmVRWH_DashBoard, closer As New Timer With {.Interval = 1500}
-            AddHandler closer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
-                                            messages.Add(box.Text)
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            frm.Show()
-            Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
-            DirectCast(find("cboWareHouse"), ComboBox).SelectedValue = "T041QW"
-            DirectCast(find("cboRoom"), ComboBox).SelectedValue = "T041QR"
-            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(find("cboRoom"), {EventArgs.Empty})
-            DirectCast(find("chkOther1"), CheckBox).Checked = True
-            DirectCast(find("cboOther1"), ComboBox).SelectedValue = "Str1"
-            find("txtOther1").Text = "Jas"
-            DirectCast(find("btnSearch"), Button).PerformClick()
-            Assert.Equal({"T041-Q1"}, DirectCast(find("grdProductList"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Sku_Id").Value.ToString).ToArray)
+        Dim messages As List(Of String)
+        Using frm As New frmVRWH_DashBoard
+            messages = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                frm.Show()
+                Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+                DirectCast(find("cboWareHouse"), ComboBox).SelectedValue = "T041QW"
+                DirectCast(find("cboRoom"), ComboBox).SelectedValue = "T041QR"
+                GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(find("cboRoom"), {EventArgs.Empty})
+                DirectCast(find("chkOther1"), CheckBox).Checked = True
+                DirectCast(find("cboOther1"), ComboBox).SelectedValue = "Str1"
+                find("txtOther1").Text = "Jas"
+                DirectCast(find("btnSearch"), Button).PerformClick()
+                Assert.Equal({"T041-Q1"}, DirectCast(find("grdProductList"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Sku_Id").Value.ToString).ToArray)
+            End Sub)
         End Using
         Assert.Empty(messages)
     End Sub
@@ -301,23 +296,17 @@ Public Class Part041Tests
         Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Action_Id, status_id) VALUES " &
              "('T041C1', 'C-11', 'T041CW', 'T041CR', 'T041CL', 'T041C', '1', 1, 1, 3, 0), ('T041C2', 'C-21', 'T041CW', 'T041CR', 'T041CL', 'T041C', '2', 1, 1, 1, 0), " &
              "('T041C3', 'C-12', 'T041CW', 'T041CR', 'T041CL', 'T041C', '1', 1, 2, 1, 0)")
-        Dim messages As New List(Of String)
-        Using frm As New frmVRWH_DashBoadConfig(frmVRWH_DashBoadConfig.enuOperation_Type.Block) With {.Layout_Index = "T041CL", .WareHouse_Index = "T041CW", .Room_Index = "T041CR"},
-              closer As New Timer With {.Interval = 1500}
-            AddHandler closer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
-                                            messages.Add(box.Text)
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            frm.Show()
-            Dim grid = CType(frm.Controls.Find("grdLocation", True)(0), DataGridView)
-            Assert.Equal({"C-11 Config store Config room True", "C-21 Config store Config room False"},
-                         grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {"col_Location_Alias", "col_Warehouse", "col_Room", "chkSelect"}.Select(Function(c) r.Cells(c).Value.ToString))).ToArray)
-            grid.Rows(0).Cells("chkSelect").Value = False
-            grid.Rows(1).Cells("chkSelect").Value = True
-            CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        Dim messages As List(Of String)
+        Using frm As New frmVRWH_DashBoadConfig(frmVRWH_DashBoadConfig.enuOperation_Type.Block) With {.Layout_Index = "T041CL", .WareHouse_Index = "T041CW", .Room_Index = "T041CR"}
+            messages = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                frm.Show()
+                Dim grid = CType(frm.Controls.Find("grdLocation", True)(0), DataGridView)
+                Assert.Equal({"C-11 Config store Config room True", "C-21 Config store Config room False"},
+                             grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {"col_Location_Alias", "col_Warehouse", "col_Room", "chkSelect"}.Select(Function(c) r.Cells(c).Value.ToString))).ToArray)
+                grid.Rows(0).Cells("chkSelect").Value = False
+                grid.Rows(1).Cells("chkSelect").Value = True
+                CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+            End Sub)
         End Using
         Dim saved As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.SEARCH)
         saved.SearchLocation_Layout("T041CL")

@@ -372,10 +372,10 @@ SELECT TM.TransportManifest_Index, TM.TransportManifest_No, TM.TransportManifest
        (SELECT TOP 1 D.Driver_Index FROM x_TransportManifest_Driver D WHERE D.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(D.isSubDriver, 0) = 0 ORDER BY D.Seq) AS Driver_Index,
        (SELECT TOP 1 D.Driver_Index FROM x_TransportManifest_Driver D WHERE D.TransportManifest_Index = TM.TransportManifest_Index AND D.isSubDriver = 1 ORDER BY D.Seq) AS TruckStaff_Index,
        0 AS Worker, 0 AS IsSubmanifest, TM.Status AS Status_Id,
-       (SELECT COUNT(*) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Bill_Sum,
-       (SELECT ISNULL(SUM(I.Weight_Shipped), 0) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Weight,
-       (SELECT ISNULL(SUM(I.Volume_Shipped), 0) FROM tb_TransportManifestItem I WHERE I.TransportManifest_Index = TM.TransportManifest_Index AND ISNULL(I.Status, 0) <> -1) AS Volume
+       ISNULL(I.Bill_Sum, 0) AS Bill_Sum, ISNULL(I.Weight, 0) AS Weight, ISNULL(I.Volume, 0) AS Volume
 FROM tb_TransportManifest TM
+LEFT JOIN (SELECT TransportManifest_Index, COUNT(*) AS Bill_Sum, SUM(Weight_Shipped) AS Weight, SUM(Volume_Shipped) AS Volume
+           FROM tb_TransportManifestItem WHERE ISNULL(Status, 0) <> -1 GROUP BY TransportManifest_Index) I ON I.TransportManifest_Index = TM.TransportManifest_Index
 LEFT JOIN ms_Vehicle V ON V.Vehicle_Index = TM.Vehicle_Index
 LEFT JOIN ms_Customer C ON C.Customer_Index = TM.Customer_Index
 GO

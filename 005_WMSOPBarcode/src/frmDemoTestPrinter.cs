@@ -1086,6 +1086,10 @@ namespace WMS_OP_Barcode
 
         private void grdSKU_CellClick(object sender, DataGridViewCellEventArgs e)
         {
+            if (e.RowIndex < 0)
+            {
+                return;
+            }
             int initRowIndex = System.Convert.ToInt32(grdlistOfSelectedSKU.Rows.Count);
             int i = 0;
             try

@@ -100,19 +100,21 @@ Public Class Part005Tests
 
     ''' <summary>
     ''' Printing two picked SKUs (the default printer set by the setting, through kernel32 WriteProfileString) gives
-    ''' BarTender one label each, with the SKU and its barcode, on the default printer.
+    ''' BarTender one label each, with the product's name and the barcode, on the default printer; a missing label
+    ''' template is told in a message and prints nothing.
     ''' </summary>
     <Fact>
     Public Sub PrintBarcode_PrintsALabelPerPickedSku_OnTheDefaultPrinter()
         Dim db As New DBType_SQLServer
         db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
-        db.SetSQLString = "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Barcode1, status_id) VALUES ('P005PR1', 'P005-PR1', 'P005PR label', '8850000000101', 0), " &
-                          "('P005PR2', 'P005-PR2', 'P005PR label', '8850000000102', 0); INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_DEFAULT_PRINTER', '1'); " &
+        db.SetSQLString = "INSERT INTO ms_Product (Product_Index, Product_Id, Product_Name_th, status_id) VALUES ('P005PR1', 'P005-PR1', N'Fish sauce', 0), ('P005PR2', 'P005-PR2', N'Oyster sauce', 0); " &
+                          "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Barcode1, Product_Index, status_id) VALUES ('P005PR1', 'P005-PR1', 'P005PR label', '8850000000101', 'P005PR1', 0), " &
+                          "('P005PR2', 'P005-PR2', 'P005PR label', '8850000000102', 'P005PR2', 0); INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('USE_DEFAULT_PRINTER', '1'); " &
                           "UPDATE config_CustomSetting SET Config_Value = '/SKU_Barcode.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'" ' the test host's base folder has no closing /
         db.EXEC_Command()
         Dim log = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BarTender.log")
         If IO.File.Exists(log) Then IO.File.Delete(log)
-        Dim failure As Exception = Nothing
+        Dim failure As Exception = Nothing, messages As List(Of String) = Nothing
         Dim printing As New Threading.Thread(
             Sub()
                 Try
@@ -126,6 +128,9 @@ Public Class Part005Tests
                             Invoke(frm, "grdSKU_CellMouseClick", grid, New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                         Next
                         Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty)
+                        db.SetSQLString = "UPDATE config_CustomSetting SET Config_Value = '/P005-missing.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'"
+                        db.EXEC_Command()
+                        messages = Part015MasterDataTests.ClosingMessages(frm, Sub() Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty))
                     End Using
                 Catch ex As Exception
                     failure = ex
@@ -139,8 +144,9 @@ Public Class Part005Tests
         Assert.True(done, "frmPrintBarcode stopped (an error message?)")
         Assert.Null(failure)
         Dim printer = New Drawing.Printing.PrinterSettings().PrinterName
-        Assert.Equal({printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=P005-PR1" & vbTab & "lblBarcode=8850000000101",
-                      printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=P005-PR2" & vbTab & "lblBarcode=8850000000102"},
+        Assert.Single(messages)
+        Assert.Equal({printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=Fish sauce" & vbTab & "lblBarcode=8850000000101",
+                      printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=Oyster sauce" & vbTab & "lblBarcode=8850000000102"},
                      IO.File.ReadAllLines(log).Select(Function(l) l.Substring(l.IndexOf(vbTab) + 1)).ToArray)
     End Sub
 

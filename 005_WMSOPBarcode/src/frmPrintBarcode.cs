@@ -2198,12 +2198,12 @@ namespace WMS_OP_Barcode
 				string text3 = Conversions.ToString(this.GetItemBarcode_TemplateFile());
 				string baseDirectory = AppDomain.CurrentDomain.BaseDirectory;
 				string text4 = baseDirectory + text3;
-				this.btApp = new ApplicationClass();
-				this.btFormat = new FormatClass();
-				this.btFormat = this.btApp.Formats.Open(text4, false, "");
 				string text5 = "";
 				try
 				{
+					this.btApp = new ApplicationClass();
+					this.btFormat = new FormatClass();
+					this.btFormat = this.btApp.Formats.Open(text4, false, "");
 					int count2 = this.grdListOfSelectedSKU.Rows.Count;
 					int num = 0;
 					int num2 = count2 - 1;
@@ -2217,7 +2217,7 @@ namespace WMS_OP_Barcode
 						while (j <= num5)
 						{
 							text5 = this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString();
-							this.btFormat.SetNamedSubStringValue("lblSKU_Name", this.grdListOfSelectedSKU.Rows[i].Cells["col_Sku_Index"].Value.ToString());
+							this.btFormat.SetNamedSubStringValue("lblSKU_Name", this.grdListOfSelectedSKU.Rows[i].Cells["col_Product_Name"].Value.ToString());
 							this.btFormat.SetNamedSubStringValue("lblBarcode", this.grdListOfSelectedSKU.Rows[i].Cells["col_Selected_Barcode"].Value.ToString());
 							this.btFormat.PrintOut(false, false);
 							j++;
@@ -2238,6 +2238,16 @@ namespace WMS_OP_Barcode
 				}
 				finally
 				{
+					if (this.btApp != null)
+					{
+						try
+						{
+							this.btApp.DBtApplication_Quit(BtSaveOptions.btDoNotSaveChanges);
+						}
+						catch (Exception)
+						{
+						}
+					}
 					this.btApp = null;
 					this.btFormat = null;
 				}

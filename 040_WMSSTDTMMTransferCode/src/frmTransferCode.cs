@@ -262,9 +262,8 @@ namespace WMS_STD_TMM_TransferCode
                 {
                     // Only lines with an empty col_TransferCodeLocation_Index are released,
                     // because those are the lines that were never saved. Saved lines keep their
-                    // reservations. A null cell value throws here and ends the loop for the rows
-                    // after it.
-                    if ((grdTransferCodeLocation.Rows[Row].Cells["col_TransferCodeLocation_Index"].Value.ToString() ?? "") == "")
+                    // reservations. A null cell value counts as empty.
+                    if ((grdTransferCodeLocation.Rows[Row].Cells["col_TransferCodeLocation_Index"].Value?.ToString() ?? "") == "")
                     {
                         objPicking_Function = new WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING);
                         Destination_DocumentDetail_LocationBalance = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["Col_LocationBalance_Index"].Value);

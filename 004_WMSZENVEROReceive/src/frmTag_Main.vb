@@ -615,6 +615,7 @@ Handles docToPrint.PrintPage
             btApp = Nothing
             btFormat = Nothing
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             W_MSG_Error(ex.Message)
         End Try
 

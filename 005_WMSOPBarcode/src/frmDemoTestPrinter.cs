@@ -1013,12 +1013,12 @@ namespace WMS_OP_Barcode
         private void btnPrint_Click(object sender, EventArgs e)
         {
             string formatPath = AppDomain.CurrentDomain.BaseDirectory + "Test.btw";
-            btApp = new BarTender.ApplicationClass();
-            btFormat = new BarTender.FormatClass();
-            btFormat = btApp.Formats.Open(formatPath, false, "");
             int count, i, maxRows;
             try
             {
+                btApp = new BarTender.ApplicationClass();
+                btFormat = new BarTender.FormatClass();
+                btFormat = btApp.Formats.Open(formatPath, false, "");
                 maxRows = grdlistOfSelectedSKU.Rows.Count;
                 for (i = 0; i <= maxRows - 1; i++)
                 {
@@ -1044,6 +1044,16 @@ namespace WMS_OP_Barcode
             }
             finally
             {
+                if (btApp != null)
+                {
+                    try
+                    {
+                        btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges);
+                    }
+                    catch (Exception)
+                    {
+                    }
+                }
                 btApp = null;
                 btFormat = null;
             }

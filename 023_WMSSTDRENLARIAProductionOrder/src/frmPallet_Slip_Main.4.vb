@@ -85,6 +85,7 @@ Partial Public Class frmPallet_Slip_Main
             btApp = Nothing
             btFormat = Nothing
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             Call W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
@@ -399,6 +400,7 @@ Partial Public Class frmPallet_Slip_Main
             btApp = Nothing
             btFormat = Nothing
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             Call W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub

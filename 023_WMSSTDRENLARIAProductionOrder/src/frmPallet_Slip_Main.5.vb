@@ -81,7 +81,6 @@ Partial Public Class frmPallet_Slip_Main
             strFullPath = System.AppDomain.CurrentDomain.BaseDirectory & templateFile
 
             Me.btApp = New BarTender.ApplicationClass
-            Me.btApp = New BarTender.ApplicationClass
             Me.btFormat = New BarTender.Format
             Me.btFormat = Me.btApp.Formats.Open(strFullPath, False, "")
             'Send Printing Tag Barcode If Stock
@@ -96,6 +95,7 @@ Partial Public Class frmPallet_Slip_Main
             Dim objTagDB As New WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG(WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG.enuOperation_Type.UPDATE)
             objTagDB.UpdatePrintTagStatus(pstrSN)
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             Throw ex
         End Try
     End Sub

@@ -401,8 +401,6 @@ Partial Public Class frmPallet_Slip_OneByOne
 
                     btApp = New BarTender.ApplicationClass()
 
-                    btApp = New BarTender.ApplicationClass()
-
                     btFormat = New BarTender.FormatClass()
 
 
@@ -479,6 +477,7 @@ Partial Public Class frmPallet_Slip_OneByOne
             End Select
 
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
 
 
             Select Case chkProcessStage

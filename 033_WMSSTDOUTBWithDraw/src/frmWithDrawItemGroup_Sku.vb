@@ -206,6 +206,7 @@ Public Class frmWithDrawItemGroup_Sku
             btFormat = Nothing
 
         Catch ex As Exception
+            If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub

@@ -610,8 +610,8 @@ Handles docToPrint.PrintPage
                 W_MSG_Information("กรุณาเลือกรายการที่จะพิมพ์ BarCode")
                 Exit Sub
             End If
-            btFormat.Close(CType(1, BarTender.BtSaveOptions))
-            btApp.DBtApplication_Quit(CType(0, BarTender.BtSaveOptions))
+            btFormat.Close(BarTender.BtSaveOptions.btSaveChanges)
+            btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges)
             btApp = Nothing
             btFormat = Nothing
         Catch ex As Exception

@@ -588,7 +588,6 @@ Handles docToPrint.PrintPage
             ' btFormat must be opened before setTagBarcode runs, because setTagBarcode prints
             ' through Me.btFormat.
             btApp = New BarTender.ApplicationClass
-            btFormat = New BarTender.Format
             btFormat = btApp.Formats.Open(path, False, "")
 
             Dim Qty As Integer = Me.grdTag.Rows.Count

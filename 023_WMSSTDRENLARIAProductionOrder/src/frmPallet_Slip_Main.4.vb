@@ -49,7 +49,6 @@ Partial Public Class frmPallet_Slip_Main
             Dim printFormat As String = System.AppDomain.CurrentDomain.BaseDirectory + printFile
 
             btApp = New BarTender.Application
-            btFormat = New BarTender.Format
 
             btFormat = btApp.Formats.Open(printFormat, False, "")
 
@@ -367,7 +366,6 @@ Partial Public Class frmPallet_Slip_Main
             printFile = GetItemBarcode_TemplateFile()
             Dim printFormat As String = System.AppDomain.CurrentDomain.BaseDirectory + printFile
             btApp = New BarTender.Application
-            btFormat = New BarTender.Format
 
             btFormat = btApp.Formats.Open(printFormat, False, "")
 

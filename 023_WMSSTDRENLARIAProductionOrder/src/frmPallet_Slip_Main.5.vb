@@ -81,7 +81,6 @@ Partial Public Class frmPallet_Slip_Main
             strFullPath = System.AppDomain.CurrentDomain.BaseDirectory & templateFile
 
             Me.btApp = New BarTender.ApplicationClass
-            Me.btFormat = New BarTender.Format
             Me.btFormat = Me.btApp.Formats.Open(strFullPath, False, "")
             'Send Printing Tag Barcode If Stock
             Call setTagBarcode(pstrSN, templateFile)

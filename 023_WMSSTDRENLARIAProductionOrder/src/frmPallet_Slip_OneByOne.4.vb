@@ -401,7 +401,6 @@ Partial Public Class frmPallet_Slip_OneByOne
 
                     btApp = New BarTender.ApplicationClass()
 
-                    btFormat = New BarTender.FormatClass()
 
 
                     btFormat = btApp.Formats.Open(FileName, False, "")

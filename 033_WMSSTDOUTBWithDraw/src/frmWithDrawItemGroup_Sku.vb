@@ -172,7 +172,6 @@ Public Class frmWithDrawItemGroup_Sku
             Dim FileName As String = System.AppDomain.CurrentDomain.BaseDirectory & btCommand
 
             btApp = New BarTender.ApplicationClass
-            btFormat = New BarTender.Format
             btFormat = btApp.Formats.Open(FileName, False, "")
 
             Dim j As Integer = grdWithDrawItemGroup_Sku.Rows.Count

@@ -22,8 +22,6 @@ namespace BarTender
 		void Close(BtSaveOptions SaveChanges);
 	}
 
-	// CoClass lets the callers write New BarTender.Format, as with the engine's own interop types.
-	[System.Runtime.InteropServices.CoClass(typeof(FormatClass))]
 	public interface Format : IBtFormat
 	{
 		void SetNamedSubStringValue(string SubStringName, string Value);

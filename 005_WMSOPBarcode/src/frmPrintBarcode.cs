@@ -1866,8 +1866,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -1949,8 +1948,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.Message);
+				W_Language.W_MSG_Error(ex.Message);
 				ProjectData.ClearProjectError();
 			}
 			finally
@@ -1972,8 +1970,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -1988,8 +1985,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2005,8 +2001,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2022,8 +2017,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2038,8 +2032,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2126,8 +2119,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				throw ex2;
+				throw ex;
 			}
 		}
 
@@ -2144,8 +2136,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2159,8 +2150,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2232,8 +2222,7 @@ namespace WMS_OP_Barcode
 				catch (Exception ex)
 				{
 					ProjectData.SetProjectError(ex);
-					Exception ex2 = ex;
-					W_Language.W_MSG_Error(ex2.ToString());
+					W_Language.W_MSG_Error(ex.ToString());
 					ProjectData.ClearProjectError();
 				}
 				finally
@@ -2273,8 +2262,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2289,8 +2277,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2304,8 +2291,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2319,8 +2305,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.ToString());
+				W_Language.W_MSG_Error(ex.ToString());
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -2369,8 +2354,7 @@ namespace WMS_OP_Barcode
 				catch (Exception ex)
 				{
 					ProjectData.SetProjectError(ex);
-					Exception ex2 = ex;
-					throw ex2;
+					throw ex;
 				}
 			}
 		}
@@ -2399,8 +2383,7 @@ namespace WMS_OP_Barcode
 				catch (Exception ex)
 				{
 					ProjectData.SetProjectError(ex);
-					Exception ex2 = ex;
-					throw ex2;
+					throw ex;
 				}
 				return result;
 			}
@@ -2423,8 +2406,7 @@ namespace WMS_OP_Barcode
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				W_Language.W_MSG_Error(ex2.Message);
+				W_Language.W_MSG_Error(ex.Message);
 				ProjectData.ClearProjectError();
 			}
 			finally

@@ -1828,12 +1828,11 @@ namespace WMS_OP_Barcode
 			try
 			{
 				this.gboolSearch = false;
-				int num = this.grdListOfSelectedSKU.Rows.Count - 1;
-				int num2 = 0;
-				while (num >= num2)
+				int rowIndex = this.grdListOfSelectedSKU.Rows.Count - 1;
+				while (rowIndex >= 0)
 				{
-					this.grdListOfSelectedSKU.Rows.RemoveAt(num);
-					num += -1;
+					this.grdListOfSelectedSKU.Rows.RemoveAt(rowIndex);
+					rowIndex += -1;
 				}
 				enumerator = this.gbSearch.Controls.GetEnumerator();
 				try
@@ -1895,25 +1894,25 @@ namespace WMS_OP_Barcode
 			this.Calculate_Paging();
 			this.grdSKU.DataSource = null;
 			ms_SKU = new ms_SKU(ms_SKU.enuOperation_Type.oper_Read);
-			DataTable dataTable2 = new DataTable();
+			DataTable skuTable = new DataTable();
 			tb_PackingBom tb_PackingBom = new tb_PackingBom();
 			try
 			{
 				ms_SKU.SearchData_Sku("", conditionSearch, this.gintRowStart, this.gintRowEnd);
-				dataTable2 = ms_SKU.DataTable;
-				this.grdSKU.DataSource = dataTable2;
-				int num = 0;
-				enumerator = dataTable2.Rows.GetEnumerator();
+				skuTable = ms_SKU.DataTable;
+				this.grdSKU.DataSource = skuTable;
+				int rowIndex = 0;
+				enumerator = skuTable.Rows.GetEnumerator();
 				try
 				{
 					while (enumerator.MoveNext())
 					{
 						dataRow = (DataRow)enumerator.Current;
-						if (Operators.CompareString(this.grdSKU.Rows[num].Cells["colBom_Index"].Value.ToString().Trim(), "", false) != 0)
+						if (Operators.CompareString(this.grdSKU.Rows[rowIndex].Cells["colBom_Index"].Value.ToString().Trim(), "", false) != 0)
 						{
-							this.grdSKU.Rows[num].Cells["colBom_Pic"].Value = Resources.bomb;
+							this.grdSKU.Rows[rowIndex].Cells["colBom_Pic"].Value = Resources.bomb;
 						}
-						num++;
+						rowIndex++;
 					}
 				}
 				finally
@@ -1925,15 +1924,13 @@ namespace WMS_OP_Barcode
 				}
 				this.grdSKU.Update();
 				this.grdSKU.Refresh();
-				int num2 = 0;
-				int num3 = this.grdListOfSelectedSKU.Rows.Count - 1;
-				int i = num2;
-				while (i <= num3)
+				int lastSelectedRow = this.grdListOfSelectedSKU.Rows.Count - 1;
+				int i = 0;
+				while (i <= lastSelectedRow)
 				{
-					int num4 = 0;
-					int num5 = this.grdSKU.Rows.Count - 1;
-					int j = num4;
-					while (j <= num5)
+					int lastSkuRow = this.grdSKU.Rows.Count - 1;
+					int j = 0;
+					while (j <= lastSkuRow)
 					{
 						if (Operators.ConditionalCompareObjectEqual(this.grdSKU.Rows[j].Cells["ColumnSKU_ID"].Value, this.grdListOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false))
 						{
@@ -1953,7 +1950,7 @@ namespace WMS_OP_Barcode
 			}
 			finally
 			{
-				dataTable2 = null;
+				skuTable = null;
 				ms_SKU = null;
 			}
 			this.grdSKU.ClearSelection();
@@ -2039,7 +2036,7 @@ namespace WMS_OP_Barcode
 
 		private string GetConditionSearch()
 		{
-			string text = "";
+			string condition = "";
 			int selectedIndex = this.cboSearch.SelectedIndex;
 			if (selectedIndex != 0)
 			{
@@ -2049,7 +2046,7 @@ namespace WMS_OP_Barcode
 					{
 						if (Operators.CompareString(this.txtSearchKey.Text.Trim(), "", false) != 0)
 						{
-							text = text + " AND (ms_SKU.Barcode1 = '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "')";
+							condition = condition + " AND (ms_SKU.Barcode1 = '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "')";
 						}
 					}
 				}
@@ -2057,7 +2054,7 @@ namespace WMS_OP_Barcode
 				{
 					if (Operators.CompareString(this.txtSearchKey.Text.Trim(), "", false) != 0)
 					{
-						text = text + " AND (ms_SKU.Str1 LIKE '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "%')";
+						condition = condition + " AND (ms_SKU.Str1 LIKE '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "%')";
 					}
 				}
 			}
@@ -2065,27 +2062,27 @@ namespace WMS_OP_Barcode
 			{
 				if (Operators.CompareString(this.txtSearchKey.Text.Trim(), "", false) != 0)
 				{
-					text = text + " AND (ms_SKU.SKU_Id = '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "')";
+					condition = condition + " AND (ms_SKU.SKU_Id = '" + this.txtSearchKey.Text.Trim().Replace("'", "''") + "')";
 				}
 			}
-			return text;
+			return condition;
 		}
 
 		private void Calculate_Paging()
 		{
 			try
 			{
-				int num = Conversions.ToInteger(this.txtRowCount.Text);
-				int num2 = Conversions.ToInteger(this.cboRowPerPage.Text);
-				if (num == 0 | num <= num2)
+				int rowCount = Conversions.ToInteger(this.txtRowCount.Text);
+				int rowsPerPage = Conversions.ToInteger(this.cboRowPerPage.Text);
+				if (rowCount == 0 | rowCount <= rowsPerPage)
 				{
 					this.txtTotalPage.Text = Conversions.ToString(1);
 					this.txtPageIndex.Text = Conversions.ToString(1);
 				}
 				else
 				{
-					this.txtTotalPage.Text = Conversions.ToString(checked((int)Math.Round((double)num / (double)num2)));
-					if (Conversions.ToInteger(this.txtTotalPage.Text) * num2 < num)
+					this.txtTotalPage.Text = Conversions.ToString(checked((int)Math.Round((double)rowCount / (double)rowsPerPage)));
+					if (Conversions.ToInteger(this.txtTotalPage.Text) * rowsPerPage < rowCount)
 					{
 						this.txtTotalPage.Text = Conversions.ToString(Conversions.ToInteger(this.txtTotalPage.Text) + 1);
 					}
@@ -2094,14 +2091,14 @@ namespace WMS_OP_Barcode
 				if (Conversions.ToInteger(this.txtPageIndex.Text) == 1)
 				{
 					this.gintRowStart = 1;
-					this.gintRowEnd = num2;
+					this.gintRowEnd = rowsPerPage;
 					this.btnPagePrev.Enabled = false;
 					this.btnPageFirst.Enabled = false;
 				}
 				else
 				{
-					this.gintRowEnd = Conversions.ToInteger(this.txtPageIndex.Text) * num2;
-					this.gintRowStart = this.gintRowEnd - num2 + 1;
+					this.gintRowEnd = Conversions.ToInteger(this.txtPageIndex.Text) * rowsPerPage;
+					this.gintRowStart = this.gintRowEnd - rowsPerPage + 1;
 					this.btnPagePrev.Enabled = true;
 					this.btnPageFirst.Enabled = true;
 				}
@@ -2174,9 +2171,9 @@ namespace WMS_OP_Barcode
 				if (dialogResult == DialogResult.OK)
 				{
 					string printerName = this.PrintDialog1.Document.PrinterSettings.PrinterName + ",,";
-					string text = "windows";
-					string text2 = "Device";
-					WriteProfileString(ref text, ref text2, ref printerName);
+					string section = "windows";
+					string keyName = "Device";
+					WriteProfileString(ref section, ref keyName, ref printerName);
 				}
 				else
 				{
@@ -2185,28 +2182,25 @@ namespace WMS_OP_Barcode
 			}
 			checked
 			{
-				string text3 = Conversions.ToString(this.GetItemBarcode_TemplateFile());
+				string templateFile = Conversions.ToString(this.GetItemBarcode_TemplateFile());
 				string baseDirectory = AppDomain.CurrentDomain.BaseDirectory;
-				string text4 = baseDirectory + text3;
-				string text5 = "";
+				string templatePath = baseDirectory + templateFile;
+				string countText = "";
 				try
 				{
 					this.btApp = new ApplicationClass();
 					this.btFormat = new FormatClass();
-					this.btFormat = this.btApp.Formats.Open(text4, false, "");
-					int count2 = this.grdListOfSelectedSKU.Rows.Count;
-					int num = 0;
-					int num2 = count2 - 1;
-					int i = num;
-					while (i <= num2)
+					this.btFormat = this.btApp.Formats.Open(templatePath, false, "");
+					int rowCount = this.grdListOfSelectedSKU.Rows.Count;
+					int lastRow = rowCount - 1;
+					int i = 0;
+					while (i <= lastRow)
 					{
-						int num3 = Conversions.ToInteger(this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString());
-						int num4 = 1;
-						int num5 = num3;
-						int j = num4;
-						while (j <= num5)
+						int labelCount = Conversions.ToInteger(this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString());
+						int j = 1;
+						while (j <= labelCount)
 						{
-							text5 = this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString();
+							countText = this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString();
 							this.btFormat.SetNamedSubStringValue("lblSKU_Name", this.grdListOfSelectedSKU.Rows[i].Cells["col_Product_Name"].Value.ToString());
 							this.btFormat.SetNamedSubStringValue("lblBarcode", this.grdListOfSelectedSKU.Rows[i].Cells["col_Selected_Barcode"].Value.ToString());
 							this.btFormat.PrintOut(false, false);
@@ -2247,13 +2241,13 @@ namespace WMS_OP_Barcode
 		{
 			try
 			{
-				string text = this.grdListOfSelectedSKU.Rows[this.grdListOfSelectedSKU.CurrentRow.Index].Cells["col_count"].Value.ToString();
-				if (!Versioned.IsNumeric(text))
+				string countText = this.grdListOfSelectedSKU.Rows[this.grdListOfSelectedSKU.CurrentRow.Index].Cells["col_count"].Value.ToString();
+				if (!Versioned.IsNumeric(countText))
 				{
 					W_Language.W_MSG_Information_ByIndex(Conversions.ToString(52));
 					return;
 				}
-				if (Conversions.ToDouble(text) < 0.0)
+				if (Conversions.ToDouble(countText) < 0.0)
 				{
 					W_Language.W_MSG_Information_ByIndex(Conversions.ToString(52));
 					return;
@@ -2335,10 +2329,9 @@ namespace WMS_OP_Barcode
 						}
 						else
 						{
-							int num = 0;
-							int num2 = this.grdListOfSelectedSKU.Rows.Count - 1;
-							int i = num;
-							while (i <= num2)
+							int lastRow = this.grdListOfSelectedSKU.Rows.Count - 1;
+							int i = 0;
+							while (i <= lastRow)
 							{
 								if (Operators.ConditionalCompareObjectEqual(this.grdSKU.Rows[e.RowIndex].Cells["ColumnSKU_ID"].Value, this.grdListOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false))
 								{
@@ -2366,10 +2359,9 @@ namespace WMS_OP_Barcode
 				bool result;
 				try
 				{
-					int num = 0;
-					int num2 = this.grdListOfSelectedSKU.Rows.Count - 1;
-					int i = num;
-					while (i <= num2)
+					int lastRow = this.grdListOfSelectedSKU.Rows.Count - 1;
+					int i = 0;
+					while (i <= lastRow)
 					{
 						if (Operators.ConditionalCompareObjectEqual(pstrSKU_Index, this.grdListOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false))
 						{
@@ -2391,7 +2383,7 @@ namespace WMS_OP_Barcode
 
 		private object GetItemBarcode_TemplateFile()
 		{
-			string text = "";
+			string templateFile = "";
 			config_CustomSetting config_CustomSetting = new config_CustomSetting();
 			DataTable dataTable = new DataTable();
 			try
@@ -2400,7 +2392,7 @@ namespace WMS_OP_Barcode
 				dataTable = config_CustomSetting.DataTable;
 				if (dataTable.Rows.Count > 0)
 				{
-					text = dataTable.Rows[0]["Config_Value"].ToString();
+					templateFile = dataTable.Rows[0]["Config_Value"].ToString();
 				}
 			}
 			catch (Exception ex)
@@ -2414,7 +2406,7 @@ namespace WMS_OP_Barcode
 				dataTable = null;
 				config_CustomSetting = null;
 			}
-			return text;
+			return templateFile;
 		}
 
 		private void SetDefaultPrinter(string PrinterName, string DriverName, string PrinterPort)

@@ -2155,7 +2155,6 @@ namespace WMS_OP_Barcode
 		private void btnPrint_Click(object sender, EventArgs e)
 		{
 			PrintDocument printDocument = new PrintDocument();
-			object value = printDocument.PrinterSettings.PrinterName;
 			int count = PrinterSettings.InstalledPrinters.Count;
 			config_CustomSetting config_CustomSetting = new config_CustomSetting();
 			if (config_CustomSetting.getConfig_Key_USE("USE_DEFAULT_PRINTER"))
@@ -2411,15 +2410,10 @@ namespace WMS_OP_Barcode
 
 		private void SetDefaultPrinter(string PrinterName, string DriverName, string PrinterPort)
 		{
-			string printerName = PrinterName;
-			string text = ",";
-			string text2 = DriverName;
-			string text3 = ",";
-			string text4 = PrinterPort;
-			string text5 = printerName + text + text2 + text3 + text4;
-			string text6 = "windows";
-			string text7 = "Device";
-			WriteProfileString(ref text6, ref text7, ref text5);
+			string device = PrinterName + "," + DriverName + "," + PrinterPort;
+			string section = "windows";
+			string keyName = "Device";
+			WriteProfileString(ref section, ref keyName, ref device);
 		}
 
 		private PrintDocument docToPrint

@@ -832,11 +832,10 @@ namespace WMS_OP_Barcode
                 grdSKU.Update();
                 grdSKU.Refresh();
             }
-            catch (Exception ex3)
+            catch (Exception ex)
             {
-                ProjectData.SetProjectError(ex3);
-                Exception ex2 = ex3;
-                W_Language.W_MSG_Error(ex2.Message);
+                ProjectData.SetProjectError(ex);
+                W_Language.W_MSG_Error(ex.Message);
                 ProjectData.ClearProjectError();
             }
             finally
@@ -989,8 +988,7 @@ namespace WMS_OP_Barcode
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
-                W_Language.W_MSG_Error(ex2.ToString());
+                W_Language.W_MSG_Error(ex.ToString());
                 ProjectData.ClearProjectError();
             }
         }
@@ -1004,8 +1002,7 @@ namespace WMS_OP_Barcode
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
-                W_Language.W_MSG_Error(ex2.ToString());
+                W_Language.W_MSG_Error(ex.ToString());
                 ProjectData.ClearProjectError();
             }
         }
@@ -1038,8 +1035,7 @@ namespace WMS_OP_Barcode
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
-                W_Language.W_MSG_Error(ex2.ToString());
+                W_Language.W_MSG_Error(ex.ToString());
                 ProjectData.ClearProjectError();
             }
             finally
@@ -1082,8 +1078,7 @@ namespace WMS_OP_Barcode
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
-                W_Language.W_MSG_Error(ex2.ToString());
+                W_Language.W_MSG_Error(ex.ToString());
                 ProjectData.ClearProjectError();
             }
         }
@@ -1136,8 +1131,7 @@ namespace WMS_OP_Barcode
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
-                W_Language.W_MSG_Error(ex2.ToString());
+                W_Language.W_MSG_Error(ex.ToString());
                 ProjectData.ClearProjectError();
             }
         }

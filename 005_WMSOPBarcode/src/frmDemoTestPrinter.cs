@@ -770,24 +770,22 @@ namespace WMS_OP_Barcode
             gboolSearch = false;
             int index;
 
-            int num = grdlistOfSelectedSKU.Rows.Count - 1;
+            int lastRow = grdlistOfSelectedSKU.Rows.Count - 1;
             index = 0;
-            while (index <= num)
+            while (index <= lastRow)
             {
                 grdlistOfSelectedSKU.Rows.RemoveAt(0);
                 ++index;
             }
             foreach (Control current in this.gbSearch.Controls)
             {
-                bool flag = current is TextBox;
-                if (flag)
+                if (current is TextBox)
                 {
                     current.Text = string.Empty;
                 }
                 else
                 {
-                    bool flag2 = current is ComboBox;
-                    if (flag2)
+                    if (current is ComboBox)
                     {
                         current.Text = string.Empty;
                     }
@@ -802,16 +800,13 @@ namespace WMS_OP_Barcode
             ms_SKU ms_SKU = new ms_SKU(ms_SKU.enuOperation_Type.Bindingsource);
             DataTable dataTable = new DataTable();
             string Condition = "";
-            bool emptyText;
-            emptyText = gboolSearch;
-            if (emptyText)
+            if (gboolSearch)
             {
                 Condition = GetConditionSearch();
             }
             ms_SKU.SearchData_Count(Condition);
             dataTable = ms_SKU.DataTable;
-            emptyText = dataTable.Rows.Count > 0;
-            if (emptyText)
+            if (dataTable.Rows.Count > 0)
             {
                 this.txtRowCount.Text = dataTable.Rows[0]["Row_Total"].ToString();
             }
@@ -929,17 +924,17 @@ namespace WMS_OP_Barcode
 
         private void Calculate_Paging()
         {
-            int num = Conversions.ToInteger(txtRowCount.Text);
-            int num2 = Conversions.ToInteger(this.cboRowPerPage.Text);
-            if ((num == 0 | num <= num2))
+            int rowCount = Conversions.ToInteger(txtRowCount.Text);
+            int rowsPerPage = Conversions.ToInteger(this.cboRowPerPage.Text);
+            if ((rowCount == 0 | rowCount <= rowsPerPage))
             {
                 txtTotalPage.Text = Conversions.ToString(1);
                 txtPageIndex.Text = Conversions.ToString(1);
             }
             else
             {
-                txtTotalPage.Text = Conversions.ToString(checked((int)Math.Round((double)num / (double)num2)));
-                if (checked(Conversions.ToInteger(txtTotalPage.Text) * num2) < num)
+                txtTotalPage.Text = Conversions.ToString(checked((int)Math.Round((double)rowCount / (double)rowsPerPage)));
+                if (checked(Conversions.ToInteger(txtTotalPage.Text) * rowsPerPage) < rowCount)
                 {
                     txtTotalPage.Text = Conversions.ToString(checked(Conversions.ToInteger(this.txtTotalPage.Text) + 1));
                 }
@@ -948,14 +943,14 @@ namespace WMS_OP_Barcode
             if (Conversions.ToInteger(this.txtPageIndex.Text) == 1)
             {
                 gintRowStart = 1;
-                gintRowEnd = num2;
+                gintRowEnd = rowsPerPage;
                 this.btnPagePrev.Enabled = false;
                 this.btnPageFirst.Enabled = false;
             }
             else
             {
-                gintRowEnd = checked(Conversions.ToInteger(this.txtPageIndex.Text) * num2);
-                gintRowStart = checked(gintRowEnd - num2 + 1);
+                gintRowEnd = checked(Conversions.ToInteger(this.txtPageIndex.Text) * rowsPerPage);
+                gintRowStart = checked(gintRowEnd - rowsPerPage + 1);
                 this.btnPagePrev.Enabled = true;
                 this.btnPageFirst.Enabled = true;
             }
@@ -1061,15 +1056,13 @@ namespace WMS_OP_Barcode
             try
             {
                 string value = grdlistOfSelectedSKU.Rows[grdlistOfSelectedSKU.CurrentRow.Index].Cells["col_count"].Value.ToString();
-                bool flag = !Information.IsNumeric(value);
-                if (flag)
+                if (!Information.IsNumeric(value))
                 {
                     W_Language.W_MSG_Information_ByIndex(Conversions.ToString(52));
                 }
                 else
                 {
-                    bool flag2 = Conversions.ToDouble(value) < 0.0;
-                    if (flag2)
+                    if (Conversions.ToDouble(value) < 0.0)
                     {
                         W_Language.W_MSG_Information_ByIndex(Conversions.ToString(52));
                     }
@@ -1095,21 +1088,18 @@ namespace WMS_OP_Barcode
             {
                 return;
             }
-            int initRowIndex = System.Convert.ToInt32(grdlistOfSelectedSKU.Rows.Count);
+            int initRowIndex = grdlistOfSelectedSKU.Rows.Count;
             int i = 0;
             try
             {
-                bool flag = Operators.ConditionalCompareObjectEqual(grdSKU.Rows[grdSKU.CurrentRow.Index].Cells["col_selected"].Value, true, false);
-                if (flag)
+                if (Operators.ConditionalCompareObjectEqual(grdSKU.Rows[grdSKU.CurrentRow.Index].Cells["col_selected"].Value, true, false))
                 {
                     grdSKU.Rows[grdSKU.CurrentRow.Index].Cells["col_selected"].Value = false;
-                    int num = 0;
-                    int num2 = checked(grdlistOfSelectedSKU.Rows.Count - 1);
-                    i = num;
-                    while (i <= num2)
+                    int lastRow = checked(grdlistOfSelectedSKU.Rows.Count - 1);
+                    i = 0;
+                    while (i <= lastRow)
                     {
-                        flag = Operators.ConditionalCompareObjectEqual(this.grdSKU.Rows[grdSKU.CurrentRow.Index].Cells["ColumnSKU_ID"].Value, grdlistOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false);
-                        if (flag)
+                        if (Operators.ConditionalCompareObjectEqual(this.grdSKU.Rows[grdSKU.CurrentRow.Index].Cells["ColumnSKU_ID"].Value, grdlistOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false))
                         {
                             grdlistOfSelectedSKU.Rows.RemoveAt(i);
                             break;

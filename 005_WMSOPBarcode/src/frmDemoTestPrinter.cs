@@ -1009,7 +1009,6 @@ namespace WMS_OP_Barcode
             try
             {
                 btApp = new BarTender.ApplicationClass();
-                btFormat = new BarTender.FormatClass();
                 btFormat = btApp.Formats.Open(formatPath, false, "");
                 maxRows = grdlistOfSelectedSKU.Rows.Count;
                 for (i = 0; i <= maxRows - 1; i++)

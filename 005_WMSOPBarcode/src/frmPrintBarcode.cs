@@ -2184,11 +2184,9 @@ namespace WMS_OP_Barcode
 				string templateFile = Conversions.ToString(this.GetItemBarcode_TemplateFile());
 				string baseDirectory = AppDomain.CurrentDomain.BaseDirectory;
 				string templatePath = baseDirectory + templateFile;
-				string countText = "";
 				try
 				{
 					this.btApp = new ApplicationClass();
-					this.btFormat = new FormatClass();
 					this.btFormat = this.btApp.Formats.Open(templatePath, false, "");
 					int rowCount = this.grdListOfSelectedSKU.Rows.Count;
 					int lastRow = rowCount - 1;
@@ -2199,7 +2197,6 @@ namespace WMS_OP_Barcode
 						int j = 1;
 						while (j <= labelCount)
 						{
-							countText = this.grdListOfSelectedSKU.Rows[i].Cells["col_count"].Value.ToString();
 							this.btFormat.SetNamedSubStringValue("lblSKU_Name", this.grdListOfSelectedSKU.Rows[i].Cells["col_Product_Name"].Value.ToString());
 							this.btFormat.SetNamedSubStringValue("lblBarcode", this.grdListOfSelectedSKU.Rows[i].Cells["col_Selected_Barcode"].Value.ToString());
 							this.btFormat.PrintOut(false, false);

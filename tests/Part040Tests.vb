@@ -67,4 +67,42 @@ Public Class Part040Tests
         Assert.Equal({"B" & k, "T" & k, "5", "0"}, {balance(0).ToString, balance(1).ToString, balance(2).ToString, balance(3).ToString})
         Assert.Equal(1, Load("SELECT * FROM VIEW_RPT_TransferCodeSummary WHERE TransferCode_Index = '" & index & "' AND Status = 2").Rows.Count)
     End Sub
+
+    ''' <summary>
+    ''' The screen opens as a child window of the main menu; closing it with picked lines never saved gives each picked
+    ''' balance its reservation back.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferCodeForm_ClosedAsAChildWindow_ReleasesItsUnsavedLinesReservations()
+        Dim k = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description, status_id) VALUES ('PK" & k & "', 'EA', 'Each', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('A" & k & "', 'ID" & k & "', 'Item', 0)")
+        Exec("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('R" & k & "', 'A" & k & "', 'PK" & k & "', 1, 0)")
+        For Each balance In {"L1" & k, "L2" & k}
+            Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Package_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, ReserveQty, ReserveWeight, " &
+                 " ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio) VALUES ('" & balance & "', 'A" & k & "', 'PK" & k & "', 5, 10, 0, 5, 50, 5, 10, 0, 5, 50, 1)")
+        Next
+        Using menu As New Form With {.IsMdiContainer = True}
+            menu.Show()
+            Dim frm As New WMS_STD_TMM_TransferCode.frmTransferCode With {.MdiParent = menu}
+            frm.Show()
+            Dim grid = CType(frm.GetType().GetField("grdTransferCodeLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), DataGridView)
+            For Each balance In {"L1" & k, "L2" & k}
+                ' As the stock picked through Add stands on the screen.
+                Dim row = grid.Rows(grid.Rows.Add())
+                row.Cells("col_TransferCodeLocation_Index").Value = ""
+                row.Cells("Col_LocationBalance_Index").Value = balance
+                row.Cells("Col_Old_SKU_Index").Value = "A" & k
+                row.Cells("col_Package_Index").Value = "PK" & k
+                row.Cells("Col_Move_Total_Qty").Value = 5.0
+                row.Cells("Col_Weight").Value = 10.0
+                row.Cells("Col_Volume").Value = 0.0
+                row.Cells("col_ItemQty").Value = 5.0
+                row.Cells("col_Price").Value = 50.0
+            Next
+            Assert.Empty(Part015MasterDataTests.ClosingMessages(menu, Sub() frm.Close()))
+        End Using
+        Assert.Equal({"0|0|0", "0|0|0"}, Load("SELECT ReserveQty, ReserveWeight, ReserveQty_Item FROM tb_LocationBalance WHERE Sku_Index = 'A" & k & "' ORDER BY LocationBalance_Index").
+                     Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray)
+    End Sub
 End Class

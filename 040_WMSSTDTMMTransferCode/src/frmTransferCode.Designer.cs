@@ -72,7 +72,9 @@ namespace WMS_STD_TMM_TransferCode
             KeyPreview = true;
             Name = "frmTransferCode";
             Text = "Transfer Code";
-            FormClosed += frmTransferCode_FormClosed;
+            // The release of the unsaved lines' reservations runs while the form closes: under Mono an MDI child's grid
+            // is already emptied when FormClosed is raised.
+            FormClosing += (sender, e) => frmTransferCode_FormClosed(sender, new FormClosedEventArgs(e.CloseReason));
             KeyDown += frmTransferCode_KeyDown;
             Load += frmTransferCode_Load;
             btnSeachCustomer.Click += btnSeachCustomer_Click;

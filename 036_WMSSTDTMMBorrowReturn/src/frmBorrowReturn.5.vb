@@ -214,7 +214,7 @@ Partial Public Class frmBorrowReturn
             For i As Integer = 0 To grdBorrowReturnLocation.RowCount - 1
                 ' Any exception here ends the whole loop, so lines after the failing one keep
                 ' their reservations.
-                If grdBorrowReturnLocation.Rows(i).Cells("col_BorrowReturnLocation_Index").Value.ToString = "" Then
+                If grdBorrowReturnLocation.Rows(i).Cells("col_BorrowReturnLocation_Index").Value?.ToString = "" Then
                     Dim PIck As New PICKING(PICKING.enmPicking_Type.LocationBalance)
                     Dim _to_LocationBalance_index As String = grdBorrowReturnLocation.Rows(i).Cells("Col_To_LocationBalance_Index").Value.ToString
                     ' Falls back to the source balance when no target balance was recorded for the

@@ -189,7 +189,7 @@ Partial Public Class frmBorrow
             If grdBorrowLocation.RowCount = 0 Then Exit Sub
             ' An exception on one row ends the loop, so the rows after it keep their reservations.
             For idx = 0 To grdBorrowLocation.RowCount - 1
-                If grdBorrowLocation.Rows(idx).Cells("col_BorrowLocation_Index").Value.ToString = "" Then
+                If grdBorrowLocation.Rows(idx).Cells("col_BorrowLocation_Index").Value?.ToString = "" Then
                     Picking = New PICKING(PICKING.enmPicking_Type.Borrow)
                     Location = grdBorrowLocation.Rows(idx).Cells("Col_LocationBalance_Index").Value
                     ' Val gives 0 for an empty or non-numeric cell, so such a row releases a

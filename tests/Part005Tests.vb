@@ -114,37 +114,30 @@ Public Class Part005Tests
         db.EXEC_Command()
         Dim log = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BarTender.log")
         If IO.File.Exists(log) Then IO.File.Delete(log)
-        Dim failure As Exception = Nothing, messages As List(Of String) = Nothing
-        Dim printing As New Threading.Thread(
-            Sub()
-                Try
-                    Using frm As New frmPrintBarcode
-                        Invoke(frm, "OnLoad", EventArgs.Empty)
-                        Member(Of ComboBox)(frm, "cboSearch").SelectedIndex = 1
-                        Member(Of TextBox)(frm, "txtSearchKey").Text = "P005PR"
-                        Invoke(frm, "btnSearch_Click", frm, EventArgs.Empty)
-                        Dim grid = Member(Of DataGridView)(frm, "grdSKU")
-                        For row = 0 To 1
-                            Invoke(frm, "grdSKU_CellMouseClick", grid, New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
-                        Next
-                        Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty)
-                        db.SetSQLString = "UPDATE config_CustomSetting SET Config_Value = '/P005-missing.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'"
-                        db.EXEC_Command()
-                        messages = Part015MasterDataTests.ClosingMessages(frm, Sub() Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty))
-                    End Using
-                Catch ex As Exception
-                    failure = ex
-                End Try
-            End Sub) With {.IsBackground = True}
-        printing.SetApartmentState(Threading.ApartmentState.STA)
-        printing.Start()
-        Dim done = printing.Join(60000)
-        db.SetSQLString = "DELETE FROM config_CustomSetting WHERE Config_Key = 'USE_DEFAULT_PRINTER'; UPDATE config_CustomSetting SET Config_Value = 'SKU_Barcode.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'"
-        db.EXEC_Command()
-        Assert.True(done, "frmPrintBarcode stopped (an error message?)")
-        Assert.Null(failure)
+        ' On the test's own thread, as the other parts' screens: a timer closes what message box a print shows.
+        Try
+            Using frm As New frmPrintBarcode
+                Dim printed = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                    Invoke(frm, "OnLoad", EventArgs.Empty)
+                    Member(Of ComboBox)(frm, "cboSearch").SelectedIndex = 1
+                    Member(Of TextBox)(frm, "txtSearchKey").Text = "P005PR"
+                    Invoke(frm, "btnSearch_Click", frm, EventArgs.Empty)
+                    Dim grid = Member(Of DataGridView)(frm, "grdSKU")
+                    For row = 0 To 1
+                        Invoke(frm, "grdSKU_CellMouseClick", grid, New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                    Next
+                    Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty)
+                End Sub)
+                Assert.Empty(printed)
+                db.SetSQLString = "UPDATE config_CustomSetting SET Config_Value = '/P005-missing.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'"
+                db.EXEC_Command()
+                Assert.Single(Part015MasterDataTests.ClosingMessages(frm, Sub() Invoke(frm, "btnPrint_Click", frm, EventArgs.Empty)))
+            End Using
+        Finally
+            db.SetSQLString = "DELETE FROM config_CustomSetting WHERE Config_Key = 'USE_DEFAULT_PRINTER'; UPDATE config_CustomSetting SET Config_Value = 'SKU_Barcode.btw' WHERE Config_Key = 'DEFAULT_BARCODE_SKU_TEMPLATE'"
+            db.EXEC_Command()
+        End Try
         Dim printer = New Drawing.Printing.PrinterSettings().PrinterName
-        Assert.Single(messages)
         Assert.Equal({printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=Fish sauce" & vbTab & "lblBarcode=8850000000101",
                       printer & vbTab & "SKU_Barcode.btw" & vbTab & "lblSKU_Name=Oyster sauce" & vbTab & "lblBarcode=8850000000102"},
                      IO.File.ReadAllLines(log).Select(Function(l) l.Substring(l.IndexOf(vbTab) + 1)).ToArray)

@@ -670,8 +670,9 @@ Public Class CalculateBalance
 
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = myTrans
-            ' DS is not renewed here, so Fill appends to any rows already in "LTB". Rows(0) is
-            ' the row just read only when that table started empty.
+            ' A fresh DataSet keeps rows from an earlier call out of "LTB", so Rows(0) is the
+            ' row just read.
+            DS = New DataSet()
             DataAdapter.Fill(DS, "LTB")
 
             If DS.Tables("LTB").Rows.Count > 0 Then

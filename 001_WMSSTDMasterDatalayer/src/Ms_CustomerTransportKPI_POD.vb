@@ -457,7 +457,6 @@ Public Class ms_CustomerTransportKPI_POD
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             Me.disconnectDB()
         End Try
     End Sub
@@ -499,7 +498,6 @@ Public Class ms_CustomerTransportKPI_POD
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             Me.disconnectDB()
         End Try
     End Sub

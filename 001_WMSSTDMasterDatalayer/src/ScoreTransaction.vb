@@ -94,12 +94,12 @@ Public Class ScoreTransaction
         Catch ex As Exception
             Try
                 sqlTran.Rollback()
-                Return ""
             Catch sqlerror As SqlException
                 If sqlTran.Connection IsNot Nothing Then
                     Throw sqlerror
                 End If
             End Try
+            Throw
         Finally
             disconnectDB()
         End Try

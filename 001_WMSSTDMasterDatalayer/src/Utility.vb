@@ -55,7 +55,7 @@ Public Class Utility
     End Function
 
     Public Shared Function ValidateIsNum(ByVal ObjData As String) As Boolean
-        Dim objPattern As Regex = New Regex("^[0-9]*$")
+        Dim objPattern As Regex = New Regex("^[0-9]+$")
         If Not objPattern.IsMatch(ObjData) Then
             Return False
         Else

@@ -189,7 +189,7 @@ Public Class config_CustomSearch
                 ",     Description_th=@Description_th" & _
                 ",     Description_en=@Description_en" & _
                 ",     Remark=@Remark " & _
-                       "           WHERE          Branch_Id = @Branch_Id "
+                       "           WHERE          Branch_Id = @Branch_Id AND Process_Id = @Process_Id AND Table_Name = @Table_Name AND Field_Name = @Field_Name "
 
 
             With SQLServerCommand.Parameters

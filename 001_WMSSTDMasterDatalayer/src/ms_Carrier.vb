@@ -133,6 +133,9 @@ Public Class ms_Carrier
             If ColumnName = "" Then ' Search All
                 pSQLString = " SELECT     *    FROM       ms_Carrier where status_id != -1"
                 WhereString = ""
+            Else
+                pSQLString = " SELECT     *    FROM       ms_Carrier where status_id != -1"
+                WhereString = " and " & ColumnName & " ='" & Replace(pFilterValue, "'", "''") & "'"
             End If
 
             SetSQLString = pSQLString & WhereString
@@ -152,6 +155,9 @@ Public Class ms_Carrier
             If ColumnName = "" Then ' Search All
                 pSQLString = "SELECT     *    FROM       ms_Carrier where Carrier_Index ='" & Replace(Carrier_Index, "'", "''") & "'"
                 WhereString = pFilterValue
+            Else
+                pSQLString = "SELECT     *    FROM       ms_Carrier where Carrier_Index ='" & Replace(Carrier_Index, "'", "''") & "'"
+                WhereString = " and " & ColumnName & " ='" & Replace(pFilterValue, "'", "''") & "'"
             End If
 
             SetSQLString = pSQLString & WhereString

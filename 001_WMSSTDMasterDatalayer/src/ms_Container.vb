@@ -367,6 +367,8 @@ Public Class ms_Container : Inherits DBType_SQLServer
                   " SET Container_Index=@Container_Index," & _
                   "     Container_No=@Container_No," & _
                   "     Description=@Description," & _
+                  "     update_by=@update_by," & _
+                  "     update_date=getdate()," & _
                   "     update_branch=@update_branch," & _
                   "     status_id=@status_id" & _
                   "            WHERE          Container_Index = @Container_Index"

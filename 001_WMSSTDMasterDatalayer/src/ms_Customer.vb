@@ -760,7 +760,7 @@ Public Class ms_Customer
             End If
 
             If Customer_Index <> "" Then
-                sqlWhere = " AND ms_Customer.Customer_index ='" & Replace(Customer_Index, "'", "''") & "'"
+                sqlWhere &= " AND ms_Customer.Customer_index ='" & Replace(Customer_Index, "'", "''") & "'"
             End If
 
             Me.SetSQLString = (sql & sqlWhere)

@@ -845,6 +845,7 @@ Public Class ms_CustomerTransportKPI
     Public Sub GetAllAsDataTable()
         Dim strQuery As String = " "
         Try
+            _dataTable = Nothing
             ' status_id -1 marks a row removed by Delete. A row whose status_id is NULL also fails
             ' the <> -1 test and is left out.
             strQuery = " SELECT     * " & _
@@ -858,7 +859,6 @@ Public Class ms_CustomerTransportKPI
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             ' disconnectDB sits in Finally, so the connection is closed whether the query succeeds
             ' or throws.
             Me.disconnectDB()
@@ -885,6 +885,7 @@ Public Class ms_CustomerTransportKPI
                 strQuery &= " AND   Customer_index = '" & pstrCustomer_index.Replace("'", "''") & "'"
             End If
 
+            _dataTable = Nothing
             SetSQLString = strQuery
             Me.connectDB()
             Me.EXEC_DataAdapter()
@@ -892,7 +893,6 @@ Public Class ms_CustomerTransportKPI
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             Me.disconnectDB()
         End Try
     End Sub
@@ -987,7 +987,7 @@ Public Class ms_CustomerTransportKPI
                 .Parameters.Add("@KPI_BillLost", SqlDbType.Float, 15).Value = _KPI_BillLost
                 .Parameters.Add("@KPI_BillLost_Unit", SqlDbType.Int, 10).Value = _KPI_BillLost_Unit
                 .Parameters.Add("@KPI_CustomerComplaint", SqlDbType.Int, 10).Value = _KPI_CustomerComplaint
-                .Parameters.Add("@KPI_CustomerComplaint_Unit", SqlDbType.Int, 10).Value = _KPI_CustomerComplaint
+                .Parameters.Add("@KPI_CustomerComplaint_Unit", SqlDbType.Int, 10).Value = _KPI_BillLost_Unit_Unit
                 .Parameters.Add("@Remark_ProductDamage", SqlDbType.VarChar, 1000).Value = _Remark_ProductDamage
                 .Parameters.Add("@Remark_ProductLost", SqlDbType.VarChar, 1000).Value = _Remark_ProductLost
                 .Parameters.Add("@Flo1", SqlDbType.Float, 15).Value = _Flo1

@@ -399,9 +399,9 @@ Public Class ms_CustomerTransportKPI_Delivery
 			_dataTable = Me.GetDataTable
 
 		Catch ex As Exception
+			_dataTable = Nothing
 			Throw ex
 		Finally
-			_dataTable = Nothing
 			DisconnectDB()
 
 		End Try
@@ -433,9 +433,9 @@ Public Class ms_CustomerTransportKPI_Delivery
 			EXEC_DataAdapter()
 			_dataTable = Me.GetDataTable
 		Catch ex As Exception
+			_dataTable = Nothing
 			Throw ex
 		Finally
-			_dataTable = Nothing
 			DisconnectDB()
 		End Try
 

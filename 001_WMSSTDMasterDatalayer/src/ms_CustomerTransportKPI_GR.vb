@@ -400,9 +400,9 @@ Public Class ms_CustomerTransportKPI_GR
             EXEC_DataAdapter()
             _dataTable = GetDataTable
         Catch ex As Exception
+            _dataTable = Nothing
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -429,9 +429,9 @@ Public Class ms_CustomerTransportKPI_GR
             EXEC_DataAdapter()
             _dataTable = GetDataTable
         Catch ex As Exception
+            _dataTable = Nothing
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub

@@ -443,6 +443,7 @@ Inherits DBType_SQLServer
                " WHERE     status_id <> -1  "
 
 
+      _dataTable = Nothing
       SetSQLString = strSQL
       connectDB()
       EXEC_DataAdapter()
@@ -451,7 +452,6 @@ Inherits DBType_SQLServer
     Catch ex As Exception
       Throw ex
     Finally
-      _dataTable = Nothing
       disconnectDB()
     End Try
   End Sub
@@ -479,6 +479,7 @@ Inherits DBType_SQLServer
         strSQL += " AND CustomerTransportKPI_Index    = '" & Replace(pstrCustomerTransportKPI_Index, "'", "''") & "'"
       End If
 
+      _dataTable = Nothing
       SetSQLString = strSQL
       connectDB()
       EXEC_DataAdapter()
@@ -487,7 +488,6 @@ Inherits DBType_SQLServer
     Catch ex As Exception
       Throw ex
     Finally
-      _dataTable = Nothing
       disconnectDB()
     End Try
   End Sub

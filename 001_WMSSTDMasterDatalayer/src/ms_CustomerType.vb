@@ -408,19 +408,19 @@ Public Class ms_CustomerType
                         As Boolean
 
 
-        _customerType_Id = _CustomerType_Id
+        Me._customerType_Id = _CustomerType_Id
         Me._description = _description
         Select Case objStatus
 
             Case enuOperation_Type.ADDNEW
                 Dim aAutoNumber As New Sy_AutoNumber
 
-                _customerType_Index = aAutoNumber.getSys_Value("CustomerType_Index")
+                Me._customerType_Index = aAutoNumber.getSys_Value("CustomerType_Index")
 
                 aAutoNumber = Nothing
 
             Case enuOperation_Type.UPDATE
-                _customerType_Index = _CustomerType_Index
+                Me._customerType_Index = _CustomerType_Index
         End Select
 
         Try

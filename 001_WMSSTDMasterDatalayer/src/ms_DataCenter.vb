@@ -264,17 +264,17 @@ Public Class ms_DataCenter
 
 
                 .Add(New SqlParameter("@DataCenter_index", SqlDbType.VarChar, 13)).Value = _DataCenter_index
-                .Add(New SqlParameter("@Table_Name", SqlDbType.NVarChar, 100)).Value = _Table_Name
+                .Add(New SqlParameter("@Table_Name", SqlDbType.NVarChar, 100)).Value = If(_Table_Name, "")
                 .Add(New SqlParameter("@Seq", SqlDbType.SmallInt, 5)).Value = _Seq
-                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 100)).Value = _str1
-                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 100)).Value = _str2
-                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 100)).Value = _str3
-                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 100)).Value = _str4
-                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 100)).Value = _str5
-                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = _add_by
+                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 100)).Value = If(_str1, "")
+                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 100)).Value = If(_str2, "")
+                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 100)).Value = If(_str3, "")
+                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 100)).Value = If(_str4, "")
+                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 100)).Value = If(_str5, "")
+                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = If(_add_by, "")
                 .Add(New SqlParameter("@add_date", SqlDbType.SmallDateTime, 16)).Value = _add_date
                 .Add(New SqlParameter("@add_branch", SqlDbType.Int, 10)).Value = _add_branch
-                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = _update_by
+                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = If(_update_by, "")
                 .Add(New SqlParameter("@update_date", SqlDbType.SmallDateTime, 16)).Value = _update_date
                 .Add(New SqlParameter("@update_branch", SqlDbType.Int, 10)).Value = _update_branch
                 .Add(New SqlParameter("@status_id", SqlDbType.Int, 10)).Value = _status_id
@@ -321,17 +321,17 @@ Public Class ms_DataCenter
             With SQLServerCommand.Parameters
                 .Clear()
                 .Add(New SqlParameter("@DataCenter_index", SqlDbType.VarChar, 13)).Value = _DataCenter_index
-                .Add(New SqlParameter("@Table_Name", SqlDbType.NVarChar, 100)).Value = _Table_Name
+                .Add(New SqlParameter("@Table_Name", SqlDbType.NVarChar, 100)).Value = If(_Table_Name, "")
                 .Add(New SqlParameter("@Seq", SqlDbType.SmallInt, 5)).Value = _Seq
-                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 100)).Value = _str1
-                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 100)).Value = _str2
-                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 100)).Value = _str3
-                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 100)).Value = _str4
-                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 100)).Value = _str5
-                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = _add_by
+                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 100)).Value = If(_str1, "")
+                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 100)).Value = If(_str2, "")
+                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 100)).Value = If(_str3, "")
+                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 100)).Value = If(_str4, "")
+                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 100)).Value = If(_str5, "")
+                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = If(_add_by, "")
                 .Add(New SqlParameter("@add_date", SqlDbType.SmallDateTime, 16)).Value = _add_date
                 .Add(New SqlParameter("@add_branch", SqlDbType.Int, 10)).Value = _add_branch
-                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = _update_by
+                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = If(_update_by, "")
                 .Add(New SqlParameter("@update_date", SqlDbType.SmallDateTime, 16)).Value = _update_date
                 .Add(New SqlParameter("@update_branch", SqlDbType.Int, 10)).Value = _update_branch
                 .Add(New SqlParameter("@status_id", SqlDbType.Int, 10)).Value = _status_id

@@ -206,7 +206,7 @@ Public Class ms_Department
 
         'การค้นหาแบบระบุคอลัมม์
         Try
-            If ColumnName = "" And pFilterValue = "" Then
+            If ColumnName = "" Then
                 strSearchValue = " SELECT    Department_Index, Department_Id,Description      FROM       ms_Department where status_id != -1"
                 strWhereClause = ""
             Else

@@ -234,6 +234,7 @@ Public Class ms_DimensionType
             Me.EXEC_DataAdapter()
 
             'return the result
+            If Me.GetDataTable.Rows.Count = 0 Then Return 1
             Return CDbl(Me.GetDataTable.Rows(0).Item("Ratio"))
         Catch ex As Exception
             Throw ex
@@ -254,6 +255,7 @@ Public Class ms_DimensionType
             Me.EXEC_DataAdapter()
 
             'return the result
+            If Me.GetDataTable.Rows.Count = 0 Then Return 4
             Return CInt(Me.GetDataTable.Rows(0).Item("Digit"))
         Catch ex As Exception
             Throw ex
@@ -301,15 +303,15 @@ Public Class ms_DimensionType
 
                 .Add(New SqlParameter("@DimensionType_Index", SqlDbType.NVarChar, 13)).Value = _DimensionType_Index
                 .Add(New SqlParameter("@DimensionType_Id", SqlDbType.NVarChar, 50)).Value = _DimensionType_Id
-                .Add(New SqlParameter("@Description", SqlDbType.NVarChar, 255)).Value = _Description
+                .Add(New SqlParameter("@Description", SqlDbType.NVarChar, 255)).Value = If(_Description, "")
                 .Add(New SqlParameter("@Status_Id", SqlDbType.Int, 10)).Value = _Status_Id
                 .Add(New SqlParameter("@Seq", SqlDbType.Int, 10)).Value = _Seq
-                .Add(New SqlParameter("@Customer_Index", SqlDbType.NVarChar, 13)).Value = _Customer_Index
-                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 255)).Value = _str1
-                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 255)).Value = _str2
-                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 255)).Value = _str3
-                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 255)).Value = _str4
-                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 255)).Value = _str5
+                .Add(New SqlParameter("@Customer_Index", SqlDbType.NVarChar, 13)).Value = If(_Customer_Index, "")
+                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 255)).Value = If(_str1, "")
+                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 255)).Value = If(_str2, "")
+                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 255)).Value = If(_str3, "")
+                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 255)).Value = If(_str4, "")
+                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 255)).Value = If(_str5, "")
 
             End With
 
@@ -354,15 +356,15 @@ Public Class ms_DimensionType
 
                 .Add(New SqlParameter("@DimensionType_Index", SqlDbType.NVarChar, 13)).Value = _DimensionType_Index
                 .Add(New SqlParameter("@DimensionType_Id", SqlDbType.NVarChar, 50)).Value = _DimensionType_Id
-                .Add(New SqlParameter("@Description", SqlDbType.NVarChar, 255)).Value = _Description
+                .Add(New SqlParameter("@Description", SqlDbType.NVarChar, 255)).Value = If(_Description, "")
                 .Add(New SqlParameter("@Status_Id", SqlDbType.Int, 10)).Value = _Status_Id
                 .Add(New SqlParameter("@Seq", SqlDbType.Int, 10)).Value = _Seq
-                .Add(New SqlParameter("@Customer_Index", SqlDbType.NVarChar, 13)).Value = _Customer_Index
-                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 255)).Value = _str1
-                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 255)).Value = _str2
-                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 255)).Value = _str3
-                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 255)).Value = _str4
-                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 255)).Value = _str5
+                .Add(New SqlParameter("@Customer_Index", SqlDbType.NVarChar, 13)).Value = If(_Customer_Index, "")
+                .Add(New SqlParameter("@str1", SqlDbType.NVarChar, 255)).Value = If(_str1, "")
+                .Add(New SqlParameter("@str2", SqlDbType.NVarChar, 255)).Value = If(_str2, "")
+                .Add(New SqlParameter("@str3", SqlDbType.NVarChar, 255)).Value = If(_str3, "")
+                .Add(New SqlParameter("@str4", SqlDbType.NVarChar, 255)).Value = If(_str4, "")
+                .Add(New SqlParameter("@str5", SqlDbType.NVarChar, 255)).Value = If(_str5, "")
 
             End With
 

@@ -188,7 +188,7 @@ Public Class ms_DocumentType_ItemStatus
                 Str &= " FROM         ms_DocumentType_ItemStatus INNER JOIN  "
                 Str &= "  ms_DocumentType ON ms_DocumentType_ItemStatus.DocumentType_Index = ms_DocumentType.DocumentType_Index INNER JOIN "
                 Str &= "  ms_ItemStatus ON ms_DocumentType_ItemStatus.ItemStatus_Index = ms_ItemStatus.ItemStatus_Index "
-                Str &= "  Where ms_DocumentType_ItemStatus.Process_Id = 1 "
+                Str &= "  Where ms_DocumentType_ItemStatus.Process_Id = 1 and (ms_DocumentType_ItemStatus.Status_Id <> -1) "
 
                 wCondition = pFilterValue
             Else
@@ -250,7 +250,7 @@ Public Class ms_DocumentType_ItemStatus
                 Str &= " FROM         ms_DocumentType_ItemStatus INNER JOIN  "
                 Str &= "  ms_DocumentType ON ms_DocumentType_ItemStatus.DocumentType_Index = ms_DocumentType.DocumentType_Index INNER JOIN "
                 Str &= "  ms_ItemStatus ON ms_DocumentType_ItemStatus.ItemStatus_Index = ms_ItemStatus.ItemStatus_Index "
-                Str &= "  Where ms_DocumentType_ItemStatus.Process_Id = 2 and ms_DocumentType_ItemStatus.DocumentType_Index ='" & Replace(DocumentType_Index, "'", "''") & "'"
+                Str &= "  Where ms_DocumentType_ItemStatus.Process_Id = 2 and (ms_DocumentType_ItemStatus.Status_Id <> -1) and ms_DocumentType_ItemStatus.DocumentType_Index ='" & Replace(DocumentType_Index, "'", "''") & "'"
 
                 wCondition = pFilterValue
             Else

@@ -685,7 +685,7 @@ Public Class ms_Driver
             Call EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             _dataTable = Nothing
             Call disconnectDB()
@@ -803,7 +803,7 @@ Public Class ms_Driver
 
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             _dataTable = Nothing
             Call disconnectDB()
@@ -831,7 +831,7 @@ Public Class ms_Driver
             Call EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             _dataTable = Nothing
             Call disconnectDB()

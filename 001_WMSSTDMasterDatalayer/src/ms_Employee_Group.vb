@@ -328,7 +328,7 @@ Public Class ms_Employee_Group
     End Function
 
     Public Function SaveData(ByVal _Employee_Group_Index As String, ByVal _Employee_Group_Id As String, ByVal _description As String) As Boolean
-        _employee_Group_Id = _Employee_Group_Id
+        Me._employee_Group_Id = _Employee_Group_Id
         Me._description = _description
 
         Select Case objStatus
@@ -336,12 +336,12 @@ Public Class ms_Employee_Group
                 Dim ObjAutoNumber As New WMS_STD_Formula.Sy_AutoNumber()
 
 
-                _employee_Group_Index = ObjAutoNumber.getSys_Value("Employee_Group_Index")
+                Me._employee_Group_Index = ObjAutoNumber.getSys_Value("Employee_Group_Index")
 
 
                 ObjAutoNumber = Nothing
             Case enuOperation_Type.UPDATE
-                _employee_Group_Index = _Employee_Group_Index
+                Me._employee_Group_Index = _Employee_Group_Index
             Case Else
 
         End Select

@@ -246,7 +246,6 @@ Public Class ms_Holiday
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub

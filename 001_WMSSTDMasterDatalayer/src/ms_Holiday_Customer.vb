@@ -324,10 +324,9 @@ Public Class ms_Holiday_Customer
             strSQL = "SELECT     *  " & _
                    "FROM       ms_Holiday_Customer  " & _
                    "WHERE    status_id <>-1  " & _
-                   "AND customer_index='" & Replace(pstrcustomer_Index, "'", "''") & "' " & _
-                   " ORDER BY Holiday_date"
+                   "AND customer_index='" & Replace(pstrcustomer_Index, "'", "''") & "' "
 
-            Me.SetSQLString = strSQL & pstrwhere
+            Me.SetSQLString = strSQL & pstrwhere & " ORDER BY Holiday_date"
             Me.connectDB()
             Me.EXEC_DataAdapter()
             _dataTable = Me.GetDataTable()

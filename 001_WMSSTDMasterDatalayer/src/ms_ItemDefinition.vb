@@ -191,7 +191,7 @@ Public Class ms_ItemDefinition
 
             With SQLServerCommand
                 .Parameters.Clear()
-                .Parameters.Add("@ItemDefinition_ID", SqlDbType.VarChar, 15).Value = _ItemDefinition_ID
+                .Parameters.Add("@ItemDefinition_ID", SqlDbType.VarChar, 50).Value = _ItemDefinition_ID
             End With
 
             SetSQLString = ldtb_Chk

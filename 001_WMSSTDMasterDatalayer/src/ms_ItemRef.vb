@@ -151,7 +151,7 @@ Public Class ms_ItemRef
         Try
 
             If ColumnName = "" Then
-                strSQL = "select * from ms_ItemRef() where status_id != -1"
+                strSQL = "select * from ms_ItemRef where status_id != -1"
                 whereString = ""
             Else
 

@@ -376,7 +376,7 @@ Public Class ms_Package
 
         Try
             Dim pSQL As String
-            pSQL = " select Package_Index from ms_Package where Description = @Description  "
+            pSQL = " select Package_Index from ms_Package where Description = @Description and status_id <> -1 "
             Me.SQLServerCommand.Parameters.Clear()
             Me.SQLServerCommand.Parameters.Add("@Description", SqlDbType.NVarChar, 100).Value = Description
             Me.SetSQLString = pSQL

@@ -311,7 +311,7 @@ Public Class ms_Plant
                     'Create Parameter
                     .Parameters.Clear()
                     .Parameters.Add("@Plant_Index", SqlDbType.VarChar, 13).Value = Me._Plant_Index
-                    .Parameters.Add("@Plant_Id", SqlDbType.VarChar, 13).Value = Me._Plant_Id
+                    .Parameters.Add("@Plant_Id", SqlDbType.VarChar, 20).Value = Me._Plant_Id
                     .Parameters.Add("@description", SqlDbType.VarChar, 100).Value = Me._description
 
                     .Parameters.Add("@add_by", SqlDbType.VarChar, 50).Value = WMS_STD_Formula.W_Module.WV_UserName

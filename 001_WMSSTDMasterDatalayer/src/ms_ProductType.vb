@@ -393,7 +393,7 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw ex
         Finally
             disconnectDB()
             strSQL = Nothing
@@ -425,7 +425,7 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw ex
         Finally
             disconnectDB()
             strSQL = Nothing
@@ -448,7 +448,7 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw ex
         Finally
             disconnectDB()
             strSQL = Nothing
@@ -518,9 +518,10 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
         'Check ID Script Running
         Dim strSQL As String
         Try
-            strSQL = " select count(*) from ms_ProductType where ProductType_Id = @ProductType_Id  "
+            strSQL = " select count(*) from ms_ProductType where ProductType_Id = @ProductType_Id and ProductType_Id <> @ProductType_IdForEdit and status_id <> -1 "
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@ProductType_Id", SqlDbType.VarChar, 15).Value = _ProductType_Id
+            SQLServerCommand.Parameters.Add("@ProductType_IdForEdit", SqlDbType.VarChar, 15).Value = _ProductType_IdForEdit
 
             SetSQLString = strSQL
             SetCommandType = enuCommandType.Text
@@ -603,8 +604,7 @@ Public Class ms_ProductType : Inherits DBType_SQLServer
             End Select
 
         Catch ex As Exception
-            blnResult = False
-            Exit Try
+            Throw ex
         End Try
         Return blnResult
     End Function

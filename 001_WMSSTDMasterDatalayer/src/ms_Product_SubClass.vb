@@ -277,7 +277,7 @@ Public Class ms_Product_SubClass
         Dim pstrSQL As String = " "
         Try
             pstrSQL = " SELECT     *  FROM ms_Product_SubClass  " & _
-                      " WHERE    status_id = 0 "
+                      " WHERE    status_id <> -1 "
             Me.SetSQLString = pstrSQL
             connectDB()
             Me.EXEC_DataAdapter()

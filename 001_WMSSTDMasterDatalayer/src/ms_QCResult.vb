@@ -179,7 +179,7 @@ Public Class ms_QCResult
                     End If
             End Select
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
 
@@ -208,7 +208,7 @@ Public Class ms_QCResult
 
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             disconnectDB()
             Str = Nothing

@@ -140,9 +140,13 @@ Public Class ms_Room
         Dim strFilter As String = ""
 
         Try
+            strSQL = " SELECT     *    FROM       ms_Room where status_id != -1"
             If ColumnName = "" Then
-                strSQL = " SELECT     *    FROM       ms_Room where status_id != -1"
                 strFilter = pFilterValue
+            Else
+                strFilter = " and " & ColumnName & " like @FilterValue"
+                SQLServerCommand.Parameters.Clear()
+                SQLServerCommand.Parameters.AddWithValue("@FilterValue", "%" & pFilterValue & "%")
             End If
 
             SetSQLString = strSQL & strFilter

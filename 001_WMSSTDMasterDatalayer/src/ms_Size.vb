@@ -218,7 +218,7 @@ Public Class ms_Size
             Dim tstrSQL As String
             tstrSQL = " select count(*) from ms_size where Size_Id = @Size_Id and status_id <> -1 "
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@Size_Id", SqlDbType.VarChar, 15).Value = _Size_Id
+            SQLServerCommand.Parameters.Add("@Size_Id", SqlDbType.VarChar, 50).Value = _Size_Id
             SetSQLString = tstrSQL
             SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Scalar
@@ -372,7 +372,7 @@ Public Class ms_Size
             Dim tstrSQL As String
             tstrSQL = " select count(*) from ms_Size where Size_Id = @Size_Id and status_id <> -1 "
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@Size_Id", SqlDbType.VarChar, 20).Value = _size_Id
+            SQLServerCommand.Parameters.Add("@Size_Id", SqlDbType.VarChar, 50).Value = _size_Id
             SetSQLString = tstrSQL
             SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.Scalar

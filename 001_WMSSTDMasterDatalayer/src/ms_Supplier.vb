@@ -782,7 +782,7 @@ Public Class ms_Supplier
             Return True
 
         Catch ex As Exception
-            Return False
+            Throw
         Finally
 
             Me.disconnectDB()
@@ -884,7 +884,7 @@ Public Class ms_Supplier
 
         Catch ex As Exception
 
-            Return False
+            Throw
         Finally
 
             Me.disconnectDB()
@@ -926,7 +926,7 @@ Public Class ms_Supplier
 
         Catch ex As Exception
 
-            Return False
+            Throw
 
         Finally
 

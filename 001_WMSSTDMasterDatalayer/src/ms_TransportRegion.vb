@@ -125,7 +125,7 @@ Public Class ms_TransportRegion
             Dim Str_chk As String = " select count(*) from ms_TransportRegion where TransportRegion_Id = @TransportRegion_Id And status_id  <> -1 "
 
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@TransportRegion_Id", SqlDbType.VarChar, 15).Value = _TransportRegion_Id
+            SQLServerCommand.Parameters.Add("@TransportRegion_Id", SqlDbType.VarChar, 50).Value = _TransportRegion_Id
 
             SetSQLString() = Str_chk
 

@@ -449,6 +449,11 @@ Public Class ms_Vehicle
         Try
             strSQL = " SELECT    Vehicle_Index,Vehicle_No    FROM       ms_Vehicle "
             strSQLWhere = " where status_id != -1"
+            If VehicleNo <> "" Then
+                strSQLWhere = strSQLWhere & " and Vehicle_No = @Vehicle_No"
+                Me.SQLServerCommand.Parameters.Clear()
+                Me.SQLServerCommand.Parameters.Add("@Vehicle_No", SqlDbType.VarChar, 13).Value = VehicleNo
+            End If
 
             Me.SetSQLString = strSQL & strSQLWhere
             Me.connectDB()

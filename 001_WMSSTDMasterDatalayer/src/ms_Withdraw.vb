@@ -84,6 +84,11 @@ Public Class ms_Withdraw
         Try
 
             strSQL = "   SELECT     Withdraw_Index, Withdraw_No    FROM       tb_Withdraw   where  Withdraw_Index not in ('0') and status = ('2')"
+            If ColumnName <> "" Then
+                strWhere = " and " & ColumnName & " like @FilterValue"
+                SQLServerCommand.Parameters.Clear()
+                SQLServerCommand.Parameters.AddWithValue("@FilterValue", "%" & pFilterValue & "%")
+            End If
 
             SetSQLString = strSQL & strWhere
             connectDB()

@@ -573,6 +573,71 @@ Public Class ms_Withdraw_Block_CustomerLot
             disconnectDB()
         End Try
     End Function
+    Private Function Update_Master() As Boolean
+        Try
+            Dim strSQLString As String = " UPDATE ms_Withdraw_Block_CustomerLot " & _
+              "SET Customer_Index=@Customer_Index, " & _
+              "    Sku_Index=@Sku_Index, " & _
+              "    Customer_Shipping_Index=@Customer_Shipping_Index, " & _
+              "    PLot=@PLot, " & _
+              "    Order_Index=@Order_Index, " & _
+              "    Description=@Description, " & _
+              "    SalesOrder_Index=@SalesOrder_Index, " & _
+              "    Mfg_Date=@Mfg_Date, " & _
+              "    Str1=@Str1, Str2=@Str2, Str3=@Str3, Str4=@Str4, Str5=@Str5, " & _
+              "    Str6=@Str6, Str7=@Str7, Str8=@Str8, Str9=@Str9, Str10=@Str10, " & _
+              "    Flo1=@Flo1, Flo2=@Flo2, Flo3=@Flo3, Flo4=@Flo4, Flo5=@Flo5, " & _
+              "    update_by=@update_by, " & _
+              "    update_date=getdate(), " & _
+              "    update_branch=@update_branch " & _
+              " WHERE Withdraw_Block_CustomerLot_Index = @Withdraw_Block_CustomerLot_Index"
+
+            Dim sCmd As SqlClient.SqlCommand = Me.SQLServerCommand
+
+            sCmd.Parameters.Clear()
+            sCmd.Parameters.Add("@Withdraw_Block_CustomerLot_Index", SqlDbType.VarChar, 13).Value = _Withdraw_Block_CustomerLot_Index
+            sCmd.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = _Customer_Index
+            sCmd.Parameters.Add("@Sku_Index", SqlDbType.VarChar, 13).Value = _Sku_Index
+            sCmd.Parameters.Add("@Customer_Shipping_Index", SqlDbType.VarChar, 13).Value = _Customer_Shipping_Index
+            sCmd.Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = _PLot
+            sCmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = _Order_Index
+            sCmd.Parameters.Add("@Description", SqlDbType.VarChar, 1000).Value = _Description
+            sCmd.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
+            sCmd.Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime).Value = _mfg_Date
+            sCmd.Parameters.Add("@Str1", SqlDbType.NVarChar, 100).Value = _str1
+            sCmd.Parameters.Add("@Str2", SqlDbType.NVarChar, 100).Value = _str2
+            sCmd.Parameters.Add("@Str3", SqlDbType.NVarChar, 100).Value = _str3
+            sCmd.Parameters.Add("@Str4", SqlDbType.NVarChar, 100).Value = _str4
+            sCmd.Parameters.Add("@Str5", SqlDbType.NVarChar, 100).Value = _str5
+            sCmd.Parameters.Add("@Str6", SqlDbType.NVarChar, 100).Value = _str6
+            sCmd.Parameters.Add("@Str7", SqlDbType.NVarChar, 100).Value = _str7
+            sCmd.Parameters.Add("@Str8", SqlDbType.NVarChar, 100).Value = _str8
+            sCmd.Parameters.Add("@Str9", SqlDbType.NVarChar, 2000).Value = _str9
+            sCmd.Parameters.Add("@Str10", SqlDbType.NVarChar, 2000).Value = _str10
+            sCmd.Parameters.Add("@Flo1", SqlDbType.Float).Value = _flo1
+            sCmd.Parameters.Add("@Flo2", SqlDbType.Float).Value = _flo2
+            sCmd.Parameters.Add("@Flo3", SqlDbType.Float).Value = _flo3
+            sCmd.Parameters.Add("@Flo4", SqlDbType.Float).Value = _flo4
+            sCmd.Parameters.Add("@Flo5", SqlDbType.Float).Value = _flo5
+            sCmd.Parameters.Add("@update_by", SqlDbType.VarChar, 50).Value = WV_UserName
+            sCmd.Parameters.Add("@update_branch", SqlDbType.Int).Value = WV_Branch_ID
+
+            sCmd = Nothing
+            Me.SetSQLString = strSQLString
+            Me.SetCommandType = enuCommandType.Text
+            Me.SetEXEC_TYPE = EXEC.ExecuteNonQuery
+
+            connectDB()
+            EXEC_Command()
+
+            Return True
+
+        Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
+        End Try
+    End Function
     Public Sub Update()
         Dim strSql As String = " "
         Try
@@ -718,6 +783,8 @@ Public Class ms_Withdraw_Block_CustomerLot
                 Else
                     Return False
                 End If
+            ElseIf objStatus = enuOperation_Type.UPDATE Then
+                Return Update_Master()
             End If
 
         Catch ex As Exception

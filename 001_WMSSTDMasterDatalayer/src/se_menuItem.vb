@@ -254,7 +254,7 @@ Public Class se_menuItem
                     numberDoc = Nothing
 
                 Case enuOperation_Type.UPDATE
-                    Me._menuItem_index = Me._menuItem_index
+                    Me._menuItem_index = menuItem_index
 
 
             End Select

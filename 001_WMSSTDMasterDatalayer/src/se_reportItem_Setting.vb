@@ -324,16 +324,17 @@ Public Class se_reportItem_Setting
     Public Sub Update()
         Dim strSQL As String = " "
         Try
-            ' Rows are matched by group and report only. The statement changes that pair's row in
-            ' every warehouse, and warehouse_index itself is never updated.
+            ' Rows are matched by group, report and warehouse. The statement changes that pair's row
+            ' in the given warehouse only, and warehouse_index itself is never updated.
             strSQL = " UPDATE se_reportItem_Setting SET group_index=@group_index, reportItem_index=@reportItem_index, Enable=@Enable, Visible=@Visible, add_by=@add_by, status_id=@status_id " & _
-                     " WHERE group_index = @group_index and  reportItem_index = @reportItem_index"
+                     " WHERE group_index = @group_index and  reportItem_index = @reportItem_index and warehouse_index = @warehouse_index"
 
             With SQLServerCommand
                 With .Parameters
                     .Clear()
                     .Add("@group_index", SqlDbType.VarChar, 50).Value = _group_index
                     .Add("@reportItem_index", SqlDbType.VarChar, 50).Value = reportItem_index
+                    .Add("@warehouse_index", SqlDbType.VarChar, 50).Value = If(_whereHouseIndex, String.Empty)
                     .Add("@Enable", SqlDbType.Bit).Value = _Enable
                     .Add("@Visible", SqlDbType.Bit).Value = _Visible
                     .Add("@add_by", SqlDbType.VarChar, 50).Value = _add_by
@@ -366,8 +367,8 @@ Public Class se_reportItem_Setting
     Public Sub Delete()
         Dim strSQL As String = ""
         Try
-            ' Matches on group and report only, so the pair is marked deleted in every warehouse.
-            strSQL = " UPDATE se_reportItem_Setting SET Status_Id=-1 WHERE group_index=@group_index AND reportItem_index=@reportItem_index"
+            ' Matches on group, report and warehouse, so the pair is marked deleted in that warehouse only.
+            strSQL = " UPDATE se_reportItem_Setting SET Status_Id=-1 WHERE group_index=@group_index AND reportItem_index=@reportItem_index AND warehouse_index=@warehouse_index"
 
             With SQLServerCommand
                 With .Parameters
@@ -376,6 +377,7 @@ Public Class se_reportItem_Setting
                     ' ADO.NET treats a parameter whose value is Nothing as not supplied.
                     .Add("@group_index", SqlDbType.VarChar, 50).Value = If(_group_index, String.Empty)
                     .Add("@reportItem_index", SqlDbType.VarChar, 50).Value = If(_reportItem_index, String.Empty)
+                    .Add("@warehouse_index", SqlDbType.VarChar, 50).Value = If(_whereHouseIndex, String.Empty)
                 End With
             End With
 

@@ -378,8 +378,9 @@ Public Class svms_Currency
             SQLString = "update svms_Currency set Currency_Id='" & Replace(_Currency_Id, "'", "''") & "' ,Description='" & Replace(_Description, "'", "''") & "'"
             SQLString = SQLString & ",ExRate = '" & ExRate & "'"
             SQLString = SQLString & ",BaseCurrency_Index = '" & Replace(_baseCurrentIndex, "'", "''") & "'"
-            SQLString = SQLString & ",Start_Date = '" & _dtStart_C.ToString("yyyy/MM/dd") & "'"
-            SQLString = SQLString & ",End_Date = '" & _dtEnd_C.ToString("yyyy/MM/dd") & "'"
+            SQLString = SQLString & ",Start_Date = '" & _dtStart_C.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
+            SQLString = SQLString & ",End_Date = '" & _dtEnd_C.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
+            SQLString = SQLString & ",IsBaseCurrency = @IsBaseCurrency "
 
             SQLString = SQLString & ",Update_by = '" & Replace(W_Module.WV_UserName, "'", "''") & "'"
             SQLString = SQLString & ",update_date=getdate() "
@@ -392,6 +393,7 @@ Public Class svms_Currency
             'add symbol 4/8/2010
             With Me.SQLServerCommand
                 .Parameters.Add("@Currency_sy", SqlDbType.NVarChar, 50).Value = _symbol
+                .Parameters.Add("@IsBaseCurrency", SqlDbType.Bit).Value = _ChkBase
             End With
             Me.SetCommandType = enuCommandType.Text
             Me.SetEXEC_TYPE = EXEC.NonQuery

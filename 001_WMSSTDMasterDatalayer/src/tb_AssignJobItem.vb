@@ -313,11 +313,12 @@ Public Class tb_AssignJobItem
             strSQL &= " FROM         dbo.se_User INNER JOIN"
             strSQL &= "                       dbo.se_Group ON dbo.se_User.group_index = dbo.se_Group.group_index"
             strSQL &= " WHERE     (dbo.se_User.status_id <> - 1)  "
+            If pstrGroup_Index <> "" Then strSQL &= " AND dbo.se_User.group_index = @Group_Index "
             connectDB()
 
-            SetSQLString = strSQL
-            EXEC_DataAdapter()
-            _dataTable = GetDataTable()
+            Dim prm As New SqlClient.SqlParameter("@Group_Index", SqlDbType.VarChar)
+            prm.Value = pstrGroup_Index
+            _dataTable = FillDataTable(strSQL, prm)
             Return _dataTable
         Catch ex As Exception
             Throw (ex)
@@ -827,6 +828,7 @@ Public Class tb_AssignJobItem
             EXEC_Command()
 
             strSQL = " DELETE tb_AssignJob WHERE AssignJob_Index=@AssignJob_Index "
+            strSQL &= " AND NOT EXISTS (SELECT 1 FROM tb_AssignJobItem WHERE AssignJob_Index=@AssignJob_Index) "
             With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@AssignJob_Index", SqlDbType.VarChar).Value = strAssignJob_Index

@@ -546,6 +546,8 @@ Public Class tb_PackingBom : Inherits DBType_SQLServer
 
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
     End Sub

@@ -116,7 +116,7 @@ Public Class tb_Version_Control_Assembly
                     Exit Sub
                 End If
             End If
-            If DoesFieldExist("tb_Version_Control_Assembly", Assembly_Name) = True Then
+            If DoesAssemblyExist(Assembly_Name) = True Then
                 Exit Sub
             End If
 
@@ -184,34 +184,48 @@ Public Class tb_Version_Control_Assembly
         Return retval
     End Function
     Public Function DoesFieldExist(ByVal tblName As String, ByVal fldName As String) As Boolean
-        Dim dataAdapter As SqlDataAdapter
+        Dim dataAdapter As SqlDataAdapter = Nothing
         Dim myConnection As New SqlConnection(WV_ConnectionString)
-        myConnection.Open()
 
         ' Initialize.
         Dim dt As New DataTable
         Dim retval As Boolean
         Dim NumbRows As Integer
 
-        ' Query the database.
-        Dim SQL As String = "Select * from " & tblName
-        dataAdapter = New SqlDataAdapter(SQL, myConnection)
-        dataAdapter.Fill(dt)
+        Try
+            myConnection.Open()
 
-        ' Return based on the result.
-        NumbRows = dt.Columns.IndexOf(fldName)
-        If NumbRows = -1 Then
-            retval = False   ' Field does not exist
-        Else
-            retval = True    ' Field exists
-        End If
+            ' Query the database.
+            Dim SQL As String = "Select * from " & tblName
+            dataAdapter = New SqlDataAdapter(SQL, myConnection)
+            dataAdapter.Fill(dt)
 
-        ' Release resources.
-        dt.Dispose()
-        myConnection.Close()
-        myConnection.Dispose()
+            ' Return based on the result.
+            NumbRows = dt.Columns.IndexOf(fldName)
+            If NumbRows = -1 Then
+                retval = False   ' Field does not exist
+            Else
+                retval = True    ' Field exists
+            End If
+        Finally
+            ' Release resources.
+            dt.Dispose()
+            If dataAdapter IsNot Nothing Then dataAdapter.Dispose()
+            myConnection.Close()
+            myConnection.Dispose()
+        End Try
 
         Return retval
+    End Function
+
+    Private Function DoesAssemblyExist(ByVal Assembly_Name As String) As Boolean
+        Using myConnection As New SqlConnection(WV_ConnectionString)
+            myConnection.Open()
+            Using cmd As New SqlCommand("SELECT COUNT(*) FROM tb_Version_Control_Assembly WHERE Assembly_Name = @Assembly_Name", myConnection)
+                cmd.Parameters.Add("@Assembly_Name", SqlDbType.VarChar, 500).Value = Assembly_Name
+                Return CInt(cmd.ExecuteScalar()) > 0
+            End Using
+        End Using
     End Function
 
     Public Sub DeleteVersion()

@@ -111,7 +111,7 @@ Public Class frmVersion_Control_Assembly_Alert
                 Dim _Where As String = ""
 
                 ' Only rows with isUse = 1 take part. A null isUse counts as not in use, so that
-                ' assembly is recorded again as missing.
+                ' assembly shows as missing; its existing row is not inserted again.
                 t_Version_Control_Assembly.GetAllAsDataTable(" where isnull(isUse,0) = 1")
                 dtb_Assembly_Version = t_Version_Control_Assembly.DataTable
 

@@ -190,6 +190,7 @@ Public Class tb_Zone_Package : Inherits WMS_STD_Formula.DBType_SQLServer
             Throw ex
         Finally
             Me._dataTable = Nothing
+            Me.disconnectDB()
 
         End Try
 
@@ -492,6 +493,7 @@ Public Class tb_Zone_ProductType : Inherits WMS_STD_Formula.DBType_SQLServer
             Throw ex
         Finally
             Me._dataTable = Nothing
+            Me.disconnectDB()
 
         End Try
 
@@ -813,6 +815,7 @@ Public Class tb_Zone_SKU : Inherits WMS_STD_Formula.DBType_SQLServer
             Throw ex
         Finally
             Me._dataTable = Nothing
+            Me.disconnectDB()
 
         End Try
 

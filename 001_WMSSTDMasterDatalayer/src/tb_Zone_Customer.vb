@@ -215,6 +215,7 @@ Public Class tb_Zone_Customer : Inherits WMS_STD_Formula.DBType_SQLServer
             Throw ex
         Finally
             _dataTable = Nothing
+            Me.disconnectDB()
         End Try
     End Sub
 

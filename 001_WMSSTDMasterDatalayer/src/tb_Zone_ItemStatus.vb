@@ -201,6 +201,7 @@ Public Class tb_Zone_ItemStatus : Inherits WMS_STD_Formula.DBType_SQLServer
             Throw ex
         Finally
             _dataTable = Nothing
+            Me.disconnectDB()
         End Try
     End Sub
 

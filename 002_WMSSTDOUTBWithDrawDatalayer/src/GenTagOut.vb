@@ -41,7 +41,7 @@ Public Class GenTagOut
 
 
             Str = "   SELECT	Running_no,Digit "
-            Str += "  FROM   sy_temprunning "
+            Str += "  FROM   sy_temprunning WITH (UPDLOCK, HOLDLOCK) "
             ' Single quotes are doubled so a value containing a quote stays inside the SQL
             ' literal.
             Str += "  WHERE   Running_Name = '" & Replace(TempName, "'", "''") & "'"

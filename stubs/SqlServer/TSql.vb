@@ -319,7 +319,7 @@ Public Module TSql
                 Loop While IsP(t, m, ",")
             ElseIf tok.IsWord("DELETE") AndAlso At(t, nx).Kind = "i"c AndAlso Not At(t, nx).IsWord("FROM") AndAlso Not At(t, NextSig(t, nx)).IsWord("FROM") Then
                 t.Insert(k + 1, New Token("i"c, " FROM")) ' T-SQL lets FROM out: DELETE Table WHERE ...
-            ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK") Then
+            ElseIf tok.IsWord("WITH") AndAlso IsP(t, nx, "(") AndAlso At(t, NextSig(t, nx)).IsWord("NOLOCK", "UPDLOCK", "HOLDLOCK") Then
                 t.RemoveRange(k, Closing(t, nx) - k + 1)
                 Continue While
             ElseIf IsP(t, k, "(") AndAlso At(t, nx).IsWord("NOLOCK") Then

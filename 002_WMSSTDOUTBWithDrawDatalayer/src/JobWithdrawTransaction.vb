@@ -385,6 +385,7 @@ Public Class JobWithdrawTransaction
                     End If
                 Next
             End If
+            DS.Tables("tb_LocationBalance").Clear()
 
         Catch ex As Exception
             Throw ex
@@ -507,6 +508,7 @@ Public Class JobWithdrawTransaction
                     End If
                 Next
             End If
+            DS.Tables("tb_LocationBalance").Clear()
 
         Catch ex As Exception
             Throw ex
@@ -628,6 +630,7 @@ Public Class JobWithdrawTransaction
                     End If
                 Next
             End If
+            DS.Tables("tb_LocationBalance").Clear()
 
         Catch ex As Exception
             Throw ex

@@ -255,7 +255,7 @@ Public Class tb_WithDrawTruckOut
 
     ''' <summary>
     ''' Leaves no item, so SaveData runs Insert against Nothing, which fails inside its Try and
-    ''' returns an empty string.
+    ''' throws.
     ''' </summary>
     Public Sub New()
     End Sub
@@ -270,8 +270,8 @@ Public Class tb_WithDrawTruckOut
     End Sub
 
     ''' <summary>
-    ''' Returns the saved record's index, or an empty string on failure, because Insert, Update and
-    ''' Delete catch their own errors. The result is also kept in ScalarOutput.
+    ''' Returns the saved record's index. A failed Insert, Update or Delete passes its error on to
+    ''' the caller. The result is also kept in ScalarOutput.
     ''' </summary>
     Public Function SaveData() As String
         Try
@@ -358,7 +358,7 @@ Public Class tb_WithDrawTruckOut
 
         connectDB()
         ' Connecting and starting the transaction sit outside the Try. A failure here reaches the
-        ' caller as an exception instead of an empty return.
+        ' caller as an exception.
         Dim sqlTran As SqlTransaction = Connection.BeginTransaction
         ' The command has to carry the connection's pending transaction, or ADO.NET refuses to run
         ' it.
@@ -375,8 +375,8 @@ Public Class tb_WithDrawTruckOut
                 ' names would be added twice.
                 .Clear()
                 ' A property left as Nothing sets the parameter Value to Nothing. SqlClient then
-                ' treats the parameter as not supplied, the insert fails and an empty string is
-                ' returned.
+                ' treats the parameter as not supplied, the insert fails and the error is
+                ' passed on.
                 .Add("@WithDrawTruckOut_Index", SqlDbType.VarChar, 13).Value = _objWithDrawTruckOutItem.WithDrawTruckOut_Index
                 .Add("@WithDraw_Index", SqlDbType.VarChar, 13).Value = _objWithDrawTruckOutItem.WithDraw_Index
                 .Add("@Container_Index", SqlDbType.VarChar, 13).Value = _objWithDrawTruckOutItem.Container_Index
@@ -412,10 +412,9 @@ Public Class tb_WithDrawTruckOut
             sqlTran.Commit()
             Return _objWithDrawTruckOutItem.WithDrawTruckOut_Index
         Catch ex As Exception
-            ' The exception is dropped. Callers learn of the failure only through the empty
-            ' return.
+            ' The transaction is rolled back and the exception is passed on to the caller.
             sqlTran.Rollback()
-            Return ""
+            Throw
         Finally
             ' After any save, DataTable returns Nothing until the next read.
             _dataTable = Nothing
@@ -489,7 +488,7 @@ Public Class tb_WithDrawTruckOut
 
         Catch ex As Exception
             sqlTran.Rollback()
-            Return ""
+            Throw
         Finally
             _dataTable = Nothing
             disconnectDB()
@@ -523,11 +522,13 @@ Public Class tb_WithDrawTruckOut
             ' completes.
             connectDB()
             EXEC_Command()
-            ' The bulk branch returns the empty index even on success, so its result looks the
-            ' same as a failure.
+            ' The bulk branch has no item index, so it returns the withdrawal's index.
+            If _objWithDrawTruckOutItem.WithDrawTruckOut_Index = "" Then
+                Return _objWithDrawTruckOutItem.WithDraw_Index
+            End If
             Return _objWithDrawTruckOutItem.WithDrawTruckOut_Index
         Catch ex As Exception
-            Return ""
+            Throw
         Finally
             _dataTable = Nothing
             disconnectDB()

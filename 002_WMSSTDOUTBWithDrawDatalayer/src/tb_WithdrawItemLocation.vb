@@ -469,6 +469,8 @@ Public Class tb_WithdrawItemLocation : Inherits DBType_SQLServer
             Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
     End Function

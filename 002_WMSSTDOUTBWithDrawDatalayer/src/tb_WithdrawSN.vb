@@ -277,6 +277,9 @@ Public Class tb_WithDrawSN
                 Return -999
             End If
         Catch ex As Exception
+            Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 

@@ -135,7 +135,6 @@ Public Class tb_Withdraw_Image
             Throw ex
 
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -155,7 +154,6 @@ Public Class tb_Withdraw_Image
             Throw ex
 
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub

@@ -46,6 +46,10 @@ Partial Public Class JobOrderTransaction
                 ' update. Resending the same list therefore never adds its quantity to ms_Location
                 ' twice. A repeated tag later in the same list is also skipped, because this
                 ' select runs in the same transaction and sees the row just inserted.
+                ' strOrderIndex is set for every tag, inserted or skipped. The status steps below
+                ' use it instead of objJobOrder.Order_Index. The last item in the list decides it, so
+                ' all items in one call should belong to the same order.
+                strOrderIndex = objCollection(i).Order_Index
                 If DS.Tables("OIL").Rows.Count <= 0 Then
 
                     strSQL = " INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, OrderItem_Index,Order_Index,Sku_Index,Lot_No, "
@@ -61,11 +65,6 @@ Partial Public Class JobOrderTransaction
                     strSQL += " @MixPallet,@Qty_Item,@Status,@OrderItem_Price,"
                     strSQL += " @add_by,@add_branch"
                     strSQL += " ) "
-
-                    ' strOrderIndex is set only for tags that are actually inserted. The status
-                    ' steps below use it instead of objJobOrder.Order_Index. The last inserted
-                    ' item decides it, so all items in one call should belong to the same order.
-                    strOrderIndex = objCollection(i).Order_Index
 
 
                     'รับ Run Sys_auto เท่าที่ต้องการ
@@ -170,6 +169,7 @@ Partial Public Class JobOrderTransaction
                 strSQL += "(JobOrder_Index,JobOrder_No,JobOrder_Date,Str1,Str2,Str3,Str4,Str5,Status,add_by,add_branch)"
                 strSQL += " Values (@JobOrder_Index,@JobOrder_No,getdate(),@Str1,@Str2,@Str3,@Str4,@Str5,@Status,@add_by,@add_branch)"
             End If
+            DS.Tables("tbl").Clear()
             With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@JobOrder_Index", SqlDbType.VarChar, 13).Value = objJobOrder.JobOrder_Index
@@ -358,12 +358,12 @@ Partial Public Class JobOrderTransaction
             Try
                 ' Undoes every insert, location update and status change made by this call.
                 tran.Rollback()
-                Throw ex
             Catch e As SqlClient.SqlException
                 If tran.Connection IsNot Nothing Then
                     Throw e
                 End If
             End Try
+            Throw ex
         Finally
             ' Runs on success and on failure alike, so the connection is released either way.
             disconnectDB()

@@ -71,6 +71,7 @@ Partial Public Class JobOrderTransaction
                 .DataAdapter.SelectCommand = .SQLServerCommand
                 .DataAdapter.SelectCommand.Transaction = myTrans
 
+                If .DS.Tables.Contains("tbl") Then .DS.Tables("tbl").Clear()
                 .DataAdapter.Fill(.DS, "tbl")
 
                 If .DS.Tables("tbl").Rows.Count <> 0 Then
@@ -163,12 +164,12 @@ Partial Public Class JobOrderTransaction
                     .EXEC_Command()
 
                     ' Sums what is still located for the order, matching location rows to order
-                    ' items by order and SKU. An order without an order_date counts as nothing
-                    ' located.
+                    ' items by order, order item and SKU. An order without an order_date counts as
+                    ' nothing located.
                     SQL_Qty = " SELECT     SUM(tb_OrderItemLocation.Total_Qty) AS SA " & _
                               " FROM  tb_Order INNER JOIN " & _
                               " tb_OrderItem ON tb_Order.Order_Index = tb_OrderItem.Order_Index INNER JOIN " & _
-                              " tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND  tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index " & _
+                              " tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND tb_OrderItem.OrderItem_Index = tb_OrderItemLocation.OrderItem_Index AND  tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index " & _
                               " where tb_Order.order_date is not null AND tb_Order.Order_Index=@Order_Index"
 
                     '****************** Set Parameter Get Qty Balance By Order *****************
@@ -309,15 +310,14 @@ Partial Public Class JobOrderTransaction
 
                 myTrans.Commit()
             Catch ex As System.Exception
-                ' A SqlException reaching this point is rethrown only while the transaction still
-                ' has a connection. This covers one raised by the work above and one raised by
-                ' Rollback. Otherwise the method returns normally.
+                ' The error is rethrown after the rollback. A SqlException raised by Rollback
+                ' itself is rethrown instead while the transaction still has a connection.
                 Try
                     myTrans.Rollback()
-                    Throw ex
                 Catch exSQL As SqlException
                     If myTrans.Connection IsNot Nothing Then Throw exSQL
                 End Try
+                Throw ex
             Finally
                 .disconnectDB()
             End Try
@@ -336,9 +336,9 @@ Partial Public Class JobOrderTransaction
         Try
             Num = Product_Qty / Devide_By_Qty 'Tag_Qty=3.12
 
-            ' \ converts both operands to Long first, so a divisor that becomes 0 throws
-            ' DivideByZeroException. A Product_Qty of 0 gives 0 labels.
-            getTag_Qty = CInt(Product_Qty \ Devide_By_Qty)
+            ' The quotient is rounded down first. A divisor of 0 makes the conversion throw.
+            ' A Product_Qty of 0 gives 0 labels.
+            getTag_Qty = CInt(Math.Floor(Num))
 
             If getTag_Qty = Num Then
                 getTag_Qty = getTag_Qty
@@ -412,6 +412,7 @@ Partial Public Class JobOrderTransaction
                 '======================== Retrieve data ====================
                 .DataAdapter.SelectCommand = .SQLServerCommand
                 .DataAdapter.SelectCommand.Transaction = myTrans
+                If .DS.Tables.Contains("tb_OrderItem") Then .DS.Tables("tb_OrderItem").Clear()
                 .DataAdapter.Fill(.DS, "tb_OrderItem")
                 ' If the order item is not found, the old rows are still cleared and nothing is
                 ' inserted.
@@ -458,10 +459,10 @@ Partial Public Class JobOrderTransaction
             Catch ex As System.Exception
                 Try
                     myTrans.Rollback()
-                    Throw ex
                 Catch exSQL As SqlException
                     If myTrans.Connection IsNot Nothing Then Throw exSQL
                 End Try
+                Throw ex
             Finally
                 .disconnectDB()
             End Try
@@ -569,7 +570,7 @@ Partial Public Class JobOrderTransaction
         Dim sql As String = ""
 
         Try
-            sql = " select sum(Qty_bal) as SumQtyReciveBal from ("
+            sql = " select isnull(sum(Qty_bal),0) as SumQtyReciveBal from ("
             sql &= "  select ABS(Qty -("
             sql &= "  select isnull(sum(Qty),0) as Qty_OIL from tb_OrderItemlocation"
             sql &= "  where(OrderItem_index = mOI.OrderItem_index)"
@@ -608,9 +609,9 @@ Partial Public Class JobOrderTransaction
             sql &= " DECLARE  @MaxDay int;"
             sql &= " set @MaxDay = (select convert(integer,config_value) as MaxDay from config_CustomSetting"
             sql &= " where Config_Key = 'MaxDay')"
-            ' The literal is built month first, and '/' in the format is the current culture's
-            ' date separator. The server has to read the text as month, day, year.
-            sql &= " set @DateIn = '" & DateTime.ToString("MM/dd/yyyy") & "'"
+            ' The literal is built as yyyyMMdd with the invariant culture, a form the server
+            ' reads the same way under any date setting.
+            sql &= " set @DateIn = '" & DateTime.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             ' datediff(day) counts midnight crossings, so the time part of getdate() does not
             ' change the result.
             sql &= " select datediff(day,getdate(),@DateIn) as DiffDay,@MaxDay - ABS(datediff(day,getdate(),@DateIn)) as numDay"

@@ -372,12 +372,15 @@ Partial Public Class JobOrderTransaction
                 ' ================================End Detail================================
                 SQL = " UPDATE ms_Location  "
                 SQL &= " SET Space_Used=1,Action_Id = 1 , "
-                SQL &= " Current_Qty =Current_Qty+" & objCollection(i).Total_Qty & ",Current_Weight=Current_Weight+" & objCollection(i).Weight & ",Current_Volume=Current_Volume+" & objCollection(i).Volume & "  "
+                SQL &= " Current_Qty =Current_Qty+@Current_Qty,Current_Weight=Current_Weight+@Current_Weight,Current_Volume=Current_Volume+@Current_Volume  "
                 SQL = SQL & "WHERE Location_Index =@Location_Index"
                 ' The insert's parameters are still on the shared command and must be cleared
                 ' before this statement.
                 SQLServerCommand.Parameters.Clear()
                 SQLServerCommand.Parameters.Add("@Location_Index", SqlDbType.VarChar, 13).Value = objCollection(i).Location_Index
+                SQLServerCommand.Parameters.Add("@Current_Qty", SqlDbType.Float, 8).Value = objCollection(i).Total_Qty
+                SQLServerCommand.Parameters.Add("@Current_Weight", SqlDbType.Float, 8).Value = objCollection(i).Weight
+                SQLServerCommand.Parameters.Add("@Current_Volume", SqlDbType.Float, 8).Value = objCollection(i).Volume
 
                 SetSQLString = SQL
                 SetCommandType = enuCommandType.Insert_Command
@@ -402,6 +405,7 @@ Partial Public Class JobOrderTransaction
             End With
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = SQLTransaction
+            If DS.Tables.Contains("tbl") Then DS.Tables("tbl").Clear()
             DataAdapter.Fill(DS, "tbl")
 
             ' An existing job order keeps its Status and add_ fields and only gets the edited
@@ -448,14 +452,13 @@ Partial Public Class JobOrderTransaction
 
 
             ' SA is the stored Total_Qty for the order, taken only when the order has an
-            ' order_date. The join matches on Order_Index and Sku_Index, so a stored row is
-            ' counted once for each order line of that order with the same SKU.
+            ' order_date. A stored row is counted once when the order has a line with the same
+            ' SKU.
             SQL_Body = " SELECT     SUM(tb_OrderItemLocation.Total_Qty) AS SA " _
                 & " FROM  tb_Order INNER JOIN " _
-                & " tb_OrderItem ON tb_Order.Order_Index = tb_OrderItem.Order_Index INNER JOIN " _
-                & " tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND " _
-                & " tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index " _
-                & " where tb_Order.order_date is not null AND tb_Order.Order_Index=@Order_Index"
+                & " tb_OrderItemLocation ON tb_Order.Order_Index = tb_OrderItemLocation.Order_Index " _
+                & " where tb_Order.order_date is not null AND tb_Order.Order_Index=@Order_Index" _
+                & " AND EXISTS (SELECT 1 FROM tb_OrderItem WHERE tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index)"
 
 
             With SQLServerCommand
@@ -472,6 +475,7 @@ Partial Public Class JobOrderTransaction
 
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = SQLTransaction
+            If DS.Tables.Contains("Qty_Bal") Then DS.Tables("Qty_Bal").Clear()
             DataAdapter.Fill(DS, "Qty_Bal")
 
             ' A SUM without GROUP BY always returns exactly one row. When nothing matches, SA is
@@ -513,7 +517,7 @@ Partial Public Class JobOrderTransaction
                     SQL &= "  FROM tb_OrderItem "
                     SQL = SQL & " WHERE Order_Index =@Order_Index "
                     SQL &= " GROUP BY Order_Index "
-                    SQL = SQL & " Having Sum(Total_Qty)=" & SumTotal_Qty & " "
+                    SQL = SQL & " Having Sum(Total_Qty)=@SumTotal_Qty "
 
                     With SQLServerCommand
                         .Connection = Connection
@@ -522,10 +526,12 @@ Partial Public Class JobOrderTransaction
                         .CommandTimeout = 0
                         .Parameters.Clear()
                         .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = Order_Index
+                        .Parameters.Add("@SumTotal_Qty", SqlDbType.Float, 8).Value = SumTotal_Qty
                     End With
 
                     DataAdapter.SelectCommand = SQLServerCommand
                     DataAdapter.SelectCommand.Transaction = SQLTransaction
+                    If DS.Tables.Contains("Total_Qty") Then DS.Tables("Total_Qty").Clear()
                     DataAdapter.Fill(DS, "Total_Qty")
                     ' When the totals are equal, the job order and order get status 5 and the
                     ' order's tb_AssetLocationBalance rows get Status 1.
@@ -634,12 +640,12 @@ Partial Public Class JobOrderTransaction
             ' block closes the connection in every case.
             Try
                 SQLTransaction.Rollback()
-                Throw ex
             Catch exSQL As SqlException
                 If SQLTransaction.Connection IsNot Nothing Then
                     Throw exSQL
                 End If
             End Try
+            Throw ex
         Finally
             disconnectDB()
         End Try

@@ -25,6 +25,8 @@ Public Class Loading_Report_Bond
 
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
         Return DS
@@ -555,8 +557,8 @@ Public Class Loading_Report_Bond
             strCommand &= " FROM svar_DailyBalance"
             strCommand &= " INNER JOIN ms_SKU S ON svar_DailyBalance.SKU_Index = S.SKU_Index "
             strCommand &= " INNER JOIN tb_OrderItem OI ON svar_DailyBalance.SKU_Index = OI.SKU_Index and svar_DailyBalance.Order_Index = OI.Order_Index AND svar_DailyBalance.OrderItem_Index = OI.OrderItem_Index "
-            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & strDate & "'"
-            strCommand &= " and OI." & Sum_ColumnName & " = '" & Invoice_In & "' and svar_DailyBalance.Sku_Index='" & Sku_Index & "'  "
+            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & SqlText(strDate) & "'"
+            strCommand &= " and OI." & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and svar_DailyBalance.Sku_Index='" & SqlText(Sku_Index) & "'  "
 
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
@@ -582,8 +584,8 @@ Public Class Loading_Report_Bond
             strCommand &= " FROM svar_DailyBalance"
             strCommand &= " INNER JOIN ms_SKU S ON svar_DailyBalance.SKU_Index = S.SKU_Index "
             strCommand &= " INNER JOIN tb_OrderItem OI ON svar_DailyBalance.SKU_Index = OI.SKU_Index and svar_DailyBalance.Order_Index = OI.Order_Index AND svar_DailyBalance.OrderItem_Index = OI.OrderItem_Index "
-            strCommand &= " WHERE svar_DailyBalance.add_Date ='" & strDate & "'"
-            strCommand &= " and OI." & Sum_ColumnName & " = '" & Invoice_In & "' and svar_DailyBalance.Sku_Index='" & Sku_Index & "'  "
+            strCommand &= " WHERE svar_DailyBalance.add_Date ='" & SqlText(strDate) & "'"
+            strCommand &= " and OI." & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and svar_DailyBalance.Sku_Index='" & SqlText(Sku_Index) & "'  "
 
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
@@ -609,8 +611,8 @@ Public Class Loading_Report_Bond
             strCommand &= " FROM svar_DailyBalance"
             strCommand &= " INNER JOIN ms_SKU S ON svar_DailyBalance.SKU_Index = S.SKU_Index "
             strCommand &= " INNER JOIN tb_OrderItem OI ON svar_DailyBalance.SKU_Index = OI.SKU_Index and svar_DailyBalance.Order_Index = OI.Order_Index AND svar_DailyBalance.OrderItem_Index = OI.OrderItem_Index "
-            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & strDate & "'"
-            strCommand &= " and OI." & Sum_ColumnName & " = '" & Invoice_In & "' and svar_DailyBalance.Sku_Index='" & Sku_Index & "'  "
+            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & SqlText(strDate) & "'"
+            strCommand &= " and OI." & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and svar_DailyBalance.Sku_Index='" & SqlText(Sku_Index) & "'  "
 
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
@@ -636,8 +638,8 @@ Public Class Loading_Report_Bond
             strCommand &= " FROM svar_DailyBalance"
             strCommand &= " INNER JOIN ms_SKU S ON svar_DailyBalance.SKU_Index = S.SKU_Index "
             strCommand &= " INNER JOIN tb_OrderItem OI ON svar_DailyBalance.SKU_Index = OI.SKU_Index and svar_DailyBalance.Order_Index = OI.Order_Index AND svar_DailyBalance.OrderItem_Index = OI.OrderItem_Index "
-            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & strDate & "'"
-            strCommand &= " and OI." & Sum_ColumnName & " = '" & Invoice_In & "' and svar_DailyBalance.Sku_Index='" & Sku_Index & "'  "
+            strCommand &= " WHERE svar_DailyBalance.add_Date =  '" & SqlText(strDate) & "'"
+            strCommand &= " and OI." & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and svar_DailyBalance.Sku_Index='" & SqlText(Sku_Index) & "'  "
 
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
@@ -659,7 +661,7 @@ Public Class Loading_Report_Bond
     Public Function SumVolumeBalInvoice(ByVal Sum_ColumnName As String, ByVal Invoice_In As String, ByVal Sku_Index As String, ByVal strDate As String) As Double
         Dim strCommand As String
         Try
-            strCommand = "SELECT Sum(Volume_In) - Sum(Volume_Out) as Volume_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & Invoice_In & "' and Sku_Index='" & Sku_Index & "' and Transation_Date <  '" & strDate & "'"
+            strCommand = "SELECT Sum(Volume_In) - Sum(Volume_Out) as Volume_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and Sku_Index='" & SqlText(Sku_Index) & "' and Transation_Date <  '" & SqlText(strDate) & "'"
 
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
@@ -681,7 +683,7 @@ Public Class Loading_Report_Bond
     Public Function SumQtyBalInvoice(ByVal Sum_ColumnName As String, ByVal Invoice_In As String, ByVal Sku_Index As String, ByVal strDate As String) As Double
         Dim strCommand As String
         Try
-            strCommand = "SELECT Sum(Qty_In) - Sum(Qty_Out) as Qty_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & Invoice_In & "' and Sku_Index='" & Sku_Index & "' and Transation_Date <  '" & strDate & "'"
+            strCommand = "SELECT Sum(Qty_In) - Sum(Qty_Out) as Qty_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and Sku_Index='" & SqlText(Sku_Index) & "' and Transation_Date <  '" & SqlText(strDate) & "'"
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
             SetEXEC_TYPE = EXEC.EXEC_Scalar
@@ -702,7 +704,7 @@ Public Class Loading_Report_Bond
     Public Function SumWeightBalInvoice(ByVal Sum_ColumnName As String, ByVal Invoice_In As String, ByVal Sku_Index As String, ByVal strDate As String) As Double
         Dim strCommand As String
         Try
-            strCommand = "SELECT Sum(Weight_In) - Sum(Weight_Out) as Weight_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & Invoice_In & "' and Sku_Index='" & Sku_Index & "' and Transation_Date <  '" & strDate & "'"
+            strCommand = "SELECT Sum(Weight_In) - Sum(Weight_Out) as Weight_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and Sku_Index='" & SqlText(Sku_Index) & "' and Transation_Date <  '" & SqlText(strDate) & "'"
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
             SetEXEC_TYPE = EXEC.EXEC_Scalar
@@ -724,7 +726,7 @@ Public Class Loading_Report_Bond
     Public Function SumQtyItemBalInvoice(ByVal Sum_ColumnName As String, ByVal Invoice_In As String, ByVal Sku_Index As String, ByVal strDate As String) As Double
         Dim strCommand As String
         Try
-            strCommand = "SELECT Sum(Qty_Item_In) - Sum(Qty_Item_Out) as Qty_Item_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & Invoice_In & "' and Sku_Index='" & Sku_Index & "' and Transation_Date <  '" & strDate & "'"
+            strCommand = "SELECT Sum(Qty_Item_In) - Sum(Qty_Item_Out) as Qty_Item_Bal FROM tb_Transaction WHERE " & Sum_ColumnName & " = '" & SqlText(Invoice_In) & "' and Sku_Index='" & SqlText(Sku_Index) & "' and Transation_Date <  '" & SqlText(strDate) & "'"
             SetSQLString = strCommand
             SetCommandType = enuCommandType.AddCommandType_SQLString
             SetEXEC_TYPE = EXEC.EXEC_Scalar
@@ -741,6 +743,10 @@ Public Class Loading_Report_Bond
         Catch ex As Exception
             Throw ex
         End Try
+    End Function
+
+    Private Function SqlText(ByVal value As String) As String
+        Return If(value, "").Replace("'", "''")
     End Function
 
     Public Function Report_Price(ByVal Where As String) As DataTable
@@ -1006,6 +1012,8 @@ Public Class Loading_Report_Bond
             _dataTable = GetDataTable
 
             For i As Integer = 0 To _dataTable.Rows.Count - 1
+                _Vehicle_No = ""
+                _Truck_Size = ""
                 If _dataTable.Rows(i)("Vehicle_No").ToString() <> "NULL" And _dataTable.Rows(i)("Vehicle_No").ToString() <> "" Then
                     _Vehicle_No = _dataTable.Rows(i)("Vehicle_No").ToString()
                 End If
@@ -1235,6 +1243,8 @@ Public Class Loading_Report_Bond
             _dataTable = GetDataTable
 
             For i As Integer = 0 To _dataTable.Rows.Count - 1
+                _Container_No = ""
+                _Container_Size = ""
                 If _dataTable.Rows(i)("Container_No").ToString() <> "NULL" And _dataTable.Rows(i)("Container_No").ToString() <> "" Then
                     _Container_No = _dataTable.Rows(i)("Container_No").ToString()
                 End If

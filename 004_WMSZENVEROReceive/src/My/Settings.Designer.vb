@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=WMS_Master_ZENVERO_Clean;User ID=sa;Password=<password>")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=WMS_Master_ZENVERO_Clean;Integrated Security=True")>  _
         Public ReadOnly Property WMS_Master_ZENVERO_CleanConnectionString() As String
             Get
                 Return CType(Me("WMS_Master_ZENVERO_CleanConnectionString"),String)
@@ -57,7 +57,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=WMS_Site_LANVEREL_Bonded;User ID=sa;Password=<password>")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=WMS_Site_LANVEREL_Bonded;Integrated Security=True")>  _
         Public ReadOnly Property WMS_Site_LANVEREL_BondedConnectionString() As String
             Get
                 Return CType(Me("WMS_Site_LANVEREL_BondedConnectionString"),String)

@@ -313,11 +313,10 @@ Partial Public Class frmDeposit_WMS
                                 ' Each unit row holds one unit, so Total_Qty equals the ratio,
                                 ' e.g. a ratio of 12 gives Total_Qty 12.
                                 .Total_Qty = .Qty * item.Ratio
-                                ' Weight and Volume come from the tag's line totals, not from
-                                ' Weight_per_TAG, so each unit row carries the whole line's weight
-                                ' and volume.
-                                .Weight = CType(objitemtag.Weight, Double)
-                                .Volume = CType(objitemtag.Volume, Double)
+                                ' Weight and Volume come from the tag's Weight_per_TAG and
+                                ' Volume_per_TAG, so each unit row carries one unit's share.
+                                .Weight = CType(objitemtag.Weight_per_TAG, Double)
+                                .Volume = CType(objitemtag.Volume_per_TAG, Double)
 
                                 If CInt(item.MixPallet) Then
                                     .MixPallet = False
@@ -560,13 +559,14 @@ Partial Public Class frmDeposit_WMS
             cl = 0
             ' Counter is -9 only while the copy runs and returns to 0 on both success and failure.
             Counter = -9
-            ' Only 0 appends at the end; every other value, including the default -1, goes through
-            ' Rows.Insert.
-            If InsertRowIndex = 0 Then
+            ' A negative value, including the default -1, appends at the end; any other value
+            ' goes through Rows.Insert.
+            If InsertRowIndex < 0 Then
                 index = grd.Rows.Add
             Else
                 grd.Rows.Insert(InsertRowIndex, "")
-                index = InsertRowIndex + 1
+                index = InsertRowIndex
+                If InsertRowIndex <= rw Then rw += 1
             End If
             Dim sku As String = grd.Rows(rw).Cells("col_SKU_Index").Value
             Dim Plan_Package As String = ""

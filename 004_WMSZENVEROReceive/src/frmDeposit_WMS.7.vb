@@ -260,9 +260,9 @@ Partial Public Class frmDeposit_WMS
 
                             ' An intSplit_Qty of 0 means nothing was split, and no row is copied.
                             If SKU.intSplit_Qty <> 0 Then
-                                ' The lines below expect RowCopyGrd to place the copy directly
-                                ' under the source row, at e.RowIndex + 1.
-                                Call RowCopyGrd(grdOrderItem, e.RowIndex)
+                                ' RowCopyGrd places the copy directly under the source row, at
+                                ' e.RowIndex + 1, where the lines below expect it.
+                                Call RowCopyGrd(grdOrderItem, e.RowIndex + 1)
 
                                 With grdOrderItem
 

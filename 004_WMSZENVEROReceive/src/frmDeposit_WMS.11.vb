@@ -211,10 +211,10 @@ Partial Public Class frmDeposit_WMS
 
 #Region "Event Grid Pallet"
     Private Sub grdPallet_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPallet.CellValueChanged
-        Dim i As Integer = 0
+        Dim i As Integer = e.RowIndex
         Try
             If grdPallet.Rows.Count > 0 Then
-                ' i never changes, so only the first pallet row is compared. Clearing the cell
+                ' i is the edited pallet row, so that row is compared. Clearing the cell
                 ' raises this event again.
                 If grdPallet.Rows(i).Cells("col_UsePallet").Value > grdPallet.Rows(i).Cells("col_Palletqty").Value Then
                     MessageBox.Show("ขออภัยค่ะ จำนวนที่ใช้มีจำนวนมากกว่าจำนวนพาเลทคงเหลือ", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -382,11 +382,11 @@ Partial Public Class frmDeposit_WMS
             ' The "0" format rounds to a whole number, so 12.6 shows as 13. The four-decimal
             ' formats show 1234.5 as 1,234.5000.
             Me.txtSumQty.Text = Format(sum_Qty, "0")
-            Me.txtSumNet_Wt.Text = Format(Sum_Weight, "#,##0.0000")
+            Me.txtSumNet_Wt.Text = Format(Sum_Net_Weight, "#,##0.0000")
             Me.txtSumVolume.Text = Format(Sum_Volume, "#,##0.0000")
             Me.txtPackage.Text = Format(Sum_ItemQty, "#,##0.00")
             Me.txtRate.Text = Format(Sum_ItemPrice, "#,##0.00")
-            Me.txtSumGrs_Wt.Text = Format(Sum_Net_Weight, "#,##0.0000")
+            Me.txtSumGrs_Wt.Text = Format(Sum_Weight, "#,##0.0000")
         Catch ex As Exception
             Throw ex
         End Try

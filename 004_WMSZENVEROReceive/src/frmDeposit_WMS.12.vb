@@ -141,6 +141,7 @@ Partial Public Class frmDeposit_WMS
                         ' _tmpTotalQty_PutAway, before the per-package values below are
                         ' recalculated from it.
                         grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = _tmpTotalQty_PutAway
+                        grdOrderItem.CurrentRow.Cells("col_ItemPrice").Value = Calculate_PRICE_TOTAL.ToString
                     End If
 
                     grdOrderItem.CurrentRow.Cells("col_Qty_PerPackage").Value = Calculate_Qty_PerPck.ToString
@@ -391,9 +392,8 @@ Partial Public Class frmDeposit_WMS
 
             Ratio = grdOrderItem.Rows(iRow).Cells("col_DimensionRatio").Value
 
-            ' Each dimension is divided by Ratio here, so the product is divided by Ratio cubed.
-            ' Calculate_CBM divides the product once, so the two agree only when Ratio is 1.
-            CBM = Width / Ratio * ([Long] / Ratio) * (Heigh / Ratio)
+            ' The product of the three dimensions is divided by Ratio once, as in Calculate_CBM.
+            CBM = (Width * [Long] * Heigh) / Ratio
 
             Return System.Math.Round(CBM, 4)
 
@@ -648,8 +648,15 @@ Partial Public Class frmDeposit_WMS
                 _strFileName = strOrder_Image_Index & "." & nPosition(nPosition.Length - 1)
                 _strPathName = _DEFAULT_ImagePath & _strFileName
 
-                ' The row is added to the grid before the file copy and the database insert. If
-                ' the copy throws, the row stays shown but InsertOrderImage is not called.
+                ' The row is added to the grid after the file copy and the database insert. If
+                ' either throws, no row is shown.
+                If Not _strLongFilePath = "" Then
+                    ' An existing file with the same name is overwritten.
+                    File.Copy(_strLongFilePath, _strPathName, True)
+                End If
+
+                InsertOrderImage(strOrder_Image_Index, _strPathName)
+
                 With odtOrderImage.Rows.Add()
                     .Item("Order_Image_Index") = strOrder_Image_Index
                     .Item("Image_Path") = _strPathName
@@ -658,13 +665,6 @@ Partial Public Class frmDeposit_WMS
                 With grdOrderImage
                     .DataSource = odtOrderImage
                 End With
-
-                If Not _strLongFilePath = "" Then
-                    ' An existing file with the same name is overwritten.
-                    File.Copy(_strLongFilePath, _strPathName, True)
-                End If
-
-                InsertOrderImage(strOrder_Image_Index, _strPathName)
 
             End If
 

@@ -43,7 +43,7 @@ Partial Public Class frmDeposit_WMS
                 ' Order matters: the database row is deleted before the file. If the file delete
                 ' throws, the database row is already gone, but the grid row and preview stay
                 ' until the next load.
-                System.IO.File.Delete(CStr(grdOrderImage.CurrentRow.Cells("Col_Image_Name").Value))
+                System.IO.File.Delete(CStr(grdOrderImage.CurrentRow.Cells("Col_Image_Path").Value))
                 ' The preview is cleared before the grid row goes, so it no longer points at the
                 ' deleted file.
                 imgPreview.ImageLocation = ""
@@ -142,10 +142,9 @@ Partial Public Class frmDeposit_WMS
                             If dr("VolumeY").ToString <> "" Then .Rows(numRow).Cells("col_Long_PerPackage").Value = dr("VolumeY").ToString
                             If dr("VolumeZ").ToString <> "" Then .Rows(numRow).Cells("col_Height_PerPackage").Value = dr("VolumeZ").ToString
                             ' Per-package volume is width times length times height, for example
-                            ' 0.5 * 0.4 * 0.3 = 0.06. The guard tests Volume but reads VolumeX,
-                            ' VolumeY and VolumeZ, so an empty one of these makes CDbl throw and
-                            ' ends the load.
-                            If dr("Volume").ToString <> "" Then .Rows(numRow).Cells("col_Volume_PerPackage").Value = CDbl(dr("VolumeX").ToString) * CDbl(dr("VolumeY").ToString) * CDbl(dr("VolumeZ").ToString)
+                            ' 0.5 * 0.4 * 0.3 = 0.06. The guard tests Volume and each of VolumeX,
+                            ' VolumeY and VolumeZ, so an empty one of these leaves the cell empty.
+                            If dr("Volume").ToString <> "" AndAlso dr("VolumeX").ToString <> "" AndAlso dr("VolumeY").ToString <> "" AndAlso dr("VolumeZ").ToString <> "" Then .Rows(numRow).Cells("col_Volume_PerPackage").Value = CDbl(dr("VolumeX").ToString) * CDbl(dr("VolumeY").ToString) * CDbl(dr("VolumeZ").ToString)
                             If dr("Weight").ToString <> "" Then .Rows(numRow).Cells("col_Weight_PerPackage").Value = dr("Weight").ToString
                             .Rows(numRow).Cells("col_Qty").Value = dr("Qty_Product").ToString
                             ' With one item per package, col_Item_Qty and col_Qty take the same
@@ -392,13 +391,13 @@ Partial Public Class frmDeposit_WMS
     End Sub
     ''' <summary>
     ''' KeyPress fires before the pressed character reaches Text, so Text holds the value typed so
-    ''' far. Each key press on non-empty text runs a PO lookup whatever cboPlanReceive shows, and
-    ''' each lookup appends rows and updates status again.
+    ''' far. Only the Enter key on non-empty text runs a lookup, through btnOrder_Click, for the
+    ''' plan type cboPlanReceive shows.
     ''' </summary>
     Private Sub txtPo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPlanReceive.KeyPress
         Try
-            If txtPlanReceive.Text <> "" Then
-                GetPOItem()
+            If e.KeyChar = ControlChars.Cr AndAlso txtPlanReceive.Text <> "" Then
+                btnOrder_Click(sender, e)
             End If
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -129,8 +129,8 @@ Partial Public Class frmDeposit_WMS
         Dim Report As New WMS_STD_Master.config_Report
         Dim dbl As Boolean = 1
         Dim reportname As String
-        reportname = cboPrint.SelectedValue.ToString
         Try
+            reportname = cboPrint.SelectedValue.ToString
             Select Case USE_REPORTPRINTOUT_BOND
 
                 Case 0

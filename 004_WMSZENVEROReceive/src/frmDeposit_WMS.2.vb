@@ -377,10 +377,10 @@ Partial Public Class frmDeposit_WMS
         Try
             objDB.getCustomerContact(Cuntomer_Index)
             objDT = objDB.DataTable
+            ' The list is cleared first, so a customer with no contact row leaves the combo empty.
+            cboContact_Name.Items.Clear()
+            cboContact_Name.Text = ""
             If objDT.Rows.Count > 0 Then
-                ' The list is cleared only when the customer has a contact row, so with no row the
-                ' previous customer's names stay in the combo.
-                cboContact_Name.Items.Clear()
 
                 ' Only the first row is read. Empty columns are skipped, so the list holds zero to
                 ' three names in column order. If Contact_Person is empty and the other two are

@@ -269,8 +269,8 @@ Partial Public Class frmDeposit_WMS
 
                 ' The two check boxes choose which date the user keeps. If both are ticked, none
                 ' of the branches below runs and both dates stay as entered.
-                Sd = Convert.ToBoolean(.Rows(iRow).Cells("chk_Mfg_Date").Value.ToString)
-                Ld = Convert.ToBoolean(.Rows(iRow).Cells("chkExp_Date").Value.ToString)
+                Sd = Convert.ToBoolean(.Rows(iRow).Cells("chk_Mfg_Date").Value)
+                Ld = Convert.ToBoolean(.Rows(iRow).Cells("chkExp_Date").Value)
 
                 ' If the manufacturing cell is empty, Md stays at the Date default, and that value
                 ' is passed to the calculation.

@@ -168,6 +168,7 @@ Partial Public Class frmDeposit_WMS
                     ' multiplication and the fallback copies below get a number instead of an
                     ' empty string.
                     If dt.Rows(0).Item("UnitWeight").ToString = "" Then dt.Rows(0).Item("UnitWeight") = 0
+                    If dt.Rows(0).Item("Unit_Volume").ToString = "" Then dt.Rows(0).Item("Unit_Volume") = 0
 
                     ' Totals are per-package figure times quantity. For example, a unit volume of
                     ' 0.5 with quantity 4 gives 2. When quantity is empty or zero, the per-package

@@ -50,10 +50,10 @@ Partial Public Class frmDeposit_WMS
                     Counter = -9
                     .Rows(Row_Count).Cells("chk_Mfg_Date").Value = odt_Table.Rows(Row_Count).Item("IsMfg_Date").ToString
                     .Rows(Row_Count).Cells("chkExp_Date").Value = odt_Table.Rows(Row_Count).Item("IsExp_Date").ToString
-                    ' CDate needs a real date here, and a DBNull Mfg_Date or Exp_Date throws. The
+                    ' A DBNull Mfg_Date or Exp_Date leaves its cell empty. The
                     ' text is day first, in the form dd/MM/yyyy.
-                    .Rows(Row_Count).Cells("col_Mfg_Date").Value = Format(CDate(odt_Table.Rows(Row_Count).Item("Mfg_Date")), "dd/MM/yyyy").ToString
-                    .Rows(Row_Count).Cells("col_Exp_Date").Value = Format(CDate(odt_Table.Rows(Row_Count).Item("Exp_Date")), "dd/MM/yyyy").ToString
+                    .Rows(Row_Count).Cells("col_Mfg_Date").Value = If(IsDBNull(odt_Table.Rows(Row_Count).Item("Mfg_Date")), "", Format(CDate(odt_Table.Rows(Row_Count).Item("Mfg_Date")), "dd/MM/yyyy").ToString)
+                    .Rows(Row_Count).Cells("col_Exp_Date").Value = If(IsDBNull(odt_Table.Rows(Row_Count).Item("Exp_Date")), "", Format(CDate(odt_Table.Rows(Row_Count).Item("Exp_Date")), "dd/MM/yyyy").ToString)
                     Counter = 0
                     ' The Tag keeps the trimmed pallet type index, and the combo shows that same
                     ' index. Select_PalletType later replaces the Tag with the user's choice.
@@ -179,7 +179,7 @@ Partial Public Class frmDeposit_WMS
                         .Rows(Row_Count).Cells("col_PalletType").Value = odt_Table.Rows(Row_Count).Item("Pallet_Name").ToString
                         ' The remaining pallets are PalletQTY minus Qty_In, so 10 issued with 4
                         ' used shows 6.
-                        .Rows(Row_Count).Cells("col_Palletqty").Value = CDbl(odt_Table.Rows(Row_Count).Item("PalletQTY").ToString) - CDbl(odt_Table.Rows(Row_Count).Item("Qty_In").ToString())
+                        .Rows(Row_Count).Cells("col_Palletqty").Value = CDbl(odt_Table.Rows(Row_Count).Item("PalletQTY").ToString) - If(odt_Table.Rows(Row_Count).Item("Qty_In").ToString = "", 0, CDbl(odt_Table.Rows(Row_Count).Item("Qty_In").ToString()))
                         ' An empty Qty_In shows as 0 used pallets.
                         If odt_Table.Rows(Row_Count).Item("Qty_In").ToString = "" Then
                             .Rows(Row_Count).Cells("col_UsePallet").Value = "0"
@@ -240,8 +240,6 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
     Private Sub Select_Exp_Date(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim test As String = grdOrderItem.CurrentRow.Cells("chkExp_Date").Value
-        MessageBox.Show(test)
         ' The flag is stored as the text "True" or "False". That matches the Boolean.ToString form
         ' that getOrderItemDetail loads into chkExp_Date.
         If DirectCast(sender, System.Windows.Forms.CheckBox).Checked = True Then

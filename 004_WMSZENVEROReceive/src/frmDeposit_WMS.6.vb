@@ -426,6 +426,7 @@ Partial Public Class frmDeposit_WMS
             grdOrderItem.Rows(grdRow).Cells("ColumnPO_Item").Value = POList.strPo_Index
             ' The dialog is closed only after its values have been copied to the row.
             POList.Close()
+            POList.Dispose()
             Return 1
 
         Catch ex As Exception

@@ -60,7 +60,7 @@ Partial Public Class frmDeposit_WMS
                         ' index and the Value shows the description.
                         grdOrderItem.Rows(e.RowIndex).Cells("col_ItemDefinition").Tag = frm_Item_Define.ItemDefinition_Index
                         grdOrderItem.Rows(e.RowIndex).Cells("col_ItemDefinition").Value = frm_Item_Define.ItemDefinition_Description
-                        frm_Item_Define.Close()
+                        frm_Item_Define.Dispose()
                     Case "btn_Consignee_Popup"
                         If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value Is Nothing Then
                             MessageBox.Show(" กรุณาระบุ SKU!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -75,14 +75,14 @@ Partial Public Class frmDeposit_WMS
                         grdOrderItem.Rows(e.RowIndex).Cells("Col_Consignee").Tag = frm_Consignee.Consignee_Index
                         grdOrderItem.Rows(e.RowIndex).Cells("Col_Consignee").Value = frm_Consignee.Consignee_Name
 
-                        frm_Consignee.Close()
+                        frm_Consignee.Dispose()
 
                     Case "btn_SKU_Popup"
                         ' A cell whose Tag is Nothing compares as "" here, so it is not "NULL" and
                         ' the popup still opens; only an explicit "NULL" tag blocks it.
                         If grdOrderItem.Rows(e.RowIndex).Cells("btn_SKU_Popup").Tag <> "NULL" Then
 
-                            Dim frm_SKU_PopUp As frmProduct_Popup = New frmProduct_Popup(frmProduct_Popup.enuOperation_Type.Receive, _CustomerIndex)
+                            Using frm_SKU_PopUp As frmProduct_Popup = New frmProduct_Popup(frmProduct_Popup.enuOperation_Type.Receive, _CustomerIndex)
                             frm_SKU_PopUp.ShowDialog()
 
                             'Validate Empty or null object
@@ -149,6 +149,7 @@ Partial Public Class frmDeposit_WMS
                                 End If
 
                             End If
+                            End Using
 
                         End If
 
@@ -181,7 +182,7 @@ Partial Public Class frmDeposit_WMS
                                 grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Style.BackColor = Color.Pink
                             End If
                             Call GetAsset(_order_index)
-                            _SerailP.Close()
+                            _SerailP.Dispose()
                         End If
 
                     Case "btnSplit"
@@ -231,6 +232,7 @@ Partial Public Class frmDeposit_WMS
                                     grdOrderItem.Update()
                                 End With
                             End If
+                            LOT.Dispose()
                         Else
                             W_Language.W_MSG_Information("กรุณากรอกจำนวนสินค้า")
                             Exit Sub
@@ -287,6 +289,7 @@ Partial Public Class frmDeposit_WMS
 
 
                             End If
+                            SKU.Dispose()
                         Else
                             W_Language.W_MSG_Information("กรุณากรอกจำนวนสินค้า")
                             Exit Sub

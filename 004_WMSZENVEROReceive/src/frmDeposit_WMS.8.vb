@@ -211,6 +211,7 @@ Partial Public Class frmDeposit_WMS
             Customerinfo.ShowDialog()
             Dim Customer_Index As String = ""
             Customer_Index = Customerinfo.Customer_Index
+            Customerinfo.Dispose()
             ' An empty index means nothing was picked, so the current customer stays.
             If Customer_Index = "" Then Exit Sub
 
@@ -224,7 +225,6 @@ Partial Public Class frmDeposit_WMS
                 Me.txtCustomer_Id.Text = ""
                 Me.txtCustomer_Name.Text = ""
             End If
-            Customerinfo.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -234,6 +234,7 @@ Partial Public Class frmDeposit_WMS
             Select Case CType(sender, DataGridView).CurrentCell.OwningColumn.Name
                 Case "cbo_Receive_Package"
                     Dim comboBox As ComboBox = DirectCast(e.Control, ComboBox)
+                    RemoveHandler comboBox.SelectionChangeCommitted, AddressOf Select_Package
                     AddHandler comboBox.SelectionChangeCommitted, New EventHandler(AddressOf Select_Package)
                 Case "cbo_PalletType"
                     If TypeOf (e.Control) Is ComboBox Then
@@ -241,6 +242,7 @@ Partial Public Class frmDeposit_WMS
                         If (Me.grdOrderItem.CurrentCellAddress.X = col.DisplayIndex) Then
                             Dim comboBox As ComboBox = DirectCast(e.Control, ComboBox)
                             If comboBox IsNot Nothing Then
+                                RemoveHandler comboBox.SelectionChangeCommitted, AddressOf Select_PalletType
                                 AddHandler comboBox.SelectionChangeCommitted, New EventHandler(AddressOf Select_PalletType)
                             End If
                         End If

@@ -128,7 +128,7 @@ Partial Public Class frmDeposit_WMS
 
                         Else
                             W_Language.W_MSG_Information("ไม่พบตำแหน่งจัดเก็บ " & _LocationID & " !" & vbCrLf & "กรุณาป้อนตำแหน่งใหม่")
-
+                            Exit Sub
                         End If
                     End If
                 Next
@@ -191,7 +191,7 @@ Partial Public Class frmDeposit_WMS
                 _Order.ApprovedBy_Name = txtApprovede.Text
                 ' เพิ่ม handling
                 If cboHandling.SelectedValue Is Nothing = False Then
-                    _Order.HandlingType_Index = cboType.SelectedValue.ToString
+                    _Order.HandlingType_Index = cboHandling.SelectedValue.ToString
                 Else
                     _Order.HandlingType_Index = ""
                 End If
@@ -698,9 +698,9 @@ Partial Public Class frmDeposit_WMS
 
             If _order_index <> "" Then _order_index = _order_index
 
-            ' These buttons are switched off before the success check, so they stay off whether or
-            ' not SaveData returned an index.
-            btnSave.Enabled = False
+            ' The save button is switched off only when SaveData returned an index. Delete and copy
+            ' are switched off whether or not it did.
+            If _order_index <> "" Then btnSave.Enabled = False
             btnDelete.Enabled = False
             btnCopy.Enabled = False
 

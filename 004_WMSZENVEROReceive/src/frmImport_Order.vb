@@ -21,6 +21,8 @@ Public Class frmImport_Order
     ''' Set in btnImport_Click and written to every log row in btnSave_Click.
     ''' </summary>
     Dim _FileName As String
+    ' Number of preview rows already saved since the preview was last loaded.
+    Dim _savedRows As Integer
     Dim _order_No As String
     Public Property Order_No() As String
         Get
@@ -191,10 +193,10 @@ Public Class frmImport_Order
                         strOriginal = ds.Rows(i)("Delivery_Adress").ToString()
                         ' Only the text after the "CCR#" marker is kept. For example, "Bangkok
                         ' CCR#Dock 5" becomes "Bangkok ~Dock 5", which splits into "Bangkok " and
-                        ' "Dock 5", keeping "Dock 5". If replacing and trimming leave the text
-                        ' unchanged, the address is blanked.
+                        ' "Dock 5", keeping "Dock 5". If the text has no marker, the address is
+                        ' blanked.
                         strModified = strOriginal.Replace("CCR#", "~").Trim()
-                        If strOriginal = strModified Then
+                        If strOriginal.Trim() = strModified Then
                             ds.Rows(i)("Delivery_Adress") = ""
                         Else
                             Dim strArray As String() = strModified.Split(New Char() {"~"c})
@@ -209,6 +211,7 @@ Public Class frmImport_Order
             With Me.grdPreviewData
                 .DataSource = ds
             End With
+            _savedRows = 0
             Me.lblTotal.Text = ds.Rows.Count & " รายการ"
         Catch ex As Exception
 
@@ -237,8 +240,8 @@ Public Class frmImport_Order
 
             ' Each row is saved as its own order. An exception on any row ends the loop, but
             ' earlier rows' orders, new customers and log rows remain, and both buttons stay
-            ' enabled.
-            For i = 0 To grdPreviewData.Rows.Count - 1
+            ' enabled. Saving again resumes at the first row not yet saved.
+            For i = _savedRows To grdPreviewData.Rows.Count - 1
                 c_order.Order_Index = Temp.getSys_Value("Order_Index")
                 c_order.Order_No = ""
                 c_order.Order_Date = Now
@@ -415,6 +418,7 @@ Public Class frmImport_Order
 
                     .Insert()
                 End With
+                _savedRows = i + 1
                 '////////////// End Log Transfer Data 
             Next
 

@@ -330,7 +330,7 @@ Partial Public Class frmJobOrderProductList
         Try
             ' The whole order's received quantity is checked first. Any non-zero result blocks
             ' confirmation before the items are looked at.
-            If (Check_ReciveQty(Me._order_index) <> 0) Then
+            If ((New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.SEARCH)).isBalanceRecive_Qty_By_Order(Me._order_index) <> 0) Then
                 W_Language.W_MSG_Information_ByIndex(CStr(500005))
                 Exit Sub
             End If
@@ -369,7 +369,7 @@ Partial Public Class frmJobOrderProductList
                 objJobOrderTransaction.Delete_ItemLocation(CStr(Me.grdAllocate_Qty.CurrentRow.Cells("col_OrderItemLocation_Index_Down").Value))
                 objJobOrderTransaction = Nothing
 
-                Me.grdAllocate_Qty.Rows.RemoveAt(Me.grdAllocate_Qty.SelectedRows(0).Index)
+                Me.grdAllocate_Qty.Rows.RemoveAt(Me.grdAllocate_Qty.CurrentRow.Index)
             End If
             ' The item list is reloaded even when the delete is declined, so the item quantities
             ' shown match the stored allocations.

@@ -277,9 +277,8 @@ Partial Public Class frmJobOrderProductList
                 Dim objsy_AutoTag As New WMS_SM_Formula.Sy_AutoNumber
                 SetTagItem(moTAG, RowIndex)
                 ' Main makes one tag for the whole row and replaces the grid's tag number with it.
-                ' Sub makes one tag and one location record per unit. With NotGen neither branch
-                ' adds a record, so the collection passed on below is empty and no tags are
-                ' written.
+                ' Sub makes one tag and one location record per unit. NotGen adds the row record
+                ' alone, and no tags are written.
                 Select Case _DEFAULT_AUTO_TAG
                     Case enmGenTag_Type.Main
                         ' Tag index, tag number and location index each come from their own
@@ -346,8 +345,8 @@ Partial Public Class frmJobOrderProductList
                                 ' Each unit record holds one package, so its total equals the
                                 ' ratio: with a ratio of 12, Total_Qty is 12.
                                 .Total_Qty = .Qty * objtb_OrderItemLocation.Ratio
-                                .Weight = moTAGSub.Weight
-                                .Volume = moTAGSub.Volume
+                                .Weight = moTAGSub.Weight_per_TAG
+                                .Volume = moTAGSub.Volume_per_TAG
                                 If objtb_OrderItemLocation.MixPallet = True Then
                                     .MixPallet = False
                                 Else
@@ -374,6 +373,8 @@ Partial Public Class frmJobOrderProductList
                             End With
 
                         Next
+                    Case enmGenTag_Type.NotGen
+                        objtb_OrderItemLocation_Collection.Add(objtb_OrderItemLocation)
                 End Select
 
                 objsy_Auto = Nothing

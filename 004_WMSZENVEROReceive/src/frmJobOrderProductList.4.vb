@@ -156,6 +156,8 @@ Partial Public Class frmJobOrderProductList
             With grdOrderItem
                 .Columns("col_PalletType_Index_Top").Visible = False
                 .Columns("col_PalletQty2_Top").Visible = False
+                .Columns("col_PalletType_Top").Visible = True
+                .Columns("col_PalletQty1_Top").Visible = True
 
                 .Columns("col_Location_Top").Visible = True
                 btnStoreScreen.Visible = True
@@ -428,15 +430,15 @@ Partial Public Class frmJobOrderProductList
             ElseIf grid_Name = "col_Location_Top" Then
                 ' Stores the location and quantities before the edit so CellEndEdit can put the
                 ' old location back if the new value fails a check.
-                _tmpLocation_Alias = grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value.ToString
+                _tmpLocation_Alias = Convert.ToString(grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value)
                 _tmpTotalQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Total_Qty_Top").Value.ToString)
                 _tmpQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Qty_Top").Value.ToString)
             ElseIf grid_Name = "col_Qty_Top" Then
-                _tmpLocation_Alias = grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value.ToString
+                _tmpLocation_Alias = Convert.ToString(grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value)
                 _tmpTotalQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Total_Qty_Top").Value.ToString)
                 _tmpQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Qty_Top").Value.ToString)
             ElseIf grid_Name = "col_Total_Qty_Top" Then
-                _tmpLocation_Alias = grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value.ToString
+                _tmpLocation_Alias = Convert.ToString(grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value)
                 _tmpTotalQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Total_Qty_Top").Value.ToString)
                 _tmpQty_PutAway = Val(grdOrderItem.Rows(e.RowIndex).Cells("col_Qty_Top").Value.ToString)
             End If
@@ -448,7 +450,7 @@ Partial Public Class frmJobOrderProductList
     Private Sub grdOrderItem_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdOrderItem.CellEndEdit
         Try
             ' Nothing to check when the location was empty before the edit and is still empty.
-            If _tmpLocation_Alias = "" And grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value.ToString = "" Then
+            If _tmpLocation_Alias = "" AndAlso Convert.ToString(grdOrderItem.Rows(e.RowIndex).Cells("col_Location_Top").Value) = "" Then
                 Exit Sub
             End If
             Dim grid_Name As String = CType(sender, DataGridView).CurrentCell.OwningColumn.Name

@@ -1645,7 +1645,7 @@ Partial Class frmJobOrderProductList
         '
         'col_Package_Total_Qty_Top
         '
-        Me.col_Package_Total_Qty_Top.DataPropertyName = "Total_Qty_Bal"
+        Me.col_Package_Total_Qty_Top.DataPropertyName = "PackageSKU"
         DataGridViewCellStyle54.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.col_Package_Total_Qty_Top.DefaultCellStyle = DataGridViewCellStyle54
         Me.col_Package_Total_Qty_Top.HeaderText = "หน่วยย่อย"

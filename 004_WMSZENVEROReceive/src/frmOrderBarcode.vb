@@ -170,7 +170,7 @@ Public Class frmOrderBarcode
 
             ' The "<> previous Sku_Index" term returns no rows when this SKU equals the one just
             ' handled. Each run of equal SKUs in the sorted list is therefore grouped only once.
-            Dim rowSkuDetail() As DataRow = tmpDataSource.Select("Sku_Index='" & Sku_Index.Replace("'", "''") & "' and Sku_Index <> '" & tmpSku_Index.Replace("'", "''") & "'")
+            Dim rowSkuDetail() As DataRow = tmpDataSource.Select("Sku_Index='" & Sku_Index.Replace("'", "''") & "' and Sku_Index <> '" & tmpSku_Index.Replace("'", "''") & "'", "Plot,Status ASC")
             If rowSkuDetail.Length = 0 Then
                 Exit Sub
             End If
@@ -190,7 +190,7 @@ Public Class frmOrderBarcode
 
     Private Sub GroupPLot(ByVal Sku_Index As String, ByVal Plot As String, ByVal tmpPlot As String)
         Try
-            Dim rowSkuDetail() As DataRow = tmpDataSource.Select("Sku_Index='" & Sku_Index.Replace("'", "''") & "' and Plot='" & Plot.Replace("'", "''") & "' and Plot <> '" & tmpPlot.Replace("'", "''") & "'")
+            Dim rowSkuDetail() As DataRow = tmpDataSource.Select("Sku_Index='" & Sku_Index.Replace("'", "''") & "' and Plot='" & Plot.Replace("'", "''") & "' and Plot <> '" & tmpPlot.Replace("'", "''") & "'", "Status ASC")
             If rowSkuDetail.Length = 0 Then
                 Exit Sub
             End If

@@ -213,6 +213,7 @@ Public Class frmOrderTruckIn
         Try
             Dim frmAdd_Container_Size As New frmMainContainer
             frmAdd_Container_Size.ShowDialog()
+            frmAdd_Container_Size.Dispose()
             ' The list is reloaded after the dialog closes so that types added there appear.
             Call getCboContainerType()
         Catch ex As Exception
@@ -223,6 +224,7 @@ Public Class frmOrderTruckIn
         Try
             Dim frmAdd_Truck_Size As New frmMainVehicleType
             frmAdd_Truck_Size.ShowDialog()
+            frmAdd_Truck_Size.Dispose()
             Call getCboTruckType()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -130,8 +130,8 @@ Public Class frmOrder_PopUP
         Dim dt As New DataTable
         Dim strCondition As String = ""
         Try
-            ' Applies only when the search box is blank. Each case below assigns a new condition
-            ' instead of appending, so a keyed search carries no status filter.
+            ' Applies to every search. Each case below appends its condition to this one, so a
+            ' keyed search keeps the status filter.
             strCondition = " AND (tb_Order.Status = 1) "
             If txtKeySearch.Text.Trim() <> "" Then
                 ' Doubles single quotes so the key stays inside the SQL literal, e.g. A'B becomes
@@ -144,25 +144,25 @@ Public Class frmOrder_PopUP
                         ' Cases 0 to 4 are prefix matches through the trailing %. Case 5 has no
                         ' wildcard and case 6 uses equality, so those match whole values only,
                         ' unless the key itself holds % or _.
-                        strCondition = " AND tb_Order.Order_No Like '" & strKey & "%'"
+                        strCondition &= " AND tb_Order.Order_No Like '" & strKey & "%'"
                     Case 1 ' ชื่อลูกค้า
                         If txtKeySearch.Text <> "" Then
-                            strCondition = " AND ms_Customer.Customer_Name Like '" & strKey & "%' "
+                            strCondition &= " AND ms_Customer.Customer_Name Like '" & strKey & "%' "
                         End If
                     Case 2 ' ชื่อผู้ขาย
-                        strCondition = " AND ms_Supplier.Supplier_Name Like '" & strKey & "%' "
+                        strCondition &= " AND ms_Supplier.Supplier_Name Like '" & strKey & "%' "
                     Case 3 ' แผนก
                         ' Rows whose department description is empty never match a department
                         ' search.
-                        strCondition = " AND ms_Department.Description not in ('') AND ms_Department.Description Like '" & strKey & "%' "
+                        strCondition &= " AND ms_Department.Description not in ('') AND ms_Department.Description Like '" & strKey & "%' "
                     Case 4 ' Ref_No1
-                        strCondition = " AND tb_Order.Ref_No1 like '" & strKey & "%' "
+                        strCondition &= " AND tb_Order.Ref_No1 like '" & strKey & "%' "
                     Case 5 ' เลขที่ใบสั่งซื้อ
-                        strCondition = " and order_Index in(Select  order_Index from tb_orderitem LEFT JOIN "
+                        strCondition &= " and order_Index in(Select  order_Index from tb_orderitem LEFT JOIN "
                         strCondition &= " ms_SKU on tb_orderitem.sku_index = ms_SKU.sku_index "
                         strCondition &= " where tb_orderitem.str1 like '" & strKey & "' ) "
                     Case 6 ' SKU_ID
-                        strCondition = " and order_Index in(Select  order_Index from tb_orderitem LEFT JOIN "
+                        strCondition &= " and order_Index in(Select  order_Index from tb_orderitem LEFT JOIN "
                         strCondition &= " ms_SKU on tb_orderitem.sku_index = ms_SKU.sku_index "
                         strCondition &= " where ms_SKU.Sku_Id = '" & strKey & "' ) "
                 End Select
@@ -221,7 +221,8 @@ Public Class frmOrder_PopUP
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' Reruns the search with the current key and condition; the key box is not emptied.
+        ' Empties the key box and reruns the search, which brings back the full list.
+        txtKeySearch.Text = ""
         btnSearch_Click(sender, e)
     End Sub
 

@@ -136,7 +136,7 @@ Public Class frmPackingBom_Popup
                         .Cells("col_Name_eng").Value = objDB.DataTable.Rows(i).Item("Name_eng")
                         .Cells("col_PackingBom_ItemPkg").Value = objDB.DataTable.Rows(i).Item("Package")
                         ' Val turns a null or non-numeric value into 0, e.g. "" gives 0.
-                        .Cells("col_QtyRemain").Value = Val(objDB.DataTable.Rows(i).Item("Qty_Product").ToString)
+                        .Cells("col_QtyRemain").Value = Val(objDB.DataTable.Rows(i).Item("Qty_Bal").ToString)
                         .Cells("col_Qty_Receive").Value = Val(objDB.DataTable.Rows(i).Item("Qty_Receive").ToString)
                     End With
                 Next

@@ -81,7 +81,7 @@ Public Class frmPo_popup
         C_Language.SW_Language_Column(Me, Me.grdPo)
 
         Dim Po As New ml_Receive_PO
-        Po.getPo_BySku(_strSku_index, _strPo_No)
+        Po.getPo_BySku(_strSku_index, _strPoNo)
         Call Load_db_toGrd(Po.DataTable)
     End Sub
 
@@ -97,6 +97,7 @@ Public Class frmPo_popup
     Public Function Load_db_toGrd(ByVal DB As DataTable) As Integer
         Try
             Dim i As Integer = 0
+            Me.grdPo.Rows.Clear()
             If DB.Rows.Count > 0 Then
                 With Me.grdPo
                     For i = 0 To DB.Rows.Count - 1
@@ -111,6 +112,7 @@ Public Class frmPo_popup
             End If
             Return 1
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return -10
         End Try
     End Function
@@ -153,6 +155,7 @@ Public Class frmPo_popup
 
             Return 1
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return -10
         End Try
     End Function

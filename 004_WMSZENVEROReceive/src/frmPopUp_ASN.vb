@@ -108,9 +108,9 @@ Public Class frmPopUp_ASN
             If Trim(txtCondition.Text) <> "" Then
                 Select Case cboCondition.SelectedIndex
                     Case 0 'เลขที่ใบ  ASN
-                        lc_OrderSearch = " AND  AdvanceShipNotice_No = '" & txtCondition.Text.Replace("'", "") & "' "
+                        lc_OrderSearch &= " AND  AdvanceShipNotice_No = '" & txtCondition.Text.Replace("'", "") & "' "
                     Case 1 'ผู้จัดจำหน่าย
-                        lc_OrderSearch = " AND Supplier_Name Like '" & txtCondition.Text.Replace("'", "") & "%' "
+                        lc_OrderSearch &= " AND Supplier_Name Like '" & txtCondition.Text.Replace("'", "") & "%' "
                    
                 End Select
             End If

@@ -88,8 +88,8 @@ Public Class frmPopUp_Order
                 End Select
             End If
 
-            SD = Format(dtStartDate.Value, "yyyy/MM/dd").ToString & " 00:00:00"
-            ED = Format(dtEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString & "  00:00:00"
+            SD = dtStartDate.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
+            ED = dtEndDate.Value.AddDays(1).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
             If CheckOrder_Date.Checked = True Then  ' วันที่รับ
                 _Condition = _Condition & " AND Order_Date Between  '" & SD & "' AND '" & ED & "'"
             End If

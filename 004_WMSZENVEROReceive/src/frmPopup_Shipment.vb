@@ -121,9 +121,9 @@ Public Class frmPopup_Shipment
             If Trim(txtCondition.Text) <> "" Then
                 Select Case cboCondition.SelectedIndex
                     Case 0
-                        aL_Condition = " AND  Shipment_No = '" & txtCondition.Text.Replace("'", "") & "' "
+                        aL_Condition &= " AND  Shipment_No = '" & txtCondition.Text.Replace("'", "") & "' "
                     Case 1
-                        aL_Condition = " AND Supplier_Name Like '" & txtCondition.Text.Replace("'", "") & "%' "
+                        aL_Condition &= " AND Supplier_Name Like '" & txtCondition.Text.Replace("'", "") & "%' "
 
                 End Select
             End If

@@ -87,13 +87,13 @@ Public Class frmReportMain_Bond
     Private Sub frmReportViewerMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
+            Dim oPreviousReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = oCrystal
             Select Case _Report_Id.ToUpper
                 Case "RECEIVE_BOND"
 
                     Report_Name = "RECEIVE_BOND"
                     mDS = objReportQuery.Report_Receive_Bond(_Document_Index, ParameterRPT_3)
 
-                    Dim obj As New frmReportMain_Bond
 
                     oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)
                     oCrystal.SetParameterValue("Bdate", ParameterRPT_1.ToString)
@@ -126,7 +126,6 @@ Public Class frmReportMain_Bond
 
                     Report_Name = "WithDrawVat_Bond"
                     mDS = objReportQuery.Report_WithDrawVat_Bond(_Document_Index, ParameterRPT_3)
-                    Dim objWithdrawVatBond As New frmReportMain_Bond
 
                     oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)
                     oCrystal.SetParameterValue("Bdate", ParameterRPT_1.ToString)
@@ -263,6 +262,7 @@ Public Class frmReportMain_Bond
 
 
             End Select
+            If oPreviousReport IsNot Nothing AndAlso oPreviousReport IsNot oCrystal Then oPreviousReport.Dispose()
 
 
             CrystalReportViewer1.DisplayGroupTree = False
@@ -271,6 +271,13 @@ Public Class frmReportMain_Bond
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
+    End Sub
+
+    Private Sub frmReportMain_Bond_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Me.CrystalReportViewer1.ReportSource = Nothing
+        If oCrystal IsNot Nothing Then
+            oCrystal.Dispose()
+        End If
     End Sub
 
 End Class

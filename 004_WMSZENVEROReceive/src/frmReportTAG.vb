@@ -265,7 +265,7 @@ Public Class frmReportTAG
             If chbCus.Checked Then
                 ' Filters by the index kept from the customer popup, not by the name shown in
                 ' txtCustomer.
-                StrWhere = StrWhere & " AND Customer_Index = '" & Customer_Index.Replace("'", "''").Trim & "'"
+                StrWhere = StrWhere & " AND Customer_Index = '" & ("" & Customer_Index).Replace("'", "''").Trim & "'"
             End If
             If chbLotNO.Checked Then
                 StrWhere = StrWhere & " and PLOT BETWEEN '" & txtLot_NO.Text.Replace("'", "''").Trim & "' AND '" & txtLot_NO_End.Text.Replace("'", "''").Trim & "'"

@@ -161,7 +161,7 @@ Public Class frmSerialNo_PopUp
     Private Sub txtserail_No_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtserail_No.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If txtserail_No.Text <> "" Then
+                If txtserail_No.Text.Trim <> "" Then
                     ' The serial is trimmed before it is checked and added.
                     InsertData(txtserail_No.Text.Trim)
                 Else
@@ -193,9 +193,9 @@ Public Class frmSerialNo_PopUp
                 ' Status -9 is the value InsertAsset writes, so a match with it is still pending
                 ' on the receipt named by Order_No. Any other status is treated as already stored.
                 If dtFound.Rows(0).Item("Status") = "-9" Then
-                    W_Language.W_MSG_Information(" พบ Serial No :" & txtserail_No.Text & " นี้ อยู่ในใบรับเลขที่ " & dtFound.Rows(0).Item("Order_No"))
+                    W_Language.W_MSG_Information(" พบ Serial No :" & pstrValue & " นี้ อยู่ในใบรับเลขที่ " & dtFound.Rows(0).Item("Order_No"))
                 Else
-                    W_Language.W_MSG_Information("Serial No :" & txtserail_No.Text & " จัดเก็บในคลังเรียบร้อยแล้ว กรุณาป้อนข้อมูลใหม่ ")
+                    W_Language.W_MSG_Information("Serial No :" & pstrValue & " จัดเก็บในคลังเรียบร้อยแล้ว กรุณาป้อนข้อมูลใหม่ ")
                 End If
                 txtserail_No.Text = ""
                 txtserail_No.Focus()
@@ -339,17 +339,18 @@ Public Class frmSerialNo_PopUp
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
 
-        Dim f As New frmSerialNoImport_Popup
-        f.ShowDialog()
-        f.Close()
-        If f._boolResult Then
-            For Each _drDr As DataRow In f._odtResult.Rows
-                ' Only the first column of each imported row is used. Imported serials pass the
-                ' same duplicate and database checks as typed ones.
-                InsertData(_drDr(0).ToString)
-            Next
+        Using f As New frmSerialNoImport_Popup
+            f.ShowDialog()
+            f.Close()
+            If f._boolResult Then
+                For Each _drDr As DataRow In f._odtResult.Rows
+                    ' Only the first column of each imported row is used. Imported serials pass the
+                    ' same duplicate and database checks as typed ones.
+                    InsertData(_drDr(0).ToString)
+                Next
 
 
-        End If
+            End If
+        End Using
     End Sub
 End Class

@@ -128,6 +128,11 @@ Public Class frmSplitLot_Popup
 
     Private Sub btn_select_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_select.Click
         Try
+            If Val(txtSplitLot.Text) > _intQty Then
+                WMS_SM_Formula.W_Language.W_MSG_Information("กรุณากรอกจำนวนที่แยกใหม่เนื่องจาก จำนวนที่กรอกมีค่ามากกว่าจำนวนรับเข้า")
+                txtSplitLot.Focus()
+                Exit Sub
+            End If
             ' After OK, intQty holds the remaining quantity shown in txtQty, not the received one.
             _intQty = txtQty.Text
             _SKU_Id = txtSKU_Id.Text

@@ -195,7 +195,6 @@ Public Class frmSplitQty_Popup
             _strPlot = txtLOT.Text
             ' CDbl throws on an empty box. A rejected entry is cleared to "", so OK shows the
             ' error and leaves the dialog open until a number is entered again.
-            _intSplit_Qty = CDbl(txtSplitQty.Text)
             ' A split weight of 0 means the whole received weight goes with the split.
             If CDbl(txtSplitWeight.Text) = 0 Then
                 _intSplit_Weight = intWeight
@@ -207,11 +206,12 @@ Public Class frmSplitQty_Popup
             Else
                 _intSplit_Volume = CDbl(txtSplitVolume.Text)
             End If
-            ' The remainders are read back from the display boxes, which hold received minus split
-            ' as computed in the TextChanged handlers.
+            _intSplit_Qty = CDbl(txtSplitQty.Text)
+            ' The quantity remainder is read back from its display box, which holds received minus
+            ' split as computed in the TextChanged handler. Weight and volume are received minus split.
             _intQty = CDbl(txtQty.Text)
-            _intWeight = CDbl(txtWeight.Text)
-            _intVolume = CDbl(txtVolume.Text)
+            _intWeight = intWeight - _intSplit_Weight
+            _intVolume = intVolume - _intSplit_Volume
             Me.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -263,7 +263,7 @@ Public Class frmSplitQty_Popup
                 txtSplitWeight.Text = ""
                 Exit Sub
             Else
-                Dim intqty, intWeightChange, intRest As Integer
+                Dim intqty, intWeightChange, intRest As Double
                 intRest = 0
                 intqty = intWeight
                 intWeightChange = Val(txtSplitWeight.Text)
@@ -283,7 +283,7 @@ Public Class frmSplitQty_Popup
                 txtSplitVolume.Text = ""
                 Exit Sub
             Else
-                Dim intVolu, intVolumeChange, intRest As Integer
+                Dim intVolu, intVolumeChange, intRest As Double
                 intRest = 0
                 intVolu = intVolume
                 intVolumeChange = Val(txtSplitVolume.Text)

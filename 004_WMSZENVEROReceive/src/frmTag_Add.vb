@@ -758,13 +758,16 @@ Public Class frmTag_Add
 
 
                     .connectDB()
-                    .SetCommandType = DBType_SQLServer.enuCommandType.SQL_String
-                    ' Both UPDATE statements are sent as one batch in a single EXEC_Command call.
-                    strSQL &= " UPDATE sy_Autonumber SET sys_value = '" & TAG_No.Replace("'", "''") & "' WHERE sys_Key = 'TAG_NO'"
-                    strSQL &= " UPDATE sy_Autonumber SET sys_value = '" & strTagIndex & "' WHERE sys_Key = 'TAG_Index'"
-                    .SetSQLString = strSQL
-                    .EXEC_Command()
-                    .disconnectDB()
+                    Try
+                        .SetCommandType = DBType_SQLServer.enuCommandType.SQL_String
+                        ' Both UPDATE statements are sent as one batch in a single EXEC_Command call.
+                        strSQL &= " UPDATE sy_Autonumber SET sys_value = '" & TAG_No.Replace("'", "''") & "' WHERE sys_Key = 'TAG_NO'"
+                        strSQL &= " UPDATE sy_Autonumber SET sys_value = '" & strTagIndex & "' WHERE sys_Key = 'TAG_Index'"
+                        .SetSQLString = strSQL
+                        .EXEC_Command()
+                    Finally
+                        .disconnectDB()
+                    End Try
 
                 End With
 

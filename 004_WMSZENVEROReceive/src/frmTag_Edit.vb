@@ -218,7 +218,7 @@ Public Class frmTag_Edit
             W_Language.W_MSG_Information_ByIndex(CStr(65))
             Me.Close()
         Catch ex As Exception
-            Throw ex
+            W_Language.W_MSG_Error(ex.Message.ToString)
         End Try
     End Sub
 
@@ -266,9 +266,8 @@ Public Class frmTag_Edit
 
             ORDER_INDEX = dtb_Order.Rows(0)("Order_Index").ToString
             txtOrder_No.Text = dtb_Order.Rows(0)("Order_No").ToString
-            ' Setting Text makes the picker parse the string, so the dd/MM/yyyy text is read under
-            ' the current culture.
-            dtpOrder_Date.Text = Format(CDate(dtb_Order.Rows(0)("Order_Date")), "dd/MM/yyyy").ToString
+            ' The date is assigned as a value, so no text is parsed under the current culture.
+            dtpOrder_Date.Value = CDate(dtb_Order.Rows(0)("Order_Date"))
             txtTime.Text = dtb_Order.Rows(0)("Order_Time").ToString
             txtCustomer_Name.Text = dtb_Order.Rows(0)("Customer_Name").ToString
             txtCustomer_Id.Text = dtb_Order.Rows(0)("Customer_Id").ToString

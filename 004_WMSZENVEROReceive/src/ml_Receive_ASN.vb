@@ -123,6 +123,9 @@ Public Class ml_Receive_ASN
             End If
 
         Catch ex As Exception
+            Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Function
 
@@ -137,6 +140,7 @@ Public Class ml_Receive_ASN
             Me.connectDB()
             Me.EXEC_DataAdapter()
             dt_asn = Me.GetDataTable
+            Me.disconnectDB()
 
 
             strSelect = "    SELECT   * from  tb_SalesOrder "
@@ -152,6 +156,8 @@ Public Class ml_Receive_ASN
                 Return False
             End If
         Catch ex As Exception
+        Finally
+            Me.disconnectDB()
         End Try
 
     End Function

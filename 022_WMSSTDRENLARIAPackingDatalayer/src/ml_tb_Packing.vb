@@ -768,13 +768,13 @@ Public Class ml_tb_Packing
                 .Add("@Volume", SqlDbType.Float, 15).Value = _Volume
                 .Add("@Cost", SqlDbType.Bit, 1).Value = _Cost
                 .Add("@Bom_Index", SqlDbType.VarChar, 13).Value = _Bom_Index
-                .Add("@Round", SqlDbType.SmallDateTime, 16).Value = _Round
-                .Add("@Start_Load_Time", SqlDbType.SmallDateTime, 16).Value = _Start_Load_Time
-                .Add("@End_Load_Time", SqlDbType.SmallDateTime, 16).Value = _End_Load_Time
-                .Add("@Leave_Time", SqlDbType.SmallDateTime, 16).Value = _Leave_Time
-                .Add("@Destination_In", SqlDbType.SmallDateTime, 16).Value = _Destination_In
-                .Add("@Destination_Out", SqlDbType.SmallDateTime, 16).Value = _Destination_Out
-                .Add("@Return_Time", SqlDbType.SmallDateTime, 16).Value = _Return_Time
+                .Add("@Round", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Round)
+                .Add("@Start_Load_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Start_Load_Time)
+                .Add("@End_Load_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_End_Load_Time)
+                .Add("@Leave_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Leave_Time)
+                .Add("@Destination_In", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Destination_In)
+                .Add("@Destination_Out", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Destination_Out)
+                .Add("@Return_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Return_Time)
                 .Add("@Str1", SqlDbType.NVarChar, 100).Value = _Str1
                 .Add("@Str2", SqlDbType.NVarChar, 100).Value = _Str2
                 .Add("@Str3", SqlDbType.NVarChar, 100).Value = _Str3
@@ -791,13 +791,13 @@ Public Class ml_tb_Packing
                 .Add("@Ref_No4", SqlDbType.VarChar, 50).Value = _Ref_No4
                 .Add("@Ref_No5", SqlDbType.VarChar, 50).Value = _Ref_No5
                 .Add("@add_by", SqlDbType.VarChar, 50).Value = _add_by
-                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = _add_date
+                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_add_date)
                 .Add("@add_branch", SqlDbType.Int, 10).Value = _add_branch
                 .Add("@update_by", SqlDbType.VarChar, 50).Value = _update_by
-                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = _update_date
+                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_update_date)
                 .Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Add("@cancel_by", SqlDbType.VarChar, 50).Value = _cancel_by
-                .Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = _cancel_date
+                .Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_cancel_date)
                 .Add("@cancel_branch", SqlDbType.Int, 10).Value = _cancel_branch
                 .Add("@Qty_Work", SqlDbType.Float, 15).Value = _Qty_Work
                 .Add("@Type_Work", SqlDbType.NVarChar, 100).Value = _Type_Work
@@ -909,13 +909,13 @@ Public Class ml_tb_Packing
                 .Add("@Volume", SqlDbType.Float, 15).Value = _Volume
                 .Add("@Cost", SqlDbType.Bit, 1).Value = _Cost
                 .Add("@Bom_Index", SqlDbType.VarChar, 13).Value = _Bom_Index
-                .Add("@Round", SqlDbType.SmallDateTime, 16).Value = _Round
-                .Add("@Start_Load_Time", SqlDbType.SmallDateTime, 16).Value = _Start_Load_Time
-                .Add("@End_Load_Time", SqlDbType.SmallDateTime, 16).Value = _End_Load_Time
-                .Add("@Leave_Time", SqlDbType.SmallDateTime, 16).Value = _Leave_Time
-                .Add("@Destination_In", SqlDbType.SmallDateTime, 16).Value = _Destination_In
-                .Add("@Destination_Out", SqlDbType.SmallDateTime, 16).Value = _Destination_Out
-                .Add("@Return_Time", SqlDbType.SmallDateTime, 16).Value = _Return_Time
+                .Add("@Round", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Round)
+                .Add("@Start_Load_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Start_Load_Time)
+                .Add("@End_Load_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_End_Load_Time)
+                .Add("@Leave_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Leave_Time)
+                .Add("@Destination_In", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Destination_In)
+                .Add("@Destination_Out", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Destination_Out)
+                .Add("@Return_Time", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_Return_Time)
                 .Add("@Str1", SqlDbType.NVarChar, 100).Value = _Str1
                 .Add("@Str2", SqlDbType.NVarChar, 100).Value = _Str2
                 .Add("@Str3", SqlDbType.NVarChar, 100).Value = _Str3
@@ -932,13 +932,13 @@ Public Class ml_tb_Packing
                 .Add("@Ref_No4", SqlDbType.VarChar, 50).Value = _Ref_No4
                 .Add("@Ref_No5", SqlDbType.VarChar, 50).Value = _Ref_No5
                 .Add("@add_by", SqlDbType.VarChar, 50).Value = _add_by
-                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = _add_date
+                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_add_date)
                 .Add("@add_branch", SqlDbType.Int, 10).Value = _add_branch
                 .Add("@update_by", SqlDbType.VarChar, 50).Value = _update_by
-                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = _update_date
+                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_update_date)
                 .Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Add("@cancel_by", SqlDbType.VarChar, 50).Value = _cancel_by
-                .Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = _cancel_date
+                .Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = DateOrNull(_cancel_date)
                 .Add("@cancel_branch", SqlDbType.Int, 10).Value = _cancel_branch
                 .Add("@Qty_Work", SqlDbType.Float, 15).Value = _Qty_Work
                 .Add("@Type_Work", SqlDbType.NVarChar, 100).Value = _Type_Work
@@ -962,6 +962,10 @@ Public Class ml_tb_Packing
             Me.disconnectDB()
         End Try
     End Sub
+    Private Function DateOrNull(ByVal value As DateTime) As Object
+        If value = DateTime.MinValue Then Return DBNull.Value
+        Return value
+    End Function
     Public Sub Delete()
         Dim sqlTxt As String = ""
         Try

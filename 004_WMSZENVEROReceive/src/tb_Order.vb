@@ -691,7 +691,7 @@ Public Class tb_Order
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             disconnectDB()
         End Try
     End Function

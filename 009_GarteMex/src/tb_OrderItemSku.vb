@@ -186,7 +186,7 @@ Public Class tb_OrderItemSku
             strSql += ",'" & Replace(_Package_index, "'", "''") & "'"
             ' Qty and Weight are written without quotes, as numeric literals.
             strSql += "," & _Qty & ""
-            strSql += "," & _Weight & ""
+            strSql += "," & _Weight.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
             strSql += ")"
 
             SetSQLString = strSql

@@ -150,10 +150,10 @@ Public Class tb_Order_Image
 
         Catch ex As Exception
 
+            _dataTable = Nothing
             Throw ex
 
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -178,10 +178,10 @@ Public Class tb_Order_Image
 
         Catch ex As Exception
 
+            _dataTable = Nothing
             Throw ex
 
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub

@@ -20,15 +20,17 @@ Public Class Rpt_Order
             strSQL &= " ,SUM(OI.Weight) AS Weight,SUM(OI.Volume) AS Volume"
             strSQL &= " ,Package.Description AS Package"
             strSQL &= " FROM tb_Order O LEFT JOIN tb_OrderItem OI ON"
-            strSQL &= " 	O.Order_Index = OI.Order_Index AND O.Status <> -1"
+            strSQL &= " 	O.Order_Index = OI.Order_Index"
             strSQL &= "       LEFT JOIN ms_SKU SKU ON"
             strSQL &= "  	OI.SKU_Index = SKU.SKU_Index"
             strSQL &= "       LEFT JOIN ms_Package Package ON"
             strSQL &= " 	SKU.Package_Index = Package.Package_Index"
             strSQL &= "       LEFT JOIN ms_Customer Cus ON"
             strSQL &= " 	O.Customer_Index = Cus.Customer_Index	"
+            strSQL &= " WHERE O.Status <> -1"
+            strSQL &= Add_WhereString
             strSQL &= " GROUP BY SKU.SKU_Index,SKU.Str1,SKU.Str2,Cus.Customer_Index,Cus.Customer_Name,Package.Description"
-            Me.SetSQLString = strSQL & Add_WhereString & " ORDER BY SKU.SKU_Index"
+            Me.SetSQLString = strSQL & " ORDER BY SKU.SKU_Index"
 
             Me.connectDB()
             Me.EXEC_DataAdapter()

@@ -65,6 +65,7 @@ Public Class frmABCAnalysis
                     frm.ParameterCusName = cboCustomer.Text
                 Else
                     frm.ParameterCusName = "แสดงทุกรายการ"
+                    frm.ParameterRPT_3 = ""
 
                 End If
             Else
@@ -76,6 +77,7 @@ Public Class frmABCAnalysis
                     frm.ParameterCusName = cboCustomer.Text
                 Else
                     frm.ParameterCusName = "All Customers"
+                    frm.ParameterRPT_3 = ""
 
                 End If
             End If

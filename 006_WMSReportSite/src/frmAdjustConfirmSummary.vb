@@ -87,16 +87,16 @@ Public Class frmAdjustConfirmSummary
 
         w_strSQL = "SELECT * FROM VIEW_RPT_AdjustSummary "
         ' Dates go into the SQL as month-first text, so the database must read them in that order.
-        w_strStartDate = Format(Me.dtStartDate.Value, "MM/dd/yyyy").ToString + " 00:00:00"
+        w_strStartDate = Me.dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
         ' The end date is moved one day forward and compared with "<" so the whole last day is
         ' included. Picking the 5th as the end gives Adjust_Date < the 6th at 00:00:00.
-        w_strEndDate = Format(Me.dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString + "  00:00:00"
+        w_strEndDate = Me.dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "  00:00:00"
 
         w_strCriteria = " WHERE ((Adjust_Date >=  '" & w_strStartDate & "') AND( Adjust_Date <'" & w_strEndDate & "'))"
 
         'customer
         If chkCustomer.Checked Then
-            strKey = cbCustomer.SelectedValue.ToString
+            strKey = Convert.ToString(cbCustomer.SelectedValue)
             ' Single quotes are doubled so a key containing an apostrophe cannot close the SQL
             ' literal early.
             w_strCriteria &= " AND (Customer_Index = '" & strKey.Replace("'", "''") & "') "

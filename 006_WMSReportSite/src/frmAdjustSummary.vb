@@ -59,6 +59,7 @@ Public Class frmAdjustSummary
         ' Document_Index receives the full SQL text, not an index.
         frmView.Document_Index = Set_strSQL()
         frmView.ShowDialog()
+        frmView.Dispose()
 
     End Sub
 
@@ -85,15 +86,15 @@ Public Class frmAdjustSummary
 
         ' The date literal is month first; any change to this format also changes how the query
         ' reads the range.
-        strDateFrom = Format(dtStartDate.Value, "MM/dd/yyyy").ToString & " 00:00:00"
+        strDateFrom = dtStartDate.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
         ' Adding one day and comparing with < makes the end day count in full: an end date of the
         ' 15th gives midnight of the 16th, so rows at 23:59 on the 15th still match.
-        strDateTo = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+        strDateTo = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
         strSQLCriteria = " WHERE ((Adjust_Date >=  '" & strDateFrom & "') AND( Adjust_Date <'" & strDateTo & "'))"
 
         If chkCustomer.Checked = True Then
             ' Quotes are doubled because the value is placed inside a quoted SQL literal.
-            strCustomerIndex = cbCustomer.SelectedValue.ToString.Replace("'", "''")
+            strCustomerIndex = Convert.ToString(cbCustomer.SelectedValue).Replace("'", "''")
             strSQLCriteria = strSQLCriteria & " AND (Customer_Index = '" & strCustomerIndex & "') "
         End If
 

@@ -139,6 +139,7 @@ Public Class frmBOM_Summary
             Wfrm_report.Document_Index = Set_strSQL()
 
             Wfrm_report.ShowDialog()
+            Wfrm_report.Dispose()
         Catch exp As Exception
             MessageBox.Show(exp.Message)
 

@@ -8,7 +8,7 @@ Public Class frmBar_SpaceUsedByWH
         Set_WareHouse()
         ' Index 0 exists only when Set_WareHouse bound at least one row. An empty table leaves the
         ' list with no items.
-        cbWarehouse.SelectedIndex = 0
+        If cbWarehouse.Items.Count > 0 Then cbWarehouse.SelectedIndex = 0
         ' Disabled to match the unchecked box. chkWarehouse_CheckedChanged toggles it.
         cbWarehouse.Enabled = False
     End Sub
@@ -21,6 +21,7 @@ Public Class frmBar_SpaceUsedByWH
         ' the chart form as the criteria for rptBar_SpaceUsedByWH.
         myfrm.Document_Index = Set_strSQL() 'send Criteria to Form
         myfrm.ShowDialog()
+        myfrm.Dispose()
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
@@ -67,7 +68,7 @@ Public Class frmBar_SpaceUsedByWH
             sWHERE_Clause = ""
         Else
             'ใช้เฉพาะคลัง
-            strWarehouse_Index = Me.cbWarehouse.SelectedValue.ToString
+            strWarehouse_Index = Convert.ToString(Me.cbWarehouse.SelectedValue)
             ' SelectedValue is Warehouse_Index because ValueMember is set in Set_WareHouse. Single
             ' quotes are doubled so a value like O'Neil stays one SQL literal.
             sWHERE_Clause = " Warehouse_Index = '" & Replace(strWarehouse_Index, "'", "''") & "' "

@@ -154,6 +154,7 @@ Public Class frmBorrowOverDue
             ObjfrmReportViewerMain.Document_Index = Set_strSQL()
 
             ObjfrmReportViewerMain.ShowDialog()
+            ObjfrmReportViewerMain.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

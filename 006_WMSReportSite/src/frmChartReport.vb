@@ -36,7 +36,8 @@ Public Class frmChartReport
                 Dim Rpt As New rptPieSpaceUsedByProductType_Eng
                 mDS = objReportQuery.reportSpaceUsedByProductType
                 Dim Sum_Percent_All_ProductType As Double = 0
-                Sum_Percent_All_ProductType = mDS.Tables(0).Compute("SUM(Percent_All_ProductType)", "1=1")
+                Dim objSum_ProductType As Object = mDS.Tables(0).Compute("SUM(Percent_All_ProductType)", "1=1")
+                If Not IsDBNull(objSum_ProductType) Then Sum_Percent_All_ProductType = objSum_ProductType
 
                 For Each newRow As DataRow In mDS.Tables(0).Rows
                     newRow("Percent_Graph") = (newRow("Percent_All_ProductType").ToString / Sum_Percent_All_ProductType) * 100
@@ -50,7 +51,8 @@ Public Class frmChartReport
                 Dim Rpt As New rptPieSpaceUsedByCustomer
                 mDS = objReportQuery.ReportSpaceUsedByCustomer
                 Dim Sum_Percent_All_Customer As Double = 0
-                Sum_Percent_All_Customer = mDS.Tables(0).Compute("SUM(Percent_All_Customer)", "1=1")
+                Dim objSum_Customer As Object = mDS.Tables(0).Compute("SUM(Percent_All_Customer)", "1=1")
+                If Not IsDBNull(objSum_Customer) Then Sum_Percent_All_Customer = objSum_Customer
 
                 For Each newRow As DataRow In mDS.Tables(0).Rows
                     newRow("Percent_Graph") = (newRow("Percent_All_Customer").ToString / Sum_Percent_All_Customer) * 100

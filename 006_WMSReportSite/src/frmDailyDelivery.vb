@@ -83,13 +83,13 @@ Public Class frmDailyDelivery
 
         Else
             Dim strCustomer_Index As String
-            strCustomer_Index = cbCustomer.SelectedValue.ToString
+            strCustomer_Index = Convert.ToString(cbCustomer.SelectedValue)
             CustomerName = " And customer_index = '" & Replace(strCustomer_Index, "'", "''") & "' "
 
 
         End If
 
-        If Me.CheckBox2.CanFocus = True Then
+        If Me.CheckBox2.Checked = False Then
             Withdraw_No = ""
         Else
             Withdraw_No = " And Withdraw_No = '" & Replace(Me.txtserach.Text, "'", "''") & "' "

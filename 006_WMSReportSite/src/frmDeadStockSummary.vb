@@ -106,7 +106,7 @@ Public Class frmDeadStockSummary
         End If
 
         If chkCustomer.Checked = True Then
-            Dim CusIndex As String = Me.cboCustomer.SelectedValue.ToString
+            Dim CusIndex As String = Convert.ToString(Me.cboCustomer.SelectedValue)
 
             str_Where &= " AND (ORD.Customer_Index = '" & CusIndex.Replace("'", "''") & "') "
         End If
@@ -117,7 +117,7 @@ Public Class frmDeadStockSummary
 
 
         If chkProducttype.Checked Then
-            Dim ProTypeIndex As String = Me.cboProducttype.SelectedValue.ToString
+            Dim ProTypeIndex As String = Convert.ToString(Me.cboProducttype.SelectedValue)
 
             str_SQL &= " AND (LB.Sku_Index IN "
             str_SQL &= " (SELECT Sku_Index "
@@ -142,7 +142,7 @@ Public Class frmDeadStockSummary
                 str_Condi = " ORDER BY SKU.SKU_ID" & str_Sort
             Case 1
                 ' The SKU_ID tie-break stays ascending whichever direction is chosen.
-                str_Condi = " ORDER BY SKU.SKU_des" & str_Sort & ", SKU.SKU_ID ASC"
+                str_Condi = " ORDER BY SKU.Str1" & str_Sort & ", SKU.SKU_ID ASC"
         End Select
 
         str_SQL &= str_Condi
@@ -189,6 +189,7 @@ Public Class frmDeadStockSummary
         ' Document_Index carries the full SQL text to the viewer.
         frmShow.Document_Index = Set_strSQL()
         frmShow.ShowDialog()
+        frmShow.Dispose()
     End Sub
 
 

@@ -369,6 +369,10 @@ Public Class frmDepositReport
         End If
     End Sub
 
+    Private Sub cbStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbStore.SelectionChangeCommitted
+        Set_ComboRoom()
+    End Sub
+
 #End Region
 
 End Class

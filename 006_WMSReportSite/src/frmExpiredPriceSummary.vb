@@ -59,9 +59,9 @@ Public Class frmExpiredPriceSummary
             Else
                 cbCustomer.Refresh()
             End If
-            ' This selects the second customer. With fewer than two rows the index is out of
+            ' This selects the first customer. With no rows the index is out of
             ' range, and the exception is caught and shown in a message box.
-            cbCustomer.SelectedIndex = 1
+            cbCustomer.SelectedIndex = 0
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally

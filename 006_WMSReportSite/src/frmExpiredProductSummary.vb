@@ -113,20 +113,26 @@ Public Class frmExpiredProductSummary
     End Sub
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
+        Dim pintDays As Integer
+        If chkAgeRemain.Checked AndAlso Not (Integer.TryParse(txtStartDateExp.Text.Trim, pintDays) AndAlso Integer.TryParse(txtEndDateExp.Text.Trim, pintDays)) Then
+            MessageBox.Show("Please enter the remaining days as whole numbers.")
+            Exit Sub
+        End If
         Dim pfrmReportViewer As New frmReportViewerMain
 
         pfrmReportViewer.Report_Name = "rptExpiredProductSummary"
-        ' The viewer gets the combo texts even when their checkbox is off, so its headings do not
+        ' The viewer gets the combo texts only when their checkbox is on, so its headings
         ' show which filters were used.
-        pfrmReportViewer.ParametercbCustomer = cbCustomer.Text
+        pfrmReportViewer.ParametercbCustomer = If(chkCus.Checked, cbCustomer.Text, "")
         pfrmReportViewer.ParameterNumLocation = ""
-        pfrmReportViewer.parameterWarehouse = cbWarehouse.Text
-        pfrmReportViewer.paremeterRoom = cbRoom.Text
-        pfrmReportViewer.parameterAge = txtStartDateExp.Text + " - " + txtEndDateExp.Text
+        pfrmReportViewer.parameterWarehouse = If(chkWarehouse.Checked, cbWarehouse.Text, "")
+        pfrmReportViewer.paremeterRoom = If(chkWarehouse.Checked, cbRoom.Text, "")
+        pfrmReportViewer.parameterAge = If(chkAgeRemain.Checked, txtStartDateExp.Text + " - " + txtEndDateExp.Text, "")
 
         ' Document_Index carries the whole SQL text, not an index.
         pfrmReportViewer.Document_Index = Set_strSQL()
         pfrmReportViewer.ShowDialog()
+        pfrmReportViewer.Dispose()
     End Sub
 
     Private Sub chkCus_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCus.CheckedChanged
@@ -168,17 +174,16 @@ Public Class frmExpiredProductSummary
         Dim pstrAgeRemainEnd As String
 
         If chkCus.Checked = True Then
-            ' If the customer list loaded no rows, SelectedValue is Nothing and ToString throws
-            ' here.
-            pstrCus = cbCustomer.SelectedValue.ToString.Replace("'", "''")
+            ' If the customer list loaded no rows, SelectedValue is Nothing and no row matches.
+            pstrCus = Convert.ToString(cbCustomer.SelectedValue).Replace("'", "''")
             pstrSQLWhereOpenStmtIn = pstrSQLWhereOpenStmtIn + " AND (Customer_Index = '" + pstrCus + "') "
         End If
 
         If chkWarehouse.Checked = True Then
-            pstrWareHouse = cbWarehouse.SelectedValue.ToString.Replace("'", "''")
+            pstrWareHouse = Convert.ToString(cbWarehouse.SelectedValue).Replace("'", "''")
             ' One checkbox turns on both the warehouse and the room filter, so both are always
             ' applied together.
-            pstrRoom = cbRoom.SelectedValue.ToString.Replace("'", "''")
+            pstrRoom = Convert.ToString(cbRoom.SelectedValue).Replace("'", "''")
             pstrSQLWhereOpenStmtIn = pstrSQLWhereOpenStmtIn + " AND (Warehouse_Index = '" + pstrWareHouse + "') "
             pstrSQLWhereOpenStmtIn = pstrSQLWhereOpenStmtIn + " AND (Room_Index = '" + pstrRoom + "') "
         End If
@@ -212,7 +217,7 @@ Public Class frmExpiredProductSummary
         ' Every column in the SELECT list that is not summed must be listed here, or the query
         ' fails to run.
         pstrSQLGroupByOpenStmt = pstrSQLGroupByOpenStmt + " group by SKU_Index,Sku_Id,PLot,ItemStatus_Des,AgeRemain,SKU_Name_th,Customer_Name,Exp_Date"
-        pstrSQLGroupByOpenStmt = pstrSQLGroupByOpenStmt + "	,Location_Alias,Package_Sku,Weight_Bal,Numcount "
+        pstrSQLGroupByOpenStmt = pstrSQLGroupByOpenStmt + "	,Location_Alias,Package_Sku "
 
         If chkSortOrder.Checked = False Then
             pstrSortType = " ASC "

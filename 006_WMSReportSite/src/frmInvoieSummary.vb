@@ -171,6 +171,7 @@ Public Class frmInvoieSummary
             ' Document_Index receives the full query text from Set_strSQL, not an index.
             ReportViewer.Document_Index = Set_strSQL()
             ReportViewer.ShowDialog()
+            ReportViewer.Dispose()
 
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message.ToString)

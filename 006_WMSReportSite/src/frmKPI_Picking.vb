@@ -201,6 +201,27 @@ Public Class frmKPI_Picking
                 strSpecSQL &= " AND (Customer_Index  ='" & Custom_index & "') "
             End If
 
+            If chkSKU.Checked = True Then
+                If txtStartSKU.Text.Trim <> "" Then
+                    strSpecSQL &= " AND (SKU_ID >= '" & txtStartSKU.Text.Trim.Replace("'", "''") & "') "
+                End If
+                If txtEndSKU.Text.Trim <> "" Then
+                    strSpecSQL &= " AND (SKU_ID <= '" & txtEndSKU.Text.Trim.Replace("'", "''") & "') "
+                End If
+            End If
+
+            If chkProducttype.Checked = True Then
+                strSpecSQL &= " AND (ProductType_Index  ='" & Convert.ToString(cboProducttype.SelectedValue).Replace("'", "''") & "') "
+            End If
+
+            If chkDocumentType.Checked = True Then
+                strSpecSQL &= " AND (DocumentType_Index  ='" & Convert.ToString(cboDocumentType.SelectedValue).Replace("'", "''") & "') "
+            End If
+
+            If chkItemStatus.Checked = True Then
+                strSpecSQL &= " AND (ItemStatus_Index  ='" & Convert.ToString(cboItemStatus.SelectedValue).Replace("'", "''") & "') "
+            End If
+
             ' An unchecked box sorts ascending, and a checked box sorts descending.
             If chkSortOrder.Checked = False Then
                 strSortDirection = " ASC "

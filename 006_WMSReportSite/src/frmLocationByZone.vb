@@ -72,7 +72,7 @@ Public Class frmLocationByZone
         strWhere = "SELECT * FROM VIEW_RPT_SpaceUtilize_GroupByZone "
 
         If chkZone.Checked = True Then
-            Dim Zone As String = cbZone.SelectedValue.ToString
+            Dim Zone As String = Convert.ToString(cbZone.SelectedValue)
             ' Quotes are doubled so the value stays inside its literal. For zone Z1: "...
             ' GroupByZone  Where  Zone_Index = 'Z1'  ORDER BY Zone_Index ASC".
             strCondition = " Zone_Index = '" & Replace(Zone, "'", "''") & "' "

@@ -75,7 +75,7 @@ Public Class frmLocationWareHouse
         strWhere = "SELECT * FROM VIEW_RPT_SpaceUtilize_GroupByWH"
 
         If chkWarehouse.Checked Then
-            Dim nWH As String = cbWarehouse.SelectedValue.ToString
+            Dim nWH As String = Convert.ToString(cbWarehouse.SelectedValue)
             ' Quotes are doubled so the value stays inside its literal. For W1: "... GroupByWH
             ' WHERE  Warehouse_Index = 'W1'  ORDER BY Warehouse_Index, Room ASC".
             strCondition = " Warehouse_Index = '" & Replace(nWH, "'", "''") & "' "

@@ -126,14 +126,14 @@ Public Class frmMonthlyInOut
         Else
             Dim sValue As String = Me.cboCustomer.SelectedValue.ToString
             ' Single quotes are doubled so the value stays inside the SQL string literal.
-            strCustomer = " And  Customer_Index = '" & sValue.Replace("'", "''") & "' "
+            If sValue <> "-11" Then strCustomer = " And  Customer_Index = '" & sValue.Replace("'", "''") & "' "
         End If
 
         If Me.chkSKU.Checked = False Then
             strSku = ""
         Else
             Dim sValue As String = Me.cbSKU.SelectedValue.ToString
-            strSku = " And SKU_Index = '" & sValue.Replace("'", "''") & "' "
+            If sValue <> "-11" Then strSku = " And SKU_Index = '" & sValue.Replace("'", "''") & "' "
         End If
         ' Year and month are both text in the current culture's format ("yyyy" and the abbreviated
         ' month name). The view's SelectYear and [Mon] columns must hold the same text, or nothing

@@ -252,7 +252,7 @@ Public Class frmMovementSummary
         ' Where Clause
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''
         WhereClause &= " WHERE  " _
-                        & "Status <> -1 " & strdateBetween & strcustomerBy & strStoreBy
+                        & "Status <> -1 " & strdateBetween & strcustomerBy & strStoreBy & skuClause
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''
         ' Order by Clause
@@ -339,6 +339,14 @@ Public Class frmMovementSummary
             cbSearchBy1.Enabled = False
             txtSearchKey1.Enabled = False
         End If
+    End Sub
+
+    Private Sub cboFromStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFromStore.SelectionChangeCommitted
+        Set_cbFromRoom()
+    End Sub
+
+    Private Sub cboToStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboToStore.SelectionChangeCommitted
+        Set_cbToRoom()
     End Sub
 
 End Class

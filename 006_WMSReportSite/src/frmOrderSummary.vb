@@ -162,27 +162,26 @@ Public Class frmOrderSummary
 
         'ลูกค้า
         If chkCustomer.Checked = True Then
-            ' An item must be selected here. When the list loaded no rows, SelectedValue is
-            ' Nothing and ToString raises.
-            Dim strCustomerIndex As String = cbCustomer.SelectedValue.ToString
+            ' When the list loaded no rows, SelectedValue is Nothing and no row matches.
+            Dim strCustomerIndex As String = Convert.ToString(cbCustomer.SelectedValue)
             strFilterCriteria &= " AND (Customer_Index = '" & strCustomerIndex & "') "
         End If
 
         'ผู้ขาย
         If chkSupplier.Checked = True Then
-            Dim strSupplierIndex As String = cbSupplier.SelectedValue.ToString
+            Dim strSupplierIndex As String = Convert.ToString(cbSupplier.SelectedValue)
             strFilterCriteria &= " AND (Supplier_Index = '" & strSupplierIndex & "') "
 
         End If
 
         'สถานะ
         If chkStatus.Checked = True Then
-            strFilterCriteria &= " AND (Status = '" & cbStatus.SelectedValue.ToString & "') "
+            strFilterCriteria &= " AND (Status = '" & Convert.ToString(cbStatus.SelectedValue) & "') "
         End If
 
         'ประเภทเอกสาร
         If chkDocumentType.Checked = True Then
-            strFilterCriteria &= " AND (DocumentType_Index = '" & cbDocumentType.SelectedValue.ToString & "') "
+            strFilterCriteria &= " AND (DocumentType_Index = '" & Convert.ToString(cbDocumentType.SelectedValue) & "') "
         End If
 
 

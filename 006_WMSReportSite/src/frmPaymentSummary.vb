@@ -119,6 +119,7 @@ Public Class frmPaymentSummary
             ' Document_Index carries the full SQL text of the report query, not an index.
             frmReportViewerMain.Document_Index = Set_strSQL()
             frmReportViewerMain.ShowDialog()
+            frmReportViewerMain.Dispose()
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message.ToString)
         End Try
@@ -132,10 +133,10 @@ Public Class frmPaymentSummary
         strSQL = "SELECT * FROM VIEW_RPT_PaymentSummary "
         ' The query literal is written month-first, while the report parameters in OK_Click are
         ' day-first text for display.
-        STRStartDate = Format(dtStartDate.Value, "MM/dd/yyyy").ToString & " 00:00:00"
+        STRStartDate = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
         ' One day is added and the bound is exclusive, so the whole end day is included: an end
         ' date of day D gives Payment_Date < D+1 00:00:00.
-        STREndDate = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+        STREndDate = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
 
         strCondition &= " WHERE  (Payment_Date >= '" & STRStartDate & "') AND (Payment_Date < '" & STREndDate & "')"
         '' 2.Customer

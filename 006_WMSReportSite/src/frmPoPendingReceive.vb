@@ -108,7 +108,7 @@ Public Class frmPoPendingReceive
 
                 Dim Supplier_Index As String
                 ' Quotes are doubled because the value goes inside a quoted SQL literal.
-                Supplier_Index = CboSupplier.SelectedValue.ToString.Replace("'", "''")
+                Supplier_Index = Convert.ToString(CboSupplier.SelectedValue).Replace("'", "''")
 
                 lString = lString & " AND (Supplier_Index  ='" & Supplier_Index & "') "
             End If

@@ -196,7 +196,7 @@ Partial Class frmProductDeliveryReport
         '
         'dtEndDate
         '
-        Me.dtEndDate.CustomFormat = "dd/MM/yyy hh:mm น."
+        Me.dtEndDate.CustomFormat = "dd/MM/yyy HH:mm น."
         Me.dtEndDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtEndDate.Location = New System.Drawing.Point(280, 21)
         Me.dtEndDate.Name = "dtEndDate"
@@ -205,7 +205,7 @@ Partial Class frmProductDeliveryReport
         '
         'dtStartDate
         '
-        Me.dtStartDate.CustomFormat = "dd/MM/yyy hh:mm น."
+        Me.dtStartDate.CustomFormat = "dd/MM/yyy HH:mm น."
         Me.dtStartDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtStartDate.Location = New System.Drawing.Point(120, 21)
         Me.dtStartDate.Name = "dtStartDate"

@@ -134,7 +134,7 @@ Public Class frmProductDeliveryReport
             pfrmReportViewer.ParameterRPT_2 = "ALL Customer"
         End If
         ' ParameterRPT_3
-        If chkSKU.Checked = True Then
+        If chkProductType.Checked = True Then
             pfrmReportViewer.ParameterRPT_3 = cboProductType.Text
         Else
             pfrmReportViewer.ParameterRPT_3 = "ALL ProductType"
@@ -145,8 +145,8 @@ Public Class frmProductDeliveryReport
     End Sub
 
     ''' <summary>
-    ''' Builds the report query. The date range is always applied, the customer and SKU bounds only
-    ''' when their boxes are ticked, and one ORDER BY is added last.
+    ''' Builds the report query. The date range is always applied, the customer, product type and SKU
+    ''' bounds only when their boxes are ticked, and one ORDER BY is added last.
     ''' </summary>
     Function Set_strSQL() As String
         ' สร้างตัวแปร
@@ -176,6 +176,13 @@ Public Class frmProductDeliveryReport
             ' SelectedValue is Customer_Index, set as ValueMember when the list was loaded.
             strCustomer = cbCustomer.SelectedValue.ToString()
             strWhereClause += " AND (Customer_Index = '" & strCustomer & "')  "
+        End If
+
+        ' ประเภทสินค้า
+        If chkProductType.Checked Then
+            ' SelectedValue is ProductType_Index, set as ValueMember when the list was loaded.
+            strProductType = Convert.ToString(cboProductType.SelectedValue)
+            strWhereClause += " AND (ProductType_Index = '" & strProductType & "')  "
         End If
 
 

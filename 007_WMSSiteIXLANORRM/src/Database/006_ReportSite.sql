@@ -242,7 +242,7 @@ SELECT WI.WithdrawItem_Index, W.Withdraw_Index, W.Withdraw_No, W.Withdraw_Date, 
 	S.Sku_Id, S.Str1 AS sku_des, WI.Total_Qty AS qty_sku, SP.Description AS sku_package, WI.Qty, PK.Description, W.Status,
 	DT.Description AS DocType, P.Product_Name_th, P.Product_Name_en, IST.Description AS StaDes, WI.Weight, WI.PLot, S.Str1,
 	C.Customer_Id, W.Ref_No1, W.Ref_No2, PS.Description AS ProcessStatusDES, 2 AS Process_Id, W.Comment, W.SO_No, W.Invoice_No,
-	CS.Company_Name, CS.Address, CS.Tel, CS.Fax, CS.Mobile, CS.Title, WI.Volume
+	CS.Company_Name, CS.Address, CS.Tel, CS.Fax, CS.Mobile, CS.Title, WI.Volume, P.ProductType_Index
 FROM tb_Withdraw W
 INNER JOIN tb_WithdrawItem WI ON WI.Withdraw_Index = W.Withdraw_Index
 LEFT JOIN ms_Customer C ON C.Customer_Index = W.Customer_Index

@@ -90,7 +90,7 @@ Public Class frmPurchaseOrderSummay
 
 
             If chkSupplier.Checked = True Then
-                Dim supplierIndex As String = Me.CboSupplier.SelectedValue.ToString()
+                Dim supplierIndex As String = Convert.ToString(Me.CboSupplier.SelectedValue)
                 ' Quotes are doubled so the value stays inside the SQL literal.
                 strSQL = strSQL & " AND (Supplier_Index  ='" & supplierIndex.Replace("'", "''") & "') "
             End If

@@ -688,7 +688,7 @@ Public Class ms_Customer
 
     Public Function getCustomer_Index(ByVal Customer_Name As String) As String
         Try
-            Dim sql As String = " select Customer_Index from ms_Customer where Customer_Name = @Customer_Name  "
+            Dim sql As String = " select Customer_Index from ms_Customer where Customer_Name = @Customer_Name and status_id <> -1 "
             Me.SQLServerCommand.Parameters.Clear()
             Me.SQLServerCommand.Parameters.Add("@Customer_Name", SqlDbType.NVarChar, 100).Value = Customer_Name
 

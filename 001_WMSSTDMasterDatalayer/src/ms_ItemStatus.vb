@@ -604,7 +604,7 @@ Public Class ms_ItemStatus
     End Function
     Public Function getItemStatus_Index(ByVal Description As String) As String
         Try
-            Dim strsql As String = " select ItemStatus_Index from ms_ItemStatus where Description = @Description  "
+            Dim strsql As String = " select ItemStatus_Index from ms_ItemStatus where Description = @Description and status_id <> -1 "
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@Description", SqlDbType.VarChar, 50).Value = Description
             SetSQLString = strsql

@@ -169,6 +169,22 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub CustomerHoliday_SearchByDescription_ListsTheMatch()
+        Exec("INSERT INTO ms_Holiday_Customer (Holiday_customer_index, customer_index, Holiday_date, Holiday_ID, Description, status_id) VALUES ('T001HC1', 'T001HC', '01/01/2024', 'H1', 'New Year', 0), ('T001HC2', 'T001HC', '04/13/2024', 'H2', 'Songkran', 0)")
+        Dim holiday As New ms_Holiday_Customer
+        holiday.GetAllAsDataTable("T001HC", " and description like 'New%' ")
+        Assert.Equal({"H1"}, holiday.DataTable.AsEnumerable.Select(Function(r) r("Holiday_ID").ToString).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerTransportKPI_IsSavedWithItsComplaintUnit_AndReadBack()
+        Dim kpi As New ms_CustomerTransportKPI With {.CustomerTransportKPI_Index = "T001KPI", .Customer_Index = "T001KC", .KPI_CustomerComplaint = 5, .KPI_BillLost_Unit_Unit = 1}
+        kpi.Insert()
+        kpi.GetCustomerTransportKPI_ByCustomer_index("T001KC")
+        Assert.Equal({"5|1"}, kpi.DataTable.AsEnumerable.Select(Function(r) r("KPI_CustomerComplaint").ToString & "|" & r("KPI_CustomerComplaint_Unit").ToString).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub UserGroup_IsAdded()
         Dim grp As New se_Group(se_Group.enuOperation_Type.INSERT_Data) With {.Group_Index = "T001GA", .Group_Id = "T001GA", .Group_Type = "4", .Group_Des = "Audit"}
         Assert.True(grp.InsertGroup_Master())

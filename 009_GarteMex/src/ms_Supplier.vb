@@ -692,7 +692,7 @@ Public Class ms_Supplier
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             Me.disconnectDB()
             sqlString = Nothing
@@ -751,7 +751,7 @@ Public Class ms_Supplier
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             Me.disconnectDB()
             strSQL = Nothing
@@ -776,7 +776,7 @@ Public Class ms_Supplier
             EXEC_Command()
             Return True
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             Me.disconnectDB()
             strSQL = Nothing

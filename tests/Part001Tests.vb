@@ -162,6 +162,16 @@ Public Class Part001Tests
     End Sub
 
     <Fact>
+    Public Sub Currency_EditedToBaseCurrency_IsSavedAsBase()
+        Dim add As New svms_Currency(svms_Currency.enuOperation_Type.ADDNEW)
+        Assert.True(add.SaveData("", "T001CUR", "Baht", 1, "T001BASE", New Date(2030, 1, 1), New Date(2030, 12, 31), False, "B"))
+        Dim index = Scalar("SELECT Currency_Index FROM svms_Currency WHERE Currency_Id = 'T001CUR'")
+        Dim edit As New svms_Currency(svms_Currency.enuOperation_Type.UPDATE)
+        Assert.True(edit.SaveData(index, "T001CUR", "Baht", 1, "0", New Date(2030, 1, 1), New Date(2030, 12, 31), True, "B"))
+        Assert.Equal("True", Scalar("SELECT IsBaseCurrency FROM svms_Currency WHERE Currency_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
     Public Sub ShippingDay_DescriptionIsRead()
         Exec("INSERT INTO ms_Day (Day_Index, Description, status_id) VALUES ('T001D1', 'Monday', 0)")
         Dim day As New ms_Customer_Shipping_Location_Day
@@ -208,6 +218,13 @@ Public Class Part001Tests
         Assert.NotEqual("", pe.ErrorMessage)
         Assert.True(pe.GetVersion(GetType(PeVersion).Assembly))
         Assert.Contains(pe.ReferenceAssembly, Function(a) a.Name = "WMSSMFormula")
+    End Sub
+
+    <Fact>
+    Public Sub AssemblyVersion_AlreadyStoredButNotInUse_IsNotStoredTwice()
+        Exec("INSERT INTO tb_Version_Control_Assembly (Seq, Assembly_Name, Version, isUse) VALUES (1, 'WMST001', '1.0', 0)")
+        Call New tb_Version_Control_Assembly().Insert_Version_Control_Assembly("WMST001", "1.0")
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_Version_Control_Assembly WHERE Assembly_Name = 'WMST001'"))
     End Sub
 
     <Fact>

@@ -523,6 +523,8 @@ Inherits DBType_SQLServer
             Return True
         Catch exp As Exception
             Throw exp
+        Finally
+            disconnectDB()
         End Try
 
     End Function

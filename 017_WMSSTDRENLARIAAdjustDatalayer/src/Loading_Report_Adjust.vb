@@ -445,6 +445,8 @@ Public Class Loading_Report_Adjust
 
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
 
         Return DS

@@ -453,7 +453,7 @@ Public Class getBalance
             SQLStr = ""
 
             strSQL = "   SELECT	Running_no,Digit "
-            strSQL += "  FROM   sy_temprunning "
+            strSQL += "  FROM   sy_temprunning WITH (UPDLOCK, HOLDLOCK) "
             strSQL += "  WHERE   Running_Name = '" & SqlText(TempName) & "'"
             strSQL += " 	AND Running_tempIndex1 = '" & SqlText(TempIndex1) & "'"
             strSQL += " 	AND Running_tempIndex2 = '" & SqlText(TempIndex2) & "'"

@@ -387,7 +387,7 @@ Public Class getDateServer
             Dim strPalletNo As String = ""
 
             strSql = "   SELECT	Running_no" & "," & "Digit "
-            strSql = strSql & "  FROM   sy_temprunning "
+            strSql = strSql & "  FROM   sy_temprunning WITH (UPDLOCK, HOLDLOCK) "
             strSql = strSql & "  WHERE   Running_Name = '" & Replace(TempName, "'", "''") & "'"
             strSql = strSql & " 	AND Running_tempIndex1 = '" & Replace(TempIndex1, "'", "''") & "'"
             strSql = strSql & " 	AND Running_tempIndex2 = '" & Replace(TempIndex2, "'", "''") & "'"

@@ -274,7 +274,7 @@ Public Class getDateServer : Inherits DBType_SQLServer
          Dim startCount As String = ""
 
          strSql = "   SELECT	Running_no,Digit "
-         strSql &= "  FROM   sy_temprunning "
+         strSql &= "  FROM   sy_temprunning WITH (UPDLOCK, HOLDLOCK) "
          strSql &= "  WHERE   Running_Name = '" & Replace(TempName, "'", "''") & "'"
          strSql &= " 	AND Running_tempIndex1 = '" & Replace(TempIndex1, "'", "''") & "'"
          strSql &= " 	AND Running_tempIndex2 = '" & Replace(TempIndex2, "'", "''") & "'"

@@ -2203,7 +2203,7 @@ Public Class tb_ProductionOrderTAG
             Dim intNumberOfZero As Integer = 4
             Dim PalletNoString As String = ""
             strSQL = "   SELECT	Running_no,Digit "
-            strSQL += "  FROM   sy_temprunning "
+            strSQL += "  FROM   sy_temprunning WITH (UPDLOCK, HOLDLOCK) "
             strSQL += "  WHERE   Running_Name = @Running_Name"
             strSQL += " 	AND Running_tempIndex1 = @Running_tempIndex1"
             strSQL += " 	AND Running_tempIndex2 = @Running_tempIndex2"

@@ -167,7 +167,7 @@ Public Class frmVR_WareHouse
         Dim objAD As SqlClient.SqlDataAdapter
         Dim objDT As DataTable
 
-        mstrConn = "Data Source=(local);Initial Catalog=WMS_Master_ZENVERO_Clean;User ID=sa;PWD=<password>"
+        mstrConn = "Data Source=(local);Initial Catalog=WMS_Master_ZENVERO_Clean;Integrated Security=True"
         objAD = New SqlClient.SqlDataAdapter(pstrSQL, mstrConn)
         objDT = New DataTable
         Return objDT

@@ -40,7 +40,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL09;Initial Catalog=wms_db;User ID=sa;Password=<password>"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL09;Initial Catalog=wms_db;Integrated Security=True"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property wms_dbConnectionString2() As String
             Get
@@ -60,7 +60,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL09\;Initial Catalog=wms_db;User ID=sa;Password=<password>"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL09\;Initial Catalog=wms_db;Integrated Security=True"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property wms_dbConnectionString3() As String
             Get
@@ -70,7 +70,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_BelneRia;User ID=sa;Password=<password>"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_BelneRia;Integrated Security=True"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property WMS_BelneRiaConnectionString() As String
             Get
@@ -80,7 +80,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_BelneRia_DataCenter;User ID=sa;Password=<password>"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_BelneRia_DataCenter;Integrated Security=True"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property WMS_BelneRia_DataCenterConnectionString() As String
             Get
@@ -90,7 +90,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_Site_Pioneer_Sukhumvit;User ID=sa;Password=<password>"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=DALROVEL00;Initial Catalog=WMS_Site_Pioneer_Sukhumvit;Integrated Security=True"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property WMS_Site_Pioneer_SukhumvitConnectionString() As String
             Get

@@ -198,6 +198,19 @@ Public Class Part004Tests
         Assert.Equal("Port", rpt.DataDefinition.ParameterFields("strTransport_From").CurrentValue)
         Assert.Equal("Somchai", rpt.DataDefinition.ParameterFields("strDriver_Name").CurrentValue)
     End Sub
+    ''' <summary>The receipt note's truck line: a truck with no size shows its number alone, not the size of the truck before it.</summary>
+    <Fact>
+    Public Sub BondedReceiptNote_TruckLine_ShowsEachTrucksOwnSize()
+        Dim ix = "T4V" & Guid.NewGuid().ToString("N").Substring(0, 9)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_VehicleType (VehicleType_Index, Description) VALUES ('" & ix & "', '6W')"
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO tb_OrderTruckIn (status_id, OrderTruckIn_index, Order_Index, Vehicle_No, VehicleType_Index) VALUES " &
+            "(0, '" & ix & "1', '" & ix & "', '70-1', '" & ix & "'), (0, '" & ix & "2', '" & ix & "', '70-2', NULL)"
+        db.EXEC_Command()
+
+        Assert.Equal("70-1/6W , 70-2", New WMS_ZENVERO_Receive.Loading_Report_Bond().GetVehicle_No_Report("'" & ix & "'", 0))
+    End Sub
     <Fact>
     Public Sub ImportOrders_ReadsTheNamedSheetOfAnXlsFile_IntoTheColumnsTheSaveReads()
         Using screen As New WMS_ZENVERO_Receive.frmImport_Order

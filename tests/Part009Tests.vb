@@ -122,6 +122,22 @@ Public Class Part009Tests
         Assert.Equal({prefix & "-1", prefix & "-1", prefix & "-2"}, result.Rows.Cast(Of DataRow).Select(Function(r) r("Location_Alias").ToString).ToArray())
     End Sub
 
+    ''' <summary>A line's sub-item keeps its fractional weight on a machine whose decimal separator is a comma.</summary>
+    <Fact>
+    Public Sub OrderItemSku_NormalInsert_KeepsAFractionalWeight_WhereTheDecimalIsAComma()
+        Dim ix = NewIndex()
+        Dim subItem As New tb_OrderItemSku With {.OrderItemSku_index = ix, .OrderItem_index = ix, .Qty = 2, .Weight = 2.5}
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            subItem.NormalInsert()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        Assert.Equal("2|2.5", Scalar("SELECT CAST(Qty AS varchar(9)) + '|' + CAST(Weight AS varchar(9)) FROM tb_OrderItemSku WHERE OrderItemSku_index = '" & ix & "'"))
+    End Sub
+
     <Fact>
     Public Sub StockByReceivedOrder_ListsTheOrderLineInItsPackage_AndWhatWentOutOfIt()
         Dim ix = NewIndex()

@@ -58,20 +58,20 @@ Partial Public Class frmDeposit_WMS
                 ' No separator is inserted here, so _DEFAULT_ImagePath must end with one.
                 _strPathName = _DEFAULT_ImagePath & _strFileName
 
-                ' The row goes into the bound table before the copy, so it stays in the grid even
-                ' if the copy or insert then throws.
-                newrw = odtOrderImage.Rows.Add()
-                newrw.Item("Order_Image_Index") = strxNumber
-                newrw.Item("Image_Path") = _strPathName
-                With grdOrderImage
-                    .DataSource = odtOrderImage
-                End With
                 If _strLongFilePath <> "" Then
                     ' The copy comes before the insert, so a failed copy shows an error and writes
                     ' no database record. An existing file with the same name is overwritten.
                     System.IO.File.Copy(_strLongFilePath, _strPathName, True)
                 End If
                 InsertOrderImage(strxNumber, _strPathName)
+                ' The row goes into the bound table after the copy and the insert, so no row is
+                ' shown if either throws.
+                newrw = odtOrderImage.Rows.Add()
+                newrw.Item("Order_Image_Index") = strxNumber
+                newrw.Item("Image_Path") = _strPathName
+                With grdOrderImage
+                    .DataSource = odtOrderImage
+                End With
             End If
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -114,7 +114,7 @@ Partial Public Class frmDeposit_WMS
                     ' The database row is deleted first. If the file delete then throws, the error
                     ' is shown and the grid row stays.
                     .DeleteOrderImage(" WHERE Order_Image_Index = '" & Replace(CStr(grdOrderImage.CurrentRow.Cells("Col_Order_Image_Index").Value), "'", "''") & "'")
-                    System.IO.File.Delete(grdOrderImage.CurrentRow.Cells("Col_Image_Name").Value)
+                    System.IO.File.Delete(grdOrderImage.CurrentRow.Cells("Col_Image_Path").Value)
                     imgPreview.ImageLocation = ""
                     grdOrderImage.Rows.RemoveAt(grdOrderImage.CurrentRow.Index)
 
@@ -226,7 +226,7 @@ Partial Public Class frmDeposit_WMS
                             If xPACKINGRow("VolumeZ").ToString <> "" Then
                                 .Rows(intRow).Cells("col_Height_PerPackage").Value = xPACKINGRow("VolumeZ").ToString
                             End If
-                            If xPACKINGRow("Volume").ToString <> "" Then
+                            If xPACKINGRow("Volume").ToString <> "" AndAlso xPACKINGRow("VolumeX").ToString <> "" AndAlso xPACKINGRow("VolumeY").ToString <> "" AndAlso xPACKINGRow("VolumeZ").ToString <> "" Then
                                 .Rows(intRow).Cells("col_Volume_PerPackage").Value = xPACKINGRow("VolumeX").ToString * xPACKINGRow("VolumeY").ToString * xPACKINGRow("VolumeZ").ToString
                             End If
                             If xPACKINGRow("Weight").ToString <> "" Then

@@ -127,10 +127,10 @@ Partial Public Class frmDeposit_WMS
     End Sub
     Private Sub txtPo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPlanReceive.KeyPress
         Try
-            ' KeyPress is raised before the typed character reaches the text. The lookup therefore
-            ' uses the text without the key just pressed, and it runs on every key.
-            If txtPlanReceive.Text <> "" Then
-                GetPOItem()
+            ' KeyPress is raised before the typed character reaches the text. Only the Enter key
+            ' on non-empty text runs a lookup, through btnOrder_Click, for the plan type shown.
+            If e.KeyChar = ControlChars.Cr AndAlso txtPlanReceive.Text <> "" Then
+                btnOrder_Click(sender, e)
             End If
         Catch ex As Exception
             Call W_Language.W_MSG_Error(ex.Message)
@@ -270,9 +270,10 @@ Partial Public Class frmDeposit_WMS
     End Sub
     Private Sub btnPrintReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintReport.Click
         Dim CReport_Layer As New config_Report
-        Dim strType As String = cboPrint.SelectedValue.ToString
+        Dim strType As String
 
         Try
+            strType = cboPrint.SelectedValue.ToString
 
             Dim frmReport_Detail As New frmReportViewerMain
             ' Single quotes in the order index are doubled so they cannot end the quoted literal

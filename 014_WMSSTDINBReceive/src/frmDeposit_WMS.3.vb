@@ -107,10 +107,10 @@ Partial Public Class frmDeposit_WMS
                     Counter = -9
                     .Rows(i).Cells("chk_Mfg_Date").Value = odtOrderItem.Rows(i)("IsMfg_Date").ToString
                     .Rows(i).Cells("chkExp_Date").Value = odtOrderItem.Rows(i)("IsExp_Date").ToString
-                    ' CDate needs a real date in Mfg_Date and Exp_Date; a DBNull throws. The cell
+                    ' A DBNull Mfg_Date or Exp_Date leaves its cell empty. The cell
                     ' holds text in day/month/four-digit-year form, not a Date.
-                    .Rows(i).Cells("col_Mfg_Date").Value = Format(CDate(odtOrderItem.Rows(i)("Mfg_Date")), "dd/MM/yyyy").ToString
-                    .Rows(i).Cells("col_Exp_Date").Value = Format(CDate(odtOrderItem.Rows(i)("Exp_Date")), "dd/MM/yyyy").ToString
+                    .Rows(i).Cells("col_Mfg_Date").Value = If(IsDBNull(odtOrderItem.Rows(i)("Mfg_Date")), "", Format(CDate(odtOrderItem.Rows(i)("Mfg_Date")), "dd/MM/yyyy").ToString)
+                    .Rows(i).Cells("col_Exp_Date").Value = If(IsDBNull(odtOrderItem.Rows(i)("Exp_Date")), "", Format(CDate(odtOrderItem.Rows(i)("Exp_Date")), "dd/MM/yyyy").ToString)
                     Counter = 0
                     .Rows(i).Cells("col_OrderItem_Index").Value = odtOrderItem.Rows(i)("OrderItem_Index").ToString
                     .Rows(i).Cells("col_SKU_Index").Value = odtOrderItem.Rows(i)("Sku_Index").ToString
@@ -335,10 +335,6 @@ Partial Public Class frmDeposit_WMS
         End If
     End Sub
     Private Sub Select_Exp_Date(ByVal sender As Object, ByVal e As System.EventArgs)
-
-        Dim vsss As String = grdOrderItem.CurrentRow.Cells("chkExp_Date").Value
-
-        MessageBox.Show(vsss)
 
         ' Stored as the strings "True" or "False", the same form the loader writes from
         ' IsExp_Date.

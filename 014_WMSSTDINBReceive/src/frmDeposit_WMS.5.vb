@@ -246,7 +246,7 @@ Partial Public Class frmDeposit_WMS
 
                         ' A split quantity of 0 adds no row and leaves the original row unchanged.
                         If _frmSplit.intSplit_Qty <> 0 Then
-                            Call RowCopyGrd(grdOrderItem, e.RowIndex)
+                            Call RowCopyGrd(grdOrderItem, e.RowIndex + 1)
 
                             ' The code below treats the row directly after the clicked one as the
                             ' copy made by RowCopyGrd.

@@ -694,9 +694,9 @@ Partial Public Class frmDeposit_WMS
                 _order_index = _order_index
             End If
 
-            ' These buttons are disabled whether or not the save produced an index; only a
-            ' successful save re-enables Clear and printing.
-            btnSave.Enabled = False
+            ' The save button is disabled only when the save produced an index; delete and copy
+            ' are disabled either way. Only a successful save re-enables Clear and printing.
+            If _order_index <> "" Then btnSave.Enabled = False
             btnDelete.Enabled = False
             btnCopy.Enabled = False
 

@@ -406,8 +406,8 @@ Partial Public Class frmDeposit_WMS
                                 ' Example: Ratio 12 gives Total_Qty 12 for the single unit on this
                                 ' row.
                                 .Total_Qty = .Qty * scOrderItemLocation.Ratio
-                                .Weight = tagItem_new.Weight
-                                .Volume = tagItem_new.Volume
+                                .Weight = tagItem_new.Weight_per_TAG
+                                .Volume = tagItem_new.Volume_per_TAG
 
                                 If scOrderItemLocation.MixPallet <> Nothing Then
                                     .MixPallet = False

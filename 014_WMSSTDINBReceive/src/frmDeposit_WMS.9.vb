@@ -200,13 +200,14 @@ Partial Public Class frmDeposit_WMS
             RowDestination = 0
             ColumnIndex = 0
             Counter = -9
-            ' 0 appends at the end. Any other value inserts a blank row there and copies into the
-            ' row below it.
-            If InsertRowIndex = 0 Then
+            ' A negative value, including the default -1, appends at the end. Any other value
+            ' inserts a blank row there and copies into it.
+            If InsertRowIndex < 0 Then
                 RowDestination = grd.Rows.Add()
             Else
                 grd.Rows.Insert(InsertRowIndex, "")
-                RowDestination = InsertRowIndex + 1
+                RowDestination = InsertRowIndex
+                If InsertRowIndex <= RowSource Then RowSource += 1
             End If
 
             'จัดการหน่วยนับซ้ำกับ default หน่วยนับ
@@ -559,7 +560,7 @@ Partial Public Class frmDeposit_WMS
                             dblSumQty = dblSumQty + .Cells("col_Qty").Value
                         End If
                         If .Cells("col_Weight").Value IsNot Nothing Then
-                            dblSumNet_Wt = dblSumNet_Wt + .Cells("col_Weight").Value
+                            dblSumGrs_Wt = dblSumGrs_Wt + .Cells("col_Weight").Value
                         End If
                         If .Cells("col_Volume").Value IsNot Nothing Then
                             dblSumVolume = dblSumVolume + .Cells("col_Volume").Value
@@ -572,10 +573,9 @@ Partial Public Class frmDeposit_WMS
                         If .Cells("col_ItemPrice").Value IsNot Nothing Then
                             dblSumRate = dblSumRate + .Cells("col_ItemPrice").Value
                         End If
-                        ' Columns feed the boxes as written: col_Weight goes to txtSumNet_Wt and
-                        ' col_Net_Weight goes to txtSumGrs_Wt.
+                        ' col_Weight goes to txtSumGrs_Wt and col_Net_Weight goes to txtSumNet_Wt.
                         If .Cells("col_Net_Weight").Value IsNot Nothing Then
-                            dblSumGrs_Wt = dblSumGrs_Wt + .Cells("col_Net_Weight").Value
+                            dblSumNet_Wt = dblSumNet_Wt + .Cells("col_Net_Weight").Value
                         End If
 
                     End With

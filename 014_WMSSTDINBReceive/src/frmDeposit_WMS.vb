@@ -476,11 +476,12 @@ Partial Public Class frmDeposit_WMS
             dtContactPerson = ObjCustomer_Master.DataTable
 
             ' Only the first row is read, and its three contact columns become the list items.
-            ' When no row comes back, the existing items are left in place and not cleared.
+            ' The list is cleared first, so a customer with no contact row leaves the combo empty.
+            cboContact_Name.Items.Clear()
+            cboContact_Name.Text = ""
             If dtContactPerson.Rows.Count > 0 Then
                 ' Blank contacts are skipped, so the list may hold zero to three names. The first
                 ' name that is not blank is selected.
-                cboContact_Name.Items.Clear()
                 If Not dtContactPerson.Rows(0)("Contact_Person").ToString = "" Then
                     cboContact_Name.Items.Add(dtContactPerson.Rows(0)("Contact_Person").ToString)
                 End If

@@ -270,6 +270,34 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub ReceivingForm_TheInsertKeysCopy_AddsTheCurrentLineAsANewRow()
+        Dim ix = "C" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
+                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
+                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)",
+                         "INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, Dimension_Wd, Dimension_Len, Dimension_Hi, status_id) VALUES ('" & ix & "', 'P', 'Piece', 1, 1, 1, 1, 0)",
+                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Item_Package_index, Unit_Weight, Unit_Volume, status_id) VALUES ('" & ix & "', '" & ix & "', 'Item', '" & ix & "', '" & ix & "', 1, 1, 0)",
+                         "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 1, 0)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        OnScreen(Sub()
+                     Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
+                         frm.Show()
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+                         grd.BeginEdit(True)
+                         grd.EditingControl.Text = ix
+                         grd.EndEdit()
+                         Application.DoEvents()
+                         grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+                         frm.RowCopyGrd(grd, -1)
+                         Assert.Equal({ix, ix}, {0, 1}.Select(Function(i) CStr(grd.Rows(i).Cells("col_SKU_Index").Value)).ToArray)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReceivingForm_AReopenedReceipt_KeepsEachLinesOwnWeightAndAmount()
         Dim ix = "T" & Guid.NewGuid().ToString("N").Substring(0, 8)
         For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
@@ -288,6 +316,33 @@ Public Class Part004Tests
                          frm.Show()
                          Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
                          Assert.Equal({"10|50.00", "48|168.00"}, {0, 1}.Select(Function(i) grd.Rows(i).Cells("col_Weight").Value & "|" & grd.Rows(i).Cells("col_ItemPrice").Value).ToArray)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingForm_AReopenedReceipt_ShowsAnUndatedLine_AndTheWeightsAsTheGrossTotal()
+        Dim ix = "U" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
+                                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
+                                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        Dim order As New tb_Order With {.Order_No = ix, .Order_Date = New Date(2024, 5, 2), .Customer_Index = "0010000000001", .DocumentType_Index = ix}
+        Dim items As New List(Of tb_OrderItem) From {
+            New tb_OrderItem With {.Sku_Index = "SKU0", .Package_Index = "0010000000001", .Qty = 10, .Ratio = 1, .Total_Qty = 10, .Weight_Per_Pck = 1, .Weight = 10, .Seq = 1},
+            New tb_OrderItem With {.Sku_Index = "SKU1", .Package_Index = "0010000000001", .Qty = 24, .Ratio = 1, .Total_Qty = 24, .Weight_Per_Pck = 2, .Weight = 48, .Seq = 2}}
+        Call New OrderTransaction(OrderTransaction.enuOperation_Type.ADDNEW, order, items, New List(Of tb_PalletType_History)).SaveData()
+        Dim undate As New DBType_SQLServer With {.SetSQLString = "UPDATE tb_OrderItem SET Mfg_Date = NULL, Exp_date = NULL WHERE Seq = 2 AND Order_Index = '" & order.Order_Index & "'",
+                                                 .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+        undate.EXEC_Command()
+        OnScreen(Sub()
+                     Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.UPDATE, order.Order_Index)
+                         frm.Show()
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Assert.Equal({"SKU0", "SKU1"}, {0, 1}.Select(Function(i) CStr(grd.Rows(i).Cells("col_SKU_Index").Value)).ToArray)
+                         Assert.Equal("58.0000", frm.Controls.Find("txtSumGrs_Wt", True)(0).Text)
                      End Using
                  End Sub)
     End Sub

@@ -223,6 +223,33 @@ Public Class Part004Tests
         End Using
     End Sub
 
+    ''' <summary>A save that stops at a row with no delivery date, saved again once the date is filled in, adds
+    ''' each row's order once.</summary>
+    <Fact>
+    Public Sub ImportOrders_SavedAgainAfterARowFailed_SavesEachRowOnce()
+        Dim mawb = "M" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it (the sheet's dates are dd/MM/yyyy)
+        Try
+            Using frm As New WMS_ZENVERO_Receive.frmImport_Order
+                Part031Tests.MessagesClosed(frm, Sub()
+                                                     frm.Show()
+                                                     frm.LoadDataFromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "import_orders.xls"), "Orders")
+                                                     frm.Controls.Find("txtSku_Id", True)(0).Tag = "SKU0"
+                                                     Dim rows = CType(CType(frm.Controls.Find("grdPreviewData", True)(0), DataGridView).DataSource, DataTable).Rows
+                                                     rows(0)("MAWB") = mawb : rows(1)("MAWB") = mawb
+                                                     rows(1)("Delivery_Date") = DBNull.Value
+                                                     CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                                     rows(1)("Delivery_Date") = "2024-05-02"
+                                                     CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                                 End Sub)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_Order WHERE Ref_No2 = '" & mawb & "'"))
+    End Sub
+
     ''' <summary>Runs the action on its own STA thread: the screen shows its errors in a message box, where a stop
     ''' can't hold the tests.</summary>
     Private Shared Sub OnScreen(action As Action)
@@ -318,6 +345,49 @@ Public Class Part004Tests
                          Assert.Equal({"10|50.00", "48|168.00"}, {0, 1}.Select(Function(i) grd.Rows(i).Cells("col_Weight").Value & "|" & grd.Rows(i).Cells("col_ItemPrice").Value).ToArray)
                      End Using
                  End Sub)
+    End Sub
+
+    ''' <summary>Scanned lines (frmOrderBarcode) come back one per SKU, lot and status with their summed quantity,
+    ''' in whatever order they were scanned.</summary>
+    <Fact>
+    Public Sub ScannedLines_AreSummedOncePerSkuLotAndStatus()
+        Dim scans As New DataTable
+        For Each name As String In {"Sku_Index", "Plot", "Status"}
+            scans.Columns.Add(name)
+        Next
+        scans.Columns.Add("Qty", GetType(Double))
+        For Each scan As Object() In {New Object() {"S1", "L1", "G", 2}, New Object() {"S1", "L2", "G", 3}, New Object() {"S1", "L1", "D", 1}, New Object() {"S1", "L1", "G", 4}}
+            scans.Rows.Add(scan)
+        Next
+        Dim result As DataTable = Nothing
+        Using frm As New WMS_ZENVERO_Receive.frmOrderBarcode
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 CType(frm.Controls.Find("grdSku_Detail", True)(0), DataGridView).DataSource = scans
+                                                 CType(frm.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                                             End Sub)
+            result = frm.DataTable
+        End Using
+        Assert.Equal({"L1|D|1", "L1|G|6", "L2|G|3"}, result.Rows.Cast(Of DataRow).Select(Function(r) r("Plot") & "|" & r("Status") & "|" & r("Qty")).OrderBy(Function(x) x).ToArray)
+    End Sub
+
+    ''' <summary>Splitting a line (frmSplitQty_Popup) hands back the split and the rest, which add up to the line's
+    ''' weight and volume, fractions kept.</summary>
+    <Fact>
+    Public Sub SplittingALine_LeavesTheRestOfItsWeightAndVolume()
+        Dim rest, split As Double()
+        Using frm As New WMS_ZENVERO_Receive.frmSplitQty_Popup With {.intQty = 10, .intWeight = 10.5, .intVolume = 2}
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 frm.Controls.Find("txtSplitQty", True)(0).Text = "4"
+                                                 frm.Controls.Find("txtSplitWeight", True)(0).Text = "2.25"
+                                                 CType(frm.Controls.Find("btn_select", True)(0), Button).PerformClick()
+                                             End Sub)
+            rest = {frm.intQty, frm.intWeight, frm.intVolume}
+            split = {frm.intSplit_Qty, frm.intSplit_Weight, frm.intSplit_Volume}
+        End Using
+        Assert.Equal({6.0, 8.25, 2.0}, {rest(0), rest(1), rest(2) + split(2)})
+        Assert.Equal({4.0, 2.25}, {split(0), split(1)})
     End Sub
 
     <Fact>

@@ -305,9 +305,7 @@ Public Class frmTag_Main
             ' that visibility. The range runs from 00:00:00 of the dtpDate day through 23:59:59 of
             ' the dateEnd day.
             If dtpDate.Visible = True Then
-                ' ToString follows the current culture. "/" becomes the culture's date separator,
-                ' and yyyy is the year in the culture's calendar.
-                whereSQL += " AND Order_Date BETWEEN '" & dtpDate.Value.ToString("yyyy/MM/dd 00:00:00 ") & "' AND '" & dateEnd.Value.ToString("yyyy/MM/dd 23:59:59") & "'"
+                whereSQL += " AND Order_Date BETWEEN '" & dtpDate.Value.ToString("yyyy/MM/dd 00:00:00 ", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & dateEnd.Value.ToString("yyyy/MM/dd 23:59:59", System.Globalization.CultureInfo.InvariantCulture) & "'"
             End If
 
             Select Case cboDocumentStatus.SelectedValue

@@ -166,16 +166,15 @@ Public Class frmBOM_Summary
 
         ' Create Where clause
         If chkCustomer.Checked Then
-            ' This needs a selected item. On an empty list SelectedValue is Nothing, and the
-            ' exception is shown by the Catch in btnOK_Click.
-            Dim strVal As String = cboCustomer.SelectedValue.ToString
+            ' On an empty list SelectedValue is Nothing, which Convert.ToString turns into "".
+            Dim strVal As String = Convert.ToString(cboCustomer.SelectedValue)
             ' Doubling single quotes keeps the value inside the SQL string literal.
             strcon = strcon & " AND (Customer_index = '" & strVal.Replace("'", "''") & "')"
         End If
 
         ' Create Where clause
         If chkProducttype.Checked Then
-            Dim strcusomter As String = cboProducttype.SelectedValue.ToString
+            Dim strcusomter As String = Convert.ToString(cboProducttype.SelectedValue)
             strcon = strcon & " AND (ProductType_Index ='" & strcusomter.Replace("'", "''") & "')"
         End If
 

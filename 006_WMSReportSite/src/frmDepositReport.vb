@@ -121,9 +121,9 @@ Public Class frmDepositReport
         Dim objData As New DataTable
         Try
             ' This reads the warehouse selected in cbStore, so it must run after
-            ' Set_ComboWarehouse. If no warehouse is loaded, SelectedValue is Nothing and the
-            ' error is shown in the catch block.
-            Room.SelectByWareHouse(cbStore.SelectedValue.ToString)
+            ' Set_ComboWarehouse. If no warehouse is loaded, SelectedValue is Nothing and no
+            ' room is listed.
+            Room.SelectByWareHouse(Convert.ToString(cbStore.SelectedValue))
             objData = Room.DataTable
             cbRoom.DisplayMember = "Description"
             cbRoom.ValueMember = "Room_Index"
@@ -221,9 +221,9 @@ Public Class frmDepositReport
         If chkCustomer.Checked = False Then
             Where_Customer = ""
         Else
-            ' This branch needs a bound list with a selection. When the customer table was empty
-            ' the box is left unbound and SelectedValue is Nothing.
-            Dim Customer_Index As String = cbCustomer.SelectedValue.ToString
+            ' When the customer table was empty the box is left unbound and SelectedValue is
+            ' Nothing, which Convert.ToString turns into "".
+            Dim Customer_Index As String = Convert.ToString(cbCustomer.SelectedValue)
             Where_Customer = " AND (Customer_Index = '" & Customer_Index & "') "
         End If
 
@@ -233,7 +233,7 @@ Public Class frmDepositReport
             ' Set_ComboStatus offers, so the two lists must change together.
             Where_Status = " AND (Status IN (2,3,4,5))"
         Else
-            Where_Status = " AND (Status = '" & cbStatus.SelectedValue.ToString & "') "
+            Where_Status = " AND (Status = '" & Convert.ToString(cbStatus.SelectedValue) & "') "
         End If
 
         '-- Warehouse --
@@ -252,7 +252,7 @@ Public Class frmDepositReport
         If chkZone.Checked = False Then
             Where_Zone = ""
         Else
-            Dim Zone_Index As String = cbZone.SelectedValue.ToString
+            Dim Zone_Index As String = Convert.ToString(cbZone.SelectedValue)
             Where_Zone = " AND (Zone_Index = '" & Zone_Index & "') "
         End If
 
@@ -260,7 +260,7 @@ Public Class frmDepositReport
         If chkLocationType.Checked = False Then
             Where_LocationType = ""
         Else
-            Dim LocationType_Index As String = cbLocationType.SelectedValue.ToString
+            Dim LocationType_Index As String = Convert.ToString(cbLocationType.SelectedValue)
             Where_LocationType = " AND (LocationType_Index = '" & LocationType_Index & "') "
         End If
 

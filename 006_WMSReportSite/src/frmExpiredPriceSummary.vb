@@ -185,23 +185,21 @@ Public Class frmExpiredPriceSummary
 
         '///////////////////////////////Filter by Customer
         strWhere = " WHERE (Qty_Bal > 0) "
-        ' This needs a customer to be selected, because SelectedValue.ToString runs without a
-        ' Nothing check.
-        strWarehouse = cbCustomer.SelectedValue.ToString
+        strWarehouse = Convert.ToString(cbCustomer.SelectedValue)
         strWhere &= " AND (Customer_Index = '" & strWarehouse & "') "
 
         '///////////////////////////////Filter by Warehouse and Room(optional)
         If chkWarehouse.Checked = True Then
             ' Warehouse and room are filtered together, so both combos need a selection when the
             ' box is checked.
-            strWarehouse = cbWarehouse.SelectedValue.ToString
-            strRoom = cbRoom.SelectedValue.ToString
+            strWarehouse = Convert.ToString(cbWarehouse.SelectedValue)
+            strRoom = Convert.ToString(cbRoom.SelectedValue)
             strWhere &= " AND (Warehouse_Index = '" & strWarehouse & "') "
             strWhere &= " AND (Room_Index = '" & strRoom & "') "
         End If
         '///////////////////////////////Filter by ProductType(optional)
         If chkProducttype.Checked = True Then
-            strProductType = cboProducttype.SelectedValue.ToString
+            strProductType = Convert.ToString(cboProducttype.SelectedValue)
             strWhere &= " AND (ProductType_Index = '" & strProductType & "') "
         End If
         '//////////////////////////////Filter by AgeRemain

@@ -85,6 +85,7 @@ Public Class frmABCAnalysis
             ' in Seq order, with no date, customer or price filter in the query itself.
             frm.Document_Index = Get_strSQL()
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             W_MSG_Information(ex.Message)

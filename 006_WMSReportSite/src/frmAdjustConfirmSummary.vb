@@ -62,6 +62,7 @@ Public Class frmAdjustConfirmSummary
         ' This receives the whole query text from Set_strSQL.
         w_frmReportViewerMain.Document_Index = Set_strSQL()
         w_frmReportViewerMain.ShowDialog()
+        w_frmReportViewerMain.Dispose()
     End Sub
 
     Private Sub chkCustomer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCustomer.CheckedChanged

@@ -152,6 +152,7 @@ Public Class frmExpiredPriceSummary
         FrmReportViewerMain.Document_Index = Set_strSQL()
 
         FrmReportViewerMain.ShowDialog()
+        FrmReportViewerMain.Dispose()
 
     End Sub
 

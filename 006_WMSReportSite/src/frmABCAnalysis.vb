@@ -55,11 +55,9 @@ Public Class frmABCAnalysis
             frm = New frmReportViewerMain
             If rthai.Checked Then
                 frm.Report_Name = "rptABCAnalysis"
-                ' ToString uses the current culture's calendar, so under a Thai Buddhist culture
-                ' the year comes out 543 higher; the report must read the same dd/MM/yyyy layout
-                ' and era.
-                frm.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy")
-                frm.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy")
+                ' The procedure reads these as dd/MM/yyyy Gregorian dates, whatever the culture.
+                frm.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                frm.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 frm.ParameterRPT_3 = CStr(cboCustomer.SelectedValue)
                 If chkCustomer.Checked = True Then
                     frm.ParameterCusName = cboCustomer.Text
@@ -70,8 +68,8 @@ Public Class frmABCAnalysis
                 End If
             Else
                 frm.Report_Name = "rptABCAnalysis_Eng"
-                frm.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy")
-                frm.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy")
+                frm.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                frm.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 frm.ParameterRPT_3 = CStr(cboCustomer.SelectedValue)
                 If chkCustomer.Checked = True Then
                     frm.ParameterCusName = cboCustomer.Text

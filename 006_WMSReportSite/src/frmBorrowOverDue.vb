@@ -168,8 +168,8 @@ Public Class frmBorrowOverDue
         Try
             ISQLCommand = " SELECT * FROM VIEW_Borrow_Detail "
             strWhere = "  WHERE Total_Qty > Return_Qty AND OverOue_Date > 0 "
-            Dim StartDate As String = Format(cboStartDate.Value, "MM/dd/yyyy").ToString + " 00:00:00"
-            Dim EndDate As String = Format(cboEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString + "  00:00:00"
+            Dim StartDate As String = cboStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
+            Dim EndDate As String = cboEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "  00:00:00"
             If (chkFromDate.Checked = True) Then
                 strWhere = strWhere & " AND  ((Borrow_Date >= '" & StartDate & "') AND (Borrow_Date < '" & EndDate & "'))"
 

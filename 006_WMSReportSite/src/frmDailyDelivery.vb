@@ -71,8 +71,8 @@ Public Class frmDailyDelivery
         Dim Where_D As String = ""
         strsql = "   SELECT    * "
         strsql += "   FROM     VIEW_Delivery "
-        Date1 = Format(Me.dtStartDate.Value, "MM/dd/yyyy")
-        Date2 = Format(Me.dtEndDate.Value, "MM/dd/yyyy") & " 23:59:59"
+        Date1 = Me.dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+        Date2 = Me.dtEndDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59"
 
         Where_D = "   Withdraw_Date BETWEEN '" & Date1 & "' AND '" & Date2 & "'"
 

@@ -265,11 +265,11 @@ Public Class frmDepositReport
         End If
 
         '-- Date --
-        dateFrom = Format(dtStartDate.Value, "MM/dd/yyyy").ToString + " 00:00:00"
+        dateFrom = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
         ' The end date is moved one day forward and compared with "<", so orders at any time on
         ' the end day are included. Picking the same day in both pickers gives a window from that
         ' midnight to the next.
-        dateTo = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString + " 00:00:00"
+        dateTo = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
         Where_Date = "  AND ((Order_date >= '" & dateFrom & "') AND (Order_date < '" & dateTo & "'))"
 
         ' The fixed "Status <> -1" condition opens the WHERE clause, so every optional fragment

@@ -735,9 +735,8 @@ Partial Public Class ds_tranfer
             MyBase.Columns.Add(Me.columnMfgDate)
             Me.columnExpDate = New Global.System.Data.DataColumn("ExpDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnExpDate)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnTransferStatus_Index}, true))
             Me.columnTransferStatus_Index.AllowDBNull = false
-            Me.columnTransferStatus_Index.Unique = true
+            Me.columnTransferStatus_Index.Unique = false
             Me.columnTransferStatus_Index.MaxLength = 13
             Me.columnTransferStatus_No.MaxLength = 50
             Me.columnSku_Id.MaxLength = 50

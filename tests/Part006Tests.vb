@@ -114,6 +114,32 @@ Public Class Part006Tests
         End Using
     End Sub
 
+    ''' <summary>The customer box left unticked: the ranking covers every customer's SKUs, not the first listed customer's.</summary>
+    <Fact>
+    Public Sub ABCAnalysis_CustomerBoxUnticked_RanksTheSkusOfEveryCustomer()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T006U1', 'T006U1', 'T006 one', 0), ('T006U2', 'T006U2', 'T006 two', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('T006US1', 'T006-U1', 'T006U1'), ('T006US2', 'T006-U2', 'T006U2')")
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006UW1', '2034-05-03', 'T006U1', 2), ('T006UW2', '2034-05-04', 'T006U2', 2)")
+        Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006UI1', 'T006UW1', 'T006US1', 10), ('T006UI2', 'T006UW2', 'T006US2', 6)")
+        Dim seen As New List(Of String)
+        Using screen As New frmABCAnalysis
+            ShowWithoutMessages(screen)
+            Find(Of DateTimePicker)(screen, "cboStartDate").Value = New Date(2034, 5, 1)
+            Find(Of DateTimePicker)(screen, "cboEndDate").Value = New Date(2034, 5, 31)
+            Using closer As New Timer With {.Interval = 1000}
+                AddHandler closer.Tick, Sub()
+                                            For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
+                                                seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
+                                                f.Close()
+                                            Next
+                                        End Sub
+                closer.Start()
+                Find(Of Button)(screen, "btnOK").PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"T006-U1,T006-U2"}, seen.ToArray)
+    End Sub
+
     <Fact>
     Public Sub ReportQuery_NamesTheTableTheViewerChecks()
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('T006W1', 'T006W1', 1)")
@@ -387,6 +413,21 @@ Public Class Part006StockReportTests
     End Sub
 
     <Fact>
+    Public Sub NoTransaction_SortedByThaiName_ListsTheStockInNameOrder()
+        Dim k = Key()
+        Exec("INSERT INTO ms_Package (Package_Index, Description) VALUES ('" & k & "', 'Box')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index) VALUES ('" & k & "A', '" & k & "A', 'Beta', '" & k & "'), ('" & k & "B', '" & k & "B', 'Alpha', '" & k & "')",
+             "INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & k & "', '" & Ago(200) & "', '" & k & "', 2)",
+             "INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Qty_Bal) VALUES ('" & k & "A', '" & k & "A', '" & k & "', 5), ('" & k & "B', '" & k & "B', '" & k & "', 8)")
+        Using screen As New frmDeadStockSummary
+            Find(Of ComboBox)(screen, "cboMonthNoMove").SelectedIndex = 0
+            Find(Of ComboBox)(screen, "cbSortBy").SelectedIndex = 1
+            Dim rows = New Report_Basic_Data().Report_NoTransation(screen.Set_strSQL()).Tables("VIEW_NoTransation").Rows.Cast(Of DataRow)
+            Assert.Equal({k & "B", k & "A"}, rows.Select(Function(r) r("Sku_Index").ToString).Where(Function(x) x.StartsWith(k)).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AuditReport_ShowsAnEntryTheProgramWrote_WithItsKindAndUser()
         Dim entry As New Sy_Audit_Log With {.Event_Date = New Date(2031, 2, 3, 10, 0, 0), .Description = "T006 closing", .user_index = "0010000000001", .userName = "admin"}
         entry.Insert(Sy_Audit_Log.Log_Type.Closing_Data)
@@ -496,6 +537,24 @@ Public Class Part006StockReportTests
             Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
             db.EXEC_DataAdapter()
             Assert.Equal({"T006-DD"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Withdraw_No").ToString).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DailyDelivery_WithTheConditionTicked_ListsOnlyTheTypedWithdrawNumber()
+        Dim k = Key()
+        Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('" & k & "1', '" & k & "-1', '2031-04-16 09:00:00', 1), ('" & k & "2', '" & k & "-2', '2031-04-16 10:00:00', 1)",
+             "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index) VALUES ('" & k & "1', '" & k & "1'), ('" & k & "2', '" & k & "2')")
+        Using screen As New frmDailyDelivery
+            screen.Show()
+            Find(Of CheckBox)(screen, "CheckBox1").Checked = True
+            Find(Of CheckBox)(screen, "CheckBox2").Checked = True
+            Find(Of TextBox)(screen, "txtserach").Text = k & "-2"
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 4, 16)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 4, 16)
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({k & "-2"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Withdraw_No").ToString).ToArray)
         End Using
     End Sub
 

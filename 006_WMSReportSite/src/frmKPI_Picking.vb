@@ -272,6 +272,7 @@ Public Class frmKPI_Picking
         objViewStockAvg.Document_Index = strSQLReport
 
         objViewStockAvg.ShowDialog()
+        objViewStockAvg.Dispose()
     End Sub
 
 End Class

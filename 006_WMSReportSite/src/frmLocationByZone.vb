@@ -42,6 +42,7 @@ Public Class frmLocationByZone
             rpt.status = 1
             rpt.Document_Index = Set_strSQL()
             rpt.ShowDialog()
+            rpt.Dispose()
         Else
             Dim rpt As New frmReportViewerMain
             rpt.Icon = Me.Icon
@@ -49,6 +50,7 @@ Public Class frmLocationByZone
             rpt.status = 2
             rpt.Document_Index = Set_strSQL()
             rpt.ShowDialog()
+            rpt.Dispose()
         End If
     End Sub
 

@@ -21,6 +21,7 @@ Public Class frmLocationWareHouse
             rpt.status = 1
             rpt.Document_Index = Set_strSQL()
             rpt.ShowDialog()
+            rpt.Dispose()
         Else
             Dim rpt As New frmReportViewerMain
             rpt.Icon = Me.Icon
@@ -28,6 +29,7 @@ Public Class frmLocationWareHouse
             rpt.status = 2
             rpt.Document_Index = Set_strSQL()
             rpt.ShowDialog()
+            rpt.Dispose()
         End If
     End Sub
 

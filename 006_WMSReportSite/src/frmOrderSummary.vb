@@ -242,6 +242,7 @@ Public Class frmOrderSummary
             ' Document_Index carries the full SQL text of the report query, not an index.
             ReportViewerMain.Document_Index = Set_strSQL()
             ReportViewerMain.ShowDialog()
+            ReportViewerMain.Dispose()
         Else
             ReportViewerMain = New frmReportViewerMain
             ReportViewerMain.Report_Name = "rptOrderSummary_Eng"
@@ -249,6 +250,7 @@ Public Class frmOrderSummary
             ReportViewerMain.ParameterRPT_2 = dtEndDate.Value.ToString("dd/MM/yyyy")
             ReportViewerMain.Document_Index = Set_strSQL()
             ReportViewerMain.ShowDialog()
+            ReportViewerMain.Dispose()
         End If
     End Sub
 

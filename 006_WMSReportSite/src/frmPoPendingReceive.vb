@@ -64,6 +64,7 @@ Public Class frmPoPendingReceive
         ReportViewer.Document_Index = Set_strSQL()
 
         ReportViewer.ShowDialog()
+        ReportViewer.Dispose()
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click

@@ -139,6 +139,7 @@ Public Class frmPurchaseOrderSummay
         frmViewer.Document_Index = Me.Set_strSQL()
 
         frmViewer.ShowDialog()
+        frmViewer.Dispose()
 
     End Sub
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click

@@ -197,7 +197,7 @@ Public Class frmKPI_Picking
             If chkCustomer.Checked = True Then
                 ' SelectedValue is Customer_Index, from the ValueMember set in Set_cbCustomers.
                 ' Single quotes are doubled so the value stays inside the SQL literal.
-                Custom_index = cboCustomer.SelectedValue.ToString.Replace("'", "''")
+                Custom_index = Convert.ToString(cboCustomer.SelectedValue).Replace("'", "''")
                 strSpecSQL &= " AND (Customer_Index  ='" & Custom_index & "') "
             End If
 

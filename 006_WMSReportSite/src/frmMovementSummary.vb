@@ -198,8 +198,8 @@ Public Class frmMovementSummary
         If chkCustomer.Checked = False Then
             strcustomerBy = ""
         Else
-            ' A customer must be selected in the list whenever this box is ticked.
-            strCustomer = cbCustomer.SelectedValue.ToString
+            ' With no customer loaded SelectedValue is Nothing, and no row matches.
+            strCustomer = Convert.ToString(cbCustomer.SelectedValue)
             strcustomerBy = "  and Customer_index = '" & strCustomer & "'"
         End If
 

@@ -174,7 +174,7 @@ Public Class frmProductDeliveryReport
         ' ลูกค้า
         If chkCustomer.Checked Then
             ' SelectedValue is Customer_Index, set as ValueMember when the list was loaded.
-            strCustomer = cbCustomer.SelectedValue.ToString()
+            strCustomer = Convert.ToString(cbCustomer.SelectedValue)
             strWhereClause += " AND (Customer_Index = '" & strCustomer & "')  "
         End If
 

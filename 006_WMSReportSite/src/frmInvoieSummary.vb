@@ -192,11 +192,11 @@ Public Class frmInvoieSummary
         strSQL = "SELECT * FROM VIEW_RPT_InvoiceSummary "
         ' The query uses month-first dates, unlike the day-first text sent as report parameters.
         ' Both date lines must keep the same pattern.
-        strFromDate = Format(dtStartDate.Value, "MM/dd/yyyy").ToString + " 00:00:00"
+        strFromDate = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
         ' Adding one day and testing Invoice_Date < this bound keeps every time on the end day. An
         ' end date of the 15th becomes the 16th at 00:00:00, so the 15th at 23:59 is still
         ' included.
-        strToDate = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString + "  00:00:00"
+        strToDate = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "  00:00:00"
 
         strSQL_ConditionMain = " WHERE " _
                             & " (Invoice_Date >= '" + strFromDate + "') AND (Invoice_Date < '" + strToDate + "')"

@@ -187,11 +187,11 @@ Public Class frmKPI_Picking
 
             ' Only the date part of the picker is used, and the time is fixed at midnight. The
             ' text is in month/day/year order.
-            dtmStartDate = Format(dtStartDate.Value, "MM/dd/yyyy").ToString & "  00:00:00"
+            dtmStartDate = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
             ' Adding one day makes the upper bound exclusive so the whole end day is kept. For
             ' example, an end date of 03/15/2024 gives SalesOrder_Date < '03/16/2024  00:00:00',
             ' which takes in 15 March up to midnight.
-            dtmEndDate = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+            dtmEndDate = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
             strSpecSQL &= " AND ((SalesOrder_Date >= '" & dtmStartDate & "') AND (SalesOrder_Date < '" & dtmEndDate & "'))"
 
             If chkCustomer.Checked = True Then

@@ -183,11 +183,11 @@ Public Class frmMovementSummary
         Dim strdateBetween As String
         ' Both bounds are written month first. The Movement_Date comparisons depend on that text
         ' being read as a date, so the two patterns must stay alike.
-        strdateStart = Format(dtStartDate.Value, "MM/dd/yyyy").ToString & " 00:00:00"
+        strdateStart = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
         ' The end date is pushed one day forward and compared with "<" below, so the whole end day
         ' is included. Picking the same day for both pickers covers that day from midnight up to
         ' the next midnight.
-        strdateEnd = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+        strdateEnd = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
         ' This starts with "And" because it is always appended after the Status condition in the
         ' WHERE clause.
         strdateBetween = "  And ((Movement_Date >= '" & strdateStart & "') AND (Movement_Date < '" & strdateEnd & "'))"

@@ -189,10 +189,10 @@ Public Class frmOrderSummary
 
         ' The start date is cut to midnight, so the whole start day is included. The literal is
         ' written month first, and the parameters passed in OK_Click are day first.
-        strStartDate = Format(dtStartDate.Value(), "MM/dd/yyyy").ToString & " 00:00:00"
+        strStartDate = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
         ' The end date is moved one day forward and compared with "<", so the whole end day is
         ' included. For an end date of 15 March, rows dated before 16 March 00:00:00 are kept.
-        strEndDate = Format(dtEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+        strEndDate = dtEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
 
         'ช่วงวันที่รายงาน
         strDateCriteria = " AND ((Order_date >= '" & strStartDate & "') " _

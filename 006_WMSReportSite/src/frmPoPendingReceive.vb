@@ -98,10 +98,10 @@ Public Class frmPoPendingReceive
 
             ' The query literals are month-first, while the report parameters are day-first;
             ' change them separately.
-            strStartDate = Format(cboStartDate.Value, "MM/dd/yyyy").ToString() + " 00:00:00"
+            strStartDate = cboStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
             ' End date is moved one day forward and compared with <, so the whole last day counts:
             ' an end of 15/03 gives '03/16/yyyy 00:00:00'.
-            strEndDate = Format(cboEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString() + " 00:00:00"
+            strEndDate = cboEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00"
 
             lString = lString & " AND ((PurchaseOrder_Date >= '" + strStartDate + "') AND (PurchaseOrder_Date < '" + strEndDate + "'))"
 

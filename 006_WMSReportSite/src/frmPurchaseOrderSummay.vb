@@ -77,12 +77,12 @@ Public Class frmPurchaseOrderSummay
             Dim startDate As String
             ' The date goes into the SQL text month first (MM/dd/yyyy), so the database must read
             ' the literal that way.
-            startDate = Format(cboStartDate.Value, "MM/dd/yyyy").ToString & "  00:00:00"
+            startDate = cboStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
 
             Dim endDate As String
             ' One day is added and compared with "<" so the whole end day counts, at any time of
             ' day. For example, an end date of 15/03 gives "< 03/16/yyyy 00:00:00".
-            endDate = Format(cboEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString() & "  00:00:00"
+            endDate = cboEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
             strSQL = strSQL & " AND ((PurchaseOrder_Date >= '" & startDate & "') AND (PurchaseOrder_Date < '" & endDate & "'))"
 
 

@@ -302,6 +302,21 @@ Public Class Part006ReportViewTests
         Assert.Equal("1", db.GetScalarOutput)
     End Sub
 
+    ''' <summary>Two tags of one lot with different weights make one line of the lot's totals.</summary>
+    <Fact>
+    Public Sub ExpiredProductSummary_SumsTheTagsOfALot_InOneLine()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id) VALUES ('T006EX', 'T006-EX')")
+        Dim expiry = Date.Today.AddDays(5).ToString("yyyy-MM-dd")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Tag_No, Sku_Index, PLot, Qty_Bal, Weight_Bal, Exp_Date) VALUES ('T006EX1', 'T006-EX1', 'T006EX', 'L1', 5, 2, '" & expiry & "'), ('T006EX2', 'T006-EX2', 'T006EX', 'L1', 5, 3, '" & expiry & "')")
+        Using screen As New frmExpiredProductSummary
+            screen.Show()
+            Dim db As New DBType_SQLServer With {.SetSQLString = CStr(GetType(frmExpiredProductSummary).GetMethod("Set_strSQL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, Nothing))}
+            db.EXEC_DataAdapter()
+            Dim rows = db.GetDataTable.Rows.Cast(Of DataRow).Where(Function(r) r("Sku_Id").ToString = "T006-EX")
+            Assert.Equal({"10 5 2"}, rows.Select(Function(r) CDbl(r("Qty_Bal")) & " " & CDbl(r("Weight_Bal")) & " " & CDbl(r("Tag_No"))).ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AuditLog_TakesTheScreensClause()
         Dim ds = New Report_Basic_Data().Report_Audit_Log(" and (Log_Date between   '2031/01/01' and '2031/01/02 23:59:00')")
@@ -569,6 +584,51 @@ Public Class Part006StockReportTests
             Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
             db.EXEC_DataAdapter()
             Assert.Equal({"T006-IV Invoice"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Invoice_No").ToString & " " & r("Process_Name").ToString).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProductDelivery_ProductTypeBox_ListsOnlyTheWithdrawalLinesOfThatType()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Name, status_id) VALUES ('T006PC', 'T006 deliveries', 0)",
+             "INSERT INTO ms_ProductType (ProductType_Index, Description, status_id) VALUES ('T006PT1', 'T006 dry', 0), ('T006PT2', 'T006 cold', 0)",
+             "INSERT INTO ms_Product (Product_Index, ProductType_Index) VALUES ('T006PP1', 'T006PT1'), ('T006PP2', 'T006PT2')",
+             "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('T006PS1', 'T006-PS1', 'T006PP1'), ('T006PS2', 'T006-PS2', 'T006PP2')",
+             "INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Withdraw_Date, Status) VALUES ('T006PW', 'T006-PW', '2031-08-10 10:00:00', 1)",
+             "INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index) VALUES ('T006PWI1', 'T006PW', 'T006PS1'), ('T006PWI2', 'T006PW', 'T006PS2')")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' The screen reads its day-first default dates in en-GB, as it sets it for the thread.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Using screen As New frmProductDeliveryReport
+                screen.Show()
+                Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 8, 10)
+                Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 8, 10)
+                Find(Of CheckBox)(screen, "chkProductType").Checked = True
+                Find(Of ComboBox)(screen, "cboProductType").SelectedValue = "T006PT2"
+                Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+                db.EXEC_DataAdapter()
+                Assert.Equal({"T006-PS2"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Sku_Id").ToString).ToArray)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MovementSummary_ProductSearch_ListsOnlyTheMovesOfTheSkuSearched()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id) VALUES ('T006MS1', 'T006-MS1'), ('T006MS2', 'T006-MS2')",
+             "INSERT INTO tb_Movement (Movement_Index, Movement_No, Movement_Date, Status) VALUES ('T006MV', 'T006-MV', '2031-08-20 09:00:00', 1)",
+             "INSERT INTO tb_MovementItemLocation (MovementItemLocation_Index, Movement_Index, Sku_Index) VALUES ('T006ML1', 'T006MV', 'T006MS1'), ('T006ML2', 'T006MV', 'T006MS2')")
+        Using screen As New frmMovementSummary
+            screen.Show()
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 8, 20)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 8, 20)
+            Find(Of CheckBox)(screen, "chbSearchBy1").Checked = True
+            Find(Of ComboBox)(screen, "cbSearchBy1").SelectedIndex = 0
+            Find(Of TextBox)(screen, "txtSearchKey1").Text = "T006-MS2"
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({"T006-MS2"}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Sku_Id").ToString).ToArray)
         End Using
     End Sub
 

@@ -193,7 +193,7 @@ Partial Public Class JobOrderTransaction
 
             '**-------------------------------------------------------------JobOrder เท่ากับ Orderหรือยัง-------------------------------------------------------------**
             strSQL_UpdateStatus = " SELECT     SUM(tb_OrderItemLocation.Total_Qty) AS SA  FROM  tb_Order INNER JOIN  tb_OrderItem ON tb_Order.Order_Index = tb_OrderItem.Order_Index INNER JOIN "
-            strSQL_UpdateStatus += " tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND  tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index "
+            strSQL_UpdateStatus += " tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND tb_OrderItem.OrderItem_Index = tb_OrderItemLocation.OrderItem_Index AND  tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index "
             strSQL_UpdateStatus += " where tb_Order.order_date is not null AND tb_Order.Order_Index=@Order_Index"
 
             With SQLServerCommand

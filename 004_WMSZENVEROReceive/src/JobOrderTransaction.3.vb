@@ -100,7 +100,7 @@ Partial Public Class JobOrderTransaction
                     SQL = " UPDATE ms_Location "
                     ' The location load drops by the record's qty, weight and volume. For example,
                     ' Current_Qty 120 minus 40 leaves 80.
-                    SQL &= "SET Current_Qty=Current_Qty-" & Qty & ",Current_Weight=Current_Weight-" & Weight & ",Current_Volume=Current_Volume-" & Volume & " "
+                    SQL &= "SET Current_Qty=Current_Qty-" & Str(Qty) & ",Current_Weight=Current_Weight-" & Str(Weight) & ",Current_Volume=Current_Volume-" & Str(Volume) & " "
                     SQL &= " WHERE  Location_Index =@Location_Index"
                     .SQLServerCommand.Parameters.Clear()
                     .SQLServerCommand.Parameters.Add("@Location_Index", SqlDbType.VarChar).Value = Location_Index
@@ -220,7 +220,7 @@ Partial Public Class JobOrderTransaction
                             SQL &= "  FROM tb_OrderItem "
                             SQL &= " WHERE Order_Index =@Order_Index "
                             SQL &= " GROUP BY Order_Index "
-                            SQL &= " Having Sum(Total_Qty)=" & Total_Qty_is_OrderItem & " "
+                            SQL &= " Having Sum(Total_Qty)=" & Str(Total_Qty_is_OrderItem) & " "
 
                             '********** Set Parameter Check qty LocationBalance is Total_Qty OrderItem **********
                             .SQLServerCommand.Parameters.Clear()
@@ -443,7 +443,7 @@ Partial Public Class JobOrderTransaction
                         SQL &= " (OrderItem_Index,Sku_Index,Qty,Ratio,Total_Qty,Computer_Name,Item_Qty) VALUES "
                         ' Ratio is copied unchanged to every row, and Item_Qty is written as a
                         ' quoted string literal.
-                        SQL &= " (@OrderItem_Index,@Sku_Index," & Qty & "," & Ratio & "," & no_Total_Qty & ",@Computer_Name,'" & ItemQty & "') "
+                        SQL &= " (@OrderItem_Index,@Sku_Index," & Str(Qty) & "," & Str(Ratio) & "," & Str(no_Total_Qty) & ",@Computer_Name,'" & Str(ItemQty) & "') "
                         .SQLServerCommand.Parameters.Clear()
                         .SQLServerCommand.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar).Value = OrderItem_Index_Insert
                         .SQLServerCommand.Parameters.Add("@Sku_Index", SqlDbType.VarChar).Value = Sku_Index
@@ -538,7 +538,7 @@ Partial Public Class JobOrderTransaction
             SQL &= "  FROM tb_OrderItemLocation "
             SQL &= " WHERE OrderItem_Index =@OrderItem_Index "
             SQL &= " GROUP BY OrderItem_Index "
-            SQL &= " Having Sum(Total_Qty)=" & Total_Qty_OrderItem & " "
+            SQL &= " Having Sum(Total_Qty)=" & Str(Total_Qty_OrderItem) & " "
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar).Value = OrderItem_Index
             SetSQLString = SQL

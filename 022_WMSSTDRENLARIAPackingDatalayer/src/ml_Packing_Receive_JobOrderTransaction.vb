@@ -307,7 +307,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             strSQL &= " GROUP BY OrderItem_Index "
             ' HAVING keeps the group only on exact equality, so a partly located item returns
             ' no row.
-            strSQL &= " Having Sum(Total_Qty)=" & dTotal_Qty & " "
+            strSQL &= " Having Sum(Total_Qty)=" & Str(dTotal_Qty) & " "
             SetSQLString = strSQL
             Call connectDB()
             Call EXEC_DataAdapter()
@@ -416,7 +416,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                 ' subtracts the same three values.
                 strSQL = " UPDATE ms_Location  "
                 strSQL &= " SET Space_Used=1,  "
-                strSQL &= " Current_Qty =Current_Qty+" & objCollection(intLoop).Total_Qty & ",Current_Weight=Current_Weight+" & objCollection(intLoop).Weight & ",Current_Volume=Current_Volume+" & objCollection(intLoop).Volume & "  "
+                strSQL &= " Current_Qty =Current_Qty+" & Str(objCollection(intLoop).Total_Qty) & ",Current_Weight=Current_Weight+" & Str(objCollection(intLoop).Weight) & ",Current_Volume=Current_Volume+" & Str(objCollection(intLoop).Volume) & "  "
                 strSQL &= "WHERE Location_Index ='" & SqlText(objCollection(intLoop).Location_Index) & "'"
 
                 SetSQLString = strSQL
@@ -479,11 +479,12 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             strSQL = " SELECT     SUM(tb_OrderItemLocation.Total_Qty) AS SA " & _
 " FROM  tb_Order INNER JOIN " & _
 " tb_OrderItem ON tb_Order.Order_Index = tb_OrderItem.Order_Index INNER JOIN " & _
-" tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND " & _
+" tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND tb_OrderItem.OrderItem_Index = tb_OrderItemLocation.OrderItem_Index AND " & _
 " tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index " & _
 " where tb_Order.order_date is not null AND tb_Order.Order_Index='" & SqlText(strOrderIndex) & "'"
-            ' The sum built above counts location rows of the order, matched to its items on
-            ' Order_Index and Sku_Index. Orders without an order_date are left out of the sum.
+            ' The sum built above counts location rows of the order, each matched to its own item
+            ' on Order_Index, OrderItem_Index and Sku_Index. Orders without an order_date are left
+            ' out of the sum.
             With SQLServerCommand
                 .Connection = Connection
                 .Transaction = objTrans
@@ -526,7 +527,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                     strSQL &= " GROUP BY Order_Index "
                     ' The HAVING keeps the order only when the item total equals the located
                     ' sum exactly, so the row count alone decides between 5 and 4.
-                    strSQL &= " Having Sum(Total_Qty)=" & dQty_Bal & " "
+                    strSQL &= " Having Sum(Total_Qty)=" & Str(dQty_Bal) & " "
                     With SQLServerCommand
                         .Connection = Connection
                         .Transaction = objTrans
@@ -967,7 +968,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                 EXEC_Command()
 
                 strSQL = " UPDATE ms_Location "
-                strSQL &= "SET Current_Qty=Current_Qty-" & strQty_Bal & ",Current_Weight=Current_Weight-" & strWeight_Bal & ",Current_Volume=Current_Volume-" & strVolume_Bal & " "
+                strSQL &= "SET Current_Qty=Current_Qty-" & Str(strQty_Bal) & ",Current_Weight=Current_Weight-" & Str(strWeight_Bal) & ",Current_Volume=Current_Volume-" & Str(strVolume_Bal) & " "
                 strSQL &= " WHERE  Location_Index ='" & SqlText(strLocation_Index) & "'"
                 SetSQLString = strSQL
                 SetCommandType = enuCommandType.Text
@@ -1004,7 +1005,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                 strSQL = " SELECT     SUM(tb_OrderItemLocation.Total_Qty) AS SA " & _
 " FROM  tb_Order INNER JOIN " & _
 " tb_OrderItem ON tb_Order.Order_Index = tb_OrderItem.Order_Index INNER JOIN " & _
-" tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND " & _
+" tb_OrderItemLocation ON tb_OrderItem.Order_Index = tb_OrderItemLocation.Order_Index AND tb_OrderItem.OrderItem_Index = tb_OrderItemLocation.OrderItem_Index AND " & _
 " tb_OrderItem.Sku_Index = tb_OrderItemLocation.Sku_Index " & _
 " where tb_Order.order_date is not null AND tb_Order.Order_Index='" & SqlText(strOrderIndex) & "'"
                 With SQLServerCommand
@@ -1041,7 +1042,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                         strSQL &= "  FROM tb_OrderItem "
                         strSQL &= " WHERE Order_Index ='" & SqlText(strOrderIndex) & "' "
                         strSQL &= " GROUP BY Order_Index "
-                        strSQL &= " Having Sum(Total_Qty)=" & dQty_Bal & " "
+                        strSQL &= " Having Sum(Total_Qty)=" & Str(dQty_Bal) & " "
                         With SQLServerCommand
                             .Connection = Connection
                             .Transaction = objTrans
@@ -1116,16 +1117,15 @@ Public Class ml_Packing_Receive_JobOrderTransaction
     End Sub
     ''' <summary>
     ''' Rounds the split up to whole tags, so a remainder gets its own tag. Example: 10 over 3
-    ''' gives 3.33 and 10 \ 3 gives 3, so the result is 4; 9 over 3 gives exactly 3. The \
-    ''' operator rounds both operands to whole numbers before dividing, so a divisor of zero, or
-    ''' one that rounds to zero, throws DivideByZeroException.
+    ''' gives 3.33, rounded down to 3, so the result is 4; 9 over 3 gives exactly 3. A divisor of
+    ''' zero makes the conversion throw.
     ''' </summary>
     Public Function getTag_Qty(ByVal Product_Qty As Double, ByVal Devide_By_Qty As Double) As Integer
         Dim tag_Qty As Double
         Dim Tag_No As Integer
         Try
             tag_Qty = Product_Qty / Devide_By_Qty
-            Tag_No = Product_Qty \ Devide_By_Qty
+            Tag_No = CInt(Math.Floor(tag_Qty))
 
             ' Equal means the quantity divides evenly; a smaller whole part means there is a
             ' remainder, which needs one extra tag.
@@ -1218,7 +1218,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                     strSQL &= " (OrderItem_Index,Sku_Index,Qty,Ratio,Total_Qty,Computer_Name) VALUES "
                     ' Quantities and ratio are joined into the text as numbers. Text values go
                     ' through SqlText so they can sit inside quoted literals.
-                    strSQL &= " ('" & SqlText(strOrderItem_Index) & "','" & SqlText(strSku_Index) & "'," & dProduct_Qty & "," & dRatio & "," & dProduct_total_Qty & ",'" & SqlText(gComputerName) & "') "
+                    strSQL &= " ('" & SqlText(strOrderItem_Index) & "','" & SqlText(strSku_Index) & "'," & Str(dProduct_Qty) & "," & Str(dRatio) & "," & Str(dProduct_total_Qty) & ",'" & SqlText(gComputerName) & "') "
 
                     SetSQLString = strSQL
                     SetCommandType = enuCommandType.Text
@@ -1266,7 +1266,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             strSQL &= "  FROM tb_OrderItemLocation "
             strSQL &= " WHERE OrderItem_Index ='" & SqlText(OrderItem_Index) & "' "
             strSQL &= " GROUP BY OrderItem_Index "
-            strSQL &= " Having Sum(Total_Qty)=" & dTotal_Qty & " "
+            strSQL &= " Having Sum(Total_Qty)=" & Str(dTotal_Qty) & " "
             SetSQLString = strSQL
             Call connectDB()
             Call EXEC_DataAdapter()

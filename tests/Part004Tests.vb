@@ -142,6 +142,38 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub PutAway_OnTwoLinesOfOneSku_CountsEachStoredRowOnce()
+        Dim order = NewOrder(10, 10)
+        Dim lines = ItemIndexes(order)
+        Dim loc = "L" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Dim db As New DBType_SQLServer With {.SetSQLString = "UPDATE tb_OrderItem SET Sku_Index = 'SKU0' WHERE Order_Index = '" & order.Order_Index & "'", .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+        db.EXEC_Command()
+        db.SetSQLString = "INSERT INTO ms_Location (Location_Index, Location_Alias, Current_Qty, Current_Weight, Current_Volume) VALUES ('" & loc & "', '" & loc & "', 0, 0, 0)"
+        db.EXEC_Command()
+        Dim job As New tb_JobOrder With {.JobOrder_Index = "J" & Guid.NewGuid().ToString("N").Substring(0, 12), .JobOrder_No = "JO1",
+                                         .JobOrder_Date = New Date(2024, 5, 2), .Order_Index = order.Order_Index}
+        Dim put = Function(line As String, qty As Double) New tb_OrderItemLocation With {.Order_Index = order.Order_Index, .OrderItem_Index = line, .JobOrder_Index = job.JobOrder_Index,
+                                                                                          .Sku_Index = "SKU0", .Location_Index = loc, .Qty = qty, .Total_Qty = qty, .Ratio = 1}
+        Dim status = Function() Scalar("SELECT Status FROM tb_Order WHERE Order_Index = '" & order.Order_Index & "'")
+
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.ADDNEW).Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {put(lines(0), 10)}, job)
+        Assert.Equal("4", status())
+
+        Dim second = put(lines(1), 5)
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.ADDNEW).Insert_OrderItemLocation(New List(Of tb_OrderItemLocation) From {second}, job)
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.DELETE).Delete_ItemLocation(second.OrderItemLocation_Index)
+        Assert.Equal("4", status())
+    End Sub
+
+    <Fact>
+    Public Sub AllocateQty_WithAFractionalQtyPerPallet_MakesOnePalletPerStartedShare()
+        Dim order = NewOrder(10)
+        Dim line = ItemIndexes(order)(0)
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE).insert_temp_Allocate_Qty(line, 10, 2.5)
+        Assert.Equal("4", Scalar("SELECT COUNT(*) FROM temp_Allocate_Qty WHERE OrderItem_Index = '" & line & "'"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOrderItem_RemovesTheLineAndItsTags()
         Dim order = NewOrder(3, 1)
         Dim line = ItemIndexes(order)(0)

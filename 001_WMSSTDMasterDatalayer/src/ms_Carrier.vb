@@ -130,12 +130,13 @@ Public Class ms_Carrier
         Dim pSQLString As String = ""
         Dim WhereString As String = ""
         Try
+            pSQLString = " SELECT     *    FROM       ms_Carrier where status_id != -1"
             If ColumnName = "" Then ' Search All
-                pSQLString = " SELECT     *    FROM       ms_Carrier where status_id != -1"
                 WhereString = ""
             Else
-                pSQLString = " SELECT     *    FROM       ms_Carrier where status_id != -1"
-                WhereString = " and " & ColumnName & " ='" & Replace(pFilterValue, "'", "''") & "'"
+                WhereString = " and " & ColumnName & " = @FilterValue"
+                SQLServerCommand.Parameters.Clear()
+                SQLServerCommand.Parameters.AddWithValue("@FilterValue", pFilterValue)
             End If
 
             SetSQLString = pSQLString & WhereString
@@ -152,12 +153,13 @@ Public Class ms_Carrier
         Dim pSQLString As String = ""
         Dim WhereString As String = ""
         Try
+            pSQLString = "SELECT     *    FROM       ms_Carrier where Carrier_Index ='" & Replace(Carrier_Index, "'", "''") & "'"
             If ColumnName = "" Then ' Search All
-                pSQLString = "SELECT     *    FROM       ms_Carrier where Carrier_Index ='" & Replace(Carrier_Index, "'", "''") & "'"
                 WhereString = pFilterValue
             Else
-                pSQLString = "SELECT     *    FROM       ms_Carrier where Carrier_Index ='" & Replace(Carrier_Index, "'", "''") & "'"
-                WhereString = " and " & ColumnName & " ='" & Replace(pFilterValue, "'", "''") & "'"
+                WhereString = " and " & ColumnName & " = @FilterValue"
+                SQLServerCommand.Parameters.Clear()
+                SQLServerCommand.Parameters.AddWithValue("@FilterValue", pFilterValue)
             End If
 
             SetSQLString = pSQLString & WhereString

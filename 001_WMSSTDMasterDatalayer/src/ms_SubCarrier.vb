@@ -157,19 +157,14 @@ Public Class ms_SubCarrier
         Dim WhereString As String = ""
 
         Try
+            strSQLString = "  SELECT   ms_SubCarrier.SubCarrier_Id, dbo.ms_SubCarrier.SubCarrier_Index, dbo.ms_SubCarrier.Description AS SubCarrieDESC, "
+            strSQLString &= "   ms_Carrier.Description AS CarrieDESC"
+            strSQLString &= "  FROM       ms_Carrier RIGHT OUTER JOIN"
+            strSQLString &= "          ms_SubCarrier ON dbo.ms_Carrier.Carrier_Index = dbo.ms_SubCarrier.Carrier_Index"
+            strSQLString &= "       where ms_SubCarrier.status_id != -1"
             If ColumnName = "" Then 'Search All
-                strSQLString = "  SELECT   ms_SubCarrier.SubCarrier_Id, dbo.ms_SubCarrier.SubCarrier_Index, dbo.ms_SubCarrier.Description AS SubCarrieDESC, "
-                strSQLString &= "   ms_Carrier.Description AS CarrieDESC"
-                strSQLString &= "  FROM       ms_Carrier RIGHT OUTER JOIN"
-                strSQLString &= "          ms_SubCarrier ON dbo.ms_Carrier.Carrier_Index = dbo.ms_SubCarrier.Carrier_Index"
-                strSQLString &= "       where ms_SubCarrier.status_id != -1"
                 WhereString = ""
             Else
-                strSQLString = "  SELECT   ms_SubCarrier.SubCarrier_Id, dbo.ms_SubCarrier.SubCarrier_Index, dbo.ms_SubCarrier.Description AS SubCarrieDESC, "
-                strSQLString &= "   ms_Carrier.Description AS CarrieDESC"
-                strSQLString &= "  FROM       ms_Carrier RIGHT OUTER JOIN"
-                strSQLString &= "          ms_SubCarrier ON dbo.ms_Carrier.Carrier_Index = dbo.ms_SubCarrier.Carrier_Index"
-                strSQLString &= "       where ms_SubCarrier.status_id != -1"
                 WhereString = " and " + QuoteColumnName(ColumnName) + " = @FilterValue"
                 SQLServerCommand.Parameters.Clear()
                 SQLServerCommand.Parameters.Add("@FilterValue", SqlDbType.VarChar).Value = If(pFilterValue, "")

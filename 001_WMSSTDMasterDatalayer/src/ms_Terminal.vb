@@ -152,15 +152,12 @@ Public Class ms_Terminal
         Dim strTable As String = ""
         Dim strSQL As String = ""
         Try
+            strTable = "SELECT     *    FROM       ms_Terminal where Terminal_Index = @Terminal_Index "
+            SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@Terminal_Index", SqlDbType.NVarChar, 13).Value = Terminal_Index
             If ColumnName = "" Then
-                strTable = "SELECT     *    FROM       ms_Terminal where Terminal_Index = @Terminal_Index "
-                SQLServerCommand.Parameters.Clear()
-                SQLServerCommand.Parameters.Add("@Terminal_Index", SqlDbType.NVarChar, 13).Value = Terminal_Index
                 strSQL = pFilterValue
             Else
-                strTable = "SELECT     *    FROM       ms_Terminal where Terminal_Index = @Terminal_Index "
-                SQLServerCommand.Parameters.Clear()
-                SQLServerCommand.Parameters.Add("@Terminal_Index", SqlDbType.NVarChar, 13).Value = Terminal_Index
                 SQLServerCommand.Parameters.AddWithValue("@FilterValue", "%" & pFilterValue & "%")
                 strSQL = " and [" & ColumnName.Replace("]", "]]") & "] like @FilterValue "
             End If
@@ -251,13 +248,12 @@ Public Class ms_Terminal
         Dim strTable As String = ""
         Dim strSQL As String = ""
         Try
+            strTable = " SELECT     *    FROM       ms_Terminal where 1=1 and status_id <> -1 "
             If ColumnName = "" Then
-                strTable = " SELECT     *    FROM       ms_Terminal where 1=1 and status_id <> -1 "
                 strSQL = pFilterValue & " Order by  Terminal_Name ASC "
             Else
                 SQLServerCommand.Parameters.Clear()
                 SQLServerCommand.Parameters.AddWithValue("@FilterValue", "%" & pFilterValue & "%")
-                strTable = " SELECT     *    FROM       ms_Terminal where 1=1 and status_id <> -1 "
                 strSQL = " and [" & ColumnName.Replace("]", "]]") & "] like @FilterValue Order by  Terminal_Name ASC "
             End If
 

@@ -523,37 +523,10 @@ Public Class ms_Withdraw_Block_CustomerLot
             Dim sCmd As SqlClient.SqlCommand = Me.SQLServerCommand
 
             sCmd.Parameters.Clear()
-            sCmd.Parameters.Add("@Withdraw_Block_CustomerLot_Index", SqlDbType.VarChar, 13).Value = _Withdraw_Block_CustomerLot_Index
-            sCmd.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = _Customer_Index
-            sCmd.Parameters.Add("@Sku_Index", SqlDbType.VarChar, 13).Value = _Sku_Index
-            sCmd.Parameters.Add("@Customer_Shipping_Index", SqlDbType.VarChar, 13).Value = _Customer_Shipping_Index
-            sCmd.Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = _PLot
-            sCmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = _Order_Index
+            AddColumnParameters(sCmd)
             sCmd.Parameters.Add("@add_by", SqlDbType.VarChar, 50).Value = WV_UserName
             sCmd.Parameters.Add("@add_branch", SqlDbType.Int).Value = WV_Branch_ID
             sCmd.Parameters.Add("@Status_id", SqlDbType.Int).Value = _Status_id
-            sCmd.Parameters.Add("@Description", SqlDbType.VarChar, 1000).Value = _Description
-            sCmd.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
-            ' Like the dates in Update, Mfg_Date must fall within the smalldatetime range.
-            ' SaveData always sets it from its _mfg argument.
-            sCmd.Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime).Value = _mfg_Date
-            sCmd.Parameters.Add("@Str1", SqlDbType.NVarChar, 100).Value = _str1
-            sCmd.Parameters.Add("@Str2", SqlDbType.NVarChar, 100).Value = _str2
-            sCmd.Parameters.Add("@Str3", SqlDbType.NVarChar, 100).Value = _str3
-            sCmd.Parameters.Add("@Str4", SqlDbType.NVarChar, 100).Value = _str4
-            sCmd.Parameters.Add("@Str5", SqlDbType.NVarChar, 100).Value = _str5
-            sCmd.Parameters.Add("@Str6", SqlDbType.NVarChar, 100).Value = _str6
-            sCmd.Parameters.Add("@Str7", SqlDbType.NVarChar, 100).Value = _str7
-            sCmd.Parameters.Add("@Str8", SqlDbType.NVarChar, 100).Value = _str8
-            ' Str9 and Str10 accept up to 2000 characters, while Str1 to Str8 accept 100.
-            sCmd.Parameters.Add("@Str9", SqlDbType.NVarChar, 2000).Value = _str9
-            sCmd.Parameters.Add("@Str10", SqlDbType.NVarChar, 2000).Value = _str10
-
-            sCmd.Parameters.Add("@Flo1", SqlDbType.Float).Value = _flo1
-            sCmd.Parameters.Add("@Flo2", SqlDbType.Float).Value = _flo2
-            sCmd.Parameters.Add("@Flo3", SqlDbType.Float).Value = _flo3
-            sCmd.Parameters.Add("@Flo4", SqlDbType.Float).Value = _flo4
-            sCmd.Parameters.Add("@Flo5", SqlDbType.Float).Value = _flo5
 
             sCmd = Nothing
             Me.SetSQLString = strSQLString
@@ -573,6 +546,39 @@ Public Class ms_Withdraw_Block_CustomerLot
             disconnectDB()
         End Try
     End Function
+    ''' <summary>
+    ''' The parameters Insert_Master and Update_Master share: the key and every column both write.
+    ''' </summary>
+    Private Sub AddColumnParameters(ByVal sCmd As SqlClient.SqlCommand)
+        sCmd.Parameters.Add("@Withdraw_Block_CustomerLot_Index", SqlDbType.VarChar, 13).Value = _Withdraw_Block_CustomerLot_Index
+        sCmd.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = _Customer_Index
+        sCmd.Parameters.Add("@Sku_Index", SqlDbType.VarChar, 13).Value = _Sku_Index
+        sCmd.Parameters.Add("@Customer_Shipping_Index", SqlDbType.VarChar, 13).Value = _Customer_Shipping_Index
+        sCmd.Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = _PLot
+        sCmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = _Order_Index
+        sCmd.Parameters.Add("@Description", SqlDbType.VarChar, 1000).Value = _Description
+        sCmd.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
+        ' Like the dates in Update, Mfg_Date must fall within the smalldatetime range.
+        ' SaveData always sets it from its _mfg argument.
+        sCmd.Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime).Value = _mfg_Date
+        sCmd.Parameters.Add("@Str1", SqlDbType.NVarChar, 100).Value = _str1
+        sCmd.Parameters.Add("@Str2", SqlDbType.NVarChar, 100).Value = _str2
+        sCmd.Parameters.Add("@Str3", SqlDbType.NVarChar, 100).Value = _str3
+        sCmd.Parameters.Add("@Str4", SqlDbType.NVarChar, 100).Value = _str4
+        sCmd.Parameters.Add("@Str5", SqlDbType.NVarChar, 100).Value = _str5
+        sCmd.Parameters.Add("@Str6", SqlDbType.NVarChar, 100).Value = _str6
+        sCmd.Parameters.Add("@Str7", SqlDbType.NVarChar, 100).Value = _str7
+        sCmd.Parameters.Add("@Str8", SqlDbType.NVarChar, 100).Value = _str8
+        ' Str9 and Str10 accept up to 2000 characters, while Str1 to Str8 accept 100.
+        sCmd.Parameters.Add("@Str9", SqlDbType.NVarChar, 2000).Value = _str9
+        sCmd.Parameters.Add("@Str10", SqlDbType.NVarChar, 2000).Value = _str10
+
+        sCmd.Parameters.Add("@Flo1", SqlDbType.Float).Value = _flo1
+        sCmd.Parameters.Add("@Flo2", SqlDbType.Float).Value = _flo2
+        sCmd.Parameters.Add("@Flo3", SqlDbType.Float).Value = _flo3
+        sCmd.Parameters.Add("@Flo4", SqlDbType.Float).Value = _flo4
+        sCmd.Parameters.Add("@Flo5", SqlDbType.Float).Value = _flo5
+    End Sub
     Private Function Update_Master() As Boolean
         Try
             Dim strSQLString As String = " UPDATE ms_Withdraw_Block_CustomerLot " & _
@@ -595,30 +601,7 @@ Public Class ms_Withdraw_Block_CustomerLot
             Dim sCmd As SqlClient.SqlCommand = Me.SQLServerCommand
 
             sCmd.Parameters.Clear()
-            sCmd.Parameters.Add("@Withdraw_Block_CustomerLot_Index", SqlDbType.VarChar, 13).Value = _Withdraw_Block_CustomerLot_Index
-            sCmd.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = _Customer_Index
-            sCmd.Parameters.Add("@Sku_Index", SqlDbType.VarChar, 13).Value = _Sku_Index
-            sCmd.Parameters.Add("@Customer_Shipping_Index", SqlDbType.VarChar, 13).Value = _Customer_Shipping_Index
-            sCmd.Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = _PLot
-            sCmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = _Order_Index
-            sCmd.Parameters.Add("@Description", SqlDbType.VarChar, 1000).Value = _Description
-            sCmd.Parameters.Add("@SalesOrder_Index", SqlDbType.VarChar, 13).Value = _SalesOrder_Index
-            sCmd.Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime).Value = _mfg_Date
-            sCmd.Parameters.Add("@Str1", SqlDbType.NVarChar, 100).Value = _str1
-            sCmd.Parameters.Add("@Str2", SqlDbType.NVarChar, 100).Value = _str2
-            sCmd.Parameters.Add("@Str3", SqlDbType.NVarChar, 100).Value = _str3
-            sCmd.Parameters.Add("@Str4", SqlDbType.NVarChar, 100).Value = _str4
-            sCmd.Parameters.Add("@Str5", SqlDbType.NVarChar, 100).Value = _str5
-            sCmd.Parameters.Add("@Str6", SqlDbType.NVarChar, 100).Value = _str6
-            sCmd.Parameters.Add("@Str7", SqlDbType.NVarChar, 100).Value = _str7
-            sCmd.Parameters.Add("@Str8", SqlDbType.NVarChar, 100).Value = _str8
-            sCmd.Parameters.Add("@Str9", SqlDbType.NVarChar, 2000).Value = _str9
-            sCmd.Parameters.Add("@Str10", SqlDbType.NVarChar, 2000).Value = _str10
-            sCmd.Parameters.Add("@Flo1", SqlDbType.Float).Value = _flo1
-            sCmd.Parameters.Add("@Flo2", SqlDbType.Float).Value = _flo2
-            sCmd.Parameters.Add("@Flo3", SqlDbType.Float).Value = _flo3
-            sCmd.Parameters.Add("@Flo4", SqlDbType.Float).Value = _flo4
-            sCmd.Parameters.Add("@Flo5", SqlDbType.Float).Value = _flo5
+            AddColumnParameters(sCmd)
             sCmd.Parameters.Add("@update_by", SqlDbType.VarChar, 50).Value = WV_UserName
             sCmd.Parameters.Add("@update_branch", SqlDbType.Int).Value = WV_Branch_ID
 

@@ -116,7 +116,15 @@ Public Class tb_Version_Control_Assembly
                     Exit Sub
                 End If
             End If
-            If DoesAssemblyExist(Assembly_Name) = True Then
+            strSQL = " SELECT COUNT(*) FROM tb_Version_Control_Assembly WHERE Assembly_Name = @Assembly_Name "
+            SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@Assembly_Name", SqlDbType.VarChar, 500).Value = Assembly_Name
+            SetSQLString = strSQL
+            SetCommandType = enuCommandType.Text
+            SetEXEC_TYPE = EXEC.Scalar
+            connectDB()
+            EXEC_Command()
+            If CInt(GetScalarOutput) > 0 Then
                 Exit Sub
             End If
 
@@ -216,16 +224,6 @@ Public Class tb_Version_Control_Assembly
         End Try
 
         Return retval
-    End Function
-
-    Private Function DoesAssemblyExist(ByVal Assembly_Name As String) As Boolean
-        Using myConnection As New SqlConnection(WV_ConnectionString)
-            myConnection.Open()
-            Using cmd As New SqlCommand("SELECT COUNT(*) FROM tb_Version_Control_Assembly WHERE Assembly_Name = @Assembly_Name", myConnection)
-                cmd.Parameters.Add("@Assembly_Name", SqlDbType.VarChar, 500).Value = Assembly_Name
-                Return CInt(cmd.ExecuteScalar()) > 0
-            End Using
-        End Using
     End Function
 
     Public Sub DeleteVersion()

@@ -83,72 +83,72 @@ Partial Public Class frmDeposit_WMS
                         If grdOrderItem.Rows(e.RowIndex).Cells("btn_SKU_Popup").Tag <> "NULL" Then
 
                             Using frm_SKU_PopUp As frmProduct_Popup = New frmProduct_Popup(frmProduct_Popup.enuOperation_Type.Receive, _CustomerIndex)
-                            frm_SKU_PopUp.ShowDialog()
+                                frm_SKU_PopUp.ShowDialog()
 
-                            'Validate Empty or null object
-                            If frm_SKU_PopUp.Sku_ID = "" Then
-                                Exit Sub
-                            Else
+                                'Validate Empty or null object
+                                If frm_SKU_PopUp.Sku_ID = "" Then
+                                    Exit Sub
+                                Else
 
-                                If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value IsNot Nothing Then
+                                    If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value IsNot Nothing Then
 
-                                    ' Stored balance records are checked and re-pointed only when
-                                    ' the chosen SKU differs from the row's current SKU index.
-                                    If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value <> frm_SKU_PopUp.Sku_Index Then
+                                        ' Stored balance records are checked and re-pointed only when
+                                        ' the chosen SKU differs from the row's current SKU index.
+                                        If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value <> frm_SKU_PopUp.Sku_Index Then
 
-                                        Dim tmp As New OrderTransaction(OrderTransaction.enuOperation_Type.DELETE)
+                                            Dim tmp As New OrderTransaction(OrderTransaction.enuOperation_Type.DELETE)
 
-                                        ' A missing OrderItem_Index compares equal to "" in VB, so
-                                        ' unsaved rows skip the put-away check and go straight to
-                                        ' the balance lookup.
-                                        If Not grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value = "" Then
-                                            ' Once items of this line are stored in a location,
-                                            ' the SKU may not be changed, and the row is left as
-                                            ' it was.
-                                            If tmp.isItemLocation(CStr(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value)) Then
+                                            ' A missing OrderItem_Index compares equal to "" in VB, so
+                                            ' unsaved rows skip the put-away check and go straight to
+                                            ' the balance lookup.
+                                            If Not grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value = "" Then
+                                                ' Once items of this line are stored in a location,
+                                                ' the SKU may not be changed, and the row is left as
+                                                ' it was.
+                                                If tmp.isItemLocation(CStr(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value)) Then
 
-                                                MessageBox.Show("ไม่สามารถเปลี่ยนข้อมูล SKU ได้ เนื่องจากสินค้ามีการจัดเก็บแล้วกรุณาตรวจสอบสินค้าในคลัง", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                                                tmp = Nothing
-                                                Exit Sub
+                                                    MessageBox.Show("ไม่สามารถเปลี่ยนข้อมูล SKU ได้ เนื่องจากสินค้ามีการจัดเก็บแล้วกรุณาตรวจสอบสินค้าในคลัง", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                                    tmp = Nothing
+                                                    Exit Sub
+                                                End If
+
+                                            End If
+                                            'Check Transection
+                                            If grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value Is Nothing Then
+                                                ' A row without an OrderItem_Index is matched by its
+                                                ' grid row index, so its balance records line up with
+                                                ' the grid only while row positions stay unchanged.
+                                                _tmpD_location.GetAllAsDataTable(" AND OrderItem_Index = '" & grdOrderItem.CurrentRow.Index & "' AND Order_Index = '" & Replace(Me._order_index, "'", "''") & "'")
+                                            Else
+                                                _tmpD_location.GetAllAsDataTable(" AND OrderItem_Index = '" & Replace(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value.ToString(), "'", "''") & "' AND Order_Index = '" & Replace(Me._order_index, "'", "''") & "'")
                                             End If
 
+                                            With _tmpD_location.GetDataTable
+
+                                                ' UpdateSKU runs only when balance records exist for
+                                                ' this order item.
+                                                If .Rows.Count > 0 Then
+                                                    With _tmpD_location
+                                                        If grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value Is Nothing Then
+                                                            .UpdateSKU(grdOrderItem.CurrentRow.Index, frm_SKU_PopUp.Sku_Index, Me._order_index)
+                                                        Else
+                                                            .UpdateSKU(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value, frm_SKU_PopUp.Sku_Index, Me._order_index)
+                                                        End If
+
+                                                    End With
+                                                End If
+                                            End With
+
                                         End If
-                                        'Check Transection
-                                        If grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value Is Nothing Then
-                                            ' A row without an OrderItem_Index is matched by its
-                                            ' grid row index, so its balance records line up with
-                                            ' the grid only while row positions stay unchanged.
-                                            _tmpD_location.GetAllAsDataTable(" AND OrderItem_Index = '" & grdOrderItem.CurrentRow.Index & "' AND Order_Index = '" & Replace(Me._order_index, "'", "''") & "'")
-                                        Else
-                                            _tmpD_location.GetAllAsDataTable(" AND OrderItem_Index = '" & Replace(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value.ToString(), "'", "''") & "' AND Order_Index = '" & Replace(Me._order_index, "'", "''") & "'")
-                                        End If
 
-                                        With _tmpD_location.GetDataTable
+                                        grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value = frm_SKU_PopUp.Sku_ID
 
-                                            ' UpdateSKU runs only when balance records exist for
-                                            ' this order item.
-                                            If .Rows.Count > 0 Then
-                                                With _tmpD_location
-                                                    If grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value Is Nothing Then
-                                                        .UpdateSKU(grdOrderItem.CurrentRow.Index, frm_SKU_PopUp.Sku_Index, Me._order_index)
-                                                    Else
-                                                        .UpdateSKU(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value, frm_SKU_PopUp.Sku_Index, Me._order_index)
-                                                    End If
-
-                                                End With
-                                            End If
-                                        End With
+                                    Else
+                                        grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value = frm_SKU_PopUp.Sku_ID
 
                                     End If
 
-                                    grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value = frm_SKU_PopUp.Sku_ID
-
-                                Else
-                                    grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value = frm_SKU_PopUp.Sku_ID
-
                                 End If
-
-                            End If
                             End Using
 
                         End If

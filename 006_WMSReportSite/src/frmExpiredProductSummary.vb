@@ -115,7 +115,7 @@ Public Class frmExpiredProductSummary
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         Dim pintDays As Integer
         If chkAgeRemain.Checked AndAlso Not (Integer.TryParse(txtStartDateExp.Text.Trim, pintDays) AndAlso Integer.TryParse(txtEndDateExp.Text.Trim, pintDays)) Then
-            MessageBox.Show("Please enter the remaining days as whole numbers.")
+            W_Language.W_MSG_Information("กรุณากรอกตัวเลขเท่านั้น")
             Exit Sub
         End If
         Dim pfrmReportViewer As New frmReportViewerMain

@@ -282,6 +282,35 @@ Public Class Part004Tests
         Assert.Equal("2", Scalar("SELECT COUNT(*) FROM tb_Order WHERE Ref_No2 = '" & mawb & "'"))
     End Sub
 
+    ''' <summary>A receive document type with its item status, named key; with a SKU, also a SKU and its package
+    ''' (one piece a package) of that name.</summary>
+    Private Shared Sub SeedReceiving(key As String, withSku As Boolean)
+        Dim statements As New List(Of String) From {
+            "INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & key & "', 'G', 'Good', 0)",
+            "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & key & "', '!" & key & "', 'Receive', 1, '" & key & "', 0)",
+            "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & key & "', '" & key & "', 1, 0)"}
+        If withSku Then
+            statements.Add("INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, Dimension_Wd, Dimension_Len, Dimension_Hi, status_id) VALUES ('" & key & "', 'P', 'Piece', 1, 1, 1, 1, 0)")
+            statements.Add("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Item_Package_index, Unit_Weight, Unit_Volume, status_id) VALUES ('" & key & "', '" & key & "', 'Item', '" & key & "', '" & key & "', 1, 1, 0)")
+            statements.Add("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & key & "', '" & key & "', '" & key & "', 1, 0)")
+        End If
+        For Each Statement As String In statements
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+    End Sub
+
+    ''' <summary>Types the SKU id on the receiving screen's first line, as a user does, and gives back the line grid.</summary>
+    Private Shared Function TypedOnTheFirstLine(frm As Form, sku As String) As DataGridView
+        Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+        grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+        grd.BeginEdit(True)
+        grd.EditingControl.Text = sku
+        grd.EndEdit()
+        Application.DoEvents()
+        Return grd
+    End Function
+
     ''' <summary>Runs the action on its own STA thread: the screen shows its errors in a message box, where a stop
     ''' can't hold the tests.</summary>
     Private Shared Sub OnScreen(action As Action)
@@ -303,26 +332,13 @@ Public Class Part004Tests
     <Fact>
     Public Sub ReceivingForm_FillsALineTypedOnItsNewRow_WithTheLinesOwnPackageCell()
         Dim sku = "T004S" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('T004IS', 'G4', 'Good', 0)",
-                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('T004DT', '!004', 'Receive', 1, 'T004IS', 0)",
-                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('T004DT', 'T004IS', 1, 0)",
-                         "INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, Dimension_Wd, Dimension_Len, Dimension_Hi, status_id) VALUES ('T004PK', 'P4', 'Piece', 1, 1, 1, 1, 0)",
-                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Item_Package_index, Unit_Weight, Unit_Volume, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 'T004PK', 'T004PK', 1, 1, 0)",
-                         "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & sku & "', '" & sku & "', 'T004PK', 1, 0)"}
-            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
-            db.EXEC_Command()
-        Next
+        SeedReceiving(sku, True)
         OnScreen(Sub()
                      Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
                          frm.Show()
-                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
-                         grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
-                         grd.BeginEdit(True)
-                         grd.EditingControl.Text = sku
-                         grd.EndEdit()
-                         Application.DoEvents()
+                         Dim grd = TypedOnTheFirstLine(frm, sku)
                          Assert.Equal(sku, CStr(grd.Rows(0).Cells("col_SKU_Index").Value))
-                         Assert.Equal("T004PK", CStr(grd.Rows(0).Cells("cbo_Receive_Package").Value))
+                         Assert.Equal(sku, CStr(grd.Rows(0).Cells("cbo_Receive_Package").Value))
                          Assert.Equal(grd.Columns.Count, grd.Rows(0).Cells.Count)
                      End Using
                  End Sub)
@@ -331,24 +347,11 @@ Public Class Part004Tests
     <Fact>
     Public Sub ReceivingForm_TheInsertKeysCopy_AddsTheCurrentLineAsANewRow()
         Dim ix = "C" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
-                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
-                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)",
-                         "INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, Dimension_Wd, Dimension_Len, Dimension_Hi, status_id) VALUES ('" & ix & "', 'P', 'Piece', 1, 1, 1, 1, 0)",
-                         "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Item_Package_index, Unit_Weight, Unit_Volume, status_id) VALUES ('" & ix & "', '" & ix & "', 'Item', '" & ix & "', '" & ix & "', 1, 1, 0)",
-                         "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 1, 0)"}
-            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
-            db.EXEC_Command()
-        Next
+        SeedReceiving(ix, True)
         OnScreen(Sub()
                      Using frm As New WMS_ZENVERO_Receive.frmDeposit_WMS(WMS_ZENVERO_Receive.frmDeposit_WMS.enuOperation_Type.ADDNEW)
                          frm.Show()
-                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
-                         grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
-                         grd.BeginEdit(True)
-                         grd.EditingControl.Text = ix
-                         grd.EndEdit()
-                         Application.DoEvents()
+                         Dim grd = TypedOnTheFirstLine(frm, ix)
                          grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
                          frm.RowCopyGrd(grd, -1)
                          Assert.Equal({ix, ix}, {0, 1}.Select(Function(i) CStr(grd.Rows(i).Cells("col_SKU_Index").Value)).ToArray)
@@ -425,12 +428,7 @@ Public Class Part004Tests
     <Fact>
     Public Sub ReceivingForm_AReopenedReceipt_ShowsAnUndatedLine_AndTheWeightsAsTheGrossTotal()
         Dim ix = "U" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        For Each Statement As String In {"INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
-                                         "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
-                                         "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)"}
-            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
-            db.EXEC_Command()
-        Next
+        SeedReceiving(ix, False)
         Dim order As New tb_Order With {.Order_No = ix, .Order_Date = New Date(2024, 5, 2), .Customer_Index = "0010000000001", .DocumentType_Index = ix}
         Dim items As New List(Of tb_OrderItem) From {
             New tb_OrderItem With {.Sku_Index = "SKU0", .Package_Index = "0010000000001", .Qty = 10, .Ratio = 1, .Total_Qty = 10, .Weight_Per_Pck = 1, .Weight = 10, .Seq = 1},

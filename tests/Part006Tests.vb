@@ -38,6 +38,23 @@ Public Class Part006Tests
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(column).Value.ToString).ToArray
     End Function
 
+    ''' <summary>Presses the screen's OK; each modal form it opens is closed and noted: a viewer by the SKUs it shows,
+    ''' a message by its title.</summary>
+    Private Shared Function PressOK(ByVal screen As Form) As String()
+        Dim seen As New List(Of String)
+        Using closer As New Timer With {.Interval = 1000}
+            AddHandler closer.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
+                                            seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
+                                            f.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            Find(Of Button)(screen, "btnOK").PerformClick()
+        End Using
+        Return seen.ToArray
+    End Function
+
     <Fact>
     Public Sub OrderSummary_TheScreensQuery_ViewerShowsTheLiveReceiptsOfTheRange()
         Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('T006O1', 'T006-1', '2031-03-10 09:00:00', 1)")
@@ -99,16 +116,7 @@ Public Class Part006Tests
             Dim seen As New List(Of String)
             For Each customer In {"T006R1", "T006R2"}
                 Find(Of ComboBox)(screen, "cboCustomer").SelectedValue = customer
-                Using closer As New Timer With {.Interval = 1000}
-                    AddHandler closer.Tick, Sub()
-                                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
-                                                    seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
-                                                    f.Close()
-                                                Next
-                                            End Sub
-                    closer.Start()
-                    Find(Of Button)(screen, "btnOK").PerformClick()
-                End Using
+                seen.AddRange(PressOK(screen))
             Next
             Assert.Equal({"T006-R1", "T006-R2"}, seen.ToArray)
         End Using
@@ -121,23 +129,12 @@ Public Class Part006Tests
         Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Customer_Index) VALUES ('T006US1', 'T006-U1', 'T006U1'), ('T006US2', 'T006-U2', 'T006U2')")
         Exec("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_Date, Customer_Index, Status) VALUES ('T006UW1', '2034-05-03', 'T006U1', 2), ('T006UW2', '2034-05-04', 'T006U2', 2)")
         Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Total_Qty) VALUES ('T006UI1', 'T006UW1', 'T006US1', 10), ('T006UI2', 'T006UW2', 'T006US2', 6)")
-        Dim seen As New List(Of String)
         Using screen As New frmABCAnalysis
             ShowWithoutMessages(screen)
             Find(Of DateTimePicker)(screen, "cboStartDate").Value = New Date(2034, 5, 1)
             Find(Of DateTimePicker)(screen, "cboEndDate").Value = New Date(2034, 5, 31)
-            Using closer As New Timer With {.Interval = 1000}
-                AddHandler closer.Tick, Sub()
-                                            For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
-                                                seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
-                                                f.Close()
-                                            Next
-                                        End Sub
-                closer.Start()
-                Find(Of Button)(screen, "btnOK").PerformClick()
-            End Using
+            Assert.Equal({"T006-U1,T006-U2"}, PressOK(screen))
         End Using
-        Assert.Equal({"T006-U1,T006-U2"}, seen.ToArray)
     End Sub
 
     <Fact>

@@ -39,12 +39,13 @@ Public Class frmRecGroupByProduct
     End Sub
     Private Sub OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OK.Click
         Try
-            Dim frmMain As New frmReportViewerMain
-            frmMain.Report_Name = "rptRecGroupByProduct"
-            frmMain.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy")
-            frmMain.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy")
-            frmMain.Document_Index = Set_strSQL()
-            frmMain.ShowDialog()
+            Using frmMain As New frmReportViewerMain
+                frmMain.Report_Name = "rptRecGroupByProduct"
+                frmMain.ParameterRPT_1 = cboStartDate.Value.ToString("dd/MM/yyyy")
+                frmMain.ParameterRPT_2 = cboEndDate.Value.ToString("dd/MM/yyyy")
+                frmMain.Document_Index = Set_strSQL()
+                frmMain.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

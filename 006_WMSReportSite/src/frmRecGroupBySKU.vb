@@ -24,8 +24,8 @@ Public Class frmRecGroupBySKU
                 CboCustomer.DataSource = DT_Cus
                 CboCustomer.DisplayMember = "Customer_Name"
                 CboCustomer.ValueMember = "Customer_Index"
+                CboCustomer.SelectedIndex = 0
             End If
-            CboCustomer.SelectedIndex = 0
         Catch ex As Exception
             Throw ex
         Finally

@@ -82,9 +82,9 @@ Public Class frmReportAudit_Log
         Try
             Dim sWhere As String = ""
             Dim frmReportViewerMain As New frmReportViewerMain
-            ' The end date is pushed to 23:59:00 so rows logged during the last selected day still
-            ' fall inside the range.
-            sWhere = sWhere & " and (Log_Date between   '" & dtpStartDate.Value.ToString("yyyy/MM/dd") & "' and '" & dtpEndDate.Value.ToString("yyyy/MM/dd 23:59:00") & "')"
+            ' The range ends before the start of the day after the end date so rows logged at any
+            ' time during the last selected day still fall inside the range.
+            sWhere = sWhere & " and (Log_Date >= '" & dtpStartDate.Value.ToString("yyyy/MM/dd") & "' and Log_Date < '" & dtpEndDate.Value.Date.AddDays(1).ToString("yyyy/MM/dd") & "')"
 
             ' If the list loaded no rows, SelectedValue is Nothing and the exception is reported
             ' by the Catch below.
@@ -108,6 +108,7 @@ Public Class frmReportAudit_Log
             frmReportViewerMain.ParameterRPT_2 = dtpEndDate.Value.ToString("dd/MM/yyyy")
             frmReportViewerMain.Document_Index = sWhere
             frmReportViewerMain.ShowDialog()
+            frmReportViewerMain.Dispose()
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Information(ex.Message)
         End Try

@@ -76,12 +76,12 @@ Public Class frmReportMaster
 
         strSelect &= " from " & table & " "
 
-        If chkCustomer.Checked = False Then
+        If chkCustomer.Checked = False OrElse gbCustomer.Enabled = False Then
             strCustomer = ""
         Else
             ' Quotes are doubled so a customer index containing an apostrophe stays inside the SQL
             ' literal.
-            Searching_Index = cbCustomer.SelectedValue.ToString.Replace("'", "''")
+            Searching_Index = Convert.ToString(cbCustomer.SelectedValue).Replace("'", "''")
             strCustomer = " and customer_index = '" & Searching_Index & "' "
         End If
 

@@ -165,6 +165,7 @@ Public Class frmReportViewerMain
             '' Gen Report
             Select Case Report_Name
                 Case "rptPO_Receipt_JALRINEX"
+                    mDS = objReportQuery.Report_Master(_Document_Index, "dsPO_Receipt_JALRINEX", "VIEW_JALRINEX_RPT_PO_RECEIPT")
                     If mDS.Tables("VIEW_JALRINEX_RPT_PO_RECEIPT").Rows.Count = 0 Then
                         W_Language.W_MSG_Information_ByIndex(300038)
                         ' Close does not end this method. Execution still falls through to the

@@ -86,7 +86,7 @@ Public Class frmReport_PO_Receipt
                 strWhere &= " AND ((PurchaseOrder_No = '" & strPo_No & "')) "
             End If
             If chkSupplier.Checked = True Then
-                Dim Supplier_Index As String = cboSupplier.SelectedValue.ToString.Replace("'", "''")
+                Dim Supplier_Index As String = Convert.ToString(cboSupplier.SelectedValue).Replace("'", "''")
                 strWhere &= " AND (Supplier_Index  ='" & Supplier_Index & "') "
             End If
 

@@ -94,7 +94,7 @@ Public Class frmSOpendingWithdraw
             'Select Customer
             If Me.chkCustomer.Checked = True Then
 
-                strCustomer = Me.cboCustomer.SelectedValue.ToString
+                strCustomer = Convert.ToString(Me.cboCustomer.SelectedValue)
                 ' Single quotes are doubled so the value stays inside its SQL string literal.
                 strWhereClause = strWhereClause & " AND (Customer_Index  ='" & strCustomer.Replace("'", "''") & "') "
             End If
@@ -102,7 +102,7 @@ Public Class frmSOpendingWithdraw
             'Select Customer_Shipping
             If Me.chkCustomer_Shipping.Checked = True Then
 
-                strCustomerShipping = Me.CboCustomer_Shipping.SelectedValue.ToString
+                strCustomerShipping = Convert.ToString(Me.CboCustomer_Shipping.SelectedValue)
                 strWhereClause = strWhereClause & " AND (Customer_Shipping_Index  ='" & strCustomerShipping.Replace("'", "''") & "') "
             End If
 
@@ -141,6 +141,7 @@ Public Class frmSOpendingWithdraw
         RPT.Document_Index = Set_strSQL()
 
         RPT.ShowDialog()
+        RPT.Dispose()
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click

@@ -124,6 +124,7 @@ Public Class frmSafetyStock
             ' viewer receives the query itself.
             frmRptView.Document_Index = Set_strSQL_MinOrder()
             frmRptView.ShowDialog()
+            frmRptView.Dispose()
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message)
         End Try

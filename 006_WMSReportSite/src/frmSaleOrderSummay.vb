@@ -86,11 +86,11 @@ Public Class frmSaleOrderSummay
             strCriteria += " AND ((SalesOrder_Date >= '" & strStartDate & "') AND (SalesOrder_Date < '" & strEndDate & "'))"
 
             If chkCustomer.Checked Then
-                strCustomer = cboCustomer.SelectedValue.ToString
+                strCustomer = Convert.ToString(cboCustomer.SelectedValue)
                 strCriteria += " AND (Customer_Index  ='" & strCustomer & "') "
             End If
             If chkCustomer_Shipping.Checked = True Then
-                strCustomer_Shipping = CboCustomer_Shipping.SelectedValue.ToString
+                strCustomer_Shipping = Convert.ToString(CboCustomer_Shipping.SelectedValue)
                 strCriteria += " AND (Customer_Shipping_Index  ='" & strCustomer_Shipping & "') "
             End If
             'Set order by

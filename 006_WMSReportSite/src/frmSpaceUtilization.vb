@@ -74,8 +74,8 @@ Public Class frmSpaceUtilization
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        Dim saveDlg As New SaveFileDialog()
         Try
-            Dim saveDlg As New SaveFileDialog()
             saveDlg.Filter = _
                 "Metafiles (*.emf)|*.emf|" + _
                 "Bmp files (*.bmp)|*.bmp|" + _
@@ -102,7 +102,7 @@ Public Class frmSpaceUtilization
                 End If
                 Dim ext As String = path.Substring(index)
                 Dim format As System.Drawing.Imaging.ImageFormat = Nothing
-                Select Case (ext)
+                Select Case (ext.ToLowerInvariant())
                     Case "emf"
                         format = System.Drawing.Imaging.ImageFormat.Emf
                         Me.chartSpaceUtilization.SaveImage(path, format)
@@ -130,9 +130,10 @@ Public Class frmSpaceUtilization
                     img.Dispose()
                 End If
             End If
-            saveDlg.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.ToString)
+        Finally
+            saveDlg.Dispose()
         End Try
     End Sub
 

@@ -106,6 +106,7 @@ Partial Public Class frmStockAgeAnalysis
         ' Document_Index carries the whole SQL text, not a key.
         objfrmReportViewerMain.Document_Index = Set_strSQL()
         objfrmReportViewerMain.ShowDialog()
+        objfrmReportViewerMain.Dispose()
 
     End Sub
 

@@ -73,6 +73,15 @@ Public Class frmStockAge_Analysis
                 sOrder = " WHERE Customer_index = '" & cboCustomer.SelectedValue.ToString & "'"
             End If
 
+            If chkProducttype.Checked Then
+                If sOrder = "" Then
+                    sOrder = " WHERE "
+                Else
+                    sOrder &= " AND "
+                End If
+                sOrder &= "ProductType_Index = '" & Convert.ToString(cboProducttype.SelectedValue) & "'"
+            End If
+
             ' The indexes follow the item order given in the designer, so reordering those items
             ' changes this mapping. The same holds for the two Select Case blocks below.
             Select Case cboTop.SelectedIndex
@@ -188,8 +197,8 @@ Public Class frmStockAge_Analysis
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
 
+        Dim dlg As New SaveFileDialog()
         Try
-            Dim dlg As New SaveFileDialog()
             ' Set filter options and filter index.
             dlg.Filter = "Metafiles (*.emf)|*.emf|Bmp files (*.bmp)|*.bmp|Gif files (*.gif)|*.gif|Jpeg files (*.jpg;*.jpeg)|*.jpg;*.jpeg|Png files (*.png)|*.png|All graphic files (*.emf;*.bmp;*.gif;*.jpg;*.jpeg;*.png)|*.emf;*.bmp;*.gif;*.jpg;*.jpeg;*.png"
             dlg.FilterIndex = lastFilterIndex
@@ -252,13 +261,15 @@ Public Class frmStockAge_Analysis
                     image.Save(fileName, format)
                     ' The image from GetImage is disposed right after saving.
                     image.Dispose()
+                Else
+                    chartStockAge.SaveImage(fileName, format)
                 End If
             End If
-
-            ' Dispose of the dialog.
-            dlg.Dispose()
         Catch ex As Exception
             W_MSG_Error(ex.ToString())
+        Finally
+            ' Dispose of the dialog.
+            dlg.Dispose()
         End Try
 
 

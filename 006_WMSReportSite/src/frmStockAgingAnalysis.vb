@@ -109,10 +109,12 @@ Public Class frmStockAgingAnalysis
             frm.Interval4 = "> " & dt.Rows(0)("Interval3").ToString & Pack
         End If
 
-        frm.PCusName = cbCustomer.Text
+        frm.PCusName = ""
+        If chkCustomer.Checked Then frm.PCusName = cbCustomer.Text
         ' Document_Index carries the full SQL text for the viewer to run.
         frm.Document_Index = Set_strSQL()
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 

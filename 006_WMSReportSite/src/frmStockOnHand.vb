@@ -298,7 +298,7 @@ Partial Public Class frmStockOnHand
         If Not chkCustomer.Checked Then
             strWhere1 = ""
         Else
-            Dim val As String = cbCustomer.SelectedValue.ToString
+            Dim val As String = Convert.ToString(cbCustomer.SelectedValue)
             strWhere1 = " AND (tb_LocationBalance.Order_Index IN (SELECT Order_Index FROM tb_Order WHERE Customer_Index = '" & val & "')) "
         End If
 

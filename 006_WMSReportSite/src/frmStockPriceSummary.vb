@@ -121,7 +121,7 @@ Public Class frmStockPriceSummary
         statement = "  where 1=1 "
 
         If chkCustomer.Checked Then
-            Dim iCustomerIndex As String = cbCustomer.SelectedValue.ToString
+            Dim iCustomerIndex As String = Convert.ToString(cbCustomer.SelectedValue)
             ' Single quotes are doubled so the value stays inside the quoted literal.
             statement &= " AND (tb_Order.Customer_Index = '" & iCustomerIndex.Replace("'", "''") & "') "
         End If

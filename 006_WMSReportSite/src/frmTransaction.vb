@@ -99,7 +99,7 @@ Public Class frmTransaction
         tem = ""
 
         strSQL = "SELECT * FROM View_Tran_Card "
-        StrSQLTem = "WHERE (Customer_Index ='" & cbCustomer.SelectedValue.ToString().Replace("'", "''") & "') "
+        StrSQLTem = "WHERE (Customer_Index ='" & Convert.ToString(cbCustomer.SelectedValue).Replace("'", "''") & "') "
 
         If chbSearchBy1.Checked() = True Then
             Dim strKey As String = txtSearchKey1.Text.Trim().Replace("'", "''")
@@ -117,8 +117,8 @@ Public Class frmTransaction
 
         'เงือนไขการค้นหา
         Dim strSTartDate, strEndDate As String
-        strSTartDate = Format(dtStartDate.Value, "MM/dd/yyyy").ToString
-        strEndDate = Format(dtEndDate.Value, "MM/dd/yyyy").ToString
+        strSTartDate = dtStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+        strEndDate = dtEndDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         Tran_date = " AND (Transation_date BETWEEN '" & strSTartDate & "' AND '" & strEndDate & "')"
 

@@ -101,6 +101,7 @@ Public Class frmTransferCodeSummary
         ' Document_Index carries the full SELECT statement built by Set_strSQL, not an index.
         objFrmReportRecive.Document_Index = Set_strSQL()
         objFrmReportRecive.ShowDialog()
+        objFrmReportRecive.Dispose()
     End Sub
 
     Private Sub chkCustomer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustomer.CheckedChanged

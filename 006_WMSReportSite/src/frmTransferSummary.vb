@@ -263,6 +263,14 @@ Public Class frmTransferSummary
 
     End Sub
 
+    Private Sub cboFromStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFromStore.SelectionChangeCommitted
+        Set_cbFromRoom()
+    End Sub
+
+    Private Sub cboToStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboToStore.SelectionChangeCommitted
+        Set_cbToRoom()
+    End Sub
+
     Public Sub Set_cbDocumentType()
         Dim obj As New SQLCommands
         Dim dt As New DataTable
@@ -313,8 +321,13 @@ Public Class frmTransferSummary
         rpt.ParameterRPT_1 = dtStartDate.Value.ToString("dd/MM/yyyy")
         rpt.ParameterRPT_2 = dtEndDate.Value.ToString("dd/MM/yyyy")
         rpt.Document_Index = Set_strSQL()
+        If chbSearchBy1.Checked AndAlso txtSearchKey1.Text.Trim = "" Then
+            rpt.Dispose()
+            Exit Sub
+        End If
 
         rpt.ShowDialog()
+        rpt.Dispose()
     End Sub
 #End Region
 
@@ -494,7 +507,7 @@ Public Class frmTransferSummary
             strSearch = txtSearchKey1.Text.Trim
 
             If strSearch = "" Then
-                MessageBox.Show("กรุณากรอกข้อมูลลงในช่องว่าง", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                result = MessageBox.Show("กรุณากรอกข้อมูลลงในช่องว่าง", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If result = DialogResult.OK Then
                     txtSearchKey1.Focus()
                 End If

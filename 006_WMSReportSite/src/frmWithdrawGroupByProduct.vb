@@ -8,8 +8,8 @@ Public Class frmWithdrawGroupByProduct
         l = Nothing
 
         LoadCboCustomer()
-        ' This needs at least one customer row, or setting the index throws.
-        cboCustomer.SelectedIndex = 0
+        ' Setting the index needs at least one customer row.
+        If cboCustomer.Items.Count > 0 Then cboCustomer.SelectedIndex = 0
         cbSortBy.SelectedIndex = 0
     End Sub
     Private Sub LoadCboCustomer()
@@ -51,6 +51,7 @@ Public Class frmWithdrawGroupByProduct
             frmViewr.Document_Index = Set_strSQL()
 
             frmViewr.ShowDialog()
+            frmViewr.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

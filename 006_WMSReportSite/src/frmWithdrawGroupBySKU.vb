@@ -27,8 +27,8 @@ Public Class frmWithdrawGroupBySKU
                 CboCustomer.DataSource = objdt
                 CboCustomer.DisplayMember = "Customer_Name"
                 CboCustomer.ValueMember = "Customer_Index"
+                CboCustomer.SelectedIndex = 0
             End If
-            CboCustomer.SelectedIndex = 0
         Catch ex As Exception
             Throw ex
         Finally

@@ -122,7 +122,7 @@ Public Class frmWithdrawLocation
         Dim ms_Room As New ms_Room(ms_Room.enuOperation_Type.SelectALL)
         Dim Dt As New DataTable
         Try
-            ' Rooms are loaded once, for the warehouse selected at load time.
+            ' Rooms are loaded for the warehouse currently selected in cbStore.
             ms_Room.SelectByWareHouse(cbStore.SelectedValue.ToString)
             Dt = ms_Room.DataTable
 
@@ -283,6 +283,7 @@ Public Class frmWithdrawLocation
         ' ShowDialog blocks until the viewer closes, and the filter form stays open for another
         ' run.
         ReportViewerMain.ShowDialog()
+        ReportViewerMain.Dispose()
     End Sub
 
     Private Sub chkCustomer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCustomer.CheckedChanged
@@ -304,6 +305,10 @@ Public Class frmWithdrawLocation
             cbStore.Enabled = False
             cbRoom.Enabled = False
         End If
+    End Sub
+
+    Private Sub cbStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbStore.SelectionChangeCommitted
+        Set_ComboRoom()
     End Sub
 
     Private Sub chkZone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkZone.CheckedChanged

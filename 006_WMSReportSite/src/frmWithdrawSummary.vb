@@ -139,9 +139,7 @@ Public Class frmWithdrawSummary
 
         If chkCustomer.Checked = True Then
             Dim Customer_Index As String
-            ' A checked filter reads SelectedValue, so its combo must have been bound by
-            ' FromSetting.
-            Customer_Index = cbCustomer.SelectedValue.ToString
+            Customer_Index = Convert.ToString(cbCustomer.SelectedValue)
             ' Single quotes are doubled so the value stays inside the SQL string literal.
             strSQL_Where &= " AND (Customer_Index = '" & Customer_Index.Replace("'", "''") & "') "
         End If
@@ -217,6 +215,7 @@ Public Class frmWithdrawSummary
                 ' Document_Index carries the full SQL text for the report, not an index.
                 .Document_Index = Set_strSQL()
                 .ShowDialog()
+                .Dispose()
             End With
         Else
             With New frmReportViewerMain
@@ -225,6 +224,7 @@ Public Class frmWithdrawSummary
                 .ParameterRPT_2 = dtEndDate.Value.ToString("dd/MM/yyyy")
                 .Document_Index = Set_strSQL()
                 .ShowDialog()
+                .Dispose()
             End With
         End If
     End Sub

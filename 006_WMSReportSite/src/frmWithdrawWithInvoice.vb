@@ -118,9 +118,8 @@ Public Class frmWithdrawWithInvoice
         If chkCustomer.Checked = True Then
             Dim strCustomer As String
 
-            ' Single quotes are doubled so the value stays inside the SQL literal. A checked
-            ' filter needs a selected value in its list.
-            strCustomer = cbCustomer.SelectedValue.ToString().Replace("'", "''")
+            ' Single quotes are doubled so the value stays inside the SQL literal.
+            strCustomer = Convert.ToString(cbCustomer.SelectedValue).Replace("'", "''")
 
             strWhere = strWhere + " AND (Customer_Index = '" & strCustomer & "') "
         End If

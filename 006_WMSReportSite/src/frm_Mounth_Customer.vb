@@ -109,9 +109,9 @@ Public Class frm_Mounth_Customer
 
         Else
 
-            ' This needs a customer selected. With none, SelectedValue is Nothing and ToString
-            ' throws.
-            ListCus = cbCustomer.SelectedValue.ToString
+            ' This needs a customer selected. With none, SelectedValue is Nothing and the filter
+            ' matches no customer.
+            ListCus = Convert.ToString(cbCustomer.SelectedValue)
 
             ' There are no wildcards, so LIKE matches the whole index unless the value holds % or
             ' _.

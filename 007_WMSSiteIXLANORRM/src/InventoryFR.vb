@@ -92,6 +92,10 @@ Public Class InventoryFR
 
         Catch ex As Exception
             Throw ex
+        Finally
+            da.Dispose()
+            cmd.Dispose()
+            cn.Dispose()
         End Try
 
         If dtList Is Nothing OrElse dtList.Rows.Count <= 0 Then

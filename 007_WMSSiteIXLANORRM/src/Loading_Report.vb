@@ -109,7 +109,7 @@ Public Class Loading_Report
             Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim Configuration As New config_Report
             Select Case _Report_Name.ToUpper
-                Case "SO_PRINTOUT", "RESERVE_PRINTOUT", "WTH_PRINTOUTROUTE", "WTH_PRINTOUTSO", "WTH_PRINTOUT", "WTH_PRINTOUTSO1", "DELIVERYNOTE_PRINTOUT", "TRANSPORT_PRINTOUT", "TO_PRINTOUT", "ORD_PRINTOUT", "RECEIPT_PRINTOUT", "ORD_PRINTOUTPUTAWAY", "TRANSPORTSO_ROUTE"
+                Case "SO_PRINTOUT", "RESERVE_PRINTOUT", "WTH_PRINTOUTROUTE", "WTH_PRINTOUTSO", "WTH_PRINTOUT", "WTH_PRINTOUTSO1", "DELIVERYNOTE_PRINTOUT", "TO_PRINTOUT", "ORD_PRINTOUT", "RECEIPT_PRINTOUT", "ORD_PRINTOUTPUTAWAY", "TRANSPORTSO_ROUTE"
                     rpt = Configuration.GetReportInfo(_Report_Name, _Report_Condition)
                 Case "TRANSPORTMANIFEST_PRINTOUT"
                     Dim DsTransportManifest As New DataSet()
@@ -127,7 +127,7 @@ Public Class Loading_Report
                     If dt_Temp.Rows.Count > 0 Then
                         For i As Integer = 0 To dt_Temp.Rows.Count - 1
                             clsgenTransportManifestBarcode.GenBarcode(CStr(dt_Temp.Rows(i).Item("SalesOrder_No")))
-                            dt_Temp.Rows(i).Item("Pic_SO_Barcode") = ConvertFilePathToByte(Application.StartupPath & "\" & dt_Temp.Rows(i).Item("SalesOrder_No").ToString().Replace("/", "").Replace(":", "").Replace("*", "").Replace("?", "").Replace("<", "").Replace("<", "").Replace("|", "") _
+                            dt_Temp.Rows(i).Item("Pic_SO_Barcode") = ConvertFilePathToByte(Application.StartupPath & "\" & dt_Temp.Rows(i).Item("SalesOrder_No").ToString().Replace("/", "").Replace(":", "").Replace("*", "").Replace("?", "").Replace("<", "").Replace(">", "").Replace("|", "") _
                                                   & ".bmp")
                         Next
                     End If

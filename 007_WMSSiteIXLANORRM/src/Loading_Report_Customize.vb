@@ -39,9 +39,9 @@ Public Class Loading_Report_Customize
                     iSQLString = iSQLString & " FROM VIEW_TransportCharge_ByFuelRate_CBM_Top CBM_Top"
                     iSQLString = iSQLString & " WHERE Price_Start <= " & FuelPrice & " And Price_End >= " & FuelPrice
                     If chkDateDocType = 1 Then
-                        iSQLString = iSQLString & " AND  CBM_Top.SalesOrder_Date BETWEEN '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        iSQLString = iSQLString & " AND  CBM_Top.SalesOrder_Date >= '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.SalesOrder_Date < '" & endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     Else
-                        iSQLString = iSQLString & "  AND CBM_Top.Time_DeliveryToDestination BETWEEN '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        iSQLString = iSQLString & "  AND CBM_Top.Time_DeliveryToDestination >= '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.Time_DeliveryToDestination < '" & endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     End If
 
                     iOrderBYString = " GROUP BY TransportJobType_Desc, SalesOrder_No, TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Time_DeliveryToDestination, Time_DocReturnedToSource"
@@ -54,9 +54,9 @@ Public Class Loading_Report_Customize
                     iSQLString = iSQLString & " FROM VIEW_TransportCharge_ByFuelRate_Trip_Top  Trip_Top"
                     iSQLString = iSQLString & " WHERE Price_Start <= " & FuelPrice & " And Price_End >= " & FuelPrice
                     If chkDateDocType = 1 Then
-                        iSQLString = iSQLString & " AND  Trip_Top.SalesOrder_Date BETWEEN '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        iSQLString = iSQLString & " AND  Trip_Top.SalesOrder_Date >= '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.SalesOrder_Date < '" & endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     Else
-                        iSQLString = iSQLString & "  AND Trip_Top.Time_DeliveryToDestination BETWEEN '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        iSQLString = iSQLString & "  AND Trip_Top.Time_DeliveryToDestination >= '" & startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.Time_DeliveryToDestination < '" & endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     End If
 
                     iOrderBYString = iOrderBYString & " GROUP BY TransportJobType_Desc, SalesOrder_No + ' (' + Convert(varchar,Count_SO) + ')', TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Total_Charge, Time_DeliveryToDestination, Time_DocReturnedToSource"
@@ -77,6 +77,7 @@ Public Class Loading_Report_Customize
             Throw ex
         Finally
             iSQLString = ""
+            disconnectDB()
         End Try
 
     End Function
@@ -136,6 +137,8 @@ Public Class Loading_Report_Customize
             DataAdapter.Fill(DS, "VIEW_SHARP_CDC_RPT_TRANSPORTMANIFEST")
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
         Return DS
     End Function

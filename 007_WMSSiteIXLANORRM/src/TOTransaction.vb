@@ -391,7 +391,7 @@ Public Class TOTransaction
             audit.Document_Index = _newSaleOrder_Index
             audit.Document_No = CType(_objSaleOrder, tb_SalesOrder).SalesOrder_No
             audit.Ref_No1 = CType(_objSaleOrder, tb_SalesOrder).Str1
-            audit.Ref_No1 = CType(_objSaleOrder, tb_SalesOrder).Str2
+            audit.Ref_No2 = CType(_objSaleOrder, tb_SalesOrder).Str2
             audit.Insert(Sy_Audit_Log.Log_Type.Create_SO)
 
             ' This second pass runs after the renumbering and is not affected by it, because it
@@ -892,6 +892,8 @@ Public Class TOTransaction
 
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
     ''' <summary>
@@ -988,7 +990,7 @@ Public Class TOTransaction
                 ' The lines are read after being set to -1, so the status change does not drop any
                 ' of them from the reversal.
                 For Each dr As DataRow In _mdatatable.Rows
-                    If dr("DocumentProcess") <> "" Then
+                    If dr("DocumentProcess").ToString <> "" Then
                         _strSql = " UPDATE tb_SalesOrderItem SET  "
                         ' Example: a plan line with Qty_Withdraw 65 and a cancelled line of Qty 25
                         ' ends at 40.
@@ -1136,6 +1138,8 @@ Public Class TOTransaction
             Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
     ''' <summary>
@@ -1164,6 +1168,8 @@ Public Class TOTransaction
 
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 #End Region

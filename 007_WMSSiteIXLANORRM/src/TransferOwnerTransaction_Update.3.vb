@@ -121,7 +121,7 @@ Partial Public Class TransferOwnerTransaction_Update
                             Me.SetEXEC_TYPE = DBType_SQLServer.EXEC.EXEC_Command
                             Me.EXEC_Command()
 
-                        ElseIf Qty_Withdraw < Total_Qty Then 'close
+                        ElseIf Qty_Withdraw <= Total_Qty Then 'close
                             strSQL = " UPDATE  tb_Packing"
                             strSQL &= " SET Status = 6  "
                             strSQL &= " WHERE Packing_Index ='" & Replace(PlanDocument_Index, "'", "''") & "'"

@@ -115,6 +115,8 @@ Partial Public Class TransferOwnerTransaction_Update
                     str_TransferCodeLocation_Index = l_drTFC("TransferCodeLocation_Index").ToString
                     str_LocationBalance_Index = l_drTFC("LocationBalance_Index").ToString
                     str_OldPackage_Index = l_drTFC("Package_Index").ToString
+                    lstr_LocationBalance_Index = str_LocationBalance_Index
+                    lstr_Tag_No = Tag_No
                     str_Maxpackage = ""
                     l_obj_SKURatio = New WMS_STD_Master_Datalayer.ms_SKURatio(WMS_STD_Master_Datalayer.ms_SKURatio.enuOperation_Type.Browse)
 
@@ -177,8 +179,7 @@ Partial Public Class TransferOwnerTransaction_Update
                     Me.DataAdapter.Fill(Me.DS, "LB")
                     ' When no balance row matches, no balance, location or status update happens,
                     ' but both log rows are still written below. lstr_Tag_No and
-                    ' lstr_LocationBalance_Index then keep the values from an earlier row, or ""
-                    ' on the first row.
+                    ' lstr_LocationBalance_Index then keep this row's source tag and balance index.
                     If DS.Tables("LB").Rows.Count > 0 Then
                         Dim l_drLB As DataRow = Me.DS.Tables("LB").Rows(0)
                         ' Exact equality decides the branch. If the whole balance moves, the
@@ -415,10 +416,9 @@ Partial Public Class TransferOwnerTransaction_Update
                                 .Parameters.Add("@Lot_No", SqlDbType.VarChar, 50).Value = l_drLB("Lot_No").ToString()
                                 .Parameters.Add("@Location_Index", SqlDbType.VarChar, 13).Value = l_drTFC("To_Location_Index").ToString()
                                 .Parameters.Add("@Location_Index_Begin", SqlDbType.VarChar, 13).Value = l_drTFC("From_Location_Index").ToString()
-                                ' The new balance row keeps the source Tag_No. The newly generated
-                                ' tag number goes only to tb_Tag, the inbound log and the asset
-                                ' balance.
-                                .Parameters.Add("@Tag_No", SqlDbType.VarChar, 50).Value = Tag_No
+                                ' The new balance row takes the newly generated tag number, as do
+                                ' tb_Tag, the inbound log and the asset balance.
+                                .Parameters.Add("@Tag_No", SqlDbType.VarChar, 50).Value = lstr_Tag_No
                                 .Parameters.Add("@PLot", SqlDbType.VarChar, 50).Value = l_drLB("PLot").ToString()
                                 .Parameters.Add("@ItemStatus_Index", SqlDbType.VarChar, 13).Value = l_drTFC("New_ItemStatus_Index").ToString()
                                 ' The Begin columns start equal to the moved amounts, and
@@ -451,7 +451,7 @@ Partial Public Class TransferOwnerTransaction_Update
                                 ' This is the package mapped from the new SKU above, not the
                                 ' source row's package.
                                 .Parameters.Add("@Package_Index", SqlDbType.VarChar, 50).Value = str_Maxpackage
-                                .Parameters.Add("@Qty_Recieve_Package", SqlDbType.Float, 8).Value = l_drTFC("Total_Qty")
+                                .Parameters.Add("@Qty_Recieve_Package", SqlDbType.Float, 8).Value = ldbl_Qty
 
                             End With
                             SetSQLString = l_strSQL
@@ -524,7 +524,7 @@ Partial Public Class TransferOwnerTransaction_Update
                         l_CalBalance = New WMS_STD_Master_Datalayer.CalculateBalance
                         ' Only the source balance row is recalculated here. On a full move that is
                         ' the moved row. On a split, the new row keeps Qty_Recieve_Package as
-                        ' inserted, which is the base quantity Total_Qty, not the package count.
+                        ' inserted, which is the package count ldbl_Qty.
                         l_CalBalance.setQty_Recieve_Package(Me.Connection, l_Sqltran, l_drLB("LocationBalance_Index").ToString)
                         l_CalBalance = Nothing
 
@@ -731,8 +731,8 @@ Partial Public Class TransferOwnerTransaction_Update
                     l_Avg_Last = New WMS_STD_Master_Datalayer.CalculateBalance
                     ' Unlike the outbound figures, these inbound balances are not clamped at zero.
                     ' They still query the old SKU. Only the status-level queries switch to the
-                    ' new status, and the per-location ones stay at the source location with the
-                    ' old status.
+                    ' new status, and the per-location ones use the destination location with the
+                    ' new status.
                     ldbl_Bal = l_Avg_Last.getQty_Sku_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index)
                     ldbl_Bal_PLot = l_Avg_Last.getQty_PLot_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index, ToPLot)
                     ldbl_Bal_ItemStatus = l_Avg_Last.getQty_ItemStatus_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index, ToPLot, NewStatus)
@@ -746,11 +746,11 @@ Partial Public Class TransferOwnerTransaction_Update
                     ldbl_Volume_ItemStatus = l_Avg_Last.getVolume_ItemStatus_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index, ToPLot, NewStatus)
 
                     ldbl_Bal_Location = l_Avg_Last.getQty_Sku_Location_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index,
-                                                                            l_drTFC("From_Location_Index").ToString)
+                                                                            l_drTFC("To_Location_Index").ToString)
                     ldbl_Bal_PLot_Location = l_Avg_Last.getQty_PLot_Location_Bal(Me.Connection, l_Sqltran, ToCustomer_Index, OldSku_Index,
-                                                                                  ToPLot, l_drTFC("From_Location_Index").ToString)
+                                                                                  ToPLot, l_drTFC("To_Location_Index").ToString)
                     ldbl_Bal_ItemStatus_Location = l_Avg_Last.getQty_ItemStatus_Location_Bal(Me.Connection, l_Sqltran, ToCustomer_Index,
-                                                                                              OldSku_Index, ToPLot, OldStatus, l_drTFC("From_Location_Index").ToString)
+                                                                                              OldSku_Index, ToPLot, NewStatus, l_drTFC("To_Location_Index").ToString)
                     l_Avg_Last = Nothing
 
                     l_strSQL = " INSERT INTO tb_Transaction    "
@@ -923,13 +923,12 @@ Partial Public Class TransferOwnerTransaction_Update
                             .Parameters.Add("@Str3", SqlDbType.NVarChar, 100).Value = l_drTFC("Str3").ToString
                             .Parameters.Add("@Str4", SqlDbType.NVarChar, 100).Value = l_drTFC("Str4").ToString
                             .Parameters.Add("@Str5", SqlDbType.NVarChar, 100).Value = l_drTFC("Str5").ToString
-                            ' The Flo values are passed as text and converted when the command
-                            ' runs, so these columns must hold numbers.
-                            .Parameters.Add("@Flo1", SqlDbType.Float, 8).Value = l_drTFC("Flo1").ToString
-                            .Parameters.Add("@Flo2", SqlDbType.Float, 8).Value = l_drTFC("Flo2").ToString
-                            .Parameters.Add("@Flo3", SqlDbType.Float, 8).Value = l_drTFC("Flo3").ToString
-                            .Parameters.Add("@Flo4", SqlDbType.Float, 8).Value = l_drTFC("Flo4").ToString
-                            .Parameters.Add("@Flo5", SqlDbType.Float, 8).Value = l_drTFC("Flo5").ToString
+                            ' The Flo values are passed as they are, so a null is written as NULL.
+                            .Parameters.Add("@Flo1", SqlDbType.Float, 8).Value = l_drTFC("Flo1")
+                            .Parameters.Add("@Flo2", SqlDbType.Float, 8).Value = l_drTFC("Flo2")
+                            .Parameters.Add("@Flo3", SqlDbType.Float, 8).Value = l_drTFC("Flo3")
+                            .Parameters.Add("@Flo4", SqlDbType.Float, 8).Value = l_drTFC("Flo4")
+                            .Parameters.Add("@Flo5", SqlDbType.Float, 8).Value = l_drTFC("Flo5")
                             .Parameters.Add("@Tag_No", SqlDbType.NVarChar, 50).Value = lstr_Tag_No
                             .Parameters.Add("@Asset_No", SqlDbType.NVarChar, 50).Value = l_drTFC("Asset_No").ToString
                             .Parameters.Add("@ReserveQty", SqlDbType.Float, 8).Value = CDbl(l_drTFC("Total_Qty").ToString)
@@ -963,17 +962,16 @@ Partial Public Class TransferOwnerTransaction_Update
             ' transaction no longer has a connection.
             Try
                 l_Sqltran.Rollback()
-                Throw ex
             Catch SQLex As SqlClient.SqlException
                 If l_Sqltran.Connection Is Nothing = False Then
                     Throw SQLex
                 End If
             End Try
+            Throw ex
         Finally
             ' The connection is closed on every path, including after commit and after rollback.
             Call disconnectDB()
         End Try
-        ' This is reached only when the exception path ends without rethrowing.
         Return ""
     End Function
 

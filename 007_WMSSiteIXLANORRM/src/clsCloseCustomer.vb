@@ -58,7 +58,7 @@ Public Class clsCloseCustomer
                     .Add("@Customer_Index", SqlDbType.VarChar, 13).Value = item.Customer_Index
                     .Add("@status_id", SqlDbType.Int, 2).Value = item.Status
                 End With
-                SetCommandType = enuCommandType.StoreProcedure
+                SetCommandType = enuCommandType.Text
                 SetEXEC_TYPE = EXEC.ExecuteNonQuery
                 EXEC_Command()
             Next

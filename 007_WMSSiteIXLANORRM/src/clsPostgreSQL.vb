@@ -84,7 +84,9 @@ strWhere & " "
             srcSO = New DataSet
 
             Dim dlg As New OpenFileDialog
-            dlg.ShowDialog()
+            If dlg.ShowDialog() <> DialogResult.OK Then
+                Return ValueDataSet
+            End If
 
             Dim path As String = dlg.FileName
 

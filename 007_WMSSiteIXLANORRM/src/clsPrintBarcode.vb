@@ -61,15 +61,18 @@ Public Class clsPrintBarcode
         Dim strSQL As String = ""
         Call connectDB()
         Dim LocationReserv_Index As String
+        ' The last index is read under a lock and the row is inserted in the same transaction, so
+        ' two users cannot take the same index.
+        Dim trans As SqlTransaction = Connection.BeginTransaction
+        SQLServerCommand.Transaction = trans
         Try
 
-            strSQL = "select  isnull(max(isnull(LocationReserv_Index,'0')),0)  from  tmp_LocationReserv"
+            strSQL = "select  isnull(max(isnull(LocationReserv_Index,'0')),0)  from  tmp_LocationReserv WITH (UPDLOCK, HOLDLOCK)"
             SetSQLString = strSQL
             Me.SetCommandType = enuCommandType.zSet_CommandType_Text
             Me.SetEXEC_TYPE = EXEC.zEXEC_Scalar
             EXEC_Command()
             LocationReserv_Index = CType(Me.GetScalarOutput, Integer) + 1
-            Call disconnectDB()
             strSQL = " INSERT INTO tmp_LocationReserv  (LocationReserv_Index,SO_NO,Lot_No,SKU_NAME,Type_Pallet,Begin_Amount_Reserv,Amount_Reserv,SKU_Index) VALUES (@LocationReserv_Index,@SO_NO,@Lot_No,@SKU_NAME,@Type_Pallet,@Begin_Amount_Reserv,@Amount_Reserv,@SKU_Index)"
 
             With Me.SQLServerCommand
@@ -90,11 +93,14 @@ Public Class clsPrintBarcode
             Me.SetCommandType = enuCommandType.zSet_CommandType_Text
             Me.SetEXEC_TYPE = EXEC.zEXEC_Command
             Call EXEC_Command()
+            trans.Commit()
 
             Return CInt(LocationReserv_Index)
         Catch ex As Exception
+            trans.Rollback()
             Throw ex
         Finally
+            SQLServerCommand.Transaction = Nothing
             disconnectDB()
             strSQL = Nothing
         End Try
@@ -185,7 +191,7 @@ Public Class clsPrintBarcode
             Me.SetEXEC_TYPE = EXEC.zEXEC_Scalar
             connectDB()
             Call EXEC_Command()
-            Result = CDbl(Me.GetScalarOutput)
+            Result = Convert.ToString(Me.GetScalarOutput)
             If Result > "" Then
                 Return CDbl(Result)
             End If

@@ -35,6 +35,7 @@ Public Class cls_UpdateVersion
             connectDB()
             EXEC_Command()
             _scalarOutput = GetScalarOutput
+            Return CInt(_scalarOutput)
 
         Catch ex As Exception
             Throw ex

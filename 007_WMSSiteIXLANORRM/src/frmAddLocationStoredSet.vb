@@ -225,6 +225,7 @@ Public Class frmAddLocationStoredSet
     Public Overloads Sub Dispose()
         Try
             _datatable = Nothing
+            MyBase.Dispose()
         Catch ex As Exception
             Throw ex
         End Try

@@ -345,19 +345,21 @@ Public Class frmExcel_Calc_Location_By_Customer
         If chkCustomer.Checked Then
             btnCustomer.Focus()
         Else
-            ' Tag keeps the old customer, but it is ignored while the box is unchecked.
+            ' The old customer is dropped, so checking the box again needs a new pick.
             txtCustomer.Clear()
+            txtCustomer.Tag = Nothing
         End If
     End Sub
 
     Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
         Try
-            Dim fcp As New WMS_STD_Master.frmCustmer_Popup
-            fcp.ShowDialog()
-            If fcp.Customer_Index <> Nothing Then
-                txtCustomer.Tag = fcp.Customer_Index
-                txtCustomer.Text = fcp.customerName
-            End If
+            Using fcp As New WMS_STD_Master.frmCustmer_Popup
+                fcp.ShowDialog()
+                If fcp.Customer_Index <> Nothing Then
+                    txtCustomer.Tag = fcp.Customer_Index
+                    txtCustomer.Text = fcp.customerName
+                End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -119,9 +119,9 @@ Public Class frmFR
             ' Enabled/Value/Clear is therefore also set here, so the result is the same either
             ' way.
             chkDateFR.Checked = True
-            calDateFR_From.Enabled = False
+            calDateFR_From.Enabled = True
             calDateFR_From.Value = Date.Now
-            calDateFR_To.Enabled = False
+            calDateFR_To.Enabled = True
             calDateFR_To.Value = Date.Now
             chkStatusFR.Checked = False
             cboStatusFR.Enabled = False
@@ -425,6 +425,7 @@ Public Class frmFR
                 End If
 
             End With
+            frm.Dispose()
 
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
@@ -512,6 +513,7 @@ Public Class frmFR
                 .StatusFR = Status
                 .ShowDialog()
             End With
+            frmDetails.Dispose()
 
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)

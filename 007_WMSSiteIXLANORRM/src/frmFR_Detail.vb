@@ -73,9 +73,10 @@ Partial Public Class frmFR_Detail
             End If
             txtStatusFR.Text = mStatusFR
 
-            ' A Date that was never set equals Nothing, its default value, so the date label is
-            ' hidden unless DateFR was assigned.
+            ' A Date that was never set equals Nothing, its default value, so the date label and
+            ' date box are hidden unless DateFR was assigned.
             lblDateFR.Visible = Not (mDateFR = Nothing)
+            txtDateFR.Visible = lblDateFR.Visible
             txtDateFR.Text = CStr(mDateFR)
         Catch ex As Exception
             Throw ex

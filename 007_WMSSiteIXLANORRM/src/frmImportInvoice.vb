@@ -10,7 +10,7 @@ Public Class frmImportInvoice
                     "Sold_To_ID,Sold_To_Name,Ship_To_ID,Ship_To_Name,Ship_To_Address,Remark,SKU_ID,Qty,Lot,Creator_By " & _
                     "FROM  c_invoice_header_wms " & _
                     "Where 1=1  " & _
-                    " AND dateinvoiced >='2015-05-05 00:00:00' AND dateinvoiced <='2015-05-06 23:59:29' " & _
+                    " AND dateinvoiced >='2015-05-05 00:00:00' AND dateinvoiced <='2015-05-06 23:59:59' " & _
                     " Order BY  Invoice_No,Seq_Item"
     End Sub
 
@@ -48,7 +48,7 @@ Public Class frmImportInvoice
                 _where = String.Format(" AND dateinvoiced >='{0} {1}' " _
                                   & "AND dateinvoiced <='{2} {3}' " _
                                 , Format(dtpStart.Value, "yyyy-MM-dd"), "00:00:00" _
-                                , Format(dtpEnd.Value, "yyyy-MM-dd"), "23:59:29")
+                                , Format(dtpEnd.Value, "yyyy-MM-dd"), "23:59:59")
             Else
                 If txtInvoice_No.Text.Length > 0 Then
                     _where = String.Format(" AND Invoice_No ='{0}' ", txtInvoice_No.Text.Trim().Replace("'", "''"))
@@ -81,7 +81,7 @@ Public Class frmImportInvoice
                 DataGridView1.DataSource = dt
             End If
         Catch ex As Exception
-
+            W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
     Private Sub cmdExport_NoLocation_Click(sender As System.Object, e As System.EventArgs) Handles cmdExport_NoLocation.Click
@@ -127,7 +127,7 @@ Public Class frmImportInvoice
             c_chr = "A"
             Dim c_Acsi As Integer = 65
             For r_Excel = 0 To (grdExport.ColumnCount - 1)
-                c_chr = Chr(c_Acsi)
+                c_chr = ColumnLetter(c_Acsi - 64)
                 If grdExport.Columns(r_Excel).Visible = False Then
                     '--Do Notthing
                 Else
@@ -155,7 +155,7 @@ Public Class frmImportInvoice
                 c_Acsi = 65
                 r_Excel = 0
                 For r_Excel = 0 To (grdExport.ColumnCount - 1)
-                    c_chr = Chr(c_Acsi)
+                    c_chr = ColumnLetter(c_Acsi - 64)
                     If grdExport.Columns(r_Excel).Visible = False Then
                         '--Do Notthing
                     Else
@@ -188,4 +188,13 @@ Public Class frmImportInvoice
             Throw ex
         End Try
     End Sub
+
+    Private Function ColumnLetter(ByVal n As Integer) As String
+        Dim s As String = ""
+        Do While n > 0
+            s = Chr(65 + ((n - 1) Mod 26)) & s
+            n = (n - 1) \ 26
+        Loop
+        Return s
+    End Function
 End Class

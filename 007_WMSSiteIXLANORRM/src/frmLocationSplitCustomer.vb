@@ -27,6 +27,8 @@ Public Class frmLocationSplitCustomer
             getReservLocation()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
+        Finally
+            oForm.Dispose()
         End Try
     End Sub
 

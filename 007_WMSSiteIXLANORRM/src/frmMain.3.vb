@@ -323,9 +323,8 @@ Partial Public Class frmMain
                 strLanName = dtLanguage.Rows(iCountLan).Item("Name").ToString
                 strLanText = dtLanguage.Rows(iCountLan).Item("txt").ToString
 
-                ' Each txt value must be at least four characters long, or Substring throws and no
-                ' later rows are applied.
-                If strLanText.Substring(0, 4) = "tsmi" Then
+                ' Only rows whose Name starts with "tsmi" are applied to the menu.
+                If strLanName.StartsWith("tsmi") Then
                     ' Only top-level items are searched by name. A name that is not found gives
                     ' Nothing, and setting Text on it throws.
                     MenuStrip1.Items(strLanName).Text = strLanText

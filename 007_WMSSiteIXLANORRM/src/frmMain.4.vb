@@ -108,11 +108,10 @@ Partial Public Class frmMain
             ' The withdraw view is assigned only when SetWITHDRAW_NEW_VERSION returns 1.
             If SetWITHDRAW_NEW_VERSION() = 1 Then
                 frm = New frmWithdrawAssetView_Update()
+                frm.MdiParent = Me
+                frm.Show()
             Else
             End If
-
-            frm.MdiParent = Me
-            frm.Show()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

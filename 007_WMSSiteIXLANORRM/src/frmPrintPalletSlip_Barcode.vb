@@ -219,9 +219,9 @@ Public Class frmPrintPalletSlip_Barcode
                 ' The match is on the exception's message text, so only this exact English wording
                 ' gets the short message; any other wording goes to the generic branch.
                 Case "Arithmetic operation resulted in an overflow."
-                    W_Language.W_MSG_Error("จำนวนที่คำนวนมากเกินไป")
+                    Throw New OverflowException("จำนวนที่คำนวนมากเกินไป", ex)
                 Case Else
-                    W_Language.W_MSG_Error(ex.Message)
+                    Throw
             End Select
 
         End Try
@@ -444,51 +444,52 @@ Public Class frmPrintPalletSlip_Barcode
                 End Select
             End If
 
-            Dim ds As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-            ' The configured path is appended directly to StartupPath, so it must begin with a
-            ' path separator.
-            ds.Load(Application.StartupPath & appSet.GetValue("PathReport_Pallet", GetType(String)))
+            Using ds As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                ' The configured path is appended directly to StartupPath, so it must begin with a
+                ' path separator.
+                ds.Load(Application.StartupPath & appSet.GetValue("PathReport_Pallet", GetType(String)))
 
-            Dim _Package_name As String = ""
-            Dim dsReport As New dsBarcodePallet
-            ' This throws if no package is selected, and the outer catch then stops before
-            ' anything prints.
-            _Package_name = CType(cboPackage.SelectedItem, DataRowView)("Package")
-            ' Each pass adds one report row for one pallet sticker.
-            For index As Integer = 0 To _UsePallet - 1
+                Dim _Package_name As String = ""
+                Dim dsReport As New dsBarcodePallet
+                ' This throws if no package is selected, and the outer catch then stops before
+                ' anything prints.
+                _Package_name = CType(cboPackage.SelectedItem, DataRowView)("Package")
+                ' Each pass adds one report row for one pallet sticker.
+                For index As Integer = 0 To _UsePallet - 1
 
 
-                Dim dr_report As DataRow
-                dr_report = dsReport.Tables(0).NewRow
-                dr_report("SO_NO") = _SO_No
-                dr_report("Lot_NO") = _LotNo
-                dr_report("SKU_Name") = _SKU_NAME
-                dr_report("QTY") = Format(_ItemPerBoxInPallet, "#,##0")
-                dr_report("SKU_ID") = _SKU_ID
-                dr_report("Total_Weight") = Format(_WeightPallet, "#,##0.0000")
-                dr_report("MFG_Date") = _MfgDate
-                dr_report("EXP_Date") = _ExpDate
+                    Dim dr_report As DataRow
+                    dr_report = dsReport.Tables(0).NewRow
+                    dr_report("SO_NO") = _SO_No
+                    dr_report("Lot_NO") = _LotNo
+                    dr_report("SKU_Name") = _SKU_NAME
+                    dr_report("QTY") = Format(_ItemPerBoxInPallet, "#,##0")
+                    dr_report("SKU_ID") = _SKU_ID
+                    dr_report("Total_Weight") = Format(_WeightPallet, "#,##0.0000")
+                    dr_report("MFG_Date") = _MfgDate
+                    dr_report("EXP_Date") = _ExpDate
 
-                ' The payload is pipe-separated and read by position. SO, Lot and Ref values must
-                ' not contain "|", and the empty _Ref2 still keeps its slot. The leading fields
-                ' are 1, 0 and the reservation flag. Numbers use "#0.0000" with no thousands
-                ' separator. Dates are always dd/MM/yyyy, whatever format the printed text uses.
-                ' The trailing hyphen-free GUID makes every sticker's code distinct.
-                dr_report("Barcode") = Me.GenQRCodeToByte("1|0|" & _ReserveLocation & "|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & _
-                          "|" & _Sku_Index & "|" & _Package_Index & "|" & _ItemPerBoxInPallet & "|" & Format(_TotalItemPallet, "#0.0000") & "|" & Format(_WeightPallet, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid.ToString.Replace("-", ""))
-                dr_report("Ref1") = _Ref1
-                dr_report("Ref2") = _Ref2
-                dr_report("Ratio") = _Ratio
-                dr_report("BoxPerPallet") = Format(_BoxPerPallet, "#,##0")
-                dr_report("Package_Name") = _Package_name
-                dsReport.Tables(0).Rows.Add(dr_report)
-            Next
+                    ' The payload is pipe-separated and read by position. SO, Lot and Ref values must
+                    ' not contain "|", and the empty _Ref2 still keeps its slot. The leading fields
+                    ' are 1, 0 and the reservation flag. Numbers use "#0.0000" with no thousands
+                    ' separator. Dates are always dd/MM/yyyy, whatever format the printed text uses.
+                    ' The trailing hyphen-free GUID makes every sticker's code distinct.
+                    dr_report("Barcode") = Me.GenQRCodeToByte("1|0|" & _ReserveLocation & "|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & _
+                              "|" & _Sku_Index & "|" & _Package_Index & "|" & _ItemPerBoxInPallet & "|" & Format(_TotalItemPallet, "#0.0000") & "|" & Format(_WeightPallet, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid.ToString.Replace("-", ""))
+                    dr_report("Ref1") = _Ref1
+                    dr_report("Ref2") = _Ref2
+                    dr_report("Ratio") = _Ratio
+                    dr_report("BoxPerPallet") = Format(_BoxPerPallet, "#,##0")
+                    dr_report("Package_Name") = _Package_name
+                    dsReport.Tables(0).Rows.Add(dr_report)
+                Next
 
-            ds.PrintOptions.PrinterName = appSet.GetValue("Printer_Name_Pallet", GetType(String))
+                ds.PrintOptions.PrinterName = appSet.GetValue("Printer_Name_Pallet", GetType(String))
 
-            ds.SetDataSource(dsReport)
-            ' Prints one uncollated copy. A start and end page of 0 prints every page.
-            ds.PrintToPrinter(1, False, 0, 0)
+                ds.SetDataSource(dsReport)
+                ' Prints one uncollated copy. A start and end page of 0 prints every page.
+                ds.PrintToPrinter(1, False, 0, 0)
+            End Using
             GetLocationBlank()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -607,37 +608,38 @@ Public Class frmPrintPalletSlip_Barcode
                 Exit Sub
             End If
 
-            Dim ds As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-            ds.Load(Application.StartupPath & appSet.GetValue("PathReport_Box", GetType(String)))
+            Using ds As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                ds.Load(Application.StartupPath & appSet.GetValue("PathReport_Box", GetType(String)))
 
-            Dim _Package_name As String = ""
+                Dim _Package_name As String = ""
 
-            Dim dsReport As New dsBarcodeBox
-            _Package_name = CType(cboPackage.SelectedItem, DataRowView)("Package")
-            For index As Integer = 0 To _StickerBox - 1
+                Dim dsReport As New dsBarcodeBox
+                _Package_name = CType(cboPackage.SelectedItem, DataRowView)("Package")
+                For index As Integer = 0 To _StickerBox - 1
 
 
-                Dim dr_report As DataRow
-                dr_report = dsReport.Tables(0).NewRow
-                dr_report("SO_NO") = _SO_No
-                dr_report("Lot_NO") = _LotNo
-                dr_report("SKU_Name") = _SKU_NAME
-                dr_report("QTY") = Format(_ItemPerBox, "#,##0")
-                dr_report("SKU_ID") = _SKU_ID
-                dr_report("MFG_Date") = _MfgDate
-                dr_report("EXP_Date") = _ExpDate
-                dr_report("Ratio") = _Ratio
-                ' This uses the pallet payload's layout with a fixed 0|0|0 prefix, and carries the
-                ' per-box quantity, the ratio-scaled count and the box weight.
-                dr_report("Barcode") = Me.GenQRCodeToByte("0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & _ItemPerBox & "|" & Format(_TotalItemBox, "#0.0000") & "|" & Format(_WeightBox, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid.ToString.Replace("-", ""))
-                dr_report("Package_Name") = _Package_name
-                dr_report("Total_Weight") = _WeightBox
-                dsReport.Tables(0).Rows.Add(dr_report)
-            Next
-            ds.PrintOptions.PrinterName = appSet.GetValue("Printer_Name_Box", GetType(String))
+                    Dim dr_report As DataRow
+                    dr_report = dsReport.Tables(0).NewRow
+                    dr_report("SO_NO") = _SO_No
+                    dr_report("Lot_NO") = _LotNo
+                    dr_report("SKU_Name") = _SKU_NAME
+                    dr_report("QTY") = Format(_ItemPerBox, "#,##0")
+                    dr_report("SKU_ID") = _SKU_ID
+                    dr_report("MFG_Date") = _MfgDate
+                    dr_report("EXP_Date") = _ExpDate
+                    dr_report("Ratio") = _Ratio
+                    ' This uses the pallet payload's layout with a fixed 0|0|0 prefix, and carries the
+                    ' per-box quantity, the ratio-scaled count and the box weight.
+                    dr_report("Barcode") = Me.GenQRCodeToByte("0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & _ItemPerBox & "|" & Format(_TotalItemBox, "#0.0000") & "|" & Format(_WeightBox, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid.ToString.Replace("-", ""))
+                    dr_report("Package_Name") = _Package_name
+                    dr_report("Total_Weight") = _WeightBox
+                    dsReport.Tables(0).Rows.Add(dr_report)
+                Next
+                ds.PrintOptions.PrinterName = appSet.GetValue("Printer_Name_Box", GetType(String))
 
-            ds.SetDataSource(dsReport)
-            ds.PrintToPrinter(1, False, 0, 0)
+                ds.SetDataSource(dsReport)
+                ds.PrintToPrinter(1, False, 0, 0)
+            End Using
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -658,12 +660,12 @@ Public Class frmPrintPalletSlip_Barcode
             Dim imgtype As System.Type = img.GetType()
             Dim tc As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(imgtype)
             Dim xByte As Byte() = tc.ConvertTo(img, GetType(Byte()))
+            img.Dispose()
             Return xByte
         Catch ex As Exception
-            ' On failure this shows the message and returns Nothing, so that sticker's Barcode
-            ' column stays empty and the loop carries on.
-            W_Language.W_MSG_Error(ex.Message)
-            Return Nothing
+            ' On failure the exception is passed to the caller, which shows the message and
+            ' prints nothing.
+            Throw
         End Try
     End Function
 

@@ -40,9 +40,9 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
             End If
             GetWeigthSku(_Sku_Index)
             If IsNumeric(txtQTY.Text.Trim) And IsNumeric(txtWeightUnit.Text.Trim) Then
-                ' CInt rounds fractional values to the nearest even whole number before
-                ' multiplying. Out-of-range input raises an overflow that is shown as an error.
-                txtWeightTotal.Text = CInt(txtWeightUnit.Text.Trim) * CInt(txtQTY.Text)
+                ' The unit weight keeps its fraction; CInt rounds the quantity to the nearest even
+                ' whole number. An out-of-range quantity raises an overflow that is shown as an error.
+                txtWeightTotal.Text = CDbl(txtWeightUnit.Text.Trim) * CInt(txtQTY.Text)
             End If
 
             txtLot.Focus()
@@ -69,17 +69,17 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
 
                 ' Box weight is items per box times unit weight, for example 12 × 5 = 60.
                 txtWeightBox.Text = If(IsNumeric(_dataTable.Rows(0)("Max_Weight").ToString), CInt(_dataTable.Rows(0)("Max_Weight").ToString), CInt("0")) * _
-                    If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt("0"))
+                    If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl("0"))
 
                 ' Pallet weight is boxes per pallet times box weight, for example 40 × 60 = 2400.
                 txtWeightPallet.Text = IIf(IsNumeric(_dataTable.Rows(0)("Max_Volume").ToString), _dataTable.Rows(0)("Max_Volume").ToString, "0") * _
                    (If(IsNumeric(_dataTable.Rows(0)("Max_Weight").ToString), CInt(_dataTable.Rows(0)("Max_Weight").ToString), CInt("0")) * _
-                    If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt("0")))
+                    If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl("0")))
 
                 ' Same calculation using Qty_Per_Pallet for the 200 pallet.
                 txtWeightPallet200.Text = IIf(IsNumeric(_dataTable.Rows(0)("Qty_Per_Pallet").ToString), _dataTable.Rows(0)("Qty_Per_Pallet").ToString, "0") * _
                     (If(IsNumeric(_dataTable.Rows(0)("Max_Weight").ToString), CInt(_dataTable.Rows(0)("Max_Weight").ToString), CInt("0")) * _
-                If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt(_dataTable.Rows(0)("WeightPerPackage").ToString), CInt("0")))
+                If(IsNumeric(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl(_dataTable.Rows(0)("WeightPerPackage").ToString), CDbl("0")))
             End If
         Catch ex As Exception
             Throw ex

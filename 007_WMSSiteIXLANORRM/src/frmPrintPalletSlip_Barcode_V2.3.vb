@@ -87,29 +87,30 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
     End Function
 
     ''' <summary>
-    ''' Rejects a zero in any value the calculation divides by.
+    ''' Rejects an empty or non-numeric weight, a zero in any value the calculation divides by,
+    ''' and a pallet weight of zero or less.
     ''' </summary>
     Private Function ValidateCalculate() As Boolean
         Try
-            If CDbl(txtWeightUnit.Text.Trim) = 0 Or txtWeightUnit.Text.Trim = "" Then
+            If Not IsNumeric(txtWeightUnit.Text.Trim) OrElse CDbl(txtWeightUnit.Text.Trim) = 0 Then
                 txtWeightUnit.Focus()
                 txtWeightUnit.SelectAll()
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
                 Return False
             End If
-            If CDbl(txtWeightPallet.Text.Trim) = 0 Or txtWeightPallet.Text.Trim = "" Then
+            If Not IsNumeric(txtWeightPallet.Text.Trim) OrElse CDbl(txtWeightPallet.Text.Trim) <= 0 Then
                 txtWeightPallet.Focus()
                 txtWeightPallet.SelectAll()
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
                 Return False
             End If
-            If CDbl(txtWeightPallet200.Text.Trim) = 0 Or txtWeightPallet200.Text.Trim = "" Then
+            If Not IsNumeric(txtWeightPallet200.Text.Trim) OrElse CDbl(txtWeightPallet200.Text.Trim) <= 0 Then
                 txtWeightPallet200.Focus()
                 txtWeightPallet200.SelectAll()
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
                 Return False
             End If
-            If CDbl(txtWeightBox.Text.Trim) = 0 Or txtWeightBox.Text.Trim = "" Then
+            If Not IsNumeric(txtWeightBox.Text.Trim) OrElse CDbl(txtWeightBox.Text.Trim) = 0 Then
                 txtWeightBox.Focus()
                 txtWeightBox.SelectAll()
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
@@ -130,9 +131,9 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
 
     Private Sub btnCalc_Click(sender As Object, e As EventArgs) Handles btnCalc.Click
         Try
-            ' This runs before the numeric checks. It needs both pallet weights, the box weight,
-            ' the unit weight and items per box to be non-zero, even when only one pallet size is
-            ' ticked.
+            ' This runs before the numeric checks. It needs both pallet weights to be above zero,
+            ' and the box weight, the unit weight and items per box to be non-zero, even when only
+            ' one pallet size is ticked.
             If Not ValidateCalculate() Then Return
             ' Earlier rows are dropped before the product check, so a rejected click still leaves
             ' the grid empty.
@@ -161,11 +162,11 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                         Dim WeightTotal As Double = CDbl(txtWeightTotal.Text.Trim)
                         Do While WeightTotal > 0
                             StickerTotalPallet200 += 1
-                            ' Because of that rounding, a remainder of 399.6 against a small
-                            ' pallet of 400 counts as a full pallet and gets a full 400 row.
+                            ' A full small-pallet row is used only while at least one whole
+                            ' small pallet weight remains.
                             ' Otherwise the last row carries the leftover weight, with boxes
                             ' rounded up: 100 left at 30 per box gives 4 boxes.
-                            If WeightTotal \ CDbl(txtWeightPallet200.Text.Trim) >= 1 Then
+                            If WeightTotal >= CDbl(txtWeightPallet200.Text.Trim) Then
                                 drow = dsBarcode.Tables(0).NewRow
                                 drow("SKU_Name") = _SKU_NAME
                                 ' QTY divides by unit weight times _Ratio, while Total_QTY divides

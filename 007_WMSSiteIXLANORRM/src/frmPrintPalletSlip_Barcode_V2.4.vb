@@ -324,101 +324,105 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
 
                 Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument
                 cr = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                Try
 
-                ' The setting is joined to the startup path directly, so it must begin with a path
-                ' separator.
-                cr.Load(Application.StartupPath & appSet.GetValue("PathReport_Pallet", GetType(System.String)))
-
-
-                Dim str_Package As String
-                ' cboPackage items must be DataRowView rows with a Package column, or this cast
-                ' throws.
-                str_Package = (CType(cboPackage.SelectedItem, DataRowView)("Package"))
-
-                Dim strdata As String
-                strdata = ""
+                    ' The setting is joined to the startup path directly, so it must begin with a path
+                    ' separator.
+                    cr.Load(Application.StartupPath & appSet.GetValue("PathReport_Pallet", GetType(System.String)))
 
 
-                ' The rows come from the calculation step; with no rows nothing is printed.
-                If dsBarcode.Tables(0).Rows.Count > 0 Then
-                    For i As Integer = 0 To dsBarcode.Tables(0).Rows.Count - 1
+                    Dim str_Package As String
+                    ' cboPackage items must be DataRowView rows with a Package column, or this cast
+                    ' throws.
+                    str_Package = (CType(cboPackage.SelectedItem, DataRowView)("Package"))
+
+                    Dim strdata As String
+                    strdata = ""
 
 
-                        Dim cls As New clsPrintBarcode
-                        dsBarcode.Tables(0).Rows(i).Item("SO_NO") = _SO_No
-                        dsBarcode.Tables(0).Rows(i).Item("Ref1") = _Ref1
-                        dsBarcode.Tables(0).Rows(i).Item("Ref2") = _Ref2
-                        If chkMfgDate.Checked = True Then
-                            dsBarcode.Tables(0).Rows(i).Item("MFG_Date") = _MfgDate
-                        Else
-                            dsBarcode.Tables(0).Rows(i).Item("MFG_Date") = "None"
-                        End If
-                        If chkExpDate.Checked = True Then
-                            dsBarcode.Tables(0).Rows(i).Item("EXP_Date") = _ExpDate
-                        Else
-                            dsBarcode.Tables(0).Rows(i).Item("EXP_Date") = "None"
-                        End If
+                    ' The rows come from the calculation step; with no rows nothing is printed.
+                    If dsBarcode.Tables(0).Rows.Count > 0 Then
+                        For i As Integer = 0 To dsBarcode.Tables(0).Rows.Count - 1
 
-                        dsBarcode.Tables(0).Rows(i).Item("Ratio") = _Ratio
-                        dsBarcode.Tables(0).Rows(i).Item("Lot_NO") = _LotNo
 
-                        ' The QR payload is pipe-delimited in a fixed order: 1, 0, reserve flag,
-                        ' SO, lot, Ref1, Ref2, SKU index, package index, QTY, Total_QTY,
-                        ' Total_Weight, then the MFG date. Numbers use "#0.0000", so 12.5 becomes
-                        ' "12.5000". The date here is always dd/MM/yyyy, not _FormatDate_Pallet.
-                        ' Inserting or reordering a field shifts every field after it.
-                        Dim strData1 As String = "1|0|" + ReserveChk + "|" +
-                                                _SO_No + "|" +
-                                                _LotNo + "|" +
-                                                _Ref1 + "|" +
-                                                _Ref2 + "|" +
-                                                _Sku_Index + "|" +
-                                                _Package_Index + "|" +
-                                                Format(CType(dsBarcode.Tables(0).Rows(i).Item("QTY"), Double), "#0.0000") + "|" +
-                                                Format(CType(dsBarcode.Tables(0).Rows(i).Item("Total_QTY"), Double), "#0.0000") + "|" +
-                                                Format(CType(dsBarcode.Tables(0).Rows(i).Item("Total_Weight"), Double), "#0.0000") + "|" +
-                                                Format(dtpMfgDate.Value, "dd/MM/yyyy") + "|"
+                            Dim cls As New clsPrintBarcode
+                            dsBarcode.Tables(0).Rows(i).Item("SO_NO") = _SO_No
+                            dsBarcode.Tables(0).Rows(i).Item("Ref1") = _Ref1
+                            dsBarcode.Tables(0).Rows(i).Item("Ref2") = _Ref2
+                            If chkMfgDate.Checked = True Then
+                                dsBarcode.Tables(0).Rows(i).Item("MFG_Date") = _MfgDate
+                            Else
+                                dsBarcode.Tables(0).Rows(i).Item("MFG_Date") = "None"
+                            End If
+                            If chkExpDate.Checked = True Then
+                                dsBarcode.Tables(0).Rows(i).Item("EXP_Date") = _ExpDate
+                            Else
+                                dsBarcode.Tables(0).Rows(i).Item("EXP_Date") = "None"
+                            End If
 
-                        strdata = strData1
-                        ' Adds the expiry segment and, last, two 1/0 flags showing whether the MFG
-                        ' and EXP dates were ticked. The same string is stored with the
-                        ' reservation item and added to strPallet, so all three hold the same
-                        ' text.
-                        strdata = strdata & Format(dtpExpDate.Value, "dd/MM/yyyy" & "|" & Guid.NewGuid.ToString().Replace("-", "")) & "|" & _
-                                            IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
+                            dsBarcode.Tables(0).Rows(i).Item("Ratio") = _Ratio
+                            dsBarcode.Tables(0).Rows(i).Item("Lot_NO") = _LotNo
 
-                        ' The QR image is stored as bytes in the Barcode column, which the report
-                        ' prints.
-                        dsBarcode.Tables(0).Rows(i).Item("Barcode") = GenQRCodeToByte(strdata)
+                            ' The QR payload is pipe-delimited in a fixed order: 1, 0, reserve flag,
+                            ' SO, lot, Ref1, Ref2, SKU index, package index, QTY, Total_QTY,
+                            ' Total_Weight, then the MFG date. Numbers use "#0.0000", so 12.5 becomes
+                            ' "12.5000". The date here is always dd/MM/yyyy, not _FormatDate_Pallet.
+                            ' Inserting or reordering a field shifts every field after it.
+                            Dim strData1 As String = "1|0|" + ReserveChk + "|" +
+                                                    _SO_No + "|" +
+                                                    _LotNo + "|" +
+                                                    _Ref1 + "|" +
+                                                    _Ref2 + "|" +
+                                                    _Sku_Index + "|" +
+                                                    _Package_Index + "|" +
+                                                    Format(CType(dsBarcode.Tables(0).Rows(i).Item("QTY"), Double), "#0.0000") + "|" +
+                                                    Format(CType(dsBarcode.Tables(0).Rows(i).Item("Total_QTY"), Double), "#0.0000") + "|" +
+                                                    Format(CType(dsBarcode.Tables(0).Rows(i).Item("Total_Weight"), Double), "#0.0000") + "|" +
+                                                    Format(dtpMfgDate.Value, "dd/MM/yyyy") + "|"
 
-                        ' Rows at or under 170 kg attach to lst(0), the 200 pallet reservation;
-                        ' heavier rows attach to lst(1), the 400 one. This shares the 170 kg limit
-                        ' checked in ValidateData.
-                        If CDbl(dsBarcode.Tables(0).Rows(i).Item("Total_Weight")) <= 170 Then
-                            cls.InsertTmpReseverItem(CInt(lst(0)), strdata)
-                        Else
-                            cls.InsertTmpReseverItem(CInt(lst(1)), strdata)
-                        End If
+                            strdata = strData1
+                            ' Adds the expiry segment and, last, two 1/0 flags showing whether the MFG
+                            ' and EXP dates were ticked. The same string is stored with the
+                            ' reservation item and added to strPallet, so all three hold the same
+                            ' text.
+                            strdata = strdata & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid.ToString().Replace("-", "") & "|" & _
+                                                IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
 
-                        strPallet.Add(strdata)
+                            ' The QR image is stored as bytes in the Barcode column, which the report
+                            ' prints.
+                            dsBarcode.Tables(0).Rows(i).Item("Barcode") = GenQRCodeToByte(strdata)
 
-                    Next
+                            ' Rows at or under 170 kg attach to lst(0), the 200 pallet reservation;
+                            ' heavier rows attach to lst(1), the 400 one. This shares the 170 kg limit
+                            ' checked in ValidateData.
+                            If CDbl(dsBarcode.Tables(0).Rows(i).Item("Total_Weight")) <= 170 Then
+                                cls.InsertTmpReseverItem(CInt(lst(0)), strdata)
+                            Else
+                                cls.InsertTmpReseverItem(CInt(lst(1)), strdata)
+                            End If
 
-                Else
-                    W_Language.W_MSG_Information("กรุณากดปุ่มคำนวณใหม่อีกครั้ง")
-                    Exit Sub
-                End If
+                            strPallet.Add(strdata)
 
-                ' Index 0 of GetNamePrinter is the pallet printer. If the list is empty this
-                ' throws and the handler shows the error.
-                cr.PrintOptions.PrinterName = GetNamePrinter()(0)
+                        Next
 
-                cr.SetDataSource(dsBarcode)
-                ' One copy, uncollated; start and end page 0 print all pages.
-                cr.PrintToPrinter(1, False, 0, 0)
+                    Else
+                        W_Language.W_MSG_Information("กรุณากดปุ่มคำนวณใหม่อีกครั้ง")
+                        Exit Sub
+                    End If
 
-                ' Reloads the location counts so they show the locations just reserved.
-                Call GetLocationBlank()
+                    ' Index 0 of GetNamePrinter is the pallet printer. If the list is empty this
+                    ' throws and the handler shows the error.
+                    cr.PrintOptions.PrinterName = GetNamePrinter()(0)
+
+                    cr.SetDataSource(dsBarcode)
+                    ' One copy, uncollated; start and end page 0 print all pages.
+                    cr.PrintToPrinter(1, False, 0, 0)
+
+                    ' Reloads the location counts so they show the locations just reserved.
+                    Call GetLocationBlank()
+                Finally
+                    cr.Dispose()
+                End Try
 
             End If
         Catch ex As Exception

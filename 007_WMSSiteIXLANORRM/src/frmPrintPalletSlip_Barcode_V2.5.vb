@@ -18,135 +18,140 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
             If W_MSG_Confirm("ต้องการพิมพ์ Barcode กล่องใช่หรือไม่") = Windows.Forms.DialogResult.Yes Then
 
 
-                Dim report As New ReportDocument
+                Using report As New ReportDocument
 
-                ' The config path is appended directly to StartupPath, so it must begin with a
-                ' separator.
-                report.Load(Application.StartupPath & appSet.GetValue("PathReport_Box", GetType(System.String)))
-
-
-                Dim strItem As String = ""
-
-                Dim Source As New dsBarcodeBox
-                Dim ds As New DataSet
-                Dim _PackageName As String
-                ' This assumes the combo is bound to a table with a "Package" column.
-                _PackageName = DirectCast(cboPackage.SelectedItem, System.Data.DataRowView).Item("Package")
-                _Package_Index = cboPackage.SelectedValue
-                Dim dt As DataTable = New DataTable
-                Dim dr As DataRow
-                Dim _totalQTYBox As Double = 0
-                ' Clone copies only the schema, so rows match the report's dataset columns.
-                dt = Source.Tables(0).Clone()
-                Dim _TotalWeight As Double = 0
-                ' Non-numeric or empty text throws here and is reported by the catch below.
-                _TotalWeight = txtWeightTotal.Text.Trim
-                For i As Integer = 0 To CInt(txtStickerBox.Text.Trim) - 1
-                    ' The \ operator rounds both operands to whole numbers before dividing, so
-                    ' this counts the full boxes left in the remaining weight. For example, 25 \
-                    ' 10 gives 2, and 5 \ 10 gives 0, which selects the partial-box branch.
-                    _totalQTYBox = _TotalWeight \ txtWeightBox.Text.Trim()
+                    ' The config path is appended directly to StartupPath, so it must begin with a
+                    ' separator.
+                    report.Load(Application.StartupPath & appSet.GetValue("PathReport_Box", GetType(System.String)))
 
 
-                    ' Partial box: the remaining weight is under one box. _TotalWeight is not
-                    ' reduced in this branch, so any further loop passes print the same partial
-                    ' sticker again.
-                    If _totalQTYBox <= 0 Then
+                    Dim strItem As String = ""
 
-                        Dim _qty As Double = 0
-                        Dim _totalqty As Double = 0
-                        Dim _WeightAll As Double = 0
-                        _qty = _TotalWeight / txtWeightBox.Text.Trim
-                        _totalqty = _TotalWeight / txtWeightUnit.Text.Trim
-                        ' This reduces _qty to weight / (unit weight × ratio). For example, with 5
-                        ' left, box 10, unit 0.5 and ratio 4, _qty = 0.5 × (10 / 0.5 / 4) = 2.5
-                        ' packages, _totalqty = 10 units and _WeightAll = 5.
-                        _qty = _qty * (txtWeightBox.Text / txtWeightUnit.Text / _Ratio)
-                        _WeightAll = _totalqty * txtWeightUnit.Text.Trim
+                    Dim Source As New dsBarcodeBox
+                    Dim ds As New DataSet
+                    Dim _PackageName As String
+                    ' This assumes the combo is bound to a table with a "Package" column.
+                    _PackageName = DirectCast(cboPackage.SelectedItem, System.Data.DataRowView).Item("Package")
+                    _Package_Index = cboPackage.SelectedValue
+                    Dim dt As DataTable = New DataTable
+                    Dim dr As DataRow
+                    Dim _totalQTYBox As Double = 0
+                    ' Clone copies only the schema, so rows match the report's dataset columns.
+                    dt = Source.Tables(0).Clone()
+                    Dim _TotalWeight As Double = 0
+                    ' Non-numeric or empty text throws here and is reported by the catch below.
+                    _TotalWeight = txtWeightTotal.Text.Trim
+                    For i As Integer = 0 To CInt(txtStickerBox.Text.Trim) - 1
+                        ' Flooring the quotient counts the full boxes left in the remaining weight.
+                        ' For example, 25 / 10 floors to 2, and 5 / 10 floors to 0, which selects
+                        ' the partial-box branch.
+                        _totalQTYBox = Math.Floor(_TotalWeight / CDbl(txtWeightBox.Text.Trim()))
 
-                        dr = dt.NewRow
-                        dr.Item("SO_NO") = _SO_No
-                        dr.Item("Lot_NO") = _LotNo
-                        dr.Item("SKU_Name") = _SKU_NAME
-                        dr.Item("QTY") = Format(_qty, "#,##0.0000")
-                        dr.Item("Total_QTY") = Format(_totalqty, "#,##0.0000")
-                        dr.Item("SKU_ID") = _SKU_ID
-                        If chkMfgDate.Checked = True Then
-                            dr.Item("MFG_Date") = _MfgDate
+
+                        ' Partial box: the remaining weight is under one box. _TotalWeight is not
+                        ' reduced in this branch, so any further loop passes print the same partial
+                        ' sticker again.
+                        If _totalQTYBox <= 0 Then
+
+                            Dim _qty As Double = 0
+                            Dim _totalqty As Double = 0
+                            Dim _WeightAll As Double = 0
+                            _qty = _TotalWeight / txtWeightBox.Text.Trim
+                            _totalqty = _TotalWeight / txtWeightUnit.Text.Trim
+                            ' This reduces _qty to weight / (unit weight × ratio). For example, with 5
+                            ' left, box 10, unit 0.5 and ratio 4, _qty = 0.5 × (10 / 0.5 / 4) = 2.5
+                            ' packages, _totalqty = 10 units and _WeightAll = 5.
+                            _qty = _qty * (txtWeightBox.Text / txtWeightUnit.Text / _Ratio)
+                            _WeightAll = _totalqty * txtWeightUnit.Text.Trim
+
+                            dr = dt.NewRow
+                            dr.Item("SO_NO") = _SO_No
+                            dr.Item("Lot_NO") = _LotNo
+                            dr.Item("SKU_Name") = _SKU_NAME
+                            dr.Item("QTY") = Format(_qty, "#,##0.0000")
+                            dr.Item("Total_QTY") = Format(_totalqty, "#,##0.0000")
+                            dr.Item("SKU_ID") = _SKU_ID
+                            If chkMfgDate.Checked = True Then
+                                dr.Item("MFG_Date") = _MfgDate
+                            Else
+                                dr.Item("MFG_Date") = "None"
+                            End If
+
+                            If chkExpDate.Checked = True Then
+                                dr.Item("EXP_Date") = _ExpDate
+                            Else
+                                dr.Item("EXP_Date") = "None"
+                            End If
+                            dr.Item("Ratio") = _Ratio
+                            'BarCode
+                            Dim _str As String = "0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & Format(_qty, "#0.0000") & "|" & Format(_totalqty, "#0.0000") & "|" & Format(_WeightAll, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|"
+
+                            ' A dash-free GUID makes every sticker payload distinct, even for
+                            ' identical boxes.
+                            Dim pStr As String = _str & Guid.NewGuid().ToString.Replace("-", "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
+
+                            strItem = pStr
+                            Dim _barcode As Byte() = GenQRCodeToByte(strItem)
+                            If _barcode Is Nothing Then Exit Sub
+                            dr.Item("Barcode") = _barcode
+                            dr.Item("Package_Name") = _PackageName
+                            dr.Item("Total_Weight") = _WeightAll
+
+                            dt.Rows.Add(dr)
                         Else
-                            dr.Item("MFG_Date") = "None"
+                            dr = dt.NewRow
+                            dr.Item("SO_NO") = _SO_No
+                            dr.Item("Lot_NO") = _LotNo
+                            dr.Item("SKU_Name") = _SKU_NAME
+                            dr.Item("QTY") = Format(CDbl(txtItemPerBox.Text.Trim), "#,##0.0000")
+                            ' A full box holds txtItemPerBox packages, and Total_QTY is that count in
+                            ' base units, e.g. 5 × ratio 4 = 20.
+                            dr.Item("Total_QTY") = Format(txtItemPerBox.Text.Trim * _Ratio, "#,##0.0000")
+                            dr.Item("SKU_ID") = _SKU_ID
+                            If chkMfgDate.Checked = True Then
+                                dr.Item("MFG_Date") = _MfgDate
+                            Else
+                                dr.Item("MFG_Date") = "None"
+                            End If
+                            If chkExpDate.Checked = True Then
+                                dr.Item("EXP_Date") = _ExpDate
+                            Else
+                                dr.Item("EXP_Date") = "None"
+                            End If
+                            dr.Item("Ratio") = _Ratio
+                            'BarCode
+                            Dim _str As String = "0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & Format(CDbl(txtItemPerBox.Text.Trim), "#,##0.0000") & "|" & Format(txtItemPerBox.Text.Trim * _Ratio, "#,##0.0000") & "|"
+
+                            ' This yields the same field positions as the partial payload, with box
+                            ' weight in the weight slot. The qty fields here use "#,##0.0000", so
+                            ' values of 1000 or more carry thousands commas, unlike the partial
+                            ' branch.
+                            Dim pStr As String = _str & Format(CDbl(txtWeightBox.Text.Trim) & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid().ToString.Replace("-", ""), "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
+
+                            strItem = pStr
+                            Dim _barcode As Byte() = GenQRCodeToByte(strItem)
+                            If _barcode Is Nothing Then Exit Sub
+                            dr.Item("Barcode") = _barcode
+                            dr.Item("Package_Name") = _PackageName
+                            dr.Item("Total_Weight") = CDbl(txtWeightBox.Text.Trim)
+                            dt.Rows.Add(dr)
+                            ' Subtract only after the row is added. The next pass recomputes the
+                            ' full-box count from what is left.
+                            _TotalWeight -= txtWeightBox.Text.Trim
                         End If
+                        strBox.Add(strItem)
+                    Next
 
-                        If chkExpDate.Checked = True Then
-                            dr.Item("EXP_Date") = _ExpDate
-                        Else
-                            dr.Item("EXP_Date") = "None"
-                        End If
-                        dr.Item("Ratio") = _Ratio
-                        'BarCode
-                        Dim _str As String = "0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & Format(_qty, "#0.0000") & "|" & Format(_totalqty, "#0.0000") & "|" & Format(_WeightAll, "#0.0000") & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|"
+                    ds.Tables.Add(dt)
 
-                        ' A dash-free GUID makes every sticker payload distinct, even for
-                        ' identical boxes.
-                        Dim pStr As String = _str & Guid.NewGuid().ToString.Replace("-", "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
-
-                        strItem = pStr
-                        dr.Item("Barcode") = GenQRCodeToByte(strItem)
-                        dr.Item("Package_Name") = _PackageName
-                        dr.Item("Total_Weight") = _WeightAll
-
-                        dt.Rows.Add(dr)
-                    Else
-                        dr = dt.NewRow
-                        dr.Item("SO_NO") = _SO_No
-                        dr.Item("Lot_NO") = _LotNo
-                        dr.Item("SKU_Name") = _SKU_NAME
-                        dr.Item("QTY") = Format(CDbl(txtItemPerBox.Text.Trim), "#,##0.0000")
-                        ' A full box holds txtItemPerBox packages, and Total_QTY is that count in
-                        ' base units, e.g. 5 × ratio 4 = 20.
-                        dr.Item("Total_QTY") = Format(txtItemPerBox.Text.Trim * _Ratio, "#,##0.0000")
-                        dr.Item("SKU_ID") = _SKU_ID
-                        If chkMfgDate.Checked = True Then
-                            dr.Item("MFG_Date") = _MfgDate
-                        Else
-                            dr.Item("MFG_Date") = "None"
-                        End If
-                        If chkExpDate.Checked = True Then
-                            dr.Item("EXP_Date") = _ExpDate
-                        Else
-                            dr.Item("EXP_Date") = "None"
-                        End If
-                        dr.Item("Ratio") = _Ratio
-                        'BarCode
-                        Dim _str As String = "0|0|0|" & _SO_No & "|" & _LotNo & "|" & _Ref1 & "|" & _Ref2 & "|" & _Sku_Index & "|" & _Package_Index & "|" & Format(CDbl(txtItemPerBox.Text.Trim), "#,##0.0000") & "|" & Format(txtItemPerBox.Text.Trim * _Ratio, "#,##0.0000") & "|"
-
-                        ' This yields the same field positions as the partial payload, with box
-                        ' weight in the weight slot. The qty fields here use "#,##0.0000", so
-                        ' values of 1000 or more carry thousands commas, unlike the partial
-                        ' branch.
-                        Dim pStr As String = _str & Format(CDbl(txtWeightBox.Text.Trim) & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid().ToString.Replace("-", ""), "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
-
-                        strItem = pStr
-                        dr.Item("Barcode") = GenQRCodeToByte(strItem)
-                        dr.Item("Package_Name") = _PackageName
-                        dr.Item("Total_Weight") = CDbl(txtWeightBox.Text.Trim)
-                        dt.Rows.Add(dr)
-                        ' Subtract only after the row is added. The next pass recomputes the
-                        ' full-box count from what is left.
-                        _TotalWeight -= txtWeightBox.Text.Trim
-                    End If
-                    strBox.Add(strItem)
-                Next
-
-                ds.Tables.Add(dt)
-
-                report.PrintOptions.PrinterName = GetNamePrinter()(1)
-                report.SetDataSource(ds)
+                    report.PrintOptions.PrinterName = GetNamePrinter()(1)
+                    report.SetDataSource(ds)
 
 
-                ' One copy, not collated. Start and end page 0 prints every page.
-                report.PrintToPrinter(1, False, 0, 0)
+                    ' One copy, not collated. Start and end page 0 prints every page.
+                    report.PrintToPrinter(1, False, 0, 0)
 
+                End Using
 
             End If
 
@@ -157,8 +162,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
     End Sub
 
     ''' <summary>
-    ''' Returns Nothing after showing the error. The caller still adds the row, with no image in
-    ''' Barcode.
+    ''' Returns Nothing after showing the error. The caller then stops without printing.
     ''' </summary>
     Private Function GenQRCodeToByte(ByVal pText As String) As Byte()
         Try

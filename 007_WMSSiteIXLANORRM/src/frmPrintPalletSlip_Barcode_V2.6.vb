@@ -51,8 +51,9 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                                                 "   โปรแกรมจะ Auto ค่าเริ่มต้นวันผลิตเป็นวันที่ปัจจุบัน")
                         dtpMfgDate.Value = Date.Now
                     End If
+                Else
+                    dtpMfgDate.Value = Date.Now
                 End If
-                dtpMfgDate.Value = Date.Now
                 dtpExpDate.Value = Date.Now.AddYears(3)
                 txtQTY.Text = String.Format("{0:N2}", Double.Parse(.Item("Qty").ToString))
                 chkMfgDate.Checked = True
@@ -167,7 +168,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 ' Unit weight is items per box divided by the weight field. For example, box 24
                 ' and weight 12 give 2.00. A weight of "0" is shown as 0.00 and is not used as a
                 ' divisor.
-                txtWeightUnit.Text = String.Format("{0:N2}", CDbl(txtItemPerBox.Text) / CDbl(String.Format("{0:N2}", Double.Parse(GetWeightUnit))))
+                txtWeightUnit.Text = String.Format("{0:N2}", CDbl(getNumber(txtItemPerBox.Text)) / CDbl(String.Format("{0:N2}", Double.Parse(GetWeightUnit))))
 
             End If
 
@@ -332,7 +333,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
     Private Sub txtBoxPerPallet_KeyUp(sender As Object, e As KeyEventArgs) Handles txtBoxPerPallet.KeyUp
         Try
 
-            If IsNumeric(txtBoxPerPallet.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) Then
+            If IsNumeric(txtBoxPerPallet.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) And IsNumeric(txtWeightUnit.Text) Then
                 txtWeightPallet.Text = CDbl(txtBoxPerPallet.Text) * CDbl(txtItemPerBox.Text) * _Ratio * CDbl(txtWeightUnit.Text)
             End If
         Catch ex As Exception

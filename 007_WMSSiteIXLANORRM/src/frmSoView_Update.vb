@@ -880,7 +880,7 @@ Public Class frmSoView_Update
                 Dim i As Integer
 
                 For i = 0 To .Rows.Count - 1
-                    If (.Rows(i).Cells("chkSelect").Value = True) Then
+                    If Not True.Equals(.Rows(i).Cells("chkSelect").Value) Then
                         Continue For
                     End If
 

@@ -81,7 +81,7 @@ Partial Class frmUnLocationReserve
         'lblTotalReserveLow
         '
         Me.lblTotalReserveLow.AutoSize = True
-        Me.lblTotalReserveLow.Location = New System.Drawing.Point(93, 26)
+        Me.lblTotalReserveLow.Location = New System.Drawing.Point(93, 48)
         Me.lblTotalReserveLow.Name = "lblTotalReserveLow"
         Me.lblTotalReserveLow.Size = New System.Drawing.Size(37, 13)
         Me.lblTotalReserveLow.TabIndex = 2
@@ -90,7 +90,7 @@ Partial Class frmUnLocationReserve
         'lblTotalReserveHi
         '
         Me.lblTotalReserveHi.AutoSize = True
-        Me.lblTotalReserveHi.Location = New System.Drawing.Point(93, 48)
+        Me.lblTotalReserveHi.Location = New System.Drawing.Point(93, 26)
         Me.lblTotalReserveHi.Name = "lblTotalReserveHi"
         Me.lblTotalReserveHi.Size = New System.Drawing.Size(37, 13)
         Me.lblTotalReserveHi.TabIndex = 2

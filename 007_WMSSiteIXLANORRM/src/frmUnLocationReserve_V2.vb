@@ -42,6 +42,7 @@ Public Class frmUnLocationReserve_V2
             Dim frm As New frmProduct_Popup_Update(frmProduct_Popup_Update.enuOperation_Type.SEARCH, "")
             frm.ShowDialog()
             txtSKU_Name.Text = frm.Sku_Des_th
+            frm.Dispose()
         Catch ex As Exception
             W_MSG_Error(ex.ToString)
         End Try
@@ -78,9 +79,9 @@ Public Class frmUnLocationReserve_V2
                     Exit Sub
                 End If
                 For Each dr As DataRow In Listcheck2
-                    ' Non-numeric amounts are caught here, before the loop below calls CInt on
-                    ' them.
-                    If Not IsNumeric(dr.Item("QtyClear")) Then
+                    ' Non-numeric and non-positive amounts are caught here, before the loop below
+                    ' applies them.
+                    If Not IsNumeric(dr.Item("QtyClear")) OrElse CInt(dr.Item("QtyClear")) <= 0 Then
                         W_MSG_Information("กรุณากรอกตัวเลขเท่านั้น")
                         Exit Sub
 

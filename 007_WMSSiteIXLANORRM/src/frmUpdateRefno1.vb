@@ -152,10 +152,11 @@ Public Class ms_UpdateInvoice
             Return True
 
         Catch ex As Exception
-            ' After rollback, failure is reported only through the False result; the exception
-            ' does not reach the caller.
+            ' After rollback, the connection is closed and the exception is passed on to the
+            ' caller.
             myTrans.Rollback()
-            Return False
+            disconnectDB()
+            Throw
         End Try
 
     End Function

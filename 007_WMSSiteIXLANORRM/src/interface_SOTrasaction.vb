@@ -377,9 +377,8 @@ Public Class interface_SOTrasaction
                 Else
                     Continue For
                 End If
-                ' CDbl runs before IsNumeric sees the value, so a Qty that cannot convert throws
-                ' and ends the whole import. A Qty of zero or less only skips this row.
-                If IsNumeric(CDbl(row("Qty"))) Then
+                ' A Qty that is not numeric, or is zero or less, only skips this row.
+                If IsNumeric(row("Qty")) Then
                     If CDbl(row("Qty")) > 0 Then
                         objSaleOrderItem.Qty = CDbl(row("Qty"))
                         objSaleOrderItem.Total_Qty = CDbl(row("Qty"))
@@ -460,12 +459,13 @@ Public Class interface_SOTrasaction
     ''' and commit together.
     ''' </summary>
     Public Sub Complete_SO(ByVal pSalesOrder_Index As String)
+        Dim tran As SqlTransaction = Nothing
         Try
             Dim strQuery As String = ""
             Call connectDB()
             ' The transaction is attached to the shared command, so every EXEC_Command below runs
             ' inside it until Commit.
-            Dim tran As SqlTransaction = Connection.BeginTransaction()
+            tran = Connection.BeginTransaction()
             SQLServerCommand.Transaction = tran
 
             strQuery = "UPDATE tb_SalesOrderItem "
@@ -499,7 +499,10 @@ Public Class interface_SOTrasaction
             Call EXEC_Command()
             tran.Commit()
         Catch ex As Exception
+            If tran IsNot Nothing Then tran.Rollback()
             Throw ex
+        Finally
+            Call disconnectDB()
         End Try
     End Sub
 

@@ -137,7 +137,7 @@ Public Class ms_Customer_SugguestLocation
                 .Parameters.Add("@Running_Index", SqlDbType.VarChar, 13).Value = Running_Index
             End With
 
-            Return DBExeNonQuery(strSQL, DBType_SQLServer.eCommandType.Text) <> 0
+            Return CType(DBExeQuery(strSQL, DBType_SQLServer.eCommandType.Text, DBType_SQLServer.eData.DataTable), DataTable).Rows.Count > 0
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -148,7 +148,7 @@ Public Class ms_Customer_SugguestLocation
     Private Function Insert_Master() As Boolean
         Dim strSQL As String
         Try
-            If Trim(_Running_Index) = "" Then
+            If _Running_Index = 0 Then
                 Dim _Sy_AutoNumber As New Sy_AutoNumber
                 _Running_Index = _Sy_AutoNumber.getSys_ID("Running_Index")
                 _Sy_AutoNumber = Nothing

@@ -923,6 +923,8 @@ Public Class tb_Withdraw : Inherits WMS_STD_Formula.DBType_SQLServer
 
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
     End Sub

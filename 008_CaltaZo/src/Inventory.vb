@@ -54,6 +54,9 @@ Public Class Inventory
                 strSQL = strSQL & "           ms_PalletType PT ON LB.PalletType_Index=PT.PalletType_Index LEFT JOIN "
                 strSQL = strSQL & "            ms_ItemStatus ITS ON LB.ItemStatus_Index =ITS.ItemStatus_Index  "
                 strWhere = "WHERE LB.Qty_Bal > 0 "
+                strWhere = strWhere & " AND " & ColumnName & " LIKE '%' + @FilterValue + '%' "
+                SQLServerCommand.Parameters.Clear()
+                SQLServerCommand.Parameters.Add("@FilterValue", SqlDbType.VarChar).Value = pFilterValue
 
             End If
             Me.SetSQLString = strSQL & strWhere

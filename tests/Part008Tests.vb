@@ -204,7 +204,7 @@ Public Class Part008Tests
                                                       .Plot = "P2", .ItemStatus_Index = "0010000000003", .Total_Qty = 2, .From_Location_Index = k & "A", .To_Location_Index = k & "C"}}
 
         Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it (the movement date goes as dd/MM/yyyy)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
         Dim index As String
         Try
             index = New MovementTransaction().SaveMovement(header, lines)

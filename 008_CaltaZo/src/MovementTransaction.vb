@@ -532,7 +532,7 @@ Public Class MovementTransaction
                             .Parameters.Add("@Status", SqlDbType.Int, 4).Value = 1
                             .Parameters.Add("@add_by", SqlDbType.VarChar, 50).Value = WV_UserName
                             .Parameters.Add("@add_branch", SqlDbType.Int, 4).Value = WV_Branch_ID
-                            .Parameters.Add("@Transation_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.Movement_Date.ToString("dd/MM/yyyy")
+                            .Parameters.Add("@Transation_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.Movement_Date.Date
                             .Parameters.Add("@Process_id", SqlDbType.Float, 8).Value = 3
                             .Parameters.Add("@Qty_Sku_Bal", SqlDbType.Float, 8).Value = Sku_Bal
                             .Parameters.Add("@Qty_PLot_Bal", SqlDbType.Float, 8).Value = PLot_Bal
@@ -550,7 +550,7 @@ Public Class MovementTransaction
                             .Parameters.Add("@Referent_2", SqlDbType.VarChar, 50).Value = DS.Tables("MIL").Rows(intCount).Item("str2").ToString
                             .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = DS.Tables("MIL").Rows(intCount).Item("Order_Index").ToString
                             .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(DS.Tables("MIL").Rows(intCount).Item("Order_date")).ToString("yyyy/MM/dd")
-                            .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = DS.Tables("LB").Rows(0).Item("OrderItem_Index").ToString
+                            .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = If(DS.Tables("LB").Rows.Count > 0, DS.Tables("LB").Rows(0).Item("OrderItem_Index").ToString, "")
                             .Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = DS.Tables("MIL").Rows(intCount).Item("ProductType_Index").ToString
 
                         End With
@@ -700,7 +700,7 @@ Public Class MovementTransaction
             strSQL += " WHERE Movement_Index =@Movement_Index"
 
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = If(_NewMovement_Index, "")
+            SQLServerCommand.Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = If(Movement_Index, "")
 
             'Create object.
             SetSQLString = strSQL
@@ -714,7 +714,7 @@ Public Class MovementTransaction
             strSQL += " WHERE Movement_Index =@Movement_Index"
 
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = If(_NewMovement_Index, "")
+            SQLServerCommand.Parameters.Add("@Movement_Index", SqlDbType.VarChar, 13).Value = If(Movement_Index, "")
 
             'Create object.
             SetSQLString = strSQL

@@ -398,7 +398,7 @@ Public Class TransferCodeTransaction
                                 .Parameters.Add("@Lot_No", SqlDbType.VarChar, 50).Value = dbRowLB.Item("Lot_No").ToString
                                 .Parameters.Add("@Location_Index", SqlDbType.VarChar, 13).Value = dbRowTFC.Item("To_Location_Index").ToString
                                 .Parameters.Add("@Location_Index_Begin", SqlDbType.VarChar, 13).Value = dbRowTFC.Item("From_Location_Index").ToString
-                                .Parameters.Add("@Tag_No", SqlDbType.VarChar, 50).Value = strTagNo
+                                .Parameters.Add("@Tag_No", SqlDbType.VarChar, 50).Value = pstrTagNo
                                 .Parameters.Add("@PLot", SqlDbType.VarChar, 50).Value = dbRowLB.Item("PLot").ToString
                                 .Parameters.Add("@ItemStatus_Index", SqlDbType.VarChar, 13).Value = dbRowTFC.Item("New_ItemStatus_Index").ToString
                                 .Parameters.Add("@Qty_Bal_Begin", SqlDbType.Float, 8).Value = dbRowTFC.Item("Total_Qty")
@@ -680,9 +680,9 @@ Public Class TransferCodeTransaction
                     pdblVolume_PLOTBAL = clsbalance_S.getVolume_PLot_Bal(Connection, Trans, pstrCustomer_Index, strSKUIndex, pstrPLOT)
                     pdblVolume_STOCKSTATUS_BAL = clsbalance_S.getVolume_ItemStatus_Bal(Connection, Trans, pstrCustomer_Index, strSKUIndex, pstrPLOT, NewItemStatus_Index)
 
-                    pdbllocation_Qty_SKU_BAL = clsbalance_S.getQty_Sku_Location_Bal(Connection, Trans, pstrCustomer_Index, strSKUIndex, dbRowTFC.Item("From_Location_Index").ToString)
-                    pdbllocation_Qty_STOCKSTATUS_PLOT = clsbalance_S.getQty_PLot_Location_Bal(Connection, Trans, pstrCustomer_Index, strSKUIndex, pstrPLOT, dbRowTFC.Item("From_Location_Index").ToString)
-                    pdbllocation_Qty_STOCKSTATUS_BAL = clsbalance_S.getQty_ItemStatus_Location_Bal(Connection, Trans, pstrCustomer_Index, strSKUIndex, pstrPLOT, strItemStatus_Index, dbRowTFC.Item("From_Location_Index").ToString)
+                    pdbllocation_Qty_SKU_BAL = clsbalance_S.getQty_Sku_Location_Bal(Connection, Trans, pstrCustomer_Index, NewSKUIndex, strToLocation_Index)
+                    pdbllocation_Qty_STOCKSTATUS_PLOT = clsbalance_S.getQty_PLot_Location_Bal(Connection, Trans, pstrCustomer_Index, NewSKUIndex, pstrPLOT, strToLocation_Index)
+                    pdbllocation_Qty_STOCKSTATUS_BAL = clsbalance_S.getQty_ItemStatus_Location_Bal(Connection, Trans, pstrCustomer_Index, NewSKUIndex, pstrPLOT, NewItemStatus_Index, strToLocation_Index)
 
                     clsbalance_S = Nothing
 
@@ -884,12 +884,12 @@ Public Class TransferCodeTransaction
         Catch ex As Exception
             Try
                 Trans.Rollback()
-                Throw ex
             Catch exSql As SqlException
                 If Not Trans.Connection Is Nothing Then
                     Throw exSql
                 End If
             End Try
+            Throw ex
         Finally
             disconnectDB()
         End Try
@@ -1092,7 +1092,7 @@ Public Class TransferCodeTransaction
                 .Parameters.Clear()
                 .Parameters.Add("@TransferCode_Index", SqlDbType.VarChar, 13).Value = objHeader.TransferCode_Index
                 .Parameters.Add("@TransferCode_No", SqlDbType.VarChar, 50).Value = objHeader.TransferCode_No
-                .Parameters.Add("@TransferCode_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferCode_Date.ToString("dd/MM/yyyy")
+                .Parameters.Add("@TransferCode_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferCode_Date.ToString("yyyy/MM/dd")
                 .Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = objHeader.Customer_Index
                 .Parameters.Add("@Times", SqlDbType.NVarChar, 50).Value = objHeader.Times
                 .Parameters.Add("@Ref_No1", SqlDbType.VarChar, 50).Value = objHeader.Ref_No1

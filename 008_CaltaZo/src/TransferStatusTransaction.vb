@@ -825,9 +825,9 @@ Public Class TransferStatusTransaction
 
                     '============In location==========
 
-                    dblSKU_Qty_Location = objBal.getQty_Sku_Location_Bal(Connection, Sqltran, strCusID, strSkuID, rowTFS("From_Location_Index").ToString)
-                    dblPLot_Qty_Location = objBal.getQty_PLot_Location_Bal(Connection, Sqltran, strCusID, strSkuID, strPLot, rowTFS("From_Location_Index").ToString)
-                    dblItemStatus_Qty_Location = objBal.getQty_ItemStatus_Location_Bal(Connection, Sqltran, strCusID, strSkuID, strPLot, strNewItemStatus, rowTFS("From_Location_Index").ToString)
+                    dblSKU_Qty_Location = objBal.getQty_Sku_Location_Bal(Connection, Sqltran, strCusID, strSkuID, rowTFS("To_Location_Index").ToString)
+                    dblPLot_Qty_Location = objBal.getQty_PLot_Location_Bal(Connection, Sqltran, strCusID, strSkuID, strPLot, rowTFS("To_Location_Index").ToString)
+                    dblItemStatus_Qty_Location = objBal.getQty_ItemStatus_Location_Bal(Connection, Sqltran, strCusID, strSkuID, strPLot, strNewItemStatus, rowTFS("To_Location_Index").ToString)
                     objBal = Nothing
 
                     strSQL = " INSERT INTO tb_Transaction    "
@@ -1022,7 +1022,7 @@ Public Class TransferStatusTransaction
                         strSQL = strSQL & " Return_Qty = Return_Qty + @Return_Qty"
                         strSQL = strSQL & " WHERE "
                         strSQL = strSQL & " AssetLocationBalance_Index = @AssetLocationBalance_Index"
-                        strSQL = strSQL & " AND Return_Qty + @Return_Qty <= @Return_Qty "
+                        strSQL = strSQL & " AND Return_Qty + @Return_Qty <= Total_Qty "
                         strSQL = strSQL & " AND Status = 2 "
 
                         With SQLServerCommand
@@ -1353,7 +1353,7 @@ Public Class TransferStatusTransaction
 
                 .Parameters.Add("@TransferStatus_Index", SqlDbType.VarChar, 13).Value = objHeader.TransferStatus_Index
                 .Parameters.Add("@TransferStatus_No", SqlDbType.VarChar, 50).Value = objHeader.TransferStatus_No
-                .Parameters.Add("@TransferStatus_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferStatus_Date.ToString("dd/MM/yyyy")
+                .Parameters.Add("@TransferStatus_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferStatus_Date.ToString("yyyy/MM/dd")
                 .Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = objHeader.Customer_Index
                 .Parameters.Add("@Times", SqlDbType.NVarChar, 50).Value = objHeader.Times
                 .Parameters.Add("@Ref_No1", SqlDbType.VarChar, 50).Value = objHeader.Ref_No1
@@ -1494,7 +1494,7 @@ Public Class TransferStatusTransaction
                         .Parameters.Add("@update_date", SqlDbType.DateTime).Value = Now.ToString("yyyy/MM/dd HH:mm:ss")
                         .Parameters.Add("@update_branch", SqlDbType.Int, 4).Value = W_Module.WV_Branch_ID
                         .Parameters.Add("@AssetLocationBalance_Index", SqlDbType.NVarChar, 13).Value = row.AssetLocationBalance_Index.ToString
-                        .Parameters.Add("@Depreciation_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferStatus_Date.ToString("dd/MM/yyyy")
+                        .Parameters.Add("@Depreciation_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.TransferStatus_Date.ToString("yyyy/MM/dd")
                     End With
                     Me.SetSQLString = strSQL
                     Me.SetCommandType = enuCommandType.Text
@@ -1547,13 +1547,13 @@ Public Class TransferStatusTransaction
         Catch ex As Exception
             Try
                 Sqltran.Rollback()
-                Throw ex
             Catch exSQL As SqlException
                 If Sqltran.Connection IsNot Nothing Then
                     Throw exSQL
 
                 End If
             End Try
+            Throw ex
 
         Finally
             Me.disconnectDB()

@@ -342,6 +342,7 @@ Public Class frmAssetLocation
         FrmAsset = New frmAssetManagement
         FrmAsset.LocationBalance_Index = grdInventory.CurrentRow.Cells("Col_LocationBalance_Index").Value
         FrmAsset.ShowDialog()
+        FrmAsset.Dispose()
         GetInventory_AssetLocationBalance()
     End Sub
 

@@ -164,7 +164,7 @@ Public Class frmAttach
 
                     _tb_Attachment.Update()
 
-                    If imgPreview.ImageLocation <> "" Then
+                    If imgPreview.ImageLocation <> "" AndAlso String.Compare(Path.GetFullPath(imgPreview.ImageLocation), Path.GetFullPath(_tb_Attachment.Attach_FileName), True) <> 0 Then
                         ' After an edit the preview still points at the stored file. A changed SKU
                         ' or lot copies that file to the new name, and the old file is left in
                         ' place.
@@ -457,11 +457,14 @@ Public Class frmAttach
         grdAttach.Enabled = False
     End Sub
     ''' <summary>
-    ''' Leaves _SKU_index, txtFileName and the preview untouched. A picture shown before Add is
-    ''' still copied on Save unless another one is browsed.
+    ''' Also clears _SKU_index, txtFileName and the preview. After Add, Save copies a picture only
+    ''' if one is browsed.
     ''' </summary>
     Private Sub ClearALL()
 
+        _SKU_index = ""
+        txtFileName.Text = ""
+        imgPreview.ImageLocation = ""
         txtSKU_ID.Text = ""
         Me.txtSku_Name.Text = ""
         txtDocument_No.Text = ""

@@ -172,6 +172,7 @@ Public Class frmAttach_Order
             ' Only the current row's file is previewed.
             Attach_Order.Parameter_Image = CType(grdAttach_Order.CurrentRow.Cells("Col_FileName").Value, String)
             Attach_Order.ShowDialog()
+            Attach_Order.Dispose()
         End If
     End Sub
 
@@ -224,10 +225,12 @@ Public Class frmAttach_Order
             Attach_Index = ""
             If W_Language.W_MSG_Confirm_ByIndex(5) = Windows.Forms.DialogResult.Yes Then
                 TbAttachment = New tb_Attachment
-                Attach_Index = grdAttach_Order.Rows(grdAttach_Order.CurrentRow.Index).Cells("Col_Index").Value.ToString
-                TbAttachment.Delete_Attach(Attach_Index)
-                ' The grid row is removed only after Delete_Attach returns. If it throws, the row
-                ' stays and the error is shown.
+                If grdAttach_Order.Rows(grdAttach_Order.CurrentRow.Index).Cells("Col_Index").Value IsNot Nothing Then
+                    Attach_Index = grdAttach_Order.Rows(grdAttach_Order.CurrentRow.Index).Cells("Col_Index").Value.ToString
+                    TbAttachment.Delete_Attach(Attach_Index)
+                End If
+                ' For a stored row, the grid row is removed only after Delete_Attach returns. If it
+                ' throws, the row stays and the error is shown.
                 grdAttach_Order.Rows.RemoveAt(grdAttach_Order.CurrentRow.Index)
             End If
         Catch ex As Exception

@@ -107,11 +107,12 @@ Public Class frmAttach_Order_View
                     Dim strDateStart As String
                     Dim strDateEnd As String
 
-                    ' The range bounds are written month first with a midnight time. They are
-                    ' taken straight from the picker values, without the year shift above.
+                    ' The range bounds are written month first with a midnight time, the end bound
+                    ' being the day after the end date. They are taken straight from the picker
+                    ' values, without the year shift above.
                     strDateStart = Format(dtpDate.Value, "MM/dd/yyyy").ToString & " 00:00:00"
-                    strDateEnd = Format(dateEnd.Value, "MM/dd/yyyy").ToString & "  00:00:00"
-                    strWhere = "  AND Order_Date between '" & strDateStart & "' and  '" & strDateEnd & "'"
+                    strDateEnd = Format(dateEnd.Value.AddDays(1), "MM/dd/yyyy").ToString & "  00:00:00"
+                    strWhere = "  AND Order_Date >= '" & strDateStart & "' and Order_Date < '" & strDateEnd & "'"
                 End If
 
             End If

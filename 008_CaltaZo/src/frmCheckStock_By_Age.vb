@@ -289,7 +289,7 @@ Public Class frmCheckStock_By_Age
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim obj As New config_Report
         Dim frm As New frmReportViewerMain
-        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
         ' The report runs Set_strSQL again with the filters as they stand now. Changing a filter
         ' after searching makes the report differ from the grid. The report is capped at
@@ -302,6 +302,8 @@ Public Class frmCheckStock_By_Age
 
         frm.CrystalReportViewer1.ReportSource = rpt
         frm.ShowDialog()
+        frm.Dispose()
+        rpt.Dispose()
 
     End Sub
 

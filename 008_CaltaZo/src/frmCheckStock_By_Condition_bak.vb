@@ -539,7 +539,7 @@ Public Class frmCheckStock_By_Condition_bak
                 i_row = i_row + 1
 
                 For column = 0 To grdProductList.ColumnCount - 1
-                    Address = Chr(Base + 65)
+                    Address = GetColumnAddress(Base)
                     .Range(Address & i_row.ToString).Value2 = grdProductList.Columns(column).HeaderText
                     .Range(Address & i_row.ToString).Font.Color = RGB(0, 0, 0)
                     .Range(Address & i_row.ToString).Font.Size = 9
@@ -556,7 +556,7 @@ Public Class frmCheckStock_By_Condition_bak
                     Address = "A"
                     Base = 65
                     For column = 0 To grdProductList.ColumnCount - 1
-                        Address = Chr(Base)
+                        Address = GetColumnAddress(Base - 65)
                         Dim ObjStr As String
                         ObjStr = ""
                         If grdProductList.Rows(row).Cells(column).Value IsNot Nothing Then
@@ -581,6 +581,16 @@ Public Class frmCheckStock_By_Condition_bak
             Throw ex
         End Try
     End Sub
+    Private Function GetColumnAddress(ByVal index As Integer) As String
+        Dim name As String = ""
+        Dim n As Integer = index + 1
+        Do While n > 0
+            n = n - 1
+            name = Chr(65 + (n Mod 26)) & name
+            n = n \ 26
+        Loop
+        Return name
+    End Function
     Private Sub btnSku_Popup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSku_Popup.Click
         Try
             Dim FRM As New frmProduct_Popup(frmProduct_Popup.enuOperation_Type.ADDNEW, txtCustomerID.Tag)

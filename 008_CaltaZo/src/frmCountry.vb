@@ -89,7 +89,9 @@ Public Class frmCountry
         Catch ex As Exception
             WMS_SM_Formula.W_Language.W_MSG_Error(ex.Message())
         End Try
-        Me.Close()
+        If SaveType <> 0 AndAlso SaveType <> 1 Then
+            Me.Close()
+        End If
 
     End Sub
 

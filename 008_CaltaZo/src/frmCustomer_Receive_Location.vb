@@ -51,7 +51,7 @@ Public Class frmCustomer_Receive_Location
             ' The customer index rides on the Tag of the customer code box, and Load reads it
             ' before any list is filled.
             txtCustomerID.Tag = _Customer_Index
-            If _Customer_Index = "" Then
+            If _Customer_Index <> "" AndAlso _CustomerID = "" AndAlso _CustomerName = "" Then
                 Dim nCustomer As New ms_Customer(ms_Customer.enuOperation_Type.Search)
                 Dim ndtCustomer As DataTable
                 ' Single quotes are doubled so the value stays inside the SQL string literal.

@@ -224,7 +224,7 @@ Public Class frmCustomer_Shipping_Location
                         Me.txtProvince.Text = Data_Row.Item("str5").ToString()
                     Else
                         Me.cboCity.Visible = True
-                        Me.cboCity.Visible = True
+                        Me.cboProvince.Visible = True
                         ' The province is set before the district, following the order of the
                         ' cascade.
                         Me.cboProvince.SelectedValue = Data_Row.Item("Province_Index").ToString()

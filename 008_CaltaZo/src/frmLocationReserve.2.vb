@@ -92,10 +92,10 @@ Partial Public Class frmLocationReserve
 
                 txtLot.Text = pdr("PLot").ToString
                 txtRef_No1.Text = pdr("Ref_No1").ToString
-                txtRef_No1.Text = pdr("Ref_No2").ToString
-                txtRef_No1.Text = pdr("Ref_No3").ToString
-                txtRef_No1.Text = pdr("Ref_No4").ToString
-                txtRef_No1.Text = pdr("Ref_No5").ToString
+                txtRef_No2.Text = pdr("Ref_No2").ToString
+                txtRef_No3.Text = pdr("Ref_No3").ToString
+                txtRef_No4.Text = pdr("Ref_No4").ToString
+                txtRef_No5.Text = pdr("Ref_No5").ToString
 
                 txtRemark.Text = pdr("Remark").ToString
 

@@ -169,29 +169,29 @@ Public Class frmMovement_TAG
                     ' This column is bound to ItemStatus_Des, so it holds the description text. It
                     ' is converted back to an index for saving.
                     .ItemStatus_Index = objItemstatus.getItemStatus_Index(grdMovementItemLocation.Rows(intRow).Cells("ItemStatus_Index").Value)
-                    .Lot_No = grdMovementItemLocation.Rows(intRow).Cells("lotno").Value
-                    .Plot = grdMovementItemLocation.Rows(intRow).Cells("Plot").Value
-                    .Serial_No = grdMovementItemLocation.Rows(intRow).Cells("servil").Value
+                    .Lot_No = Convert.ToString(grdMovementItemLocation.Rows(intRow).Cells("lotno").Value)
+                    .Plot = Convert.ToString(grdMovementItemLocation.Rows(intRow).Cells("Plot").Value)
+                    .Serial_No = Convert.ToString(grdMovementItemLocation.Rows(intRow).Cells("servil").Value)
                     .Tag_No = grdMovementItemLocation.Rows(intRow).Cells("Tag_No").Value
                     ' Val returns 0 for empty or non-numeric text, so a blank quantity is saved as
                     ' 0.
                     .Total_Qty = Val(grdMovementItemLocation.Rows(intRow).Cells("Move_Total_Qty").Value)
-                    If .Weight = 0 Then
+                    If IsDBNull(grdMovementItemLocation.Rows(intRow).Cells("Move_Weight").Value) OrElse Val(grdMovementItemLocation.Rows(intRow).Cells("Move_Weight").Value) = 0 Then
                         .Weight = "0.00"
                     Else
                         .Weight = Format(CDbl(grdMovementItemLocation.Rows(intRow).Cells("Move_Weight").Value), "#,##0.00")
                     End If
-                    If .Volume = 0 Then
+                    If IsDBNull(grdMovementItemLocation.Rows(intRow).Cells("Move_Volume").Value) OrElse Val(grdMovementItemLocation.Rows(intRow).Cells("Move_Volume").Value) = 0 Then
                         .Volume = "0.00"
                     Else
                         .Volume = Format(CDbl(grdMovementItemLocation.Rows(intRow).Cells("Move_Volume").Value), "#,##0.00")
                     End If
-                    If .PalletType_Index = Nothing Then
+                    If grdMovementItemLocation.Rows(intRow).Cells("Move_with_PalletType_Index").Value Is Nothing OrElse IsDBNull(grdMovementItemLocation.Rows(intRow).Cells("Move_with_PalletType_Index").Value) Then
                         .PalletType_Index = ""
                     Else
                         .PalletType_Index = grdMovementItemLocation.Rows(intRow).Cells("Move_with_PalletType_Index").Value
                     End If
-                    If .Pallet_Qty = Nothing Then
+                    If grdMovementItemLocation.Rows(intRow).Cells("Move_with_Pallet_Qty").Value Is Nothing OrElse IsDBNull(grdMovementItemLocation.Rows(intRow).Cells("Move_with_Pallet_Qty").Value) Then
                         .Pallet_Qty = 0
                     Else
                         .Pallet_Qty = Val(grdMovementItemLocation.Rows(intRow).Cells("Move_with_Pallet_Qty").Value)
@@ -219,6 +219,7 @@ Public Class frmMovement_TAG
                 btnAddItem.Enabled = False
                 btnDeleteItem.Enabled = False
                 btnSave.Enabled = False
+                btnPrint.Enabled = True
                 MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว", "ผลการบันทึกข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("ไม่สามารถบันทึกข้อมูลได้", "ผลการบันทีกข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -229,9 +230,6 @@ Public Class frmMovement_TAG
         Finally
             objtrans = Nothing
         End Try
-        ' This runs after the Try block, so printing is enabled after any save attempt, including
-        ' a failed one.
-        btnPrint.Enabled = True
     End Sub
 
 
@@ -258,11 +256,12 @@ Public Class frmMovement_TAG
 
         Dim objReport As New config_Report
         Try
-            Dim frm = New frmReportViewerMain
-            ' The index is placed inside a quoted filter string, so single quotes are doubled to
-            ' keep it inside the literal. For example, a'b becomes a''b.
-            frm.CrystalReportViewer1.ReportSource = objReport.GetReportInfo("MOV_PrintOut", "And Movement_Index ='" & Replace(lblMovement_Index.Text, "'", "''") & "'")
-            frm.ShowDialog()
+            Using frm = New frmReportViewerMain
+                ' The index is placed inside a quoted filter string, so single quotes are doubled to
+                ' keep it inside the literal. For example, a'b becomes a''b.
+                frm.CrystalReportViewer1.ReportSource = objReport.GetReportInfo("MOV_PrintOut", "And Movement_Index ='" & Replace(lblMovement_Index.Text, "'", "''") & "'")
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally

@@ -250,7 +250,7 @@ Public Class frmOrderItemSku
                 ' first rows.
                 grd_OrderItemSku.Rows(inti).Cells("cl_sku_Index").Value = SkuItem_index
                 grd_OrderItemSku.Rows(inti).Cells("cl_Sku_ID").Value = getSkuItem_Detail(SkuItem_index, "Sku_Id")
-                grd_OrderItemSku.Rows(inti).Cells("cl_Sku_Description").Value = getSkuItem_Detail(tbItemSku.DataTable.Rows(inti)("Sku_index").ToString, "Str1")
+                grd_OrderItemSku.Rows(inti).Cells("cl_Sku_Description").Value = getSkuItem_Detail(SkuItem_index, "Str1")
                 grd_OrderItemSku.Rows(inti).Cells("cl_Qty").Value = tbItemSku.DataTable.Rows(inti)("Qty").ToString
 
                 getSKU_Package(SkuItem_index, inti) 'ให้จัดกลุ่ม อยู่ใน cell

@@ -113,11 +113,11 @@ Public Class frmProduct_Popup_Old
             oSku.GetPopup_Search_ByOrder_Index(Order_Index)
          End If
 
-         ' Config 1 with a customer set issues one more query after the plain or order search,
-         ' with the customer filter added, and dt is read only after it.
+         ' Config 1 with a customer set issues one more query after the plain search (not in
+         ' order mode), with the customer filter added, and dt is read only after it.
          Select Case _Config
             Case Is = 1
-               If _Customer_Index <> "" Then
+               If _Customer_Index <> "" AndAlso Order_Index = "" Then
                   strCondition &= " AND ms_Customer.Customer_Index = '" & _Customer_Index.Replace("'", "''") & "'"
                   oSku.getPopup_Search_ByCustomer(strCondition)
                End If
@@ -220,6 +220,7 @@ Public Class frmProduct_Popup_Old
          Dim oFrm As New frmProductSKU_Des
 
          oFrm.ShowDialog()
+         oFrm.Dispose()
 
          ' Reload with the current filters so a newly added product can show up.
          getSku()

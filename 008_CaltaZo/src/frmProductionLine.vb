@@ -150,8 +150,8 @@ Public Class frmProductionLine
                     objInsertProductionLine.SaveData("", txtid.Text, txtDes.Text, txtPlant_Id.Tag, cboLocation.SelectedValue, txtDepartment_DES.Text)
                     W_Language.W_MSG_Information_ByIndex(MSG_INFORMATION.S0001)
 
-                    Me._ProductionLine_Index = objProductionLine.ProductionLine_Index
-                    txtid.Text = objProductionLine.ProductionLine_Id
+                    Me._ProductionLine_Index = objInsertProductionLine.ProductionLine_Index
+                    txtid.Text = objInsertProductionLine.ProductionLine_Id
 
                     Me.Close()
                 Case ACTION_STATE.Edit
@@ -216,6 +216,7 @@ Public Class frmProductionLine
         ' plant the user cannot see.
         If txtPlant_Id.Text = "" Or txtPlant_Des.Text = "" Then txtPlant_Id.Tag = ""
         frm.Close()
+        frm.Dispose()
     End Sub
 
     Private Sub btnDepartment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepartment.Click
@@ -241,5 +242,6 @@ Public Class frmProductionLine
         End If
 
         frm.Close()
+        frm.Dispose()
     End Sub
 End Class

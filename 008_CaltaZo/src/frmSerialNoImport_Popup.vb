@@ -44,8 +44,8 @@ Public Class frmSerialNoImport_Popup
     End Sub
     Public Sub LoadDataFromFile(ByVal pstrFileName As String, ByVal pstrWorkSheet As String)
         Try
-            ' Starts as accepted, and any faulty row below clears the flag.
-            _boolResult = True
+            ' Starts as not accepted, is set once the required columns are found, and any faulty row below clears the flag.
+            _boolResult = False
             ' HDR=Yes takes the first sheet row as column names. IMEX=1 makes Jet read mixed-type
             ' columns as text.
             Dim strConn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pstrFileName & _
@@ -89,6 +89,7 @@ Public Class frmSerialNoImport_Popup
                 Exit Sub
             End If
 
+            _boolResult = True
             ' The caller gets this same table, including the Comment text added below.
             _odtResult = odtText
             Dim odtrResult() As DataRow

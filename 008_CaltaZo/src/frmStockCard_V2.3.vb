@@ -198,6 +198,7 @@ Partial Public Class frmStockCard_V2
                 Me.txtCustomerID.Tag = ""
             End If
             FormList.Close()
+            FormList.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -253,6 +254,7 @@ Partial Public Class frmStockCard_V2
                 Me.strSKUIndex = FormList.Sku_Index
                 chkSKU.Checked = True
             End If
+            FormList.Dispose()
 
             grdOrder.DataSource = Nothing
             grdSumStock.DataSource = Nothing
@@ -286,6 +288,8 @@ Partial Public Class frmStockCard_V2
 
             frmShowReport.CrystalReportViewer1.ReportSource = rptDocument
             frmShowReport.ShowDialog()
+            frmShowReport.Dispose()
+            rptDocument.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -40,7 +40,7 @@ Partial Public Class frmStockCard_V2
             ' matches "A0123".
             If chkLot.Checked Then strOpt &= " AND (PLot like '%" & txtLot.Text.Replace("'", "''") & "') "
             If chkStatus.Checked Then strOpt &= " AND (ItemStatus_Index ='" & QuoteText(cboItemStatus.SelectedValue) & "') "
-            If chkDate.Checked Then strDate = " And  Transation_Date  BETWEEN '" & dtpFromDate_M.Value.ToString("yyyy/MM/dd") & "' AND '" & dtpToDate_M.Value.ToString("yyyy/MM/dd 23:00:00") & "'"
+            If chkDate.Checked Then strDate = " And  Transation_Date >= '" & dtpFromDate_M.Value.ToString("yyyy/MM/dd") & "' AND Transation_Date < '" & dtpToDate_M.Value.AddDays(1).ToString("yyyy/MM/dd") & "'"
 
             If chkRequire_Rework.Checked Then
                 strOpt += "  and  IsPick_PackRework = 1"

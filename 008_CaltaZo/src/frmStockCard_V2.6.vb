@@ -119,8 +119,8 @@ Partial Public Class frmStockCard_V2
                         If grdExport.Columns(CK).Visible = False Then Continue For
                         Y = ""
 
-                        ' A cell with no value is exported as an empty string. In the GRDTRAN
-                        ' numeric columns that empty string then becomes 0.
+                        ' A cell with no value is exported as an empty string. In the numeric
+                        ' columns that empty string then becomes 0.
                         If Not grdExport.Rows(Row).Cells(CK).Value Is Nothing Then
                             Y = grdExport.Rows(Row).Cells(CK).Value.ToString
                         Else
@@ -140,7 +140,8 @@ Partial Public Class frmStockCard_V2
                                 .Range(X & ColIndex.ToString).Value = CDbl(Y)
                             ElseIf CT = grdExport.Columns.Item("Tran_Date").Index Then
                                 If IsDate(Y) Then
-                                    .Range(X & ColIndex.ToString).Value = CDate(Y).ToString("dd/MM/yyyy")
+                                    .Range(X & ColIndex.ToString).Value = CDate(Y)
+                                    .Range(X & ColIndex.ToString).NumberFormat = "dd/mm/yyyy"
                                 Else
                                     ' A value that is not a date is kept as text rather than being
                                     ' dropped.
@@ -156,17 +157,20 @@ Partial Public Class frmStockCard_V2
 
                             CT = grdExport.Rows(Row).Cells(CK).ColumnIndex
                             If CT = grdExport.Columns.Item("ColQtyBegin").Index OrElse CT = grdExport.Columns.Item("Qty_Bal").Index OrElse CT = grdExport.Columns.Item("Pallet_Qty").Index Then
-                                ' Y is converted without an IsNumeric check, so an empty or
-                                ' non-numeric cell here raises an exception that ends the export.
+                                ' An empty or non-numeric cell is written as 0 in these columns,
+                                ' so the export does not stop on it.
+                                If Not IsNumeric(Y) Then Y = 0
                                 .Range(X & ColIndex.ToString).Value = CDbl(Y)
                             ElseIf CT = grdExport.Columns.Item("col_NetWeight").Index OrElse CT = grdExport.Columns.Item("Weight_Bal").Index OrElse CT = grdExport.Columns.Item("Volume_Bal").Index Then
                                 ' FormatNumber rounds to four decimals and adds group separators,
                                 ' so under en-GB the value 1234.56789 becomes "1,234.5679".
+                                If Not IsNumeric(Y) Then Y = 0
                                 .Range(X & ColIndex.ToString).Value = FormatNumber(CDbl(Y), 4)
                                 .Range(X & ColIndex.ToString).NumberFormat = "#,##0.0000"
                             ElseIf CT = grdExport.Columns.Item("ExpDate").Index OrElse CT = grdExport.Columns.Item("Order_Date").Index OrElse CT = grdExport.Columns.Item("Order_Date").Index Then
                                 If IsDate(Y) Then
-                                    .Range(X & ColIndex.ToString).Value = CDate(Y).ToString("dd/MM/yyyy")
+                                    .Range(X & ColIndex.ToString).Value = CDate(Y)
+                                    .Range(X & ColIndex.ToString).NumberFormat = "dd/mm/yyyy"
                                 Else
                                     .Range(X & ColIndex.ToString).Value = "'" & Y
                                 End If
@@ -178,10 +182,12 @@ Partial Public Class frmStockCard_V2
                             CT = grdExport.Rows(Row).Cells(CK).ColumnIndex
 
                             If CT = grdExport.Columns.Item("ColQty").Index OrElse CT = grdExport.Columns.Item("ColPalletQty").Index Then
+                                If Not IsNumeric(Y) Then Y = 0
                                 .Range(X & ColIndex.ToString).Value = CDbl(Y)
                             ElseIf CT = grdExport.Columns.Item("ColOrder_Date").Index OrElse CT = grdExport.Columns.Item("ColExp").Index OrElse CT = grdExport.Columns.Item("ColMfg").Index Then
                                 If IsDate(Y) Then
-                                    .Range(X & ColIndex.ToString).Value = CDate(Y).ToString("dd/MM/yyyy")
+                                    .Range(X & ColIndex.ToString).Value = CDate(Y)
+                                    .Range(X & ColIndex.ToString).NumberFormat = "dd/mm/yyyy"
                                 Else
                                     .Range(X & ColIndex.ToString).Value = "'" & Y
                                 End If

@@ -191,6 +191,8 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Text As String
             Get
                 If Value Is Nothing Then Return ""
+                ' In Excel's date codes m is the month, and the minutes only after h or before s.
+                If NumberFormat <> "General" AndAlso TypeOf Value Is Date Then Return CDate(Value).ToString(System.Text.RegularExpressions.Regex.Replace(NumberFormat, "(?<!h[^a-z]*|m)(?>m+)(?![^a-z]*s)", Function(m) m.Value.ToUpperInvariant()))
                 If NumberFormat <> "General" AndAlso TypeOf Value Is IFormattable Then Return DirectCast(Value, IFormattable).ToString(NumberFormat, Nothing)
                 Return Convert.ToString(Value)
             End Get

@@ -96,7 +96,7 @@ Public Class frmTitle
                 Case 0 '******** Insert ********'
 
                     Dim Title As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Search)
-                    Dim isCheck As Boolean = Title.isChckID(txtTitle_ID.Text)
+                    Dim isCheck As Boolean = Title.isChckID(ID)
 
                     If isCheck = True Then
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(45)
@@ -104,7 +104,7 @@ Public Class frmTitle
                         Exit Sub
                     Else
                         Dim objTitle As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Save)
-                        objTitle.SaveData("", txtTitle_ID.Text, txtTitle_Name.Text)
+                        objTitle.SaveData("", ID, Description)
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(1)
                         ' The form closes only after a successful save. On a duplicate it stays
                         ' open so the user can correct the code.
@@ -116,13 +116,13 @@ Public Class frmTitle
                     Dim objTitle As New WMS_STD_Master_Datalayer.ms_Title(WMS_STD_Master_Datalayer.ms_Title.enuOperation_Type.Update)
                     ' The duplicate check runs only when the code changed, so the record's own
                     ' code is not reported as a duplicate.
-                    If Title_ID_Old <> txtTitle_ID.Text.Trim Then
-                        If objTitle.IsExistID(txtTitle_ID.Text) = True Then
+                    If Title_ID_Old <> ID Then
+                        If objTitle.IsExistID(ID) = True Then
                             WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
                         End If
                     End If
-                    objTitle.SaveData(Title_Index, txtTitle_ID.Text, txtTitle_Name.Text)
+                    objTitle.SaveData(Index, ID, Description)
                     WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(1)
                     Close()
 

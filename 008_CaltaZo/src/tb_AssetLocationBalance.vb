@@ -339,7 +339,6 @@ Public Class tb_AssetLocationBalance
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -357,7 +356,6 @@ Public Class tb_AssetLocationBalance
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -574,14 +572,14 @@ Public Class tb_AssetLocationBalance
             Str = Str & ",LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,PLot,ItemStatus_Index,Status,Qty_Bal,Weight_Bal,Volume_Bal,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index"
             Str = Str & ",add_by,add_branch,ReserveQty) "
             Str &= "SELECT '" & AssetLocationBalance_Index & "'"
-            Str &= " ,'" & Serial_No.Replace("'", "''") & "'"
-            Str &= " ,'" & Asset_No.Replace("'", "''") & "'"
-            Str &= " ,'" & Str1.Replace("'", "''") & "'"
-            Str &= " ,'" & Str2.Replace("'", "''") & "'"
-            Str &= " ,'" & Str3.Replace("'", "''") & "'"
-            Str &= " ,'" & Str4.Replace("'", "''") & "'"
-            Str &= " ,'" & Str5.Replace("'", "''") & "'"
-            Str &= " ,'" & Description.Replace("'", "''") & "'"
+            Str &= " ,'" & If(Serial_No, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Asset_No, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Str1, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Str2, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Str3, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Str4, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Str5, "").Replace("'", "''") & "'"
+            Str &= " ,'" & If(Description, "").Replace("'", "''") & "'"
             Str &= ",LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,PLot,ItemStatus_Index,1,1,Weight_Bal,Volume_Bal,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index"
             Str &= ",'" & W_Module.WV_UserName.Trim.Replace("'", "''") & "'"
             Str &= "," & W_Module.WV_Branch_ID & ",0"
@@ -605,12 +603,12 @@ Public Class tb_AssetLocationBalance
         Catch ex As Exception
             Try
                 trans.Rollback()
-                Throw ex
             Catch sqlErr As SqlException
                 If Not (trans.Connection Is Nothing) Then
                     Throw sqlErr
                 End If
             End Try
+            Throw ex
         Finally
             disconnectDB()
         End Try
@@ -815,8 +813,8 @@ Public Class tb_AssetLocationBalance
                     Str = Str & " ,ItemStatus_Index = @ItemStatus_Index"
                     Str &= " ,ReserveQty = 0"
                     Str &= " ,Status =1"
-                    Str = Str & " ,Str1 = '" & .Str1.Replace("'", "''") & "'"
-                    Str = Str & " ,Str2 = '" & .Str2.Replace("'", "''") & "'"
+                    Str = Str & " ,Str1 = '" & If(.Str1, "").Replace("'", "''") & "'"
+                    Str = Str & " ,Str2 = '" & If(.Str2, "").Replace("'", "''") & "'"
                     Str = Str & " WHERE  AssetLocationBalance_Index = @AssetLocationBalance_Index"
                     SQLServerCommand.Parameters.Clear()
                     SQLServerCommand.Parameters.Add(New SqlParameter("@Location_Index", SqlDbType.VarChar, 13)).Value = If(.Location_Index, "")
@@ -930,12 +928,12 @@ Public Class tb_AssetLocationBalance
         Catch ex As Exception
             Try
                 trans.Rollback()
-                Throw ex
             Catch sqlex As SqlException
                 If Not (trans.Connection Is Nothing) Then
                     Throw sqlex
                 End If
             End Try
+            Throw ex
 
         Finally
             disconnectDB()

@@ -618,7 +618,6 @@ Public Class tb_AssetTransaction
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             Me.disconnectDB()
         End Try
     End Sub
@@ -684,7 +683,6 @@ Public Class tb_AssetTransaction
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             Me.disconnectDB()
         End Try
     End Sub
@@ -877,8 +875,9 @@ Public Class tb_AssetTransaction
                         '@Qty_Bal
                         .Parameters.Add("@Qty_Bal", SqlDbType.Float, 8).Value = 1
                         Dim lng_Weight As Integer = 0
-                        Dim lng_Volume As Integer = 0
+                        Dim lng_Volume As Double = 0
                         lng_Weight = DS.Tables("tbl").Rows(i).Item("Weight") / 1
+                        lng_Volume = DS.Tables("tbl").Rows(i).Item("Volume") / 1
                         If lng_Weight > 0 Then
                             .Parameters.Add("@Weight_Bal", SqlDbType.Float, 8).Value = lng_Weight
                         Else
@@ -943,7 +942,7 @@ Public Class tb_AssetTransaction
                         '@Volume_In
                         .Parameters.Add("@Volume_In", SqlDbType.Float, 8).Value = DS.Tables("tbl").Rows(i).Item("Volume")
                         Dim dteDate As Date
-                        dteDate = Format(DS.Tables("tbl").Rows(i).Item("Order_date"), "dd/MM/yyyy").ToString
+                        dteDate = CDate(DS.Tables("tbl").Rows(i).Item("Order_date")).Date
                         '@Transation_Date
                         .Parameters.Add("@Transation_Date", SqlDbType.SmallDateTime, 4).Value = dteDate
                         '@Process_id
@@ -981,8 +980,13 @@ Public Class tb_AssetTransaction
 
                 Next
             End If
+            myTrans.Commit()
         Catch ex As Exception
-
+            myTrans.Rollback()
+            Throw ex
+        Finally
+            myTrans.Dispose()
+            Me.disconnectDB()
         End Try
 
     End Sub
@@ -1192,7 +1196,7 @@ Public Class tb_AssetTransaction
 
 
         Catch ex As Exception
-            getAssetBal = DS
+            Throw ex
         End Try
     End Function
 	Public Function SaveAssetTranBal(ByRef Connection As SqlConnection, ByRef myTrans As SqlTransaction, ByVal piRow As Integer, ByVal Qty_Sku_Bal As Integer, ByVal Qty_PLot_Bal As Integer, ByVal Qty_ItemStatus_Bal As Integer, ByVal pstrOrder_Index As String, ByVal pstrOrderItem_Index As String, ByVal pstrAssetTransaction_Index As String) As Boolean

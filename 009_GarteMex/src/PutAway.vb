@@ -89,6 +89,7 @@ Public Class PutAway
                             drsKeepLocation_Alias_Qty_AddNumber(i_zone - 1)("Reserv_Qty") += Val(drOrderItem("Total_Qty").ToString)
                         Next
                         bolCheckUse_Alias = True
+                        Exit For
                     Else
                         Continue For
                     End If
@@ -111,7 +112,7 @@ Public Class PutAway
                 _dtKeepAlias_Qty.Rows.Add(drKeepLocation_Alias_Qty)
 
 
-                If indx = 0 Then
+                If KeepLocation_Alias = "" Then
 
                     If drOrderItem("Location_Alias").ToString <> "" Then
                         KeepLocation_Alias = KeepLocation_Alias & "'" & drOrderItem("Location_Alias").ToString & "'"
@@ -184,7 +185,7 @@ Public Class PutAway
                     Dim Value As String = dr1(0).ToString.Trim
 
                 
-                    strWhereZone_Condition_Index = strZone_Condition_Index & " in ('" & Value & "' ,'-1')"
+                    strWhereZone_Condition_Index = strZone_Condition_Index & " in ('" & Value.Replace("'", "''") & "' ,'-1')"
                     Dim objSearch As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
                     If _dtZone_Value.Rows.Count = 0 Then
 
@@ -201,7 +202,7 @@ Public Class PutAway
                             dtLastZone_Index = _dtZone_Value.Clone
 
                             If drsZone_Index.Length = 0 Then
-                                Return (strKeepLocation_Alias = "")
+                                Return strKeepLocation_Alias
                             End If
 
                             Dim strConditionZone_Indexs As String = "('"
@@ -265,15 +266,20 @@ Public Class PutAway
 
                 If objSearch.SearchZone_Index(strZone_Index, TableName, strZone_Condition_Index, strWhereZone_Condition_Index, dbQty, KeepLocation_Alias) = True Then
                     Number = (10 ^ intPower) * 1
-                    dr("Value") = Number + indx
+                    For Each drValue As DataRow In _dtZone_Value.Select("Zone_Index='" & strZone_Index & "'")
+                        drValue("Value") = Number + indx
+                    Next
 
                 Else
 
-                    Dim drsZone_Index() As DataRow = _dtZone_Value.Select("Zone_Index<>" & strZone_Index)
+                    Dim drsZone_Index() As DataRow = _dtZone_Value.Select("Zone_Index<>'" & strZone_Index & "'")
 
                     Dim dte As New DataTable
 
-                    dte = _dtZone_Value.Copy
+                    dte = _dtZone_Value.Clone
+                    For Each drZone As DataRow In drsZone_Index
+                        dte.ImportRow(drZone)
+                    Next
                     dte.AcceptChanges()
                     _dtZone_Value.Rows.Clear()
                     _dtZone_Value.AcceptChanges()

@@ -547,7 +547,7 @@ Public Class ms_Customer_Old
                 filter = pFilterValue
             End If
             If Customer_Index <> "" Then
-                filter = " AND ms_Customer.Customer_index ='" & Replace(Customer_Index, "'", "''") & "'"
+                filter &= " AND ms_Customer.Customer_index ='" & Replace(Customer_Index, "'", "''") & "'"
             End If
 
             SetSQLString = StrSql & filter
@@ -599,7 +599,7 @@ Public Class ms_Customer_Old
                 .Parameters.Add("@tel", SqlDbType.VarChar, 30).Value = _tel
                 .Parameters.Add("@fax", SqlDbType.VarChar, 30).Value = _fax
                 .Parameters.Add("@mobile", SqlDbType.VarChar, 30).Value = _mobile
-                .Parameters.Add("@email", SqlDbType.VarChar, 30).Value = _email
+                .Parameters.Add("@email", SqlDbType.VarChar, 100).Value = _email
                 .Parameters.Add("@contact_Person", SqlDbType.VarChar, 30).Value = _contact_Person
                 .Parameters.Add("@contact_Person2", SqlDbType.VarChar, 30).Value = _contact_Person2
                 .Parameters.Add("@contact_Person3", SqlDbType.VarChar, 30).Value = _contact_Person3
@@ -608,7 +608,7 @@ Public Class ms_Customer_Old
                 .Parameters.Add("@credit_Term", SqlDbType.Int, 30).Value = _credit_Term
                 .Parameters.Add("@vat_Inc", SqlDbType.Int, 30).Value = _vat_Inc
                 .Parameters.Add("@billing_Date", SqlDbType.Int, 30).Value = _billing_Date
-                .Parameters.Add("@remark", SqlDbType.VarChar, 30).Value = _remark
+                .Parameters.Add("@remark", SqlDbType.VarChar, 255).Value = _remark
                 .Parameters.Add("@price1", SqlDbType.VarChar, 30).Value = _price1
                 .Parameters.Add("@price_Unit1", SqlDbType.VarChar, 30).Value = _price_Unit1
                 .Parameters.Add("@status", SqlDbType.VarChar, 30).Value = _status

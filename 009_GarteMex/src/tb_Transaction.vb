@@ -1200,7 +1200,7 @@ Public Class tb_Transaction
             ' INSERT ... SELECT * relies on svar_LastReCalculate having the same columns, in the
             ' same order, as svar_DailyBalance.
             sqlStr.Append(" INSERT INTO 	svar_LastReCalculate ")
-            sqlStr.Append(" SELECT * FROM svar_DailyBalance WHERE Convert ( DateTime ,Convert(NVARCHAR(4) , year(add_date)) + '/' + Convert(NVARCHAR(2) , Month(add_date)) + '/'  + Convert(NVARCHAR(2) , day(add_date))) =  dateadd(day,1,(convert(DateTime,@add_date)))")
+            sqlStr.Append(" SELECT * FROM svar_DailyBalance WHERE Convert ( DateTime ,Convert(NVARCHAR(4) , year(add_date)) + '/' + Convert(NVARCHAR(2) , Month(add_date)) + '/'  + Convert(NVARCHAR(2) , day(add_date))) =  convert(DateTime,@add_date)")
 
             With SQLServerCommand
                 .Parameters.Clear()

@@ -19,6 +19,8 @@ Public Class FormFader
             TargetForm.Opacity = _i
             TargetForm.Refresh()
         Next
+        TargetForm.Opacity = _MaxOpacity
+        TargetForm.Refresh()
     End Sub
 
     Public Sub FadeOut(ByVal TargetForm As Form, ByVal FadeStep As Double)

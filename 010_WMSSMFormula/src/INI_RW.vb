@@ -103,11 +103,10 @@ Public Class INI_RW
         Try
             If fMtdCheckFile() = True Then
                 Try
-                    WritePrivateProfileString(cvSection, cvKey, cvValue, fldFilePath)
+                    sMtdWriteINI = (WritePrivateProfileString(cvSection, cvKey, cvValue, fldFilePath) <> 0)
                     ' Flushed right after the write so that other readers of the file see the new
                     ' value.
                     FlushPrivateProfileString(0, 0, 0, fldFilePath)
-                    sMtdWriteINI = True
                 Catch ex As Exception
                     sMtdWriteINI = False
                 End Try

@@ -75,8 +75,8 @@ Public Class SendEmail
     ''' Returns True on success. Any failure is rethrown rather than returned as False.
     ''' </summary>
     Public Function Send() As Boolean
-        Dim MySmtpClient As SmtpClient
-        Dim MyMailMessage As MailMessage
+        Dim MySmtpClient As SmtpClient = Nothing
+        Dim MyMailMessage As MailMessage = Nothing
         Dim SendToTmp As String = ""
 
         Try
@@ -86,6 +86,7 @@ Public Class SendEmail
             MySmtpClient.Credentials = New NetworkCredential(MyEmailAddress, MyEmailPassword)
             MySmtpClient.Host = MyEmailHostServer
 
+            MyMailMessage.Dispose()
             MyMailMessage = New MailMessage
             MyMailMessage.From = New System.Net.Mail.MailAddress(MyEmailAddress)
 
@@ -103,6 +104,9 @@ Public Class SendEmail
             Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            If MyMailMessage IsNot Nothing Then MyMailMessage.Dispose()
+            If MySmtpClient IsNot Nothing Then MySmtpClient.Dispose()
         End Try
     End Function
 

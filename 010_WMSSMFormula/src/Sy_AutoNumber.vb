@@ -118,6 +118,7 @@ Public Class Sy_AutoNumber
             Throw ex
         Finally
             dsTmp = Nothing
+            disconnectDB()
         End Try
 
 

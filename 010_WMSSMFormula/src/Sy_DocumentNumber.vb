@@ -209,18 +209,26 @@ Public Class Sy_DocumentNumber
                     ' Running_no. The result replaces the running part taken from Sy_AutoNumber,
                     ' which is still advanced above.
                     If _TbRunno.Rows.Count = 0 Then
-                        strSql_running = " INSERT INTO sy_temprunning  ("
+                        strSql_running = " SET NOCOUNT ON; SET XACT_ABORT ON; BEGIN TRAN;"
+                        strSql_running = strSql_running & " UPDATE sy_temprunning WITH (UPDLOCK, HOLDLOCK) SET Running_no = Running_no + 1 WHERE Running_Name = @Running_Name;"
+                        strSql_running = strSql_running & " IF @@ROWCOUNT = 0 INSERT INTO sy_temprunning  ("
                         strSql_running = strSql_running & "		Running_Name ,"
                         strSql_running = strSql_running & "     Running_no"
                         strSql_running = strSql_running & "	) VALUES ("
                         strSql_running = strSql_running & "	    '" & Replace(Desc, "'", "''") & "',"
                         strSql_running = strSql_running & "     " & _Irunno & ""
                         strSql_running = strSql_running & " )"
+                        strSql_running = strSql_running & "; SELECT TOP 1 Running_no FROM sy_temprunning WHERE Running_Name = @Running_Name; COMMIT TRAN;"
                         connectDB()
                         SetSQLString = strSql_running
                         SetCommandType = enuCommandType.Text
-                        SetEXEC_TYPE = EXEC.NonQuery
+                        SetEXEC_TYPE = EXEC.Reader
+                        SQLServerCommand.Parameters.Clear()
+                        SQLServerCommand.Parameters.Add("@Running_Name", SqlDbType.VarChar, 100).Value = Desc
                         EXEC_Command()
+                        drr = GetDataReader
+                        If drr.Read() Then _Irunno = drr("Running_no")
+                        drr.Close()
 
                         strformatDocumentType = _Irunno.ToString(StrDup(strFormatRunning.Length, "0"))
                         strreturn = strFile
@@ -230,15 +238,21 @@ Public Class Sy_DocumentNumber
                     Else
                         _Irunno = _TbRunno.Rows(0).Item("Running_no")
                         _Irunno = _Irunno + 1
-                        strSql_running = "  UPDATE  sy_temprunning SET "
+                        strSql_running = " SET NOCOUNT ON; SET XACT_ABORT ON; BEGIN TRAN;  UPDATE  sy_temprunning WITH (UPDLOCK, HOLDLOCK) SET "
 
-                        strSql_running = strSql_running & " 	    Running_no ='" & _Irunno & "'"
+                        strSql_running = strSql_running & " Running_no = Running_no + 1"
                         strSql_running = strSql_running & " WHERE  Running_Name ='" & Replace(Desc, "'", "''") & "'"
+                        strSql_running = strSql_running & "; SELECT TOP 1 Running_no FROM sy_temprunning WHERE Running_Name = @Running_Name; COMMIT TRAN;"
                         connectDB()
                         SetSQLString = strSql_running
                         SetCommandType = enuCommandType.Text
-                        SetEXEC_TYPE = EXEC.NonQuery
+                        SetEXEC_TYPE = EXEC.Reader
+                        SQLServerCommand.Parameters.Clear()
+                        SQLServerCommand.Parameters.Add("@Running_Name", SqlDbType.VarChar, 100).Value = Desc
                         EXEC_Command()
+                        drr = GetDataReader
+                        If drr.Read() Then _Irunno = drr("Running_no")
+                        drr.Close()
                         strformatDocumentType = _Irunno.ToString(StrDup(strFormatRunning.Length, "0"))
                         strreturn = strFile
                         strreturn = Replace(strreturn, "[Format_Date]", strFormatDate)

@@ -75,9 +75,10 @@ Public Class W_Function
     End Function
 
     Public Shared Function ConvertFileToByte(ByVal pstrFileName As String) As Byte()
+        Dim _FileStream As System.IO.FileStream = Nothing
 
         Try
-            Dim _FileStream As New System.IO.FileStream(pstrFileName, IO.FileMode.Open)
+            _FileStream = New System.IO.FileStream(pstrFileName, IO.FileMode.Open, IO.FileAccess.Read)
             ' Files of 2 GB or more overflow Int32 and throw here.
             Dim _FileSize As Integer = Convert.ToInt32(_FileStream.Length)
 
@@ -89,6 +90,8 @@ Public Class W_Function
             Return _Data
         Catch ex As Exception
             Throw ex
+        Finally
+            If _FileStream IsNot Nothing Then _FileStream.Close()
         End Try
 
     End Function
@@ -188,9 +191,9 @@ Public Class W_Function
         If pAmount = 0 Then
             Return "ศูนย์บาทถ้วน"
         End If
-        ' "####.00" always yields two decimals, so the last two characters are satang and
+        ' "###0.00" always yields two decimals, so the last two characters are satang and
         ' everything before the point is baht.
-        sSatangCalWithFormat = Format(pAmount, "####.00")
+        sSatangCalWithFormat = Format(Math.Abs(pAmount), "###0.00")
         ' ตัดตัวเลขหลังจุดทศนิยม 2 หลัก
         sSatang = Mid(sSatangCalWithFormat, Len(sSatangCalWithFormat) - 1, 2)
         sSatangCal = Mid(sSatangCalWithFormat, 1, Len(sSatangCalWithFormat) - 3)
@@ -206,6 +209,9 @@ Public Class W_Function
             sBaht = sBaht & "บาทถ้วน"
         Else
             sBaht = sBaht & "บาท" & sSatang & "สตางค์"
+        End If
+        If pAmount < 0 Then
+            sBaht = "ลบ" & sBaht
         End If
         Return sBaht
     End Function
@@ -286,8 +292,12 @@ Public Class W_Function
                     SetCommandType = enuCommandType.StoreProcedure
                     SetEXEC_TYPE = EXEC.Scalar
                     connectDB()
-                    EXEC_Command()
-                    _Result = GetScalarOutput
+                    Try
+                        EXEC_Command()
+                        _Result = GetScalarOutput
+                    Finally
+                        disconnectDB()
+                    End Try
                     If _Result Then
                         CHK_EXCEPTION_ERROR = _Result
                         Exit Function

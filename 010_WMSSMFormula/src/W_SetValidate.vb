@@ -77,6 +77,7 @@ Public Class W_SetValidate
     Public Function ValidateControl(ByVal pForm As Form) As String
         Dim dtText As New DataTable
         Dim config_txtfile As New config_txtfile
+        msg = ""
         ' The extra IsRequired = '1' condition after the form name limits the loaded rows to
         ' required controls.
         config_txtfile.LoadTextField(pForm.Name & "' AND IsRequired = '1")
@@ -169,8 +170,12 @@ Public Class W_SetValidate
                         ElseIf IsNumericValue = True Then
                             ' A numeric Description is compared as a number. With Description "0",
                             ' a cell holding "0.00" or Nothing converts to 0 and fails. A DBNull
-                            ' cell cannot convert to Double and throws.
-                            value = pGrid.Rows(Row).Cells(Col).Value
+                            ' cell counts as empty and fails.
+                            If IsDBNull(pGrid.Rows(Row).Cells(Col).Value) Then
+                                value = CDbl(cmd)
+                            Else
+                                value = pGrid.Rows(Row).Cells(Col).Value
+                            End If
                             Select Case W_Module.WV_Language.Current_Language
                                 Case W_Language.enmLanguage.Thai
 

@@ -27,8 +27,10 @@ Public Class config_BalCalculate
             dtTable = GetDataTable
 
             If dtTable.Rows.Count > 0 Then
-                ' An empty or DBNull IsUse turns into "" here, and CBool then throws.
-                Return CBool(dtTable.Rows(0).Item("IsUse").ToString())
+                ' An empty or DBNull IsUse turns into "" here and is treated as False.
+                Dim strIsUse As String = dtTable.Rows(0).Item("IsUse").ToString()
+                If strIsUse = "" Then Return False
+                Return CBool(strIsUse)
 
             End If
 

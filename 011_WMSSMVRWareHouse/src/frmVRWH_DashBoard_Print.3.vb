@@ -9,8 +9,15 @@ Partial Public Class frmVRWH_DashBoard_Print
             ' Clearing first stops a repaint from stacking a new room on top of the old one. The
             ' ShapeContainer created below must be attached after this clear, or it would be
             ' removed too.
+            Dim oldControls(pnlWareHouse.Controls.Count - 1) As System.Windows.Forms.Control
+            pnlWareHouse.Controls.CopyTo(oldControls, 0)
             pnlWareHouse.Controls.Clear()
+            For Each oldCtl As System.Windows.Forms.Control In oldControls
+                oldCtl.Dispose()
+            Next
+            Dim oldBg As System.Drawing.Image = pnlWareHouse.BackgroundImage
             pnlWareHouse.BackgroundImage = Nothing
+            If oldBg IsNot Nothing Then oldBg.Dispose()
             ' The file name joins the base path, the warehouse Description and the room
             ' Description with no separators. For example, base "C:\img\", warehouse "WH1" and
             ' room "R2" give "C:\img\WH1R2.jpg". Both combo boxes need a selected item that can be
@@ -205,7 +212,9 @@ Partial Public Class frmVRWH_DashBoard_Print
             ' This runs after the status image was chosen, so an image named after the
             ' Layout_Index replaces the status colouring for that object.
             If IO.File.Exists(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg") Then
-                Box.BackgroundImage = System.Drawing.Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg")
+                Using fileImg As System.Drawing.Image = System.Drawing.Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg")
+                    Box.BackgroundImage = New System.Drawing.Bitmap(fileImg)
+                End Using
             End If
             ' Racks live in the panel as user controls. Every other rectangle, including braces
             ' and floor loads, is a shape in ShapeContainer1.
@@ -217,7 +226,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             End Select
 
 
-            Count += Count
+            Count += 1
 
             ' Only racks and floor-load areas respond to clicks. Braces, "-1" objects and any
             ' other type get no handlers.
@@ -306,11 +315,13 @@ Partial Public Class frmVRWH_DashBoard_Print
             Circle.FillStyle = getData("FillStyle")
             Circle.SelectionColor = System.Drawing.Color.FromArgb(getData("SelectionColor"))
             If IO.File.Exists(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg") Then
-                Circle.BackgroundImage = System.Drawing.Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg")
+                Using fileImg As System.Drawing.Image = System.Drawing.Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData("Layout_Index") & ".jpg")
+                    Circle.BackgroundImage = New System.Drawing.Bitmap(fileImg)
+                End Using
             End If
 
             ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Circle})
-            Count += Count
+            Count += 1
             ' Every circle gets click handlers, whatever its ObjectType.
             AddHandler Circle.DoubleClick, AddressOf OnDoubleClickControl
             AddHandler Circle.MouseClick, AddressOf OnClickControl

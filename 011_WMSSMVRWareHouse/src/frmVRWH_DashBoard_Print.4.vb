@@ -128,6 +128,7 @@ Partial Public Class frmVRWH_DashBoard_Print
 
 
             End If
+            frmRack.Dispose()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
@@ -200,6 +201,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             frm.Close()
             txtSKUID.Text = frm.Sku_ID
             txtSKUID.Tag = frm.Sku_Index
+            frm.Dispose()
 
         Catch ex As Exception
 
@@ -231,6 +233,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             End If
 
             frm.Close()
+            frm.Dispose()
 
         Catch ex As Exception
 
@@ -463,10 +466,11 @@ Partial Public Class frmVRWH_DashBoard_Print
             Dim frm As New frmVRWH_DashBoadConfig(frmVRWH_DashBoadConfig.enuOperation_Type.Block)
             frm.Layout_Index = Me._Layout_Index
             frm.WareHouse_Index = cboWareHouse.SelectedValue.ToString
-            frm.WareHouse_Name = cboWareHouse.SelectedText
+            frm.WareHouse_Name = cboWareHouse.Text
             frm.Room_Index = cboRoom.SelectedValue.ToString
-            frm.RoomName_Name = cboRoom.SelectedText
+            frm.RoomName_Name = cboRoom.Text
             frm.ShowDialog()
+            frm.Dispose()
             LoadLocationSummary()
             Graph_LocationStatus()
 
@@ -495,10 +499,11 @@ Partial Public Class frmVRWH_DashBoard_Print
 
             frm.Layout_Index = _Layout_Index
             frm.WareHouse_Index = cboWareHouse.SelectedValue.ToString
-            frm.WareHouse_Name = cboWareHouse.SelectedText
+            frm.WareHouse_Name = cboWareHouse.Text
             frm.Room_Index = cboRoom.SelectedValue.ToString
-            frm.RoomName_Name = cboRoom.SelectedText
+            frm.RoomName_Name = cboRoom.Text
             frm.ShowDialog()
+            frm.Dispose()
             LoadLocationSummary()
             Graph_LocationStatus()
 
@@ -527,10 +532,11 @@ Partial Public Class frmVRWH_DashBoard_Print
             Dim frm As New frmVRWH_DashBoadConfig(frmVRWH_DashBoadConfig.enuOperation_Type.Reserv)
             frm.Layout_Index = Me._Layout_Index
             frm.WareHouse_Index = cboWareHouse.SelectedValue.ToString
-            frm.WareHouse_Name = cboWareHouse.SelectedText
+            frm.WareHouse_Name = cboWareHouse.Text
             frm.Room_Index = cboRoom.SelectedValue.ToString
-            frm.RoomName_Name = cboRoom.SelectedText
+            frm.RoomName_Name = cboRoom.Text
             frm.ShowDialog()
+            frm.Dispose()
             LoadLocationSummary()
             Graph_LocationStatus()
 

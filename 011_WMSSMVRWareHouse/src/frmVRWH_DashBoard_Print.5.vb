@@ -226,9 +226,10 @@ Partial Public Class frmVRWH_DashBoard_Print
                 ' their slices line up the same way.
                 .Pie.Start = Integer.Parse(CStr(55))
                 dat = .ChartData
-                ' Old series are cleared on every redraw, so a refresh after a context-menu
-                ' command replaces the slices rather than adding to them.
+                ' Old series and labels are cleared on every redraw, so a refresh after a
+                ' context-menu command replaces the slices rather than adding to them.
                 dat.SeriesList.Clear()
+                c1Chart_Status.ChartLabels.LabelsCollection.Clear()
             End With
 
             Dim dtb_Location As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.BasicConnection)
@@ -250,9 +251,9 @@ Partial Public Class frmVRWH_DashBoard_Print
                 ' 1234.6 becomes "1,235" and then 1235.
                 _Num_Location = CDbl(Format(CDbl(dtr("Num_Location").ToString), "#,##0"))
                 _Num_Use = CDbl(Format(CDbl(dtr("Num_Use").ToString), "#,##0"))
-                ' A Num_Location of zero makes this NaN or Infinity. That value fails the Integer
-                ' conversion of SliceValue in createLabel_Status, and the exception reaches the
-                ' caller.
+                ' A row with a Num_Location of zero has no shares to draw, so it is skipped and
+                ' the chart is left empty.
+                If _Num_Location = 0 Then Continue For
                 _Percent = (_Num_Use / _Num_Location) * 100
                 Call createLabel_Status(_Percent, Color.Red, dat, _Percent, 1, "Used")
 

@@ -245,6 +245,10 @@ Namespace C1.Win.C1Chart
             Return l
         End Function
 
+        Public Sub Clear()
+            _items.Clear()
+        End Sub
+
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
         End Function

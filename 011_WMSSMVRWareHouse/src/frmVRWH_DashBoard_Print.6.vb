@@ -116,7 +116,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             Dim ds As C1.Win.C1Chart.ChartDataSeries
             ds = dat.SeriesList.AddNewSeries
             ds.PointData.Length = 1
-            ds.PointData(0) = New PointF(1, SliceValue)
+            ds.PointData(0) = New PointF(1, CSng(CDbl(Percent)))
             ds.LineStyle.Color = ColorValue
             ds.Label = Name.ToString
             ds.Tag = Name
@@ -328,6 +328,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                     cls_Object = New frmStockAgingAnalysis_VR
                     cls_Object.ShowDialog()
             End Select
+            If TypeOf cls_Object Is IDisposable Then CType(cls_Object, IDisposable).Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

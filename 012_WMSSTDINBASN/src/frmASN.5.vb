@@ -139,9 +139,10 @@ Partial Public Class frmASN
             txtNet_Amt.Text = Format(SubTotal - CDbl(txtDiscount_Amt.Text) + VatPerCent - Deposit, "#,##0.000")
             ' These three writes reformat the inputs, for example "7" becomes "7.000". Each write
             ' raises its TextChanged handler, which re-enters this method unless the value is
-            ' zero. CDbl throws on an empty box, and the calling handler shows that error.
+            ' zero. CDbl throws on an empty percent box, and the calling handler shows that error.
+            ' An empty deposit box is written as zero.
             txtDiscount_Percent.Text = Format(CDbl(txtDiscount_Percent.Text.ToString()), "#,##0.000")
-            txtDeposit_Amt.Text = Format(CDbl(txtDeposit_Amt.Text.ToString()), "#,##0.000")
+            txtDeposit_Amt.Text = Format(Deposit, "#,##0.000")
             txtVAT_Percent.Text = Format(CDbl(txtVAT_Percent.Text.ToString()), "#,##0.000")
 
         Catch ex As Exception
@@ -346,6 +347,7 @@ Partial Public Class frmASN
                         End If
 
                         SKUForm.Close()
+                        SKUForm.Dispose()
                     Else
                         Exit Sub
                     End If

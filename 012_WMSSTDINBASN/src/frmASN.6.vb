@@ -206,6 +206,11 @@ Partial Public Class frmASN
             objASNDAL.GetASN_Detail(pstrAdvanceShipNotice_Index)
 
             dtb = objASNDAL.DataTable
+            For j As Integer = dtb.Rows.Count - 1 To 0 Step -1
+                If ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtb.Rows(j)("AdvanceShipNoticeItem_Index").ToString, GetType(String)) = "" Then
+                    dtb.Rows.RemoveAt(j)
+                End If
+            Next j
             ' Cleared first so that a reload replaces the rows instead of appending to them.
             dgvASNItem.Rows.Clear()
 
@@ -267,8 +272,9 @@ Partial Public Class frmASN
                             .Rows(i).Cells("ColAmount").Value = CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtb.Rows(i)("Amount"), GetType(Double))).ToString("#,##0.00")
                         End If
 
-                        ' An empty value shows as 0. Otherwise it is shown with four decimals,
-                        ' e.g. 2.5 becomes "2.5000".
+                        ' An empty Flo3 shows the line's Weight, set further below (0 when that
+                        ' is empty too). Otherwise it is shown with four decimals, e.g. 2.5
+                        ' becomes "2.5000".
                         If dtb.Rows(i)("Flo3").ToString = "" Then
                             .Rows(i).Cells("ColWeight").Value = 0
                         Else
@@ -295,7 +301,9 @@ Partial Public Class frmASN
 
                         .Rows(i).Cells("ColRemark").Value = dtb.Rows(i)("Remark").ToString
                         .Rows(i).Cells("col_PLot").Value = dtb.Rows(i)("PLot").ToString
-                        .Rows(i).Cells("ColWeight").Value = CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtb.Rows(i)("Weight"), GetType(Double))).ToString("#,##0.0000")
+                        If dtb.Rows(i)("Flo3").ToString = "" Then
+                            .Rows(i).Cells("ColWeight").Value = CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtb.Rows(i)("Weight"), GetType(Double))).ToString("#,##0.0000")
+                        End If
                         .Rows(i).Cells("ColVolume").Value = CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dtb.Rows(i)("Volume"), GetType(Double))).ToString("#,##0.0000")
                         .Rows(i).Cells("col_Ref1").Value = dtb.Rows(i)("Ref_No1").ToString
                         .Rows(i).Cells("col_Ref2").Value = dtb.Rows(i)("Ref_No2").ToString
@@ -360,8 +368,7 @@ Partial Public Class frmASN
                         End If
 
                         ' The net amount is recalculated once, after the last line's amount has
-                        ' been added. It is not recalculated when the table is empty or when its
-                        ' last row has an empty item index.
+                        ' been added. It is not recalculated when no line has an item index.
                         If i = dtb.Rows.Count - 1 Then
                             CalNetAmount()
                         End If

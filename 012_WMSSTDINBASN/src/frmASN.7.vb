@@ -205,7 +205,7 @@ Partial Public Class frmASN
                         ' already read are discarded.
                         If ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(dgvASNItem.Rows(i).Cells("col_Sku_Id").Value, GetType(String)) = "" Then
                             W_Language.W_MSG_Information("กรุณากรอกรายการสินค้าให้ครบ")
-                            dgvASNItem.CurrentRow.Selected = True
+                            dgvASNItem.Rows(i).Selected = True
                             Exit Sub
                         End If
 
@@ -259,7 +259,7 @@ Partial Public Class frmASN
                             objItem.Flo3 = CDbl(.Rows(i).Cells("ColWeight").Value.ToString)
                         End If
                         If IsNumeric(.Rows(i).Cells("Col_Netweight").Value) Then
-                            objItem.Net_Weight = CInt(.Rows(i).Cells("Col_Netweight").Value)
+                            objItem.Net_Weight = CDbl(.Rows(i).Cells("Col_Netweight").Value)
                         End If
                         If IsNumeric(.Rows(i).Cells("ColUnitPrice").Value) Then
                             objItem.UnitPrice = CDbl(.Rows(i).Cells("ColUnitPrice").Value.ToString)
@@ -353,9 +353,11 @@ Partial Public Class frmASN
                         _AdvanceShipNotice_Index = objASN.AdvanceShipNotice_Index
                         _AdvanceShipNotice_No = objASN.AdvanceShipNotice_No
                         objTrans = Nothing
-                        ' After the first insert the form switches to UPDATE. Saving again then
-                        ' updates this notice instead of inserting a second one.
-                        objStatus = enuOperation_Type.UPDATE
+                        ' After the first successful insert the form switches to UPDATE. Saving
+                        ' again then updates this notice instead of inserting a second one.
+                        If Not (strResult = "") Then
+                            objStatus = enuOperation_Type.UPDATE
+                        End If
                     Case enuOperation_Type.UPDATE
                         Dim objTrans As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, objASN, li_Items)
                         strResult = objTrans.SaveData()
@@ -452,7 +454,7 @@ Partial Public Class frmASN
             Dim Customer_Index As String = ""
             Customer_Index = frm.Customer_Index
             ' Closing the popup without a choice keeps the current customer.
-            If Customer_Index = "" Then Exit Sub
+            If Customer_Index = "" Then frm.Dispose() : Exit Sub
             If Customer_Index <> "" Then
                 _Customer_Index = Customer_Index
                 getCustomer()
@@ -463,6 +465,7 @@ Partial Public Class frmASN
             End If
 
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -482,7 +485,7 @@ Partial Public Class frmASN
             Dim Cus_Ship_Location_Index As String = ""
             Cus_Ship_Location_Index = frm.Customer_Shipping_Location_Index
             ' Closing the popup without a choice keeps the current shipping location.
-            If Cus_Ship_Location_Index = "" Then Exit Sub
+            If Cus_Ship_Location_Index = "" Then frm.Dispose() : Exit Sub
             If Cus_Ship_Location_Index <> "" Then
                 _Customer_Shipping_Location_Index = Cus_Ship_Location_Index
                 getCus_Shipping_Location_Index()
@@ -497,6 +500,7 @@ Partial Public Class frmASN
                 _Customer_Shipping_Location_Index = ""
             End If
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

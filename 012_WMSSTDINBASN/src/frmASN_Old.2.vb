@@ -194,7 +194,7 @@ Partial Public Class frmASN_Old
             strIndex = frm.Carrier_Index
             ' An empty index means the popup closed without a choice, so the current carrier is
             ' kept as it is.
-            If strIndex = "" Then Exit Sub
+            If strIndex = "" Then frm.Dispose() : Exit Sub
             If strIndex <> "" Then
                 txtCarrier_ID.Tag = strIndex
                 getCarrier()
@@ -206,6 +206,7 @@ Partial Public Class frmASN_Old
             End If
 
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -286,11 +287,12 @@ Partial Public Class frmASN_Old
                 txtShip_Phone.Text = dt.Rows(0).Item("Tel").ToString
                 txtShip_Fax.Text = dt.Rows(0).Item("Fax").ToString
             Else
-                ' On no match, the name and address are cleared but phone and fax keep their
-                ' earlier values.
+                ' On no match, the name, address, phone and fax are cleared.
                 txtShipping_Location_Name.Tag = ""
                 txtShipping_Location_Name.Text = ""
                 txtShip_Address.Text = ""
+                txtShip_Phone.Text = ""
+                txtShip_Fax.Text = ""
             End If
 
         Catch ex As Exception
@@ -319,6 +321,8 @@ Partial Public Class frmASN_Old
                 txtShipping_Location_Name.Tag = ""
                 txtShipping_Location_Name.Text = ""
                 txtShip_Address.Text = ""
+                txtShip_Phone.Text = ""
+                txtShip_Fax.Text = ""
             End If
 
         Catch ex As Exception

@@ -138,12 +138,11 @@ Partial Public Class frmASN_Old
                     Dim chk As Integer = 0
 
                     For c As Integer = 0 To dgvASNItem.Rows.Count - 1
-                        If Sku_Id = dgvASNItem.Rows(e.RowIndex).Cells("ColItemCode").Value.ToString Then
+                        If c <> e.RowIndex AndAlso Sku_Id <> "" AndAlso dgvASNItem.Rows(c).Cells("ColItemCode").Value IsNot Nothing AndAlso Sku_Id = dgvASNItem.Rows(c).Cells("ColItemCode").Value.ToString Then
                             chk = 1
-                            Call getSKU_Detail(Sku_Id, e.RowIndex)
 
                         End If
-                        If chk = 0 Then
+                        If chk = 1 Then
 
                             W_Language.W_MSG_Information("ไม่สามารถป้อนข้อมูล SKU ซ้ำได้ : " & Sku_Id)
                             dgvASNItem.Rows(e.RowIndex).Cells("ColItemCode").Value = ""
@@ -151,6 +150,7 @@ Partial Public Class frmASN_Old
                         End If
 
                     Next
+                    Call getSKU_Detail(Sku_Id, e.RowIndex)
 
                 End If
             Else
@@ -277,6 +277,7 @@ Partial Public Class frmASN_Old
                 dgvASNItem.Rows(RowIndex).Cells("ColUnitPrice").Value = ""
                 dgvASNItem.Rows(RowIndex).Cells("ColPackage").Tag = ""
                 dgvASNItem.Rows(RowIndex).Cells("colProductType").Value = ""
+                dgvASNItem.Rows(RowIndex).Cells("ColItemCode").Tag = ""
                 strYESNO = dgvASNItem.Rows(RowIndex).Cells("ColItemCode").Value
 
             End If
@@ -370,13 +371,13 @@ Partial Public Class frmASN_Old
             ' VAT is taken on the subtotal before discount. The net amount subtracts whatever
             ' txtDiscount_Amt holds, not the local Discount_Amount. Example: subtotal 1,000,
             ' discount 10% (100), VAT 7% (70), deposit 50 gives 920.000.
-            txtNet_Amt.Text = Format(subAmt - CDbl(txtDiscount_Amt.Text) + Vat_Amount - Deposit_Amount, "#,##0.000")
+            txtNet_Amt.Text = Format(subAmt - If(txtDiscount_Amt.Text = "", 0.0, CDbl(txtDiscount_Amt.Text)) + Vat_Amount - Deposit_Amount, "#,##0.000")
             ' Each reformat raises that box's TextChanged, which calls CalNetAmount again. This
             ' stops once the text is already formatted, since "10" becomes "10.000" and then stays
-            ' "10.000". All four boxes must hold a number here, because CDbl throws on empty text.
-            txtDiscount_Percent.Text = Format(CDbl(txtDiscount_Percent.Text.ToString), "#,##0.000")
-            txtDeposit_Amt.Text = Format(CDbl(txtDeposit_Amt.Text.ToString), "#,##0.000")
-            txtVAT_Percent.Text = Format(CDbl(txtVAT_Percent.Text.ToString), "#,##0.000")
+            ' "10.000". Empty boxes are left as they are and not reformatted.
+            If txtDiscount_Percent.Text <> "" Then txtDiscount_Percent.Text = Format(CDbl(txtDiscount_Percent.Text.ToString), "#,##0.000")
+            If txtDeposit_Amt.Text <> "" Then txtDeposit_Amt.Text = Format(CDbl(txtDeposit_Amt.Text.ToString), "#,##0.000")
+            If txtVAT_Percent.Text <> "" Then txtVAT_Percent.Text = Format(CDbl(txtVAT_Percent.Text.ToString), "#,##0.000")
 
         Catch ex As Exception
             Throw ex

@@ -422,7 +422,7 @@ Partial Public Class frmASN_Old
 
                             ' Total_Qty always equals the line quantity, and Total_Amt equals the
                             ' line amount.
-                            objDetail.Total_Qty = .Rows(Row).Cells("ColQty").Value.ToString
+                            If Not (.Rows(Row).Cells("ColQty").Value Is Nothing) Then objDetail.Total_Qty = .Rows(Row).Cells("ColQty").Value.ToString
 
 
                             ' Grid columns map back to the generic fields exactly as the loader
@@ -437,7 +437,7 @@ Partial Public Class frmASN_Old
 
                             If Not (.Rows(Row).Cells("ColAmount").Value Is Nothing) Then objDetail.Amount = .Rows(Row).Cells("ColAmount").Value.ToString
 
-                            objDetail.Total_Amt = .Rows(Row).Cells("ColAmount").Value.ToString
+                            If Not (.Rows(Row).Cells("ColAmount").Value Is Nothing) Then objDetail.Total_Amt = .Rows(Row).Cells("ColAmount").Value.ToString
 
 
 

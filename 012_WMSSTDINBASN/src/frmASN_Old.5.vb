@@ -42,13 +42,13 @@ Partial Public Class frmASN_Old
             ' thousands separators. For example 1234.5 becomes "1,234.50", and an empty cell
             ' becomes "0.00".
             If ColumnIndex = dgvASNItem.CurrentRow.Cells("ColUnitPrice").ColumnIndex Then
-                If dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value Is Nothing Then
+                If dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value Is Nothing OrElse IsDBNull(dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value) Then
                     dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value = "0.00"
                 Else
                     dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value = CDbl(dgvASNItem.CurrentRow.Cells("ColUnitPrice").Value).ToString("#,##0.00")
                 End If
             ElseIf ColumnIndex = dgvASNItem.CurrentRow.Cells("ColQty").ColumnIndex Then
-                If dgvASNItem.CurrentRow.Cells("ColQty").Value Is Nothing Then
+                If dgvASNItem.CurrentRow.Cells("ColQty").Value Is Nothing OrElse IsDBNull(dgvASNItem.CurrentRow.Cells("ColQty").Value) Then
                     dgvASNItem.CurrentRow.Cells("ColQty").Value = "0.00"
                 Else
                     dgvASNItem.CurrentRow.Cells("ColQty").Value = CDbl(dgvASNItem.CurrentRow.Cells("ColQty").Value).ToString("#,##0.00")

@@ -332,6 +332,7 @@ Public Class frmASN_SelectItemPrint
                     rptMain.CrystalReportViewer1.ReportSource = rpt
                     rptMain.ShowDialog()
                     rpt.Dispose()
+                    rptMain.Dispose()
 
 
                 Case "ZATTACHED5_1"

@@ -285,7 +285,7 @@ Partial Public Class frmASN
 
         Try
             ' An empty item grid exits without any message.
-            If Me.dgvASNItem.Rows.Count <= 0 Then
+            If Me.dgvASNItem.Rows.Count <= 1 Then
                 Exit Sub
             End If
 
@@ -355,8 +355,8 @@ Partial Public Class frmASN
                 ' Rows.Add inserts above the grid's blank new-row line, so the new copy always
                 ' lands at Rows.Count - 2. The copy also needs a current row; with none selected
                 ' the call throws. A source row with no SKU returns 0 with nothing added.
-                If .Rows(aRow).Cells("col_Sku_Index").Value = Nothing Then Exit Function
-                If .Rows(aRow).Cells("col_Sku_Index").Value.ToString = "" Then Exit Function
+                If .Rows(aRow).Cells("col_Sku_Index").Value = Nothing Then Counter = 0 : Exit Function
+                If .Rows(aRow).Cells("col_Sku_Index").Value.ToString = "" Then Counter = 0 : Exit Function
 
                 .Rows.Add()
                 Dim aSku_Index As String = CType(.Rows(aRow).Cells("col_Sku_Index").Value, String)

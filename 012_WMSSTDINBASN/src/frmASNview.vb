@@ -106,6 +106,7 @@ Public Class frmASNview
     Private Sub rdbASNDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbASNDate.CheckedChanged
         Me.dtpBeginDate.Visible = True
         Me.dtpEndDate.Visible = True
+        Me.lbl_to.Visible = True
         Me.txtKeySearch.Visible = False
         Me.txtKeySearch.Text = ""
     End Sub
@@ -254,8 +255,8 @@ Public Class frmASNview
                     dateTime_Y = dateTime_Y - 543
                 End If
 
-                Dim compare_D As String = (Format(Me.dtpBeginDate.Value, "MM/dd/yyyy").ToString() & " 00:00:00")
-                Dim compare1_D As String = (Format(Me.dtpEndDate.Value.AddDays(1), "MM/dd/yyyy").ToString() & " 00:00:00")
+                Dim compare_D As String = (Me.dtpBeginDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00")
+                Dim compare1_D As String = (Me.dtpEndDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00")
                 pstrCondition = " AND ((AdvanceShipNotice_Date >= '" & compare_D & "') AND (AdvanceShipNotice_Date < '" & compare1_D & "'))"
 
             End If
@@ -341,7 +342,7 @@ Public Class frmASNview
                 epsGrdView = Nothing
             End Try
         Catch ex As Exception
-
+            W_Language.W_MSG_Error(ex.Message)
         Finally
 
         End Try

@@ -300,6 +300,7 @@ Partial Public Class frmASN
             End If
 
             frm.Close()
+            frm.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -423,6 +424,7 @@ Partial Public Class frmASN
             ' which clears its fields. Only the index, id and name are filled here, not the
             ' address, phone or fax.
             If (ResultString = "") Then
+                frm.Dispose()
                 Exit Sub
             End If
 
@@ -438,6 +440,7 @@ Partial Public Class frmASN
             End If
 
             frm.Close()
+            frm.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -456,6 +459,7 @@ Partial Public Class frmASN
             txtTerminal.Text = frm.TerminalId
             txtTerminal.Tag = frm.TerminalIndex
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -470,6 +474,7 @@ Partial Public Class frmASN
             txtOrigin_Port.Text = frm.PortId
             txtOrigin_Port.Tag = frm.PortIndex
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -484,6 +489,7 @@ Partial Public Class frmASN
             txtDestination_Port.Text = frm.PortId
             txtDestination_Port.Tag = frm.PortIndex
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -498,6 +504,7 @@ Partial Public Class frmASN
             txtOrigin_Country.Text = frm.CountryId
             txtOrigin_Country.Tag = frm.CountryIndex
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -512,6 +519,7 @@ Partial Public Class frmASN
             txtDestination_Country.Text = frm.CountryId
             txtDestination_Country.Tag = frm.CountryIndex
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -652,9 +660,9 @@ Partial Public Class frmASN
                 Case "ColAmount"
                     Dim nSubtotalAmount As Double = 0
                     For intRow As Integer = 0 To dgv.Rows.Count - 1
-                        Dim nAmount As Double = dgv.Rows(intRow).Cells("ColAmount").Value
+                        Dim nAmount As Object = dgv.Rows(intRow).Cells("ColAmount").Value
                         If IsNumeric(nAmount) Then
-                            nSubtotalAmount = nSubtotalAmount + nAmount
+                            nSubtotalAmount = nSubtotalAmount + CDbl(nAmount)
                         End If
                     Next
                     ' Rows whose ColAmount holds no number must not reach this sum. The result is

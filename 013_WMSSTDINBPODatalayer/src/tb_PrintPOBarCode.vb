@@ -68,7 +68,7 @@ Public Class tb_PrintPOBarCode
         Dim sql As String = ""
         Try
             sql = "   SELECT    * "
-            sql = sql & "  FROM   " & ViewBarcode
+            sql = sql & "  FROM   [" & Replace(ViewBarcode, "]", "]]") & "]"
             sql = sql & "  where  PurchaseOrderitem_Index ='" & Replace(Documentitem_Index, "'", "''") & "'"
             SetSQLString = sql
             connectDB()

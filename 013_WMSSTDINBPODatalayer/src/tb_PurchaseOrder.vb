@@ -847,9 +847,9 @@ Public Class tb_PurchaseOrder
             EXEC_Command()
             Exit Sub
         Catch ex As Exception
-
+            Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             disconnectDB()
         End Try
 
@@ -870,9 +870,9 @@ Public Class tb_PurchaseOrder
             EXEC_Command()
             Exit Sub
         Catch ex As Exception
-
+            Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             disconnectDB()
         End Try
     End Sub

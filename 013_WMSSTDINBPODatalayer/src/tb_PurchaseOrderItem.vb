@@ -638,6 +638,7 @@ Public Class tb_PurchaseOrderItem
 
             Exit Sub
         Catch Ex As Exception
+            Throw
         Finally
             _dataTable = Nothing
             Me.disconnectDB()
@@ -669,6 +670,8 @@ Public Class tb_PurchaseOrderItem
 
             Exit Sub
         Catch Ex As Exception
+            Throw
+        Finally
             _dataTable = Nothing
             Me.disconnectDB()
         End Try

@@ -374,10 +374,10 @@ Public Class tb_PurchaseOrderOther
                 .Parameters.Add("@add_date", SqlDbType.SmallDateTime).Value = Me._add_date
                 .Parameters.Add("@add_branch", SqlDbType.Int).Value = Me._add_branch
                 .Parameters.Add("@update_by", SqlDbType.VarChar, 50).Value = Me._update_by
-                .Parameters.Add("@update_date", SqlDbType.SmallDateTime).Value = Me._update_date
+                .Parameters.Add("@update_date", SqlDbType.SmallDateTime).Value = IIf(Me._update_date = Date.MinValue, DBNull.Value, Me._update_date)
                 .Parameters.Add("@update_branch", SqlDbType.Int).Value = Me._update_branch
                 .Parameters.Add("@cancel_by", SqlDbType.VarChar, 50).Value = Me._cancel_by
-                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime).Value = Me._cancel_date
+                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime).Value = IIf(Me._cancel_date = Date.MinValue, DBNull.Value, Me._cancel_date)
                 .Parameters.Add("@cancel_branch", SqlDbType.Int).Value = Me._cancel_branch
                 .Parameters.Add("@Status", SqlDbType.Int).Value = Me._Status
             End With
@@ -435,7 +435,7 @@ Public Class tb_PurchaseOrderOther
                 .Parameters.Add("@update_date", SqlDbType.SmallDateTime, 16).Value = Me._update_date
                 .Parameters.Add("@update_branch", SqlDbType.Int, 10).Value = Me._update_branch
                 .Parameters.Add("@cancel_by", SqlDbType.VarChar, 50).Value = Me._cancel_by
-                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = Me._cancel_date
+                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime, 16).Value = IIf(Me._cancel_date = Date.MinValue, DBNull.Value, Me._cancel_date)
                 .Parameters.Add("@cancel_branch", SqlDbType.Int, 10).Value = Me._cancel_branch
                 .Parameters.Add("@Status", SqlDbType.Int, 10).Value = Me._Status
             End With

@@ -103,14 +103,14 @@ Partial Public Class frmDeposit_WMS
                     ElseIf grdOrderItem.CurrentRow.Cells("col_Qty").Value.ToString = "" Then
                         grdOrderItem.CurrentRow.Cells("col_Qty").Value = 0
                     End If
-                    ' Item qty is copied from col_Qty first, so the next call divides the quantity
-                    ' by itself. With Qty 5 the per-package value becomes 1. With Qty 0 the old
-                    ' per-package value is kept.
-                    grdOrderItem.CurrentRow.Cells("col_Item_Qty").Value = grdOrderItem.CurrentRow.Cells("col_Qty").Value
+                    ' Item qty is rebuilt from col_Qty and the per-package value, so the next call
+                    ' gives back that per-package value. With Qty 0 the old per-package value is kept.
+                    grdOrderItem.CurrentRow.Cells("col_Item_Qty").Value = Calculate_Item_Qty().ToString
                     grdOrderItem.CurrentRow.Cells("col_Qty_PerPackage").Value = Calculate_Qty_PerPck().ToString
                     ' Recomputes the row's volume, weight and price totals from the per-package
                     ' values and the new quantity.
                     Calculate_Pck()
+                    Get_SumData()
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_location").Value Is Nothing Then Exit Sub
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_location").Value.ToString = "" Then Exit Sub
                     Dim objLocation = New ms_Location(ms_Location.enuOperation_Type.Edit)
@@ -127,6 +127,8 @@ Partial Public Class frmDeposit_WMS
                         ' When the location lacks room, both the location and the quantity are put
                         ' back, to _tmpLocation_Alias and _tmpTotalQty_PutAway.
                         grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = _tmpTotalQty_PutAway
+                        grdOrderItem.CurrentRow.Cells("col_Item_Qty").Value = Calculate_Item_Qty().ToString
+                        Calculate_Pck()
                     End If
                 ' Editing the total volume recalculates nothing in the row; only the totals below
                 ' are refreshed.
@@ -440,7 +442,7 @@ Partial Public Class frmDeposit_WMS
             grdOrderItem.CurrentRow.Cells("col_Volume").Value = IIf((iVolume * DataNumber) = 0, _Volume_Total, (iVolume * DataNumber)).ToString
             grdOrderItem.CurrentRow.Cells("col_Weight").Value = (iWeight * DataNumber).ToString
             grdOrderItem.CurrentRow.Cells("col_ItemPrice").Value = (iItemPrice * DataNumber).ToString
-            grdOrderItem.CurrentRow.Cells("col_Net_Weight").Value = (iItemPrice * DataNumber).ToString
+            grdOrderItem.CurrentRow.Cells("col_Net_Weight").Value = (iWeight * DataNumber).ToString
         Catch ex As Exception
             Throw (ex)
         End Try

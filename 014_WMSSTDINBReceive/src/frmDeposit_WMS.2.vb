@@ -198,25 +198,25 @@ Partial Public Class frmDeposit_WMS
 
                 ' The checkbox value may come back as "True"/"False" or as 1. Any other value
                 ' counts as unchecked.
-                Ch_Mfg = .Rows(iRow).Cells("chk_Mfg_Date").Value.ToString
+                Ch_Mfg = Convert.ToString(.Rows(iRow).Cells("chk_Mfg_Date").Value)
 
                 If Ch_Mfg.ToUpper = "True".ToUpper Then
                     bIsMfgChecked = Convert.ToBoolean(Ch_Mfg)
                 ElseIf Ch_Mfg.ToUpper = "False".ToUpper Then
                     bIsMfgChecked = Convert.ToBoolean(Ch_Mfg)
-                ElseIf Ch_Mfg = 1 Then
+                ElseIf IsNumeric(Ch_Mfg) AndAlso Ch_Mfg = 1 Then
                     bIsMfgChecked = True
                 Else
                     bIsMfgChecked = False
                 End If
 
-                ch_Exp = .Rows(iRow).Cells("chkExp_Date").Value.ToString
+                ch_Exp = Convert.ToString(.Rows(iRow).Cells("chkExp_Date").Value)
 
                 If ch_Exp.ToUpper = "True".ToUpper Then
                     bIsExpChecked = Convert.ToBoolean(ch_Exp)
                 ElseIf ch_Exp.ToUpper = "False".ToUpper Then
                     bIsExpChecked = Convert.ToBoolean(ch_Exp)
-                ElseIf ch_Exp = 1 Then
+                ElseIf IsNumeric(ch_Exp) AndAlso ch_Exp = 1 Then
                     bIsExpChecked = True
                 Else
                     bIsExpChecked = False

@@ -325,6 +325,7 @@ Partial Public Class frmDeposit_WMS
                 grdOrderItem.Rows(grdRow).Cells("ColumnPO_Item").Value = frmPop.strPo_Index
                 frmPop.Close()
             End If
+            frmPop.Dispose()
             Return 1
         Catch ex As Exception
             Return -10

@@ -109,6 +109,7 @@ Partial Public Class frmDeposit_WMS
 
                         frm.Customer_Index = _Customer_Index
                         frm.ShowDialog()
+                        frm.Dispose()
                         Dim _objTransaction As WMS_STD_INB_Receive_Datalayer.OrderTransaction
 
                         ' An empty Sku_ID means nothing was picked, and the row is left as it was.

@@ -147,6 +147,7 @@ Partial Public Class frmDeposit_WMS
             f.ShowDialog()
             Dim _Index As String = ""
             _Index = f.Customer_Index
+            f.Dispose()
             ' A lookup closed without a choice leaves the current customer unchanged.
             If _Index = "" Then Exit Sub
             getCustomerContact(_Index)
@@ -161,7 +162,6 @@ Partial Public Class frmDeposit_WMS
             End If
 
 
-            f.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -179,6 +179,7 @@ Partial Public Class frmDeposit_WMS
                 Dim cb As System.Windows.Forms.ComboBox
                 cb = CType(e.Control, System.Windows.Forms.ComboBox)
 
+                RemoveHandler cb.SelectionChangeCommitted, AddressOf Select_Package
                 AddHandler cb.SelectionChangeCommitted, AddressOf Select_Package
             ElseIf ColName = "cbo_PalletType" Then
                 Dim desiredCol As DataGridViewComboBoxColumn
@@ -188,6 +189,7 @@ Partial Public Class frmDeposit_WMS
                     If currentCellAddres.X = desiredCol.DisplayIndex Then
                         Dim cb = CType(e.Control, ComboBox)
                         If cb IsNot Nothing Then
+                            RemoveHandler cb.SelectionChangeCommitted, AddressOf Select_PalletType
                             AddHandler cb.SelectionChangeCommitted, AddressOf Select_PalletType
                         End If
                     End If
@@ -217,6 +219,7 @@ Partial Public Class frmDeposit_WMS
             f.ShowDialog()
             Dim _Index As String = ""
             _Index = f.Department_index
+            f.Dispose()
             If _Index = "" Then Exit Sub
             If _Index <> "" Then
                 ' The department index is kept in the Tag of the Id text box, not in a field.
@@ -229,7 +232,6 @@ Partial Public Class frmDeposit_WMS
                 txtDepartment_Name.Text = ""
 
             End If
-            f.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
 
@@ -258,6 +260,7 @@ Partial Public Class frmDeposit_WMS
             f.ShowDialog()
             Dim _Index As String = ""
             _Index = f.Supplier_Index
+            f.Dispose()
             If _Index = "" Then Exit Sub
 
             If _Index <> "" Then
@@ -272,7 +275,6 @@ Partial Public Class frmDeposit_WMS
 
             End If
 
-            f.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
 

@@ -253,6 +253,12 @@ Partial Public Class frmDeposit_WMS
             End If
 
 
+            Dim dtOrderItemCheck As New DataTable
+            With dtOrderItemCheck.Columns
+                .Add("DocumentPlanItem_Index", GetType(System.String))
+                .Add("PlanQty", GetType(System.Double))
+                .Add("Qty", GetType(System.Double))
+            End With
             For i As Integer = 0 To grdOrderItem.Rows.Count - 2
                 products = grdOrderItem
                 objOrderItem = New WMS_STD_INB_Receive_Datalayer.tb_OrderItem
@@ -481,6 +487,12 @@ Partial Public Class frmDeposit_WMS
                         objOrderItem.Str2 = products.Rows(i).Cells("col_Reference2").Value
                     End If
 
+                    If Not products.Rows(i).Cells("col_ItemDefinition").Tag Is Nothing Then
+                        objOrderItem.ItemDefinition_Index = products.Rows(i).Cells("col_ItemDefinition").Tag.ToString
+                    Else
+                        objOrderItem.ItemDefinition_Index = ""
+                    End If
+
                 Else
                     If Not products.Rows(i).Cells("col_Reference").Value Is Nothing Then
                         objOrderItem.Str1 = products.Rows(i).Cells("col_Reference").Value
@@ -584,15 +596,8 @@ Partial Public Class frmDeposit_WMS
 
                 'add check if qty over plan qty else no more product
                 Dim dbQty As Double = 0
-                ' The table is created anew for every line, so SUM(Qty) covers only this line's
-                ' own row. In effect this compares this line's Qty with its Plan_Qty. For example,
-                ' Qty 12 against Plan_Qty 10 stops the save, while Qty 10 passes.
-                Dim dtOrderItemCheck As New DataTable
-                With dtOrderItemCheck.Columns
-                    .Add("DocumentPlanItem_Index", GetType(System.String))
-                    .Add("PlanQty", GetType(System.Double))
-                    .Add("Qty", GetType(System.Double))
-                End With
+                ' The table keeps the rows of all lines read so far, so SUM(Qty) adds up every
+                ' line that references the same plan item and compares the total with Plan_Qty.
                 If Not String.IsNullOrEmpty(objOrderItem.DocumentPlanItem_Index) Then
                     Dim drow As DataRow
                     drow = dtOrderItemCheck.NewRow

@@ -41,7 +41,9 @@ Public Class DataGridViewMaskedEditCell
     Public Overrides ReadOnly Property ValueType() As System.Type
         Get
             'Return DataGridViewMaskedEditColumn.ValidatingType SystemType()
-            Return pColumn.ValidatingType
+            Dim col As DataGridViewMaskedEditColumn = TryCast(OwningColumn, DataGridViewMaskedEditColumn)
+            If col Is Nothing Then Return MyBase.ValueType
+            Return col.ValidatingType
         End Get
     End Property
 

@@ -96,7 +96,7 @@ Public Class W_Function
             Dim binRdr As BinaryReader
             Dim bytDocument() As Byte
 
-            fs = New System.IO.FileStream(CStr(pstrFileName), System.IO.FileMode.Open)
+            fs = New System.IO.FileStream(CStr(pstrFileName), System.IO.FileMode.Open, System.IO.FileAccess.Read)
             intFileSize = System.Convert.ToInt32(fs.Length)
 
             binRdr = New BinaryReader(fs)
@@ -158,7 +158,7 @@ Public Class W_Function
         If pAmount = 0 Then
             Return "ศูนย์บาทถ้วน"
         End If
-        Dim strAmount As String = Format(pAmount, "####.00")
+        Dim strAmount As String = Format(pAmount, "###0.00")
         '1230.75  => 75
         strSatang = Mid(strAmount, Len(strAmount) - 1, 2)
 

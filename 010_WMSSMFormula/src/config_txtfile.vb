@@ -208,7 +208,7 @@ Public Class config_txtfile
             End With
 
             SetSQLString = strSQL
-            SetCommandType = enuCommandType.StoredProcedure
+            SetCommandType = enuCommandType.Text
             SetEXEC_TYPE = EXEC.E_COMMAND
 
             EXEC_Command()
@@ -218,12 +218,12 @@ Public Class config_txtfile
             Try
                 ' Undo the uncommitted insert first.
                 Trans.Rollback()
-                Throw ex
             Catch ex2 As SqlException
                 If Not (Trans.Connection Is Nothing) Then
                     Throw ex2
                 End If
             End Try
+            Throw ex
 
         Finally
             disconnectDB()
@@ -296,7 +296,7 @@ Public Class config_txtfile
                         End With
 
                         SetSQLString = strSQL
-                        SetCommandType = enuCommandType.StoredProcedure
+                        SetCommandType = enuCommandType.Text
                         SetEXEC_TYPE = EXEC.E_COMMAND
 
                         EXEC_Command()
@@ -320,7 +320,7 @@ Public Class config_txtfile
                 End With
 
                 SetSQLString = strSQL
-                SetCommandType = enuCommandType.StoredProcedure
+                SetCommandType = enuCommandType.Text
                 SetEXEC_TYPE = EXEC.E_COMMAND
 
                 EXEC_Command()
@@ -331,12 +331,12 @@ Public Class config_txtfile
         Catch ex As Exception
             Try
                 Trans.Rollback()
-                Throw ex
             Catch ex2 As SqlException
                 If Not (Trans.Connection Is Nothing) Then
                     Throw ex2
                 End If
             End Try
+            Throw ex
         Finally
             disconnectDB()
         End Try

@@ -39,13 +39,15 @@ Public Class frmAddCondition
             If dt.Rows.Count > 0 Then
                 i = 0
                 For Each dtr In dt.Rows
-                    ' After the loop the combo is bound to the whole table. An empty result leaves
-                    ' the earlier room list in place.
+                    ' After the loop the combo is bound to the whole table. An empty result clears
+                    ' the room list.
                     cbRoom.DataSource = dt
                     cbRoom.DisplayMember = "Description"
                     cbRoom.ValueMember = "Room_Index"
                     i = i + 1
                 Next
+            Else
+                cbRoom.DataSource = Nothing
             End If
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -126,9 +128,9 @@ Public Class frmAddCondition
         Wh = ""
         Room = ""
         ItemStatus = ""
-        Wh = cbWareHouse.SelectedValue.ToString
-        Room = cbRoom.SelectedValue.ToString
-        ItemStatus = cbItemStatus.SelectedValue.ToString
+        Wh = Convert.ToString(cbWareHouse.SelectedValue)
+        Room = Convert.ToString(cbRoom.SelectedValue)
+        ItemStatus = Convert.ToString(cbItemStatus.SelectedValue)
         If cbExLife.Checked = True Then
             ' Gives the time left until expiry. For example, Day, ">" and "30" give "
             ' DATEDIFF(Day, getdate(), tb_LocationBalance.Exp_Date) > 30". Any operator text other
@@ -161,9 +163,9 @@ Public Class frmAddCondition
             If strConditionFEFO <> "" Then strConditionFEFO = strConditionFEFO & " and"
             strConditionFEFO = strConditionFEFO & " tb_LocationBalance.itemStatus_index = '" & ItemStatus.Replace("'", "''") & "'"
         End If
-        ' The result always starts with " and" so the caller can append it to an existing
+        ' A non-empty result starts with " and" so the caller can append it to an existing
         ' condition on tb_LocationBalance.
-        strConditionFEFO = " and" & strConditionFEFO
+        If strConditionFEFO <> "" Then strConditionFEFO = " and" & strConditionFEFO
         Return strConditionFEFO
     End Function
     ''' <summary>

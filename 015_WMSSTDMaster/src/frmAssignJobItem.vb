@@ -122,6 +122,7 @@ Public Class frmAssignJobItem
         Try
             grdAssignData.DataSource = tb.GetDataAssignJobDetail(txtDoc.Text, _Process_ID)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -281,7 +282,7 @@ Public Class frmAssignJobItem
             Call GetDataAssignJobDetail()
 
         Catch ex As Exception
-            Throw ex
+            MsgBox(ex.Message)
         End Try
 
     End Sub

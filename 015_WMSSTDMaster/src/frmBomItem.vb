@@ -106,6 +106,7 @@ Public Class frmBomItem
                     .Rows(i).Cells("ColQty").Value = DatatableHeader.Rows(i)("Qty").ToString
                     .Rows(i).Cells("ColStatus").Tag = DatatableHeader.Rows(i)("ItemStatus_Index").ToString
                     .Rows(i).Cells("ColUnit").Tag = DatatableHeader.Rows(i)("Package_Index").ToString
+                    .Rows(i).Cells("ColUnit").Value = .Rows(i).Cells("ColUnit").Tag.ToString
                     .Rows(i).Cells("ColComment").Value = DatatableHeader.Rows(i)("comment").ToString
 
                     ' The status key goes into both Tag and Value so the combo shows the stored
@@ -233,6 +234,9 @@ Public Class frmBomItem
     End Sub
     Private Sub grdItem_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdItem.EditingControlShowing
         Dim Col As String = CType(sender, DataGridView).CurrentCell.OwningColumn.Name
+        If TypeOf e.Control Is ComboBox Then
+            RemoveHandler CType(e.Control, ComboBox).SelectedIndexChanged, AddressOf Select_Status
+        End If
         If Col = "ColStatus" Then
             If TypeOf e.Control Is ComboBox Then
                 ' The handler is only attached to the status column's editing combo, so unit edits
@@ -516,7 +520,7 @@ Public Class frmBomItem
                 End If
             Case 1
 
-                If W_Language.W_MSG_Confirm_ByIndex(5) Then
+                If W_Language.W_MSG_Confirm_ByIndex(5) = System.Windows.Forms.DialogResult.Yes Then
                     Dim strResult As String
                     Dim PackingBom_Index As String
                     Dim PackingBomItem_Index As String
@@ -622,6 +626,7 @@ Public Class frmBomItem
             ' update mode below only when a recipe already exists for this product and package.
             Me.grdItem.Rows.Clear()
             Me.SaveType = 0
+            Me.PackingBom_Id = ""
             Me.btnDelete.Enabled = True
             Me.btnSave.Enabled = True
             Me.btnCancelBom.Enabled = False
@@ -634,8 +639,10 @@ Public Class frmBomItem
 
             DataTablea = CType(oPackingItem, WMS_STD_Formula.DBType_SQLServer).GetDataTable
             If DataTablea.Rows.Count > 0 Then
-                ' Loads that recipe's items into the grid.
-                Me.getPackingBomItem(DataTablea.Rows(0)("PackingBom_Index").ToString)
+                ' Loads that recipe's header and items into the screen.
+                Me.Bom_Index = DataTablea.Rows(0)("PackingBom_Index").ToString
+                Me.getPackingBomHeader(Me.Bom_Index)
+                Me.getPackingBomItem(Me.Bom_Index)
                 Me.btnCancelBom.Enabled = True
                 Me.SaveType = 1
             End If

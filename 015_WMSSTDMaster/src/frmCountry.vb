@@ -83,7 +83,6 @@ Public Class frmCountry
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
-        Me.Close()
     End Sub
 
     Public Sub saveCountry(ByVal Index As String, ByVal ID As String, ByVal Description As String)

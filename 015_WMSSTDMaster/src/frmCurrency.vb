@@ -204,7 +204,7 @@ Public Class frmCurrency
                     Dim C_Data As New WMS_STD_Master_Datalayer.svms_Currency(WMS_STD_Master_Datalayer.svms_Currency.enuOperation_Type.SearchData)
                     ' On insert, every code is checked against existing records before anything is
                     ' written. On a duplicate the form stays open for correction.
-                    Dim chkId As Boolean = C_Data.isChckID(txtid.Text)
+                    Dim chkId As Boolean = C_Data.isChckID(ID)
                     If chkId = True Then
                         W_Language.W_MSG_Information_ByIndex(45)
                         Me.btnSave.Enabled = True
@@ -219,7 +219,7 @@ Public Class frmCurrency
                             basec = cbCurrency.SelectedValue
                             startType = "1"
                         End If
-                        vC.SaveData("", txtid.Text, txtDes.Text, CDbl(txtExrate.Text), basec, dtStart.Value, dtEnd.Value, _ChkBase, txtSymbol_currency.Text)
+                        vC.SaveData("", ID, Description, CDbl(txtExrate.Text), basec, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
                         W_Language.W_MSG_Information_ByIndex(1)
                         Me.Close()
                     End If
@@ -228,7 +228,7 @@ Public Class frmCurrency
                     ' On edit, duplicates are checked only when the code differs from the stored
                     ' one. Otherwise the record would collide with itself.
                     If Currency_Id_Old <> txtid.Text.Trim Then
-                        Dim chkId As Boolean = vC.isExistID(txtid.Text)
+                        Dim chkId As Boolean = vC.isExistID(ID)
                         If chkId = True Then
                             W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
@@ -241,7 +241,7 @@ Public Class frmCurrency
                         basec = cbCurrency.SelectedValue
                         startType = "1"
                     End If
-                    vC.SaveData(Currency_Index, txtid.Text, txtDes.Text, CDbl(txtExrate.Text), basec, dtStart.Value, dtEnd.Value, _ChkBase, txtSymbol_currency.Text)
+                    vC.SaveData(Currency_Index, ID, Description, CDbl(txtExrate.Text), basec, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
                     W_Language.W_MSG_Information_ByIndex(1)
                     Me.Close()
             End Select

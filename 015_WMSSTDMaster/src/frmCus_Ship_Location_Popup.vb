@@ -118,7 +118,11 @@ Public Class frmCus_Ship_Location_Popup
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        getCustomershipLocation()
+        Try
+            getCustomershipLocation()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
     Private Sub getCustomershipLocation()
 
@@ -140,10 +144,10 @@ Public Class frmCus_Ship_Location_Popup
                     strWhere = " AND  Customer_Shipping_Location_Id Like '" & txtCondition.Text.Replace("'", "''") & "' "
                 End If
             End If
-            ' A non-empty strAddStrWhere replaces the code filter entirely, so the typed code is
-            ' ignored whenever the caller sets it.
+            ' A non-empty strAddStrWhere, which starts with its own Where, comes first and the code
+            ' filter is added to it with AND, so both conditions apply.
             If _strAddStrWhere <> "" Then
-                strWhere = _strAddStrWhere
+                strWhere = _strAddStrWhere & strWhere
             End If
             objCus.getCus_Ship_Locartion_SearchPopUp(strWhere)
             dtbCus = objCus.DataTable
@@ -207,6 +211,7 @@ Public Class frmCus_Ship_Location_Popup
 
         Try
 
+            If e.RowIndex < 0 Then Exit Sub
             If grdPopupList.Rows.Count > 0 Then
                 btn_select_Click(sender, e)
             End If

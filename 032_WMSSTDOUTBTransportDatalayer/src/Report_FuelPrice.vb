@@ -98,9 +98,9 @@ Public Class Report_FuelPrice
                                 & " FROM VIEW_TransportCharge_ByFuelRate_CBM_Top CBM_Top" _
                                 & " WHERE Price_Start <= " & _FuelPrice & " And Price_End >= " & _FuelPrice
                     If _chkDateDocType = 1 Then
-                        strSQLSelect &= " AND  CBM_Top.SalesOrder_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        strSQLSelect &= " AND  CBM_Top.SalesOrder_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.SalesOrder_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     Else
-                        strSQLSelect &= "  AND CBM_Top.Time_DeliveryToDestination BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        strSQLSelect &= "  AND CBM_Top.Time_DeliveryToDestination >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.Time_DeliveryToDestination < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     End If
 
                     strSQLGroupBy = " GROUP BY TransportJobType_Desc, SalesOrder_No, TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Time_DeliveryToDestination, Time_DocReturnedToSource"
@@ -112,9 +112,9 @@ Public Class Report_FuelPrice
                                 & " FROM VIEW_TransportCharge_ByFuelRate_Trip_Top  Trip_Top" _
                                 & " WHERE Price_Start <= " & _FuelPrice & " And Price_End >= " & _FuelPrice
                     If _chkDateDocType = 1 Then
-                        strSQLSelect &= " AND  Trip_Top.SalesOrder_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        strSQLSelect &= " AND  Trip_Top.SalesOrder_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.SalesOrder_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     Else
-                        strSQLSelect &= "  AND Trip_Top.Time_DeliveryToDestination BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                        strSQLSelect &= "  AND Trip_Top.Time_DeliveryToDestination >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.Time_DeliveryToDestination < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
                     End If
                     strSQLGroupBy &= " GROUP BY TransportJobType_Desc, SalesOrder_No + ' (' + Convert(varchar,Count_SO) + ')', TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Total_Charge, Time_DeliveryToDestination, Time_DocReturnedToSource"
             End Select
@@ -132,6 +132,7 @@ Public Class Report_FuelPrice
             Throw (ex)
         Finally
             strSQLSelect = ""
+            disconnectDB()
         End Try
     End Function
 

@@ -117,9 +117,9 @@ Public Class ms_CalculateTransportFuelPrice
             strSQL &= " AND SOTrip.Province_Index_Service = FuelPriceItem.Province_Index"
             strSQL &= " AND " & pFuel_Price & " between FuelPriceItem.Price_Start and FuelPriceItem.Price_End"
             If _chkDateDocType = 1 Then
-                strSQL &= "  WHERE  SOTrip.SalesOrder_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= "  WHERE  SOTrip.SalesOrder_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND SOTrip.SalesOrder_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
             ElseIf _chkDateDocType = 2 Then
-                strSQL &= "  WHERE  SOTrip.To_Customer_Actuality_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= "  WHERE  SOTrip.To_Customer_Actuality_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND SOTrip.To_Customer_Actuality_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
             End If
             strSQL &= "  AND (CASE TransportChargeGroup_Id " & _
             "  WHEN 1 " & _
@@ -182,9 +182,9 @@ Public Class ms_CalculateTransportFuelPrice
             strSQL &= " FROM VIEW_TransportCharge_ByFuelRate_CBM_Top CBM_Top"
             strSQL &= " WHERE Price_Start <= " & pintPriceRate & " And Price_End >= " & pintPriceRate
             If _chkDateDocType = 1 Then
-                strSQL &= " AND  CBM_Top.SalesOrder_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= " AND  CBM_Top.SalesOrder_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.SalesOrder_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
             Else
-                strSQL &= "  AND CBM_Top.Time_DeliveryToDestination BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= "  AND CBM_Top.Time_DeliveryToDestination >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND CBM_Top.Time_DeliveryToDestination < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
 
             End If
             strGROUPBY &= " GROUP BY TransportJobType_Desc, SalesOrder_No, TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Time_DeliveryToDestination, Time_DocReturnedToSource"
@@ -222,9 +222,9 @@ Public Class ms_CalculateTransportFuelPrice
             strSQL &= " FROM VIEW_TransportCharge_ByFuelRate_Trip_Top  Trip_Top"
             strSQL &= " WHERE Price_Start <= " & pintPriceRate & " And Price_End >= " & pintPriceRate
             If _chkDateDocType = 1 Then
-                strSQL &= " AND  Trip_Top.SalesOrder_Date BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= " AND  Trip_Top.SalesOrder_Date >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.SalesOrder_Date < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
             Else
-                strSQL &= "  AND Trip_Top.Time_DeliveryToDestination BETWEEN '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND '" & _endDate.ToString("yyyy-MM-dd 23:59:58") & "'"
+                strSQL &= "  AND Trip_Top.Time_DeliveryToDestination >= '" & _startDate.ToString("yyyy-MM-dd 00:00:00") & "' AND Trip_Top.Time_DeliveryToDestination < '" & _endDate.AddDays(1).ToString("yyyy-MM-dd 00:00:00") & "'"
             End If
             strGROUPBY &= " GROUP BY TransportJobType_Desc, SalesOrder_No + ' (' + Convert(varchar,Count_SO) + ')', TransportManifest_No, Company_Name, Province_Desc,SalesOrder_Date,VehicleType_Desc, RatePerUnit, Total_Charge, Time_DeliveryToDestination, Time_DocReturnedToSource"
             strAnd = strSQL & " " & pstrAnd & " " & strGROUPBY

@@ -351,7 +351,7 @@ Public Class TOTransaction
             objLog.Document_Index = _newSaleOrder_Index
             objLog.Document_No = _objSaleOrder.SalesOrder_No
             objLog.Ref_No1 = _objSaleOrder.Str1
-            objLog.Ref_No1 = _objSaleOrder.Str2
+            objLog.Ref_No2 = _objSaleOrder.Str2
             objLog.Insert(Sy_Audit_Log.Log_Type.Create_SO)
             'ตัดยอดเอกสาร ตอน Save So เอง ตัดยอดตอน Save Wr
             For Each _objSaleOrderItem In _objSaleOrderItemCollection
@@ -767,6 +767,8 @@ Public Class TOTransaction
             Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
     End Function
@@ -843,7 +845,7 @@ Public Class TOTransaction
                 ' Mirrors the booking in InsertData, subtracting instead of adding. isUSE on
                 ' the source lines is not changed here.
                 For Each dr As DataRow In dataTable1.Rows
-                    If dr("DocumentProcess") <> "" Then
+                    If dr("DocumentProcess").ToString <> "" Then
                         SQL = " UPDATE tb_SalesOrderItem SET  "
                         SQL = SQL & " Total_Qty_Withdraw = isNULL(Total_Qty_Withdraw,0) - @Total_Qty"
                         SQL = SQL & ",Qty_Withdraw = isNULL(Qty_Withdraw,0) -@Qty "
@@ -958,6 +960,8 @@ Public Class TOTransaction
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 
@@ -982,6 +986,8 @@ Public Class TOTransaction
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 

@@ -364,6 +364,34 @@ Public Class Part007Tests
         End Using
     End Sub
 
+    ''' <summary>frmImportInvoice's import by date takes an invoice of the end day's last minute too (the interface
+    ''' log tmp_InterfaceSO gets its line before the orders are made).</summary>
+    <Fact>
+    Public Sub ImportInvoice_ByDate_TakesAnInvoiceOfTheEndDaysLastMinute()
+        Dim invoiceNo As String = "IV-E" & DateTime.Now.Ticks
+        Using cn As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.AppSettings("ConnectionString_PostgreSQL"))
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("INSERT INTO interface_so (Owner_ID, Invoice_No, Sales_Order_No, dateinvoiced, Seq_Item, SKU_ID, Qty) VALUES ('OW1', @inv, 'SO-1', '2029-02-13 23:59:45', 1, 'SKU-1', 5)", cn)
+                cmd.Parameters.AddWithValue("inv", invoiceNo)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                Using frm As New frmImportInvoice
+                    FormControl(Of DateTimePicker)(frm, "dtpStart").Value = New Date(2029, 2, 13)
+                    FormControl(Of DateTimePicker)(frm, "dtpEnd").Value = New Date(2029, 2, 13)
+                    FormControl(Of RadioButton)(frm, "rdbDelivery").Checked = True
+                    Part015MasterDataTests.ClosingMessages(frm, Sub() GetType(frmImportInvoice).GetMethod("btnImport_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty}))
+                End Using
+                Assert.Equal("1", Part030Tests.Scalar("SELECT COUNT(*) FROM tmp_InterfaceSO WHERE Invoice_No = '" & invoiceNo & "'"))
+            Finally
+                Using cmd As New Npgsql.NpgsqlCommand("DELETE FROM interface_so WHERE Invoice_No = @inv", cn)
+                    cmd.Parameters.AddWithValue("inv", invoiceNo)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Pallet-slip printing reserves blank locations by pallet size (clsPrintBarcode.FncLocationReserve) and
     ''' the un-reserve screen gives them back; VIEW_LocationBlank counts them.</summary>
     <Fact>

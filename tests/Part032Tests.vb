@@ -49,6 +49,18 @@ Public Class Part032Tests
         Assert.Equal("6", Part030Tests.Scalar("SELECT Status FROM tb_SalesOrder WHERE SalesOrder_Index = '" & plan & "'"))
     End Sub
 
+    ''' <summary>The audit row of a new transport order keeps both its references, Str1 and Str2.</summary>
+    <Fact>
+    Public Sub SaveData_AddNew_LogsBothReferencesOfTheOrder()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem_TO
+        Part030Tests.FillLine(line, temp, 3)
+        Dim order As New tb_SalesOrder_TO With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex(), .Str1 = "REF-A", .Str2 = "REF-B"}
+        Dim index = New TOTransaction(TOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem_TO) From {line}).SaveData()
+
+        Assert.Equal("REF-A|REF-B", Part030Tests.Scalar("SELECT Ref_No1 + '|' + Ref_No2 FROM Sy_Audit_Log WHERE Document_Index = '" & index & "' AND Log_Type_ID = 1001"))
+    End Sub
+
     ''' <summary>The service-rate list of a customer (frmMainServiceRateTransport): one row per job type and region,
     ''' "1" with its header where a rate is set, "0" where none is or it was cancelled.</summary>
     <Fact>

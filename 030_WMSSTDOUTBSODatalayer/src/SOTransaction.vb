@@ -596,7 +596,7 @@ Public Class SOTransaction
             oLog.Document_Index = _newSaleOrder_Index
             oLog.Document_No = _objSaleOrder.SalesOrder_No
             oLog.Ref_No1 = _objSaleOrder.Str1
-            oLog.Ref_No1 = _objSaleOrder.Str2
+            oLog.Ref_No2 = _objSaleOrder.Str2
             oLog.Insert(Sy_Audit_Log.Log_Type.Create_SO)
 
             M_trans.Commit()

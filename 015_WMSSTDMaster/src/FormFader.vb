@@ -16,6 +16,8 @@ Public Class FormFader
             TargetForm.Opacity = _i
             TargetForm.Refresh()
         Next
+        TargetForm.Opacity = _MaxOpacity
+        TargetForm.Refresh()
 
     End Sub
 

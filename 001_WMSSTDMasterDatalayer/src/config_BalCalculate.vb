@@ -16,6 +16,7 @@ Public Class config_BalCalculate
             EXEC_DataAdapter()
             dt = GetDataTable
             If dt.Rows.Count > 0 Then
+                If dt.Rows(0).Item("IsUse").ToString = "" Then Return False
                 Return CBool(dt.Rows(0).Item("IsUse").ToString)
             Else
                 Return False

@@ -258,12 +258,13 @@ Partial Public Class frmVRWH_DashBoard
             ' SelectedValue.ToString() throws when no warehouse or room is selected. The Catch
             ' turns that into an error message instead of opening the dialog.
             ObjfrmVRWH_DashBoadConfig.WareHouse_Index = cboWareHouse.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.SelectedText
+            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.Text
             ObjfrmVRWH_DashBoadConfig.Room_Index = cboRoom.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.SelectedText
+            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.Text
             ' ShowDialog blocks until the dialog closes, so the summary and chart below are
             ' rebuilt only after any change made in it.
             ObjfrmVRWH_DashBoadConfig.ShowDialog()
+            ObjfrmVRWH_DashBoadConfig.Dispose()
 
 
             LoadLocationSummary()
@@ -300,10 +301,11 @@ Partial Public Class frmVRWH_DashBoard
 
             ObjfrmVRWH_DashBoadConfig.Layout_Index = _Layout_Index
             ObjfrmVRWH_DashBoadConfig.WareHouse_Index = cboWareHouse.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.SelectedText
+            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.Text
             ObjfrmVRWH_DashBoadConfig.Room_Index = cboRoom.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.SelectedText
+            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.Text
             ObjfrmVRWH_DashBoadConfig.ShowDialog()
+            ObjfrmVRWH_DashBoadConfig.Dispose()
 
             LoadLocationSummary()
 
@@ -339,10 +341,11 @@ Partial Public Class frmVRWH_DashBoard
 
             ObjfrmVRWH_DashBoadConfig.Layout_Index = _Layout_Index
             ObjfrmVRWH_DashBoadConfig.WareHouse_Index = cboWareHouse.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.SelectedText
+            ObjfrmVRWH_DashBoadConfig.WareHouse_Name = cboWareHouse.Text
             ObjfrmVRWH_DashBoadConfig.Room_Index = cboRoom.SelectedValue.ToString()
-            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.SelectedText
+            ObjfrmVRWH_DashBoadConfig.RoomName_Name = cboRoom.Text
             ObjfrmVRWH_DashBoadConfig.ShowDialog()
+            ObjfrmVRWH_DashBoadConfig.Dispose()
 
             LoadLocationSummary()
 
@@ -633,8 +636,9 @@ Partial Public Class frmVRWH_DashBoard
 
             Dim myData As C1.Win.C1Chart.ChartData = myChartGroup.ChartData
 
-            ' Clearing first stops repeated refreshes from stacking old slices on top of new ones.
+            ' Clearing first stops repeated refreshes from stacking old slices and labels on new ones.
             myData.SeriesList.Clear()
+            c1Chart_Status.ChartLabels.LabelsCollection.Clear()
 
 
             Dim objLoc As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
@@ -660,8 +664,9 @@ Partial Public Class frmVRWH_DashBoard
                 n_Use = Format(CDbl(dr("Num_Use").ToString), "#,##0")
 
                 ' Each percentage divides by Num_Location of the same row. For example, Num_Use 45
-                ' of 200 locations gives 22.5. Because these are Doubles, a Total of 0 does not
-                ' throw; it yields NaN or Infinity, which is passed on to the chart.
+                ' of 200 locations gives 22.5. A row with a Total of 0 has no shares to draw, so it
+                ' is skipped and the chart is left empty.
+                If Total = 0 Then Continue For
                 Count = (n_Use / Total) * 100
                 ' Each summary row adds five slices, numbered 1 to 5. The five columns are read
                 ' separately, so the slices need not add up to 100 percent.

@@ -621,10 +621,10 @@ Public Class tb_PurchaseOrderItem
                 .Parameters.Add("@add_date", SqlDbType.SmallDateTime).Value = _add_date
                 .Parameters.Add("@add_branch", SqlDbType.Int).Value = _add_branch
                 .Parameters.Add("@update_by", SqlDbType.VarChar, 50).Value = _update_by
-                .Parameters.Add("@update_date", SqlDbType.SmallDateTime).Value = _update_date
+                .Parameters.Add("@update_date", SqlDbType.SmallDateTime).Value = IIf(_update_date = Date.MinValue, DBNull.Value, _update_date)
                 .Parameters.Add("@update_branch", SqlDbType.Int).Value = _update_branch
                 .Parameters.Add("@cancel_by", SqlDbType.VarChar, 50).Value = _cancel_by
-                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime).Value = _cancel_date
+                .Parameters.Add("@cancel_date", SqlDbType.SmallDateTime).Value = IIf(_cancel_date = Date.MinValue, DBNull.Value, _cancel_date)
                 .Parameters.Add("@cancel_branch", SqlDbType.Int).Value = _cancel_branch
                 .Parameters.Add("@Charge_Status", SqlDbType.Int).Value = _Charge_Status
             End With

@@ -50,6 +50,19 @@ Public Class Part013Tests
     End Sub
 
     <Fact>
+    Public Sub Insert_OfAnOrderAlreadySaved_Fails_AndTheFirstStays()
+        Dim po = NewOrder()
+        Dim again As New tb_PurchaseOrder
+        again.PurchaseOrder_Index = po.PurchaseOrder_Index
+        again.PurchaseOrder_No = NewIndex()
+        Assert.ThrowsAny(Of Exception)(Sub() again.Insert())
+
+        Dim list As New tb_PurchaseOrder
+        list.PO_ShowMain(" AND PurchaseOrder_Index = '" & po.PurchaseOrder_Index & "'")
+        Assert.Equal(po.PurchaseOrder_No, list.DataTable.Rows(0)("PurchaseOrder_No").ToString)
+    End Sub
+
+    <Fact>
     Public Sub GetPoBySku_ListsOnlyLinesWithQuantityLeft_WithTheirBalance()
         Dim sku = NewIndex()
         Dim po = NewOrder()
@@ -82,5 +95,20 @@ Public Class Part013Tests
         other.Delete()
         list.GetAllAsDataTable()
         Assert.DoesNotContain(list.DataTable.Rows.Cast(Of DataRow), Function(r) r("PurchaseOrderOther_Index").ToString = other.PurchaseOrderOther_Index)
+    End Sub
+
+    <Fact>
+    Public Sub OtherCharge_Insert_NeverUpdatedNorCancelled_IsListed()
+        Dim other As New tb_PurchaseOrderOther
+        other.PurchaseOrderOther_Index = NewIndex()
+        other.PurchaseOrder_Index = NewIndex()
+        other.Description = "Freight"
+        other.add_date = Now
+        other.Insert()
+        Dim list As New tb_PurchaseOrderOther
+        list.GetAllAsDataTable()
+        Dim row = list.DataTable.Rows.Cast(Of DataRow).Single(Function(r) r("PurchaseOrderOther_Index").ToString = other.PurchaseOrderOther_Index)
+        Assert.Equal("Freight", row("Description").ToString)
+        Assert.True(IsDBNull(row("cancel_date")))
     End Sub
 End Class

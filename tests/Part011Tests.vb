@@ -60,4 +60,48 @@ Public Class Part011Tests
         Assert.Equal({"P011-SKU 5"}, stock.Rows.Cast(Of DataRow).Select(Function(r) r("Sku_Id").ToString & " " & CDbl(r("Qty_Bal")).ToString).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub StatusChart_RedrawnForAnotherRoom_ShowsOnlyThatRoomsPercentages()
+        Execute("INSERT INTO config_CustomSetting (Config_Key, Config_Value) SELECT 'DEFAULT_IMAGE_PATH_SKU', '' " &
+                "WHERE NOT EXISTS (SELECT 1 FROM config_CustomSetting WHERE Config_Key = 'DEFAULT_IMAGE_PATH_SKU')")
+        For Each field In {"102, 'Ref_No1'", "103, 'str5'"}
+            Execute("INSERT INTO config_Reference (Process_Id, Field_Name, Description_th, Description_en, Seq) SELECT " & field & ", 'F', 'F', 1 " &
+                    "WHERE NOT EXISTS (SELECT 1 FROM config_Reference WHERE Process_Id = " & field.Split(","c)(0) & ")")
+        Next
+        ' A second warehouse with two rooms: the first has two locations, one in use and one empty and closed; the
+        ' second has one reserved.
+        Execute("INSERT INTO ms_Warehouse (Warehouse_Index, Warehouse_Id, Description, status_id) VALUES ('P011WH0000002', 'P011S', N'Status', 0)")
+        For Each room In {"'P011RM0000002', 'R1', N'Room 1', 1", "'P011RM0000003', 'R2', N'Room 2', 2"}
+            Execute("INSERT INTO ms_Room (Room_Index, Room_Id, Description, Seq, Warehouse_Index, status_id) VALUES (" & room & ", 'P011WH0000002', 0)")
+        Next
+        For Each location In {"'P011LC0000003', 'S1', 5, 1, 'P011RM0000002'", "'P011LC0000004', 'S2', 0, 0, 'P011RM0000002'", "'P011LC0000005', 'S3', 0, 2, 'P011RM0000003'"}
+            Execute("INSERT INTO ms_Location (Location_Index, Location_Id, Current_Qty, Action_Id, Room, Warehouse_Index, status_id) VALUES (" & location & ", 'P011WH0000002', 0)")
+        Next
+
+        Dim labels As String() = Nothing, failure As Exception = Nothing
+        Dim opening As New Threading.Thread(
+            Sub()
+                Try
+                    Using frm As New frmVRWH_DashBoard_Print
+                        GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+                        ' Each room picked redraws the charts.
+                        frm.cboWareHouse.SelectedValue = "P011WH0000002"
+                        frm.cboRoom.SelectedValue = "P011RM0000003"
+                        frm.cboRoom.SelectedValue = "P011RM0000002"
+                        Dim chart = DirectCast(frm.Controls.Find("c1Chart_Status", True)(0), C1.Win.C1Chart.C1Chart)
+                        labels = chart.ChartLabels.LabelsCollection.Cast(Of C1.Win.C1Chart.Label).Select(Function(l) l.Name & " " & l.Text).ToArray()
+                    End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        opening.SetApartmentState(Threading.ApartmentState.STA)
+        opening.Start()
+        Assert.True(opening.Join(60000), "the dashboard stopped opening (an error message?)")
+        Assert.Null(failure)
+
+        ' Used, blocked, free, reserved and shut down, as shares of the first room's two locations.
+        Assert.Equal({"Used 50%", "Blocked 0%", "Free 50%", "Reserved 0%", "Shutdown 50%"}, labels)
+    End Sub
+
 End Class

@@ -136,14 +136,13 @@ Partial Public Class frmASN
             ' Net is subtotal minus discount amount plus VAT minus deposit. For example, 1,000 -
             ' 50 + 70 - 100 gives "920.000". The discount is always read back from
             ' txtDiscount_Amt, not from DePerCent.
-            txtNet_Amt.Text = Format(SubTotal - CDbl(txtDiscount_Amt.Text) + VatPerCent - Deposit, "#,##0.000")
+            txtNet_Amt.Text = Format(SubTotal - If(txtDiscount_Amt.Text = "", 0, CDbl(txtDiscount_Amt.Text)) + VatPerCent - Deposit, "#,##0.000")
             ' These three writes reformat the inputs, for example "7" becomes "7.000". Each write
             ' raises its TextChanged handler, which re-enters this method unless the value is
-            ' zero. CDbl throws on an empty percent box, and the calling handler shows that error.
-            ' An empty deposit box is written as zero.
-            txtDiscount_Percent.Text = Format(CDbl(txtDiscount_Percent.Text.ToString()), "#,##0.000")
+            ' zero. An empty box is written as zero.
+            txtDiscount_Percent.Text = Format(If(txtDiscount_Percent.Text = "", 0, CDbl(txtDiscount_Percent.Text.ToString())), "#,##0.000")
             txtDeposit_Amt.Text = Format(Deposit, "#,##0.000")
-            txtVAT_Percent.Text = Format(CDbl(txtVAT_Percent.Text.ToString()), "#,##0.000")
+            txtVAT_Percent.Text = Format(If(txtVAT_Percent.Text = "", 0, CDbl(txtVAT_Percent.Text.ToString())), "#,##0.000")
 
         Catch ex As Exception
             Throw ex

@@ -16,7 +16,7 @@ Partial Public Class frmASN
 
             Select Case e.ColumnIndex
                Case .Cells("ColUnitPrice").ColumnIndex
-                  If .Cells("ColUnitPrice").Value Is Nothing Then
+                  If ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("ColUnitPrice").Value, GetType(String)) = "" Then
                      .Cells("ColUnitPrice").Value = "0.00"
                   Else
                      ' Reformats the price with thousands separators and two decimals. Example:
@@ -26,7 +26,7 @@ Partial Public Class frmASN
                Case .Cells("ColQty").ColumnIndex
                   ' An empty quantity becomes "0". On this path the derived weight, volume and
                   ' price cells keep their old values.
-                  If .Cells("ColQty").Value Is Nothing Or .Cells("ColQty").Value = "" Then
+                  If ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("ColQty").Value, GetType(String)) = "" Then
                      .Cells("ColQty").Value = "0"
 
                   ElseIf CDbl(.Cells("ColQty").Value) < CDbl(.Cells("col_ReciveQty").Value) Then

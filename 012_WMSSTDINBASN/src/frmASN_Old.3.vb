@@ -211,10 +211,10 @@ Partial Public Class frmASN_Old
                     Dim i As Integer
                     'cal sum amount
                     For i = 0 To dgv.Rows.Count - 1
-                        ' A cell with no value converts to 0, so the new-entry row adds nothing.
-                        Dim obj As Double = dgv.Rows(i).Cells("ColAmount").Value
+                        ' A cell with no number adds nothing, so the new-entry row adds nothing.
+                        Dim obj As Object = dgv.Rows(i).Cells("ColAmount").Value
                         If IsNumeric(obj) = True Then
-                            sum += obj
+                            sum += CDbl(obj)
                         End If
                     Next
 

@@ -267,6 +267,7 @@ Public Class frmASN_SelectItemPrint
                     ' after the user is done with it.
                     rptMainRecive.ShowDialog()
                     oCrystal.Dispose()
+                    rptMainRecive.Dispose()
 
                 Case "ZATTACHED5"
                     '---------------------- ใบรับเข้า Code + การนับในแต่ละครั้งเท่านั้น เพื่อติดสติกเกอร์ Qty  Bar Code-----------------------
@@ -384,6 +385,7 @@ Public Class frmASN_SelectItemPrint
                     rptMain.CrystalReportViewer1.ReportSource = rpt
                     rptMain.ShowDialog()
                     rpt.Dispose()
+                    rptMain.Dispose()
 
                 Case "ZATTACHED5_GROUP"
                     '---------------------- ใบรับเข้า Code + การนับในแต่ละครั้งเท่านั้น เพื่อติดสติกเกอร์ Qty  Bar Code-----------------------
@@ -433,6 +435,7 @@ Public Class frmASN_SelectItemPrint
                     rptMain.CrystalReportViewer1.ReportSource = rpt
                     rptMain.ShowDialog()
                     rpt.Dispose()
+                    rptMain.Dispose()
 
 
                 Case "ZATTACHED5_1GROUP"
@@ -483,6 +486,7 @@ Public Class frmASN_SelectItemPrint
                     rptMain.CrystalReportViewer1.ReportSource = rpt
                     rptMain.ShowDialog()
                     rpt.Dispose()
+                    rptMain.Dispose()
                 Case Else
 
             End Select

@@ -278,4 +278,86 @@ Public Class Part012Tests
             Assert.Equal(100.0, CDbl(row.Cells("ColAmount").Value))
         End Using
     End Sub
+
+    ''' <summary>A key of digits only, as the screen compares a SKU's index with 0.</summary>
+    Private Shared Function NumIndex() As String
+        Return "7" & (Guid.NewGuid().GetHashCode() And &H7FFFFFFF).ToString("D12")
+    End Function
+
+    Private Shared Function Grid(screen As Form) As DataGridView
+        Return CType(screen.Controls.Find("dgvASNItem", True)(0), DataGridView)
+    End Function
+
+    Private Shared Sub EndEdit(screen As Form, row As DataGridViewRow, column As String)
+        GetType(WMS_STD_INB_ASN.frmASN).GetMethod("dgvASNItem_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {Grid(screen), New DataGridViewCellEventArgs(Grid(screen).Columns(column).Index, row.Index)})
+    End Sub
+
+    <Fact>
+    Public Sub ASNScreen_SavesEachLinesNetWeight_WithItsDecimals()
+        Dim customer = NumIndex(), location = NumIndex(), package = NumIndex(), soap = NumIndex(), rice = NumIndex()
+        Execute("INSERT INTO ms_Package (Package_Index, Package_Id, Description, status_id) VALUES ('" & package & "', 'PCS', 'Piece', 0)")
+        Execute("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Unit_Weight, Price1, status_id) VALUES ('" & soap & "', 'S" & soap & "', 'Soap', '" & package & "', 0.25, 10, 0), ('" & rice & "', 'S" & rice & "', 'Rice', '" & package & "', 1.5, 20, 0)")
+        Execute("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & soap & "', '" & soap & "', '" & package & "', 1, 0), ('" & rice & "', '" & rice & "', '" & package & "', 1, 0)")
+        Execute("INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id) VALUES ('" & NumIndex() & "', 'ASN', 'Notice', 16, 0)")
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            screen.Customer_Index = customer
+            screen.Controls.Find("txtCustomer_Id", True)(0).Text = "C1"
+            screen.Customer_Receive_Location = location
+            screen.Controls.Find("txtCustomer_Receive_Location_ID", True)(0).Text = "RL1"
+            ' Two lines as typed: 10 of a SKU weighing 0.25 each and 3 of one weighing 1.5.
+            For Each typed In {New String() {soap, "10"}, New String() {rice, "3"}}
+                Dim row = Grid(screen).Rows(Grid(screen).Rows.Add())
+                row.Cells("col_Sku_Id").Value = "S" & typed(0)
+                row.Cells("ColQty").Value = typed(1)
+                EndEdit(screen, row, "ColQty")
+            Next
+            Part015MasterDataTests.ClosingMessages(screen, Sub() CType(screen.Controls.Find("btnSave", True)(0), Button).PerformClick())
+            Dim db As New DBType_SQLServer
+            db.SetSQLString = "SELECT Net_Weight FROM tb_AdvanceShipNoticeItem WHERE AdvanceShipNotice_Index = '" & screen.AdvanceShipNotice_Index & "' ORDER BY Item_Seq"
+            db.EXEC_DataAdapter()
+            Assert.Equal(New Double() {2.5, 4.5}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Net_Weight"))).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASNScreen_AClearedPriceCell_BecomesZero_WithNoErrorBox()
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            Dim row = Grid(screen).Rows(Grid(screen).Rows.Add())
+            Dim prices As New List(Of String)
+            ' A cleared cell holds empty text under Mono and DBNull under .NET.
+            Dim messages = Part015MasterDataTests.ClosingMessages(screen, Sub()
+                                                                              For Each cleared In New Object() {"", DBNull.Value}
+                                                                                  row.Cells("ColUnitPrice").Value = "12.5"
+                                                                                  row.Cells("ColUnitPrice").Value = cleared
+                                                                                  EndEdit(screen, row, "ColUnitPrice")
+                                                                                  prices.Add(Convert.ToString(row.Cells("ColUnitPrice").Value))
+                                                                              Next
+                                                                          End Sub)
+            Assert.Empty(messages)
+            Assert.Equal({"0.00", "0.00"}, prices)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASNScreen_AnEmptyAmountCell_LeavesTheOtherLinesInTheSubtotal()
+        Using screen As New WMS_STD_INB_ASN.frmASN
+            screen.objStatus = WMS_STD_INB_ASN.frmASN.enuOperation_Type.ADDNEW
+            screen.Show()
+            Dim first = Grid(screen).Rows(Grid(screen).Rows.Add())
+            Dim second = Grid(screen).Rows(Grid(screen).Rows.Add())
+            Dim messages = Part015MasterDataTests.ClosingMessages(screen, Sub()
+                                                                              first.Cells("ColAmount").Value = "100.00"
+                                                                              second.Cells("ColAmount").Value = "60.00"
+                                                                              second.Cells("ColAmount").Value = ""
+                                                                          End Sub)
+            Assert.Empty(messages)
+            ' The amount boxes sit on the page the screen takes out of its tabs.
+            Dim subtotal = CType(GetType(WMS_STD_INB_ASN.frmASN).GetProperty("txtSubtotal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(screen), TextBox)
+            Assert.Equal("100.000", subtotal.Text)
+        End Using
+    End Sub
 End Class

@@ -8,7 +8,7 @@ Public Class frmRecGroupByProduct
         l = Nothing
         LoadCboCustomer()
         'Default data
-        cboCustomer.SelectedIndex = 0
+        If cboCustomer.Items.Count > 0 Then cboCustomer.SelectedIndex = 0
         cbSortBy.SelectedIndex = 0
 
     End Sub

@@ -102,7 +102,8 @@ Partial Public Class frmStockAgeAnalysis
             objfrmReportViewerMain.Interval4 = "> " & objDT.Rows(0).Item("Interval3").ToString & " วัน "
         End If
 
-        objfrmReportViewerMain.PCusName = cboCustomer.Text
+        objfrmReportViewerMain.PCusName = ""
+        If chkCustomer.Checked Then objfrmReportViewerMain.PCusName = cboCustomer.Text
         ' Document_Index carries the whole SQL text, not a key.
         objfrmReportViewerMain.Document_Index = Set_strSQL()
         objfrmReportViewerMain.ShowDialog()

@@ -231,7 +231,7 @@ Public Class frmStockAge_Analysis
                 ' Determine the ImageFormat that represents that extension.
                 Dim format As Imaging.ImageFormat = Nothing
 
-                Select Case mime
+                Select Case mime.ToLowerInvariant()
                     Case "emf"
                         format = Imaging.ImageFormat.Emf
                         Exit Select

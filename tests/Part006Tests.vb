@@ -38,14 +38,14 @@ Public Class Part006Tests
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(column).Value.ToString).ToArray
     End Function
 
-    ''' <summary>Presses the screen's OK; each modal form it opens is closed and noted: a viewer by the SKUs it shows,
-    ''' a message by its title.</summary>
-    Private Shared Function PressOK(ByVal screen As Form) As String()
+    ''' <summary>Presses the screen's OK; each modal form it opens is closed and noted: a viewer by the SKUs (or the
+    ''' column named) it shows, a message by its title.</summary>
+    Private Shared Function PressOK(ByVal screen As Form, Optional ByVal column As String = "Sku_Id") As String()
         Dim seen As New List(Of String)
         Using closer As New Timer With {.Interval = 1000}
             AddHandler closer.Tick, Sub()
                                         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
-                                            seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, "Sku_Id")), "message: " & f.Text))
+                                            seen.Add(If(TypeOf f Is frmReportViewerMain, String.Join(",", Shown(f, column)), "message: " & f.Text))
                                             f.Close()
                                         Next
                                     End Sub
@@ -259,6 +259,61 @@ Public Class Part006Tests
                 Assert.Equal({"6 wheels"}, Shown(viewer, "VehicleType"))
             End Using
         End Using
+    End Sub
+
+    ''' <summary>The supplier register offers no customer filter: a customer box left ticked from another report does
+    ''' not narrow it.</summary>
+    <Fact>
+    Public Sub MasterReport_SupplierRegister_WithTheCustomerBoxLeftTicked_ListsTheSuppliers()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T006MC', 'T006MC', 'T006 register', 0)")
+        Exec("INSERT INTO ms_Supplier (Supplier_Index, Supplier_Id, Supplier_Name, status_id) VALUES ('T006MS', 'T006-MS', 'T006 supplier', 0)")
+        Using screen As New frmReportMaster
+            screen.Show()
+            Find(Of CheckBox)(screen, "chkCustomer").Checked = True
+            Find(Of ComboBox)(screen, "cbCustomer").SelectedValue = "T006MC"
+            Find(Of ComboBox)(screen, "cbRptMaster").SelectedIndex = 2
+            screen.CaseReports(2)
+            Dim rows = New Report_Basic_Data().Report_Master(screen.Set_strSQL("ms_Supplier"), "dsSupplier", "ms_Supplier").Tables(0).Rows
+            Assert.Contains("T006 supplier", rows.Cast(Of DataRow).Select(Function(r) r("Supplier_Name").ToString))
+        End Using
+    End Sub
+
+    ''' <summary>The purchase-order receipt report shows the lines of the order the screen asks for.</summary>
+    <Fact>
+    Public Sub POReceipt_ViewerShowsTheLinesOfTheOrder()
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id) VALUES ('T006JS', 'T006-JS')")
+        Exec("INSERT INTO tb_PurchaseOrder (PurchaseOrder_Index, PurchaseOrder_No, PurchaseOrder_Date, Status) VALUES ('T006JP', 'T006-JP', '2031-11-07', 2)")
+        Exec("INSERT INTO tb_PurchaseOrderItem (PurchaseOrderItem_Index, PurchaseOrder_Index, Sku_Index, Qty) VALUES ('T006JI', 'T006JP', 'T006JS', 12)")
+        Using screen As New frmReport_PO_Receipt
+            Find(Of DateTimePicker)(screen, "dtStartDate").Value = New Date(2031, 11, 7)
+            Find(Of DateTimePicker)(screen, "dtEndDate").Value = New Date(2031, 11, 7)
+            Find(Of TextBox)(screen, "txtPo_No").Text = "T006-JP"
+            Using viewer As New frmReportViewerMain With {.Report_Name = "rptPO_Receipt_JALRINEX"}
+                viewer.Document_Index = screen.Set_strSQL()
+                ShowWithoutMessages(viewer)
+                Assert.Equal({"T006-JS"}, Shown(viewer, "SKU_ID"))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The audit report of one day lists an entry written in that day's last minute.</summary>
+    <Fact>
+    Public Sub AuditReport_OfOneDay_ListsAnEntryOfItsLastMinute()
+        Dim entry As New Sy_Audit_Log With {.Event_Date = New Date(2031, 2, 4, 23, 59, 30), .Description = "T006 last minute", .user_index = "0010000000001", .userName = "admin"}
+        entry.Insert(Sy_Audit_Log.Log_Type.Closing_Data)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' The screen reads its day-first default dates in en-GB, as the main form sets it for the thread.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Using screen As New frmReportAudit_Log
+                ShowWithoutMessages(screen)
+                Find(Of DateTimePicker)(screen, "dtpStartDate").Value = New Date(2031, 2, 4)
+                Find(Of DateTimePicker)(screen, "dtpEndDate").Value = New Date(2031, 2, 4)
+                Assert.Equal({"T006 last minute"}, PressOK(screen, "Description"))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
 End Class

@@ -648,7 +648,7 @@ Public Class ms_Supplier
                 .Parameters.Add("@Supplier_Index", SqlDbType.VarChar, 30).Value = _supplier_Index
                 .Parameters.Add("@Supplier_Id", SqlDbType.VarChar, 30).Value = _supplier_Id
                 .Parameters.Add("@title", SqlDbType.VarChar, 30).Value = _title
-                .Parameters.Add("@Supplier_Name", SqlDbType.VarChar, 30).Value = _supplier_Name
+                .Parameters.Add("@Supplier_Name", SqlDbType.VarChar, 100).Value = _supplier_Name
                 .Parameters.Add("@billing_Location", SqlDbType.VarChar, 30).Value = _billing_Location
                 .Parameters.Add("@Supplier_Type_Id", SqlDbType.VarChar, 30).Value = _supplier_Type_Id
                 .Parameters.Add("@address", SqlDbType.VarChar, 255).Value = _address
@@ -667,7 +667,7 @@ Public Class ms_Supplier
                 .Parameters.Add("@credit_Term", SqlDbType.Int, 30).Value = _credit_Term
                 .Parameters.Add("@vat_Inc", SqlDbType.Int, 30).Value = _vat_Inc
                 .Parameters.Add("@billing_Date", SqlDbType.Int, 30).Value = _billing_Date
-                .Parameters.Add("@remark", SqlDbType.VarChar, 30).Value = _remark
+                .Parameters.Add("@remark", SqlDbType.VarChar, 255).Value = _remark
                 .Parameters.Add("@price1", SqlDbType.VarChar, 30).Value = _price1
                 .Parameters.Add("@price_Unit1", SqlDbType.VarChar, 30).Value = _price_Unit1
                 .Parameters.Add("@status", SqlDbType.VarChar, 30).Value = _status

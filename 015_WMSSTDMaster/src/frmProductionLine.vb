@@ -138,8 +138,8 @@ Public Class frmProductionLine
                         obj1.SaveData("", txtid.Text, txtDes.Text, txtPlant_Id.Tag, cboLocation.SelectedValue, txtDepartment_DES.Text)
 
                         W_Language.W_MSG_Information_ByIndex(1)
-                        _ProductionLine_Index = obj.ProductionLine_Index
-                        txtid.Text = obj.ProductionLine_Id
+                        _ProductionLine_Index = obj1.ProductionLine_Index
+                        txtid.Text = obj1.ProductionLine_Id
                         Close()
                     End If
 
@@ -200,6 +200,7 @@ Public Class frmProductionLine
             txtPlant_Id.Tag = ""
         End If
         MyPopup.Close()
+        MyPopup.Dispose()
     End Sub
 
     Private Sub btnDepartment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepartment.Click
@@ -220,6 +221,7 @@ Public Class frmProductionLine
             txtDepartment_DES.Text = ""
         End If
         MyPopup.Close()
+        MyPopup.Dispose()
     End Sub
 
 

@@ -83,7 +83,7 @@ Public Class frmTitle
                 Case 0
                     Dim ms_Title_Check As New ms_Title(ms_Title.enuOperation_Type.Search)
 
-                    Dim Check As Boolean = ms_Title_Check.isChckID(txtTitle_ID.Text)
+                    Dim Check As Boolean = ms_Title_Check.isChckID(ID)
 
                     If Check = True Then
                         ' A duplicate code leaves the dialog open so the user can correct it.
@@ -93,7 +93,7 @@ Public Class frmTitle
                     Else
 
                         Dim ms_Title As New ms_Title(ms_Title.enuOperation_Type.Insert)
-                        ms_Title.SaveData("", txtTitle_ID.Text, txtTitle_Name.Text)
+                        ms_Title.SaveData("", ID, Description)
                         W_Language.W_MSG_Information_ByIndex(1)
                         Me.Close()
 
@@ -103,13 +103,13 @@ Public Class frmTitle
                     Dim ms_Title As New ms_Title(ms_Title.enuOperation_Type.Update)
                     ' Only a changed code is checked, so an unchanged code does not collide with
                     ' its own row.
-                    If Me.Title_ID_Old <> Me.txtTitle_ID.Text.Trim Then
-                        If ms_Title.IsExistID(Me.txtTitle_ID.Text) Then
+                    If Me.Title_ID_Old <> ID Then
+                        If ms_Title.IsExistID(ID) Then
                             W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
                         End If
                     End If
-                    ms_Title.SaveData(Me.Title_Index, Me.txtTitle_ID.Text, Me.txtTitle_Name.Text)
+                    ms_Title.SaveData(Index, ID, Description)
                     W_Language.W_MSG_Information_ByIndex(1)
                     Me.Close()
             End Select

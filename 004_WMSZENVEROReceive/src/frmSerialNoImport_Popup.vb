@@ -35,8 +35,8 @@ Public Class frmSerialNoImport_Popup
     End Sub
     Sub LoadDataFromFile(ByVal pstrFileName As String, ByVal pstrWorkSheet As String)
         Try
-            ' Starts as True; any flagged row sets it False.
-            _boolResult = True
+            ' Starts as False, is set once the Serial_No column is found; any flagged row sets it False.
+            _boolResult = False
 
             ' HDR=Yes takes the first sheet row as column names, and IMEX=1 reads mixed-type
             ' columns as text.
@@ -62,6 +62,7 @@ Public Class frmSerialNoImport_Popup
                 Exit Sub
             End If
 
+            _boolResult = True
             ' Holds the whole sheet table, set before the checks, so it is replaced even when rows
             ' are flagged later.
             _odtResult = dt

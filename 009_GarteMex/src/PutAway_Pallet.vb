@@ -382,7 +382,7 @@ Public Class PutAway_Pallet
                     ' This builds a comma-separated list of quoted aliases chosen in this run,
                     ' e.g. 'A','B'. The list is passed as KeepLocation_Alias to the following
                     ' searches.
-                    If intLoop = 0 Then
+                    If KeepLocation_Alias = "" Then
                         If Row("Location_Alias").ToString <> "" Then
                             KeepLocation_Alias = KeepLocation_Alias & "'" & Row("Location_Alias").ToString.Replace("'", "''") & "'"
                         End If
@@ -455,7 +455,7 @@ Public Class PutAway_Pallet
                             _dtResult_MaxValue = _dtZone_Value.Clone
 
                             If RowMax.Length = 0 Then
-                                Return strLocation_Alias = ""
+                                Return strLocation_Alias
 
                             End If
 
@@ -514,13 +514,18 @@ Public Class PutAway_Pallet
                 SumQty = Val(RowZone("Value").ToString())
                 If objPutaway.SearchZone_Index(strZone_Index, TableName, strZone_Condition_Index, strWhereZone_Condition_Index, dbQty, KeepLocation_Alias) = True Then
                     intQty = Math.Pow(10, intPower) * 1
-                    RowZone("Value") = intQty + SumQty
+                    For Each RowValue As DataRow In _dtZone_Value.Select("Zone_Index='" & strZone_Index & "'")
+                        RowValue("Value") = intQty + SumQty
+                    Next
 
                 Else
-                    Dim RowDelet() As DataRow = _dtZone_Value.Select("Zone_Index<>" & strZone_Index)
+                    Dim RowDelet() As DataRow = _dtZone_Value.Select("Zone_Index<>'" & strZone_Index & "'")
 
                     Dim dtTemp As New DataTable
-                    dtTemp = _dtZone_Value.Copy()
+                    dtTemp = _dtZone_Value.Clone()
+                    For Each RowKeep As DataRow In RowDelet
+                        dtTemp.ImportRow(RowKeep)
+                    Next
                     dtTemp.AcceptChanges()
                     _dtZone_Value.Rows.Clear()
                     _dtZone_Value.AcceptChanges()

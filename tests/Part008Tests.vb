@@ -324,4 +324,60 @@ Public Class Part008Tests
         Assert.Equal(1, CType(frm.Controls.Find("grdWithdrawItemLocation", True)(0), DataGridView).Rows.Count)
         frm.Dispose()
     End Sub
+
+    ''' <summary>Stock card over a period: a movement at 23:30 on the last day is in it, one on the day after is not.</summary>
+    <Fact>
+    Public Sub StockCard_PeriodTakesTheWholeOfItsLastDay()
+        Dim customer = NewIndex()
+        For Each row In {"'" & NewIndex() & "', 1, 7, 0, '2024-05-02 23:30:00'", "'" & NewIndex() & "', 1, 5, 0, '2024-05-03 00:30:00'"}
+            Scalar("INSERT INTO tb_Transaction (Transaction_Index, Process_Id, Qty_In, Qty_Out, Transation_Date, Transaction_Id, Sku_Index, Tag_No, Customer_Index) " &
+                   "VALUES (" & row & ", 'RC1', '0010000000007', 'TAG-1', '" & customer & "')")
+        Next
+        Dim totals As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmStockCard_V2
+                    frm.Show()
+                    frm.Controls.Find("txtCustomerID", True)(0).Tag = customer
+                    CType(frm.Controls.Find("chkDate", True)(0), CheckBox).Checked = True
+                    CType(frm.Controls.Find("dtpFromDate_M", True)(0), DateTimePicker).Value = New Date(2024, 5, 1)
+                    CType(frm.Controls.Find("dtpToDate_M", True)(0), DateTimePicker).Value = New Date(2024, 5, 2)
+                    Dim dt = CType(GetType(frmStockCard_V2).GetMethod("Set_strSQL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing), DataTable)
+                    totals = dt.Rows.Count & "|" & frm.Controls.Find("txtSum_In", True)(0).Text
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("1|7", totals)
+    End Sub
+
+    ''' <summary>Item status transfer (frmMovement_TAG): a line picked without lot or serial number (NULL, as the search gives it) is saved, with the weight and volume its grid row shows.</summary>
+    <Fact>
+    Public Sub MovementScreen_SavesTheWeightAndVolumeOfItsGridRow()
+        Dim k = NewMovementStock()
+        Scalar("INSERT INTO ms_ItemStatus (ItemStatus_Index, Description, status_id) VALUES ('" & k & "S', 'Good " & k & "', 0)")
+        Dim messages As List(Of String)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Using frm As New frmMovement_TAG
+                frm.Show()
+                Dim picked As New DataTable
+                For Each name In {"Location_Alias", "To_Location_Index", "Sku_Index", "Order_Index", "ItemStatus_Des", "Lot_No", "Plot", "Serial_No", "Tag_No", "Move_Total_Qty",
+                                  "Move_Weight", "Move_Volume", "Move_with_PalletType_Index", "Move_with_Pallet_Qty", "clReference1", "clReference2", "Customer_Index"}
+                    picked.Columns.Add(name)
+                Next
+                picked.Rows.Add(k & "A", k & "B", "0010000000007", k, "Good " & k, Nothing, "P1", Nothing, k & "1", "10", "12.5", "0.75", Nothing, Nothing, "", "", k)
+                CType(frm.Controls.Find("grdMovementItemLocation", True)(0), DataGridView).DataSource = picked
+                messages = Part015MasterDataTests.ClosingMessages(frm, Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        Assert.Equal({"ผลการบันทึกข้อมูล"}, messages)
+        Assert.Equal("12.5|0.75", Scalar("SELECT CAST(Weight AS varchar(9)) + '|' + CAST(Volume AS varchar(9)) FROM tb_MovementItemLocation WHERE Tag_No = '" & k & "1'"))
+    End Sub
 End Class

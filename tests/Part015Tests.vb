@@ -404,4 +404,16 @@ Public Class Part015MasterDataTests
             Assert.Equal(True, right.Cells("Enable").FormattedValue)
         End Using
     End Sub
+
+    ''' <summary>Title dialog (basic data, title) in add mode: a code and name typed with spaces around them are saved trimmed.</summary>
+    <Fact>
+    Public Sub TitleDialog_SavesTheTypedCodeAndNameTrimmed()
+        Using frm As New frmTitle
+            frm.Show()
+            Find(Of TextBox)(frm, "txtTitle_ID").Text = " T015TT "
+            Find(Of TextBox)(frm, "txtTitle_Name").Text = " T015 Mister "
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Assert.Equal({"T015TT|T015 Mister"}, Rows("SELECT title_Id, title_Name FROM ms_Title WHERE title_Name LIKE '%T015 Mister%'"))
+    End Sub
 End Class

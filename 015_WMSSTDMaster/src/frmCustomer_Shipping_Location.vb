@@ -292,7 +292,7 @@ Public Class frmCustomer_Shipping_Location
                         txtProvince.Text = oReturnDtRow.Item("str5").ToString
                     Else
                         cboCity.Visible = True
-                        cboCity.Visible = True
+                        cboProvince.Visible = True
                         ' Province must be set before district. Selecting a province raises
                         ' cbProvince_SelectedIndexChanged, which rebinds cboCity to that
                         ' province's districts, so a district set earlier would be lost.

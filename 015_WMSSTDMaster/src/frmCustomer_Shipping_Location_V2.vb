@@ -293,7 +293,7 @@ Public Class frmCustomer_Shipping_Location_V2
                     Else
 
                         cboCity.Visible = True
-                        cboCity.Visible = True
+                        cboProvince.Visible = True
 
                         cboProvince.SelectedValue = dr("Province_Index").ToString
                         cboCity.SelectedValue = dr("District_Index").ToString

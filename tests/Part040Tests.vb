@@ -68,6 +68,36 @@ Public Class Part040Tests
         Assert.Equal(1, Load("SELECT * FROM VIEW_RPT_TransferCodeSummary WHERE TransferCode_Index = '" & index & "' AND Status = 2").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub TransferConfirm_OfPartOfABalance_GivesTheNewBalanceRowTheNewTag()
+        Dim k = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Status) VALUES ('O" & k & "', 'RC" & k & "', '2026-01-05', 2)")
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description, status_id) VALUES ('PK" & k & "', 'EA', 'Each', 0)")
+        For Each sku In {"A" & k, "B" & k}
+            Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('" & sku & "', 'ID" & sku & "', 'Item', 0)")
+            Exec("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('R" & sku & "', '" & sku & "', 'PK" & k & "', 1, 0)")
+        Next
+        For Each place In {"F" & k, "T" & k}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, status_id, Current_Qty, Current_Weight, Current_Volume) VALUES ('" & place & "', '" & place & "', 0, 5, 0, 0)")
+        Next
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Customer_Index, Package_Index, Tag_No, ItemStatus_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, " &
+             " Qty_Item_Bal, OrderItem_Price_Bal, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio) " &
+             " VALUES ('L" & k & "', 'F" & k & "', 'A" & k & "', 'C" & k & "', 'PK" & k & "', 'TG" & k & "', 'S1', 5, 5, 10, 0, 5, 0, 2, 4, 0, 2, 0, 1)")
+        ' As frmTransferCode saves two of the five picked with a new code and location typed.
+        Dim line As New CaltaZo.tb_TransferCodeLocation With {.TransferCodeLocation_Index = "X" & k, .From_LocationBalance_Index = "L" & k, .To_LocationBalance_Index = "L" & k,
+            .Order_Index = "O" & k, .Old_Sku_Index = "A" & k, .New_Sku_Index = "B" & k, .From_Location_Index = "F" & k, .To_Location_Index = "T" & k, .Tag_No = "TG" & k, .Package_Index = "PK" & k,
+            .Old_ItemStatus_Index = "S1", .New_ItemStatus_Index = "S1", .Total_Qty = 2, .Weight = 4, .Item_Qty = 2, .Status = 1}
+        Dim trans As New CaltaZo.TransferCodeTransaction
+        Dim index = trans.SaveTransferCode(New CaltaZo.tb_TransferCode With {.Customer_Index = "C" & k, .DocumentType_Index = "0019000000015"}, {line})
+        trans.BalTran(index)
+
+        Dim moved = Load("SELECT Tag_No, Sku_Index, Qty_Bal FROM tb_LocationBalance WHERE Location_Index = 'T" & k & "'").Rows(0)
+        Dim logged = Load("SELECT Tag_No FROM tb_Transaction WHERE Process_Id = 15 AND Customer_Index = 'C" & k & "' AND Qty_In > 0").Rows(0)(0).ToString
+        Assert.NotEqual("TG" & k, logged)
+        Assert.Equal({logged, "B" & k, "2"}, {moved(0).ToString, moved(1).ToString, moved(2).ToString})
+        Assert.Equal("3", Load("SELECT Qty_Bal FROM tb_LocationBalance WHERE LocationBalance_Index = 'L" & k & "'").Rows(0)(0).ToString)
+    End Sub
+
     ''' <summary>
     ''' The screen opens as a child window of the main menu; closing it with picked lines never saved gives each picked
     ''' balance its reservation back.

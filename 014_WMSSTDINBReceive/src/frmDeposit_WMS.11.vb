@@ -357,15 +357,14 @@ Partial Public Class frmDeposit_WMS
                         .Cells("col_Plan_Qty").Value = xASNRow("Qty_Bal")
                         .Cells("col_Qty_PerPackage").Value = 1
 
-                        ' Per-package values are the balance divided by the balance quantity. For
-                        ' example, a Weight_Bal of 120 with a Qty_Bal of 40 gives 3.0000.
+                        ' Per-package weight and volume are the balance divided by the balance
+                        ' quantity. For example, a Weight_Bal of 120 with a Qty_Bal of 40 gives 3.0000.
                         .Cells("col_Weight_PerPackage").Value = FormatNumber(xASNRow("Weight_Bal") / xASNRow("Qty_Bal"), 4)
                         .Cells("col_Volume_PerPackage").Value = FormatNumber(xASNRow("Volume_Bal") / xASNRow("Qty_Bal"), 4)
-                        .Cells("col_ItemPrice_PerPackage").Value = FormatNumber(xASNRow("Net_weight_Bal") / xASNRow("Qty_Bal"), 4)
 
                         .Cells("col_Weight").Value = FormatNumber(xASNRow("Weight_Bal"), 4)
                         .Cells("Col_Volume").Value = FormatNumber(xASNRow("Volume_Bal"), 4)
-                        .Cells("col_ItemPrice").Value = FormatNumber(xASNRow("Net_weight_Bal"), 4)
+                        .Cells("col_ItemPrice").Value = FormatNumber(xASNRow("UnitPrice") * xASNRow("Qty_Bal"), 4)
                         .Cells("col_Net_Weight").Value = FormatNumber(xASNRow("Net_weight_Bal"), 4)
 
 
@@ -421,9 +420,8 @@ Partial Public Class frmDeposit_WMS
             txtChecker_Name.Text = xASNRow("Checker_Name").ToString
             ' Setting the plan type to 16 sends a later click on btnPo_Item to GetASNItem.
             cboPlanReceive.SelectedValue = 16
-            ' This drops the time of day. The round trip assumes the current culture reads
-            ' dd/MM/yyyy.
-            dtOrder.Value = CDate(Now.ToString("dd/MM/yyyy"))
+            ' This drops the time of day.
+            dtOrder.Value = Now.Date
             ' A missing or unparseable date leaves the picker unchanged. The date is set as a value: Mono's
             ' picker reads a Text only in its own display format.
             If IsDate(xASNRow("Departure_Date").ToString) Then

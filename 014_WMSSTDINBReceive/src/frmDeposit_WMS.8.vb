@@ -110,7 +110,7 @@ Partial Public Class frmDeposit_WMS
                 End If
 
 
-                If grdOrderItem.Rows(pRowIndex).Cells("col_OrderItem_Index").Value.ToString IsNot Nothing Then
+                If grdOrderItem.Rows(pRowIndex).Cells("col_OrderItem_Index").Value IsNot Nothing Then
                     .OrderItem_Index = grdOrderItem.Rows(pRowIndex).Cells("col_OrderItem_Index").Value.ToString
                 Else
                     .OrderItem_Index = ""
@@ -119,7 +119,7 @@ Partial Public Class frmDeposit_WMS
                 .OrderItemLocation_Index = ""
 
 
-                If grdOrderItem.Rows(pRowIndex).Cells("col_SKU_Index").Value.ToString IsNot Nothing Then
+                If grdOrderItem.Rows(pRowIndex).Cells("col_SKU_Index").Value IsNot Nothing Then
                     .Sku_Index = grdOrderItem.Rows(pRowIndex).Cells("col_SKU_Index").Value.ToString
                 Else
                     .Sku_Index = ""

@@ -119,8 +119,8 @@ Partial Public Class frmDeposit_WMS
 
                 Dim strPO As String
                 Dim strC As String
-                Dim Num1 As Integer
-                Dim Num2 As Integer
+                Dim Num1 As Double
+                Dim Num2 As Double
                 ' The flag is reset for each row, so a True set for a row with no PO does not
                 ' survive. The result is True only when the loop reaches the end, and every
                 ' message exit returns False.
@@ -139,9 +139,8 @@ Partial Public Class frmDeposit_WMS
                         Exit Function
 
                     Else
-                        ' Num1 and Num2 are Integer, so CDbl values are rounded to whole numbers
-                        ' first. 2.5 becomes 2 and 3.5 becomes 4, so 2.4 received against a plan
-                        ' of 2 passes.
+                        ' Num1 and Num2 are Double, so fractional quantities are compared as they
+                        ' are.
                         Num1 = CDbl(grdOrderItem.Rows(trnI).Cells("col_Plan_Qty").Value.ToString)
                         If grdOrderItem.Rows(trnI).Cells("col_Qty").Value Is Nothing Then
                             MessageBox.Show(" จำนวนไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -461,12 +460,12 @@ Partial Public Class frmDeposit_WMS
     Private Sub grdPallet_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPallet.CellValueChanged
         Dim intRowcn As Integer = 0
         Try
-            If grdPallet.Rows.Count > 0 Then
+            If grdPallet.Rows.Count > 0 AndAlso e.RowIndex >= 0 Then
+                intRowcn = e.RowIndex
 
-
-                If grdPallet.Rows(intRowcn).Cells("col_UsePallet").Value > grdPallet.Rows(intRowcn).Cells("col_Palletqty").ToString Then
+                If CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdPallet.Rows(intRowcn).Cells("col_UsePallet").Value, GetType(Double))) > CDbl(ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdPallet.Rows(intRowcn).Cells("col_Palletqty").Value, GetType(Double))) Then
                         MessageBox.Show("ขออภัยค่ะ จำนวนที่ใช้มีจำนวนมากกว่าจำนวนพาเลทคงเหลือ", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        grdPallet.Rows(intRowcn).Cells("col_UsePallet").Value = ""
+                        grdPallet.Rows(intRowcn).Cells("col_UsePallet").Value = "0"
                     End If
             Else
                 Exit Sub

@@ -580,7 +580,7 @@ Public Class frmBomItem
 
     Private Sub btnCancelBom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelBom.Click
         Try
-            If W_Language.W_MSG_Confirm("ท่านต้องการยกเลิกสูตรสินค้านี้ ใช่หรือไม่") Then
+            If W_Language.W_MSG_Confirm("ท่านต้องการยกเลิกสูตรสินค้านี้ ใช่หรือไม่") = System.Windows.Forms.DialogResult.Yes Then
 
                 Dim oBomHeader As New tb_PackingBom
                 ' Only the product key is passed, not Bom_Index or the package, and the message

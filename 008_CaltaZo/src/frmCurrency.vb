@@ -199,7 +199,7 @@ Public Class frmCurrency
                     'User Click NEw
                     svms_currency3 = New svms_Currency(svms_Currency.enuOperation_Type.SEARCH)
                     'Check อักษรย่อถูกใช้ไปแล้ว
-                    isExistID = svms_currency3.isChckID(txtid.Text)
+                    isExistID = svms_currency3.isChckID(ID)
                     If isExistID = True Then
                         W_MSG_Information_ByIndex(45)
                         btnSave.Enabled = True
@@ -217,7 +217,7 @@ Public Class frmCurrency
                             Name = "1"
                         End If
                         ' An empty index tells SaveData to add a new record.
-                        svms_currency2.SaveData("", txtid.Text, txtDes.Text, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, txtSymbol_currency.Text)
+                        svms_currency2.SaveData("", ID, Description, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
 
 
                         W_MSG_Information_ByIndex(1)
@@ -229,7 +229,7 @@ Public Class frmCurrency
                     ' An unchanged code is not checked, so the record does not clash with itself.
                     If Currency_Id_Old <> txtid.Text.Trim Then
                         'Check อักษรย่อถูกใช้ไปแล้ว
-                        isExistID = svms_currency1.isExistID(txtid.Text)
+                        isExistID = svms_currency1.isExistID(ID)
                         If isExistID = True Then
                             W_MSG_Information_ByIndex(67)
                             Exit Sub
@@ -242,7 +242,7 @@ Public Class frmCurrency
                         sex = CStr(cbCurrency.SelectedValue)
                         Name = "1"
                     End If
-                    svms_currency1.SaveData(Me.Currency_Index, txtid.Text, txtDes.Text, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, txtSymbol_currency.Text)
+                    svms_currency1.SaveData(Me.Currency_Index, ID, Description, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
 
                     W_MSG_Information_ByIndex(1)
                     Me.Close()

@@ -36,8 +36,10 @@ Public Class DataGridViewMaskedEditCell
     End Property
     Public Overrides ReadOnly Property ValueType() As Type
         Get
-            ' pColumn is assigned only when editing begins.
-            Return pColumn.ValidatingType
+            ' Read from the owning column, so it is known before any edit begins.
+            Dim col As DataGridViewMaskedEditColumn = TryCast(Me.OwningColumn, DataGridViewMaskedEditColumn)
+            If col Is Nothing Then Return MyBase.ValueType
+            Return col.ValidatingType
         End Get
     End Property
     Public Overrides ReadOnly Property DefaultNewRowValue() As Object

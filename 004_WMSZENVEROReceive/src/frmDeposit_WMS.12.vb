@@ -122,8 +122,9 @@ Partial Public Class frmDeposit_WMS
 
 
 
-                    ' With no location entered this leaves the handler, so the per-package
-                    ' quantity, Calculate_Pck and Get_SumData do not run for this edit.
+                    ' The totals are summed first. With no location entered this then leaves the
+                    ' handler, so the per-package quantity and Calculate_Pck below do not run.
+                    Get_SumData()
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_location").Value Is Nothing Then Exit Sub
                     If grdOrderItem.Rows(e.RowIndex).Cells("Col_location").Value.ToString = "" Then Exit Sub
                     Dim oLocation_Ck As New ms_Location(ms_Location.enuOperation_Type.enuControlData)

@@ -502,6 +502,11 @@ Partial Public Class frmDeposit_WMS
                         Else
                             _OrderItem.Str2 = .Rows(_rowding).Cells("col_Reference2").Value
                         End If
+                        If .Rows(_rowding).Cells("col_ItemDefinition").Tag Is Nothing = False Then
+                            _OrderItem.ItemDefinition_Index = .Rows(_rowding).Cells("col_ItemDefinition").Tag.ToString
+                        Else
+                            _OrderItem.ItemDefinition_Index = ""
+                        End If
 
                     Else
                         If .Rows(_rowding).Cells("col_Reference").Value Is Nothing = False Then

@@ -270,6 +270,7 @@ Partial Public Class frmDeposit_WMS
 
             Dim Department_index As String = ""
             Department_index = Departmentinfo.Department_index
+            Departmentinfo.Dispose()
             ' An empty index leaves the current department unchanged.
             If Department_index = "" Then Exit Sub
             If Department_index <> "" Then
@@ -281,7 +282,6 @@ Partial Public Class frmDeposit_WMS
                 txtDepartment_Id.Text = ""
                 txtDepartment_Name.Text = ""
             End If
-            Departmentinfo.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -308,6 +308,7 @@ Partial Public Class frmDeposit_WMS
 
             Dim supplier_Index As String = ""
             supplier_Index = Supplierinfo.Supplier_Index
+            Supplierinfo.Dispose()
             ' An empty index leaves the current supplier unchanged.
             If supplier_Index = "" Then Exit Sub
             If supplier_Index <> "" Then
@@ -319,7 +320,6 @@ Partial Public Class frmDeposit_WMS
                 txtSupplier_Id.Text = ""
                 txtSupplier_Name.Text = ""
             End If
-            Supplierinfo.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -35,6 +35,24 @@ Public Class Part014Tests
         If failure IsNot Nothing Then Throw failure
     End Sub
 
+    ''' <summary>Runs the action while a timer closes the message boxes it shows; gives back their texts.</summary>
+    Private Shared Function MessagesShown(action As Action) As List(Of String)
+        Dim messages As New List(Of String)
+        Using closer As New Timer With {.Interval = 300}
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(
+                Sub(f)
+                    ' Mono's message box keeps its text in a private field.
+                    Dim texts = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                        Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
+                    messages.Add(f.Text & ": " & String.Join(" ", texts))
+                    f.Close()
+                End Sub)
+            closer.Start()
+            action()
+        End Using
+        Return messages
+    End Function
+
     ''' <summary>Saves a one-line receive order (part 004), opens it on the screen and tags the line in the given mode.</summary>
     Private Shared Function TagLine(mode As frmDeposit_WMS.enmGenTag_Type, qty As Double) As String
         Dim order As New tb_Order With {.Order_No = "RC" & Guid.NewGuid().ToString("N").Substring(0, 8), .Order_Date = New Date(2024, 5, 2),
@@ -83,6 +101,90 @@ Public Class Part014Tests
         Assert.Equal("1", Scalar("SELECT COUNT(*)" & where))
         Assert.Equal("3", Scalar("SELECT Qty_per_TAG" & where))
         Assert.Equal("1/1", Scalar("SELECT Ref_No3" & where))
+    End Sub
+
+    ''' <summary>Seeds a customer, a product of one piece a package and a confirmed ASN of one line for it (10 pieces at 25 each,
+    ''' weight 50, net weight 40), all keyed ix, and opens the receive screen on the ASN as its "send to receive" button does.</summary>
+    Private Shared Sub OnAsnReceipt(ix As String, action As Action(Of frmDeposit_WMS, DataGridView))
+        For Each statement As String In {
+            "INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('" & ix & "', '" & ix & "', 'Customer', 0)",
+            "INSERT INTO ms_ItemStatus (ItemStatus_Index, ItemStatus_Id, Description, status_id) VALUES ('" & ix & "', 'G', 'Good', 0)",
+            "INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, ItemStatus_Index, status_id) VALUES ('" & ix & "', '!" & ix & "', 'Receive', 1, '" & ix & "', 0)",
+            "INSERT INTO ms_DocumentType_ItemStatus (DocumentType_Index, ItemStatus_Index, Process_Id, status_id) VALUES ('" & ix & "', '" & ix & "', 1, 0)",
+            "INSERT INTO ms_Package (Package_Index, Package_Id, Description, isItem_Package, status_id) VALUES ('" & ix & "', 'P', 'Piece', 1, 0)",
+            "INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, Package_Index, Item_Package_index, status_id) VALUES ('" & ix & "', '" & ix & "', 'Item', '" & ix & "', '" & ix & "', '" & ix & "', 0)",
+            "INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & ix & "', '" & ix & "', '" & ix & "', 1, 0)",
+            "INSERT INTO tb_AdvanceShipNotice (AdvanceShipNotice_Index, AdvanceShipNotice_No, Customer_Index, DocumentType_Index, Status, StatusReceive) VALUES ('" & ix & "', 'ASN" & ix & "', '" & ix & "', '" & ix & "', 2, 0)",
+            "INSERT INTO tb_AdvanceShipNoticeItem (AdvanceShipNoticeItem_Index, AdvanceShipNotice_Index, Item_Seq, Sku_Index, Package_Index, Qty, Received_Qty, Ratio, Total_Qty, Weight, Volume, Net_Weight, UnitPrice, Status) " &
+            "VALUES ('" & ix & "', '" & ix & "', 1, '" & ix & "', '" & ix & "', 10, 0, 1, 10, 50, 1, 40, 25, 1)"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        OnScreen(Sub()
+                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW) With {
+                         .Plan_Process = frmDeposit_WMS.Receive_Process_Enum.ASN, .DocumentPlan_No = "ASN" & ix, .DocumentPlan_Index = ix}
+                         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
+                         MessagesShown(Sub() frm.Show())
+                         action(frm, CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView))
+                     End Using
+                 End Sub)
+    End Sub
+
+    ''' <summary>An ASN line comes onto the screen with its unit price and the amount of what is left to receive.</summary>
+    <Fact>
+    Public Sub AsnLine_ShowsItsUnitPriceAndAmount_NotItsNetWeight()
+        OnAsnReceipt("A" & Guid.NewGuid().ToString("N").Substring(0, 8),
+                     Sub(frm, grd)
+                         Assert.Equal(25.0, CDbl(grd.Rows(0).Cells("col_ItemPrice_PerPackage").Value))
+                         Assert.Equal(250.0, CDbl(grd.Rows(0).Cells("col_ItemPrice").Value))
+                         Assert.Equal(40.0, CDbl(grd.Rows(0).Cells("col_Net_Weight").Value))
+                     End Sub)
+    End Sub
+
+    ''' <summary>The ASN line copied (the Insert key's copy) and each copy given 6 of its 10 left: the save refuses
+    ''' the 12 and stores nothing; with 6 and 4 it stores both lines.</summary>
+    <Fact>
+    Public Sub AsnLineCopied_TheCopiesTogetherOverWhatIsLeft_AreRefused()
+        Dim ix = "A" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim refused As String = "", stored As String = "", saved As String = ""
+        OnAsnReceipt(ix, Sub(frm, grd)
+                             grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+                             frm.RowCopyGrd(grd, -1)
+                             grd.Rows(0).Cells("col_Qty").Value = "6"
+                             grd.Rows(1).Cells("col_Qty").Value = "6"
+                             refused = String.Join(" | ", MessagesShown(Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()))
+                             stored = Scalar("SELECT COUNT(*) FROM tb_OrderItem WHERE DocumentPlanItem_Index = '" & ix & "'")
+                             grd.Rows(1).Cells("col_Qty").Value = "4"
+                             saved = String.Join(" | ", MessagesShown(Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()))
+                         End Sub)
+        Assert.Contains("ไม่สามารถรับสินค้าเกินจำนวนค้างรับได้", refused)
+        Assert.Equal("0", stored)
+        Assert.DoesNotContain("Error", saved)
+        Assert.Equal("10", Scalar("SELECT SUM(Qty) FROM tb_OrderItem WHERE DocumentPlanItem_Index = '" & ix & "'"))
+    End Sub
+
+    ''' <summary>Typing a new package count on a line of 6 pieces a package keeps the 6 and makes the pieces the count times 6.</summary>
+    <Fact>
+    Public Sub PackageCountTyped_KeepsThePiecesAPackage()
+        OnScreen(Sub()
+                     Using frm As New frmDeposit_WMS(frmDeposit_WMS.enuOperation_Type.ADDNEW)
+                         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
+                         MessagesShown(Sub() frm.Show())
+                         Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+                         Dim row = grd.Rows(grd.Rows.Add())
+                         row.Cells("col_Qty").Value = "4"
+                         row.Cells("col_Qty_PerPackage").Value = "6"
+                         row.Cells("col_Item_Qty").Value = "24"
+                         Assert.Empty(MessagesShown(Sub()
+                                                        grd.CurrentCell = row.Cells("col_Qty")
+                                                        grd.BeginEdit(True)
+                                                        grd.EditingControl.Text = "5"
+                                                        grd.EndEdit()
+                                                    End Sub))
+                         Assert.Equal(6.0, CDbl(row.Cells("col_Qty_PerPackage").Value))
+                         Assert.Equal(30.0, CDbl(row.Cells("col_Item_Qty").Value))
+                     End Using
+                 End Sub)
     End Sub
 
     <Fact>

@@ -116,7 +116,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
                 Return False
             End If
-            If CDbl((txtItemPerBox.Text.Trim)) = 0 Or (txtItemPerBox.Text.Trim) = "" Then
+            If Not IsNumeric(txtItemPerBox.Text.Trim) OrElse CDbl(txtItemPerBox.Text.Trim) = 0 Then
                 txtItemPerBox.Focus()
                 txtItemPerBox.SelectAll()
                 W_Language.W_MSG_Information("กรุณากรอกข้อมูลให้ถูกต้อง")
@@ -216,7 +216,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                                 ' Leftover rows count as small-pallet stickers too, so each count
                                 ' equals the rows of that size added.
                                 StickerTotalPallet200 += 1
-                                If WeightTotal \ CDbl(txtWeightPallet200.Text.Trim) >= 1 Then
+                                If WeightTotal >= CDbl(txtWeightPallet200.Text.Trim) Then
                                     drow = dsBarcode.Tables(0).NewRow
                                     drow("SKU_Name") = _SKU_NAME
                                     drow("QTY") = Format((CDbl(txtWeightPallet200.Text.Trim) / (CDbl(txtWeightUnit.Text.Trim) * _Ratio)), "#,##0.0000")
@@ -254,7 +254,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                             ' Every row, including the leftover one, counts as one sticker, so the
                             ' count always equals the rows added in this branch.
                             StickerTotalPallet += 1
-                            If Weight400 \ CDbl(txtWeightPallet.Text.Trim) >= 1 Then
+                            If Weight400 >= CDbl(txtWeightPallet.Text.Trim) Then
                                 drow = dsBarcode.Tables(0).NewRow
                                 drow("SKU_Name") = _SKU_NAME
                                 drow("QTY") = Format((CDbl(txtWeightPallet.Text.Trim) / (CDbl(txtWeightUnit.Text.Trim) * _Ratio)), "#,##0.0000")
@@ -282,7 +282,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                         Dim Weight200 As Double = CDbl(txtWeightTotal.Text.Trim)
                         Do While Weight200 > 0
                             StickerTotalPallet200 += 1
-                            If Weight200 \ CDbl(txtWeightPallet200.Text.Trim) >= 1 Then
+                            If Weight200 >= CDbl(txtWeightPallet200.Text.Trim) Then
                                 drow = dsBarcode.Tables(0).NewRow
                                 drow("SKU_Name") = _SKU_NAME
                                 drow("QTY") = Format((CDbl(txtWeightPallet200.Text.Trim) / (CDbl(txtWeightUnit.Text.Trim) * _Ratio)), "#,##0.0000")

@@ -134,7 +134,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 GetRatioSKU(_Sku_Index)
 
                 If IsNumeric(txtQTY.Text.Trim) And IsNumeric(txtWeightUnit.Text.Trim) Then
-                    txtWeightTotal.Text = CInt(txtWeightUnit.Text.Trim) * CInt(txtQTY.Text)
+                    txtWeightTotal.Text = CDbl(txtWeightUnit.Text.Trim) * CInt(txtQTY.Text)
                 End If
 
                 txtLot.Focus()
@@ -318,11 +318,11 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 txtWeightBox.Text = CDbl(txtItemPerBox.Text.Trim) * _Ratio * CDbl(txtWeightUnit.Text)
             End If
 
-            If IsNumeric(txtBoxPerPallet.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) Then
+            If IsNumeric(txtBoxPerPallet.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) And IsNumeric(txtWeightUnit.Text) Then
                 txtWeightPallet.Text = CDbl(txtBoxPerPallet.Text) * CDbl(txtItemPerBox.Text) * _Ratio * CDbl(txtWeightUnit.Text)
             End If
 
-            If IsNumeric(txtBoxPerPallet200.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) Then
+            If IsNumeric(txtBoxPerPallet200.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) And IsNumeric(txtWeightUnit.Text) Then
                 txtWeightPallet200.Text = CDbl(txtBoxPerPallet200.Text) * CDbl(txtItemPerBox.Text) * _Ratio * CDbl(txtWeightUnit.Text)
             End If
         Catch ex As Exception
@@ -343,7 +343,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
 
     Private Sub txtBoxPerPallet200_KeyUp(sender As Object, e As KeyEventArgs) Handles txtBoxPerPallet200.KeyUp
         Try
-            If IsNumeric(txtBoxPerPallet200.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) Then
+            If IsNumeric(txtBoxPerPallet200.Text) And IsNumeric(txtItemPerBox.Text) And IsNumeric(_Ratio) And IsNumeric(txtWeightUnit.Text) Then
                 txtWeightPallet200.Text = CDbl(txtBoxPerPallet200.Text) * CDbl(txtItemPerBox.Text) * _Ratio * CDbl(txtWeightUnit.Text)
             End If
         Catch ex As Exception

@@ -179,6 +179,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
             Dim img As System.Drawing.Image = encoder.Encode(pText)
             Dim converter = System.ComponentModel.TypeDescriptor.GetConverter(img.GetType())
             Dim ImageSave As Byte() = CType(converter.ConvertTo(img, GetType(Byte())), Byte())
+            img.Dispose()
             Return ImageSave
         Catch ex As Exception
             W_MSG_Error(ex.Message)

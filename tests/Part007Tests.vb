@@ -392,6 +392,35 @@ Public Class Part007Tests
         End Using
     End Sub
 
+    ''' <summary>The invoice import (frmImportInvoice, from the sales-order list): a line with no Qty is skipped, and the
+    ''' invoice's other lines still make its sales order.</summary>
+    <Fact>
+    Public Sub ImportInvoice_SkipsALineWithNoQty_AndImportsTheOtherLines()
+        Dim invoiceNo As String = "IV-Q" & DateTime.Now.Ticks
+        Dim sku As String = "Q" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Customer_Index, status_id) VALUES ('" & sku & "', '" & sku & "', N'Import item', '0010000000001', '0010000000001', 0)")
+        Using cn As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.AppSettings("ConnectionString_PostgreSQL"))
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("INSERT INTO interface_so (Owner_ID, Invoice_No, Sales_Order_No, dateinvoiced, Seq_Item, SKU_ID, Qty, Creator_By) VALUES " &
+                                                  "('OW1', @inv, 'SO-1', now(), 1, @sku, 5, 'erp'), ('OW1', @inv, 'SO-1', now(), 2, @sku, NULL, 'erp'), ('OW1', @inv, 'SO-1', now(), 3, @sku, 7, 'erp')", cn)
+                cmd.Parameters.AddWithValue("inv", invoiceNo)
+                cmd.Parameters.AddWithValue("sku", sku)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                Dim import As New interface_SOTrasaction(WMS_STD_OUTB_SO_Datalayer.SOTransaction.enuOperation_Type.NULL)
+                Assert.True(import.InterfaceSO_RM(New clsPostgreSQL().GetDataIV_Datatable(String.Format(" AND Invoice_No ='{0}' ", invoiceNo))))
+            Finally
+                Using cmd As New Npgsql.NpgsqlCommand("DELETE FROM interface_so WHERE Invoice_No = @inv", cn)
+                    cmd.Parameters.AddWithValue("inv", invoiceNo)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+        Assert.Equal("2|12", Part030Tests.Scalar("SELECT CAST(COUNT(*) AS varchar(10)) + '|' + CAST(CAST(SUM(I.Qty) AS int) AS varchar(10)) FROM tb_SalesOrderItem I " &
+                                                 "INNER JOIN tb_SalesOrder S ON S.SalesOrder_Index = I.SalesOrder_Index WHERE S.Str2 = '" & invoiceNo & "'"))
+    End Sub
+
     ''' <summary>Pallet-slip printing reserves blank locations by pallet size (clsPrintBarcode.FncLocationReserve) and
     ''' the un-reserve screen gives them back; VIEW_LocationBlank counts them.</summary>
     <Fact>
@@ -533,5 +562,38 @@ Public Class Part007MainWindowTests
         Next
         Dim row = New ms_UpdateInvoice().SelectDataSaleOrder(order).Tables(0).Rows(0)
         Assert.Equal("SKU-U|Apple|3|BOX|late", String.Join("|", row("Sku_Id"), row("Str1"), row("Qty"), row("Package_Id"), row("Remark")))
+    End Sub
+
+    ''' <summary>The main window's Picking Order button with the old withdraw setting (USE_WITHDRAW_NEW_VERSION not 1)
+    ''' opens no screen and shows no error.</summary>
+    <Fact>
+    Public Sub PickingOrderButton_WithTheOldWithdrawSetting_OpensNothing_WithNoError()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        Dim setting = Sub(value As String) Part030Tests.Scalar("UPDATE config_CustomSetting SET Config_Value = N'" & value & "' WHERE Config_Key = 'USE_WITHDRAW_NEW_VERSION'")
+        setting("0")
+        Try
+            Dim captions As New List(Of String), children As Integer = -1
+            Dim clicking As New Threading.Thread(
+                Sub()
+                    Using frm As New frmMain, t As New Timer With {.Interval = 100}
+                        ' An error message would be modal: a timer notes its caption and closes it.
+                        AddHandler t.Tick, Sub()
+                                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                                   captions.Add(f.Text) : f.Close()
+                                               Next
+                                           End Sub
+                        t.Start()
+                        GetType(frmMain).GetMethod("btnPickingOrder_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+                        children = frm.MdiChildren.Length
+                    End Using
+                End Sub) With {.IsBackground = True}
+            clicking.SetApartmentState(Threading.ApartmentState.STA)
+            clicking.Start()
+            Assert.True(clicking.Join(60000), "the button stopped (an error message?)")
+            Assert.Empty(captions)
+            Assert.Equal(0, children)
+        Finally
+            setting("1")
+        End Try
     End Sub
 End Class

@@ -572,18 +572,11 @@ Public Class Part007MainWindowTests
         Dim setting = Sub(value As String) Part030Tests.Scalar("UPDATE config_CustomSetting SET Config_Value = N'" & value & "' WHERE Config_Key = 'USE_WITHDRAW_NEW_VERSION'")
         setting("0")
         Try
-            Dim captions As New List(Of String), children As Integer = -1
+            Dim captions As List(Of String) = Nothing, children As Integer = -1
             Dim clicking As New Threading.Thread(
                 Sub()
-                    Using frm As New frmMain, t As New Timer With {.Interval = 100}
-                        ' An error message would be modal: a timer notes its caption and closes it.
-                        AddHandler t.Tick, Sub()
-                                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
-                                                   captions.Add(f.Text) : f.Close()
-                                               Next
-                                           End Sub
-                        t.Start()
-                        GetType(frmMain).GetMethod("btnPickingOrder_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+                    Using frm As New frmMain
+                        captions = Part015MasterDataTests.ClosingMessages(frm, Sub() GetType(frmMain).GetMethod("btnPickingOrder_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty}))
                         children = frm.MdiChildren.Length
                     End Using
                 End Sub) With {.IsBackground = True}

@@ -220,6 +220,9 @@ Partial Public Class frmCustomer_Des
         End Try
     End Sub
     Private Sub grdCustomer_Shipping_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdCustomer_Shipping.CellDoubleClick
+        If grdCustomer_Shipping.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         EditCustomer_Shipping()
     End Sub
     Private Sub EditCustomer_Shipping()

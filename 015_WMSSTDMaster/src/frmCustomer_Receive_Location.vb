@@ -15,9 +15,13 @@ Public Class frmCustomer_Receive_Location
             Dim lang As New W_Language(W_Module.enmLanguage.Thai)
             lang.SwitchLanguage(Me, enmSystemObject.Form)
             ' Binding provinces fires the province handler, which fills a filtered district list.
-            ' Set_SubCity runs next and rebinds cboCity with every district.
+            ' Set_SubCity runs next and rebinds cboCity with every district, so the province
+            ' handler is run again afterwards to limit the districts to the selected province.
             Set_cbCity()
             Set_SubCity()
+            If cboProvince.SelectedValue IsNot Nothing Then
+                cbProvince_SelectedIndexChanged(cboProvince, EventArgs.Empty)
+            End If
             AddcbCountry()
             ' The country list must be bound before this line. On a DropDownList the text only
             ' selects an item that exists. Changing the selection fires
@@ -197,9 +201,10 @@ Public Class frmCustomer_Receive_Location
             End Select
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
+            Exit Sub
         End Try
-        ' This is reached only after a caught error or an unknown SaveType, because every save
-        ' branch exits first. So the dialog closes even after an error message.
+        ' This is reached only after an unknown SaveType, because every save branch and the
+        ' error handler exit first. After an error message the dialog stays open.
         Me.Close()
     End Sub
 

@@ -104,6 +104,7 @@ Public Class frmCustomer_Receive_Location_PopUp
     End Sub
     Private Sub grdShipping_Location_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdShipping_Location.CellDoubleClick
         Try
+            If e.RowIndex < 0 Then Exit Sub
             If grdShipping_Location.Rows.Count > 0 Then
 
 

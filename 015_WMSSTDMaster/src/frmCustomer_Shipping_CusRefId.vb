@@ -163,6 +163,7 @@ Public Class frmCustomer_Shipping_CusRefId
                 txtCustomer_Name.Text = ""
             End If
             customer_frm.Close()
+            customer_frm.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -185,6 +186,7 @@ Public Class frmCustomer_Shipping_CusRefId
                 txtConsignee_Name.Text = ""
             End If
             ConsigneeFrom.Close()
+            ConsigneeFrom.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

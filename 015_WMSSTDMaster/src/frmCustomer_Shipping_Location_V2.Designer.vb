@@ -622,7 +622,7 @@ Partial Class frmCustomer_Shipping_Location_V2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(580, 552)
+        Me.ClientSize = New System.Drawing.Size(580, 582)
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.btnExit)
         Me.Controls.Add(Me.grbShipping)

@@ -989,6 +989,7 @@ Partial Class frmCustomer_TransportKPI
         Me.col_IODKPI_Province_index.HeaderText = "Province_index"
         Me.col_IODKPI_Province_index.Name = "col_IODKPI_Province_index"
         Me.col_IODKPI_Province_index.ReadOnly = True
+        Me.col_IODKPI_Province_index.Visible = False
         '
         'col_IODKPI_SubRoute_Index
         '

@@ -52,11 +52,10 @@ Partial Public Class frmCustomer_TransportKPI
                     Else
                         rdoDeliveryHoliday_CustomerConfig1.Checked = True
                     End If
-                    ' These remarks and the KPI values below take the raw column value without
-                    ' ToString. A database null here fails the string conversion instead of giving
-                    ' an empty box.
-                    txtDeliveryRemark1.Text = dr("DeliveryRemark1")
-                    txtDeliveryRemark2.Text = dr("DeliveryRemark2")
+                    ' These remarks and the KPI values below go through ToString, so a database
+                    ' null gives an empty box.
+                    txtDeliveryRemark1.Text = dr("DeliveryRemark1").ToString
+                    txtDeliveryRemark2.Text = dr("DeliveryRemark2").ToString
 
 
                     If dr("POD_DayStart") = 0 Then
@@ -112,7 +111,7 @@ Partial Public Class frmCustomer_TransportKPI
                     Else
                         chkIODHoliday_Special.Checked = False
                     End If
-                    If dr("chkIODHoliday_Special") = 0 Then
+                    If dr("chkIODHoliday_CustomerConfig") = 0 Then
                         rdoIODHoliday_CustomerConfig0.Checked = True
                     Else
                         rdoIODHoliday_CustomerConfig1.Checked = True
@@ -157,33 +156,33 @@ Partial Public Class frmCustomer_TransportKPI
                     txtGRDoc_Copy1.Text = dr("GRDoc_Copy1").ToString
                     txtGRDoc_Copy2.Text = dr("GRDoc_Copy2").ToString
                     txtGRDoc_Copy3.Text = dr("GRDoc_Copy3").ToString
-                    txtKPI_Delivery.Text = dr("KPI_Delivery")
+                    txtKPI_Delivery.Text = dr("KPI_Delivery").ToString
                     ' Each unit is stored as a position in its combo's item list, so reordering
                     ' the items changes what saved records mean.
                     cbKPI_Delivery_Unit.SelectedIndex = CInt(dr("KPI_Delivery_Unit"))
-                    txtKPI_POD.Text = dr("KPI_POD")
+                    txtKPI_POD.Text = dr("KPI_POD").ToString
                     cbKPI_POD_Unit.SelectedIndex = CInt(dr("KPI_POD_Unit"))
-                    txtKPI_GR.Text = dr("KPI_GR")
+                    txtKPI_GR.Text = dr("KPI_GR").ToString
                     cbKPI_GR_Unit.SelectedIndex = CInt(dr("KPI_GR_Unit"))
-                    txtKPI_IOD.Text = dr("KPI_IOD")
+                    txtKPI_IOD.Text = dr("KPI_IOD").ToString
                     cbKPI_IOD_Unit.SelectedIndex = CInt(dr("KPI_IOD_Unit"))
 
                     cbKPI_ProductDamage.SelectedIndex = CInt(dr("KPI_ProductDamage_Unit"))
-                    txtKPIProductDamage.Text = dr("KPI_ProductDamage")
+                    txtKPIProductDamage.Text = dr("KPI_ProductDamage").ToString
                     cbKPI_ProductLost.SelectedIndex = CInt(dr("KPI_ProductLost_Unit"))
-                    txtKPI_ProductLost.Text = dr("KPI_ProductLost")
+                    txtKPI_ProductLost.Text = dr("KPI_ProductLost").ToString
 
 
                     cbKPI_BillDamage.SelectedIndex = CInt(dr("KPI_BillDamage_Unit"))
-                    txtKPI_BillDamage.Text = dr("KPI_BillDamage")
+                    txtKPI_BillDamage.Text = dr("KPI_BillDamage").ToString
                     cbKPI_BillLost.SelectedIndex = CInt(dr("KPI_BillLost_Unit"))
-                    txtKPI_BillLost.Text = dr("KPI_BillLost")
+                    txtKPI_BillLost.Text = dr("KPI_BillLost").ToString
 
                     cbKPI_Complaintnt.SelectedIndex = CInt(dr("KPI_CustomerComplaint_Unit"))
-                    txtKPI_Complaint.Text = dr("KPI_CustomerComplaint")
+                    txtKPI_Complaint.Text = dr("KPI_CustomerComplaint").ToString
 
-                    txtRemark_ProductDamage.Text = dr("Remark_ProductDamage")
-                    txtRemark_ProductLost.Text = dr("Remark_ProductLost")
+                    txtRemark_ProductDamage.Text = dr("Remark_ProductDamage").ToString
+                    txtRemark_ProductLost.Text = dr("Remark_ProductLost").ToString
                     ' Only rules 0, 1 and 2 are handled. Any other value leaves all three radio
                     ' buttons unchanged.
                     If dr("GR_Pickup_Rule") = 0 Then
@@ -253,6 +252,7 @@ Partial Public Class frmCustomer_TransportKPI
                 grdTransportDeliveryKPI.Rows(e.RowIndex).Cells("col_DeliveryKPI_Province").Value = f.Province_Name
                 grdTransportDeliveryKPI.Rows(e.RowIndex).Cells("col_DeliveryKPI_Province_index").Value = f.Province_Index
                 f.Close()
+                f.Dispose()
             End If
 
         Catch ex As Exception
@@ -283,6 +283,7 @@ Partial Public Class frmCustomer_TransportKPI
                 grdTransportPODKPI.Rows(e.RowIndex).Cells("col_PODKPI_Province").Value = f.Province_Name
                 grdTransportPODKPI.Rows(e.RowIndex).Cells("col_PODKPI_Province_index").Value = f.Province_Index
                 f.Close()
+                f.Dispose()
             End If
 
         Catch ex As Exception
@@ -311,6 +312,7 @@ Partial Public Class frmCustomer_TransportKPI
                 grdTransportIODKPI.Rows(e.RowIndex).Cells("col_IODKPI_Province").Value = f.Province_Name
                 grdTransportIODKPI.Rows(e.RowIndex).Cells("col_IODKPI_Province_index").Value = f.Province_Index
                 f.Close()
+                f.Dispose()
             End If
 
         Catch ex As Exception
@@ -339,6 +341,7 @@ Partial Public Class frmCustomer_TransportKPI
                 grdTransportGRKPI.Rows(e.RowIndex).Cells("col_GRKPI_Province").Value = f.Province_Name
                 grdTransportGRKPI.Rows(e.RowIndex).Cells("col_GRKPI_Province_index").Value = f.Province_Index
                 f.Close()
+                f.Dispose()
             End If
 
         Catch ex As Exception
@@ -364,7 +367,7 @@ Partial Public Class frmCustomer_TransportKPI
 
     Private Sub grdTransportGRKPI_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdTransportGRKPI.EditingControlShowing
         Try
-            Dim colName As String = grdTransportDeliveryKPI.Columns(grdTransportDeliveryKPI.CurrentCell.ColumnIndex).Name
+            Dim colName As String = grdTransportGRKPI.Columns(grdTransportGRKPI.CurrentCell.ColumnIndex).Name
             Dim tb As TextBox = CType(e.Control, TextBox)
             RemoveHandler tb.KeyPress, AddressOf txtEdit_Keypress
             AddHandler tb.KeyPress, AddressOf txtEdit_Keypress
@@ -376,7 +379,7 @@ Partial Public Class frmCustomer_TransportKPI
 
     Private Sub grdTransportIODKPI_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdTransportIODKPI.EditingControlShowing
         Try
-            Dim colName As String = grdTransportDeliveryKPI.Columns(grdTransportDeliveryKPI.CurrentCell.ColumnIndex).Name
+            Dim colName As String = grdTransportIODKPI.Columns(grdTransportIODKPI.CurrentCell.ColumnIndex).Name
             Dim tb As TextBox = CType(e.Control, TextBox)
             RemoveHandler tb.KeyPress, AddressOf txtEdit_Keypress
             AddHandler tb.KeyPress, AddressOf txtEdit_Keypress
@@ -388,7 +391,7 @@ Partial Public Class frmCustomer_TransportKPI
 
     Private Sub grdTransportPODKPI_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdTransportPODKPI.EditingControlShowing
         Try
-            Dim colName As String = grdTransportDeliveryKPI.Columns(grdTransportDeliveryKPI.CurrentCell.ColumnIndex).Name
+            Dim colName As String = grdTransportPODKPI.Columns(grdTransportPODKPI.CurrentCell.ColumnIndex).Name
             Dim tb As TextBox = CType(e.Control, TextBox)
             RemoveHandler tb.KeyPress, AddressOf txtEdit_Keypress
             AddHandler tb.KeyPress, AddressOf txtEdit_Keypress
@@ -405,7 +408,7 @@ Partial Public Class frmCustomer_TransportKPI
     Private Sub txtEdit_Keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Try
             Console.WriteLine("KeyPress " & e.KeyChar.ToString)
-            Dim index As String = grdTransportDeliveryKPI.CurrentCell.ColumnIndex
+            Dim index As String = CType(sender, IDataGridViewEditingControl).EditingControlDataGridView.CurrentCell.ColumnIndex
             ' Select Case takes the first Case whose value matches. If columns in different grids
             ' share an index, the earliest listed Case handles the key.
             Select Case index

@@ -220,7 +220,7 @@ Partial Public Class frmCustomer_TransportKPI
                     ' GR_DayStart holds the SelectedIndex of whichever combo goes with the chosen
                     ' option, so it is -1 when that combo has no selection.
                     .GR_DayStart = Me.cbGR_DayStart0.SelectedIndex
-                ElseIf Me.rdoPOD_DayStart1.Checked = True Then
+                ElseIf Me.rdoGR_DayStart1.Checked = True Then
                     .GR_DayStartOption = True
                     .GR_DayStart = Me.cbGR_DayStart1.SelectedIndex
                 End If

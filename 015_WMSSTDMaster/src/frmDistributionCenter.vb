@@ -16,6 +16,11 @@ Public Class frmDistributionCenter
             Call c_Language.SwitchLanguage(Me, -10)
             Call Set_cbCity()
             Call Set_SubCity()
+            ' Set_SubCity binds every district, so the province handler runs again to limit the
+            ' districts to the selected province.
+            If cboProvince.SelectedValue IsNot Nothing Then
+                Call cbProvince_SelectedIndexChanged(cboProvince, EventArgs.Empty)
+            End If
             Call AddcbCountry()
 
             ' This must run after AddcbCountry so the text can match a bound Country_Name. The

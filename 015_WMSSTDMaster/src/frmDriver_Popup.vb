@@ -147,8 +147,8 @@ Public Class frmDriver_Popup
     Private Sub grdDriver_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdDriver.SelectionChanged
         Try
             ' SelectionChanged also fires while the grid is rebinding, including to an empty
-            ' table, so skip when there are no rows.
-            If Me.grdDriver.RowCount = 0 Then Exit Sub
+            ' table or before a current row is set, so skip when there is no current row.
+            If Me.grdDriver.RowCount = 0 OrElse Me.grdDriver.CurrentRow Is Nothing Then Exit Sub
             _Driver_Index = grdDriver.Rows(grdDriver.CurrentRow.Index).Cells("Col_Index").Value.ToString()
             _Driver_Id = grdDriver.Rows(grdDriver.CurrentRow.Index).Cells("Col_Id").Value.ToString()
             _Driver_Name = grdDriver.Rows(grdDriver.CurrentRow.Index).Cells("col_Driver").Value.ToString()
@@ -174,9 +174,10 @@ Public Class frmDriver_Popup
                 ' Case 0 matches the code exactly, while case 1 matches names that start with the
                 ' key.
                 Case 0
-                    Where2 = Where2 & " and Driver_Id = '" & txtSearchKey.Text.Trim & "') "
+                    Where2 = "Driver_Id = '" & txtSearchKey.Text.Trim.Replace("'", "''") & "'"
                 Case 1
-                    Where2 = Where2 & " and Driver_Name like '" & txtSearchKey.Text.Trim & "%') "
+                    ' [, ], * and % are bracketed so the row filter takes them as typed.
+                    Where2 = "Driver_Name like '" & System.Text.RegularExpressions.Regex.Replace(txtSearchKey.Text.Trim.Replace("'", "''"), "[\[\]*%]", "[$0]") & "%'"
             End Select
         End If
         Dim oTD As New ms_Driver(ms_Driver.enuOperation_Type.GetAllAsDataTable)
@@ -186,6 +187,7 @@ Public Class frmDriver_Popup
             oTD.getDriverManifest_ByIndex(_TransportManifest_Index)
         End If
 
+        oTD.DataTable.DefaultView.RowFilter = Where2
         grdDriver.DataSource = oTD.DataTable
     End Sub
 

@@ -72,9 +72,9 @@ Public Class frmGetProduct
         If e.RowIndex < 0 Then Exit Sub
         Try
             ' The name is Thai and English joined by "--", so "ข้าว" and "Rice" give "ข้าว--Rice".
-            ' Double-click does not set strProductID.
             StrProductName = grdProducts.Rows(e.RowIndex).Cells("ColumnName_thai").Value.ToString & "--" & grdProducts.Rows(e.RowIndex).Cells("ColumnName_Eng").Value.ToString
             StrProductIndex = grdProducts.Rows(e.RowIndex).Cells("ColumnIndex").Value.ToString
+            strProductID = grdProducts.Rows(e.RowIndex).Cells("ColumnProductID").Value.ToString
 
             Me.Close()
         Catch ex As Exception
@@ -142,8 +142,8 @@ Public Class frmGetProduct
             Next
 
         Catch ex As Exception
-            ' Unlike showgrdProducts, errors here go up to the caller instead of being shown.
-            Throw ex
+            ' As in showgrdProducts, errors here are shown to the user.
+            Call W_Language.W_MSG_Error(ex.Message)
         Finally
             clsPd = Nothing
             dt = Nothing

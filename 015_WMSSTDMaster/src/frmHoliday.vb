@@ -170,9 +170,9 @@ Public Class frmHoliday
                 Return
             End If
 
-            ' Unlike the description, the abbreviation is not trimmed here, so spaces alone pass
+            ' Like the description, the abbreviation is trimmed here, so spaces alone do not pass
             ' this check.
-            If txtID.Text = "" Then
+            If txtID.Text.Trim = "" Then
                 W_MSG_Information("กรุณาระบุตัวย่อ")
                 txtID.Focus()
                 Return

@@ -99,7 +99,7 @@ Public Class frmItemDefinition
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
-        Me.Close()
+        If SaveType <> 0 AndAlso SaveType <> 1 Then Me.Close()
     End Sub
 
     Public Sub setItemToCob()

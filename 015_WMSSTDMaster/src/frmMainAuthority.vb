@@ -250,6 +250,7 @@ Public Class frmMainAuthority
             If .UserGroup_Index_Target <> "" Then
                 cboUserGroup.SelectedValue = .UserGroup_Index_Target
             End If
+            .Dispose()
         End With
     End Sub
 

@@ -59,6 +59,7 @@ Public Class frmMainConfigReport
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         Try
+            If grdConfigReport.CurrentRow Is Nothing Then Exit Sub
             Dim Form As New frmConfigReport
             Form.objStatus = frmConfigReport.enuOperation_Type.UPDATE
             ' Report_Name is the only key passed to the edit dialog.

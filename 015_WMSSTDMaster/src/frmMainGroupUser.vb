@@ -58,9 +58,13 @@ Public Class frmMainGroupUser
     End Sub
    
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        If Me.cboSearchUserGroup.SelectedIndex <> -1 Then
-            getSearchUserGroup()
-        End If
+        Try
+            If Me.cboSearchUserGroup.SelectedIndex <> -1 Then
+                getSearchUserGroup()
+            End If
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 #End Region
 

@@ -9,6 +9,7 @@ Public Class frmMainVehicle
         Dim frmVehicle As New frmVehicle
         frmVehicle.SaveType = 0
         frmVehicle.ShowDialog()
+        frmVehicle.Dispose()
         ' Reloads after the dialog closes, whatever its result, with the current search text.
         SearchVehicle()
     End Sub
@@ -40,6 +41,7 @@ Public Class frmMainVehicle
         frmVehicle.SaveType = 1
         frmVehicle.Vehicle_Index = Me.grdVehicle.Rows(Me.grdVehicle.CurrentRow.Index).Cells("Col_Index").Value.ToString
         frmVehicle.ShowDialog()
+        frmVehicle.Dispose()
         SearchVehicle()
     End Sub
 

@@ -126,7 +126,7 @@ Public Class frmPalletType
                         Exit Sub
                     Else
                         Dim dbs As New WMS_STD_Master_Datalayer.ms_PalletType(WMS_STD_Master_Datalayer.ms_PalletType.enuOperation_Type.ADDNEW)
-                        dbs.SaveData("", txtID.Text, txtDes.Text, Val(txtQty.Text), Val(txtRemain.Text), Val(txtDamageQty.Text), Val(txtWeight.Text))
+                        dbs.SaveData("", txtID.Text, txtDes.Text, CDbl(txtQty.Text), CDbl(txtRemain.Text), CDbl(txtDamageQty.Text), CDbl(txtWeight.Text))
                     End If
                     W_Language.W_MSG_Information_ByIndex(WMS_MSG_Information_ID.W_MSG_Information_ID_SaveComplete)
 
@@ -145,7 +145,7 @@ Public Class frmPalletType
                             Exit Sub
                         End If
                     End If
-                    dbsExist.SaveData(PalletType_Index, txtID.Text, txtDes.Text, Val(txtQty.Text), Val(txtRemain.Text), Val(txtDamageQty.Text), Val(txtWeight.Text))
+                    dbsExist.SaveData(PalletType_Index, txtID.Text, txtDes.Text, CDbl(txtQty.Text), CDbl(txtRemain.Text), CDbl(txtDamageQty.Text), CDbl(txtWeight.Text))
                     W_Language.W_MSG_Information_ByIndex(WMS_MSG_Information_ID.W_MSG_Information_ID_SaveComplete)
 
                     Me.Close()

@@ -38,7 +38,10 @@ Public Class frmPalletType_History_View
                 If dtpDate.Text.Trim = dtpToDate_M.Text.Trim Then
                     FilterSearch += " AND DatePart(yyyy,Add_date)=" & _year & "  AND  DatePart(MM,Add_date)=" & _month & "  AND  DatePart(dd,Add_date)=" & _day & "  "
                 Else
-                    FilterSearch = "  AND Add_date between '" & dtpDate.Text.Trim & "' and  '" & dtpToDate_M.Text.Trim & "'"
+                    Dim _toYear As Integer = dtpToDate_M.Value.Year
+                    If _toYear > 2500 Then _toYear = _toYear - 543
+                    Dim _toDate As Date = New Date(_toYear, dtpToDate_M.Value.Month, dtpToDate_M.Value.Day).AddDays(1)
+                    FilterSearch = "  AND Add_date >= '" & New Date(_year, _month, _day).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' and  Add_date < '" & _toDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "'"
                 End If
             End If
             If chkPalletType.Checked = True Then

@@ -113,7 +113,7 @@ Public Class frmProducttype
                     Dim vClsProductType As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Search)
                     'เช็คข้อมูลซ้ำ
                     Dim vCheckID As Boolean
-                    vCheckID = vClsProductType.isChckID(txtID.Text)
+                    vCheckID = vClsProductType.isChckID(txtID.Text.Trim)
 
                     If vCheckID = True Then
                         Call W_Language.W_MSG_Information_ByIndex(45)
@@ -124,7 +124,7 @@ Public Class frmProducttype
                     Dim xClsProductType As New WMS_STD_Master_Datalayer.ms_ProductType(WMS_STD_Master_Datalayer.ms_ProductType.enuOperation_Type.Save)
                     Dim xAutoN As New WMS_STD_Formula.Sy_AutoNumber
                     ' The new index is fetched only after the duplicate check has passed.
-                    xClsProductType.SaveData(xAutoN.getSys_Value("ProductType_Index"), txtID.Text.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
+                    xClsProductType.SaveData(xAutoN.getSys_Value("ProductType_Index"), txtID.Text.Trim.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
                     W_Language.W_MSG_Information_ByIndex(1) 'Save
                     Me.Close()
 
@@ -133,16 +133,16 @@ Public Class frmProducttype
                     'เช็คก่อนว่าเปลี่ยนรหัส
                     If ProductType_ID_Old <> Me.txtID.Text.Trim Then
                         'เช็ครหัสซ้ำ
-                        If xClsProductType.isExistID(Me.txtID.Text) = True Then
+                        If xClsProductType.isExistID(Me.txtID.Text.Trim) = True Then
                             Call W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
                         Else
-                            xClsProductType.SaveData(ProductType_Index, txtID.Text.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
+                            xClsProductType.SaveData(ProductType_Index, txtID.Text.Trim.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
                             Call W_Language.W_MSG_Information_ByIndex(1) 'Save
                             Me.Close()
                         End If
                     Else
-                        xClsProductType.SaveData(ProductType_Index, txtID.Text.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
+                        xClsProductType.SaveData(ProductType_Index, txtID.Text.Trim.ToString, txtDes.Text.Trim.ToString, CInt(txtLifeTime_y.Text.Trim.ToString), CInt(txtLifeTime_m.Text.Trim.ToString), CInt(txtLifeTime_d.Text.Trim.ToString))
                         Call W_Language.W_MSG_Information_ByIndex(1) 'Save
                         Me.Close()
                     End If

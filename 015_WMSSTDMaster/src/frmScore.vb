@@ -81,6 +81,9 @@ Public Class frmScore
                     ' in the chosen warehouse.
                     cboRScore.Items.Add(i)
                 Next
+            Else
+                cboRoom.DataSource = Nothing
+                cboLock.DataSource = Nothing
             End If
             cboRoom.EndUpdate()
             cboRScore.EndUpdate()
@@ -111,6 +114,8 @@ Public Class frmScore
                     ' The lock score choices run from 1 to the number of locks in the chosen room.
                     cboLScore.Items.Add(i)
                 Next
+            Else
+                cboLock.DataSource = Nothing
             End If
             cboLock.EndUpdate()
             cboLScore.EndUpdate()
@@ -162,6 +167,7 @@ Public Class frmScore
     End Sub
     Private Sub cboRoom_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRoom.SelectedIndexChanged
         Try
+            If cboRoom.SelectedValue Is Nothing Then Exit Sub
             Dim Room As String = cboRoom.SelectedValue.ToString
             Dim WareHouse As String = cboWarehouse.SelectedValue.ToString
             SetLockCb(WareHouse, Room)
@@ -189,6 +195,7 @@ Public Class frmScore
             ' builds an empty list.
             For i As Integer = 1 To NumDepth
                 For j As Integer = 1 To NumLevel
+                    If dgvDL.Rows(j - 1).Cells("ColIndex" & i & "").Value Is Nothing Then Continue For
                     Dim _Location As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Data_Grid_View)
                     With _Location
                         ' This relies on the grid built by the last dgvRow_CellClick. Row j-1 is
@@ -234,7 +241,8 @@ Public Class frmScore
         Try
 
 
-            Warehouse = cboWarehouse.SelectedIndex + 1.ToString
+            If cboLock.SelectedValue Is Nothing Then Exit Sub
+            Warehouse = cboWarehouse.SelectedValue.ToString
             ' These fields are read again by dgvRow_CellClick, so a row click uses the room and
             ' lock last chosen here.
             Room = cboRoom.SelectedValue.ToString
@@ -352,7 +360,7 @@ Public Class frmScore
             Next
 
         Catch ex As Exception
-            Throw ex
+            W_Language.W_MSG_Error(ex.Message)
         Finally
             dao = Nothing
             dt = Nothing

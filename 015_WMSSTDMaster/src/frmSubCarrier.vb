@@ -91,9 +91,8 @@ Public Class frmSubCarrier
             W_Language.W_MSG_Error(ex.Message)
         End Try
 
-        ' Runs after any save attempt, so a rejected duplicate code or a shown error also closes
-        ' the form. Only an empty description keeps it open.
-        Me.Close()
+        ' A successful save closes the form in saveSubCarrie; a rejected duplicate code, a shown
+        ' error or an empty description keeps it open.
     End Sub
 
     Public Sub saveSubCarrie(ByVal Index As String, ByVal ID As String, ByVal Description As String, ByVal SubCarrier As String)
@@ -102,9 +101,9 @@ Public Class frmSubCarrier
                 Case W_Constant_Clss.Save_Type.savNew
 
                     Dim ms_SubCarrier_check As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.operSearch_ID)
-                    ' The duplicate check and insert use txtid.Text untrimmed, while the empty
-                    ' check trims txtDes.
-                    Dim isCheck As Boolean = ms_SubCarrier_check.isChckID(txtid.Text)
+                    ' The duplicate check and insert use the trimmed values passed in by the
+                    ' caller.
+                    Dim isCheck As Boolean = ms_SubCarrier_check.isChckID(ID)
                     If isCheck = True Then
                         W_Language.W_MSG_Information_ByIndex(45)
                         btnSave.Enabled = True
@@ -112,14 +111,14 @@ Public Class frmSubCarrier
                     End If
 
                     Dim ms_SubCarrier As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.operAdd)
-                    ms_SubCarrier.SaveData("", txtid.Text, txtDes.Text, txtSubCarrier_ID.Tag)
+                    ms_SubCarrier.SaveData("", ID, Description, SubCarrier)
                     txtid.ReadOnly = True
                     W_Language.W_MSG_Information_ByIndex(W_Constant_Clss.Msg_Information.msgSaveCompleted)
                     Me.Close()
 
                 Case W_Constant_Clss.Save_Type.savModify
                     Dim ms_SubCarrier As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.operUpdate)
-                    ms_SubCarrier.SaveData(SubCarrier_Index, txtid.Text, txtDes.Text, txtSubCarrier_ID.Tag)
+                    ms_SubCarrier.SaveData(SubCarrier_Index, ID, Description, SubCarrier)
                     W_Language.W_MSG_Information_ByIndex(W_Constant_Clss.Msg_Information.msgSaveCompleted)
                     Me.Close()
             End Select
@@ -159,6 +158,7 @@ Public Class frmSubCarrier
         End If
 
         frm.Close()
+        frm.Dispose()
     End Sub
 
     Private Sub txtSubCarrier_Des_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSubCarrier_Des.TextChanged

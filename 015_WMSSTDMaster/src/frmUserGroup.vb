@@ -73,7 +73,7 @@ Public Class frmUserGroup
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            If txtgroupdes.Text = "" Then
+            If txtgroupdes.Text = "" OrElse (SaveType = 1 AndAlso txtgroupdes.Text.Trim = "") Then
                 W_Language.W_MSG_Information_ByIndex(6)
                 Exit Sub
             Else
@@ -117,8 +117,8 @@ Public Class frmUserGroup
                     txtgroupid.Text = objData.Group_Id
                     txtgroupid.ReadOnly = True
                 Case 1  ' Modify data
-                    ' A description of only spaces passes the check in btnSave_Click and is
-                    ' stopped here.
+                    ' A description of only spaces is stopped here as well as in
+                    ' btnSave_Click.
                     If txtgroupdes.Text.Trim = "" Then
                         W_Language.W_MSG_Information("กรุณาป้อนรายละเอียดกลุ่ม")
                         Exit Sub

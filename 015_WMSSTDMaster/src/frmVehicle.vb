@@ -191,6 +191,7 @@ Public Class frmVehicle
                             rdoCompanyOwned.Checked = True
                         Else
                             rdoCarrierOwned.Checked = True
+                            cbCarrier.SelectedValue = obj("Carrier_Index").ToString.Trim
                         End If
                         _Driver_Index = obj("Driver_Index").ToString.Trim
                         Call getDriver()

@@ -1,5 +1,6 @@
 Public Class frmVehicle_Popup
     Public SaveType As Integer = 0
+    Private _Selected As Boolean = False
 
     Private _Vehicle_Index As String = ""
     Public Property Vehicle_Index() As String
@@ -59,6 +60,17 @@ Public Class frmVehicle_Popup
         _dataSource_Property = Nothing
 
         Me.Close()
+    End Sub
+
+    Private Sub frmVehicle_Popup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing without choosing a row leaves the same cleared keys as the exit button.
+        If Not _Selected Then
+            _Vehicle_Index = ""
+            _Vehicle_Id = ""
+            _Vehicle_No = ""
+            _dataSource_Property = Nothing
+        End If
+        _Selected = False
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -242,6 +254,7 @@ Public Class frmVehicle_Popup
             _Carrier_Index = grdVehicle.Rows(grdVehicle.CurrentRow.Index).Cells("Col_Carrier_Index").Value.ToString()
             _dataSource_Property = CType(grdVehicle.DataSource, DataTable)
 
+            _Selected = True
             Me.Close()
         Catch ex As Exception
             Throw ex

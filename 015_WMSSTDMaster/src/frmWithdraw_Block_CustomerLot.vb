@@ -33,7 +33,7 @@ Public Class frmWithdraw_Block_CustomerLot
                 txtCustomer_Id.Text = ""
                 txtCustomer_Name.Text = ""
             End If
-            FormCustmer_Popup.Close()
+            FormCustmer_Popup.Dispose()
         Catch ex As Exception
             Throw (ex)
         End Try
@@ -59,7 +59,7 @@ Public Class frmWithdraw_Block_CustomerLot
             txtSKU_ID.Text = ""
             txtSku_Des.Text = ""
         End If
-        _frmProduct_Popup.Close()
+        _frmProduct_Popup.Dispose()
     End Sub
     Private Sub getCustomer()
         Dim MS_Customer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.GetPopup)
@@ -131,12 +131,12 @@ Public Class frmWithdraw_Block_CustomerLot
             ' The Tag values carry the record indexes, while Text only holds the codes shown to
             ' the user.
             saveWithdraw_Block_CustomerLot(Withdraw_Block_CustomerLot_Index, txtCustomer_Id.Tag, txtSKU_ID.Tag, txtConsignee_ID.Tag, txtLot.Text.Trim, "", txtDes.Text.Trim, "", dtMfg.Value)
+            ' This runs inside the Try block, so the form closes only after a save, and stays open
+            ' after an error message has been shown.
+            Me.Close()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
-        ' This runs after the Try block, so the form closes both after a save and after an error
-        ' message has been shown.
-        Me.Close()
     End Sub
     Public Sub saveWithdraw_Block_CustomerLot(ByVal Index As String, _
                                                ByVal CusID As String, _
@@ -197,7 +197,7 @@ Public Class frmWithdraw_Block_CustomerLot
                 txtConsignee_Name.Text = FormConsignee_Popup.Consignee_Name
                 txtConsignee_ID.Text = FormConsignee_Popup.Consignee_ID
             End If
-            FormConsignee_Popup.Close()
+            FormConsignee_Popup.Dispose()
         Catch ex As Exception
             Throw (ex)
         End Try

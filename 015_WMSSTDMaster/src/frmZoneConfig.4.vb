@@ -308,14 +308,14 @@ Partial Public Class frmZoneConfig
     ''' <summary>
     ''' Copies the chosen row's values into the target, then drops it from the source. The copy must
     ''' come first, because the row's values are gone once it is removed. pCurrentRowIndex is a grid
-    ''' row index used as a table row index, so it picks the right row only while the grid shows
-    ''' rows in table order. RemoveAt takes the row out of the table instead of marking it deleted.
+    ''' row index, so it is looked up through the table's DefaultView, which follows the grid's sort.
+    ''' Remove takes the row out of the table instead of marking it deleted.
     ''' </summary>
     Public Sub MoveBySelected(ByVal podtTarget As DataTable, ByVal podtSource As DataTable, ByVal pCurrentRowIndex As Integer)
         Try
             If podtSource.Rows.Count = 0 Then Exit Sub
-            podtTarget.Rows.Add(podtSource.Rows(pCurrentRowIndex).ItemArray)
-            podtSource.Rows.RemoveAt(pCurrentRowIndex)
+            podtTarget.Rows.Add(podtSource.DefaultView(pCurrentRowIndex).Row.ItemArray)
+            podtSource.Rows.Remove(podtSource.DefaultView(pCurrentRowIndex).Row)
         Catch ex As Exception
             Throw ex
         End Try

@@ -209,6 +209,7 @@ Partial Public Class frmZoneConfig
             ' ShowDialog leaves the form alive after it returns, so Customer_Index can still be
             ' read before Close.
             frm1.Close()
+            frm1.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -171,7 +171,7 @@ Public Class frmZoneSystemConfig
             Next
             WMS_STD_Formula.W_Language.W_MSG_Information_ByIndex(CStr(1))
         Catch ex As Exception
-            Throw ex
+            WMS_STD_Formula.W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
 End Class

@@ -754,6 +754,8 @@ Public Class Adjust_Support
             Return dt
         Catch ex As Exception
             Throw (ex)
+        Finally
+            Me.disconnectDB()
         End Try
 
     End Function

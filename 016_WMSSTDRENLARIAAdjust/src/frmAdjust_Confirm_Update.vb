@@ -204,8 +204,8 @@ Public Class frmAdjust_Confirm_Update
     End Sub
     ''' <summary>
     ''' Recomputes the unbound columns and the row colours for every row. It runs after loading,
-    ''' after a sort and after each edit of col_Adjust_Qty. Each run sets col_Adjust_Qty on counted
-    ''' rows back to the counted quantity.
+    ''' after a sort and after each edit of col_Adjust_Qty. Each run fills col_Adjust_Qty on counted
+    ''' rows with the counted quantity while it is still empty or 0.
     ''' </summary>
     Private Sub CalSubtotalAmount()
         Dim Qty As Double
@@ -238,11 +238,7 @@ Public Class frmAdjust_Confirm_Update
                         ' 2.
                         .Rows(i).Cells("col_DiffQty").Value = CInt(.Rows(i).Cells("col_Count_1st").Value) - CInt(.Rows(i).Cells("col_SUM_QTY").Value)
 
-                        If .Rows(i).Cells("col_Count_1st").Value = 0 Then
-
-                            .Rows(i).Cells("col_Adjust_Qty").Value = 0
-
-                        Else
+                        If IsDBNull(.Rows(i).Cells("col_Adjust_Qty").Value) OrElse .Rows(i).Cells("col_Adjust_Qty").Value = 0 Then
 
                             .Rows(i).Cells("col_Adjust_Qty").Value = .Rows(i).Cells("col_Count_1st").Value
 
@@ -301,7 +297,7 @@ Public Class frmAdjust_Confirm_Update
 
     ''' <summary>
     ''' Sets the document status to "3" once every row is counted. The buttons below are disabled
-    ''' whatever Update_Adjust_Status returns.
+    ''' only when Update_Adjust_Status succeeds.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirn_Adjust.Click
         Try
@@ -313,6 +309,9 @@ Public Class frmAdjust_Confirm_Update
                 Dim blnResult As Boolean = oAdjust.Update_Adjust_Status(Adjust_Index, "3")
                 If blnResult = True Then
                     W_Language.W_MSG_Information("บันทึกการปรับยอดเรียบร้อย")
+                Else
+                    W_Language.W_MSG_Information("บันทึกข้อมูลผิดพลาดกรุณาตรวจสอบข้อมูล")
+                    Exit Sub
                 End If
                 btnAdjust_Confirm.Enabled = False
                 btnConfirn_Adjust.Enabled = False
@@ -393,6 +392,7 @@ Public Class frmAdjust_Confirm_Update
     ''' using only visible columns.
     ''' </summary>
     Private Sub ExportToExcel(ByVal grdExport As DataGridView)
+        Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
             Dim oApp As Microsoft.Office.Interop.Excel.Application
             Dim oBook As Microsoft.Office.Interop.Excel.Workbook
@@ -406,8 +406,7 @@ Public Class frmAdjust_Confirm_Update
 
             Dim thread As System.Threading.Thread = System.Threading.Thread.CurrentThread()
             ' Excel interop calls can fail when the thread culture does not match the Office
-            ' language, hence en-US. The culture is never restored, so later formatting on this UI
-            ' thread also uses en-US.
+            ' language, hence en-US. The previous culture is restored when the export ends.
             thread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
             ' The workbook is shown and left open for the user. It is not saved or closed here.
@@ -551,6 +550,8 @@ Public Class frmAdjust_Confirm_Update
 
         Catch ex As Exception
             Throw ex
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub
 
@@ -599,6 +600,7 @@ Public Class frmAdjust_Confirm_Update
         If grdAdjustItem.Rows.Count < 1 Then Exit Sub
         Dim adj As Integer = 0
         Dim dif As Integer = -1
+        Dim allOk As Boolean = True
         Dim old As Integer = 0
         Dim LocationIndex As String = ""
         Dim chk As String = ""
@@ -614,13 +616,14 @@ Public Class frmAdjust_Confirm_Update
 
                     Dim oAdjusttran As New AdjustTransaction_Update(AdjustTransaction_Update.enuOperation_Type.Edit)
                     chk = oAdjusttran.Update_Action_Id(old, LocationIndex)
+                    If chk <> "OK" Then allOk = False
 
                 End If
             End If
         Next
-        ' chk holds only the result of the last call, so the message reflects the last unlocked
-        ' row. If no row qualified, chk stays empty and the error message is shown.
-        If chk = "OK" Then
+        ' Success is reported only when every unlocked row returned OK. If no row qualified, chk
+        ' stays empty and the error message is shown.
+        If chk = "OK" AndAlso allOk Then
             MsgBox("Unlock Location เรียบร้อย")
         Else
             MsgBox("เกิดข้อผิดพลาด")
@@ -661,7 +664,7 @@ Public Class frmAdjust_Confirm_Update
 
                 End If
             Next
-            ' The same last-result rule applies as in btnUnlock.
+            ' Only the result of the last call is checked here.
             If chk = "OK" Then
                 MsgBox("Unlock Location เรียบร้อย")
             Else

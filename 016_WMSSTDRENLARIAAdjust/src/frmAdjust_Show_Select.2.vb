@@ -310,10 +310,9 @@ Partial Public Class frmAdjust_Show_Select
                         grdAdjustItem.Rows(index).Cells("Col_QtyAdj").Value = 0
 
                     Else
-                        ' When counted is more than booked, the adjust quantity is the whole
-                        ' counted amount, not the excess. For example, booked 3 and counted 8
-                        ' gives 8.
-                        grdAdjustItem.Rows(index).Cells("Col_QtyAdj").Value = CDbl(grdAdjustItem.Rows(index).Cells("col_Count_1st").Value)
+                        ' When counted is more than booked, the adjust quantity is the excess.
+                        ' For example, booked 3 and counted 8 gives 5.
+                        grdAdjustItem.Rows(index).Cells("Col_QtyAdj").Value = (CDbl(grdAdjustItem.Rows(index).Cells("col_Count_1st").Value) - CDbl(grdAdjustItem.Rows(index).Cells("col_SUM_QTY").Value))
                     End If
 
                 Next

@@ -225,6 +225,7 @@ Partial Public Class frmAdjust_Show_Select
     ''' Single-section export of every grid row, with no filtering by quantity.
     ''' </summary>
     Private Sub ExportToExcel2(ByVal grdExport As DataGridView)
+        Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
             Dim c As Integer = 0
             Dim d As Integer = 2
@@ -371,6 +372,8 @@ Partial Public Class frmAdjust_Show_Select
 
         Catch ex As Exception
             Throw ex
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub
 #End Region
@@ -408,7 +411,8 @@ Partial Public Class frmAdjust_Show_Select
             Try
                 ' Only clicks in the button column act. Clicks on any other column fall through
                 ' the Select and only reset _CheckUpdateBalance.
-                Dim sColName As String = CType(sender, DataGridView).CurrentCell.OwningColumn.Name
+                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
+                Dim sColName As String = CType(sender, DataGridView).Columns(e.ColumnIndex).Name
                 Select Case sColName
                     Case "Col_BtnAdj"
                         If grdAdjustItem.Rows.Count < 1 Then

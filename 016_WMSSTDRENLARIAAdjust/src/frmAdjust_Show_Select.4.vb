@@ -330,9 +330,9 @@ Partial Public Class frmAdjust_Show_Select
 
                     Select Case Field_Name1
                         Case "Weight"
-                            If IsNumeric(DTx.Rows(0)("Field_Name1").ToString) Then
-                                If DTx.Rows(0)("Field_Name1").ToString > 0 Then
-                                    .SetNamedSubStringValue(Field_Name1, CDbl(DTx.Rows(0)(Field_Name1)).ToString("##,##0.00") & " KGS.")
+                            If IsNumeric(DTx.Rows(0)(Field_Name1).ToString) Then
+                                If DTx.Rows(0)(Field_Name1).ToString > 0 Then
+                                    .SetNamedSubStringValue(Lable_Name, CDbl(DTx.Rows(0)(Field_Name1)).ToString("##,##0.00") & " KGS.")
                                 Else
                                     .SetNamedSubStringValue(Lable_Name, " - KGS.")
                                 End If
@@ -384,8 +384,9 @@ Partial Public Class frmAdjust_Show_Select
         ' You can use the Width and Height properties of the Graphics shown below to determine the bounds of the area you can print on
 
         Dim printText As String = "In document_PrintPage method."
-        Dim printFont As New Font("Arial", 35, FontStyle.Regular)
-        e.Graphics.DrawString(printText, printFont, Brushes.Black, 10, 10)
+        Using printFont As New Font("Arial", 35, FontStyle.Regular)
+            e.Graphics.DrawString(printText, printFont, Brushes.Black, 10, 10)
+        End Using
 
     End Sub
     Private Sub SetDefaultPrinter(ByVal PrinterName As String, ByVal DriverName As String, ByVal PrinterPort As String)

@@ -58,8 +58,8 @@ Partial Public Class frmAdjust_Show_Select
     ''' Declared together with SendMessage below. A value written to a profile section is not
     ''' noticed by other programs until they are told that settings have changed.
     ''' </summary>
-    Private Declare Function WriteProfileString Lib "kernel32" Alias "WriteProfileStringA" (ByVal lpszSection As String, ByVal lpszKeyName As String, ByVal lpszString As String) As Long
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lparam As String) As Long
+    Private Declare Function WriteProfileString Lib "kernel32" Alias "WriteProfileStringA" (ByVal lpszSection As String, ByVal lpszKeyName As String, ByVal lpszString As String) As Integer
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lparam As String) As IntPtr
     ''' <summary>
     ''' 65535 is &amp;HFFFF, the HWND_BROADCAST handle, so the message goes to every top-level
     ''' window. The trailing &amp; only makes the literal a Long.

@@ -154,6 +154,7 @@ Partial Public Class frmAdjust_Update
             TempSQL = _SQLGroupSKU
             grdAdjustItem.DataSource = dt
             If dt.Rows.Count = 0 Then
+                lbCountRows.Text = "ไม่พบรายการ"
                 W_Language.W_MSG_Information("ไม่พบข้อมูล")
             Else
                 Dim DataRow As Integer = 0

@@ -177,6 +177,7 @@ Partial Public Class frmAdjust_Update
                 ''--พิมพ์ใบตัวอย่าง 01 Condittion1 =ที่เลือก
                 frmadd.CrystalReportViewer1.ReportSource = rptConfig.GetReportInfo(rptID, "And Adjust_Index ='" & Replace(_Adjust_Index, "'", "''") & "'")
                 frmadd.ShowDialog()
+                frmadd.Dispose()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             Finally
@@ -298,6 +299,7 @@ Partial Public Class frmAdjust_Update
                 For i = 0 To grdAdjustItem.Rows.Count - 1
                     grdAdjustItem.Rows(i).Cells("chkSelect").Value = False
                 Next
+                Exit Sub
             End If
 
             If txtChkStart.Text = "" Then
@@ -311,7 +313,7 @@ Partial Public Class frmAdjust_Update
             End If
 
 
-            If Not IsNumeric(txtChkStart.Text) Or Not IsNumeric(txtChkEnd.Text) Then
+            If Not IsNumeric(txtChkStart.Text) Or (txtChkEnd.Text <> "" AndAlso Not IsNumeric(txtChkEnd.Text)) Then
                 txtChkStart.Text = 0
                 MsgBox("ใส่ข้อมูลที่เป็นตัวเลข")
                 txtChkStart.Focus()
@@ -330,6 +332,7 @@ Partial Public Class frmAdjust_Update
             Ende = grdAdjustItem.Rows.Count - 1
             If txtChkEnd.Text <> "" Then
                 Ende = CInt(txtChkEnd.Text) - 1
+                If Ende > grdAdjustItem.Rows.Count - 1 Then Ende = grdAdjustItem.Rows.Count - 1
             End If
 
             For von = start To Ende

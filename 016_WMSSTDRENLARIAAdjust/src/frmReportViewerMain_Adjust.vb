@@ -256,6 +256,17 @@ Public Class frmReportViewerMain_Adjust
             W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub
+
+    Private Sub frmReportViewerMain_Adjust_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If rpt IsNot Nothing AndAlso rpt IsNot oCrystal Then
+            rpt.Dispose()
+        End If
+        If oCrystal IsNot Nothing Then
+            oCrystal.Dispose()
+        End If
+    End Sub
 #End Region
 
 

@@ -105,6 +105,7 @@ Public Class getBalance
             Transaction.Commit()
         Catch ex As Exception
             Transaction.Rollback()
+            Throw ex
         Finally
             disconnectDB()
         End Try
@@ -134,6 +135,8 @@ Public Class getBalance
             Return ""
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 
@@ -164,6 +167,7 @@ Public Class getBalance
             Transaction.Commit()
         Catch ex As Exception
             Transaction.Rollback()
+            Throw ex
         Finally
             disconnectDB()
         End Try
@@ -202,6 +206,7 @@ Public Class getBalance
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = Transaction
 
+            _dataTable = New DataTable
             DataAdapter.Fill(_dataTable)
 
             Dim Qty As Double = 0
@@ -319,6 +324,7 @@ Public Class getBalance
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = Transaction
 
+            _dataTable = New DataTable
             DataAdapter.Fill(_dataTable)
 
 
@@ -389,6 +395,8 @@ Public Class getBalance
             _dataTable = GetDataTable
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Sub
 
@@ -467,6 +475,7 @@ Public Class getBalance
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = Transaction
 
+            _dataTable = New DataTable
             DataAdapter.Fill(_dataTable)
 
             If _dataTable.Rows.Count > 0 Then

@@ -435,8 +435,11 @@ Public Class AdjustTransaction
             SetSQLString = strSql
             connectDB()
             Me.EXEC_DataAdapter()
+            Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
     Function Update_Adjust_QTY(ByVal pstrAdjustItem_index As String, ByVal pQty_1st_Count As Integer, ByVal pQTY As Integer) As Boolean
@@ -552,8 +555,8 @@ Public Class AdjustTransaction
     Sub Insert_tb_AdjustItemLocation(ByVal objItemLocation As tb_AdjustItemLocation)
         Dim rc As String
         Try
-            rc = " insert into tb_AdjustItemLocation (AdjustItemLocation_Index,Adjust_Index,Tag_No,Location_Index,Order_Index,Sku_Index,Lot_No,Plot,ItemStatus_Index,Serial_No,ItemComment,Str1,Str2,Str3,Str4,Str5,Qty_Bal,Weight_Bal,Volume_Bal,Qty_1st_Count,Qty_2nd_Count,Qty_3rd_Count,Weight_1st_Count,Weight_2nd_Count,Weight_3rd_Count,Volume_1st_Count,Volume_2nd_Count,Volume_3rd_Count,Adjust_Qty,Adjust_Weight,Adjust_Volume,Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_date,add_branch) "
-            rc += " values (@AdjustItemLocation_Index,@Adjust_Index,@Tag_No,@Location_Index,@Order_Index,@Sku_Index,@Lot_No,@Plot,@ItemStatus_Index,@Serial_No,@ItemComment,@Str1,@Str2,@Str3,@Str4,@Str5,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Qty_1st_Count,@Qty_2nd_Count,@Qty_3rd_Count,@Weight_1st_Count,@Weight_2nd_Count,@Weight_3rd_Count,@Volume_1st_Count,@Volume_2nd_Count,@Volume_3rd_Count,@Adjust_Qty,@Adjust_Weight,@Adjust_Volume,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,getdate(),@add_branch) "
+            rc = " insert into tb_AdjustItemLocation (AdjustItemLocation_Index,Adjust_Index,Tag_No,Location_Index,Order_Index,Sku_Index,Lot_No,Plot,ItemStatus_Index,Serial_No,ItemComment,Str1,Str2,Str3,Str4,Str5,Status,Qty_Bal,Weight_Bal,Volume_Bal,Qty_1st_Count,Qty_2nd_Count,Qty_3rd_Count,Weight_1st_Count,Weight_2nd_Count,Weight_3rd_Count,Volume_1st_Count,Volume_2nd_Count,Volume_3rd_Count,Adjust_Qty,Adjust_Weight,Adjust_Volume,Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_date,add_branch) "
+            rc += " values (@AdjustItemLocation_Index,@Adjust_Index,@Tag_No,@Location_Index,@Order_Index,@Sku_Index,@Lot_No,@Plot,@ItemStatus_Index,@Serial_No,@ItemComment,@Str1,@Str2,@Str3,@Str4,@Str5,@Status,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Qty_1st_Count,@Qty_2nd_Count,@Qty_3rd_Count,@Weight_1st_Count,@Weight_2nd_Count,@Weight_3rd_Count,@Volume_1st_Count,@Volume_2nd_Count,@Volume_3rd_Count,@Adjust_Qty,@Adjust_Weight,@Adjust_Volume,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,getdate(),@add_branch) "
 
             ' Auto Gen Code
             Dim cls1 As New Sy_AutoNumber
@@ -1104,7 +1107,7 @@ Public Class AdjustTransaction
             rc += " FROM         tb_Adjust INNER JOIN "
             rc += "               ms_customer ON tb_Adjust.Customer_Index = ms_Customer.Customer_Index INNER JOIN "
             rc += "                 ms_ProcessStatus ON tb_Adjust.Status = ms_ProcessStatus.Status "
-            rc += "  WHERE        ms_ProcessStatus.Process_Id =4 and tb_Adjust.Adjust_Index ='" & Replace(_NewAdjustView_Index, "'", "''") & "'"
+            rc += "  WHERE        ms_ProcessStatus.Process_Id =4 and tb_Adjust.Adjust_Index ='" & Replace(Adjust_Index, "'", "''") & "'"
             With SQLServerCommand
                 .Connection = Connection
                 .Transaction = SQLServerTransaction
@@ -1114,7 +1117,7 @@ Public Class AdjustTransaction
 
             rc = "UPDATE tb_Adjust "
             rc += " SET status =-1 "
-            rc += " WHERE Adjust_Index ='" & Replace(_NewAdjustView_Index, "'", "''") & "'"
+            rc += " WHERE Adjust_Index ='" & Replace(Adjust_Index, "'", "''") & "'"
             With SQLServerCommand
                 .CommandText = rc
                 .ExecuteNonQuery()
@@ -1122,7 +1125,7 @@ Public Class AdjustTransaction
 
             rc = "UPDATE tb_AdjustItemLocation "
             rc += " SET status =-1 "
-            rc += " WHERE Adjust_Index ='" & Replace(_NewAdjustView_Index, "'", "''") & "'"
+            rc += " WHERE Adjust_Index ='" & Replace(Adjust_Index, "'", "''") & "'"
             With SQLServerCommand
                 .CommandText = rc
                 .ExecuteNonQuery()

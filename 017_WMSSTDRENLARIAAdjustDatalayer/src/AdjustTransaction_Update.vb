@@ -451,8 +451,11 @@ Public Class AdjustTransaction_Update
             SetCommandType = DBType_SQLServer.enuCommandType.CommandText
             SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
             EXEC_Command()
+            Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
     End Function
 
@@ -578,7 +581,7 @@ Public Class AdjustTransaction_Update
 
         Try
             Ret = " insert into tb_AdjustItemLocation (AdjustItemLocation_Index,Adjust_Index,Tag_No,Location_Index,Order_Index,Sku_Index,Lot_No,Plot,ItemStatus_Index,Serial_No" _
-                                       & ",ItemComment,Str1,Str2,Str3,Str4,Str5" _
+                                       & ",ItemComment,Str1,Str2,Str3,Str4,Str5,Status" _
                                        & ",Qty_Bal,Weight_Bal,Volume_Bal" _
                                        & ",Qty_1st_Count,Qty_2nd_Count,Qty_3rd_Count" _
                                        & ",Weight_1st_Count,Weight_2nd_Count,Weight_3rd_Count" _
@@ -587,7 +590,7 @@ Public Class AdjustTransaction_Update
                                        & ",Flo1,Flo2,Flo3,Flo4,Flo5" _
                                        & ",add_by,add_date,add_branch) "
             Ret = Ret & " values (@AdjustItemLocation_Index,@Adjust_Index,@Tag_No,@Location_Index,@Order_Index,@Sku_Index,@Lot_No,@Plot,@ItemStatus_Index,@Serial_No" _
-                                       & ",@ItemComment,@Str1,@Str2,@Str3,@Str4,@Str5" _
+                                       & ",@ItemComment,@Str1,@Str2,@Str3,@Str4,@Str5,@Status" _
                                        & ",@Qty_Bal,@Weight_Bal,@Volume_Bal" _
                                        & ",@Qty_1st_Count,@Qty_2nd_Count,@Qty_3rd_Count" _
                                        & ",@Weight_1st_Count,@Weight_2nd_Count,@Weight_3rd_Count" _
@@ -1249,7 +1252,7 @@ Public Class AdjustTransaction_Update
                 .CommandText = ret
                 .CommandTimeout = 0
                 .Parameters.Clear()
-                .Parameters.Add("@Adjust_Index", SqlDbType.VarChar, 13).Value = _NewAdjustView_Index
+                .Parameters.Add("@Adjust_Index", SqlDbType.VarChar, 13).Value = Adjust_Index
             End With
 
             ret = "UPDATE tb_Adjust "

@@ -312,9 +312,11 @@ Public Class AdjustTransaction_Update_bal
             SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
             connectDB()
             EXEC_Command()
-
+            Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Function
     Private Function UpdateData() As String
@@ -1284,7 +1286,7 @@ Public Class AdjustTransaction_Update_bal
                 .CommandText = Str
                 .CommandTimeout = 0
                 .Parameters.Clear()
-                .Parameters.Add("@Adjust_Index", SqlDbType.VarChar, 13).Value = If(_NewAdjustView_Index, "")
+                .Parameters.Add("@Adjust_Index", SqlDbType.VarChar, 13).Value = If(Adjust_Index, "")
             End With
             Str = "UPDATE tb_Adjust "
             Str &= " SET status =-1 "

@@ -224,11 +224,11 @@ Public Class getDateServer
             '━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━
 
             'End Of Year Code ━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━
-            Pallet = PalletType & Year & MonCode2(MonthCode) & DigitCode2(DayCode) & ProductLine_Id
+            Pallet = CStr(IIf(chkQC = 1, "Q", PalletType)) & Year & MonCode2(MonthCode) & DigitCode2(DayCode) & ProductLine_Id
             '━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━
 
             'Get LastTag━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━━
-            sql = " select isnull(MAX(SUBSTRING (TAG_No,6,3)),0) AS LastTag  "
+            sql = " select isnull(RIGHT(MAX(CASE WHEN SUBSTRING(TAG_No,8,1) LIKE '[0-9]' THEN '00' ELSE '1' + SUBSTRING(TAG_No,8,1) END + SUBSTRING(TAG_No,6,3)),3),0) AS LastTag  "
             sql = sql & " from tb_Tag "
             sql = sql & " where  TAG_NO like '" & Replace(Pallet, "'", "''") & "%'"
 
@@ -263,7 +263,7 @@ Public Class getDateServer
                 PltClass = Mid(Running, 3, 1)
                 If numCount = 99 Then
                     If PltClass = "Z" Then
-                        MsgBox("เลขพาเลทเต็ม")
+                        Throw New Exception("เลขพาเลทเต็ม")
                     Else
                         c = PltClass
                         m = Nothing
@@ -284,7 +284,7 @@ Public Class getDateServer
                     End If
 
                 Else
-                    PltClass2 = numCount + 1 & PltClass
+                    PltClass2 = (numCount + 1).ToString("00") & PltClass
                     CounterNo = 1
                 End If
 
@@ -400,6 +400,7 @@ Public Class getDateServer
             End With
             Me.DataAdapter.SelectCommand = Me.SQLServerCommand
             Me.DataAdapter.SelectCommand.Transaction = Tran
+            _dataTable = New DataTable
             Me.DataAdapter.Fill(_dataTable)
             If _dataTable.Rows.Count > 0 Then
                 intPalletNo = _dataTable.Rows(0).Item("Running_no")

@@ -213,7 +213,7 @@ Public Class frmNewLastRecal
                 txtCustomer_Id.Text = ""
                 _Customer_Index = ""
             End If
-            objItem.Close()
+            objItem.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -254,7 +254,7 @@ Public Class frmNewLastRecal
             WorkerSender.ReportProgress(100)
 
         Catch ex As Exception
-            W_Language.W_MSG_Error(ex.Message)
+            Throw
         End Try
 
     End Sub

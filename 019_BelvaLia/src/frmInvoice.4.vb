@@ -111,13 +111,13 @@ Partial Public Class frmInvoice
                 ' Four decimals with grouping, e.g. 1234.5 shows as 1,234.5000.
                 txtDiscount_Percent.Text = Format(CDbl(DT.Rows(0).Item("Discount_Percent").ToString()), "#,##0.0000")
                 txtDiscount_Amt.Text = DT.Rows(0).Item("Discount_Amt").ToString()
-                txtVAT_Percent.Text = Format(CDbl(DT.Rows(0).Item("VAT_Percent").ToString()), "#,##0.0000")
-                ' Compares the raw column text, so only an exact "" or "0" leaves VAT unchecked.
-                If DT.Rows(0).Item("VAT_Percent").ToString() = "" Or DT.Rows(0).Item("VAT_Percent").ToString() = "0" Then
+                ' An empty or zero stored percent leaves VAT unchecked.
+                If DT.Rows(0).Item("VAT_Percent").ToString() = "" OrElse CDbl(DT.Rows(0).Item("VAT_Percent").ToString()) = 0 Then
                     chkVAT.Checked = False
                 Else
                     chkVAT.Checked = True
                 End If
+                txtVAT_Percent.Text = Format(CDbl(DT.Rows(0).Item("VAT_Percent").ToString()), "#,##0.0000")
                 txtVAT.Text = DT.Rows(0).Item("VAT").ToString()
                 txtDeposit_Amt.Text = DT.Rows(0).Item("Deposit_Amt").ToString()
                 txtNet_Amt.Text = DT.Rows(0).Item("Net_Amt").ToString()
@@ -486,6 +486,7 @@ Partial Public Class frmInvoice
             frm.ShowDialog()
             Dim strConsignee_Index As String = ""
             strConsignee_Index = frm.Consignee_Index
+            frm.Dispose()
 
             If strConsignee_Index <> "" Then
                 txtCustomerShipping_Id.Tag = strConsignee_Index

@@ -96,20 +96,20 @@ Partial Public Class frmInvoice
     Private Sub chkUseBillingAddr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseBillingAddr.CheckedChanged
         Try
             If chkUseBillingAddr.Checked = True Then
+                ' The current shipping fields are saved first, so unchecking can put them
+                ' back.
+                tmpCusAddress = txtShip_Address.Text
+                tmpCusName = txtCustomerShipping_Name.Text
+                tmpCusId = txtCustomerShipping_Id.Text
+                tmpCusIndex = txtCustomerShipping_Id.Tag
+                tmpCusFax = txtShip_Fax.Text
+                tmpCusTel = txtShip_Phone.Text
                 ' With no customer chosen, only the message is shown. The box stays checked and
-                ' nothing is copied or saved.
+                ' nothing is copied.
                 If _Customer_Index = "" Then
                     W_Language.W_MSG_Information_ByIndex(8)
                 Else
                     btnCustomerShip.Enabled = False
-                    ' The current shipping fields are saved first, so unchecking can put them
-                    ' back.
-                    tmpCusAddress = txtShip_Address.Text
-                    tmpCusName = txtCustomerShipping_Name.Text
-                    tmpCusId = txtCustomerShipping_Id.Text
-                    tmpCusIndex = txtCustomerShipping_Id.Tag
-                    tmpCusFax = txtShip_Fax.Text
-                    tmpCusTel = txtShip_Phone.Text
                     txtShip_Address.Text = txtBill_Address.Text
                     txtCustomerShipping_Id.Text = txtCustomer_Id.Text
                     ' The shipping id's Tag holds the customer index; it is set along with the
@@ -175,12 +175,14 @@ Partial Public Class frmInvoice
                 mtable = mFrm.DataTable
                 ' If nothing is picked, the grid and the memo table are left as they were.
                 If mtable.Rows.Count = 0 Then
+                    mFrm.Dispose()
                     Exit Sub
                 End If
                 AddNewRowDataSource(mtable)
 
                 Dim dt As New DataTable
                 dt = mFrm.dtMemo
+                mFrm.Dispose()
                 If Not dt Is Nothing Then
                     ' The memos picked here are merged in, so the next dialog receives everything
                     ' picked so far.
@@ -204,6 +206,7 @@ Partial Public Class frmInvoice
                 ' The input boxes are cleared before the panel is shown, so values from the last
                 ' charge do not carry over.
                 txtAmount.Text = 0
+                txtQty.Text = 0
                 txtWeight.Text = 0
                 txtVolume.Text = 0
                 txtCharge_Value.Text = 0
@@ -242,8 +245,10 @@ Partial Public Class frmInvoice
             mSvar_Service_Charge = Nothing
             _DataTabel = Nothing
         End Try
-        ' The first charge is selected after binding. This needs at least one row to be returned.
-        cboServiceCharge.SelectedIndex = 0
+        ' The first charge is selected after binding. It is skipped when no row is returned.
+        If cboServiceCharge.Items.Count > 0 Then
+            cboServiceCharge.SelectedIndex = 0
+        End If
     End Sub
 
 
@@ -332,11 +337,11 @@ Partial Public Class frmInvoice
         Begindate = Format(dtpBegindate.Value, "yyyy/MM/dd").ToString()
         Enddate = Format(dtpEndDate.Value, "yyyy/MM/dd").ToString()
 
-        ' Different dates select withdrawals from 00:00:00 on the begin date to 23:00:00 on the
+        ' Different dates select withdrawals from 00:00:00 on the begin date to the end of the
         ' end date. When the two pickers show the same text, the condition matches year, month and
         ' day of the begin date instead.
         If Not dtpBegindate.Text.Trim() = dtpEndDate.Text.Trim() Then
-            condition = "   VIEW_ChargeStorageLoad.Withdraw_Date between '" & Begindate & " 00:00:00 ' and  '" & Enddate & " 23:00:00'"
+            condition = "   VIEW_ChargeStorageLoad.Withdraw_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageLoad.Withdraw_Date < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString() & " 00:00:00'"
         Else
             condition = "  DatePart(yyyy,VIEW_ChargeStorageLoad.Withdraw_Date)=" & YearFrom & "  AND  DatePart(MM,VIEW_ChargeStorageLoad.Withdraw_Date)=" & MonthFrom & "  AND  DatePart(dd,VIEW_ChargeStorageLoad.Withdraw_Date)=" & DateFrom & "  "
         End If
@@ -424,7 +429,7 @@ Partial Public Class frmInvoice
 
         ' Same two date forms as for the load charge, applied to Order_Date.
         If Not dtpBegindate.Text.Trim() = dtpEndDate.Text.Trim() Then
-            condition = "   VIEW_ChargeStorageUnLoad.Order_Date between '" & Begindate & " 00:00:00 ' and  '" & Enddate & " 23:00:00'"
+            condition = "   VIEW_ChargeStorageUnLoad.Order_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageUnLoad.Order_Date < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString() & " 00:00:00'"
         Else
             condition = "  DatePart(yyyy,VIEW_ChargeStorageUnLoad.Order_Date)=" & YearFrom & "  AND  DatePart(MM,VIEW_ChargeStorageUnLoad.Order_Date)=" & MonthFrom & "  AND  DatePart(dd,VIEW_ChargeStorageUnLoad.Order_Date)=" & DateFrom & "  "
         End If

@@ -22,23 +22,23 @@ Partial Public Class frmInvoice
         Day_ = Me.dtpBegindate.Value.Day
         Month_ = Me.dtpBegindate.Value.Month
         Year_ = Me.dtpBegindate.Value.Year
-        ' Year_ is used only by the single-day DatePart filter. The range filter formats the
-        ' picker value directly, so this adjustment does not reach it.
+        ' Year_ is used by the single-day DatePart filter. The range filter applies the same
+        ' adjustment to the formatted dates.
         If Year_ > 2500 Then
             Year_ = Year_ - 543
         End If
-        DateBegingStr = Format(dtpBegindate.Value, "yyyy/MM/dd").ToString
-        DateEndStr = Format(dtpEndDate.Value, "yyyy/MM/dd").ToString
+        DateBegingStr = Format(dtpBegindate.Value.AddYears(Year_ - dtpBegindate.Value.Year), "yyyy/MM/dd").ToString
+        DateEndStr = Format(dtpEndDate.Value.AddDays(1).AddYears(IIf(dtpEndDate.Value.Year > 2500, -543, 0)), "yyyy/MM/dd").ToString
 
         ' The filter compares the pickers' displayed text, not their Value. Equal text means one
-        ' calendar day matched by DatePart; otherwise it becomes a between range on the formatted
-        ' dates.
+        ' calendar day matched by DatePart; otherwise it becomes a range from the begin date up
+        ' to, not including, the day after the end date.
         If Me.dtpBegindate.Text.Trim = Me.dtpEndDate.Text.Trim Then
             Strcond = "  DatePart(yyyy,VIEW_ChargeStorage.add_Date)=" & Year_ & _
                                             "  AND  DatePart(MM,VIEW_ChargeStorage.add_Date)=" & Month_ & _
                                             "  AND  DatePart(dd,VIEW_ChargeStorage.add_Date)=" & Day_ & "  "
         Else
-            Strcond = "   VIEW_ChargeStorage.add_Date between '" & DateBegingStr & " 00:00:00 ' and  '" & DateEndStr & " 23:00:00'"
+            Strcond = "   VIEW_ChargeStorage.add_Date >= '" & DateBegingStr & " 00:00:00 ' and VIEW_ChargeStorage.add_Date < '" & DateEndStr & " 00:00:00'"
         End If
         dvFreeZone = New svar_SetFreeZone
         dtReturn = New DataTable
@@ -94,7 +94,7 @@ Partial Public Class frmInvoice
 
             With grdInvoiceItem
 
-                grdInvoiceItem.Rows.Add()
+                DirectCast(grdInvoiceItem.DataSource, DataTable).Rows.Add(DirectCast(grdInvoiceItem.DataSource, DataTable).NewRow())
                 .Rows(RowIndex).Cells("Col_SVIndex").Value = dtSet.Rows(0)("ServiceCharge_Index").ToString()
                 .Rows(RowIndex).Cells("Col_SvChargeName").Value = dtSet.Rows(0)("ServiceCharge_Name").ToString()
                 .Rows(RowIndex).Cells("ColQty").Value = FormatNumber(dtSet.Rows(0)("Total_Qty"), 4)
@@ -130,14 +130,14 @@ Partial Public Class frmInvoice
             Year_ = Year_ - 543
         End If
         DateBegingStr = Format(dtpBegindate.Value, "yyyy/MM/dd").ToString
-        DateEndStr = Format(dtpEndDate.Value, "yyyy/MM/dd").ToString
+        DateEndStr = Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString
 
         If Me.dtpBegindate.Text.Trim = Me.dtpEndDate.Text.Trim Then
             Strcond = "  DatePart(yyyy,VIEW_ChargePacking.Packing_Date)=" & Year_ & _
                                             "  AND  DatePart(MM,VIEW_ChargePacking.Packing_Date)=" & Month_ & _
                                             "  AND  DatePart(dd,VIEW_ChargePacking.Packing_Date)=" & Day_ & "  "
         Else
-            Strcond = "   VIEW_ChargePacking.Packing_Date between '" & DateBegingStr & " 00:00:00 ' and  '" & DateEndStr & " 23:00:00'"
+            Strcond = "   VIEW_ChargePacking.Packing_Date >= '" & DateBegingStr & " 00:00:00 ' and VIEW_ChargePacking.Packing_Date < '" & DateEndStr & " 00:00:00'"
         End If
 
         Add_Condition = "0010000000025"
@@ -177,7 +177,7 @@ Partial Public Class frmInvoice
 
             With grdInvoiceItem
 
-                grdInvoiceItem.Rows.Add()
+                DirectCast(grdInvoiceItem.DataSource, DataTable).Rows.Add(DirectCast(grdInvoiceItem.DataSource, DataTable).NewRow())
                 .Rows(RowIndex).Cells("Col_SVIndex").Value = dtSet.Rows(0)("ServiceCharge_Index").ToString()
                 .Rows(RowIndex).Cells("Col_SvChargeName").Value = dtSet.Rows(0)("ServiceCharge_Name").ToString()
                 .Rows(RowIndex).Cells("ColQty").Value = FormatNumber(dtSet.Rows(0)("Total_Qty"), 4)

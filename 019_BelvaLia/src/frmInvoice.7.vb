@@ -338,8 +338,10 @@ Partial Public Class frmInvoice
                         formpass.ShowDialog()
                         ' A closed or wrong password stops the save and keeps the typed number.
                         If formpass.passwordistrue = False Then
+                            formpass.Dispose()
                             Return
                         End If
+                        formpass.Dispose()
 
                         Me.txtInvoice_No.Text = ""
                     End If

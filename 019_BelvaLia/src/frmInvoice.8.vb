@@ -5,9 +5,9 @@ Partial Public Class frmInvoice
 #Region "BackgroundWorker"
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' Forces the Gregorian calendar and the "/" date separator on this worker thread, so
-            ' the "yyyy/MM/dd" strings below always carry Gregorian years, whatever culture the
-            ' machine uses.
+            ' Forces the Gregorian calendar and the "/" date separator on this worker thread, and
+            ' on the UI thread while the form values are read below, so the "yyyy/MM/dd" strings
+            ' below always carry Gregorian years, whatever culture the machine uses.
             Application.CurrentCulture = New System.Globalization.CultureInfo("en-GB")
             Dim BackgroundWorker As System.ComponentModel.BackgroundWorker = TryCast(sender, System.ComponentModel.BackgroundWorker)
             ' Progress reports raise ProgressChanged, which starts the marquee and updates the row
@@ -15,176 +15,188 @@ Partial Public Class frmInvoice
             BackgroundWorker.ReportProgress(1)
 
             Dim item As tb_Invoice = New tb_Invoice
-            item.Invoice_Index = _Invoice_index
-            item.Invoice_No = txtInvoice_No.Text
-            item.Invoice_Date = dtpInvoice_Date.Value.ToString("yyyy/MM/dd")
-            item.Start_Date = dtpBegindate.Value.ToString("yyyy/MM/dd")
-            item.End_Date = dtpEndDate.Value.ToString("yyyy/MM/dd")
-            item.Customer_Index = _Customer_Index
-
-            item.Order_Index = ""
-            item.DocumentType_Index = _DocumentType_Index
-            item.Billing_Address = txtBill_Address.Text
-            item.Billing_Tel = txtBill_Phone.Text
-            item.Billing_Fax = txtBill_Fax.Text
-
-            item.Order_Index = ""
-
-            item.Remark = txtRemark.Text
-            item.Tax_No = txtTax_No.Text
-            item.Ref_No1 = txtRef1.Text  'Ref
-            item.Ref_No2 = txtRef2.Text  'Ref2
-            item.Currency_Index = _Currency_Index
-            ' An empty exchange rate is sent as "0".
-            If txtExRate.Text = "" Then
-                item.Exchange_Rate = "0"
-            Else
-                item.Exchange_Rate = txtExRate.Text
-            End If
-
-            item.PaymentMethod_Index = _PaymentMethod_Index
-            item.Payment_Ref = ""
-            item.Credit_Term = txtCreditTerm.Text
-            item.Due_Date = dtpDue_Date.Value.ToString("yyyy/MM/dd")
-            ' The full-paid date is set to the due date.
-            item.FullPaid_Date = dtpDue_Date.Value.ToString("yyyy/MM/dd")
-
-            item.Customer_Shipping_Index = txtCustomerShipping_Id.Tag
-            item.Shipping_Address = txtShip_Address.Text
-            item.Shipping_Tel = txtShip_Phone.Text
-            item.Shipping_Fax = txtShip_Fax.Text
-            item.Amount = txtSubtotal.Text
-            item.Discount_Percent = txtDiscount_Percent.Text
-            item.Discount_Amt = txtDiscount_Amt.Text
-            item.VAT_Percent = txtVAT_Percent.Text
-            item.VAT = txtVAT.Text
-            item.Deposit_Amt = txtDeposit_Amt.Text
-            item.Net_Amt = txtNet_Amt.Text
-
-            item.Str10 = txtStr10.Text
-            ' A non-numeric Flo5 is saved as 0.
-            item.Flo5 = IIf(IsNumeric(txtFlo5.Text), txtFlo5.Text, 0)
-
-
             Dim detail As New List(Of tb_InvoiceItem)
-            Dim dt_Item As New DataTable
-            ' AcceptChanges drops rows the user deleted and marks the rest as unchanged. Without
-            ' it, reading a field of a deleted row in the loop below would throw.
-            DirectCast(grdInvoiceItem.DataSource, DataTable).AcceptChanges()
-            dt_Item = DirectCast(grdInvoiceItem.DataSource, DataTable)
-            ' _iRow is also read by ProgressChanged, which shows it as the count of rows
-            ' processed.
-            _iRow = 0
-            For Each dtRow As DataRow In dt_Item.Rows
-                ' A cancel here returns before SaveData, so nothing from this run is written.
-                If BackgroundWorker1.CancellationPending Then
-                    BackgroundWorker1.CancelAsync()
-                    Return
-                Else
-                    BackgroundWorker.ReportProgress(0)
-                End If
+            Dim cancelled As Boolean = False
+            ' Form controls and the grid's table are read on the UI thread.
+            Me.Invoke(New System.Windows.Forms.MethodInvoker(Sub()
+                Dim uiCulture As System.Globalization.CultureInfo = Application.CurrentCulture
+                Application.CurrentCulture = New System.Globalization.CultureInfo("en-GB")
+                Try
+                    item.Invoice_Index = _Invoice_index
+                    item.Invoice_No = txtInvoice_No.Text
+                    item.Invoice_Date = dtpInvoice_Date.Value.ToString("yyyy/MM/dd")
+                    item.Start_Date = dtpBegindate.Value.ToString("yyyy/MM/dd")
+                    item.End_Date = dtpEndDate.Value.ToString("yyyy/MM/dd")
+                    item.Customer_Index = _Customer_Index
 
-                Dim itm_detail As New tb_InvoiceItem
-                ' Rows with a blank key get a new InvoiceItem_Index, one autonumber call per new
-                ' row.
-                If dtRow("InvoiceItem_Index").ToString = "" Then
-                    Dim auto As New WMS_STD_Formula.Sy_AutoNumber
-                    itm_detail.InvoiceItem_Index = auto.getSys_Value("InvoiceItem_Index")
-                    auto = Nothing
+                    item.Order_Index = ""
+                    item.DocumentType_Index = _DocumentType_Index
+                    item.Billing_Address = txtBill_Address.Text
+                    item.Billing_Tel = txtBill_Phone.Text
+                    item.Billing_Fax = txtBill_Fax.Text
 
-                Else
-                    itm_detail.InvoiceItem_Index = dtRow("InvoiceItem_Index").ToString
-                End If
-                _iRow = _iRow + 1
-                ' The sequence is renumbered from the row's position in the table. The grid value
-                ' is only checked for being numeric.
-                If IsNumeric(dtRow("Item_Seq")) Then itm_detail.Item_Seq = _iRow
-                ' When a cell is not numeric, including DBNull, the field keeps the tb_InvoiceItem
-                ' default.
-                If IsNumeric(dtRow("Total_Qty")) Then itm_detail.Qty = dtRow("Total_Qty")
-                If IsNumeric(dtRow("UnitPrice")) Then itm_detail.UnitPrice = dtRow("UnitPrice")
-                If IsNumeric(dtRow("Amount")) Then itm_detail.Amount = dtRow("Amount")
-                If IsNumeric(dtRow("Weight")) Then itm_detail.Weight = dtRow("Weight")
-                If IsNumeric(dtRow("Volume")) Then itm_detail.Volume = dtRow("Volume")
-                If IsNumeric(dtRow("Pallet")) Then itm_detail.Flo3 = dtRow("Pallet")
-                If IsNumeric(dtRow("MinimumRate")) Then itm_detail.Flo4 = dtRow("MinimumRate")
-                If IsNumeric(dtRow("Charge_Value")) Then itm_detail.Flo5 = dtRow("Charge_Value")
-                If IsNumeric(dtRow("ServiceCharge_Type")) Then itm_detail.ServiceCharge_Type = dtRow("ServiceCharge_Type")
-                If IsNumeric(dtRow("Charge_Status")) Then itm_detail.Charge_Status = dtRow("Charge_Status")
-                itm_detail.Flo1 = 0
-                itm_detail.Flo2 = 0
+                    item.Order_Index = ""
 
-                If IsNumeric(dtRow("RT")) Then
-                    itm_detail.Flo2 = dtRow("RT")
-                End If
+                    item.Remark = txtRemark.Text
+                    item.Tax_No = txtTax_No.Text
+                    item.Ref_No1 = txtRef1.Text  'Ref
+                    item.Ref_No2 = txtRef2.Text  'Ref2
+                    item.Currency_Index = _Currency_Index
+                    ' An empty exchange rate is sent as "0".
+                    If txtExRate.Text = "" Then
+                        item.Exchange_Rate = "0"
+                    Else
+                        item.Exchange_Rate = txtExRate.Text
+                    End If
 
-                itm_detail.Order_Index = dtRow("Order_Index").ToString
-                itm_detail.Description = dtRow("Servicecharge_desc").ToString
-                itm_detail.Package_Index = dtRow("Package_Index").ToString
-                itm_detail.Remark = dtRow("Remark").ToString
-                itm_detail.Item_Code = dtRow("Item_Code").ToString
-                itm_detail.ServiceCharge_Index = dtRow("ServiceCharge_Index").ToString
-                itm_detail.Memo_Index = dtRow("Memo_Index").ToString
-                itm_detail.Memo_Item_Index = dtRow("Memo_Item_Index").ToString
-                itm_detail.ServiceChargeGroup_Index = dtRow("ServiceChargeGroup_Index").ToString
-                itm_detail.Currency_Index = _Currency_Index
-                itm_detail.Type = dtRow("Type").ToString
-                itm_detail.Type_Index = dtRow("Type_Index").ToString
+                    item.PaymentMethod_Index = _PaymentMethod_Index
+                    item.Payment_Ref = ""
+                    item.Credit_Term = txtCreditTerm.Text
+                    item.Due_Date = dtpDue_Date.Value.ToString("yyyy/MM/dd")
+                    ' The full-paid date is set to the due date.
+                    item.FullPaid_Date = dtpDue_Date.Value.ToString("yyyy/MM/dd")
 
-                itm_detail.SKU_Index = dtRow("SKU_Index").ToString
-                itm_detail.Container_Index = dtRow("Container_Index").ToString
-                itm_detail.VehicleType_Index = dtRow("VehicleType_Index").ToString
+                    item.Customer_Shipping_Index = txtCustomerShipping_Id.Tag
+                    item.Shipping_Address = txtShip_Address.Text
+                    item.Shipping_Tel = txtShip_Phone.Text
+                    item.Shipping_Fax = txtShip_Fax.Text
+                    item.Amount = txtSubtotal.Text
+                    item.Discount_Percent = txtDiscount_Percent.Text
+                    item.Discount_Amt = txtDiscount_Amt.Text
+                    item.VAT_Percent = txtVAT_Percent.Text
+                    item.VAT = txtVAT.Text
+                    item.Deposit_Amt = txtDeposit_Amt.Text
+                    item.Net_Amt = txtNet_Amt.Text
+
+                    item.Str10 = txtStr10.Text
+                    ' A non-numeric Flo5 is saved as 0.
+                    item.Flo5 = IIf(IsNumeric(txtFlo5.Text), txtFlo5.Text, 0)
 
 
-                ' A blank container or vehicle type is stored as the fixed default index instead
-                ' of an empty string.
-                If dtRow("Container_Index").ToString = "" Then
-                    itm_detail.Container_Index = "0010000000000"
-                End If
-                If dtRow("VehicleType_Index").ToString = "" Then
-                    itm_detail.VehicleType_Index = "0010000000000"
-                End If
+                    Dim dt_Item As New DataTable
+                    ' AcceptChanges drops rows the user deleted and marks the rest as unchanged. Without
+                    ' it, reading a field of a deleted row in the loop below would throw.
+                    DirectCast(grdInvoiceItem.DataSource, DataTable).AcceptChanges()
+                    dt_Item = DirectCast(grdInvoiceItem.DataSource, DataTable)
+                    ' _iRow is also read by ProgressChanged, which shows it as the count of rows
+                    ' processed.
+                    _iRow = 0
+                    For Each dtRow As DataRow In dt_Item.Rows
+                        ' A cancel here returns before SaveData, so nothing from this run is written.
+                        If BackgroundWorker1.CancellationPending Then
+                            BackgroundWorker1.CancelAsync()
+                            cancelled = True
+                            Return
+                        Else
+                            BackgroundWorker.ReportProgress(0)
+                        End If
 
-                itm_detail.DocumentRef = dtRow("DocumentRef").ToString
-                'Invoice & Debit Note Detail
-                itm_detail.Str1 = dtRow("Str1").ToString
-                itm_detail.Str2 = dtRow("Str2").ToString
-                itm_detail.Str3 = dtRow("Str3").ToString
-                itm_detail.Str4 = dtRow("Str4").ToString
-                itm_detail.Str5 = dtRow("Str5").ToString
-                itm_detail.Str6 = dtRow("Str6").ToString
+                        Dim itm_detail As New tb_InvoiceItem
+                        ' Rows with a blank key get a new InvoiceItem_Index, one autonumber call per new
+                        ' row.
+                        If dtRow("InvoiceItem_Index").ToString = "" Then
+                            Dim auto As New WMS_STD_Formula.Sy_AutoNumber
+                            itm_detail.InvoiceItem_Index = auto.getSys_Value("InvoiceItem_Index")
+                            auto = Nothing
+
+                        Else
+                            itm_detail.InvoiceItem_Index = dtRow("InvoiceItem_Index").ToString
+                        End If
+                        _iRow = _iRow + 1
+                        ' The sequence is renumbered from the row's position in the table. The grid value
+                        ' is only checked for being numeric.
+                        If IsNumeric(dtRow("Item_Seq")) Then itm_detail.Item_Seq = _iRow
+                        ' When a cell is not numeric, including DBNull, the field keeps the tb_InvoiceItem
+                        ' default.
+                        If IsNumeric(dtRow("Total_Qty")) Then itm_detail.Qty = dtRow("Total_Qty")
+                        If IsNumeric(dtRow("UnitPrice")) Then itm_detail.UnitPrice = dtRow("UnitPrice")
+                        If IsNumeric(dtRow("Amount")) Then itm_detail.Amount = dtRow("Amount")
+                        If IsNumeric(dtRow("Weight")) Then itm_detail.Weight = dtRow("Weight")
+                        If IsNumeric(dtRow("Volume")) Then itm_detail.Volume = dtRow("Volume")
+                        If IsNumeric(dtRow("Pallet")) Then itm_detail.Flo3 = dtRow("Pallet")
+                        If IsNumeric(dtRow("MinimumRate")) Then itm_detail.Flo4 = dtRow("MinimumRate")
+                        If IsNumeric(dtRow("Charge_Value")) Then itm_detail.Flo5 = dtRow("Charge_Value")
+                        If IsNumeric(dtRow("ServiceCharge_Type")) Then itm_detail.ServiceCharge_Type = dtRow("ServiceCharge_Type")
+                        If IsNumeric(dtRow("Charge_Status")) Then itm_detail.Charge_Status = dtRow("Charge_Status")
+                        itm_detail.Flo1 = 0
+                        itm_detail.Flo2 = 0
+
+                        If IsNumeric(dtRow("RT")) Then
+                            itm_detail.Flo2 = dtRow("RT")
+                        End If
+
+                        itm_detail.Order_Index = dtRow("Order_Index").ToString
+                        itm_detail.Description = dtRow("Servicecharge_desc").ToString
+                        itm_detail.Package_Index = dtRow("Package_Index").ToString
+                        itm_detail.Remark = dtRow("Remark").ToString
+                        itm_detail.Item_Code = dtRow("Item_Code").ToString
+                        itm_detail.ServiceCharge_Index = dtRow("ServiceCharge_Index").ToString
+                        itm_detail.Memo_Index = dtRow("Memo_Index").ToString
+                        itm_detail.Memo_Item_Index = dtRow("Memo_Item_Index").ToString
+                        itm_detail.ServiceChargeGroup_Index = dtRow("ServiceChargeGroup_Index").ToString
+                        itm_detail.Currency_Index = _Currency_Index
+                        itm_detail.Type = dtRow("Type").ToString
+                        itm_detail.Type_Index = dtRow("Type_Index").ToString
+
+                        itm_detail.SKU_Index = dtRow("SKU_Index").ToString
+                        itm_detail.Container_Index = dtRow("Container_Index").ToString
+                        itm_detail.VehicleType_Index = dtRow("VehicleType_Index").ToString
 
 
-                ' The header Str1..Str6 are overwritten on every row, so the header keeps the last
-                ' row's values. With no rows, they keep the tb_InvoiceItem defaults.
-                item.Str1 = dtRow("Str1").ToString
-                item.Str2 = dtRow("Str2").ToString
-                item.Str3 = dtRow("Str3").ToString
-                item.Str4 = dtRow("Str4").ToString
-                item.Str5 = dtRow("Str5").ToString
-                item.Str6 = dtRow("Str6").ToString
+                        ' A blank container or vehicle type is stored as the fixed default index instead
+                        ' of an empty string.
+                        If dtRow("Container_Index").ToString = "" Then
+                            itm_detail.Container_Index = "0010000000000"
+                        End If
+                        If dtRow("VehicleType_Index").ToString = "" Then
+                            itm_detail.VehicleType_Index = "0010000000000"
+                        End If
 
-                'InvoicePlan Info
-                itm_detail.DocumentPlan_Index = dtRow("DocumentPlan_Index").ToString
-                itm_detail.DocumentPlan_No = dtRow("DocumentPlan_No").ToString
+                        itm_detail.DocumentRef = dtRow("DocumentRef").ToString
+                        'Invoice & Debit Note Detail
+                        itm_detail.Str1 = dtRow("Str1").ToString
+                        itm_detail.Str2 = dtRow("Str2").ToString
+                        itm_detail.Str3 = dtRow("Str3").ToString
+                        itm_detail.Str4 = dtRow("Str4").ToString
+                        itm_detail.Str5 = dtRow("Str5").ToString
+                        itm_detail.Str6 = dtRow("Str6").ToString
 
-                ' Without a valid plan date, the line takes the invoice date. Without a numeric
-                ' Process_Id, it takes 21.
-                If IsDate(dtRow("DocumentPlan_Date")) Then
-                    itm_detail.DocumentPlan_Date = dtRow("DocumentPlan_Date")
-                Else
-                    itm_detail.DocumentPlan_Date = dtpInvoice_Date.Value.ToString("yyyy/MM/dd")
-                End If
-                If IsNumeric(dtRow("Process_Id")) Then
-                    itm_detail.Process_Id = dtRow("Process_Id")
-                Else
-                    itm_detail.Process_Id = 21
-                End If
 
-                itm_detail.HandlingType_Index = dtRow("HandlingType_Index").ToString
+                        ' The header Str1..Str6 are overwritten on every row, so the header keeps the last
+                        ' row's values. With no rows, they keep the tb_InvoiceItem defaults.
+                        item.Str1 = dtRow("Str1").ToString
+                        item.Str2 = dtRow("Str2").ToString
+                        item.Str3 = dtRow("Str3").ToString
+                        item.Str4 = dtRow("Str4").ToString
+                        item.Str5 = dtRow("Str5").ToString
+                        item.Str6 = dtRow("Str6").ToString
 
-                detail.Add(itm_detail)
-            Next
+                        'InvoicePlan Info
+                        itm_detail.DocumentPlan_Index = dtRow("DocumentPlan_Index").ToString
+                        itm_detail.DocumentPlan_No = dtRow("DocumentPlan_No").ToString
+
+                        ' Without a valid plan date, the line takes the invoice date. Without a numeric
+                        ' Process_Id, it takes 21.
+                        If IsDate(dtRow("DocumentPlan_Date")) Then
+                            itm_detail.DocumentPlan_Date = dtRow("DocumentPlan_Date")
+                        Else
+                            itm_detail.DocumentPlan_Date = dtpInvoice_Date.Value.ToString("yyyy/MM/dd")
+                        End If
+                        If IsNumeric(dtRow("Process_Id")) Then
+                            itm_detail.Process_Id = dtRow("Process_Id")
+                        Else
+                            itm_detail.Process_Id = 21
+                        End If
+
+                        itm_detail.HandlingType_Index = dtRow("HandlingType_Index").ToString
+
+                        detail.Add(itm_detail)
+                    Next
+                Finally
+                    Application.CurrentCulture = uiCulture
+                End Try
+            End Sub))
+            If cancelled Then Return
 
             ' Only 0 (add) and 1 (edit) save anything. Any other value still reports 100 without
             ' writing. A save replaces _Invoice_index with the index returned by SaveData.
@@ -204,9 +216,11 @@ Partial Public Class frmInvoice
 
 
         Catch ex As Exception
-            ' Because the exception is caught here, RunWorkerCompleted receives e.Error as Nothing
-            ' and runs its post-save steps even when this save failed.
-            W_Language.W_MSG_Error(ex.Message)
+            ' The exception is shown and then rethrown, so RunWorkerCompleted receives it in
+            ' e.Error and skips its post-save steps. An error raised while the form is read comes
+            ' wrapped by Invoke, so its own message is shown.
+            W_Language.W_MSG_Error(If(TypeOf ex Is System.Reflection.TargetInvocationException, ex.InnerException, ex).Message)
+            Throw
         End Try
     End Sub
 
@@ -266,7 +280,9 @@ Partial Public Class frmInvoice
 
 
             Else
-                MsgBox(String.Format("Work fail with error: {0}", e.Error.Message))
+                ' DoWork has shown the error. The controls are unlocked so the save can be retried.
+                ProgressBar1.MarqueeAnimationSpeed = 0
+                EnableCal(True)
             End If
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

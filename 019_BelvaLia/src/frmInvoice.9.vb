@@ -114,6 +114,7 @@ Partial Public Class frmInvoice
                 End If
 
                 ListInvOC.Add(InvOC)
+                i += 1
             Next
             ' Every row, new or already stored, goes in one INSERT operation. The invoice index
             ' comes from the form, not from the rows.

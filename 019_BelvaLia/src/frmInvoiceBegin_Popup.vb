@@ -8,6 +8,8 @@ Imports BelvaLia_Datalayer
 Public Class frmInvoiceBegin_Popup
 
     Private _DataTable As DataTable
+    ' Process_Id the grid rows were last loaded for.
+    Private _Loaded_Process As String = ""
     ''' <summary>
     ''' Holds the merged memo lines after a successful selection. Closing by Exit or Escape leaves
     ''' it as it was.
@@ -101,7 +103,8 @@ Public Class frmInvoiceBegin_Popup
             ' These cases must match the Process_Id values the combo is bound to and the
             ' Process_Id stored in tb_Invoiceitem. Any other value leaves the grid empty. If
             ' SelectedValue is Nothing, ToString throws and the search handler shows the error.
-            Select Case cboProcess.SelectedValue.ToString
+            _Loaded_Process = cboProcess.SelectedValue.ToString
+            Select Case _Loaded_Process
                 Case "1"
                     If _Customer_Index <> "" Then
                         ' Single quotes are doubled so the value stays inside one SQL string
@@ -183,9 +186,9 @@ Public Class frmInvoiceBegin_Popup
             Dim C As New config_CustomSetting
             Dim ii As Integer
             Dim ii_Order As Integer
-            ' The combo is read again here, so it must still show the process the grid was loaded
-            ' for. Otherwise the ticked indices are passed as documents of another process.
-            Select Case cboProcess.SelectedValue.ToString
+            ' The process the grid was loaded for is used here, so the ticked indices are passed
+            ' as documents of that process even if the combo has changed since.
+            Select Case _Loaded_Process
                 Case "1"
                     ' One MemoTransaction is built per ticked document and its rows are merged
                     ' into tb_Temp. The first Merge gives the empty tb_Temp its columns.

@@ -150,7 +150,9 @@ Public Class frmInvoice_AdjustOtherChargeItem
                         grdServiceCharge.Rows(1).Cells("chkSelect").Value = True
                     End If
                     chkShowContrainer.Visible = False
+                    col_UnitPrice.Visible = True
                 Case enuOperation_Type.OTHERCHARGE
+                    chkShowContrainer.Visible = True
                     col_UnitPrice.Visible = False
                     ' Only this mode stores the loaded table in dtDataSource here. Storage mode
                     ' stores it when Confirm is pressed.
@@ -180,10 +182,9 @@ Public Class frmInvoice_AdjustOtherChargeItem
 
             Dim count As Integer = 0
             For Each dr As DataRow In _drArrReturnData
-                ' Matches by position. The grid's current row index is assumed to line up with the
-                ' order Select() returns, so the grid rows must stay in table order. Only that one
-                ' row is copied.
-                If count = grdServiceCharge.CurrentRow.Index Then
+                ' Matches the table row bound to the grid's current row, so the grid may be sorted
+                ' in any order. Only that one row is copied.
+                If dr Is CType(grdServiceCharge.CurrentRow.DataBoundItem, DataRowView).Row Then
                     _dtReturnData.Rows.Add(dr.ItemArray)
                 End If
                 count = count + 1
@@ -193,13 +194,15 @@ Public Class frmInvoice_AdjustOtherChargeItem
                 Case enuOperation_Type.OTHERCHARGE
                     If _drArrReturnData.Length = 0 Then
                         _boolConfirm = False
+                    Else
+                        _boolConfirm = True
                     End If
-                    _boolConfirm = True
                 Case enuOperation_Type.STORAGEANDHANDLINGCHARGE
                     If _drArrReturnData.Length = 0 Then
                         _boolConfirm = False
+                    Else
+                        _boolConfirm = True
                     End If
-                    _boolConfirm = True
             End Select
             _boolShowContrainer = chkShowContrainer.Checked
             Me.Close()

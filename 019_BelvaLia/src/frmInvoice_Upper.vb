@@ -341,7 +341,7 @@ Partial Public Class frmInvoice
                                 drFound.BeginEdit()
                                 drFound("Charge_Value") += dr("Amount")
 
-                                If dr("Charge_Value") <= drFound("MinimumCharge") Then
+                                If drFound("Charge_Value") <= drFound("MinimumCharge") Then
                                     drFound("MinimumCharge_Value") = drFound("MinimumCharge")
                                 Else
                                     drFound("MinimumCharge_Value") = drFound("Charge_Value")
@@ -401,6 +401,8 @@ Partial Public Class frmInvoice
                         ReportDocument.SetParameterValue("isSubReport", ds_SubCharge.Tables(0).Rows(0)("isSubReport"))
                         frmReportViewerMain.CrystalReportViewer1.ReportSource = ReportDocument
                         frmReportViewerMain.ShowDialog()
+                        frmReportViewerMain.Dispose()
+                        ReportDocument.Dispose()
                         '******************End
 
                     Else

@@ -222,10 +222,10 @@ Public Class frmInvoieSummary
 
         strSQL = "SELECT * FROM VIEW_RPT_InvoiceSummary "
 
-        ' The end bound is the end date at 23:50, so the range runs from midnight of the start day
-        ' to 23:50 of the end day. Both dates use yyyy/MM/dd, unlike the dd/MM/yyyy display
+        ' The end bound is midnight of the day after the end date, so the range runs from midnight
+        ' of the start day to the whole of the end day. Both dates use yyyy/MM/dd, unlike the dd/MM/yyyy display
         ' strings passed to the report.
-        strCriteria = " WHERE  Invoice_Date Between  '" & dtStartDate.Value.ToString("yyyy/MM/dd") & "' AND  '" & dtEndDate.Value.ToString("yyyy/MM/dd 23:50") & "'"
+        strCriteria = " WHERE  Invoice_Date >= '" & dtStartDate.Value.ToString("yyyy/MM/dd") & "' AND Invoice_Date < '" & dtEndDate.Value.AddDays(1).ToString("yyyy/MM/dd") & "'"
         If chkCustomer.Checked = True Then
             rawValue = _Customer_Index
             ' Single quotes are doubled because the value is placed inside a quoted SQL literal.

@@ -50,11 +50,11 @@ Public Class frmLocation_Popup
                 End Select
             Else
                 WMS_STD_Master.W_Language.W_MSG_Information("กรุณาใส่ข้อมูลที่ต้องการค้นหา")
+                Exit Sub
             End If
 
 
-            ' With blank text the message is shown, but the query still runs with an empty
-            ' criteria string.
+            ' With blank text the message is shown and no query is run.
             dlLocation.getLocation_case(criteria)
 
             grdPopupList_location.DataSource = GetRowSelected(dlLocation.DataTable())

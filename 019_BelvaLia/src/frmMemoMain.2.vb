@@ -395,9 +395,9 @@ Partial Public Class frmMemoMain
                 _Cus_Index = oDT.Rows(0).Item("Customer_Index").ToString
                 txtCustomer_Id.Text = oDT.Rows(0).Item("Customer_Id").ToString
                 txtCustomer_Name.Text = oDT.Rows(0).Item("Customer_Name").ToString
-                ' The day-first text is parsed back by the picker under the current culture, so it
-                ' only keeps the same date where that culture reads the day first.
-                dtpMemo.Text = Format(CDate(oDT.Rows(0).Item("Memo_Date")), "dd/MM/yyyy").ToString
+                ' The date is given to the picker as a value, so the current culture does not
+                ' change which day and month it shows.
+                dtpMemo.Value = CDate(oDT.Rows(0).Item("Memo_Date")).Date
                 txtStr1.Text = oDT.Rows(0).Item("Str1").ToString
                 txtStr2.Text = oDT.Rows(0).Item("Str2").ToString
                 txtStr3.Text = oDT.Rows(0).Item("Str3").ToString

@@ -132,7 +132,9 @@ Partial Public Class frmMemoMain
                     Dim P_EnterPassword As New PopupEnterPassword
 
                     P_EnterPassword.ShowDialog()
-                    If P_EnterPassword.passwordistrue = False Then
+                    Dim passwordOk As Boolean = P_EnterPassword.passwordistrue
+                    P_EnterPassword.Dispose()
+                    If passwordOk = False Then
                         Exit Sub
                     Else
                         txtMemoID.Text = ""
@@ -146,7 +148,7 @@ Partial Public Class frmMemoMain
             End If
 
             Dim i As Integer
-            Dim TotalPrice As Single = 0
+            Dim TotalPrice As Double = 0
             For i = 0 To dgvMemoDetail.Rows.Count - 1
                 TotalPrice += dgvMemoDetail.Rows(i).Cells("Col_Amount").Value
             Next
@@ -292,8 +294,10 @@ Partial Public Class frmMemoMain
         Try
             Dim f1 As New frmCustmer_Popup
             f1.ShowDialog()
-            If f1.Customer_Index <> "" Then
-                _Cus_Index = f1.Customer_Index
+            Dim strCustomer_Index As String = f1.Customer_Index
+            f1.Dispose()
+            If strCustomer_Index <> "" Then
+                _Cus_Index = strCustomer_Index
                 Me.getCustomer()
             End If
         Catch ex As Exception
@@ -437,10 +441,10 @@ Partial Public Class frmMemoMain
                 .ValueMember = "ServiceCharge_Index"
                 .DataSource = dt
             End With
-            Me.cboServiceCharge.EndUpdate()
         Catch ex As Exception
             Throw ex
         Finally
+            Me.cboServiceCharge.EndUpdate()
             c_ServiceCharge = Nothing
             dt = Nothing
         End Try

@@ -444,12 +444,21 @@ Public Class frmMemoView
             Next
             '2 
 
-            If W_MSG_Confirm("ท่านต้องการยืนยันเอกสารเลขที่ " & grdMemoItem.CurrentRow.Cells("Col_Document_No").Value & " ใช่หรือไม่ ") = Windows.Forms.DialogResult.Yes Then
+            Dim strMemoNo As String = ""
+            For Each drr2 In objRow
+                strMemoNo = strMemoNo & drr2("Memo_Id").ToString & " "
+            Next
+            If W_MSG_Confirm("ท่านต้องการยืนยันเอกสารเลขที่ " & strMemoNo.Trim & " ใช่หรือไม่ ") = Windows.Forms.DialogResult.Yes Then
                 If objRow.Length > 0 Then
+                    Dim boolUpdateOk As Boolean = True
                     For Each drr2 In objRow
-                        obj.UDATE_STATUS(drr2("Memo_Index").ToString, 3)
+                        If obj.UDATE_STATUS(drr2("Memo_Index").ToString, 3) = False Then boolUpdateOk = False
                     Next
-                    W_MSG_Information("ยืนยันรายการเรียบร้อยแล้ว")
+                    If boolUpdateOk Then
+                        W_MSG_Information("ยืนยันรายการเรียบร้อยแล้ว")
+                    Else
+                        W_MSG_Information("ไม่สามารถยืนยันรายการได้ ระบบทำงานผิดพลาด")
+                    End If
                     GET_MemoView()
                 End If
                 obj = Nothing
@@ -561,7 +570,7 @@ Public Class frmMemoView
                     GET_MemoView()
                 Else
                     txtKeySearch.Text = ""
-                    txtKeySearch.Tag = ""
+                    txtKeySearch.Tag = Nothing
                     GET_MemoView()
                 End If
                 ' The charge list is rebuilt after the customer changes, because it lists only the
@@ -624,6 +633,8 @@ Public Class frmMemoView
         End Try
     End Sub
 
+    Private boolSkipActivated As Boolean = False
+
     Private Sub cboDocumentType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDocumentType.SelectedIndexChanged
         Try
         Catch ex As Exception
@@ -633,12 +644,17 @@ Public Class frmMemoView
 
     ''' <summary>
     ''' Runs on every activation, including the return from the edit dialog, so the list is fetched
-    ''' again each time focus comes back.
+    ''' again each time focus comes back, except the return from its own error box.
     ''' </summary>
     Private Sub frmMemoView_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If boolSkipActivated Then
+            boolSkipActivated = False
+            Return
+        End If
         Try
             GET_MemoView()
         Catch ex As Exception
+            boolSkipActivated = True
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try
     End Sub

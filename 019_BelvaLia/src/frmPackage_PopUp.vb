@@ -154,6 +154,7 @@ Public Class frmPackage_PopUp
                 ' If the grid is empty, Description stays unset and the caller receives no name.
                 If grdPopupList.Rows.Count > 0 Then
                     _Description = CStr(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Description").Value)
+                    _Package_Index = CStr(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Id").Value)
                 End If
             End If
             Me.Close()
@@ -171,6 +172,7 @@ Public Class frmPackage_PopUp
             End If
             If grdPopupList.Rows.Count > 0 Then
                 _Description = CStr(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Description").Value)
+                _Package_Index = CStr(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Id").Value)
             End If
             Me.Close()
         Catch ex As Exception

@@ -121,8 +121,8 @@ Public Class frmPaymentHistory
                     y = y - 543
                 End If
 
-                Dim begindate As String = Format(dtpBegindate.Value, "MM/dd/yyyy").ToString
-                Dim endDate As String = Format(dtpEndDate.Value, "MM/dd/yyyy").ToString
+                Dim begindate As String = dtpBegindate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                Dim endDate As String = dtpEndDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
                 'ถ้าเป็นวันเดียวกัาน
                 If dtpBegindate.Text.Trim = dtpEndDate.Text.Trim Then

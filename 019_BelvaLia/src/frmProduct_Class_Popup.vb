@@ -236,9 +236,9 @@ Public Class frmProduct_Class_Popup
             Else
                 ' On an empty grid the three values keep whatever they held before.
                 If grdProduct_Class.Rows.Count > 0 Then
-                    _Description = grdProduct_Class.CurrentRow.Cells("Col_Description").Value
-                    _ProductClass_Id = grdProduct_Class.CurrentRow.Cells("Col_Id").Value
-                    _ProductClass_Index = grdProduct_Class.CurrentRow.Cells("Col_Index").Value
+                    _Description = Convert.ToString(grdProduct_Class.CurrentRow.Cells("Col_Description").Value)
+                    _ProductClass_Id = Convert.ToString(grdProduct_Class.CurrentRow.Cells("Col_Id").Value)
+                    _ProductClass_Index = Convert.ToString(grdProduct_Class.CurrentRow.Cells("Col_Index").Value)
                 End If
 
             End If

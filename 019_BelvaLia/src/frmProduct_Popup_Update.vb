@@ -275,7 +275,7 @@ Public Class frmProduct_Popup_Update
             End If
 
 
-            If _USE_PRODUCT_CUSTOMER Then
+            If _USE_PRODUCT_CUSTOMER AndAlso _Order_Index = "" Then
 
                 If Not _Customer_Index Is Nothing Then
                     If _Customer_Index <> "" Then
@@ -423,7 +423,7 @@ Public Class frmProduct_Popup_Update
                         _Qty_Per_Pallet = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("Col_Qty_Per_Pallet").Value, GetType(Double))
 
                         _UnitVolume = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("Col_Volume").Value, GetType(Double))
-                        _UnitWieght_Index = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("col_weight_index").Value, GetType(Double))
+                        _UnitWieght_Index = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(.Cells("col_weight_index").Value, GetType(String))
 
                     End With
                 End If
@@ -450,10 +450,14 @@ Public Class frmProduct_Popup_Update
     End Sub
 
     Private Sub txtCondition_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCondition.KeyDown
-        Select Case e.KeyCode
-            Case Keys.Enter
-                getSku()
-        End Select
+        Try
+            Select Case e.KeyCode
+                Case Keys.Enter
+                    getSku()
+            End Select
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     Private Sub getProductClass()

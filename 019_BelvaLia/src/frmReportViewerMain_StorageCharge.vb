@@ -243,14 +243,6 @@ Public Class frmReportViewerMain_StorageCharge
                                 End If
                             End If
 
-                            ' This sits inside the date loop, so each selected group is set to
-                            ' status 99 once per day in the period, with the same value each time.
-                            For Each dr As DataRow In frm.dtDataSource.Rows
-                                If CBool(dr("chkSelect")) = True Then
-                                    objReportQuery.UPDATE_INVOICEITEM_CHARGESTATUS(Me._Document_Index, dr("ServiceChargeGroup_Index").ToString, 99)
-                                End If
-                            Next
-
                         Next
 
 
@@ -311,7 +303,7 @@ Public Class frmReportViewerMain_StorageCharge
                                 ' Amounts for the same key accumulate here, so Charge_Value
                                 ' becomes the key's running total.
                                 FindRow("Charge_Value") += drReportRow("Amount")
-                                If drReportRow("Charge_Value") <= FindRow("MinimumCharge") Then
+                                If FindRow("Charge_Value") <= FindRow("MinimumCharge") Then
                                     FindRow("MinimumCharge_Value") = FindRow("MinimumCharge")
 
                                 Else
@@ -329,6 +321,13 @@ Public Class frmReportViewerMain_StorageCharge
                         ' The catch in Load shows that error.
                         Dim MinimumValue As Double = CDbl(dt_Report_Source.Compute("sum(MinimumCharge_Value)", ""))
                         Dim ChargeValueValue As Double = CDbl(dt_Report_Source.Compute("sum(Charge_Value)", ""))
+
+                        ' Each selected group is set to status 99 once, after the totals are computed.
+                        For Each dr As DataRow In frm.dtDataSource.Rows
+                            If CBool(dr("chkSelect")) = True Then
+                                objReportQuery.UPDATE_INVOICEITEM_CHARGESTATUS(Me._Document_Index, dr("ServiceChargeGroup_Index").ToString, 99)
+                            End If
+                        Next
 
                         ' When any group's minimum lifted its total, every detail row's
                         ' MinimumCharge is overwritten with the grand floored total so the report

@@ -102,6 +102,7 @@ Public Class frmSelectMemo
             newrow.Item("ValueMember") = "-11"
             newrow.Item("Description_th") = "แสดงทุกรายการ"
             newrow.Item("Description_en") = "Show All"
+            dt.Rows.InsertAt(newrow, 0)
             Select Case WMS_STD_Formula.W_Module.WV_Language.Current_Language
                 Case WMS_STD_Formula.W_Module.enmLanguage.Thai
                     cboOther1.DisplayMember = "Description_th"

@@ -172,7 +172,7 @@ Public Class frmServiceCharge
             End If
 
             saveGroup(ServiceCharge_Index, txtId.Text, txtDes.Text)
-            Me.Close()
+            If SaveType <> 0 AndAlso SaveType <> 1 Then Me.Close()
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try

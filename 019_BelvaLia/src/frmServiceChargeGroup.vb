@@ -89,7 +89,7 @@ Public Class frmServiceChargeGroup
                 Case 0 '<== Add
 
                     Dim _sVar As New BelvaLia_Datalayer.svar_ServiceChargeGroup()
-                    _result = _sVar.isExistDesc(Me._Customer_Index, Me._ServiceCharge_Index, Me.txtDes.Text)
+                    _result = _sVar.isExistDesc(Me._Customer_Index, Me._ServiceCharge_Index, Me.txtDes.Text.Trim)
 
                     If _result = True Then
                         WMS_STD_Master.W_Language.W_MSG_Information_ByIndex(45)
@@ -119,7 +119,7 @@ Public Class frmServiceChargeGroup
                     ' The duplicate check runs only when the description changed, so saving an
                     ' unchanged record does not find itself as a duplicate.
                     If Me.Description_Old <> txtDes.Text.Trim Then
-                        If _Sy_Sub.isExistDesc(Me._Customer_Index, Me._ServiceCharge_Index, Me.txtDes.Text) Then
+                        If _Sy_Sub.isExistDesc(Me._Customer_Index, Me._ServiceCharge_Index, Me.txtDes.Text.Trim) Then
                             WMS_STD_Master.W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
                         End If

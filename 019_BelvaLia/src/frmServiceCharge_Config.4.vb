@@ -403,7 +403,7 @@ Partial Public Class frmServiceCharge_Config
                 End If
                 If grdStorageFee.Rows.Count >= 1 And CheckEndRate = True Then
                     txtQtyBeginStorageFee.Text = "0"
-                Else
+                ElseIf grdStorageFee.Rows.Count < 1 OrElse Not IsNumeric(grdStorageFee.Rows(grdStorageFee.Rows.Count - 1).Cells("ColNumEndStorageFee").Value) Then
                     Select Case cboUnitStorageFee.SelectedValue
                         Case Is = "1", "9"
                             txtQtyBeginStorageFee.Text = "0"

@@ -250,8 +250,9 @@ Partial Public Class frmServiceCharge_Config
             End If
 
             chkRentalUnit.Checked = False
-            ' These fields are reset before the loop below reads them, so Flo1 on every added row
-            ' is always 0.
+            ' The overflow charge is kept before these fields are reset, so Flo1 on every added
+            ' row holds the entered value.
+            Dim strOverFlowCharge As String = txtOverFlowCharge_StorageFree.Text
             txtOverFlowCharge_StorageFree.Text = 0
             txtRateOverStorageFee.Text = 0
             txtMaximumContractors_Unit.Text = 0
@@ -299,7 +300,7 @@ Partial Public Class frmServiceCharge_Config
 
             For Each dr As DataRow In dtMerge.Rows
                 dr("ServiceFee_Unit_Index") = cboUnitStorageFee.SelectedValue
-                dr("Flo1") = txtOverFlowCharge_StorageFree.Text 'เศษเกิน
+                dr("Flo1") = strOverFlowCharge 'เศษเกิน
                 dr("ServiceChargeGroup_Index") = cboServiceChargeGroup.SelectedValue
                 dr("ServiceChargeGroup_desc") = cboServiceChargeGroup.Text
             Next

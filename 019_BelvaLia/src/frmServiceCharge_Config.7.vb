@@ -219,6 +219,7 @@ Partial Public Class frmServiceCharge_Config
                     End If
 
                 End If
+                Dim dblMinimumRate As Double = CDbl(Me.txtMinimumRate_StorageFree.Text)
                 grdStorageFee.Rows.Add()
                 Dim iRowIndex As Integer = grdStorageFee.Rows.Count - 1
                 With grdStorageFee.Rows(iRowIndex)
@@ -235,7 +236,7 @@ Partial Public Class frmServiceCharge_Config
                     End If
                     .Cells("ColUnitStorageFee").Value = cboUnitStorageFee.Text.ToString  '* Unit Fee 
                     .Cells("ColUnitStorageFee").Tag = cboUnitStorageFee.SelectedValue.ToString
-                    .Cells("colMiniMumRateStorageFee").Value = CDbl(Me.txtMinimumRate_StorageFree.Text) ' ค่าต่ำสุด
+                    .Cells("colMiniMumRateStorageFee").Value = dblMinimumRate ' ค่าต่ำสุด
                     ' Max keeps the end of the last added tier and CalculateBegin fills in the
                     ' next begin, e.g. 100 becomes 101. The end box is parsed even for an
                     ' open-ended tier, so it must hold a number even though the cell shows "=>".

@@ -69,6 +69,7 @@ Partial Public Class frmServiceCharge_Config
                     End If
                 Else
                     W_Language.W_MSG_Information("กรุณาระบุ : " & Label1.Text & " มากกว่า 0 ")
+                    Exit Sub
                 End If
                 Sql_Str = "1"
             ElseIf chkRentalUnit.Checked = True Then
@@ -79,6 +80,7 @@ Partial Public Class frmServiceCharge_Config
                     End If
                 Else
                     W_Language.W_MSG_Information("กรุณาระบุ : " & Label1.Text & " มากกว่า 0 ")
+                    Exit Sub
                 End If
                 ' A non-numeric maximum is reset to 0, so the Flo3 assignment below always gets a
                 ' number.
@@ -484,7 +486,7 @@ Partial Public Class frmServiceCharge_Config
             chkActiveGroup.Checked = False
             If cboServiceChargeGroup.SelectedValue IsNot Nothing Then
                 CheckServiceChargeGroup = cboServiceChargeGroup.SelectedValue
-                chkActiveGroup.Checked = CType(CType(cboServiceChargeGroup.DataSource, DataTable).Rows(0)("IsActiveGroup"), Boolean)
+                chkActiveGroup.Checked = CType(CType(cboServiceChargeGroup.SelectedItem, DataRowView)("IsActiveGroup"), Boolean)
             End If
             If btnSaveHandling.Enabled Then
                 If W_Language.W_MSG_Confirm("คุณต้องการบันทึกข้อมูล " & Chr(13) & tbpHandlingCharge.Text & " ใช่หรือไม่ ?") = DialogResult.Yes Then

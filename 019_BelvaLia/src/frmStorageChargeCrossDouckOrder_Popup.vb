@@ -152,8 +152,13 @@ Public Class frmStorageChargeCrossDouckOrder_Popup
                             Next
                         Next
 
-                        ' Drops the comma left after the last entry before closing the list.
-                        _OrderOROrderItem_Indexs = _OrderOROrderItem_Indexs.Remove(_OrderOROrderItem_Indexs.Length - 1, 1)
+                        ' Drops the comma left after the last entry, or lists NULL when there is no
+                        ' entry, before closing the list.
+                        If _OrderOROrderItem_Indexs.EndsWith(",") Then
+                            _OrderOROrderItem_Indexs = _OrderOROrderItem_Indexs.Remove(_OrderOROrderItem_Indexs.Length - 1, 1)
+                        Else
+                            _OrderOROrderItem_Indexs &= " NULL"
+                        End If
                         _OrderOROrderItem_Indexs &= " )"
 
                         _Order_Nos = _Order_Nos.Remove(_Order_Nos.Length - 1, 1)

@@ -289,9 +289,9 @@ Partial Public Class frmStorageChargeDaily_Calculate
 
             _intNumDay = DateDiff(Microsoft.VisualBasic.DateInterval.Day, dtpBegindate.Value, dtpEndDate.Value)
             ' Flo5 must be non-null and non-zero. Zero gives Infinity here and NaN in the Mod, and
-            ' both throw when assigned to Integer. Math.Round rounds halves to even. Example: 31
+            ' both throw when assigned to Integer. Math.Floor drops any partial group. Example: 31
             ' days with Flo5 = 7 gives 4 groups and 3 leftover days.
-            _intNumGroupDay = Math.Round((_intNumDay + 1) / CDbl(_odrStorageCharge_Config.Item("Flo5")))
+            _intNumGroupDay = Math.Floor((_intNumDay + 1) / CDbl(_odrStorageCharge_Config.Item("Flo5")))
             _intNumDayMod = (_intNumDay + 1) Mod CDbl(_odrStorageCharge_Config("Flo5"))
             ' The offset is counted back from the last transaction date, not from dtpEndDate.
             ' Example: a maximum on the 31st with 3 leftover days gives the 28th.

@@ -438,7 +438,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                     oStorageCharge.getPackage_StorageCharge(_odrStorageCharge_Config.Item("Str8").ToUpper, strWhere)
                     odtdata = oStorageCharge.GetDataTable
                     For Each row As DataRow In odtdata.Rows
-                        Dim arrRow As DataRow() = _odtStorageCharge_Config.Select("Str9='" & row.Item("Description") & "'")
+                        Dim arrRow As DataRow() = _odtStorageCharge_Config.Select("Str9='" & row.Item("Description").ToString.Replace("'", "''") & "'")
                         Dim dblCharge_Storage As Double = 0
                         ' The charge quantity fields are cleared for each result line, so after
                         ' the loop they hold only the last line's figures. Charge_Value and
@@ -464,6 +464,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                             End If
 
                             dblCharge_Storage = arrRow(0).Item("Rate")
+                            Dim dblCharge_Value_Before As Double = CDbl(drNewRow.Item("Charge_Value"))
                             ' Str7 chooses which measure of the line feeds Charge_Value, using the
                             ' same codes as the fee unit. A pallet measure (9) adds 0.
                             Select Case _odrStorageCharge_Config.Item("Str7")
@@ -480,7 +481,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                             End Select
 
                             drNewRow.Item("Charge_Storage") = dblCharge_Storage
-                            drNewRow.Item("Storage_Charge") += FormatNumber(drNewRow.Item("Charge_Value") * drNewRow.Item("Charge_Storage"), 4)
+                            drNewRow.Item("Storage_Charge") += FormatNumber((CDbl(drNewRow.Item("Charge_Value")) - dblCharge_Value_Before) * drNewRow.Item("Charge_Storage"), 4)
                         Else
                             drNewRow.Item("Charge_Value") += 0
                             drNewRow.Item("Charge_Storage") = dblCharge_Storage

@@ -65,9 +65,9 @@ Partial Public Class frmStorageChargeDaily_Calculate
 
             End Select
 
-            ' Uses <=, so a zero storage total, as left by modes 1 and 2, is also raised to the
-            ' minimum. Example: storage 120.50 with minimum 150 shows 150.00.
-            If CDbl(txtStorage_Charge.Text) <= _Minimumrate Then txtStorage_Charge.Text = FormatNumber(_Minimumrate, 2)
+            ' Applies only in mode 0; modes 1 and 2 keep storage at zero. Uses <=, so a total equal
+            ' to the minimum is also set to it. Example: storage 120.50 with minimum 150 shows 150.00.
+            If CInt(_odrStorageCharge_Config.Item("Str4")) = 0 AndAlso CDbl(txtStorage_Charge.Text) <= _Minimumrate Then txtStorage_Charge.Text = FormatNumber(_Minimumrate, 2)
             ' Adds the displayed, rounded values back together, e.g. 150.00 + 30.00 + 0.00 gives
             ' 180.00.
             txtSummaryCharge.Text = FormatNumber(CDbl(txtStorage_Charge.Text) + CDbl(txtOverflow_Charge.Text) + CDbl(txtRental_Fix.Text), 2)

@@ -28,7 +28,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
         Try
             _boolCalculate = False
             _strCondition = " AND svdb.Customer_Index = '" & _Customer_Index & "'"
-            _strCondition &= " AND svdb.add_date Between '" & dtpBegindate.Value.ToString("yyyy/MM/dd") & "' AND '" & dtpEndDate.Value.ToString("yyyy/MM/dd") & "'"
+            _strCondition &= " AND svdb.add_date Between '" & dtpBegindate.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & dtpEndDate.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             _OrderOROrderItem_Indexs = ""
             _Order_Nos = ""
             _Ref_Nos = ""
@@ -63,6 +63,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                 Volume_OverFlow.Visible = True
                 RT_OverFlow.Visible = True
                 Pallet_OverFlow.Visible = True
+                OverFlow_Rental_Unit_Charge_desc.Visible = True
             Else
                 Total_Qty_OverFlow.Visible = False
                 Weight_OverFlow.Visible = False
@@ -90,6 +91,9 @@ Partial Public Class frmStorageChargeDaily_Calculate
         Catch ex As Exception
             Throw ex
         Finally
+            If frm IsNot Nothing Then
+                frm.Dispose()
+            End If
         End Try
     End Sub
     Private Sub EnableCal(ByVal boolEnable As Boolean)

@@ -66,7 +66,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
             ' this key throws if the loaded table holds two rows for the same date.
             _dtDataSource.PrimaryKey = New DataColumn() {_dtDataSource.Columns("add_Date")}
 
-            If _dtDataSource.Rows.Count = 0 Then
+            If _dtDataSource.Rows.Count > 0 Then
                 If _DtDocRefCharge.Rows.Count > 0 Then
                     If _DtDocRefCharge.Rows(0)("Process_Id") = 2 Then  ' stockin daily
                         _DTDataDailyBalance.getDataDailyBalance(_strCondition, CInt(_odrStorageCharge_Config.Item("FreeDay")), _boolPallet_Location, _OrderOROrderItem_Indexs, True)
@@ -196,10 +196,9 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                         oDR_CurrDaily.Item("Weight_Out") += _dtDataSourceOrderItem.Compute("SUM(Weight_Out)", "Total_Qty_Out > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                         oDR_CurrDaily.Item("Volume_Out") += _dtDataSourceOrderItem.Compute("SUM(Volume_Out)", "Total_Qty_Out > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                         oDR_CurrDaily.Item("Pallet_Out") += _dtDataSourceOrderItem.Compute("SUM(Pallet_Out)", "Total_Qty_Out > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                        ' The RT is taken from the running Weight_Out and
-                                        ' Volume_Out of the day row after this item's amounts are
-                                        ' added.
-                                        oDR_CurrDaily.Item("RT_Out") += FormatNumber(IIf(oDR_CurrDaily.Item("Weight_Out") / 1000 >= oDR_CurrDaily.Item("Volume_Out"), oDR_CurrDaily.Item("Weight_Out") / 1000, oDR_CurrDaily.Item("Volume_Out")), 4)
+                                        ' The RT is taken from this item's own Weight_Out and
+                                        ' Volume_Out for the day.
+                                        oDR_CurrDaily.Item("RT_Out") += FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_Out") / 1000 >= _arrDr_Tmp(0).Item("Volume_Out"), _arrDr_Tmp(0).Item("Weight_Out") / 1000, _arrDr_Tmp(0).Item("Volume_Out")), 4)
                                     End If
 
                                     ' bf
@@ -210,7 +209,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                             oDR_CurrDaily.Item("Weight_BF") += _dtDataSourceOrderItem.Compute("SUM(Weight_BF)", "Total_Qty_BF > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Volume_BF") += _dtDataSourceOrderItem.Compute("SUM(Volume_BF)", "Total_Qty_BF > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Pallet_BF") += _dtDataSourceOrderItem.Compute("SUM(Pallet_BF)", "Total_Qty_BF > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("RT_BF") += FormatNumber(IIf(oDR_CurrDaily.Item("Weight_BF") / 1000 >= oDR_CurrDaily.Item("Volume_BF"), oDR_CurrDaily.Item("Weight_BF") / 1000, oDR_CurrDaily.Item("Volume_BF")), 4)
+                                            oDR_CurrDaily.Item("RT_BF") += FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_BF") / 1000 >= _arrDr_Tmp(0).Item("Volume_BF"), _arrDr_Tmp(0).Item("Weight_BF") / 1000, _arrDr_Tmp(0).Item("Volume_BF")), 4)
 
                                         End If
 
@@ -221,7 +220,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                             oDR_CurrDaily.Item("Weight_In") += _dtDataSourceOrderItem.Compute("SUM(Weight_In)", "Total_Qty_In > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Volume_In") += _dtDataSourceOrderItem.Compute("SUM(Volume_In)", "Total_Qty_In > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Pallet_In") += _dtDataSourceOrderItem.Compute("SUM(Pallet_In)", "Total_Qty_In > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("RT_IN") += FormatNumber(IIf(oDR_CurrDaily.Item("Weight_IN") / 1000 >= oDR_CurrDaily.Item("Volume_IN"), oDR_CurrDaily.Item("Weight_IN") / 1000, oDR_CurrDaily.Item("Volume_IN")), 4)
+                                            oDR_CurrDaily.Item("RT_IN") += FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_In") / 1000 >= _arrDr_Tmp(0).Item("Volume_In"), _arrDr_Tmp(0).Item("Weight_In") / 1000, _arrDr_Tmp(0).Item("Volume_In")), 4)
 
 
                                         End If
@@ -232,7 +231,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                             oDR_CurrDaily.Item("Weight_Bal") += _dtDataSourceOrderItem.Compute("SUM(Weight_Bal)", "Total_Qty_Bal > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Volume_Bal") += _dtDataSourceOrderItem.Compute("SUM(Volume_Bal)", "Total_Qty_Bal > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                             oDR_CurrDaily.Item("Pallet_Bal") += _dtDataSourceOrderItem.Compute("SUM(Pallet_Bal)", "Total_Qty_Bal > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("RT_Bal") += FormatNumber(IIf(oDR_CurrDaily.Item("Weight_Bal") / 1000 >= oDR_CurrDaily.Item("Volume_Bal"), oDR_CurrDaily.Item("Weight_Bal") / 1000, oDR_CurrDaily.Item("Volume_Bal")), 4)
+                                            oDR_CurrDaily.Item("RT_Bal") += FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_Bal") / 1000 >= _arrDr_Tmp(0).Item("Volume_Bal"), _arrDr_Tmp(0).Item("Weight_Bal") / 1000, _arrDr_Tmp(0).Item("Volume_Bal")), 4)
                                         End If
 
                                         ' When withdrawal rows were given, the charge comes from
@@ -252,7 +251,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                                 oDR_CurrDaily.Item("Weight_Charge") += _dtDataSourceOrderItem.Compute("SUM(Weight_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                                 oDR_CurrDaily.Item("Volume_Charge") += _dtDataSourceOrderItem.Compute("SUM(Volume_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
                                                 oDR_CurrDaily.Item("Pallet_Charge") += _dtDataSourceOrderItem.Compute("SUM(Pallet_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                                oDR_CurrDaily.Item("RT_Charge") += FormatNumber(IIf(oDR_CurrDaily.Item("Weight_Charge") / 1000 >= oDR_CurrDaily.Item("Volume_Charge"), oDR_CurrDaily.Item("Weight_Charge") / 1000, oDR_CurrDaily.Item("Volume_Charge")), 4)
+                                                oDR_CurrDaily.Item("RT_Charge") += FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_Charge") / 1000 >= _arrDr_Tmp(0).Item("Volume_Charge"), _arrDr_Tmp(0).Item("Weight_Charge") / 1000, _arrDr_Tmp(0).Item("Volume_Charge")), 4)
                                             End If
                                         End If
                                     End If
@@ -271,11 +270,14 @@ Partial Public Class frmStorageChargeDaily_Calculate
                                             oDR_CurrDaily.Item("Pallet_Charge") -= _Pallet_Out
                                             oDR_CurrDaily.Item("RT_Charge") -= _RT_Out
                                         Else
-                                            oDR_CurrDaily.Item("Total_Qty_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Total_Qty_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("Weight_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Weight_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("Volume_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Volume_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("Pallet_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Pallet_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
-                                            oDR_CurrDaily.Item("RT_Charge") -= FormatNumber(IIf(oDR_CurrDaily.Item("Weight_Charge") / 1000 >= oDR_CurrDaily.Item("Volume_Charge"), oDR_CurrDaily.Item("Weight_Charge") / 1000, oDR_CurrDaily.Item("Volume_Charge")), 4)
+                                            _arrDr_Tmp = _dtDataSourceOrderItem.Select("Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
+                                            If _arrDr_Tmp.Length > 0 Then
+                                                oDR_CurrDaily.Item("Total_Qty_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Total_Qty_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
+                                                oDR_CurrDaily.Item("Weight_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Weight_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
+                                                oDR_CurrDaily.Item("Volume_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Volume_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
+                                                oDR_CurrDaily.Item("Pallet_Charge") -= _dtDataSourceOrderItem.Compute("SUM(Pallet_Charge)", "Total_Qty_Charge > 0 AND add_date = '" & oDR_CurrDaily_Tmp("add_date") & "' AND OrderItem_Index = '" & _oDR("OrderItem_Index") & "' ")
+                                                oDR_CurrDaily.Item("RT_Charge") -= FormatNumber(IIf(_arrDr_Tmp(0).Item("Weight_Charge") / 1000 >= _arrDr_Tmp(0).Item("Volume_Charge"), _arrDr_Tmp(0).Item("Weight_Charge") / 1000, _arrDr_Tmp(0).Item("Volume_Charge")), 4)
+                                            End If
                                         End If
                                     End If
 

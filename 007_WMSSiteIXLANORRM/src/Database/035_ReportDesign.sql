@@ -1,7 +1,8 @@
 -- Part 035 (report designer screens): the views its searches read, the settings and report rows its report screens need.
 
 -- Withdrawn items with their withdrawal, SKU, package, status and location
--- (035 frmTracking "withdraw" search, 002 tb_WithdrawItem.SearchWithDrawAssetItemLocation).
+-- (035 frmTracking "withdraw" search, 002 tb_WithdrawItem.SearchWithDrawAssetItemLocation), and the receipt order item
+-- and date each one came from (019 daily storage charge, cross-docking OUT: svar_TransactionLocationBillingDaily.getWithDraw_Crossdock).
 CREATE VIEW [dbo].[VIEW_WithDrawAssetItemLocation] AS
 SELECT WIL.WithdrawItemLocation_Index, WIL.Withdraw_Index, WIL.WithdrawItem_Index, WIL.Order_Index,
 	W.Withdraw_No, W.Withdraw_Date, W.SO_No, W.Customer_Index, W.DocumentType_Index,
@@ -12,7 +13,8 @@ SELECT WIL.WithdrawItemLocation_Index, WIL.Withdraw_Index, WIL.WithdrawItem_Inde
 	WIL.Package_Index, PK.Description AS Sku_PackageDescription, SPK.Description AS Description,
 	WIL.ItemStatus_Index, IST.Description AS ItemStatus_Description,
 	WIL.Lot_No, WIL.Plot AS PLot, WIL.Tag_No, WIL.Serial_No, WIL.Location_Index, L.Location_Alias,
-	ISNULL(WI.Mfg_Date, LB.Mfg_Date) AS Mfg_Date, ISNULL(WI.Exp_Date, LB.Exp_Date) AS Exp_Date, WIL.add_by AS Add_By, WIL.Status
+	ISNULL(WI.Mfg_Date, LB.Mfg_Date) AS Mfg_Date, ISNULL(WI.Exp_Date, LB.Exp_Date) AS Exp_Date, WIL.add_by AS Add_By, WIL.Status,
+	WI.OrderItem_Index, O.Order_Date
 FROM tb_WithdrawItemLocation WIL
 INNER JOIN tb_Withdraw W ON WIL.Withdraw_Index = W.Withdraw_Index
 LEFT JOIN tb_WithdrawItem WI ON WIL.WithdrawItem_Index = WI.WithdrawItem_Index
@@ -23,6 +25,7 @@ LEFT JOIN ms_Package SPK ON SKU.Package_Index = SPK.Package_Index
 LEFT JOIN ms_ItemStatus IST ON WIL.ItemStatus_Index = IST.ItemStatus_Index
 LEFT JOIN ms_Location L ON WIL.Location_Index = L.Location_Index
 LEFT JOIN tb_LocationBalance LB ON WIL.LocationBalance_Index = LB.LocationBalance_Index
+LEFT JOIN tb_Order O ON WIL.Order_Index = O.Order_Index
 WHERE W.Status <> -1
 GO
 

@@ -618,13 +618,13 @@ Public Class InvOCTransaction
                          "     Qty=@Qty," & _
                          "     Total_Qty=@Total_Qty," & _
                          "     Transaction_Date=@Transaction_Date," & _
-                         "     Status=@Status" & _
-                         "     Pallet=@Pallet" & _
-                         "     Description=@Description" & _
-                         "     Charge_Value=@Charge_Value" & _
-                         "     Weight=@Weight" & _
-                         "     Volume=@Volume" & _
-                         "     RT=@RT" & _
+                         "     Status=@Status," & _
+                         "     Pallet=@Pallet," & _
+                         "     Description=@Description," & _
+                         "     Charge_Value=@Charge_Value," & _
+                         "     Weight=@Weight," & _
+                         "     Volume=@Volume," & _
+                         "     RT=@RT," & _
                          "     ServiceFee_Unit_Index=@ServiceFee_Unit_Index" & _
                          "           WHERE          InvoiceOtherCharge_Index = @InvoiceOtherCharge_Index"
                 With SQLServerCommand.Parameters
@@ -671,7 +671,7 @@ Public Class InvOCTransaction
                     .Add(New SqlParameter("@ServiceFee_Unit_Index", SqlDbType.VarChar, 100)).Value = _objInvoiceOtherCharge.ServiceFee_Unit_Index
                     .Add(New SqlParameter("@RT", SqlDbType.Float, 15)).Value = _objInvoiceOtherCharge.RT
                 End With
-                SetSQLString = strSql.ToString
+                SetSQLString = tmpSql
                 SetCommandType = enuCommandType.TEXT
                 SetEXEC_TYPE = EXEC.NonQuery
                 connectDB()

@@ -1202,6 +1202,10 @@ Public Class InvTransaction
                 myTrans.Rollback()
             End If
             Throw ex
+        Finally
+            If blnMyTrans = True Then
+                disconnectDB()
+            End If
         End Try
     End Sub
 

@@ -296,6 +296,7 @@ Public Class MemoTransaction
             StrQuery &= "     and isnull(Str10,'') <> '' And  isnull(Str10,'') =@DocumentPlan_Index"
 
             StrQuery &= "     and isnull(Flo10,0) <> 0 And  isnull(Flo10,0) =" & pintProcess_Id
+            StrQuery &= " SELECT @@ROWCOUNT"
 
             SetSQLString = StrQuery
             SetCommandType = enuCommandType.Text
@@ -547,7 +548,7 @@ Public Class MemoTransaction
             Return _objMemoHeader.Memo_Index
         Catch ex As Exception
             mst.Rollback()
-            Return ex.Message.ToString
+            Throw ex
         Finally
             Disconnectdb()
         End Try
@@ -1125,9 +1126,11 @@ Public Class MemoTransaction
                     '----------------------------
 
                     Dim strWhereSku As String = ""
+                    Dim lstSkuDeducted As New List(Of String)
                     For Each drService As DataRow In dtDataRealAmount_Overflow.Rows
                         Dim dtSkuService As New DataTable
-                        If objHandling.SearchData_SkuServiceNotCharge(drService("Sku_Index").ToString, drCharge("ServiceCharge_Index").ToString) = True Then
+                        If Not lstSkuDeducted.Contains(drService("Sku_Index").ToString) AndAlso objHandling.SearchData_SkuServiceNotCharge(drService("Sku_Index").ToString, drCharge("ServiceCharge_Index").ToString) = True Then
+                            lstSkuDeducted.Add(drService("Sku_Index").ToString)
                             strWhereSku = "Sku_Index='" & drService("Sku_Index").ToString & "'"
                             dr("Total_Qty") -= dtDataRealAmount_Overflow.Compute("sum(Total_Qty)", strWhereSku)
                             dr("Weight") -= dtDataRealAmount_Overflow.Compute("sum(Weight)", strWhereSku)
@@ -1258,7 +1261,7 @@ Public Class MemoTransaction
 
                         If dr1("isHandlingType") Then
                             strWhere = strWhere & " AND HandlingType_Index = '" & dr1("HandlingType_Index").ToString & "'"
-                            Dim drAmountHand() As DataRow = dtDataRealAmount_Overflow.Select(strWhere)
+                            Dim drAmountHand() As DataRow = newDataTotalAmountByDocument.Select(strWhere)
                             If drAmountHand.Length = 0 Then
                                 Continue For
                             End If
@@ -1266,11 +1269,11 @@ Public Class MemoTransaction
                         End If
 
                         dr("HandlingType_Index") = dr1("HandlingType_Index").ToString
-                        dr("Total_Qty") = dtTotalAmountByDocument.Compute("sum(Total_Qty)", strWhere)
-                        dr("Weight") = dtTotalAmountByDocument.Compute("sum(Weight)", strWhere)
-                        dr("Volume") = dtTotalAmountByDocument.Compute("sum(Volume)", strWhere)
-                        dr("Pallet") = dtTotalAmountByDocument.Compute("sum(Pallet)", strWhere)
-                        dr("RT") = dtTotalAmountByDocument.Compute("sum(RT)", strWhere)
+                        dr("Total_Qty") = newDataTotalAmountByDocument.Compute("sum(Total_Qty)", strWhere)
+                        dr("Weight") = newDataTotalAmountByDocument.Compute("sum(Weight)", strWhere)
+                        dr("Volume") = newDataTotalAmountByDocument.Compute("sum(Volume)", strWhere)
+                        dr("Pallet") = newDataTotalAmountByDocument.Compute("sum(Pallet)", strWhere)
+                        dr("RT") = newDataTotalAmountByDocument.Compute("sum(RT)", strWhere)
 
                         dr("Remark") = ""
 
@@ -1323,7 +1326,7 @@ Public Class MemoTransaction
 
                         If dr1("isHandlingType") Then
                             strWhere = strWhere & " AND HandlingType_Index = '" & dr1("HandlingType_Index").ToString & "'"
-                            Dim drAmountHand() As DataRow = dtDataRealAmount_Overflow.Select(strWhere)
+                            Dim drAmountHand() As DataRow = newDataTotalAmountByDocument.Select(strWhere)
                             If drAmountHand.Length = 0 Then
                                 Continue For
                             End If
@@ -1331,11 +1334,11 @@ Public Class MemoTransaction
                         End If
 
                         dr("HandlingType_Index") = dr1("HandlingType_Index").ToString
-                        dr("Total_Qty") = dtTotalAmountByDocument.Compute("sum(Total_Qty)", strWhere)
-                        dr("Weight") = dtTotalAmountByDocument.Compute("sum(Weight)", strWhere)
-                        dr("Volume") = dtTotalAmountByDocument.Compute("sum(Volume)", strWhere)
-                        dr("Pallet") = dtTotalAmountByDocument.Compute("sum(Pallet)", strWhere)
-                        dr("RT") = dtTotalAmountByDocument.Compute("sum(RT)", strWhere)
+                        dr("Total_Qty") = newDataTotalAmountByDocument.Compute("sum(Total_Qty)", strWhere)
+                        dr("Weight") = newDataTotalAmountByDocument.Compute("sum(Weight)", strWhere)
+                        dr("Volume") = newDataTotalAmountByDocument.Compute("sum(Volume)", strWhere)
+                        dr("Pallet") = newDataTotalAmountByDocument.Compute("sum(Pallet)", strWhere)
+                        dr("RT") = newDataTotalAmountByDocument.Compute("sum(RT)", strWhere)
 
                         dr("Remark") = ""
 
@@ -1410,10 +1413,10 @@ Public Class MemoTransaction
                                         CalVol = (CDbl(dtRatio.Rows(0)("Dimension_Wd")) * CDbl(dtRatio.Rows(0)("Dimension_Len")) * CDbl(dtRatio.Rows(0)("Dimension_Hi")))
 
                                         PackQty_Overflow += Total_Qty_Overflow Mod CDbl(dtRatio.Rows(0)("Ratio"))
-                                        PackWeight_Overflow += CDbl(dr("Total_Qty_Overflow")) * CDbl(dtRatio.Rows(0)("Weight"))
-                                        PackVol_Overflow += CDbl(dr("Total_Qty_Overflow")) * CalVol
-                                        PackPallet_Overflow = drData("Pallet_Overflow")
-                                        PackRT_Overflow = drData("RT_Overflow") * CDbl(dtRatio.Rows(0)("Ratio"))
+                                        PackWeight_Overflow += (Total_Qty_Overflow Mod CDbl(dtRatio.Rows(0)("Ratio"))) * CDbl(dtRatio.Rows(0)("Weight"))
+                                        PackVol_Overflow += (Total_Qty_Overflow Mod CDbl(dtRatio.Rows(0)("Ratio"))) * CalVol
+                                        PackPallet_Overflow += Pallet_Overflow
+                                        PackRT_Overflow += RT_Overflow * CDbl(dtRatio.Rows(0)("Ratio"))
                                         dr("Fraction") = "1"
                                         dr("Type_Index") = dtRatio.Rows(0)("Package_Master_Index")
                                         dr("Type_Id") = dtRatio.Rows(0)("Package_Master_Id")
@@ -1424,10 +1427,10 @@ Public Class MemoTransaction
                                         CalVol = (CDbl(dtRatio.Rows(0)("Dimension_Wd")) * CDbl(dtRatio.Rows(0)("Dimension_Len")) * CDbl(dtRatio.Rows(0)("Dimension_Hi")))
 
                                         PackQty_Overflow += Math.Ceiling(Total_Qty_Overflow / CDbl(dtRatio.Rows(0)("Ratio")))
-                                        PackWeight_Overflow += CDbl(dr("Total_Qty_Overflow")) * CDbl(dtRatio.Rows(0)("Weight"))
-                                        PackVol_Overflow += CDbl(dr("Total_Qty_Overflow")) * CalVol
-                                        PackPallet_Overflow = drData("Pallet_Overflow")
-                                        PackRT_Overflow = drData("RT_Overflow") * CDbl(dtRatio.Rows(0)("Ratio"))
+                                        PackWeight_Overflow += Math.Ceiling(Total_Qty_Overflow / CDbl(dtRatio.Rows(0)("Ratio"))) * CDbl(dtRatio.Rows(0)("Weight"))
+                                        PackVol_Overflow += Math.Ceiling(Total_Qty_Overflow / CDbl(dtRatio.Rows(0)("Ratio"))) * CalVol
+                                        PackPallet_Overflow += Pallet_Overflow
+                                        PackRT_Overflow += RT_Overflow * CDbl(dtRatio.Rows(0)("Ratio"))
 
                                     End If
 
@@ -1695,6 +1698,7 @@ Public Class MemoTransaction
                     If dtOrder.Rows(0)("ref_no") <> "" Then
                         pRateService = drService("rate")
                         pMinimum = drService("Minimumrate")
+                        pServiceCharge_Value = pRateService
                         If pServiceCharge_Value < pMinimum Then
                         Else
                             pServiceCharge_Value = pRateService
@@ -1980,7 +1984,7 @@ Public Class MemoTransaction
             Return objQtyUsed
         Catch ex As Exception
             mst.Rollback()
-            Return Nothing
+            Throw ex
         Finally
             Disconnectdb()
         End Try

@@ -140,7 +140,7 @@ Public Class Report_Customize_Invoice
             pstrSQL = pstrSQL & "             dbo.svar_Service_Charge ON dbo.tb_InvoiceItem.ServiceCharge_Index = dbo.svar_Service_Charge.ServiceCharge_Index INNER JOIN"
             pstrSQL = pstrSQL & "             dbo.svar_ServiceChargeGroup ON dbo.tb_InvoiceItem.ServiceChargeGroup_Index = dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index LEFT OUTER JOIN"
             pstrSQL = pstrSQL & "             dbo.tb_MemoHeader ON dbo.tb_InvoiceItem.Memo_Index = dbo.tb_MemoHeader.Memo_Index"
-            pstrSQL = pstrSQL & " WHERE		dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index <> '' AND  dbo.tb_Invoice.Invoice_Index IN (" & pstrInvoice_Index & ")"
+            pstrSQL = pstrSQL & " WHERE		dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index <> '' AND  dbo.tb_Invoice.Invoice_Index IN (@Invoice_List)"
             pstrSQL = pstrSQL & "     		AND ServiceCharge_Type = 1"
             pstrSQL = pstrSQL & " GROUP BY	dbo.tb_InvoiceItem.UnitPrice,dbo.svar_Service_Charge.ServiceCharge_Index,dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index,dbo.tb_Invoice.Invoice_Index, dbo.tb_InvoiceItem.Status"
             pstrSQL = pstrSQL & "					, dbo.tb_InvoiceItem.Flo4"
@@ -151,18 +151,18 @@ Public Class Report_Customize_Invoice
             pstrSQL = pstrSQL & "		    ,sum(OTH.Qty) as Qty,sum(OTH.Weight) as Weight,sum(OTH.Volume) as Volume,sum(OTH.Pallet) as Pallet,sum(OTH.RT) as RT"
             pstrSQL = pstrSQL & "		    ,sum(OTH.Charge_Value) as Charge_Value,sum(OTH.Amount) as Amount"
             pstrSQL = pstrSQL & " FROM tb_InvoiceOtherCharge OTH"
-            pstrSQL = pstrSQL & " WHERE OTH.ServiceChargeGroup_Index <> '' AND  OTH.Invoice_Index IN (" & pstrInvoice_Index & ")"
+            pstrSQL = pstrSQL & " WHERE OTH.ServiceChargeGroup_Index <> '' AND  OTH.Invoice_Index IN (@Invoice_List)"
             pstrSQL = pstrSQL & " GROUP BY OTH.Transaction_Date,OTH.ServiceCharge_Index,OTH.ServiceChargeGroup_index,OTH.Invoice_Index,OTH.UnitPrice,OTH.MinimumCharge"
             pstrSQL = pstrSQL & " ) CHRGEALL"
             pstrSQL = pstrSQL & " ORDER BY Transaction_Date,ServiceChargeGroup_Index, UnitPrice"
-            SetSQLString = pstrSQL
             Call connectDB()
-            Call EXEC_DataAdapter()
             dt = New DataTable
-            dt = GetDataTable
+            dt = GetInvoiceListDataTable(pstrSQL, pstrInvoice_Index)
             Return dt
         Catch ex As Exception
             Throw ex
+        Finally
+            Call disconnectDB()
         End Try
     End Function
 
@@ -334,7 +334,7 @@ Public Class Report_Customize_Invoice
                         pstrFilter_serviceCharge_handler = " and ServiceChargeGroup_index ='" & row("ServiceChargeGroup_Index").ToString & "'"
                         objSearch.getServiceHandling(pstrFilter_serviceCharge_handler)
                         dtHandler = objSearch.DataTable
-                        Dim pstrServiceFee_index As String = dtHandler.Rows(0)("ServiceFee_Unit_Index").ToString
+                        Dim pstrServiceFee_index As String = If(dtHandler.Rows.Count > 0, dtHandler.Rows(0)("ServiceFee_Unit_Index").ToString, "")
                         If pstrServiceFee_index = "1" Then
                             row("Charge_Value") = row("Qty")
                         ElseIf pstrServiceFee_index = "2" Then
@@ -445,15 +445,13 @@ Public Class Report_Customize_Invoice
         Try
             pstrSQL = " SELECT  (sum(Discount_Amt)+sum(Deposit_Amt)) as Discount_Amt,Str10"
             pstrSQL = pstrSQL & " FROM    tb_Invoice"
-            pstrSQL = pstrSQL & " WHERE Invoice_Index in  (" & pstrInvoice_Index & ")"
+            pstrSQL = pstrSQL & " WHERE Invoice_Index in  (@Invoice_List)"
             pstrSQL = pstrSQL & " GROUP BY Invoice_Index,Str10"
             pstrSQL = pstrSQL & "  HAVING (sum(Discount_Amt)+sum(Deposit_Amt)) > 0"
-            SetSQLString = pstrSQL
             Call connectDB()
-            Call EXEC_DataAdapter()
             Dim dtTb_Invoice As DataTable
             dtTb_Invoice = New DataTable
-            dtTb_Invoice = GetDataTable
+            dtTb_Invoice = GetInvoiceListDataTable(pstrSQL, pstrInvoice_Index)
 
             Dim dtTempHeader As DataTable = New DataTable
             dtTempHeader.Columns.Add("Discount_Amt", GetType(Double))
@@ -485,15 +483,13 @@ Public Class Report_Customize_Invoice
             pstrSQL = pstrSQL & "         ,sum(Amount) as Amount, sum(AmountItem) as AmountItem,sum(Discount_Amt) as Discount_Amt"
             pstrSQL = pstrSQL & "         ,UnitPrice,Invoice_No "
             pstrSQL = pstrSQL & " FROM    VIEW_RPT_InvoiceDraftDebitNote"
-            pstrSQL = pstrSQL & " WHERE  Invoice_Index in  (" & pstrInvoice_Index & ")"
+            pstrSQL = pstrSQL & " WHERE  Invoice_Index in  (@Invoice_List)"
             pstrSQL = pstrSQL & " GROUP BY Company_Name, Customer_Name, ServiceCharge_Index, Service_Charge_desc, ServiceChargeGroup_Index,  ServiceChargeGroup_desc"
             pstrSQL = pstrSQL & "         ,UnitPrice,Invoice_No "
-            SetSQLString = pstrSQL
             Call connectDB()
-            Call EXEC_DataAdapter()
             Dim dtTemp As DataTable
             dtTemp = New DataTable
-            dtTemp = GetDataTable
+            dtTemp = GetInvoiceListDataTable(pstrSQL, pstrInvoice_Index)
 
             ii = 0
             pstrFilter = ""
@@ -692,6 +688,24 @@ Public Class Report_Customize_Invoice
             .CommandText = pstrSQL
             .Parameters.Clear()
             .Parameters.Add("@Invoice_Index", SqlDbType.VarChar).Value = If(pstrInvoice_Index, "")
+        End With
+        DataAdapter.SelectCommand = SQLServerCommand
+        DataAdapter.Fill(dtResult)
+        Return dtResult
+    End Function
+
+    Private Function GetInvoiceListDataTable(ByVal pstrSQL As String, ByVal pstrInvoice_Index As String) As DataTable
+        Dim dtResult As New DataTable
+        Dim pstrNames As New List(Of String)
+        SQLServerCommand.Parameters.Clear()
+        For Each pstrItem As String In If(pstrInvoice_Index, "").Split(","c)
+            Dim pstrName As String = "@Invoice_Index" & pstrNames.Count
+            SQLServerCommand.Parameters.Add(pstrName, SqlDbType.VarChar, 100).Value = pstrItem.Trim().Trim("'"c)
+            pstrNames.Add(pstrName)
+        Next
+        With SQLServerCommand
+            .Connection = Connection
+            .CommandText = pstrSQL.Replace("@Invoice_List", String.Join(",", pstrNames.ToArray()))
         End With
         DataAdapter.SelectCommand = SQLServerCommand
         DataAdapter.Fill(dtResult)

@@ -328,8 +328,8 @@ Public Class SvTransaction
             disconnectDB()
         End Try
         ' Reached only when Rollback raised a SqlException after the transaction lost its
-        ' connection. The caller then receives the string "True".
-        Return True
+        ' connection. The caller then receives "".
+        Return ""
     End Function
     ''' <summary>
     ''' Updates the storage fee header, then inserts or updates each storage charge and handling row
@@ -495,18 +495,16 @@ Public Class SvTransaction
                         .Append("     Flo5=@Flo5,")
                         .Append("     update_by=@update_by,")
                         .Append("     update_branch=@update_branch,")
-                        ' ServiceCharge_Index is not in this SET list, so an update keeps the
-                        ' stored value.
+                        .Append("     ServiceCharge_Index=@ServiceCharge_Index,")
                         .Append("     status_id=@status_id ")
                         .Append("           WHERE          Handling_Index = @Handling_Index")
                     End With
                 Else
                     ' Handling rows inserted during an update record update_by and update_branch
-                    ' instead of add_by and add_branch, and are written without
-                    ' ServiceCharge_Index.
+                    ' instead of add_by and add_branch.
                     With sqlStb
-                        .Append(" INSERT INTO svar_Handling(Handling_Index,ServiceGroup_Id,StorageFee_Index,Customer_Index,ProductType_Index,HandlingType_Index,Container_Index,Currency_Index,ServiceFee_Unit_Index,Rate,Minimumrate,Description,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,update_by,update_branch,status_id,Customer_Shipping_Index)")
-                        .Append("      VALUES(@Handling_Index,@ServiceGroup_Id,@StorageFee_Index,@Customer_Index,@ProductType_Index,@HandlingType_Index,@Container_Index,@Currency_Index,@ServiceFee_Unit_Index,@Rate,@Minimumrate,@Description,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@update_by,@update_branch,@status_id,@Customer_Shipping_Index)")
+                        .Append(" INSERT INTO svar_Handling(Handling_Index,ServiceGroup_Id,StorageFee_Index,Customer_Index,ProductType_Index,HandlingType_Index,Container_Index,Currency_Index,ServiceFee_Unit_Index,Rate,Minimumrate,Description,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,update_by,update_branch,status_id,Customer_Shipping_Index,ServiceCharge_Index)")
+                        .Append("      VALUES(@Handling_Index,@ServiceGroup_Id,@StorageFee_Index,@Customer_Index,@ProductType_Index,@HandlingType_Index,@Container_Index,@Currency_Index,@ServiceFee_Unit_Index,@Rate,@Minimumrate,@Description,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@update_by,@update_branch,@status_id,@Customer_Shipping_Index,@ServiceCharge_Index)")
                     End With
                 End If
                 With SQLServerCommand.Parameters
@@ -537,6 +535,7 @@ Public Class SvTransaction
                     .Add("@update_by", SqlDbType.VarChar, 50).Value = W_Module.WV_UserName
                     .Add("@update_branch", SqlDbType.Int, 10).Value = W_Module.WV_Branch_ID
                     .Add("@status_id", SqlDbType.Int, 10).Value = 0
+                    .Add("@ServiceCharge_Index", SqlDbType.VarChar, 100).Value = _objItemHandling.ServiceCharge_Index
                 End With
                 SetSQLString = sqlStb.ToString
                 SetCommandType = enuCommandType.Content
@@ -820,6 +819,8 @@ Public Class SvTransaction
                 Return ""
             ' No delete is run for any other delete type, and "" is returned.
             Case Else
+                sqlTrans.Rollback()
+                disconnectDB()
                 Return ""
         End Select
 

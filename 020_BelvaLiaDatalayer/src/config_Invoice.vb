@@ -84,6 +84,7 @@ Public Class config_Invoice
             _USE_INVOICE_TAB_STOREDCHARGE = getConfig_Key_USE("USE_INVOICE_TAB_STOREDCHARGE")
 
             _USE_SERVICECHARGE_HANDLING = getConfig_Key_USE("USE_SERVICECHARGE_HANDLING")
+            Return True
 
 
         Catch ex As Exception

@@ -324,12 +324,12 @@ Public Class ms_LocationServiceCharge
         Dim strSQL As String = " "
         Dim dbAutonumber As New WMS_STD_Formula.Sy_AutoNumber
         Try
-            strSQL = " INSERT INTO ms_LocationServiceCharge(LocationServiceCharge_Index,ServiceCharge_Index,Location_Index,Customer_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_date,add_branch,Status_Id)  " & _
-                     "     VALUES(@LocationServiceCharge_Index,@ServiceCharge_Index,@Location_Index,@Customer_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,getdate(),@add_branch,@Status_Id)"
+            strSQL = " UPDATE ms_LocationServiceCharge SET ServiceCharge_Index=@ServiceCharge_Index,Location_Index=@Location_Index,Customer_Index=@Customer_Index,Str1=@Str1,Str2=@Str2,Str3=@Str3,Str4=@Str4,Str5=@Str5,Flo1=@Flo1,Flo2=@Flo2,Flo3=@Flo3,Flo4=@Flo4,Flo5=@Flo5  " & _
+                     "     WHERE LocationServiceCharge_Index=@LocationServiceCharge_Index"
 
             With SQLServerCommand.Parameters
                 .Clear()
-                .Add(New SqlParameter("@LocationServiceCharge_Index", SqlDbType.VarChar, 13)).Value = dbAutonumber.getSys_Value("LocationServiceCharge_Index")
+                .Add(New SqlParameter("@LocationServiceCharge_Index", SqlDbType.VarChar, 13)).Value = _LocationServiceCharge_Index
                 .Add(New SqlParameter("@ServiceCharge_Index", SqlDbType.VarChar, 13)).Value = _ServiceCharge_Index
                 .Add(New SqlParameter("@Location_Index", SqlDbType.VarChar, 13)).Value = _Location_Index
                 .Add(New SqlParameter("@Customer_Index", SqlDbType.VarChar, 13)).Value = _Customer_Index

@@ -1383,6 +1383,8 @@ Public Class svar_Handling
             End Select
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Function
 

@@ -206,7 +206,7 @@ Public Class svar_ServiceChargeGroup
 
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@ServiceCharge_Index", SqlDbType.VarChar, 20).Value = pstrServiceCharge_Index
-            SQLServerCommand.Parameters.Add("@Description", SqlDbType.VarChar, 50).Value = pstrDescription
+            SQLServerCommand.Parameters.Add("@Description", SqlDbType.NVarChar, 500).Value = pstrDescription
             SQLServerCommand.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 50).Value = pstrCustomer_Index
 
             Me.SetSQLString = tSQLstring
@@ -361,6 +361,8 @@ Public Class svar_ServiceChargeGroup
                     "    ServiceCharge_Index=@ServiceCharge_Index, " & _
                     "    Customer_Index=@Customer_Index, " & _
                     "    Description=@Description, " & _
+                    "    update_by=@update_by, " & _
+                    "    update_date=getdate(), " & _
                     "    update_branch=@update_branch, " & _
                     "    status_id=@status_id,  " & _
                     "    IsActiveGroup=@IsActiveGroup        " & _

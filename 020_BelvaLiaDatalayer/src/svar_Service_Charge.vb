@@ -322,6 +322,9 @@ Public Class svar_Service_Charge
                "  FROM       svar_Service_Charge where ServiceCharge_Index ='" & Replace(_Index, "'", "''") & "' And Status_id <> -1"
                 strSQL_Search = pFilterValue
             Else
+                strSQL = "SELECT     *  " & _
+               "  FROM       svar_Service_Charge where ServiceCharge_Index ='" & Replace(_Index, "'", "''") & "' And Status_id <> -1"
+                strSQL_Search = pFilterValue
             End If
             SetSQLString = strSQL & strSQL_Search
 
@@ -398,6 +401,9 @@ Public Class svar_Service_Charge
                "  FROM       svar_Service_Charge  where status_id <> -1 "
                 strSQL_Search = pFilterValue
             Else
+                strSQL = " SELECT     *  " & _
+               "  FROM       svar_Service_Charge  where status_id <> -1 "
+                strSQL_Search = pFilterValue
             End If
 
             If pFilterValue = "" Then

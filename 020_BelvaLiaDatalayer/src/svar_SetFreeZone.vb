@@ -268,7 +268,7 @@ Public Class svar_SetFreeZone
                     .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = WMS_STD_Formula.W_Module.WV_UserName
                     .Add(New SqlParameter("@add_branch", SqlDbType.Int, 10)).Value = WMS_STD_Formula.W_Module.WV_Branch_ID
 
-                    .Add(New SqlParameter("@status_id", SqlDbType.Int, 10)).Value = 1
+                    .Add(New SqlParameter("@status_id", SqlDbType.Int, 10)).Value = 0
 
                 End With
                 Me.SetSQLString = vSQLCommand

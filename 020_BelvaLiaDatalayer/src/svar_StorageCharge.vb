@@ -921,7 +921,6 @@ Public Class svar_StorageCharge
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -940,7 +939,6 @@ Public Class svar_StorageCharge
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -1218,10 +1216,14 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "												and   MMI.Process_Id = 1)"
         strSQL = strSQL & "	)xxx"
 
-        SetSQLString = strSQL & pstrWhere
-        connectDB()
-        EXEC_DataAdapter()
-        _dataTable = GetDataTable
+        Try
+            SetSQLString = strSQL & pstrWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable
+        Finally
+            disconnectDB()
+        End Try
     End Sub
     Public Sub getSkuLoadCharge(ByVal pstrWhere As String)
         Dim strSQL As String = ""
@@ -1291,30 +1293,42 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "												and   MMI.Process_Id = 2)"
         strSQL = strSQL & "	)xxx"
 
-        SetSQLString = strSQL & pstrWhere
-        connectDB()
-        EXEC_DataAdapter()
-        _dataTable = GetDataTable
+        Try
+            SetSQLString = strSQL & pstrWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable
+        Finally
+            disconnectDB()
+        End Try
     End Sub
 
     Public Sub getSkuPackingCharge(ByVal pstrWhere As String)
         Dim strSQL As String = ""
         strSQL = " select * FROM VIEW_ChargePacking  "
 
-        SetSQLString = strSQL & pstrWhere
-        connectDB()
-        EXEC_DataAdapter()
-        _dataTable = GetDataTable
+        Try
+            SetSQLString = strSQL & pstrWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable
+        Finally
+            disconnectDB()
+        End Try
     End Sub
 
     Public Sub getSkuStorageCharge(ByVal pstrWhere As String)
         Dim strSQL As String = ""
         strSQL = " select * FROM VIEW_ChargeStorage  "
 
-        SetSQLString = strSQL & pstrWhere
-        connectDB()
-        EXEC_DataAdapter()
-        _dataTable = GetDataTable
+        Try
+            SetSQLString = strSQL & pstrWhere
+            connectDB()
+            EXEC_DataAdapter()
+            _dataTable = GetDataTable
+        Finally
+            disconnectDB()
+        End Try
     End Sub
 
     Public Sub getLoadChargeOrder(ByVal Customer_Index As String, ByVal Order_No As String, ByVal _RefNo1 As String, ByVal Order_RefNo2 As String, ByVal strDate As String, ByVal Charge_Status As Integer, ByVal ServiceCharge_Index As String)

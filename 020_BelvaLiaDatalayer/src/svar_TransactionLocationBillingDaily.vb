@@ -526,7 +526,7 @@ Public Class svar_TransactionLocationBillingDaily
                     strSQL &= " FROM		svar_DailyBalance svdb inner join"
                     strSQL &= "	tb_Order O ON O.Order_Index = svdb.Order_Index inner join"
                     strSQL &= "	ms_Customer M ON M.Customer_Index = svdb.Customer_Index"
-                    strSQL &= " WHERE O.Status = 2  " & pstrCondition & " AND O.Order_Date Between '" & bdate.ToString("yyyy/MM/dd") & "' AND '" & edate.ToString("yyyy/MM/dd") & "'"
+                    strSQL &= " WHERE O.Status = 2  " & pstrCondition & " AND O.Order_Date Between '" & bdate.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & edate.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     strSQL &= " GROUP BY	svdb.Customer_Index,M.Customer_Id,M.Customer_Name,O.Order_Index,O.Order_No,O.Order_Date,O.Ref_No1"
 
                     If boolNoCharge = True Then
@@ -1003,7 +1003,7 @@ Public Class svar_TransactionLocationBillingDaily
             strSQL = ""
             strSQL &= " declare @add_date as smalldatetime"
             strSQL &= " declare @Customer_Index as varchar(13)"
-            strSQL &= " set @add_date = '" & CDate(drRow("add_date")).ToString("yyyy/MM/dd") & "'"
+            strSQL &= " set @add_date = '" & CDate(drRow("add_date")).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             strSQL &= " set @Customer_Index =  '" & Replace(drRow("Customer_index").ToString, "'", "''") & "' "
             strSQL &= " SELECT sum(Total_Qty_OverflowAll)-sum(Total_Qty_OverflowNO) as Total_Qty_Overflow"
             strSQL &= "		,sum(Weight_OverflowAll)-sum(Weight_OverflowNO) as Weight_Overflow"
@@ -1515,6 +1515,7 @@ Public Class svar_TransactionLocationBillingDaily
         End Try
     End Function
     Public Function getTableFromReader(ByVal strSQL As String) As DataTable
+        Dim drd As System.Data.SqlClient.SqlDataReader = Nothing
         Try
             Dim dtb As New DataTable
             connectDB()
@@ -1523,7 +1524,6 @@ Public Class svar_TransactionLocationBillingDaily
             SetCommandType = DBType_SQLServer.enuCommandType.Text
             EXEC_Command()
 
-            Dim drd As System.Data.SqlClient.SqlDataReader = Nothing
             drd = GetDataReader()
             dtb.Load(drd)
             drd.Close()   'ไม่ปิดข้อมูลตัวนี้จะค้าง'
@@ -1532,6 +1532,9 @@ Public Class svar_TransactionLocationBillingDaily
             Return dtb
         Catch ex As Exception
             Throw ex
+        Finally
+            If drd IsNot Nothing Then drd.Close()
+            disconnectDB()
         End Try
     End Function
 End Class

@@ -723,7 +723,7 @@ Public Class tb_Invoice_Payment
             strSQL = " select count(*) from tb_Invoice_Payment where Payment_No = @Payment_No  "
 
             Me.SQLServerCommand.Parameters.Clear()
-            Me.SQLServerCommand.Parameters.Add("@Payment_No", SqlDbType.VarChar, 13).Value = Payment_No
+            Me.SQLServerCommand.Parameters.Add("@Payment_No", SqlDbType.VarChar, 100).Value = Payment_No
 
             Me.SetSQLString = strSQL
             Me.SetCommandType = 1

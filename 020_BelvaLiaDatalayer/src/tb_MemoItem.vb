@@ -462,7 +462,7 @@ Public Class tb_MemoItem
 
 #Region " Select Command "
     ''' <summary>
-    ''' Reads every row whose status_id is 0. Rows marked -1 by Delete are left out.
+    ''' Reads every row whose status_id is not -1. Rows marked -1 by Delete are left out.
     ''' </summary>
     Public Sub GetAllAsDataTable()
         '-- Declare variable
@@ -471,12 +471,14 @@ Public Class tb_MemoItem
         ' disconnectDB runs in Finally, so the connection is closed whether the query succeeds or
         ' fails.
         Try
+            '-- Clear Data
+            _dataTable = Nothing
             '-- Check Status if deleted
             cmdStr = " SELECT " & _
                         "    * " & _
                         " FROM tb_MemoItem " & _
                         " WHERE " & _
-                        "   status_id = 0 "
+                        "   status_id <> -1 "
 
             '-- Create Command SQL
             SetSQLString = cmdStr
@@ -489,8 +491,6 @@ Public Class tb_MemoItem
         Catch ex As Exception
             Throw ex
         Finally
-            '-- Clear Data
-            _dataTable = Nothing
             '-- Close connection
             disconnectDB()
         End Try
@@ -777,7 +777,7 @@ Public Class tb_MemoItem
 #Region " Delete Command "
     ''' <summary>
     ''' Marks the row deleted by setting status_id to -1. The row stays in the table, and
-    ''' GetAllAsDataTable no longer returns it because it reads status 0 only.
+    ''' GetAllAsDataTable no longer returns it because it skips status -1.
     ''' </summary>
     Public Sub Delete()
         '-- Declare variable

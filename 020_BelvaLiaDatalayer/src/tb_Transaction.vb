@@ -1227,8 +1227,8 @@ Public Class tb_Transaction
     Public Sub Insert()
         Dim sql As String = " "
         Try
-            sql = " INSERT INTO tb_Transaction(Transaction_Index,Transaction_Id,Customer_Index,Order_Index,Order_date,OrderItem_Index,Product_Index,ProductType_Index,DocumentType_Index,Description,ItemDefinition_Index,Sku_Index,Lot_No,PLot,ItemStatus_Index,New_ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Location_Alias_To,Location_Alias_From,Qty_In,Weight_In,Volume_In,Qty_Out,Weight_Out,Volume_Out,Qty_Sku_Bal,Weight_Sku_Bal,Volume_Sku_Bal,Qty_PLot_Bal,Weight_PLot_Bal,Volume_PLot_Bal,Qty_ItemStatus_Bal,Weight_ItemStatus_Bal,Volume_ItemStatus_Bal,Move_Qty,Qty_Variance,add_by,add_date,add_branch,update_by,update_date,update_branch,Referent_1,Referent_2)" & _
-              "       VALUES(@Transaction_Index,@Transaction_Id,@Customer_Index,@Order_Index,@Order_date,@OrderItem_Index,@Product_Index,@ProductType_Index,@DocumentType_Index,@Description,@ItemDefinition_Index,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@New_ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Location_Alias_To,@Location_Alias_From,@Qty_In,@Weight_In,@Volume_In,@Qty_Out,@Weight_Out,@Volume_Out,@Qty_Sku_Bal,@Weight_Sku_Bal,@Volume_Sku_Bal,@Qty_PLot_Bal,@Weight_PLot_Bal,@Volume_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_ItemStatus_Bal,@Volume_ItemStatus_Bal,@Move_Qty,@Qty_Variance,@add_by,@add_date,@add_branch,@update_by,@update_date,@update_branch,@Referent_1,@Referent_2)"
+            sql = " INSERT INTO tb_Transaction(Transaction_Index,Transaction_Id,Customer_Index,Order_Index,Order_date,OrderItem_Index,Product_Index,ProductType_Index,DocumentType_Index,Description,ItemDefinition_Index,Sku_Index,Lot_No,PLot,ItemStatus_Index,New_ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Location_Alias_To,Location_Alias_From,Qty_In,Weight_In,Volume_In,Qty_Out,Weight_Out,Volume_Out,Qty_Sku_Bal,Weight_Sku_Bal,Volume_Sku_Bal,Qty_PLot_Bal,Weight_PLot_Bal,Volume_PLot_Bal,Qty_ItemStatus_Bal,Weight_ItemStatus_Bal,Volume_ItemStatus_Bal,Move_Qty,Qty_Variance,add_by,add_date,add_branch,update_by,update_date,update_branch,Referent_1,Referent_2,Qty_Item_In,Qty_Item_Out,Qty_Item_Bal,OrderItem_Price_In,OrderItem_Price_Out,OrderItem_Price_Bal)" & _
+              "       VALUES(@Transaction_Index,@Transaction_Id,@Customer_Index,@Order_Index,@Order_date,@OrderItem_Index,@Product_Index,@ProductType_Index,@DocumentType_Index,@Description,@ItemDefinition_Index,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@New_ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Location_Alias_To,@Location_Alias_From,@Qty_In,@Weight_In,@Volume_In,@Qty_Out,@Weight_Out,@Volume_Out,@Qty_Sku_Bal,@Weight_Sku_Bal,@Volume_Sku_Bal,@Qty_PLot_Bal,@Weight_PLot_Bal,@Volume_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_ItemStatus_Bal,@Volume_ItemStatus_Bal,@Move_Qty,@Qty_Variance,@add_by,@add_date,@add_branch,@update_by,@update_date,@update_branch,@Referent_1,@Referent_2,@Qty_Item_In,@Qty_Item_Out,@Qty_Item_Bal,@OrderItem_Price_In,@OrderItem_Price_Out,@OrderItem_Price_Bal)"
 
             With SQLServerCommand
                 .Parameters.Clear()
@@ -1280,6 +1280,12 @@ Public Class tb_Transaction
                 .Parameters.Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Parameters.Add("@Referent_1", SqlDbType.VarChar, 100).Value = _Referent_1
                 .Parameters.Add("@Referent_2", SqlDbType.VarChar, 100).Value = _Referent_2
+                .Parameters.Add("@Qty_Item_In", SqlDbType.Float, 15).Value = _ItemQty_In
+                .Parameters.Add("@Qty_Item_Out", SqlDbType.Float, 15).Value = _ItemQty_Out
+                .Parameters.Add("@Qty_Item_Bal", SqlDbType.Float, 15).Value = _ItemQty_Bal
+                .Parameters.Add("@OrderItem_Price_In", SqlDbType.Float, 15).Value = _OrderItem_Price_In
+                .Parameters.Add("@OrderItem_Price_Out", SqlDbType.Float, 15).Value = _OrderItem_Price_Out
+                .Parameters.Add("@OrderItem_Price_Bal", SqlDbType.Float, 15).Value = _OrderItem_Price_Bal
             End With
 
             SetSQLString = sql
@@ -1700,10 +1706,16 @@ Public Class tb_Transaction
         Try
             connectDB()
             sql.Append(" SELECT Count(*) FROM      svar_StorageCharge WHERE Customer_Index ='" & strCustomer_Index & "' AND ProductType_Index='" & strProductType_Index & "' AND status_id <> -1 ")
-            SetCommandType = enuCommandType.StoredProcedure
-            SetEXEC_TYPE = EXEC.NonQuery
+            SetSQLString = sql.ToString
+            SetCommandType = enuCommandType.TEXT
+            SetEXEC_TYPE = EXEC.Scalar
             connectDB()
             EXEC_Command()
+            _scalarOutput = GetScalarOutput
+            If _scalarOutput Is Nothing OrElse _scalarOutput.Trim = "0" OrElse _scalarOutput.Trim = "" Then
+                Return False
+            End If
+            Return True
         Catch ex As Exception
             Throw ex
         Finally

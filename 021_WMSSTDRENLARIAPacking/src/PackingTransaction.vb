@@ -263,7 +263,7 @@ Public Class PackingTransaction
             _auditLog.Document_Index = _objHeader.Packing_Index
             _auditLog.Document_No = _objHeader.Packing_No
             _auditLog.Ref_No1 = _objHeader.Ref_No1
-            _auditLog.Ref_No1 = _objHeader.Ref_No2
+            _auditLog.Ref_No2 = _objHeader.Ref_No2
             ' The audit entry is written before Commit, so an error while logging rolls back the
             ' header, items and work times together.
             _auditLog.Insert(Sy_Audit_Log.Log_Type.Create_Packing)
@@ -536,7 +536,8 @@ Public Class PackingTransaction
         Catch ex As System.Exception
             sqlTran.Rollback()
             Throw ex
-
+        Finally
+            Me.disconnectDB()
         End Try
     End Function
 

@@ -348,12 +348,12 @@ Partial Public Class frmPacking
             _packing_worktime.getPacking_WorkTime(Packing_WorkTime_Index)
             dt = _packing_worktime.DataTable
             Dim hasCostTime As Integer
-            If (dtHD.Rows(0).Item("Cost_Time_Total").ToString = "" OrElse dtHD.Rows(0).Item("Cost_Time_Total").ToString = "0") Then
+            If (dtHD.Rows.Count = 0 OrElse dtHD.Rows(0).Item("Cost_Time_Total").ToString = "" OrElse dtHD.Rows(0).Item("Cost_Time_Total").ToString = "0") Then
                 hasCostTime = 0
             Else
                 hasCostTime = 1
             End If
-            If (hasCostTime = 1) Then
+            If (hasCostTime = 1 AndAlso chkServiceRate.Checked) Then
                 rbtTime.Checked = True
             End If
 

@@ -43,12 +43,12 @@ Partial Public Class frmPacking
                         _Domain = New PackingTransaction(PackingTransaction.enuOperation_Type.DELETE, _PackingItem_Index, _PackingItem_ID)
                         _Msg = _Domain.SaveData
                         _Domain = Nothing
-                        ' The row leaves the grid whatever SaveData returned. A non-empty result
-                        ' shows message 1 and an empty result shows message 2.
-                        grdItem.Rows.RemoveAt(grdItem.CurrentRow.Index)
-                        grdItem.Refresh()
-                        grdItem.Update()
+                        ' Only a non-empty result takes the row off the grid and shows message 1.
+                        ' An empty result leaves the row and shows message 2.
                         If Not _Msg = "" Then
+                            grdItem.Rows.RemoveAt(grdItem.CurrentRow.Index)
+                            grdItem.Refresh()
+                            grdItem.Update()
                             W_Language.W_MSG_Information_ByIndex(1)
                             Exit Sub
                         Else
@@ -325,10 +325,8 @@ Partial Public Class frmPacking
                         count = ListPW_Index.Count
                         For i = 0 To 2
 
-                            ' Only a time box reading exactly "0" skips its round. A blank box is
-                            ' not skipped: CDbl of empty text throws below, and the save ends at
-                            ' the error message without sending anything.
-                            If _TimeWork(i).Text = "0" = True OrElse _TimeWork(i).Text Is Nothing = True Then
+                            ' A time box reading exactly "0" or left blank skips its round.
+                            If _TimeWork(i).Text = "0" = True OrElse Trim(_TimeWork(i).Text) = "" Then
                             Else
 
                                 _DomainWT = New tb_Packing_WorkTime
@@ -346,10 +344,10 @@ Partial Public Class frmPacking
 
                                 Else
 
-                                    ' ListPW_Index is read at the round number i. count only
-                                    ' limits how many of those reads happen.
+                                    ' ListPW_Index is read in order, one stored index per saved
+                                    ' round. count tracks how many remain.
+                                    _DomainWT.Packing_WorkTime_Index = ListPW_Index(ListPW_Index.Count - count).ToString
                                     count = count - 1
-                                    _DomainWT.Packing_WorkTime_Index = ListPW_Index(i).ToString
 
                                 End If
 
@@ -449,8 +447,13 @@ Partial Public Class frmPacking
                             Case enuOperation_Type.UPDATE
                                 '--- Update
                                 _Mothed = New PackingTransaction(PackingTransaction.enuOperation_Type.UPDATE, _Domain, _PackingItem, _ListPWT)
-                                Me._Packing_Index = _Mothed.SaveData
+                                Dim _Result As String = _Mothed.SaveData
                                 _Mothed = Nothing
+                                If _Result = "" Then
+                                    W_Language.W_MSG_Information_ByIndex(2)
+                                    Exit Sub
+                                End If
+                                Me._Packing_Index = _Result
                         End Select
 
                         ' SaveData returns the packing index, and an empty result means nothing

@@ -244,61 +244,58 @@ Partial Public Class frmPackingToOrder
 
     Private Function CheckInputItem() As String
         Dim Old As Integer = 0
-        ' Each row is compared only with the row right after it, so duplicates that are not next
-        ' to each other are not caught. The last grid row is left out of the range, and the loop
-        ' returns "" once there is no next row to compare.
+        ' Each row is compared with every row after it. The last grid row is left out of the
+        ' range.
         For x As Integer = 0 To grdOrderItem.Rows.Count - 2
-            Dim Current_Index As Integer = x
-            Old = x + 1
-            If Old > grdOrderItem.Rows.Count - 2 Then
-                Return ""
-            End If
-            Dim Current_Value As String = ""
-            Dim Old_Value As String = ""
-            Dim Old_Plot As String = ""
-            Dim Current_Plot As String = ""
-            Dim Old_SkuIndex As String = ""
-            Dim Current_SkuIndex As String = ""
+            For Old = x + 1 To grdOrderItem.Rows.Count - 2
+                Dim Current_Index As Integer = x
+                Dim Current_Value As String = ""
+                Dim Old_Value As String = ""
+                Dim Old_Plot As String = ""
+                Dim Current_Plot As String = ""
+                Dim Old_SkuIndex As String = ""
+                Dim Current_SkuIndex As String = ""
 
-            Dim C_Status As String = ""
-            Dim O_Status As String = ""
-            With grdOrderItem
-                If .Rows(Current_Index).Cells("cbo_ItemStatus").Value IsNot Nothing Then
-                    C_Status = .Rows(Current_Index).Cells("cbo_ItemStatus").Value.ToString
+                Dim C_Status As String = ""
+                Dim O_Status As String = ""
+                With grdOrderItem
+                    If .Rows(Current_Index).Cells("cbo_ItemStatus").Value IsNot Nothing Then
+                        C_Status = .Rows(Current_Index).Cells("cbo_ItemStatus").Value.ToString
+                    End If
+
+                    If .Rows(Current_Index).Cells("col_SKU_Index").Value IsNot Nothing Then
+                        Current_SkuIndex = .Rows(Current_Index).Cells("col_SKU_Index").Value.ToString
+                    End If
+                    If .Rows(Current_Index).Cells("col_Plot").Value IsNot Nothing Then
+                        Current_Plot = .Rows(Current_Index).Cells("col_Plot").Value.ToString
+                    End If
+
+                    If .Rows(Old).Cells("cbo_ItemStatus").Value IsNot Nothing Then
+                        O_Status = .Rows(Old).Cells("cbo_ItemStatus").Value.ToString
+                    End If
+
+                    If .Rows(Old).Cells("col_SKU_Index").Value IsNot Nothing Then
+                        Old_SkuIndex = .Rows(Old).Cells("col_SKU_Index").Value.ToString
+                    End If
+                    If .Rows(Old).Cells("col_Plot").Value IsNot Nothing Then
+                        Old_Plot = .Rows(Old).Cells("col_Plot").Value.ToString
+                    End If
+
+
+                End With
+                ' A row's key is its SKU index, lot and status joined as text. Empty cells count as
+                ' "", so two rows left fully blank give equal keys and are reported as a duplicate.
+                Current_Value = Current_SkuIndex + Current_Plot + C_Status
+                Old_Value = Old_SkuIndex + Old_Plot + O_Status
+
+                If Current_Value = Old_Value Then
+                    MessageBox.Show("รายการสินค้าที่รับเข้าซ้ำกัน กรุณาตรวจสอบข้อมูลอีกครั้ง ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                    ' The caller gets the repeated key, or "" when no pair matches. The
+                    ' warning is shown before this return, at most once per call.
+                    Return Old_Value
                 End If
-
-                If .Rows(Current_Index).Cells("col_SKU_Index").Value IsNot Nothing Then
-                    Current_SkuIndex = .Rows(Current_Index).Cells("col_SKU_Index").Value.ToString
-                End If
-                If .Rows(Current_Index).Cells("col_Plot").Value IsNot Nothing Then
-                    Current_Plot = .Rows(Current_Index).Cells("col_Plot").Value.ToString
-                End If
-
-                If .Rows(Old).Cells("cbo_ItemStatus").Value IsNot Nothing Then
-                    O_Status = .Rows(Old).Cells("cbo_ItemStatus").Value.ToString
-                End If
-
-                If .Rows(Old).Cells("col_SKU_Index").Value IsNot Nothing Then
-                    Old_SkuIndex = .Rows(Old).Cells("col_SKU_Index").Value.ToString
-                End If
-                If .Rows(Old).Cells("col_Plot").Value IsNot Nothing Then
-                    Old_Plot = .Rows(Old).Cells("col_Plot").Value.ToString
-                End If
-
-
-            End With
-            ' A row's key is its SKU index, lot and status joined as text. Empty cells count as
-            ' "", so two rows left fully blank give equal keys and are reported as a duplicate.
-            Current_Value = Current_SkuIndex + Current_Plot + C_Status
-            Old_Value = Old_SkuIndex + Old_Plot + O_Status
-
-            If Current_Value = Old_Value Then
-                MessageBox.Show("รายการสินค้าที่รับเข้าซ้ำกัน กรุณาตรวจสอบข้อมูลอีกครั้ง ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-
-                ' The caller gets the repeated key, or "" when no adjacent pair matches. The
-                ' warning is shown before this return, at most once per call.
-                Return Old_Value
-            End If
+            Next
         Next
         Return ""
     End Function
@@ -318,22 +315,21 @@ Partial Public Class frmPackingToOrder
                 Dim C_chk_Mfg_Date As Boolean = Convert.ToBoolean(.Rows(iRow).Cells("chk_Mfg_Date").Value.ToString)
                 Dim C_chkExp_Date As Boolean = Convert.ToBoolean(.Rows(iRow).Cells("chkExp_Date").Value.ToString)
 
-                ' The manufacture date is always parsed, even in the branches that then overwrite
-                ' it.
-                Dim Mfg_date As Date = Convert.ToDateTime(.Rows(iRow).Cells("col_Mfg_Date").Value.ToString)
+                ' Each date is parsed only in the branch that uses it.
                 ' Mfg ticked and Exp unticked means expiry is worked out from the manufacture
                 ' date. Mfg unticked and Exp ticked means manufacture is worked out from the
                 ' expiry date. With neither ticked, both dates come from the order date. With both
                 ' ticked, neither cell is changed.
                 If C_chk_Mfg_Date = True And C_chkExp_Date = False Then
+                    Dim Mfg_date As Date = Convert.ToDateTime(.Rows(iRow).Cells("col_Mfg_Date").Value.ToString)
                     Dim Date_Result As Date = CalDate.getExpDate_With_MfgDate(Sku, Mfg_date)
                     ' Dates go back into the grid as day/month/year text, so a cell later read by
                     ' Convert.ToDateTime is parsed under the current culture's date rules.
                     .Rows(iRow).Cells("col_Exp_date").Value = Format(Date_Result, "dd/MM/yyyy").ToString
 
                 Else
-                    Dim Exp_date As Date = Convert.ToDateTime(.Rows(iRow).Cells("col_Exp_Date").Value.ToString)
                     If C_chk_Mfg_Date = False And C_chkExp_Date = True Then
+                        Dim Exp_date As Date = Convert.ToDateTime(.Rows(iRow).Cells("col_Exp_Date").Value.ToString)
                         Dim Date_Result As Date = CalDate.getMfgDate_With_ExpDate(Sku, Exp_date)
                         .Rows(iRow).Cells("col_Mfg_Date").Value = Format(Date_Result, "dd/MM/yyyy").ToString
                     ElseIf C_chk_Mfg_Date = False And C_chkExp_Date = False Then

@@ -44,8 +44,8 @@ Partial Public Class frmPackingToOrder
                     ' With no match, Sku_Index stays empty, so the package step below is skipped
                     ' and cbo_Receive_Package keeps its previous value.
                     .Rows(RowIndex).Cells("col_SKU_Index").Value = ""
-                    .Rows(RowIndex).Cells("SKU_Description").Value = ""
-                    .Rows(RowIndex).Cells("Product_Name_th").Value = ""
+                    .Rows(RowIndex).Cells("col_SKU_Description").Value = ""
+                    .Rows(RowIndex).Cells("col_ProductName_th").Value = ""
 
                     .Rows(RowIndex).Cells("col_SKU_Package").Value = ""
                     .Rows(RowIndex).Cells("col_SKU_Package").Tag = ""
@@ -292,8 +292,8 @@ Partial Public Class frmPackingToOrder
                     .Rows(i).Cells("col_Serial_No").Value = objData_Table.Rows(i)("Serial_No").ToString()
 
                     ' Counter holds -9 only while this row's check and date cells are written and
-                    ' goes back to 0 at the next step. If CDate throws on a missing date, the
-                    ' exception leaves Counter at -9.
+                    ' goes back to 0 at the next step. A missing date leaves its date cell
+                    ' empty.
                     Counter = -9
 
                     ' The flags are stored as the strings "True" or "False", the same form that
@@ -303,8 +303,8 @@ Partial Public Class frmPackingToOrder
 
                     ' Dates are shown as day/month/four-digit year. For example, day 5 of month 3
                     ' is shown as 05/03 followed by the year.
-                    .Rows(i).Cells("col_Mfg_Date").Value = Format(CDate(objData_Table.Rows(i)("Mfg_Date")), "dd/MM/yyyy").ToString()
-                    .Rows(i).Cells("col_Exp_Date").Value = Format(CDate(objData_Table.Rows(i)("Exp_Date")), "dd/MM/yyyy").ToString()
+                    .Rows(i).Cells("col_Mfg_Date").Value = If(IsDBNull(objData_Table.Rows(i)("Mfg_Date")), "", Format(CDate(objData_Table.Rows(i)("Mfg_Date")), "dd/MM/yyyy").ToString())
+                    .Rows(i).Cells("col_Exp_Date").Value = If(IsDBNull(objData_Table.Rows(i)("Exp_Date")), "", Format(CDate(objData_Table.Rows(i)("Exp_Date")), "dd/MM/yyyy").ToString())
                     Counter = 0
                     ' The pallet type index is trimmed because the combo column matches cell
                     ' values against PalletType_Index. A padded value would not match any item in

@@ -99,7 +99,7 @@ Partial Public Class frmPackingToOrder
                     End If
 
                     If Not .Rows(index).Cells("col_Pallet_Qty").Tag Is Nothing Then
-                        objOrder_Item.Volume = Val(.Rows(index).Cells("col_Pallet_Qty").Value.ToString())
+                        objOrder_Item.Pallet_Qty = Val(.Rows(index).Cells("col_Pallet_Qty").Value.ToString())
                     End If
 
                     If Not .Rows(index).Cells("col_Plot").Value Is Nothing Then
@@ -158,6 +158,7 @@ Partial Public Class frmPackingToOrder
                 MessageBox.Show("Save Failed")
             End If
         Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
             objOrder_Header.Dispose()
             objOrder_Item.Dispose()
             pItemList = Nothing
@@ -186,9 +187,10 @@ Partial Public Class frmPackingToOrder
 
             End If
 
-            frmPopupPo.Close()
+            frmPopupPo.Dispose()
             Return 1
         Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
             Return -10
         End Try
     End Function
@@ -218,7 +220,7 @@ Partial Public Class frmPackingToOrder
             grdOrderItem.Rows(e.RowIndex).Cells("col_ItemDefinition").Tag = objPopupPro.ItemDefinition_Index
             grdOrderItem.Rows(e.RowIndex).Cells("col_ItemDefinition").Value = objPopupPro.ItemDefinition_Description
 
-            objPopupPro.Close()
+            objPopupPro.Dispose()
 
         ElseIf colName = "btn_SKU_Popup" Then
             If grdOrderItem.Rows(e.RowIndex).Cells("btn_SKU_Popup").Tag <> "NULL" Then
@@ -238,7 +240,7 @@ Partial Public Class frmPackingToOrder
             grdOrderItem.Rows(e.RowIndex).Cells("col_ItemStatus").Tag = objPopupPro.ItemStatus_Index
             grdOrderItem.Rows(e.RowIndex).Cells("col_ItemStatus").Value = objPopupPro.Item_Id
 
-            objPopupPro.Close()
+            objPopupPro.Dispose()
 
         End If
     End Sub
@@ -313,7 +315,7 @@ Partial Public Class frmPackingToOrder
             End If
 
 
-            objPopupCustomer.Close()
+            objPopupCustomer.Dispose()
         Catch ex As Exception
             Throw ex
         End Try
@@ -340,12 +342,12 @@ Partial Public Class frmPackingToOrder
             If (grdOrderItem.SelectedRows.Count > 0) AndAlso grdOrderItem.SelectedRows(0).Index <> grdOrderItem.Rows.Count - 1 Then
                 ' A line with an index is deleted in the database only after Yes, then removed
                 ' from the grid. A line without one is removed from the grid with no prompt.
-                If Not grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value = "" Then
+                If Not grdOrderItem.SelectedRows(0).Cells("col_OrderItem_Index").Value = "" Then
                     If MessageBox.Show("คุณต้องการลบรายการใช่หรือไม่ ", "ยืนยันการลบข้อมูล", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 
 
                         Dim objTransaction As New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Delete)
-                        objTransaction.Delete_OrderItem(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value)
+                        objTransaction.Delete_OrderItem(grdOrderItem.SelectedRows(0).Cells("col_OrderItem_Index").Value)
                         objTransaction = Nothing
                         grdOrderItem.Rows.RemoveAt(grdOrderItem.SelectedRows(0).Index)
 

@@ -368,8 +368,8 @@ Partial Public Class frmPackingToOrder
                 .PLot = ""
             End If
 
-            If grdOrderItem.Rows(RowIndex).Cells("col_Pallet_No").Value IsNot Nothing Then
-                .PalletType_Index = grdOrderItem.Rows(RowIndex).Cells("col_Pallet_No").Value.ToString
+            If grdOrderItem.Rows(RowIndex).Cells("col_Pallet_No").Tag IsNot Nothing Then
+                .PalletType_Index = grdOrderItem.Rows(RowIndex).Cells("col_Pallet_No").Tag.ToString
             Else
                 .PalletType_Index = ""
             End If
@@ -405,9 +405,11 @@ Partial Public Class frmPackingToOrder
                 .Total_Qty = 0
             End If
 
-            ' Total_Qty here is the grid quantity, not multiplied by the package ratio. A row of 5
-            ' packages at ratio 12 stores 5, while the item line stores 60.
-            .Ratio = 1
+            ' Total_Qty is the grid quantity multiplied by the package ratio, as on the item line.
+            Dim objSkuRatio As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.OrderDataLayer)
+            .Ratio = objSkuRatio.getRatio(.Sku_Index, .Package_Index)
+            objSkuRatio = Nothing
+            .Total_Qty = .Qty * .Ratio
             .MixPallet = False
 
 
@@ -494,6 +496,7 @@ Partial Public Class frmPackingToOrder
     ''' </summary>
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Try
+            If grdOrderItem.CurrentRow Is Nothing OrElse grdOrderItem.CurrentRow.IsNewRow Then Exit Sub
             If Not grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value = "" Then
                 Dim ObjOrderTrans As New WMS_STD_RENLARIA_Packing_Datalayer.ml_Packing_Receive_OrderTransaction(WMS_STD_RENLARIA_Packing_Datalayer.ml_Packing_Receive_OrderTransaction.enuOperation_Type.isItemLocation)
                 If Not ObjOrderTrans.isItemLocation(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value) = True Then
@@ -548,15 +551,14 @@ Partial Public Class frmPackingToOrder
                     Exit Function
                 End If
 
-                ' Val returns a Double, and assigning it to an Integer rounds it (banker's
-                ' rounding), so 10.6 becomes 11 and 10.5 becomes 10.
-                Dim i_rowRqty As Integer = Val(grdOrderItem.Rows(i_rowIndex).Cells("col_Plan_Qty").Value.ToString)
+                ' Val returns a Double, and the quantities are compared without rounding.
+                Dim i_rowRqty As Double = Val(grdOrderItem.Rows(i_rowIndex).Cells("col_Plan_Qty").Value.ToString)
                 If grdOrderItem.Rows(i_rowIndex).Cells("col_Qty").Value Is Nothing Then
                     MessageBox.Show(" จำนวนไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Function
                 Else
 
-                    Dim i_rowQty As Integer = Val(grdOrderItem.Rows(i_rowIndex).Cells("col_Qty").Value.ToString)
+                    Dim i_rowQty As Double = Val(grdOrderItem.Rows(i_rowIndex).Cells("col_Qty").Value.ToString)
                     If i_rowRqty < i_rowQty Then
                         MessageBox.Show(" จำนวนไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Function

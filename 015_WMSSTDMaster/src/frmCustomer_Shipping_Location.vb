@@ -56,7 +56,9 @@ Public Class frmCustomer_Shipping_Location
             USE_CUSTOMER_CUSTOMERSHIPPING()
             getComboRoute()
             getComboRegion()
-            getComboSubRoute(cboRoute.SelectedValue.ToString)
+            If cboRoute.SelectedValue IsNot Nothing Then
+                getComboSubRoute(cboRoute.SelectedValue.ToString)
+            End If
             Select Case SaveType
                 Case 0
 
@@ -382,7 +384,7 @@ Public Class frmCustomer_Shipping_Location
                     Else
                         ' An empty first argument marks an insert; the update below passes the
                         ' existing index instead.
-                        Status = oConn.SaveData("", txtCustomer_Shipping_Location_ID.Text, _Customer_Shipping_Index, txtName.Text, txtAddress.Text, City, Province, txtZipcode.Text, txtTel.Text, txtFax.Text, txtMobile.Text, txtEmail.Text, txtRemark.Text, txtCity.Text, txtProvince.Text, txtContact_Person1.Text, txtContact_Person2.Text, txtContact_Person3.Text, vRoute_Index, cboCountry.SelectedValue.ToString, cboSubRoute.SelectedValue.ToString, cboRegion.SelectedValue.ToString)
+                        Status = oConn.SaveData("", txtCustomer_Shipping_Location_ID.Text, _Customer_Shipping_Index, txtName.Text, txtAddress.Text, City, Province, txtZipcode.Text, txtTel.Text, txtFax.Text, txtMobile.Text, txtEmail.Text, txtRemark.Text, txtCity.Text, txtProvince.Text, txtContact_Person1.Text, txtContact_Person2.Text, txtContact_Person3.Text, vRoute_Index, cboCountry.SelectedValue.ToString, Convert.ToString(cboSubRoute.SelectedValue), Convert.ToString(cboRegion.SelectedValue))
                         If Status = True Then
                             ' SaveType is public, so once the form closes it reads 1 only when an
                             ' insert succeeded or the form was opened for editing.
@@ -398,7 +400,7 @@ Public Class frmCustomer_Shipping_Location
                 Case 1
                     Dim oConn As WMS_STD_Master_Datalayer.ms_Customer_Shipping_Location
                     oConn = New WMS_STD_Master_Datalayer.ms_Customer_Shipping_Location(WMS_STD_Master_Datalayer.ms_Customer_Shipping_Location.enuOperation_Type.UPDATE)
-                    Status = oConn.SaveData(_Customer_Shipping_Location_Index, txtCustomer_Shipping_Location_ID.Text, _Customer_Shipping_Index, txtName.Text, txtAddress.Text, City, Province, txtZipcode.Text, txtTel.Text, txtFax.Text, txtMobile.Text, txtEmail.Text, txtRemark.Text, txtCity.Text, txtProvince.Text, txtContact_Person1.Text, txtContact_Person2.Text, txtContact_Person3.Text, vRoute_Index, cboCountry.SelectedValue.ToString, cboSubRoute.SelectedValue.ToString, cboRegion.SelectedValue.ToString)
+                    Status = oConn.SaveData(_Customer_Shipping_Location_Index, txtCustomer_Shipping_Location_ID.Text, _Customer_Shipping_Index, txtName.Text, txtAddress.Text, City, Province, txtZipcode.Text, txtTel.Text, txtFax.Text, txtMobile.Text, txtEmail.Text, txtRemark.Text, txtCity.Text, txtProvince.Text, txtContact_Person1.Text, txtContact_Person2.Text, txtContact_Person3.Text, vRoute_Index, cboCountry.SelectedValue.ToString, Convert.ToString(cboSubRoute.SelectedValue), Convert.ToString(cboRegion.SelectedValue))
                     If Status = True Then
                         W_Language.W_MSG_Information_ByIndex(1)
                         Me.Close()
@@ -576,6 +578,7 @@ Public Class frmCustomer_Shipping_Location
                 txtRoute.Text = _Description
                 txtRoute.Tag = _Index
             End If
+            RoutePopup.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -40,10 +40,12 @@ Public Class frmCustomer_Shipping_Location
             oLanguage = New W_Language(WMS_STD_Formula.W_Module.enmLanguage.TH)
             oLanguage.SwitchLanguage(Me, -10)
             Call Set_cbCity()
-            ' Set_SubCity runs after Set_cbCity, so cboCity starts with every district rather than
-            ' those of one province. The list is filtered only once the province selection
-            ' changes.
+            ' Set_SubCity binds every district, so the province handler runs again to limit the
+            ' districts to the selected province.
             Call Set_SubCity()
+            If cboProvince.SelectedValue IsNot Nothing Then
+                Call cbProvince_SelectedIndexChanged(cboProvince, EventArgs.Empty)
+            End If
             Call AddcbCountry()
             ' Setting Text selects the matching country item and raises
             ' cboCountry_SelectedIndexChanged, which chooses between the combos and the text

@@ -85,7 +85,7 @@ Public Class frmCustomer_Shipping_Location_V2
             ' customer shipping index before showing the form.
             If String.IsNullOrEmpty(_Customer_Shipping_Index) = False Then
                 getCustomer_Shipping()
-                getCustomer_Shipping_day(_Customer_Shipping_Index)
+                getCustomer_Shipping_day(_Customer_Shipping_Location_Index)
             End If
 
 
@@ -443,7 +443,9 @@ Public Class frmCustomer_Shipping_Location_V2
 
             ' Drops the trailing comma from the list of checked day tags, e.g. "X,Y," becomes
             ' "X,Y". That list goes to updateCustomer_Shipping_Location_DayIndex below.
-            strDay = strDay.Substring(0, strDay.Length - 1)
+            If strDay.Length > 0 Then
+                strDay = strDay.Substring(0, strDay.Length - 1)
+            End If
 
 
             'Return [OK / NG]
@@ -763,6 +765,7 @@ Public Class frmCustomer_Shipping_Location_V2
                 txtRoute.Text = strDescription
                 txtRoute.Tag = Route_Index
             End If
+            x.Dispose()
 
 
         Catch ex As Exception

@@ -187,9 +187,10 @@ Public Class frmDistributionCenter
             End Select
         Catch ex As Exception
             W_MSG_Error(ex.Message)
+            Exit Sub
         End Try
-        ' This is reached only after an exception has been reported, or when SaveType is neither 0
-        ' nor 1.
+        ' This is reached only when SaveType is neither 0 nor 1. After an error message the dialog
+        ' stays open.
         Me.Close()
     End Sub
 

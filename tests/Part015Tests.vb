@@ -416,4 +416,45 @@ Public Class Part015MasterDataTests
         End Using
         Assert.Equal({"T015TT|T015 Mister"}, Rows("SELECT title_Id, title_Name FROM ms_Title WHERE title_Name LIKE '%T015 Mister%'"))
     End Sub
+
+    ''' <summary>Distribution centre dialog (basic data) in add mode: the district list holds only the shown province's districts.</summary>
+    <Fact>
+    Public Sub DistributionCentreDialog_NewOffersOnlyTheShownProvincesDistricts()
+        Exec("INSERT INTO ms_Province (Province_index, Province, Province_Id, status_id) VALUES ('T015MPA','T015 Province A','T015PA',0),('T015MPB','T015 Province B','T015PB',0)")
+        Exec("INSERT INTO ms_District (District_Index, District, District_Id, Province_Index, status_id) VALUES ('T015MDA','T015 District A','T015DA','T015MPA',0),('T015MDB','T015 District B','T015DB','T015MPB',0)")
+        Using frm As New frmDistributionCenter
+            Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+            Dim province = Find(Of ComboBox)(frm, "cboProvince").SelectedValue.ToString
+            Dim districts = CType(Find(Of ComboBox)(frm, "cboCity").DataSource, DataTable).Rows.Cast(Of DataRow)
+            Assert.All(districts, Sub(r) Assert.Equal(province, r("Province_index").ToString))
+        End Using
+    End Sub
+
+    ''' <summary>Delivery location dialog (customer shipping location menu): a location with no delivery day ticked is saved.</summary>
+    <Fact>
+    Public Sub DeliveryLocationDialog_SavesALocationWithNoDayTicked()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015MTH','TH','THAILAND',0)")
+        Exec("INSERT INTO ms_Province (Province_index, Province, Province_Id, status_id) VALUES ('T015MPC','T015 Province C','T015PC',0)")
+        Exec("INSERT INTO ms_District (District_Index, District, District_Id, Province_Index, status_id) VALUES ('T015MDC','T015 District C','T015DC','T015MPC',0)")
+        Using frm As New frmCustomer_Shipping_Location_V2
+            ClosingMessages(frm, AddressOf frm.Show)
+            Find(Of TextBox)(frm, "txtCustomer_Shipping_Location_ID").Text = "T015MLOC"
+            Find(Of TextBox)(frm, "txtName").Text = "No day"
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Assert.Equal({"No day|"}, Rows("SELECT Shipping_Location_Name, DayIndex FROM ms_Customer_Shipping_Location WHERE Customer_Shipping_Location_Id = 'T015MLOC'"))
+    End Sub
+
+    ''' <summary>Driver picker (vehicle dialog): a search by name lists only the drivers whose name starts with the key.</summary>
+    <Fact>
+    Public Sub DriverPicker_SearchByNameListsOnlyTheMatchingDrivers()
+        Exec("INSERT INTO ms_Driver (Driver_Index, Driver_Id, Driver_name, status_id) VALUES ('T015MDR1','T015MD1','T015 Somchai',0),('T015MDR2','T015MD2','T015 Anan',0)")
+        Using frm As New frmDriver_Popup
+            frm.Show()
+            Find(Of ComboBox)(frm, "cboSearch").SelectedIndex = 1
+            Find(Of TextBox)(frm, "txtSearchKey").Text = "T015 Som"
+            Assert.Empty(ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSearch").PerformClick()))
+            Assert.Equal({"T015MD1"}, Find(Of DataGridView)(frm, "grdDriver").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Col_Id").Value.ToString).ToArray)
+        End Using
+    End Sub
 End Class

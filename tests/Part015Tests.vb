@@ -457,4 +457,60 @@ Public Class Part015MasterDataTests
             Assert.Equal({"T015MD1"}, Find(Of DataGridView)(frm, "grdDriver").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Col_Id").Value.ToString).ToArray)
         End Using
     End Sub
+
+    ''' <summary>Pallet type dialog in add mode: a quantity typed with a thousands separator is saved in full.</summary>
+    <Fact>
+    Public Sub PalletTypeDialog_SavesAThousandsSeparatedQuantityInFull()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
+            Using frm As New frmPalletType
+                frm.Show()
+                Find(Of TextBox)(frm, "txtID").Text = "T015PT"
+                Find(Of TextBox)(frm, "txtDes").Text = "T015 Euro"
+                Find(Of TextBox)(frm, "txtQty").Text = "1,500"
+                ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal({"1500"}, Rows("SELECT stock_Qty FROM ms_PalletType WHERE palletType_Id = 'T015PT'"))
+    End Sub
+
+    ''' <summary>Item definition dialog in add mode: a code already in use is refused and the dialog stays open with the typed code.</summary>
+    <Fact>
+    Public Sub ItemDefinitionDialog_AUsedCodeKeepsTheDialogOpenWithTheInput()
+        Exec("INSERT INTO ms_ItemDefinition (ItemDefinition_Index, ItemDefinition_Id, ItemDefinition_Name, Process_Id, status_id) VALUES ('T015IDU','T015IDU','Used',2,0)")
+        Using frm As New frmItemDefinition With {.SaveType = 0}
+            frm.Show()
+            Find(Of TextBox)(frm, "txtID1").Text = "T015IDU"
+            Find(Of TextBox)(frm, "txtName").Text = "Second"
+            Assert.Single(ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick()))
+            Assert.False(frm.IsDisposed)
+            Assert.Equal("T015IDU", Find(Of TextBox)(frm, "txtID1").Text)
+        End Using
+        Assert.Equal({"1"}, Rows("SELECT COUNT(*) FROM ms_ItemDefinition WHERE ItemDefinition_Id = 'T015IDU'"))
+    End Sub
+
+    ''' <summary>Pallet history searched over two days lists the movements of both days, whatever their time.</summary>
+    <Fact>
+    Public Sub PalletHistory_DateRangeListsTheLastDaysMovements()
+        Exec("INSERT INTO tb_PalletType_History (PalletType_History_Index, PalletType_Index, Qty_In, Qty_Out, Qty_Bal, add_date, status_id) VALUES " &
+             "('T015PH1','T015PHT',5,0,5,'2026-03-01 10:00',0),('T015PH2','T015PHT',0,2,3,'2026-03-02 14:30',0)")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
+            Using frm As New frmPalletType_History_View
+                frm.Show()
+                Find(Of CheckBox)(frm, "chkTransactionDate").Checked = True
+                Find(Of DateTimePicker)(frm, "dtpDate").Value = New Date(2026, 3, 1)
+                Find(Of DateTimePicker)(frm, "dtpToDate_M").Value = New Date(2026, 3, 2)
+                Find(Of Button)(frm, "btnSearch").PerformClick()
+                Assert.Equal({"5.00", "0.00"}, Find(Of DataGridView)(frm, "grdProductList").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                             Select(Function(r) r.Cells("Qty_In").Value.ToString).OrderByDescending(Function(v) v).ToArray)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
 End Class

@@ -417,4 +417,12 @@ Public Class Part020InvoiceChargeTests
         Assert.Equal("PASS", memo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.Accept, k & "W", MemoTransaction.enuOperation_Process.WithDraw, ""))
         Assert.Equal(18.0, CDbl(memo.DataTable.Rows(0)("Amount")))
     End Sub
+
+    ''' <summary>A payment number typed longer than the running numbers (the payment box takes 35 characters) is found as used.</summary>
+    <Fact>
+    Public Sub PaymentNumberCheck_FindsALongNumberAlreadyUsed()
+        Exec("INSERT INTO tb_Invoice_Payment (Payment_Index, Payment_No, status_id) VALUES ('T020PAYL1', 'T020-RECEIPT-2026-000001', 0)")
+        Assert.True(New tb_Invoice_Payment().isExitPaymentNo("T020-RECEIPT-2026-000001"))
+        Assert.False(New tb_Invoice_Payment().isExitPaymentNo("T020-RECEIPT-2026-000002"))
+    End Sub
 End Class

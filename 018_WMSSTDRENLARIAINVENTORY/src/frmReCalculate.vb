@@ -361,7 +361,7 @@ Public Class frmReCalculate
             txtCustomer_Id.Text = ""
             _Customer_Index = ""
         End If
-        popupCustomer.Close()
+        popupCustomer.Dispose()
         LoadBeginRecal()
     End Sub
     ''' <summary>
@@ -724,9 +724,8 @@ Public Class frmReCalculate
                 ShowProgress(CInt(dtValue / dtProcess.Count * 100 + 5), worker, e)
             Next
         Catch ex As Exception
-            ' Errors are shown here and swallowed. RunWorkerCompleted then sees e.Error as Nothing
-            ' and takes its success path, even after a failure.
-            Call W_Language.W_MSG_Error(ex.Message)
+            ' Rethrown, so RunWorkerCompleted sees it in e.Error and reports the failure.
+            Throw
         End Try
     End Sub
     ''' <summary>

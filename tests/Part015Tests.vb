@@ -513,4 +513,68 @@ Public Class Part015MasterDataTests
             Threading.Thread.CurrentThread.CurrentCulture = culture
         End Try
     End Sub
+
+    ''' <summary>Score screen (general setup 2): a warehouse whose index is not its place in the list shows its own rows,
+    ''' and a row with empty depth/level cells saves the scores of the cells it has.</summary>
+    <Fact>
+    Public Sub ScoreScreen_ShowsTheChosenWarehousesRows_AndSavesAPartlyFilledRow()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T015SW', 0, 'Score WH', 'T015SW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Description, Seq) VALUES ('T015SR0', 0, 'T015SW', 'Room 0', 1),('T015SR', 0, 'T015SW', 'Room 1', 2)")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Row, Depth, Level, status_id) " &
+             "VALUES ('T015SL11','T015SL11','T015SW','T015SR','L',1,1,1,0),('T015SL22','T015SL22','T015SW','T015SR','L',1,2,2,0)")
+        Using frm As New frmScore
+            ClosingMessages(frm, AddressOf frm.Show)
+            Find(Of ComboBox)(frm, "cboWarehouse").SelectedValue = "T015SW"
+            Find(Of ComboBox)(frm, "cboRoom").SelectedValue = "T015SR"
+            Dim rowGrid = Find(Of DataGridView)(frm, "dgvRow")
+            Assert.Equal({"1"}, rowGrid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("Row").Value.ToString).ToArray)
+            rowGrid.CurrentCell = rowGrid.Rows(0).Cells("Row")
+            GetType(frmScore).GetMethod("dgvRow_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {rowGrid, New DataGridViewCellEventArgs(0, 0)})
+            Dim cells = Find(Of DataGridView)(frm, "dgvDL")
+            cells.Rows(0).Cells("Depth1").Value = "5"
+            cells.Rows(1).Cells("Depth2").Value = "6"
+            For Each score In {"cboWHScore", "cboRScore", "cboLScore"}
+                Find(Of ComboBox)(frm, score).Text = "1"
+            Next
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnCreateScore").PerformClick())
+        End Using
+        Assert.Equal({"T015SL11|1,1,1,5", "T015SL22|1,1,1,6"}, Rows("SELECT Location_Index, Score FROM ms_Location WHERE Location_Index LIKE 'T015SL%' ORDER BY Location_Index"))
+    End Sub
+
+    ''' <summary>Vehicle dialog (register, vehicle profile) edit: a carrier-owned vehicle saved untouched keeps its carrier.</summary>
+    <Fact>
+    Public Sub VehicleDialog_EditSavedUntouched_KeepsTheVehiclesCarrier()
+        Exec("INSERT INTO ms_Carrier (Carrier_Index, Carrier_Id, Description, status_id) VALUES ('T015VC1','T015VC1','Carrier 1',0),('T015VC2','T015VC2','Carrier 2',0)")
+        Dim carriers As New WMS_STD_Master_Datalayer.ms_Carrier(WMS_STD_Master_Datalayer.ms_Carrier.enuOperation_Type.Select_by_Criteria)
+        carriers.SearchData_Click("", "")
+        Dim carrier = carriers.DataTable.Rows(carriers.DataTable.Rows.Count - 1)("Carrier_Index").ToString
+        Exec("INSERT INTO ms_VehicleType (VehicleType_Index, Description, status_id) VALUES ('T015VT','Truck',0)")
+        Exec("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, VehicleType_Index, Weight_Vehicle, pallet_Vehicle, Volume_Vehicle, Vehicle_Date, Vehicle_Year, Vehicle_Owner, Carrier_Index, status_id) " &
+             "VALUES ('T015VV','T015VV','70-1234','T015VT',1000,10,20,'2024-01-02',2020,1,'" & carrier & "',0)")
+        Using frm As New frmVehicle With {.SaveType = 1, .Vehicle_Index = "T015VV"}
+            ClosingMessages(frm, AddressOf frm.Show)
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnAdd").PerformClick())
+        End Using
+        Assert.Equal({carrier}, Rows("SELECT Carrier_Index FROM ms_Vehicle WHERE Vehicle_Index = 'T015VV'"))
+    End Sub
+
+    ''' <summary>Vehicle popup (transport screens) closed with the window's close button: no vehicle is handed back.</summary>
+    <Fact>
+    Public Sub VehiclePopup_ClosedWithoutAPick_HandsBackNoVehicle()
+        Exec("INSERT INTO ms_VehicleType (VehicleType_Index, Description, status_id) VALUES ('T015PT','Van',0)")
+        Exec("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, VehicleType_Index, Vehicle_Owner, status_id) VALUES ('T015PV','T015PV','71-0001','T015PT',3,0)")
+        Dim highlighted As String = ""
+        Using frm As New frmVehicle_Popup, closer As New Timer With {.Interval = 300}
+            ' The callers show it modally; a timer closes it as the window's close button would.
+            AddHandler closer.Tick, Sub()
+                                        closer.Stop()
+                                        highlighted = frm.Vehicle_Index
+                                        frm.Close()
+                                    End Sub
+            closer.Start()
+            frm.ShowDialog()
+            Assert.NotEqual("", highlighted)
+            Assert.Equal("", frm.Vehicle_Index)
+        End Using
+    End Sub
 End Class

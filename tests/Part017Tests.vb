@@ -98,4 +98,17 @@ Public Class Part017Tests
         trans.getPurchaseOrderHeader(po)
         Assert.Equal("0019000000001", trans.DataTable.Rows(0)("DocumentType_Index").ToString)
     End Sub
+
+    ''' <summary>A tag number after the day's 999th runs on in the letter classes: after 999 and 01A comes 02A.</summary>
+    <Fact>
+    Public Sub GenTagNo_AfterTheLetterClassBegan_RunsOnInIt()
+        Dim prefix = New getDateServer().GenTagNo("K", "0010000000000", "", 0)
+        prefix = prefix.Substring(0, prefix.Length - 3)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_Tag (TAG_Index, TAG_No) VALUES ('" & NewIndex() & "', '" & prefix & "999'), ('" & NewIndex() & "', '" & prefix & "01A')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+
+        Assert.Equal(prefix & "02A", New getDateServer().GenTagNo("K", "0010000000000", "", 0))
+    End Sub
 End Class

@@ -697,6 +697,7 @@ Public Class frmAdjust_Confirm_Update
     ''' Exports every row and every visible column, with no split by difference.
     ''' </summary>
     Private Sub ExportToExcel2(ByVal grdExport As DataGridView)
+        Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
             Dim oApp As Microsoft.Office.Interop.Excel.Application
             Dim oBook As Microsoft.Office.Interop.Excel.Workbook
@@ -808,6 +809,8 @@ Public Class frmAdjust_Confirm_Update
 
         Catch ex As Exception
             Throw ex
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub
 End Class

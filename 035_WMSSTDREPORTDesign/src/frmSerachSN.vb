@@ -348,6 +348,7 @@ Public Class frmSerachSN
         End Try
     End Sub
     Private Sub ExportToExcel(ByVal grdExport As DataGridView)
+        Dim oldCulture As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
             Dim i3 As Integer = 0
             ' Sheet layout: the title goes in row 2, the goods owner in row 3, column headers in
@@ -356,8 +357,7 @@ Public Class frmSerachSN
             Dim xlsApp As New Microsoft.Office.Interop.Excel.Application()
             Dim ThreadSt As System.Threading.Thread = Thread.CurrentThread()
             ' The culture is switched to en-US before any workbook call, because Excel automation
-            ' can fail under some non-English thread cultures. It is never restored, so later
-            ' formatting on this form's thread also uses en-US.
+            ' can fail under some non-English thread cultures. It is restored when the export ends.
             ThreadSt.CurrentCulture = New System.Globalization.CultureInfo("en-US")
             ' Excel is shown and the workbook is left open and unsaved; the user decides what to
             ' do with it.
@@ -449,6 +449,8 @@ Public Class frmSerachSN
 
         Catch ex As Exception
             Throw ex
+        Finally
+            Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
 
     End Sub

@@ -95,6 +95,7 @@ Public Class frmImportInvoice
         End Try
     End Sub
     Private Sub ExportToExcel(ByVal grdExport As DataGridView)
+        Dim oldCulture As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Try
             Dim i, r As Integer
             Dim r_Excel As Integer = 0
@@ -186,6 +187,8 @@ Public Class frmImportInvoice
             '***************************************
         Catch ex As Exception
             Throw ex
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub
 

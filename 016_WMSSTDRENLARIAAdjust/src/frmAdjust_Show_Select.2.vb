@@ -61,6 +61,7 @@ Partial Public Class frmAdjust_Show_Select
             dt = obj.DataTable
             grdAdjustItem.DataSource = dt
             If dt.Rows.Count = 0 Then
+                lbCountRows.Text = "ไม่พบรายการ"
                 W_Language.W_MSG_Information("ไม่พบข้อมูล")
             Else
                 Dim Count_Row As Integer = 0

@@ -107,4 +107,49 @@ Public Class Part016Tests
         Assert.False(show.CheckAutoAdjust("A" & pallet.Substring(1)))
     End Sub
 
+    ''' <summary>A document with one counted line (status -9) of the given book and counted quantities, its adjusted quantity not yet entered (0).</summary>
+    Private Shared Function CountedDocument(book As Integer, count As Integer) As String
+        Dim pallet = NewPallet()
+        Execute("INSERT INTO tb_Adjust (Adjust_Index, Adjust_No, Status) VALUES ('" & pallet & "', 'ADJ-T', 1)")
+        Execute("INSERT INTO tb_AdjustItemLocation (AdjustItemLocation_Index, Adjust_Index, Location_Index, Sku_Index, Tag_No, Qty_Bal, Qty_1st_Count, Adjust_Qty, Status) " &
+                "VALUES ('A" & pallet.Substring(1) & "', '" & pallet & "', 'L" & pallet & "', 'S" & pallet & "', '" & pallet & "', " & book & ", " & count & ", 0, -9)")
+        Return pallet
+    End Function
+
+    <Fact>
+    Public Sub ConfirmScreen_KeepsTheAdjustedQuantityTypedOnACountedLine()
+        Dim adjust = CountedDocument(10, 7)
+        Dim shown As String = ""
+        Dim typed As String = ""
+        OnScreen(Sub()
+                     Using frm As New frmAdjust_Confirm_Update With {.Adjust_Index = adjust}
+                         frm.Show()
+                         Application.DoEvents()
+                         Dim grid = CType(frm.Controls.Find("grdAdjustItem", True)(0), DataGridView)
+                         shown = grid.Rows(0).Cells("col_Adjust_Qty").Value.ToString
+                         grid.CurrentCell = grid.Rows(0).Cells("col_Adjust_Qty")
+                         grid.Rows(0).Cells("col_Adjust_Qty").Value = 5
+                         GetType(frmAdjust_Confirm_Update).GetMethod("grdAdjustItem_CellEndEdit_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                             Invoke(frm, {grid, New DataGridViewCellEventArgs(grid.Columns("col_Adjust_Qty").Index, 0)})
+                         typed = grid.Rows(0).Cells("col_Adjust_Qty").Value.ToString
+                     End Using
+                 End Sub)
+        Assert.Equal("7", shown)
+        Assert.Equal("5", typed)
+    End Sub
+
+    <Fact>
+    Public Sub WithdrawToAdjustScreen_TakesInOnlyTheExcessOfACountAboveTheBook()
+        Dim adjust = CountedDocument(3, 8)
+        Dim qtyAdj As String = ""
+        OnScreen(Sub()
+                     Using frm As New frmAdjust_Show_Select With {.Adjust_Index = " AND Adjust_Index = '" & adjust & "' "}
+                         frm.Show()
+                         Application.DoEvents()
+                         qtyAdj = CType(frm.Controls.Find("grdAdjustItem", True)(0), DataGridView).Rows(0).Cells("Col_QtyAdj").Value.ToString
+                     End Using
+                 End Sub)
+        Assert.Equal("5", qtyAdj)
+    End Sub
+
 End Class

@@ -432,7 +432,7 @@ Partial Public Class frmMemoMain
                 ' The customer is fetched again by index, so a customer that is no longer found
                 ' leaves _Cus_Index and both customer boxes blank.
                 getCustomer()
-                dtpMemo.Text = Format(CDate(oDT.Rows(0).Item("Memo_Date")), "dd/MM/yyyy").ToString
+                dtpMemo.Value = CDate(oDT.Rows(0).Item("Memo_Date")).Date
                 txtStr1.Text = oDT.Rows(0).Item("Str1").ToString
                 txtStr2.Text = oDT.Rows(0).Item("Str2").ToString
                 txtStr3.Text = oDT.Rows(0).Item("Str3").ToString

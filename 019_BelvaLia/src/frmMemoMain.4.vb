@@ -83,6 +83,7 @@ Partial Public Class frmMemoMain
             SCG = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(cboServiceChargeGroup.SelectedValue, GetType(String))
             Dim frm As New frmServiceChargeGroup_Main(_Cus_Index, cboServiceCharge.SelectedValue)
             frm.ShowDialog()
+            frm.Dispose()
 
             getCboServiceChargeGroup()
             ' The earlier group is restored only if one was selected before the dialog.
@@ -124,6 +125,7 @@ Partial Public Class frmMemoMain
                 If c.getConfig_Key_USE("USE_WINDOWNS_CONFIG") Then
                     Dim FConfig As New WMS_STD_CONFIGURATION.frmConfigBillingMemo
                     FConfig.ShowDialog()
+                    FConfig.Dispose()
                     Dim lang As New W_Language
                     ' Form labels and grid column headers are reapplied after the configuration
                     ' dialog closes.
@@ -204,7 +206,9 @@ Partial Public Class frmMemoMain
                 If _Status = MemoTransaction.enuOperation_Type.UPDATE Then
                     Dim frm As New WMS_STD_Master.PopupEnterPassword
                     frm.ShowDialog()
-                    If Not frm.passwordistrue Then
+                    Dim passwordOk As Boolean = frm.passwordistrue
+                    frm.Dispose()
+                    If Not passwordOk Then
                         Return
                     End If
                 End If
@@ -298,6 +302,7 @@ Partial Public Class frmMemoMain
                     Me.dgvMemoDetail.Rows(i - 1).Cells("Col_Seq").Value = i
                 Next
             End If
+            frmMemoCharge.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message.ToString)
         End Try
@@ -382,7 +387,9 @@ Partial Public Class frmMemoMain
                 If _Status = MemoTransaction.enuOperation_Type.UPDATE Then
                     Dim frm As New WMS_STD_Master.PopupEnterPassword
                     frm.ShowDialog()
-                    If Not frm.passwordistrue Then
+                    Dim passwordOk As Boolean = frm.passwordistrue
+                    frm.Dispose()
+                    If Not passwordOk Then
                         Return
                     End If
                 End If

@@ -1990,7 +1990,7 @@ Public Class MemoTransaction
         End Try
     End Function
     Private Sub CreateMemo(ByVal dtDataMemoItem As DataTable)
-        Dim objMemoHeaderValue As Single
+        Dim objMemoHeaderValue As Double
         Dim dtData As DataTable
         Dim objBLL As MemoTransaction
 
@@ -2008,7 +2008,7 @@ Public Class MemoTransaction
             objLinkMemoItemDetailCollection = New List(Of tb_MemoItemDetail)
             objNumber = New WMS_STD_Formula.Sy_AutoNumber
             objMemoHeaderValue = 0.0F
-            objMemoHeaderValue = CSng(dtDataMemoItem.Compute("sum(Amount)", ""))
+            objMemoHeaderValue = CDbl(dtDataMemoItem.Compute("sum(Amount)", ""))
             objLinkMemoHeader.DocumentType_Index = "0010000000201"
             objLinkMemoHeader.Memo_Index = objNumber.getSys_Value("Memo_Index")
             objLinkMemoHeader.Memo_Id = ""

@@ -538,6 +538,7 @@ Public Class TdsSession
 
     Private Sub RunStatement(stmt As String, parameters As List(Of KeyValuePair(Of String, Object)), token As Byte, more As Integer)
         stmt = Regex.Replace(stmt, "@@trancount\b", TranCount.ToString(), RegexOptions.IgnoreCase)
+        stmt = Regex.Replace(stmt, "@@rowcount\b", "changes()", RegexOptions.IgnoreCase) ' the rows the batch's last INSERT/UPDATE/DELETE changed
         Using cmd = Command(TSql.Translate(stmt), parameters)
             Using reader = cmd.ExecuteReader()
                 If reader.FieldCount = 0 Then

@@ -425,4 +425,18 @@ Public Class Part020InvoiceChargeTests
         Assert.True(New tb_Invoice_Payment().isExitPaymentNo("T020-RECEIPT-2026-000001"))
         Assert.False(New tb_Invoice_Payment().isExitPaymentNo("T020-RECEIPT-2026-000002"))
     End Sub
+
+    <Fact>
+    Public Sub ChargeOfAReceiptsDocumentReference_IsItsRate_WhenTheRateIsAboveTheMinimum()
+        Dim k = Receipt()
+        Exec("UPDATE tb_Order SET Ref_No1 = 'INV-" & k & "' WHERE Order_Index = '" & k & "O'")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Doc', 0, 1)")
+        Exec("INSERT INTO svar_Handling (Handling_Index, ServiceCharge_Index, Customer_Index, DocumentType_Index, Process_Id, Rate, Minimumrate, ServiceFee_Unit_Index, DocumentRef, ServiceChargeGroup_Index, IsAuto, IsActive, IsOverflow, IsFraction, IsHandlingType) " &
+             "VALUES ('" & k & "H', '" & k & "V', '" & k & "C', '0019000000001', 1, 80, 30, '7', 'Ref_No1', '" & k & "G', 1, 1, 0, 0, 0)")
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.Create)
+        Assert.Equal("PASS", memo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.Accept, k & "O", MemoTransaction.enuOperation_Process.Order, ""))
+        Assert.Equal(1, memo.DataTable.Rows.Count)
+        Assert.Equal(80.0, CDbl(memo.DataTable.Rows(0)("Amount")))
+    End Sub
 End Class

@@ -42,6 +42,14 @@ Public Class Part021Tests
     End Sub
 
     <Fact>
+    Public Sub SaveData_AuditsTheJobsSecondReference_AsItsRefNo2()
+        Dim reference = "R" & NewIndex()
+        Dim index = SavePacking(NewIndex(), ref:=reference)
+
+        Assert.Equal(reference, Scalar("SELECT Ref_No2 FROM Sy_Audit_Log WHERE Document_Index = '" & index & "'"))
+    End Sub
+
+    <Fact>
     Public Sub UpdateStatus_Confirm_LogsConfirmAndCancel_LogsCancel()
         Dim confirmed = SavePacking(NewIndex())
         Dim cancelled = SavePacking(NewIndex())
@@ -122,5 +130,31 @@ Public Class Part021Tests
         screen.Start()
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("13|PART-" & ix & "|6|" & ix & "|C" & ix, line)
+    End Sub
+
+    <Fact>
+    Public Sub PackingToOrder_ASkuIdTheMasterDoesNotFind_ClearsTheLineOfTheSkuBefore()
+        Dim sku = NewIndex()
+        Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('" & sku & "', '" & sku & "', 'Item', 0)")
+        Using frm As New frmPackingToOrder(frmPackingToOrder.enuOperation_Type.ADDNEW)
+            Dim grd = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView)
+            Dim type = Sub(id As String)
+                           grd.CurrentCell = grd.Rows(0).Cells("col_SKU_Id")
+                           grd.BeginEdit(True)
+                           grd.EditingControl.Text = id
+                           grd.EndEdit()
+                           Application.DoEvents()
+                       End Sub
+            Dim found As String = ""
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 grd.Rows.Add()
+                                                 type(sku)
+                                                 found = Convert.ToString(grd.Rows(0).Cells("col_SKU_Description").Value)
+                                                 type("NO-SUCH-" & sku)
+                                             End Sub)
+            Assert.Equal("Item", found)
+            Assert.Equal("|", Convert.ToString(grd.Rows(0).Cells("col_SKU_Index").Value) & "|" & Convert.ToString(grd.Rows(0).Cells("col_SKU_Description").Value))
+        End Using
     End Sub
 End Class

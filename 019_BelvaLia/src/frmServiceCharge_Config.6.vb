@@ -334,6 +334,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
                 Dim Frm As New PopupEnterPassword
                 Frm.ShowDialog()
+                Frm.Dispose()
                 If Frm.passwordistrue = False Then Exit Sub
             End If
             If grdFixAmount.Rows.Count = 0 Then
@@ -369,6 +370,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
                 Dim Frm As New PopupEnterPassword
                 Frm.ShowDialog()
+                Frm.Dispose()
                 If Frm.passwordistrue = False Then Exit Sub
             End If
 

@@ -281,6 +281,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
                 Dim objfrmPassword As New PopupEnterPassword
                 objfrmPassword.ShowDialog()
+                objfrmPassword.Dispose()
                 If objfrmPassword.passwordistrue = False Then
                     Exit Sub
                 End If
@@ -417,6 +418,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
                 Dim objfrmPassword As New PopupEnterPassword
                 objfrmPassword.ShowDialog()
+                objfrmPassword.Dispose()
                 If objfrmPassword.passwordistrue = False Then
                     Exit Sub
                 End If

@@ -248,6 +248,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM Then
                 Dim popup As New PopupEnterPassword
                 popup.ShowDialog()
+                popup.Dispose()
                 If popup.passwordistrue = False Then
                     Exit Sub
                 End If
@@ -307,6 +308,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM Then
                 Dim popup As New PopupEnterPassword
                 popup.ShowDialog()
+                popup.Dispose()
                 If popup.passwordistrue = False Then
                     Exit Sub
                 End If
@@ -361,6 +363,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM Then
                 Dim popup As New PopupEnterPassword
                 popup.ShowDialog()
+                popup.Dispose()
                 If popup.passwordistrue = False Then
                     Exit Sub
                 End If
@@ -431,6 +434,7 @@ Partial Public Class frmServiceCharge_Config
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM Then
                 Dim popup As New PopupEnterPassword
                 popup.ShowDialog()
+                popup.Dispose()
                 If popup.passwordistrue = False Then
                     Exit Sub
                 End If

@@ -153,6 +153,7 @@ Partial Public Class frmServiceCharge_Config
                         drRow.Item("Type") = nRow.Item("Type").ToString
                         dtTyped.Rows.Add(drRow)
                     Next
+                    Dim dblMinimumRate As Double = CDbl(Me.txtMinimumRate_StorageFree.Text)
                     For Each nRow1 As DataRow In dtTyped.Rows
                         grdStorageFee.Rows.Add()
                         Dim ld_Row As Integer = grdStorageFee.Rows.Count - 1
@@ -171,7 +172,7 @@ Partial Public Class frmServiceCharge_Config
                             .Cells("colTypeSkuStorage").Tag = nRow1.Item("Type_Index").ToString
                             .Cells("ColUnitStorageFee_Package").Value = cboUnitStorageFee.Text.ToString
                             .Cells("ColUnitStorageFee_Package").Tag = cboUnitStorageFee.SelectedValue.ToString
-                            .Cells("colMiniMumRateStorageFee").Value = CDbl(Me.txtMinimumRate_StorageFree.Text) ' ค่าต่ำสุด
+                            .Cells("colMiniMumRateStorageFee").Value = dblMinimumRate ' ค่าต่ำสุด
                             .Cells("col_ServiceChargeGroupStorageFee").Value = Me.cboServiceChargeGroup.Text
                             .Cells("col_ServiceChargeGroupStorageFee").Tag = Me.cboServiceChargeGroup.SelectedValue
                             .Cells("col_StorageDay").Value = Me.txtStorageDay.Text

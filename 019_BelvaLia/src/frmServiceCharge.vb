@@ -197,7 +197,7 @@ Public Class frmServiceCharge
                 Case 0
                     Dim pData1 As New BelvaLia_Datalayer.svar_Service_Charge(BelvaLia_Datalayer.svar_Service_Charge.enuOperation_Type.Edit)
                     ' A duplicate code shows message 45 and returns without inserting.
-                    Dim IsCheck As Boolean = pData1.isChckID(txtId.Text)
+                    Dim IsCheck As Boolean = pData1.isChckID(txtId.Text.Trim)
                     If IsCheck Then
                         WMS_STD_Master.W_Language.W_MSG_Information_ByIndex(45)
                         btnSave.Enabled = True
@@ -224,7 +224,7 @@ Public Class frmServiceCharge
                     Dim pData As New BelvaLia_Datalayer.svar_Service_Charge(BelvaLia_Datalayer.svar_Service_Charge.enuOperation_Type.Update)
                     ' An unchanged code is not checked, so the record does not clash with itself.
                     If ServiceCharge_Old_Id <> txtId.Text.Trim Then
-                        If pData.isExistID(txtId.Text) Then
+                        If pData.isExistID(txtId.Text.Trim) Then
                             WMS_STD_Master.W_Language.W_MSG_Information_ByIndex(67)
                             Exit Sub
                         End If

@@ -145,4 +145,31 @@ Public Class Part019Tests
             Assert.Equal({"PRODUCTCLASS", "PACKAGE", "PRODUCT", "PRODUCTTYPE"}, types.Rows.Cast(Of DataRow).Select(Function(r) r("Type_Index").ToString).ToArray)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ServiceCharge_ADuplicateCode_KeepsTheFormOpenForARetry()
+        Dim code = "D" & NewKey().Substring(0, 8)
+        Exec("INSERT INTO svar_Service_Charge (ServiceCharge_Index, ServiceCharge_Id, Description, DEFAULT_Process_Id, status_id) VALUES ('" & code & "', '" & code & "', 'Kept', '22', 0)")
+        Using frm As New frmServiceCharge With {.SaveType = 0}
+            frm.Show()
+            frm.Controls.Find("txtId", True)(0).Text = code
+            frm.Controls.Find("txtDes", True)(0).Text = "Typed again"
+            Answered(Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
+            Assert.False(frm.IsDisposed)
+            Assert.Equal("Typed again", frm.Controls.Find("txtDes", True)(0).Text)
+        End Using
+        Assert.Equal("1", Scalar("SELECT count(*) FROM svar_Service_Charge WHERE ServiceCharge_Id = '" & code & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ServiceChargeGroup_ADescriptionTypedWithASpace_IsRefusedAsADuplicate()
+        Dim k = NewKey()
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Rate " & k & "', 0, 1)")
+        Using frm As New frmServiceChargeGroup(k & "C", k & "V") With {.SaveType = 0}
+            frm.Show()
+            frm.Controls.Find("txtDes", True)(0).Text = " Rate " & k
+            Answered(Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
+        End Using
+        Assert.Equal("1", Scalar("SELECT count(*) FROM svar_ServiceChargeGroup WHERE Customer_Index = '" & k & "C' AND status_id <> -1"))
+    End Sub
 End Class

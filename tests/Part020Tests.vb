@@ -155,6 +155,21 @@ Public Class Part020Tests
     End Sub
 
     <Fact>
+    Public Sub ServiceChargeGroup_Update_RecordsWhoChangedItAndWhen()
+        Dim group As New svar_ServiceChargeGroup()
+        group.ServiceChargeGroup_Index = NewKey()
+        group.ServiceCharge_Index = "SC1"
+        group.Customer_Index = "C1"
+        group.Description = "G" & NewKey()
+        group.IsActiveGroup = True
+        group.Insert()
+        Exec("UPDATE svar_ServiceChargeGroup SET update_by = NULL WHERE ServiceChargeGroup_Index = '" & group.ServiceChargeGroup_Index & "'")
+        group.Description &= " renamed"
+        group.Update()
+        Assert.Equal("1", Scalar("SELECT count(*) FROM svar_ServiceChargeGroup WHERE ServiceChargeGroup_Index = '" & group.ServiceChargeGroup_Index & "' AND update_by = '" & WMS_STD_Formula.W_Module.WV_UserName & "' AND update_date IS NOT NULL"))
+    End Sub
+
+    <Fact>
     Public Sub ConfigInvoice_ReadsTheFlag_AndAnEmptyOrMissingKeyIsOff()
         Dim key = "USE_T_" & NewKey()
         Dim config As New config_Invoice

@@ -541,7 +541,7 @@ Public Class svar_TransactionLocationBillingDaily
                     strSQL &= " FROM         dbo.tb_Withdraw AS O INNER JOIN"
                     strSQL &= "                       dbo.ms_Customer AS M ON M.Customer_Index = O.Customer_Index INNER JOIN"
                     strSQL &= "                       dbo.svar_DailyBalance AS svdb ON O.Customer_Index = svdb.Customer_Index AND O.Withdraw_Date = svdb.add_date"
-                    strSQL &= " WHERE O.Status = 2   " & pstrCondition & " AND O.Withdraw_Date Between '" & bdate.ToString("yyyy/MM/dd") & "' AND '" & edate.ToString("yyyy/MM/dd") & "'"
+                    strSQL &= " WHERE O.Status = 2   " & pstrCondition & " AND O.Withdraw_Date Between '" & bdate.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & edate.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     strSQL &= " GROUP BY O.Customer_Index, M.Customer_Id, M.Customer_Name, O.Withdraw_Index, O.Withdraw_No, O.Withdraw_Date,O.Ref_No2"
                     If boolNoCharge = True Then
                         strSQL &= " Having (case  (select top 1 count(*) from tb_Invoice_DocReferrence doc where doc.Document_Index =  O.Withdraw_Index and Process_Id = 2 ) when 0 then 'NO' else 'YES' end = 'NO')"

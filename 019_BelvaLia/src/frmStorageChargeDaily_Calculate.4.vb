@@ -144,7 +144,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                         Dim oStorageCharge As New svar_TransactionLocationBillingDaily
                         Dim odtdata As New DataTable
                         ' The date is passed as yyyy/MM/dd to match the stored daily balance row.
-                        oStorageCharge.getRT_DailyBalance(_Customer_Index, CDate(drNewRow.Item("add_date")).ToString("yyyy/MM/dd"))
+                        oStorageCharge.getRT_DailyBalance(_Customer_Index, CDate(drNewRow.Item("add_date")).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture))
                         odtdata = oStorageCharge.GetDataTable
                         If odtdata.Rows.Count > 0 Then
                             drNewRow.Item("RT_BF") = 0
@@ -400,7 +400,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                     Dim strWhere As String = ""
                     ' Single quotes are doubled so the value stays inside the SQL string literal.
                     strWhere &= " AND svd.Customer_Index = '" & Replace(_Customer_Index, "'", "''") & "'"
-                    strWhere &= " AND svd.add_date = '" & CDate(drNewRow.Item("add_date")).ToString("yyyy/MM/dd") & "'"
+                    strWhere &= " AND svd.add_date = '" & CDate(drNewRow.Item("add_date")).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
                     If CDbl(_odrStorageCharge_Config.Item("FreeDay")) > 0 Then
                         ' Only lines stored longer than FreeDay days are charged. Example: FreeDay

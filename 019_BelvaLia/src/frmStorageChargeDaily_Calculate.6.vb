@@ -144,7 +144,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
             strResult = objTransaction.SaveData
             ' Only the date part of each picker is sent, as yyyy/MM/dd text. This call runs before
             ' the result is checked.
-            objTransaction.Insert_Invoice_DocReference(_Invoice_Index, _Customer_Index, dtpBegindate.Value.ToString("yyyy/MM/dd"), dtpEndDate.Value.ToString("yyyy/MM/dd"), _DtDocRefCharge)
+            objTransaction.Insert_Invoice_DocReference(_Invoice_Index, _Customer_Index, dtpBegindate.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture), dtpEndDate.Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture), _DtDocRefCharge)
             ' Only the exact text "PASS" counts as success. Any other result is shown to the user
             ' as the error message.
             If strResult = "PASS" Then

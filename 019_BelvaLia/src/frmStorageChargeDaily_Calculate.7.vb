@@ -78,7 +78,7 @@ Partial Public Class frmStorageChargeDaily_Calculate
                         Case "PRODUCTCLASS"
                             _strCondition &= " AND (ms_Sku.ProductClass_Index = '" & dr("Str9").ToString & "')"
                         Case "PACKAGE"
-                            _strCondition &= " AND (ms_Package.Description = '" & dr("Str9").ToString & "')"
+                            _strCondition &= " AND (ms_Package.Description = '" & dr("Str9").ToString.Replace("'", "''") & "')"
                         Case "PRODUCT"
                             _strCondition &= " AND (ms_Sku.Sku_Index = '" & dr("Str9").ToString & "')"
                         Case "PRODUCTTYPE"

@@ -137,6 +137,47 @@ Public Class Part019Tests
         End Using
         Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
+    ''' <summary>The invoice's daily storage charge for a fixed-rental group (Str4 2) whose rate set has a minimum of
+    ''' 150: a customer holding 10 pieces for two days is billed the rental alone.</summary>
+    <Fact>
+    Public Sub DailyStorageCharge_FixedRentalGroup_BillsTheRentalWithoutTheStorageMinimum()
+        Dim k = "7" & NewKey().Substring(0, 11)
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & k & "C', 'C" & k & "', 'Cust')")
+        Exec("INSERT INTO ms_Product (Product_Index, Product_Id) VALUES ('" & k & "P', 'P" & k & "')")
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description) VALUES ('" & k & "K', 'PCS', 'Piece')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Customer_Index, Product_Index, Sku_Id, Package_Index) VALUES ('" & k & "S', '" & k & "C', '" & k & "P', 'S" & k & "', '" & k & "K')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "O', 'RC" & k & "', '2030-06-01', '" & k & "C', '0019000000001', 2)")
+        Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume, Package_Index) VALUES ('" & k & "I', '" & k & "O', '" & k & "S', 10, 10, 50, 1, '" & k & "K')")
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Sku_Index, Process_Id, Transation_Date, To_Location_Index, Customer_Index, Order_Index, OrderItem_Index, Qty_In, Weight_In, Volume_In) " &
+             "VALUES ('" & k & "T', '" & k & "S', 1, '2030-06-01', '" & k & "L', '" & k & "C', '" & k & "O', '" & k & "I', 10, 50, 1)")
+        Dim dayEnd As New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save)
+        dayEnd.sp_Billing_DayEnd("2030/06/01", k & "C")
+        dayEnd.sp_Billing_DayEnd("2030/06/02", k & "C")
+        Exec("INSERT INTO svar_Service_Charge (ServiceCharge_Index, ServiceCharge_Id, Description, DEFAULT_Process_Id, status_id) VALUES ('" & k & "V', 'STO', 'Storage', '21', 0)")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Rental', 0, 1)")
+        Exec("INSERT INTO svar_StorageCharge (StorageCharge_Index, Customer_Index, Str2, Str4, Unit_Index, ServiceFee_Unit_Index, Rate, Minimumrate, QtyStart, QtyEnd, Flo1, Flo2, Flo3, Flo4, Flo5, FreeDay, Str1, Str3, Str5, Str7, status_id, ServiceCharge_Index) " &
+             "VALUES ('" & k & "R', '" & k & "C', '" & k & "G', '2', '1', '1', 2, 150, '0', '0', 0, 0, 0, 1000, 1, 0, '1', '1', '1', '1', 0, '" & k & "V')")
+
+        Answered(Sub()
+                     Using frm As New frmStorageChargeDaily_Calculate With {.Customer_Index = k & "C"}
+                         frm.Show()
+                         CType(frm.Controls.Find("dtpBegindate", True)(0), DateTimePicker).Value = New Date(2030, 6, 1)
+                         CType(frm.Controls.Find("dtpEndDate", True)(0), DateTimePicker).Value = New Date(2030, 6, 2)
+                         CType(frm.Controls.Find("cboServiceCharge", True)(0), ComboBox).SelectedValue = k & "V"
+                         CType(frm.Controls.Find("cboServiceChargeGroup", True)(0), ComboBox).SelectedValue = k & "G"
+                         Dim load = CType(frm.Controls.Find("btnLoadTransaction", True)(0), Button)
+                         load.PerformClick()
+                         Dim until = Date.Now.AddSeconds(60)
+                         Do Until load.Enabled OrElse Date.Now > until
+                             Application.DoEvents()
+                         Loop
+                         CType(frm.Controls.Find("btnCalculateRate", True)(0), Button).PerformClick()
+                         Assert.Equal(0.0, CDbl(frm.Controls.Find("txtStorage_Charge", True)(0).Text))
+                         Assert.Equal(1000.0, CDbl(frm.Controls.Find("txtSummaryCharge", True)(0).Text))
+                     End Using
+                 End Sub)
+    End Sub
+
     <Fact>
     Public Sub ServiceRate_ProductConditionList_OffersTheFourTypesItsAddButtonOpens()
         Using screen As New frmServiceCharge_Config

@@ -404,6 +404,21 @@ Public Class Part020InvoiceChargeTests
     End Sub
 
     <Fact>
+    Public Sub CrossDockOrderList_FindsTheReceiptOfThePeriod_UnderTheThaiCalendar()
+        Dim k = Receipt()
+        Call New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save).sp_Billing_DayEnd("2030/05/01", k & "C")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("th-TH")
+        Try
+            Dim orders As New svar_TransactionLocationBillingDaily
+            orders.getDataStorageChargeOrder_Crossdock(" AND svdb.Customer_Index = '" & k & "C'", New Date(2030, 5, 1), New Date(2030, 5, 1), 1, False)
+            Assert.Equal("RC" & k, orders.DataTable.Rows.Cast(Of DataRow).Single()("Order_No").ToString)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub HandlingOfAReceipt_IsItsQuantityAtTheCustomersRate()
         Dim k = Receipt()
         Exec("INSERT INTO svar_Service_Charge (ServiceCharge_Index, ServiceCharge_Id, Description, DEFAULT_Process_Id, status_id) VALUES ('" & k & "V', 'HIN', 'Handling-In', '1', 1)")

@@ -137,14 +137,13 @@ Public Class Part019Tests
         End Using
         Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
-    ''' <summary>The invoice's daily storage charge for a fixed-rental group (Str4 2) whose rate set has a minimum of
-    ''' 150: a customer holding 10 pieces for two days is billed the rental alone.</summary>
-    <Fact>
-    Public Sub DailyStorageCharge_FixedRentalGroup_BillsTheRentalWithoutTheStorageMinimum()
-        Dim k = "7" & NewKey().Substring(0, 11)
+
+    ''' <summary>A customer (k &amp; "C") who received 10 pieces of a SKU packed in a "Box" on 2030-06-01, with the days
+    ''' closed to 2030-06-02, and a daily storage service (k &amp; "V") whose group k &amp; "G" has the given rate set.</summary>
+    Private Shared Sub StoredTenPieces(k As String, rateSetColumns As String, rateSetValues As String)
         Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name) VALUES ('" & k & "C', 'C" & k & "', 'Cust')")
         Exec("INSERT INTO ms_Product (Product_Index, Product_Id) VALUES ('" & k & "P', 'P" & k & "')")
-        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description) VALUES ('" & k & "K', 'PCS', 'Piece')")
+        Exec("INSERT INTO ms_Package (Package_Index, Package_Id, Description) VALUES ('" & k & "K', 'BOX', 'Box')")
         Exec("INSERT INTO ms_SKU (Sku_Index, Customer_Index, Product_Index, Sku_Id, Package_Index) VALUES ('" & k & "S', '" & k & "C', '" & k & "P', 'S" & k & "', '" & k & "K')")
         Exec("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & k & "O', 'RC" & k & "', '2030-06-01', '" & k & "C', '0019000000001', 2)")
         Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index, Qty, Total_Qty, Weight, Volume, Package_Index) VALUES ('" & k & "I', '" & k & "O', '" & k & "S', 10, 10, 50, 1, '" & k & "K')")
@@ -154,10 +153,15 @@ Public Class Part019Tests
         dayEnd.sp_Billing_DayEnd("2030/06/01", k & "C")
         dayEnd.sp_Billing_DayEnd("2030/06/02", k & "C")
         Exec("INSERT INTO svar_Service_Charge (ServiceCharge_Index, ServiceCharge_Id, Description, DEFAULT_Process_Id, status_id) VALUES ('" & k & "V', 'STO', 'Storage', '21', 0)")
-        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Rental', 0, 1)")
-        Exec("INSERT INTO svar_StorageCharge (StorageCharge_Index, Customer_Index, Str2, Str4, Unit_Index, ServiceFee_Unit_Index, Rate, Minimumrate, QtyStart, QtyEnd, Flo1, Flo2, Flo3, Flo4, Flo5, FreeDay, Str1, Str3, Str5, Str7, status_id, ServiceCharge_Index) " &
-             "VALUES ('" & k & "R', '" & k & "C', '" & k & "G', '2', '1', '1', 2, 150, '0', '0', 0, 0, 0, 1000, 1, 0, '1', '1', '1', '1', 0, '" & k & "V')")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Storage', 0, 1)")
+        Exec("INSERT INTO svar_StorageCharge (StorageCharge_Index, Customer_Index, Str2, ServiceCharge_Index, QtyStart, QtyEnd, Flo1, Flo2, Flo3, Flo5, FreeDay, Str1, Str3, Str5, Str7, status_id, " & rateSetColumns & ") " &
+             "VALUES ('" & k & "R', '" & k & "C', '" & k & "G', '" & k & "V', '0', '0', 0, 0, 0, 1, 0, '1', '1', '1', '1', 0, " & rateSetValues & ")")
+    End Sub
 
+    ''' <summary>frmStorageChargeDaily_Calculate for k's customer and group over 2030-06-01 to 02: Load (F2), then Calculate
+    ''' (F5); returns the storage charge and the summary the screen shows.</summary>
+    Private Shared Function DailyStorageCharge(k As String) As Double()
+        Dim shown As Double() = Nothing
         Answered(Sub()
                      Using frm As New frmStorageChargeDaily_Calculate With {.Customer_Index = k & "C"}
                          frm.Show()
@@ -172,10 +176,28 @@ Public Class Part019Tests
                              Application.DoEvents()
                          Loop
                          CType(frm.Controls.Find("btnCalculateRate", True)(0), Button).PerformClick()
-                         Assert.Equal(0.0, CDbl(frm.Controls.Find("txtStorage_Charge", True)(0).Text))
-                         Assert.Equal(1000.0, CDbl(frm.Controls.Find("txtSummaryCharge", True)(0).Text))
+                         shown = {CDbl(frm.Controls.Find("txtStorage_Charge", True)(0).Text), CDbl(frm.Controls.Find("txtSummaryCharge", True)(0).Text)}
                      End Using
                  End Sub)
+        Return shown
+    End Function
+
+    ''' <summary>A fixed-rental group (Str4 2, rental 1000) whose rate set has a minimum of 150 bills the rental alone.</summary>
+    <Fact>
+    Public Sub DailyStorageCharge_FixedRentalGroup_BillsTheRentalWithoutTheStorageMinimum()
+        Dim k = "7" & NewKey().Substring(0, 11)
+        StoredTenPieces(k, "Str4, Unit_Index, ServiceFee_Unit_Index, Rate, Minimumrate, Flo4", "'2', '1', '1', 2, 150, 1000")
+        Assert.Equal({0.0, 1000.0}, DailyStorageCharge(k))
+    End Sub
+
+    ''' <summary>Priced per package (unit -11) at 2 a piece: the Box is held in two ratios (1 and 2), so each day has two
+    ''' lines of 10 and 20 pieces, 30 a day, and the two days cost 120.</summary>
+    <Fact>
+    Public Sub DailyStorageCharge_PerPackage_PricesEachLineOnce()
+        Dim k = "7" & NewKey().Substring(0, 11)
+        StoredTenPieces(k, "Str4, Unit_Index, ServiceFee_Unit_Index, Rate, Minimumrate, Flo4, Str8, Str9", "'0', '-11', '-11', 2, 0, 0, 'PACKAGE', 'Box'")
+        Exec("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & k & "1', '" & k & "S', '" & k & "K', 1, 0), ('" & k & "2', '" & k & "S', '" & k & "K', 2, 0)")
+        Assert.Equal({120.0, 120.0}, DailyStorageCharge(k))
     End Sub
 
     <Fact>

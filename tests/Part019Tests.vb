@@ -158,27 +158,51 @@ Public Class Part019Tests
              "VALUES ('" & k & "R', '" & k & "C', '" & k & "G', '" & k & "V', '0', '0', 0, 0, 0, 1, 0, '1', '1', '1', '1', 0, " & rateSetValues & ")")
     End Sub
 
+    Private NotInheritable Class HandedBack
+        Inherits Threading.SynchronizationContext
+        Private ReadOnly posted As New Collections.Concurrent.ConcurrentQueue(Of Action)
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            posted.Enqueue(Sub() d(state))
+        End Sub
+        Public Sub RunPosted()
+            Dim run As Action = Nothing
+            While posted.TryDequeue(run)
+                run()
+            End While
+        End Sub
+    End Class
+
     ''' <summary>frmStorageChargeDaily_Calculate for k's customer and group over 2030-06-01 to 02: Load (F2), then Calculate
     ''' (F5); returns the storage charge and the summary the screen shows.</summary>
     Private Shared Function DailyStorageCharge(k As String) As Double()
         Dim shown As Double() = Nothing
-        Answered(Sub()
-                     Using frm As New frmStorageChargeDaily_Calculate With {.Customer_Index = k & "C"}
-                         frm.Show()
-                         CType(frm.Controls.Find("dtpBegindate", True)(0), DateTimePicker).Value = New Date(2030, 6, 1)
-                         CType(frm.Controls.Find("dtpEndDate", True)(0), DateTimePicker).Value = New Date(2030, 6, 2)
-                         CType(frm.Controls.Find("cboServiceCharge", True)(0), ComboBox).SelectedValue = k & "V"
-                         CType(frm.Controls.Find("cboServiceChargeGroup", True)(0), ComboBox).SelectedValue = k & "G"
-                         Dim load = CType(frm.Controls.Find("btnLoadTransaction", True)(0), Button)
-                         load.PerformClick()
-                         Dim until = Date.Now.AddSeconds(60)
-                         Do Until load.Enabled OrElse Date.Now > until
-                             Application.DoEvents()
-                         Loop
-                         CType(frm.Controls.Find("btnCalculateRate", True)(0), Button).PerformClick()
-                         shown = {CDbl(frm.Controls.Find("txtStorage_Charge", True)(0).Text), CDbl(frm.Controls.Find("txtSummaryCharge", True)(0).Text)}
-                     End Using
-                 End Sub)
+        ' The screen's worker hands its completion back through the context of the thread that started it; this
+        ' one runs what it is handed on this thread, between the DoEvents below.
+        Dim previous = Threading.SynchronizationContext.Current
+        Dim handedBack As New HandedBack
+        Try
+            Answered(Sub()
+                         Using frm As New frmStorageChargeDaily_Calculate With {.Customer_Index = k & "C"}
+                             frm.Show()
+                             CType(frm.Controls.Find("dtpBegindate", True)(0), DateTimePicker).Value = New Date(2030, 6, 1)
+                             CType(frm.Controls.Find("dtpEndDate", True)(0), DateTimePicker).Value = New Date(2030, 6, 2)
+                             CType(frm.Controls.Find("cboServiceCharge", True)(0), ComboBox).SelectedValue = k & "V"
+                             CType(frm.Controls.Find("cboServiceChargeGroup", True)(0), ComboBox).SelectedValue = k & "G"
+                             Dim load = CType(frm.Controls.Find("btnLoadTransaction", True)(0), Button)
+                             Threading.SynchronizationContext.SetSynchronizationContext(handedBack)
+                             load.PerformClick()
+                             Dim until = Date.Now.AddSeconds(60)
+                             Do Until load.Enabled OrElse Date.Now > until
+                                 handedBack.RunPosted()
+                                 Application.DoEvents()
+                             Loop
+                             CType(frm.Controls.Find("btnCalculateRate", True)(0), Button).PerformClick()
+                             shown = {CDbl(frm.Controls.Find("txtStorage_Charge", True)(0).Text), CDbl(frm.Controls.Find("txtSummaryCharge", True)(0).Text)}
+                         End Using
+                     End Sub)
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(previous)
+        End Try
         Return shown
     End Function
 

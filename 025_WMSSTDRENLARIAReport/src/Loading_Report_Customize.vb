@@ -27,7 +27,7 @@ Public Class Loading_Report_Customize
             'จัดรูป Discount_Amt
             strSQL = " SELECT  (sum(Discount_Amt)+sum(Deposit_Amt)) as Discount_Amt,Str10"
             strSQL += " FROM    tb_Invoice"
-            strSQL += " WHERE Invoice_Index in  (" & pstrInvoice_Index & ")"
+            strSQL += " WHERE Invoice_Index in  (" & InvoiceIndexList(pstrInvoice_Index) & ")"
             strSQL += " GROUP BY Invoice_Index,Str10"
             strSQL += "  HAVING (sum(Discount_Amt)+sum(Deposit_Amt)) > 0"
             SetSQLString = strSQL
@@ -58,7 +58,7 @@ Public Class Loading_Report_Customize
             'หา จำนวน Qty (ลังกระดาษ) ของค่าอื่นๆ เพื่อเอามาคูณ billing detail บรรทัดแรก
             strSQL = " SELECT  sum(isnull(Flo5,0)) as Flo5"
             strSQL += " FROM    tb_Invoice"
-            strSQL += " WHERE Invoice_Index in  (" & pstrInvoice_Index & ")"
+            strSQL += " WHERE Invoice_Index in  (" & InvoiceIndexList(pstrInvoice_Index) & ")"
             SetSQLString = strSQL
             connectDB()
             EXEC_DataAdapter()
@@ -79,7 +79,7 @@ Public Class Loading_Report_Customize
             strSQL += "         ,sum(Amount) as Amount, sum(AmountItem) as AmountItem,sum(Discount_Amt) as Discount_Amt"
             strSQL += "         ,UnitPrice "
             strSQL += " FROM    VIEW_RPT_InvoiceDraftDebitNote"
-            strSQL += " WHERE  Invoice_Index in  (" & pstrInvoice_Index & ")"
+            strSQL += " WHERE  Invoice_Index in  (" & InvoiceIndexList(pstrInvoice_Index) & ")"
             strSQL += " GROUP BY Company_Name, Customer_Name, ServiceCharge_Index, Service_Charge_desc, ServiceChargeGroup_Index,  ServiceChargeGroup_desc"
             strSQL += "         ,UnitPrice "
 
@@ -158,7 +158,7 @@ Public Class Loading_Report_Customize
             strSQL += "             dbo.svar_Service_Charge ON dbo.tb_InvoiceItem.ServiceCharge_Index = dbo.svar_Service_Charge.ServiceCharge_Index INNER JOIN"
             strSQL += "             dbo.svar_ServiceChargeGroup ON dbo.tb_InvoiceItem.ServiceChargeGroup_Index = dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index LEFT OUTER JOIN"
             strSQL += "             dbo.tb_MemoHeader ON dbo.tb_InvoiceItem.Memo_Index = dbo.tb_MemoHeader.Memo_Index"
-            strSQL += " WHERE		dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index <> '' AND  dbo.tb_Invoice.Invoice_Index IN (" & pstrInvoice_Index & ")"
+            strSQL += " WHERE		dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index <> '' AND  dbo.tb_Invoice.Invoice_Index IN (" & InvoiceIndexList(pstrInvoice_Index) & ")"
             strSQL += "     		AND ServiceCharge_Type = 1"
             strSQL += " GROUP BY	dbo.tb_InvoiceItem.UnitPrice,dbo.svar_Service_Charge.ServiceCharge_Index,dbo.svar_ServiceChargeGroup.ServiceChargeGroup_Index,dbo.tb_Invoice.Invoice_Index, dbo.tb_InvoiceItem.Status"
             strSQL += "					, dbo.tb_InvoiceItem.Flo4"
@@ -169,7 +169,7 @@ Public Class Loading_Report_Customize
             strSQL += "		    ,sum(OTH.Qty) as Qty,sum(OTH.Weight) as Weight,sum(OTH.Volume) as Volume,sum(OTH.Pallet) as Pallet,sum(OTH.RT) as RT"
             strSQL += "		    ,sum(OTH.Charge_Value) as Charge_Value,sum(OTH.Amount) as Amount"
             strSQL += " FROM tb_InvoiceOtherCharge OTH"
-            strSQL += " WHERE OTH.ServiceChargeGroup_Index <> '' AND  OTH.Invoice_Index IN (" & pstrInvoice_Index & ")"
+            strSQL += " WHERE OTH.ServiceChargeGroup_Index <> '' AND  OTH.Invoice_Index IN (" & InvoiceIndexList(pstrInvoice_Index) & ")"
             strSQL += " GROUP BY OTH.Transaction_Date,OTH.ServiceCharge_Index,OTH.ServiceChargeGroup_index,OTH.Invoice_Index,OTH.UnitPrice,OTH.MinimumCharge"
             strSQL += " ) CHRGEALL"
             strSQL += " ORDER BY Transaction_Date,ServiceChargeGroup_Index, UnitPrice"
@@ -188,6 +188,20 @@ Public Class Loading_Report_Customize
             Throw ex
 
         End Try
+    End Function
+
+    ''' <summary>
+    ''' Puts each index of a comma-separated list, quoted or not, into a parameter of its own and
+    ''' gives their names for an IN list.
+    ''' </summary>
+    Private Function InvoiceIndexList(ByVal pstrInvoice_Index As String) As String
+        Dim names As New List(Of String)
+        SQLServerCommand.Parameters.Clear()
+        For Each item As String In If(pstrInvoice_Index, "").Split(","c)
+            names.Add("@Invoice_Index" & names.Count)
+            SQLServerCommand.Parameters.Add(names(names.Count - 1), SqlDbType.VarChar, 100).Value = item.Trim().Trim("'"c)
+        Next
+        Return String.Join(",", names.ToArray())
     End Function
 
     Public Function Report_OtherCharge_Update(ByVal pstrInvoice_Index As String, Optional ByVal pstrWhere As String = "") As DataSet

@@ -259,4 +259,48 @@ Public Class Part019Tests
         End Using
         Assert.Equal("1", Scalar("SELECT count(*) FROM svar_ServiceChargeGroup WHERE Customer_Index = '" & k & "C' AND status_id <> -1"))
     End Sub
+
+    <Fact>
+    Public Sub InvoiceSummary_ListsAnInvoiceMadeLateOnTheEndDay()
+        Dim invoice = NewKey()
+        Exec("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Invoice_Date, Status) VALUES ('" & invoice & "', 'T019S" & invoice.Substring(0, 6) & "', '2031-09-04 23:55:00', 1)")
+        Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, Item_Seq, Amount) VALUES ('" & invoice & "', '" & invoice & "', 1, 10)")
+        Using screen As New BelvaLia.frmInvoieSummary
+            screen.Show()
+            CType(screen.Controls.Find("dtStartDate", True)(0), DateTimePicker).Value = New Date(2031, 9, 4)
+            CType(screen.Controls.Find("dtEndDate", True)(0), DateTimePicker).Value = New Date(2031, 9, 4)
+            Dim db As New DBType_SQLServer With {.SetSQLString = screen.Set_strSQL()}
+            db.EXEC_DataAdapter()
+            Assert.Equal({invoice}, db.GetDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Invoice_Index").ToString).Where(Function(i) i = invoice).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Invoice_OpenedForEditing_ShowsItsStoredVatPercent()
+        Dim header As New tb_Invoice
+        header.Invoice_Index = NewKey()
+        header.Invoice_No = "INV" & header.Invoice_Index.Substring(0, 8)
+        header.Invoice_Date = Date.Today
+        header.Due_Date = Date.Today
+        header.FullPaid_Date = Date.Today
+        header.Start_Date = Date.Today
+        header.End_Date = Date.Today
+        header.Amount = 1000
+        header.VAT_Percent = 7
+        header.VAT = 70
+        header.Net_Amt = 1070
+        Dim invoiceIndex = New InvTransaction(InvTransaction.enuOperation_Type.Add, header, New List(Of tb_InvoiceItem)).SaveData()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' The screen reads its day-first default dates in en-GB, as it sets it for the thread.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Using frm As New frmInvoice With {.SaveType = 1, .Invoice_index = invoiceIndex}
+                frm.Show()
+                Assert.Equal(7.0, CDbl(frm.Controls.Find("txtVAT_Percent", True)(0).Text))
+                Assert.True(CType(frm.Controls.Find("chkVAT", True)(0), CheckBox).Checked)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
 End Class

@@ -239,6 +239,20 @@ Public Class Part020Tests
         Dim rows = memo.DataTable.Select("DocumentPlan_Index='D1' AND Process_Id =1 AND ServiceCharge_Index ='SC1' ")
         Assert.Equal(7.0, CDbl(rows.Single()("RatePerItem")))
     End Sub
+
+    <Fact>
+    Public Sub OtherChargeUpdate_RewritesTheStoredLine()
+        Dim line As New tb_InvoiceOtherCharge With {.InvoiceOtherCharge_Index = NewKey(), .Invoice_Index = NewKey(), .Type_Id = "1", .Description = "Forklift",
+            .Invoice_Date = Date.Today, .Start_Date = Date.Today, .End_Date = Date.Today, .Transaction_Date = Date.Today, .UnitPrice = 10, .Charge_Value = 3, .Amount = 30}
+        Exec("INSERT INTO tb_InvoiceOtherCharge (InvoiceOtherCharge_Index, Invoice_Index, Description, Amount) VALUES ('" & line.InvoiceOtherCharge_Index & "', '" & line.Invoice_Index & "', 'Forklift', 30)")
+        line.Description = "Forklift 2h"
+        line.Charge_Value = 5
+        line.Amount = 50
+
+        Assert.Equal("OK", New InvOCTransaction(InvOCTransaction.enuOperation_Type.UPDATE, New List(Of tb_InvoiceOtherCharge) From {line}).SaveData())
+        Assert.Equal("Forklift 2h", Scalar("SELECT Description FROM tb_InvoiceOtherCharge WHERE InvoiceOtherCharge_Index = '" & line.InvoiceOtherCharge_Index & "'"))
+        Assert.Equal(50.0, CDbl(Scalar("SELECT Amount FROM tb_InvoiceOtherCharge WHERE InvoiceOtherCharge_Index = '" & line.InvoiceOtherCharge_Index & "'")))
+    End Sub
 End Class
 
 ''' <summary>Part 020 billing jobs of issues 31 and 33: an invoice numbered from its document type and read back

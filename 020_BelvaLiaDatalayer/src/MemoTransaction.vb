@@ -2007,7 +2007,7 @@ Public Class MemoTransaction
             objLinkMemoItemDetail = New tb_MemoItemDetail
             objLinkMemoItemDetailCollection = New List(Of tb_MemoItemDetail)
             objNumber = New WMS_STD_Formula.Sy_AutoNumber
-            objMemoHeaderValue = 0.0F
+            objMemoHeaderValue = 0.0
             objMemoHeaderValue = CDbl(dtDataMemoItem.Compute("sum(Amount)", ""))
             objLinkMemoHeader.DocumentType_Index = "0010000000201"
             objLinkMemoHeader.Memo_Index = objNumber.getSys_Value("Memo_Index")

@@ -70,6 +70,7 @@ Public Class frmPackingToOrder_popup
             Dim day As Integer
             Dim Month As Integer
             Dim year As Integer
+            strWhere = ""
             Select Case Me.cboCase.Text.ToString()
                 Case "วันที่ใบประกอบ"
 
@@ -81,40 +82,44 @@ Public Class frmPackingToOrder_popup
                     day = Me.dtpDate.Value.Day
                     Month = Me.dtpDate.Value.Month
                     year = Me.dtpDate.Value.Year
-                    ' Years above 2500 are shifted down by 543 (2567 becomes 2024) so the same-day
-                    ' DatePart filter uses that numbering. The range branch formats the picker
-                    ' values directly and skips this shift.
+                    ' Years above 2500 are shifted down by 543 (2567 becomes 2024) so both the
+                    ' same-day DatePart filter and the range filter use that numbering.
                     If year > 2500 Then
                         year = year - 543
                     End If
 
-                    strStartDate = Format(Me.dtpDate.Value, "MM/dd/yyyy").ToString()
-                    strEndDate = Format(Me.dateEnd.Value, "MM/dd/yyyy").ToString()
+                    Dim startValue As Date = Me.dtpDate.Value
+                    Dim endValue As Date = Me.dateEnd.Value
+                    If startValue.Year > 2500 Then startValue = startValue.AddYears(-543)
+                    If endValue.Year > 2500 Then endValue = endValue.AddYears(-543)
+                    strStartDate = Format(startValue, "MM/dd/yyyy").ToString()
+                    strEndDate = Format(endValue, "MM/dd/yyyy").ToString()
                     ' Equal picker text means a single-day match on year, month and day. Otherwise
                     ' the range runs from 00:00:00 on the start date to 23:59:59 on the end date,
                     ' so the whole end day is included.
                     If dtpDate.Text.Trim = dateEnd.Text.Trim Then
-                        strWhere = " AND DatePart(yyyy,tb_Packing.Packing_date)=" & year & "  AND  DatePart(MM,tb_Packing.Packing_date)=" & Month & "  AND  DatePart(dd,tb_Packing.Packing_date)=" & day & "  "
+                        strWhere = " AND DatePart(yyyy,VIEW_PackingView.Packing_date)=" & year & "  AND  DatePart(MM,VIEW_PackingView.Packing_date)=" & Month & "  AND  DatePart(dd,VIEW_PackingView.Packing_date)=" & day & "  "
                     Else
-                        strWhere = "  AND tb_Packing.Packing_date between '" & strStartDate & " 00:00:00 ' " & _
+                        strWhere = "  AND VIEW_PackingView.Packing_date between '" & strStartDate & " 00:00:00 ' " & _
                                   "and  '" & strEndDate & " 23:59:59'"
                     End If
 
-                ' No filter is built here. strWhere is a form field, so the query reuses whatever
-                ' filter the previous search left.
+                ' The keyword filters on the packing number; an empty keyword adds no filter.
                 Case "เลขที่ใบประกอบ"
                     Me.dtpDate.Visible = False
                     Me.dateEnd.Visible = False
                     Me.lb_to.Visible = False
                     Me.txtKeySearch.Visible = True
-                    Me.txtKeySearch.Text = ""
+                    If txtKeySearch.Text <> "" Then
+                        strWhere = " AND VIEW_PackingView.Packing_No = @Packing_No"
+                    End If
 
                 Case "เลขที่เอกสารอ้างอิง"
                     Me.dtpDate.Visible = False
                     Me.dateEnd.Visible = False
                     Me.lb_to.Visible = False
                     Me.txtKeySearch.Visible = True
-                    ' An empty keyword leaves strWhere unchanged from the previous search.
+                    ' An empty keyword adds no filter.
                     If txtKeySearch.Text <> "" Then
                         ' Single quotes are doubled so a quote in the keyword cannot end the SQL
                         ' literal.
@@ -135,13 +140,14 @@ Public Class frmPackingToOrder_popup
                     Me.dateEnd.Visible = False
                     Me.lb_to.Visible = False
                     Me.txtKeySearch.Visible = True
-                    ' The customer-name filter is set even when the keyword is empty, which then
-                    ' matches only blank names.
-                    strWhere = " AND ms_Customer.Customer_Name='" & txtKeySearch.Text.Replace("'", "''") & "'"
+                    ' The customer-name filter is set only when the keyword is not empty.
+                    If txtKeySearch.Text <> "" Then
+                        strWhere = " AND ms_Customer.Customer_Name='" & txtKeySearch.Text.Replace("'", "''") & "'"
+                    End If
             End Select
 
 
-            obj.getPackingView(strWhere, 0)
+            obj.getPackingView(strWhere, 0, txtKeySearch.Text)
             dt = obj.DataTable()
             grdOrderItem.DataSource = dt
 
@@ -197,6 +203,7 @@ Public Class frmPackingToOrder_popup
             End If
             Return 1
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
             Return -10
         End Try
 

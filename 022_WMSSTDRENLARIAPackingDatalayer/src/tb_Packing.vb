@@ -28,11 +28,12 @@ Public Class tb_Packing
 
     ''' <summary>
     ''' Packing jobs of VIEW_PackingView with their customer (ms_Customer); Where adds conditions
-    ''' that start with AND, Top above 0 keeps only that many rows.
+    ''' that start with AND, Top above 0 keeps only that many rows; Where may name @Packing_No.
     ''' </summary>
-    Public Overloads Sub getPackingView(ByVal Where As String, ByVal Top As Integer)
+    Public Overloads Sub getPackingView(ByVal Where As String, ByVal Top As Integer, Optional ByVal Packing_No As String = "")
         Try
             SQLServerCommand.Parameters.Clear()
+            SQLServerCommand.Parameters.Add("@Packing_No", SqlDbType.VarChar, 50).Value = Packing_No
             SetSQLString = " SELECT " & If(Top > 0, "TOP " & Top & " ", "") & "VIEW_PackingView.*, ms_Customer.Customer_Name " & _
                            " FROM VIEW_PackingView LEFT JOIN ms_Customer ON VIEW_PackingView.Customer_Index = ms_Customer.Customer_Index " & _
                            " WHERE 1=1 " & Where & _

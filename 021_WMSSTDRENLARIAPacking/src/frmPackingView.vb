@@ -163,6 +163,8 @@ Public Class frmPackingView
         Try
             ' This is checked before the prompt, so an empty grid exits without asking.
             If grdPackingItem.Rows.Count <= 0 Then Exit Sub
+            ManageButton()
+            If Not btn_Cancel.Enabled Then Exit Sub
             If WMS_STD_Master.W_Language.W_MSG_Confirm_ByIndex(100006) = Windows.Forms.DialogResult.Yes Then
                 frm = New frmPacking
                 trans = New PackingTransaction()
@@ -201,6 +203,8 @@ Public Class frmPackingView
             If WMS_STD_Master.W_Language.W_MSG_Confirm_ByIndex(100005) = Windows.Forms.DialogResult.Yes Then
 
                 If grdPackingItem.Rows.Count <= 0 Then Exit Sub
+                ManageButton()
+                If Not btnConfirm.Enabled Then Exit Sub
                 frm = New frmPacking
                 trans = New PackingTransaction()
                 frm.Packing_Index = grdPackingItem.Rows(grdPackingItem.CurrentRow.Index).Cells("ColIndex").Value.ToString
@@ -506,6 +510,9 @@ Public Class frmPackingView
                 dsdata = customReport.Report_Packing(grdPackingItem.Rows(grdPackingItem.CurrentRow.Index).Cells("ColIndex").Value.ToString)
                 frm.CrystalReportViewer1.ReportSource = objConfigReport.GetReportInfo("Packing", dsdata)
                 frm.ShowDialog()
+                Dim rptSource As IDisposable = TryCast(frm.CrystalReportViewer1.ReportSource, IDisposable)
+                frm.Dispose()
+                If rptSource IsNot Nothing Then rptSource.Dispose()
 
             End If
         Catch ex As Exception
@@ -528,6 +535,9 @@ Public Class frmPackingView
             dt = grdPackingItem.DataSource
 
             If dt.Rows.Count > 0 Then
+                For Each dtrRow In dt.Select("Selected = 1")
+                    If dtrRow(grdPackingItem.Columns("colStatus_Id").DataPropertyName).ToString <> "2" Then Exit Sub
+                Next
                 frm = New frmPackingToOrder(frmPackingToOrder.enuOperation_Type.ADDNEW)
 
                 ' Clone copies the columns of the bound table without its rows.
@@ -595,9 +605,8 @@ Public Class frmPackingView
     End Sub
 
     Private Sub grdPackingItem_CellMouseDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles grdPackingItem.CellMouseDoubleClick
-        ' This calls the edit handler directly, so a double-click opens the edit form even while
-        ' btn_Edit is disabled.
-        btn_Edit_Click(sender, e)
+        ' This calls the edit handler directly, but only while btn_Edit is enabled.
+        If btn_Edit.Enabled Then btn_Edit_Click(sender, e)
     End Sub
 
     Private Sub frmPackingView_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

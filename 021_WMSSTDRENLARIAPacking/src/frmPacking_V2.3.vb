@@ -112,12 +112,12 @@ Partial Public Class frmPacking_V2
             dtWorkTime = obj_PackingworkTime.DataTable
 
             Dim chk2 As Integer
-            If (dtStatus.Rows(0).Item("Cost_Time_Total").ToString = "" OrElse dtStatus.Rows(0).Item("Cost_Time_Total").ToString = "0") Then
+            If dtStatus.Rows.Count = 0 OrElse (dtStatus.Rows(0).Item("Cost_Time_Total").ToString = "" OrElse dtStatus.Rows(0).Item("Cost_Time_Total").ToString = "0") Then
                 chk2 = 0
             Else
                 chk2 = 1
             End If
-            If chk2 = 1 Then
+            If chk2 = 1 AndAlso chkServiceRate.Checked = True Then
                 rbtTime.Checked = True
             End If
 
@@ -259,6 +259,7 @@ Partial Public Class frmPacking_V2
             End If
 
             frm_Sc.Close()
+            frm_Sc.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -293,7 +294,7 @@ Partial Public Class frmPacking_V2
     End Sub
 
     Private Sub SearchProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchProduct.Click
-        Dim frm_Lp As frmProduct_Popup
+        Dim frm_Lp As frmProduct_Popup = Nothing
 
         Try
 
@@ -323,6 +324,8 @@ Partial Public Class frmPacking_V2
             getSkuDetail(frm_Lp.Sku_Index)
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
+        Finally
+            If frm_Lp IsNot Nothing Then frm_Lp.Dispose()
         End Try
     End Sub
     Private Sub getSkuDetail(ByVal pstrSku_Index As String)
@@ -570,12 +573,12 @@ Partial Public Class frmPacking_V2
                 End If
 
                 ' An unknown code clears the row's identifying cells, including the code itself.
-                grdItem.Rows(RowIndex).Cells("ColIndex").Value = ""
+                grdItem.Rows(RowIndex).Cells("ColSku_Index").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColProductName").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColSku_Package").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColSku_Package").Tag = ""
 
-                Sku_index = grdItem.Rows(RowIndex).Cells("ColIndex").Value
+                Sku_index = grdItem.Rows(RowIndex).Cells("ColSku_Index").Value
                 grdItem.Rows(RowIndex).Cells("ColSKU_Id").Tag = ""
                 If CStr(grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value) <> "" Then grdItem.Rows(RowIndex).Cells("ColSKU_Id").Value = ""
                 grdItem.Rows(RowIndex).Cells("ColDetailNo").Value = ""
@@ -584,7 +587,7 @@ Partial Public Class frmPacking_V2
 
             If Sku_index <> "" Then
                 ' Runs only for a SKU found in the database. In the not-found branch Sku_index is
-                ' read back from ColIndex after it was blanked, so the package and unit step is
+                ' read back from ColSku_Index after it was blanked, so the package and unit step is
                 ' skipped there.
                 getSKU_Package(Sku_index, Package_index, RowIndex)
 

@@ -247,10 +247,9 @@ Partial Public Class frmPacking_V2
             ' number of kits. The first mismatch stops the process before any status change or
             ' save.
             For j As Integer = 0 To grdItem.Rows.Count - 2
-                If j = 0 Then Continue For
-                ' The Double tags are rounded to Integer before comparing, so rows differing only
-                ' by a fraction count as equal.
-                If CType(grdItem.Rows(j).Cells("col_Qty_WithDraw").Tag, Integer) = CType(grdItem.Rows(j - 1).Cells("col_Qty_WithDraw").Tag, Integer) Then
+                ' The Double tags are compared exactly, and each must be a whole number of kits.
+                Dim kits As Double = CDbl(grdItem.Rows(j).Cells("col_Qty_WithDraw").Tag)
+                If kits = Math.Floor(kits) AndAlso (j = 0 OrElse kits = CDbl(grdItem.Rows(j - 1).Cells("col_Qty_WithDraw").Tag)) Then
                     grdItem.Rows(j).Cells("ColQty").Value = grdItem.Rows(j).Cells("col_Qty_WithDraw").Value
                 Else
                     WMS_STD_Master.W_Language.W_MSG_Error("กรุณาตรวจสอบจำนวนสินค้า")
@@ -326,6 +325,11 @@ Partial Public Class frmPacking_V2
             strSQL &= " AND (PackingBom_Index <> '' ) "
 
             Dim ado As New WMS_STD_Formula.SQLCommands
+            If ptrCustomerIndex <> "" Then
+                strSQL &= " AND ms_SKU.Customer_Index = @Customer_Index "
+                ado.SQLServerCommand.Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = ptrCustomerIndex
+            End If
+
             Dim dtb As New DataTable
             ado.SQLComand(strSQL)
             dtb = ado.DataTable

@@ -38,16 +38,17 @@ Public Class Barcode
 
         Dim objRead As BinaryReader
         Dim dtAddreaa As New DataTable
+        dtAddreaa.Columns.Add("Barcode", GetType(Byte()))
         Dim dtRowAddress As DataRow = dtAddreaa.NewRow
 
         GenBarcode(pstrBarcode)
 
+        Dim fs As FileStream = Nothing
         Try
-            Dim fs As FileStream
-            ' The path is the base directory plus the text plus ".jpg", e.g. "A123" gives
-            ' BaseDirectory & "A123.jpg"; NoPhoto.jpg is the fallback.
-            If IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory + pstrBarcode + ".jpg") Then
-                fs = New FileStream(System.AppDomain.CurrentDomain.BaseDirectory + pstrBarcode + ".jpg", FileMode.Open)
+            ' The path is the base directory plus the text plus ".bmp", e.g. "A123" gives
+            ' BaseDirectory & "A123.bmp"; NoPhoto.jpg is the fallback.
+            If IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory + pstrBarcode + ".bmp") Then
+                fs = New FileStream(System.AppDomain.CurrentDomain.BaseDirectory + pstrBarcode + ".bmp", FileMode.Open)
             Else
                 fs = New FileStream(System.AppDomain.CurrentDomain.BaseDirectory + "NoPhoto.jpg", FileMode.Open)
             End If
@@ -69,6 +70,9 @@ Public Class Barcode
 
         Catch ex As Exception
             MsgBox("Missing 10157.jpg or nophoto.jpg in application folder")
+        Finally
+            If objRead IsNot Nothing Then objRead.Close()
+            If fs IsNot Nothing Then fs.Close()
         End Try
         Return dtAddreaa
     End Function
@@ -84,13 +88,11 @@ Public Class Barcode
     End Sub
 
     Public Sub SelectBarcodeType(ByVal pint As Int32)
-        objBarcode.BarcodeType = BarcodeNETWorkShop.BARCODE_TYPE.CODE_39
+        objBarcode.BarcodeType = CType(pint, BarcodeNETWorkShop.BARCODE_TYPE)
     End Sub
 
     Public Sub SelectExecptionType(ByVal pint As Int32)
-        objBarcode.ExceptionType = BarcodeNETWorkShop.EXCEPTION_TYPE.THROW_EXCEPTION
-        objBarcode.ExceptionType = BarcodeNETWorkShop.EXCEPTION_TYPE.NO_EXCEPTION
-        objBarcode.ExceptionType = BarcodeNETWorkShop.EXCEPTION_TYPE.SHOW_EXCEPTION
+        objBarcode.ExceptionType = CType(pint, BarcodeNETWorkShop.EXCEPTION_TYPE)
     End Sub
 
     Public Sub SetBarcodeColor(ByVal color As Color)
@@ -104,10 +106,7 @@ Public Class Barcode
     End Sub
 
     Public Sub SetBarCodeRotateAngle(ByVal int As Int32)
-        objBarcode.RotateAngle = BarcodeNETWorkShop.ROTATE_ANGLE.ANGLE_0
-        objBarcode.RotateAngle = BarcodeNETWorkShop.ROTATE_ANGLE.ANGLE_180
-        objBarcode.RotateAngle = BarcodeNETWorkShop.ROTATE_ANGLE.ANGLE_270
-        objBarcode.RotateAngle = BarcodeNETWorkShop.ROTATE_ANGLE.ANGLE_90
+        objBarcode.RotateAngle = CType(int, BarcodeNETWorkShop.ROTATE_ANGLE)
     End Sub
 
     Public Sub SetBarCodeTextFont(ByVal font As Font)
@@ -115,9 +114,7 @@ Public Class Barcode
     End Sub
 
     Public Sub SupplementalTextStyle(ByVal int As Int32)
-        objBarcode.SupplementalTextStyle = BarcodeNETWorkShop.SUPPLEMENTAL_TEXT_STYLE.BELOW
-        objBarcode.SupplementalTextStyle = BarcodeNETWorkShop.SUPPLEMENTAL_TEXT_STYLE.NO_SUPPLEMENTAL_TEXT
-        objBarcode.SupplementalTextStyle = BarcodeNETWorkShop.SUPPLEMENTAL_TEXT_STYLE.ONTOP
+        objBarcode.SupplementalTextStyle = CType(int, BarcodeNETWorkShop.SUPPLEMENTAL_TEXT_STYLE)
     End Sub
 End Class
 End Namespace

@@ -288,7 +288,6 @@ Partial Public Class frmPallet_Slip_Main
                     End If
 
 
-                    grdProductionOrderTAG.Rows(i).Cells("chkSelect").Value = True
                 Else
                     grdProductionOrderTAG.Rows(i).Cells("chkSelect").Value = False
                 End If
@@ -613,6 +612,7 @@ Partial Public Class frmPallet_Slip_Main
         ' Draw the string to the PrintPageEventArgs e.Graphics object.
 
         e.Graphics.DrawString(st, printFont, System.Drawing.Brushes.Black, 10, 10)
+        printFont.Dispose()
 
     End Sub
 

@@ -265,7 +265,7 @@ Partial Public Class frmPallet_Slip_Main
                     poTagItem.Ref_No2 = ""
                 End If
 
-                If dr("Qty").ToString IsNot Nothing = True Then
+                If dr("Qty").ToString <> "" Then
                     ' CDbl throws on empty or non-numeric text. A DBNull value becomes an empty
                     ' string through ToString.
                     poTagItem.Qty = CDbl(dr("Qty").ToString)
@@ -273,13 +273,13 @@ Partial Public Class frmPallet_Slip_Main
                     poTagItem.Qty = 0
                 End If
 
-                If dr("Weight").ToString IsNot Nothing = True Then
+                If dr("Weight").ToString <> "" Then
                     poTagItem.Weight = CDbl(dr("Weight").ToString)
                 Else
                     poTagItem.Weight = 0
                 End If
 
-                If dr("Volume").ToString IsNot Nothing = True Then
+                If dr("Volume").ToString <> "" Then
                     poTagItem.Volume = CDbl(dr("Volume").ToString)
                 Else
                     poTagItem.Volume = 0
@@ -643,7 +643,7 @@ Partial Public Class frmPallet_Slip_Main
         Dim strTAG As String
         Try
             If grdProductionOrderTAG.Rows.Count > 0 Then
-                If grdProductionOrderTAG.CurrentRow.Index > 0 Then
+                If grdProductionOrderTAG.CurrentRow.Index >= 0 Then
                     strTAG = grdProductionOrderTAG.CurrentRow.Cells("col_TAG_NO").Value.ToString
                     LoadSKUItem(strTAG)
                 End If

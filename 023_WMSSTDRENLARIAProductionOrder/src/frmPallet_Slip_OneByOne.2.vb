@@ -420,16 +420,14 @@ Partial Public Class frmPallet_Slip_OneByOne
                     _fieldName2 = _dt.Rows(i)("Field_Name2").ToString
                     Select Case _fieldName1
                         Case "Weight"
-                            ' This tests the view's column literally named "Field_Name1", not the
-                            ' column named by _fieldName1. A value that is not numeric, or not
-                            ' above zero, prints " - KGS." instead of a weight.
-                            If IsNumeric(_dtFiquid.Rows(0)("Field_Name1").ToString) Then
-                                If _dtFiquid.Rows(0)("Field_Name1").ToString > 0 Then
+                            ' This tests the view's column named by _fieldName1. A value that is
+                            ' not numeric, or not above zero, prints " - KGS." instead of a weight.
+                            If IsNumeric(_dtFiquid.Rows(0)(_fieldName1).ToString) Then
+                                If _dtFiquid.Rows(0)(_fieldName1).ToString > 0 Then
                                     ' A positive weight is formatted with grouping and two
-                                    ' decimals, so 1234.5 prints as "1,234.50 KGS.". This line
-                                    ' passes _fieldName1 as the substring name, while the other
-                                    ' branches pass labelNameFiquid.
-                                    .SetNamedSubStringValue(_fieldName1, CDbl(_dtFiquid.Rows(0)(_fieldName1)).ToString("##,##0.00") & " KGS.")
+                                    ' decimals, so 1234.5 prints as "1,234.50 KGS.". Like the
+                                    ' other branches, this passes labelNameFiquid as the substring name.
+                                    .SetNamedSubStringValue(labelNameFiquid, CDbl(_dtFiquid.Rows(0)(_fieldName1)).ToString("##,##0.00") & " KGS.")
                                 Else
                                     .SetNamedSubStringValue(labelNameFiquid, " - KGS.")
                                 End If

@@ -446,6 +446,7 @@ Partial Public Class frmPallet_Slip_OneByOne
         Dim F As New frmPopUp_ProductionOrder
         F.Ref_DocumentType_Index = _Ref_DOCUMENTTYPE_Index
         F.ShowDialog()
+        F.Dispose()
 
         _chkNoProduciton = 0
         ' _chkNoProduciton is reset even when the popup is closed without choosing a document, and

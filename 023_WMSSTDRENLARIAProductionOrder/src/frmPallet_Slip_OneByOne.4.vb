@@ -131,20 +131,20 @@ Partial Public Class frmPallet_Slip_OneByOne
                 poTagItem.Ref_No2 = ""
 
             End If
-            ' CDbl of an empty cell throws, so an empty Qty_Product, Weight or Volume stops the
-            ' tag from being built.
-            If datarow("Qty_Product").ToString IsNot Nothing Then
+            ' An empty Qty_Product, Weight or Volume cell is stored as Nothing instead of being
+            ' converted.
+            If datarow("Qty_Product").ToString <> "" Then
                 poTagItem.Qty = CDbl(datarow("Qty_Product").ToString)
             Else
                 poTagItem.Qty = Nothing
             End If
 
-            If datarow("Weight").ToString IsNot Nothing Then
+            If datarow("Weight").ToString <> "" Then
                 poTagItem.Weight = CDbl(datarow("Weight").ToString)
             Else
                 poTagItem.Weight = Nothing
             End If
-            If datarow("Volume").ToString IsNot Nothing Then
+            If datarow("Volume").ToString <> "" Then
                 poTagItem.Volume = CDbl(datarow("Volume").ToString)
             Else
                 poTagItem.Volume = Nothing
@@ -224,10 +224,10 @@ Partial Public Class frmPallet_Slip_OneByOne
                 Case Else
                     ' The per-pallet quantity is scaled by _RatioQty first. With 5 per pallet and
                     ' a ratio of 6, 30 is more than 20 remaining, so printing is refused.
-                    ' Non-numeric text throws, and the Catch returns False without a message.
+                    ' Non-numeric text throws, and the Catch shows the error and returns False.
                     If Me.txtQtyPerPallet.Text * _RatioQty > Qty_Remain Then
 
-                        W_MSG_Information(" จำนวนสูงสุด/Pallet = " & Qty_Remain)
+                        W_MSG_Information(" จำนวนสูงสุด/Pallet = " & (Qty_Remain / _RatioQty))
                         Return False
 
                     End If
@@ -237,6 +237,7 @@ Partial Public Class frmPallet_Slip_OneByOne
             Return True
 
         Catch ex As Exception
+            W_MSG_Error(ex.Message)
             Return False
         End Try
 
@@ -299,8 +300,8 @@ Partial Public Class frmPallet_Slip_OneByOne
             txtTAGNo.Text = _ProductionOrderTAG_No
             txtPalletNo.Text = _Pallet_No
 
-            ' Stays disabled until printing finishes, and only the printing branch enables it
-            ' again.
+            ' Stays disabled while printing runs, and is enabled again when the click handler
+            ' ends.
             btn_Print.Enabled = False
             chkProcessStage = 6
             msg = "ผ่าน การ บันทึกลง Tb_TAG แล้ว เริ่ม SAVE Log"
@@ -387,8 +388,8 @@ Partial Public Class frmPallet_Slip_OneByOne
                             ' chosen printer the Windows default so the label prints there.
                             WriteProfileString("windows", "Device", strdocDeviceData)
                         Else
-                            ' Cancelling returns with the tag saved, btn_Print still disabled and
-                            ' the print status left unset.
+                            ' Cancelling returns with the tag saved and the print status left
+                            ' unset.
                             Return
                         End If
                     End If
@@ -500,6 +501,8 @@ Partial Public Class frmPallet_Slip_OneByOne
 
             End Select
             W_MSG_Error(ex.Message)
+        Finally
+            btn_Print.Enabled = True
         End Try
         chkProcessStage = 0
     End Sub
@@ -526,9 +529,9 @@ Partial Public Class frmPallet_Slip_OneByOne
             frm.Customer_Index = _CustomerIndex
             frm.ShowDialog()
             frm.Close()
-            ' This branch runs for any Sku_Index that is not Nothing, including an empty one. Only
-            ' Nothing reaches the Else, which clears the SKU and leaves no-plan mode.
-            If frm.Sku_Index <> "" Or frm.Sku_Index IsNot Nothing Then
+            ' This branch runs for any Sku_Index that is not Nothing or empty. Nothing or an
+            ' empty index reaches the Else, which clears the SKU and leaves no-plan mode.
+            If frm.Sku_Index IsNot Nothing AndAlso frm.Sku_Index <> "" Then
                 _SKU_index = frm.Sku_Index
                 txtSKU_ID.Tag = frm.Sku_Index
                 txtSKU_ID.Text = frm.Sku_ID
@@ -604,10 +607,10 @@ Partial Public Class frmPallet_Slip_OneByOne
                     chkReadLoc = dt.Rows(i)("ReadLoc")
                     chkReadNum = dt.Rows(i)("ReadNum")
                     chkTextType = dt.Rows(i)("TextType").ToString
-                    ' A slice that runs past the end of the SKU ends the whole search with "", so
-                    ' later config rows are not tried.
+                    ' A config row whose slice runs past the end of the SKU is skipped, and later
+                    ' config rows are still tried.
                     If (chkReadLoc + chkReadNum) > intChkLengthSku_ID Then
-                        Return strItemStatus_Index
+                        Continue For
                     End If
                     If dt.Rows(i)("ReadType") = 0 Then
                         ' ReadType 0 counts from the left. For SKU "ABC123XY", ReadLoc 3 with

@@ -64,10 +64,10 @@ Public Class frmPopUp_Cancel_PalletSlip
     Private Sub btnOK_Click(sender As Object, e As System.EventArgs) Handles btnOK.Click
         Try
             Dim Transfer_Index As String = ""
-            Transfer_Index = cboReason.SelectedValue
+            Transfer_Index = Convert.ToString(cboReason.SelectedValue)
             ' The selected reason's English text (the ValueMember) is appended to whatever was
             ' typed, with no separator. When no reasons were loaded, SelectedValue is Nothing and
-            ' Trim throws, which the catch reports.
+            ' nothing is appended.
             txtRemark.Text &= Transfer_Index.Trim
             If txtRemark.Text <> "" Then
                 Dim obj As New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE)

@@ -206,12 +206,16 @@ Public Class frmPopup_Product_Update
     End Sub
 
     Private Sub grdPopupList_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPopupList.CellDoubleClick
-        If e.RowIndex > -1 Then
+        Try
+            If e.RowIndex > -1 Then
 
-            Submit()
-            Me.Visible = False
+                Submit()
+                Me.Visible = False
 
-        End If
+            End If
+        Catch ex As Exception
+            WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     Private Sub frmProduct_Popup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -269,13 +273,13 @@ Public Class frmPopup_Product_Update
                 _Sku_Index = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("System_Index").Value
                 _Sku_ID = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("ColSku_Id").Value
                 _Sku_Des_th = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Product_Name").Value
-                _Sku_Des_eng = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Product_Name_eng").Value
-                _Package_Index = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Index").Value
-                _Package_Name = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Col_DesPack").Value
+                _Sku_Des_eng = Convert.ToString(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Product_Name_eng").Value)
+                _Package_Index = Convert.ToString(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Index").Value)
+                _Package_Name = Convert.ToString(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Col_DesPack").Value)
                 _Qty_Per_Pallet = CInt(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Col_Qty_Per_Pallet").Value)
                 _Pallet_Name = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Col_Pallet_Name").Value.ToString
                 _PalletType_Index = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("Col_PalletType_Index").Value.ToString
-                Dim Package_Index As String = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Index").Value
+                Dim Package_Index As String = Convert.ToString(grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_Package_Index").Value)
                 If Not grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_OrderItem_Index").Value Is Nothing Then
                     OrderItem_Index = grdPopupList.Rows(grdPopupList.CurrentRow.Index).Cells("col_OrderItem_Index").Value.ToString
                 End If
@@ -298,9 +302,13 @@ Public Class frmPopup_Product_Update
 
 
     Private Sub txtCondition_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCondition.KeyDown
-        If e.KeyCode = Keys.Enter Then
-            getSku()
-        End If
+        Try
+            If e.KeyCode = Keys.Enter Then
+                getSku()
+            End If
+        Catch ex As Exception
+            WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     Private Sub grdPopupList_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPopupList.CellContentClick

@@ -181,9 +181,9 @@ Partial Public Class frmProductionOrder
             For i = 0 To dtLanguage.Rows.Count - 1
                 txtName = dtLanguage.Rows(i)("Name").ToString
                 txt = dtLanguage.Rows(i)("txt").ToString
-                ' Me.Controls only searches direct children of the form. A Name inside a panel or
-                ' tab gives Nothing, and the exception is rethrown.
-                Me.Controls(txtName).Text = txt
+                ' The search covers the whole control tree, so a Name inside a panel or tab is
+                ' found too.
+                Me.Controls.Find(txtName, True)(0).Text = txt
             Next
 
         Catch ex As Exception

@@ -515,13 +515,13 @@ Partial Public Class frmProductionOrder
                 If grdItemPRO.Rows(RowIndex).Cells("ColSKU_Id").Value <> "" Then
                     W_Language.W_MSG_Information("ไม่พบรหัส SKU นี้ ในฐานข้อมูล กรุณาป้อนรหัส SKU ใหม่อีกครั้ง")
                 End If
-                grdItemPRO.Rows(RowIndex).Cells("ColIndex").Value = ""
+                grdItemPRO.Rows(RowIndex).Cells("ColSku_Index").Value = ""
                 grdItemPRO.Rows(RowIndex).Cells("ColProductName").Value = ""
                 grdItemPRO.Rows(RowIndex).Cells("ColSku_Package").Value = ""
                 grdItemPRO.Rows(RowIndex).Cells("ColSku_Package").Tag = ""
-                ' ColIndex was cleared just above, so this is always "". The package step below is
+                ' ColSku_Index was cleared just above, so this is always "". The package step below is
                 ' then skipped for an unknown SKU.
-                strSku_Index_Master = grdItemPRO.Rows(RowIndex).Cells("ColIndex").Value
+                strSku_Index_Master = grdItemPRO.Rows(RowIndex).Cells("ColSku_Index").Value
                 grdItemPRO.Rows(RowIndex).Cells("ColSKU_Id").Tag = ""
                 grdItemPRO.Rows(RowIndex).Cells("ColSKU_Id").Value = ""
                 grdItemPRO.Rows(RowIndex).Cells("ColDetailNo").Value = ""

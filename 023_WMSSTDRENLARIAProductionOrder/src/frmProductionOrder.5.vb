@@ -35,7 +35,7 @@ Partial Public Class frmProductionOrder
                 .ProductionOrder_No = txtProductionOrder_No.Text
                 ' The order date is stored as text in yyyy/MM/dd form, whatever the screen's
                 ' culture.
-                .ProductionOrder_date = Format(CDate(dtpPacking_Date.Value), "yyyy/MM/dd")
+                .ProductionOrder_date = CDate(dtpPacking_Date.Value).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
                 .Str1 = txtTime.Text
                 .Customer_Index = txtCustomer_Id.Tag
                 .Ref_No1 = txtDocref1.Text
@@ -114,9 +114,9 @@ Partial Public Class frmProductionOrder
                 ' their defaults, and vice versa.
                 If rbtTime.Checked = True And chkServiceRate.Checked = True Then
                     .Cost = True
-                    .House_Peremployee_Total = txtTimetotal.Text
-                    .House_Total = txtNumEmtotal.Text
-                    .Employee_Total = txtHperEmtotal.Text
+                    .House_Peremployee_Total = txtHperEmtotal.Text
+                    .House_Total = txtTimetotal.Text
+                    .Employee_Total = txtNumEmtotal.Text
                     .Cost_Time_Total = txtCosttotal.Text
                 End If
             End With
@@ -314,7 +314,7 @@ Partial Public Class frmProductionOrder
             tPOData.getPackingBomItem("", BomIndex)
             tDtBomData = tPOData.DataTable
 
-            For i As Integer = 0 To grdItemPRO.Rows.Count - 2
+            For i As Integer = 0 To Math.Min(grdItemPRO.Rows.Count - 2, tDtBomData.Rows.Count - 1)
                 With grdItemPRO.Rows(i)
                     .Cells("ColQty").Value = (Val(tDtBomData.Rows(i)("Qty").ToString) * Val(txtNumproduct.Text))
                 End With

@@ -161,6 +161,7 @@ Partial Public Class frmProductionOrder
                     ' Sku_ID is read after the dialog closes and is written to the row even when
                     ' nothing was chosen.
                     grdItemPRO.Rows(e.RowIndex).Cells("ColSKU_Id").Value = frmProduct_Popup.Sku_ID
+                    frmProduct_Popup.Dispose()
                 End If
 
             ElseIf headerText = "btn_ItemStatus" Then
@@ -173,6 +174,7 @@ Partial Public Class frmProductionOrder
                 frmItemStatus_Popup.ShowDialog()
                 grdItemPRO.Rows(e.RowIndex).Cells("cbo_ItemStatus").Value = frmItemStatus_Popup.ItemStatus_Index
                 frmItemStatus_Popup.Close()
+                frmItemStatus_Popup.Dispose()
             End If
 
         Catch ex As Exception
@@ -293,9 +295,10 @@ Partial Public Class frmProductionOrder
             Next
 
             ' Each row is compared with the row before it, so one mismatch anywhere stops the
-            ' whole submit. Row 0 only serves as the first reference.
+            ' whole submit. Row 0 is the first reference.
             For j As Integer = 0 To grdItemPRO.Rows.Count - 2
                 If j = 0 Then
+                    grdItemPRO.Rows(j).Cells("ColQty").Value = grdItemPRO.Rows(j).Cells("col_Qty_WithDraw").Value
                     Continue For
                 End If
                 ' CInt rounds both unit counts before comparing, so 14.6 and 15.4 both count as 15

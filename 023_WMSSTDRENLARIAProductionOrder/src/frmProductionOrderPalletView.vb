@@ -66,7 +66,7 @@ Public Class frmProductionOrderPalletView
 
 
                 ElseIf rdbRef.Checked Then
-                    Where_Str += " AND Ref_No1 LIKE '%" & txtKeySearch.Text.Replace("'", "''").Trim & "%'" & " OR  Ref_No2 LIKE '%" & txtKeySearch.Text.Replace("'", "''").Trim & "%'"
+                    Where_Str += " AND (Ref_No1 LIKE '%" & txtKeySearch.Text.Replace("'", "''").Trim & "%'" & " OR  Ref_No2 LIKE '%" & txtKeySearch.Text.Replace("'", "''").Trim & "%')"
                 End If
             End If
 
@@ -108,7 +108,7 @@ Public Class frmProductionOrderPalletView
                 Exit Sub
             End If
 
-            Select Case Conf_PO_RalbeTec
+            Select Case Val(Conf_PO_RalbeTec)
                 Case 0
                     Dim frmEdit As New frmPallet_Slip_Main
                     frmEdit.objStatus = frmPallet_Slip_Main.enuOperation_Type.UPDATE

@@ -151,6 +151,7 @@ Public Class frmProductionOrderView
             F_ProductionOrder.SaveType = 0
 
             F_ProductionOrder.ShowDialog()
+            F_ProductionOrder.Dispose()
 
             ' The list is reloaded after the dialog closes whatever the user did there, so saved
             ' changes show up.
@@ -172,6 +173,7 @@ Public Class frmProductionOrderView
             Dim Status As String = grdProductionOrderItem.Rows(grdProductionOrderItem.CurrentRow.Index).Cells("colStatus_Id").Value
 
             F_ProductionOrder.ShowDialog()
+            F_ProductionOrder.Dispose()
 
             SearchProductionOrder()
         Catch ex As Exception
@@ -332,8 +334,8 @@ Public Class frmProductionOrderView
             If rdbDO_Date.Checked Then
                 ' The yyyy/MM/dd format is fixed so the date string does not follow the machine's
                 ' regional calendar or day/month order. Both ends of BETWEEN are inclusive.
-                DayBF = Format(Me.dtpDate.Value, "yyyy/MM/dd").ToString
-                DayEnd = Format(Me.dateEnd.Value, "yyyy/MM/dd").ToString
+                DayBF = Me.dtpDate.Value.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
+                DayEnd = Me.dateEnd.Value.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
                 ' This replaces Condition instead of appending to it. That is only correct because
                 ' the search radio buttons are exclusive, so Condition is still empty when the
                 ' date mode is checked.
@@ -398,6 +400,7 @@ Public Class frmProductionOrderView
             ' points at row 0, so Edit, Cancel and Confirm act on it if they are pressed before
             ' another row is clicked.
             If grdProductionOrderItem.Rows.Count > 0 Then grdProductionOrderItem.Rows(0).Selected = False
+            If grdProductionOrderItem.CurrentRow IsNot Nothing Then Call ManageButton()
 
         Catch ex As Exception
             Throw ex
@@ -417,8 +420,8 @@ Public Class frmProductionOrderView
     End Sub
 
     ''' <summary>
-    ''' This sets which buttons are enabled from the current row's status. It only runs on a cell
-    ''' click, so after a search the buttons keep the state set for the previously clicked row.
+    ''' This sets which buttons are enabled from the current row's status. It runs on a cell
+    ''' click and after each search that leaves a current row.
     ''' </summary>
     Private Sub ManageButton()
         Try
@@ -551,6 +554,7 @@ Public Class frmProductionOrderView
             frmPalletSlip.ProductionOrder_Index = grdProductionOrderItem.CurrentRow.Cells("colIndex").Value.ToString()
 
             frmPalletSlip.ShowDialog()
+            frmPalletSlip.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -568,6 +572,7 @@ Public Class frmProductionOrderView
                 If C_config_CustomSetting.getConfig_Key_USE("USE_WINDOWNS_CONFIG") = True Then
                     Dim frm As New WMS_STD_CONFIGURATION.frmConfigProductionOrder
                     frm.ShowDialog()
+                    frm.Dispose()
 
                     ' Language settings for screen 202 are applied again after the configuration
                     ' window closes, so any label changes made there show up without reopening the

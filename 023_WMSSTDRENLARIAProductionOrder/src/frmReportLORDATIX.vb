@@ -85,7 +85,7 @@ Public Class frmReportLORDATIX
     ''' Reads the whole file into a byte array. FileMode.Open throws if the file does not exist.
     ''' </summary>
     Public Function ConvertFilePathToByte(ByVal pstrPath As String) As Byte()
-        Dim fs As New System.IO.FileStream(pstrPath, IO.FileMode.Open)
+        Dim fs As New System.IO.FileStream(pstrPath, IO.FileMode.Open, IO.FileAccess.Read)
         Dim picSize As Integer = Convert.ToInt32(fs.Length)
         Dim br As New System.IO.BinaryReader(fs)
         Dim picBin As Byte() = New Byte(picSize) {}

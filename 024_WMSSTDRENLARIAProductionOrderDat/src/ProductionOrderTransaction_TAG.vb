@@ -126,7 +126,7 @@ Public Class ProductionOrderTransaction_TAG
             _dataTable = Me.GetDataTable
             Return _dataTable
         Catch ex As Exception
-            Return _dataTable
+            Throw ex
         Finally
             Me.disconnectDB()
             strSQL = Nothing
@@ -255,6 +255,8 @@ Public Class ProductionOrderTransaction_TAG
             _dataTable = Me.GetDataTable
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Sub
 #Region "Shift"
@@ -269,6 +271,8 @@ Public Class ProductionOrderTransaction_TAG
             _dataTable = Me.GetDataTable
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Sub
 #End Region
@@ -288,6 +292,8 @@ Public Class ProductionOrderTransaction_TAG
 
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Sub
 
@@ -305,6 +311,8 @@ Public Class ProductionOrderTransaction_TAG
             Return _scalarOutput
         Catch ex As Exception
             Throw ex
+        Finally
+            Me.disconnectDB()
         End Try
     End Function
 

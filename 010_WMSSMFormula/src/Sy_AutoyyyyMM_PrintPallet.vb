@@ -455,7 +455,7 @@ Public Class Sy_AutoyyyyMM_PrintPallet
                                         strFormat_Running = "xxxx"
                                     End If
 
-                                    strFormat_Running_Result = StrDup(strFormat_Running.Length - intY, "0") & "1"
+                                    strFormat_Running_Result = intY.ToString(StrDup(strFormat_Running.Length, "0"))
 
                                 End If
                             Else
@@ -874,7 +874,7 @@ Public Class Sy_AutoyyyyMM_PrintPallet
                                         strFormat_Running = "xxxx"
                                     End If
 
-                                    strFormat_Running_Result = StrDup(strFormat_Running.Length - intY, "0") & "1"
+                                    strFormat_Running_Result = intY.ToString(StrDup(strFormat_Running.Length, "0"))
 
                                 End If
                             Else

@@ -259,7 +259,7 @@ Public Class bl_Process_Order
             EXEC_DataAdapter()
             _dataTable = GetDataTable
             If _dataTable.Rows.Count > 0 Then
-                If _dataTable.Rows(0)("Pallet_No") = "9999" Or _dataTable.Rows(0)("Pallet_No").ToString.Trim = "" Then
+                If _dataTable.Rows(0)("Pallet_No").ToString = "9999" Or _dataTable.Rows(0)("Pallet_No").ToString.Trim = "" Then
                     Return "0001"
                 End If
                 Return _dataTable.Rows(0)("Pallet_No")

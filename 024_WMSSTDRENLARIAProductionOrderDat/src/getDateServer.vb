@@ -121,7 +121,7 @@ Public Class getDateServer : Inherits DBType_SQLServer
 
          searchMaxChar = PalletType & yymmdd & Mon(ymd) & Day(productionDate)
 
-         strSql = " select isnull(MAX(SUBSTRING (ProductionOrderTAG_No,6,3)),0) AS LastTag  "
+         strSql = " select isnull(SUBSTRING(MAX(CASE WHEN SUBSTRING (ProductionOrderTAG_No,8,1) LIKE '[A-Z]' THEN SUBSTRING (ProductionOrderTAG_No,8,1) ELSE '0' END + SUBSTRING (ProductionOrderTAG_No,6,3)),2,3),0) AS LastTag  "
          strSql &= " from tb_ProductionOrderTAG "
          strSql &= " where  ProductionOrderTAG_No like '" & Replace(searchMaxChar, "'", "''") & "%'"
 
@@ -156,7 +156,7 @@ Public Class getDateServer : Inherits DBType_SQLServer
 
             If countRuningPallet = 99 Then
                If runningTagNo_Char = "Z" Then
-                  MsgBox("เลขพาเลทเต็ม")
+                  Throw New Exception("เลขพาเลทเต็ม")
                Else
 
                   MaxChar = runningTagNo_Char
@@ -179,7 +179,7 @@ Public Class getDateServer : Inherits DBType_SQLServer
 
                End If
             Else
-               RunningChar = (countRuningPallet + 1) & runningTagNo_Char
+               RunningChar = (countRuningPallet + 1).ToString("00") & runningTagNo_Char
                flag_gen_new_runningNo = 1
             End If
 

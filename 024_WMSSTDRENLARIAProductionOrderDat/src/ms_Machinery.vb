@@ -212,6 +212,8 @@ Public Class ms_Machinery
             Return strCheck
         Catch ex As Exception
             Throw ex
+        Finally
+            Call disconnectDB()
         End Try
     End Function
     Public Function ConTODT(ByVal pStr As String) As DataTable
@@ -249,6 +251,8 @@ Public Class ms_Machinery
             Return dt1
         Catch ex As Exception
             Throw ex
+        Finally
+            Call disconnectDB()
         End Try
     End Function
 #End Region

@@ -883,6 +883,9 @@ Public Class tb_ProductionOrder
             cmd.Add("@Employee_Total", SqlDbType.Int, 10).Value = _Employee_Total
             cmd.Add("@House_Peremployee_Total", SqlDbType.Float, 15).Value = _House_Peremployee_Total
             cmd.Add("@Cost_Time_Total", SqlDbType.Float, 15).Value = _Cost_Time_Total
+            For Each p As SqlParameter In cmd
+                If p.Value Is Nothing OrElse (TypeOf p.Value Is DateTime AndAlso CDate(p.Value) = DateTime.MinValue) Then p.Value = DBNull.Value
+            Next
             cmd = Nothing
 
             Me.SetSQLString = strSQL
@@ -1029,6 +1032,9 @@ Public Class tb_ProductionOrder
             cmd.Add("@Employee_Total", SqlDbType.Int, 10).Value = _Employee_Total
             cmd.Add("@House_Peremployee_Total", SqlDbType.Float, 15).Value = _House_Peremployee_Total
             cmd.Add("@Cost_Time_Total", SqlDbType.Float, 15).Value = _Cost_Time_Total
+            For Each p As SqlParameter In cmd
+                If p.Value Is Nothing OrElse (TypeOf p.Value Is DateTime AndAlso CDate(p.Value) = DateTime.MinValue) Then p.Value = DBNull.Value
+            Next
             cmd = Nothing
 
 

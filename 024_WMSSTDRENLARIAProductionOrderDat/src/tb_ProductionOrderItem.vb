@@ -327,6 +327,10 @@ Public Class tb_ProductionOrderItem
                 .Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Add("@comment", SqlDbType.VarChar, 100).Value = _comment
 
+                For Each _param As SqlParameter In SQLServerCommand.Parameters
+                    If _param.Value Is Nothing Then _param.Value = DBNull.Value
+                Next
+
             End With
 
             SetSQLString = _Sql
@@ -403,6 +407,10 @@ Public Class tb_ProductionOrderItem
                 .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = _update_date
                 .Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Add("@comment", SqlDbType.VarChar, 100).Value = _comment
+
+                For Each _param As SqlParameter In SQLServerCommand.Parameters
+                    If _param.Value Is Nothing Then _param.Value = DBNull.Value
+                Next
 
             End With
 

@@ -116,7 +116,7 @@ Public Class Loading_Report_Customize
                     For Each drIn As DataRow In drReportService
                         decRefCharge_value += drIn("Charge_Value")
                         decRefAmount += (drIn("Charge_Value") * drIn("UnitPrice"))
-                        If decRefAmount = 0 Then
+                        If (drIn("Charge_Value") * drIn("UnitPrice")) = 0 Then
                             decRefAmount += drIn("Amount")
                         End If
                     Next

@@ -456,6 +456,7 @@ Partial Public Class frmReserve
             ' Nothing comes back when the dialog is closed without picking, and the grid is left
             ' unchanged.
             If tb Is Nothing Then
+                frmObj.Dispose()
                 Exit Sub
             End If
             ' These fields are copied into every added row by setDataSoucreReserveItemLocation, so

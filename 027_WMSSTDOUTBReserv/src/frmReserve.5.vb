@@ -240,6 +240,8 @@ Partial Public Class frmReserve
                     Dim strReserveLocationIndex As String = ""
                     If IsDBNull(Me.grdReserveItemLocation.Rows(icount).Cells("col_ReserveLocation_Index").Value) Then
                         strReserveLocationIndex = ""
+                    Else
+                        strReserveLocationIndex = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("col_ReserveLocation_Index").Value)
                     End If
                     If strReserveLocationIndex = "" Then
                         Dim objAuto As New Sy_AutoNumber

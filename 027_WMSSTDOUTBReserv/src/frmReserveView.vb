@@ -216,6 +216,7 @@ Public Class frmReserveView
         Else
             Dim objconfig As New WMS_STD_Master.config_Report
 
+            If cboPrint.SelectedValue Is Nothing Then Exit Sub
             _rpt_Name = cboPrint.SelectedValue.ToString
             Try
                 Dim frmview As New WMS_STD_OUTB_Report.frmReportViewerMain
@@ -401,9 +402,8 @@ Public Class frmReserveView
                 If txtKeySearch.Text <> "" Then
                     ' An empty key adds no condition here, so every reservation in the list is
                     ' shown. The reserve number and consignee searches stop with a message
-                    ' instead. This searches Company_Name, the same column the consignee search
-                    ' uses.
-                    StrCondition = " AND Company_Name Like '" & txtKeySearch.Text.Replace("'", "''") & "%' "
+                    ' instead. This searches Customer_Name, the column shown as the customer.
+                    StrCondition = " AND Customer_Name Like '" & txtKeySearch.Text.Replace("'", "''") & "%' "
                 End If
             End If
 

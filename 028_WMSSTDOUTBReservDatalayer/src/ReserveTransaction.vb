@@ -742,6 +742,7 @@ Public Class ReserveTransaction
                 End If
 
             End Try
+            Throw ex
 
 
         Finally
@@ -969,7 +970,7 @@ Public Class ReserveTransaction
                 disconnectDB()
             End Try
         Catch ex As Exception
-            Return True
+            Return False
         End Try
     End Function
 End Class

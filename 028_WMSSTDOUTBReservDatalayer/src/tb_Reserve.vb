@@ -726,7 +726,7 @@ Public Class tb_Reserve
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             Call Me.disconnectDB()
         End Try
     End Sub
@@ -865,7 +865,7 @@ Public Class tb_Reserve
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             Call Me.disconnectDB()
         End Try
 
@@ -874,7 +874,7 @@ Public Class tb_Reserve
     Public Sub Delete()
         Dim strSQL As String = ""
         Try
-            strSQL = " UPDATE tb_Reserve SET Status_Id=-1 WHERE Reserve_Index=@Reserve_Index"
+            strSQL = " UPDATE tb_Reserve SET Status=-1 WHERE Reserve_Index=@Reserve_Index"
             With Me.SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.AddWithValue("@Reserve_Index", If(Me._Reserve_Index, ""))
@@ -887,7 +887,7 @@ Public Class tb_Reserve
         Catch ex As Exception
             Throw ex
         Finally
-            _dataTable = Nothing
+            _dataTable = New DataTable
             Call Me.disconnectDB()
         End Try
     End Sub

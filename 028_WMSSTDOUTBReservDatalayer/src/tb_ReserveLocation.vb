@@ -619,7 +619,8 @@ Public Class tb_ReserveLocation
             Return True
         Catch ex As Exception
             Throw (ex)
-
+        Finally
+            disconnectDB()
         End Try
     End Function
 #End Region

@@ -86,6 +86,7 @@ Public Class frmSalesOrder_Popup
             If grdPopupList.Rows.Count > 0 Then
                 _SalesOrder_No = grdPopupList.CurrentRow.Cells("col_SalesOrder_No").Value.ToString
                 _SalesOrder_Index = grdPopupList.CurrentRow.Cells("col_SalesOrder_Index").Value.ToString
+                _SalesOrder_Date = grdPopupList.CurrentRow.Cells("col_Date").Value
             End If
             Me.Hide()
         Catch ex As Exception

@@ -53,8 +53,8 @@ Public Class CalendarCell
         Dim ctl As CalendarEditingControl = CType(DataGridView.EditingControl, CalendarEditingControl)
         ctl.Format = DateTimePickerFormat.Custom
         ctl.CustomFormat = Me.My_Format
-        ctl.MaxDate = Date.MaxValue
-        ctl.MinDate = Date.MinValue
+        ctl.MaxDate = DateTimePicker.MaximumDateTime
+        ctl.MinDate = DateTimePicker.MinimumDateTime
         ctl.Checked = False
         ' When the helper yields an empty string for the cell value, the editor starts at the
         ' current time. Otherwise the value is converted.
@@ -88,6 +88,12 @@ Public Class CalendarCell
             Return DateTime.Now
         End Get
     End Property
+
+    Public Overrides Function Clone() As Object
+        Dim cell As CalendarCell = CType(MyBase.Clone(), CalendarCell)
+        cell.My_Format = Me.My_Format
+        Return cell
+    End Function
 #End Region
     Public Property My_Format() As String
         Get

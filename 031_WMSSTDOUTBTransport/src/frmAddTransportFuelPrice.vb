@@ -154,16 +154,15 @@ Public Class frmAddTransportFuelPrice
                 PriceStart_Table = odtTransportFuelPriceData.Rows(LCount)("Price_Start")
                 PriceEnd_Table = odtTransportFuelPriceData.Rows(LCount)("Price_End")
 
-                ' A band clashes when both its start and end are at or below the saved row's
-                ' values. For example, against a saved band of 30–35, 25–34 is rejected and
-                ' 30.01–40 passes.
-                If PriceStart <= PriceStart_Table And PriceEnd <= PriceEnd_Table Then
+                ' A band clashes when it shares any price with a saved row. For example,
+                ' against a saved band of 30–35, 25–34 and 31–40 are rejected and
+                ' 35.01–40 passes. In edit mode the band being edited is not compared with itself.
+                If Not (SaveType = 1 AndAlso odtTransportFuelPriceData.Rows(LCount)("TransportFuelPriceGap_Index").ToString = _TransportFuelPriceGap_Index) AndAlso PriceStart <= PriceEnd_Table AndAlso PriceEnd >= PriceStart_Table Then
                     Return True
-                Else
-                    Return False
                 End If
 
             Next
+            Return False
         Catch ex As Exception
             Throw ex
         End Try

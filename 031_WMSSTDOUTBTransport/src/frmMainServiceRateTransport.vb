@@ -230,7 +230,7 @@ Public Class frmMainServiceRateTransport
 
     Public Sub grdShowService_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdTransportCharge.CellFormatting
 
-        If e.RowIndex <= -1 Or e.ColumnIndex < -1 Then
+        If e.RowIndex <= -1 Or e.ColumnIndex <= -1 Then
             Exit Sub
         End If
 

@@ -133,11 +133,11 @@ Public Class frmMainServiceTransportFuelPrice
         frm = New frmCustmer_Popup()
         frm.ShowDialog()
 
-        Me.Customer_Index = frm.Customer_Index
         ' An empty index means the popup closed without a choice.
-        If Me.Customer_Index = "" Then
+        If frm.Customer_Index = "" Then
             Exit Sub
         End If
+        Me.Customer_Index = frm.Customer_Index
         getCustomer()
 
         If txtCustomer_Id.Text.Trim <> "" And txtCustomer_Name.Text <> "" Then
@@ -171,7 +171,6 @@ Public Class frmMainServiceTransportFuelPrice
 
             If W_Language.W_MSG_Confirm("ต้องการยกเลิกรายการใช่หรือไม่") = Windows.Forms.DialogResult.Yes Then
                 CancleTransportChagreFuel(grdTransportFuelPrice_view.CurrentRow.Cells("col_TransportChargeFuel_Index").Value)
-                W_Language.W_MSG_Information("ยกเลิกรายการสำเร็จ")
                 GetShowTransportFuelPrice()
             End If
         Catch ex As Exception
@@ -246,13 +245,13 @@ Public Class frmMainServiceTransportFuelPrice
             _StrTransportJobType_Config = TransportJobType_DEFUALT
             'ถ้าเป็น Default ไม่ต้องเช็ค
             If TransportJobType_Id = TransportJobType_DEFUALT Then
-                CheckDupli = True
+                CheckDupli = False
                 Return CheckDupli
             End If
 
             'เช้ค Dupicate
             For SearchRow As Integer = 0 To Me.grdTransportFuelPrice_view.Rows.Count - 1 Step 1
-                If Me.cboVehicleType.SelectedValue.ToString = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Me.grdTransportFuelPrice_view.Rows(SearchRow).Cells("col_VehicleType_Index").Value, GetType(String)) Then
+                If TransportJobType_Id = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Me.grdTransportFuelPrice_view.Rows(SearchRow).Cells("col_TransportJobType_Index").Value, GetType(String)) AndAlso IIf(rdbTransportChargeCBM.Checked, "", Convert.ToString(Me.cboVehicleType.SelectedValue)) = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(Me.grdTransportFuelPrice_view.Rows(SearchRow).Cells("col_VehicleType_Index").Value, GetType(String)) Then
                     CheckDupli = True
                     Return CheckDupli
                 End If
@@ -306,6 +305,7 @@ Public Class frmMainServiceTransportFuelPrice
                 frm.Vehicle_Type = grdTransportFuelPrice_view.Rows(intRow).Cells("col_VehicleType_Index").Value
             End If
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             Throw ex

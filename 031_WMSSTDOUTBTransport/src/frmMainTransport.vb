@@ -61,17 +61,20 @@ Public Class frmMainTransport
 
             ' Every load rebuilds the tiles from scratch, so a new search replaces the previous
             ' set.
+            For _c As Integer = Me.pnlMainTruckManifest.Controls.Count - 1 To 0 Step -1
+                Me.pnlMainTruckManifest.Controls(_c).Dispose()
+            Next
             Me.pnlMainTruckManifest.Controls.Clear()
             ' With no rows, the totals keep whatever text they held before.
             If dtp_SumTruckManifest.Rows.Count > 0 Then
                 ' Only non-negative values are summed into the totals.
                 Me.txtWeight_Sum.Text = Format(CDbl(dtp_SumTruckManifest.Compute("SUM(Weight_Vehicle)", "Weight_Vehicle >= 0")), "#,##0.0000")
                 Me.txtWeight_Use.Text = Format(CDbl(dtp_SumTruckManifest.Compute("SUM(Weight_OnTruck)", "Weight_OnTruck >= 0")), "#,##0.0000")
-                Me.txtWeight_Percent.Text = Format(CDbl((Val(Me.txtWeight_Use.Text) / Val(Me.txtWeight_Sum.Text)) * 100), "#,##0.00")
+                Me.txtWeight_Percent.Text = Format(CDbl((CDbl(Me.txtWeight_Use.Text) / CDbl(Me.txtWeight_Sum.Text)) * 100), "#,##0.00")
 
                 Me.txtVolume_Sum.Text = Format(CDbl(dtp_SumTruckManifest.Compute("SUM(Volume_Vehicle)", "Volume_Vehicle >= 0")), "#,##0.0000")
                 Me.txtVolume_Use.Text = Format(CDbl(dtp_SumTruckManifest.Compute("SUM(Volume_OnTruck)", "Volume_OnTruck >= 0")), "#,##0.0000")
-                Me.txtVolume_Percent.Text = Format(CDbl((Val(Me.txtVolume_Use.Text) / Val(Me.txtVolume_Sum.Text)) * 100), "#,##0.00")
+                Me.txtVolume_Percent.Text = Format(CDbl((CDbl(Me.txtVolume_Use.Text) / CDbl(Me.txtVolume_Sum.Text)) * 100), "#,##0.00")
 
             End If
             Dim _I As Integer = 1
@@ -218,6 +221,7 @@ Public Class frmMainTransport
                 Me.txtSearch.Text = ""
                 Me.txtSearch.Tag = ""
             End If
+            frmPopupVehicle.Dispose()
 
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)

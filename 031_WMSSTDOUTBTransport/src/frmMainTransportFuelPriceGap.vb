@@ -153,9 +153,7 @@ Public Class frmMainTransportFuelPriceGap
 
             dt_TransportFuelPrice = obj_TransportFuelPrice.GetDataTable
 
-            If dt_TransportFuelPrice.Rows.Count > 0 Then
-                Me.grdFuelPriceGap.DataSource = dt_TransportFuelPrice
-            End If
+            Me.grdFuelPriceGap.DataSource = dt_TransportFuelPrice
 
             For i As Integer = 0 To dt_TransportFuelPrice.Rows.Count - 1
                 Me.grdFuelPriceGap.Rows(i).Cells("col_Seq").Value = CType(i + 1, String)

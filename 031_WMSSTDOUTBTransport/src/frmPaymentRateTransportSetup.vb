@@ -501,7 +501,7 @@ Public Class frmPaymentRateTransportSetup
                 If grdTransportPaymentPerDrop.Rows.Count >= 1 And CheckEndRate = False Then
                     Max = Convert.ToDouble(grdTransportPaymentPerDrop.Rows(grdTransportPaymentPerDrop.Rows.Count - 1).Cells("col_QtyDropEnd").Value.ToString)
                     Begin = CalculateBegin(Max)
-                    txtFromDrop.Text = Max
+                    txtFromDrop.Text = Begin
                     txtToDrop.Text = Begin
                 End If
 

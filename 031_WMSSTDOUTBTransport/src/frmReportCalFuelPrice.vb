@@ -76,6 +76,8 @@ Public Class frmReportCalFuelPrice
 
                 btnPrintReport.Enabled = True
 
+            Else
+                btnPrintReport.Enabled = False
             End If
 
             ' AllowUserToAddRows is False, so no blank new row is included in this count.
@@ -458,6 +460,7 @@ Public Class frmReportCalFuelPrice
 
 
             If objdt.Rows.Count = 0 Then
+                grdViewTransportCalServiceFuelPrice.DataSource = objdt
                 W_Language.W_MSG_Information("ไม่มีข้อมูลในระบบ")
             Else
                 grdViewTransportCalServiceFuelPrice.DataSource = objdt

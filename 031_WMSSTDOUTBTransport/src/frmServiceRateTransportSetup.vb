@@ -432,7 +432,7 @@ Public Class frmServiceRateTransportSetup
                     End If
                     Dim strTo As String = CalculateBegin(MaxDrop)
 
-                    txtFromDrop.Text = MaxDrop
+                    txtFromDrop.Text = strTo
                     txtToDrop.Text = strTo
 
 

@@ -143,9 +143,10 @@ Public Class frmSetupTransportFuelPrice
     Private Sub btnAddFuelPriceGap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFuelPriceGap.Click
         Dim frmFuelPriceGap As New frmMainTransportFuelPriceGap
         frmFuelPriceGap.ShowDialog()
-        ' Rebuilds the columns for the gaps that may have changed, but rates are not reloaded
-        ' here. The cells stay empty until Refresh runs GetData.
+        ' Rebuilds the columns for the gaps that may have changed, then reloads the stored rates
+        ' into the new cells.
         getTransportFuelPriceGap()
+        GetData()
     End Sub
     ''' <summary>
     ''' Returns the description of the first vehicle type whose index equals Vehicle_Type, or "" if
@@ -266,7 +267,7 @@ Public Class frmSetupTransportFuelPrice
             Dim _datatable_header As New DataTable
             Dim _datatable_fuelprice As New DataTable
             If _datatable.Rows.Count > 0 Then
-                _datatable_header = _datatable.Clone
+                _datatable_header = _datatable.Copy
             Else
                 ms_TransportFuelPrice.SelectDataMinMax("")
                 _datatable_header = ms_TransportFuelPrice.GetDataTable
@@ -376,6 +377,10 @@ Public Class frmSetupTransportFuelPrice
     Public Sub UpdateData()
         Try
             Dim TransportChargeFuel As New WMS_STD_OUTB_Transport_Datalayer.svar_TransportChargeFuel
+            If Not CheckNumericValueFuelPrice() Then
+                W_Language.W_MSG_Information("กรุณากรอกราคาเป็นตัวเลขเท่านั้น")
+                Exit Sub
+            End If
             ' Removes all stored items of this rule so the inserts in SaveData replace them rather
             ' than add to them.
             TransportChargeFuel.DeleteTransportFuelPrice_Item(Me._TransportChargeFuel_Index)

@@ -85,9 +85,7 @@ Public Class frmShippingCosts
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try
-        ' This runs after success, after a rejected save and after a caught error alike, so the
-        ' dialog always closes.
-        Me.Close()
+        ' The dialog is closed by saveShippingCost only after a successful save.
 
 
     End Sub
@@ -142,7 +140,9 @@ Public Class frmShippingCosts
     Private Sub txtPrice_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.LostFocus
         ' The price is shown with two decimals, e.g. "1234.5" becomes "1,234.50" in a culture that
         ' groups digits with commas.
-        txtPrice.Text = FormatNumber(txtPrice.Text, 2)
+        If IsNumeric(txtPrice.Text) Then
+            txtPrice.Text = FormatNumber(txtPrice.Text, 2)
+        End If
     End Sub
 
     Private Sub txtPrice_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged

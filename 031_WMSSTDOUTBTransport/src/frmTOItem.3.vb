@@ -376,8 +376,8 @@ Partial Public Class frmTOItem
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim c As config_Report = New config_Report
-        Dim str_reportfilename As String = cboPrint.SelectedValue.ToString
         Try
+            Dim str_reportfilename As String = cboPrint.SelectedValue.ToString
             Dim RptVMS As New frmReportViewerMain
             ' The filter starts with "And" and is appended to the report's own condition. Quotes
             ' in the index are doubled as in the location filter.

@@ -558,7 +558,7 @@ Partial Public Class frmTOItem
             txtPODRemark1.Text = dr.Item("PODRemark1").ToString()
             txtPODDoc_Copy1.Text = dr.Item("PODDoc_Copy1").ToString()
             txtPODDoc_Copy2.Text = dr.Item("PODDoc_Copy2").ToString()
-            txtPODDoc_Copy3.Text = dr.Item("PODDoc_Copy2").ToString()
+            txtPODDoc_Copy3.Text = dr.Item("PODDoc_Copy3").ToString()
 
             _Department_Index = dr.Item("Department_Index").ToString()
             txtDepartment_Id.Text = dr.Item("Department_Id").ToString

@@ -239,8 +239,12 @@ Partial Public Class frmTOItem
                 grdSOItem.Rows(RowIndex).Cells("Col_UOM").Value = dt.Rows(0)("Package").ToString
 
                 ' Price1 is parsed and regrouped, so 1500 shows as "1,500.00". An empty Price1
-                ' makes CDbl throw.
-                grdSOItem.Rows(RowIndex).Cells("Col_Unit_Price").Value = CDbl(dt.Rows(0)("Price1").ToString).ToString("#,##0.00")
+                ' shows as 0.
+                If dt.Rows(0)("Price1").ToString = "" Then
+                    grdSOItem.Rows(RowIndex).Cells("Col_Unit_Price").Value = 0
+                Else
+                    grdSOItem.Rows(RowIndex).Cells("Col_Unit_Price").Value = CDbl(dt.Rows(0)("Price1").ToString).ToString("#,##0.00")
+                End If
                 grdSOItem.Rows(RowIndex).Cells("Col_Product_Type").Value = dt.Rows(0)("ProductType").ToString
                 strSku_Index = grdSOItem.Rows(RowIndex).Cells("Col_SKU_ID").Tag
             Else
@@ -306,7 +310,7 @@ Partial Public Class frmTOItem
                     .Rows(intRow).Cells("Col_SalesOrderItem_Pending").Value = dt.Rows(intRow)("SalesOrderItem_Index").ToString
                     .Rows(intRow).Cells("Col_SKU_ID_Pending").Value = dt.Rows(intRow)("Sku_Id").ToString
                     .Rows(intRow).Cells("Col_SKU_ID_Pending").Tag = dt.Rows(intRow)("Sku_Index").ToString
-                    .Rows(intRow).Cells("Col_Description_Pending").Value = dt.Rows(intRow)("Producttype").ToString
+                    .Rows(intRow).Cells("Col_Description_Pending").Value = dt.Rows(intRow)("Sku_Des").ToString
 
                     ' Both operands are strings that VB converts to Double for the subtraction,
                     ' e.g. "10" - "2.5" gives 7.5, shown as "7.50". The trailing # allows a third
@@ -361,7 +365,7 @@ Partial Public Class frmTOItem
     Private Function getSKU_PackageRatio(ByVal Sku_Index As String, ByVal Package_Index As String) As Double
         Dim objData As New WMS_STD_Master_Datalayer.ms_SKURatio(WMS_STD_Master_Datalayer.ms_SKURatio.enuOperation_Type.View)
         Dim dt As New DataTable
-        Dim dblRatio As Integer = 0
+        Dim dblRatio As Double = 0
         Try
             objData.SelectData_ByPackage(Sku_Index, Package_Index)
             dt = objData.DataTable

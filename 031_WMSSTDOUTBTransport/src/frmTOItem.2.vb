@@ -240,9 +240,9 @@ Partial Public Class frmTOItem
             ' No placeholder row is added here, so an empty search leaves the province list empty.
             Call mProvince.SearchData_Click("", "")
             dt = mProvince.DataTable
-            cboProvince.DataSource = dt
             cboProvince.DisplayMember = "Province" '**** Get From Header Data Table ***
             cboProvince.ValueMember = "Province_Index"
+            cboProvince.DataSource = dt
         Catch ex As Exception
             Throw ex
         Finally

@@ -227,6 +227,8 @@ Partial Public Class frmTOItem
                     oSOItem.DocumentProcess = grdSOItem.Rows(Intx).Cells("Col_TOItem_Index").Value
                 End If
 
+                Sku_ID1 = ""
+                Package_ID1 = ""
                 If Not grdSOItem.Rows(Intx).Cells("Col_SKU_ID").Tag Is Nothing Then
                     Sku_ID1 = grdSOItem.Rows(Intx).Cells("Col_SKU_ID").Tag.ToString
                     oSOItem.Sku_Index = Sku_ID1
@@ -241,7 +243,7 @@ Partial Public Class frmTOItem
                 End If
 
                 ' The ratio is looked up with the SKU and package values held in Sku_ID1 and
-                ' Package_ID1, which are declared outside the loop.
+                ' Package_ID1, which are cleared for each row.
                 PackageRatio = getSKU_PackageRatio(Sku_ID1, Package_ID1)
 
                 oSOItem.Qty = grdSOItem.Rows(Intx).Cells("Col_Qty").Value
@@ -341,15 +343,19 @@ Partial Public Class frmTOItem
     Private Sub cboProvince_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboProvince.SelectedIndexChanged
         Dim oDistrict As New ms_District(ms_District.enuOperation_Type.Read)
         Dim dt As New DataTable
-        ' This read is outside the Try, so an empty province selection raises its error to the
-        ' caller instead of reaching the catch.
-        Dim Province As String = cboProvince.SelectedValue.ToString
+        ' With no province selected the district list is cleared and nothing is searched.
+        Dim Province As String = ""
 
         Try
+            If cboProvince.SelectedValue Is Nothing Then
+                cboDistrict.DataSource = Nothing
+                Exit Sub
+            End If
+            Province = cboProvince.SelectedValue.ToString
             oDistrict.SearchData_Click("", Province)
             dt = oDistrict.DataTable
-            ' The district list is replaced only when the province has districts. Otherwise
-            ' the previous list stays bound.
+            ' The district list is replaced when the province has districts. Otherwise
+            ' the list is cleared.
             If dt.Rows.Count > 0 Then
                 With cboDistrict
                     .DataSource = dt
@@ -357,6 +363,8 @@ Partial Public Class frmTOItem
                     .ValueMember = "District_Index"
 
                 End With
+            Else
+                cboDistrict.DataSource = Nothing
             End If
         Catch ex As Exception
             Throw ex

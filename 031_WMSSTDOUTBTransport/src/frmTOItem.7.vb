@@ -198,9 +198,9 @@ Partial Public Class frmTOItem
          Dim dtDocType As New DataTable
          dtDocType = ObjDocType.DataTable
 
-         grdSOItem.Rows(RowIndex).Cells("cbo_ItemStatus").Value = dtDocType.Rows(0).Item("ItemStatus_Index").ToString()
-
          grdSOItem.Rows(RowIndex).Cells("cbo_ItemStatus").Value = dt.Rows(0).Item("ItemStatus_Index").ToString()
+
+         grdSOItem.Rows(RowIndex).Cells("cbo_ItemStatus").Value = dtDocType.Rows(0).Item("ItemStatus_Index").ToString()
 
       Catch ex As Exception
          Throw ex

@@ -127,12 +127,12 @@ Partial Public Class frmTransportLoadDoc
             ' Any second document marks the manifest as multidrop.
             If _dataTable.Rows.Count > 1 Then
                 chkMultidrop.Checked = True
+            End If
 
-                ' The pickup-return box is ticked if at least one document has Process_Id 27.
-                Dim rowItemArray() As DataRow = _dataTable.Select("Process_Id=27")
-                If rowItemArray.Length > 0 Then
-                    chkPickupReturnItem.Checked = True
-                End If
+            ' The pickup-return box is ticked if at least one document has Process_Id 27.
+            Dim rowItemArray() As DataRow = _dataTable.Select("Process_Id=27")
+            If rowItemArray.Length > 0 Then
+                chkPickupReturnItem.Checked = True
             End If
         Catch ex As Exception
             W_MSG_Error(ex.Message)

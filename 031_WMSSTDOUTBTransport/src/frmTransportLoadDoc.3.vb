@@ -592,7 +592,7 @@ Partial Public Class frmTransportLoadDoc
                     cboTruckStaff.SelectedValue = DataRow("TruckStaff_Index").ToString
 
                     cboTripSeq.Text = DataRow("Trip_Sequence").ToString
-                    dtpTransportManifest_Date.Value = CDate(DataRow("TransportManifest_Date").ToString).ToString("dd/MM/yyyy")
+                    dtpTransportManifest_Date.Value = CDate(DataRow("TransportManifest_Date"))
                     cboVehicleType.SelectedValue = DataRow("VehicleType_Index").ToString
                     txtlblTailLicense_No.Text = DataRow("Tail_License_No").ToString
                     cboRoute.SelectedValue = DataRow("Route_Index").ToString

@@ -26,8 +26,8 @@ Public Class frmTransportPOD
     ''' </summary>
     Private _IsSubManifest As Integer = 0
     ''' <summary>
-    ''' Holds the rows of the last order looked up until btnConfrim applies the header values. After
-    ''' a confirm it becomes the grid's DataSource.
+    ''' Holds the rows of the last order looked up until btnConfrim applies the header values. A
+    ''' confirm hands these rows to the grid and then clears this field.
     ''' </summary>
     Private _odtManifestItem As New DataTable
 #End Region
@@ -299,9 +299,8 @@ Public Class frmTransportPOD
 
             If strColName = "BTNDETAIL" Then
                 Dim otrn_MTProblem As New frmTransportProblem(frmTransportProblem.WithDraw_Mode.ADD)
-                ' The manifest index comes from the form field, which is set by the property or by
-                ' the last lookup. The item index comes from the clicked row.
-                otrn_MTProblem.TransportManifest_Index = _TransportManifest_Index
+                ' The manifest index and the item index both come from the clicked row.
+                otrn_MTProblem.TransportManifest_Index = grdSoView_Check.CurrentRow.Cells("col_TransportManifest_Index").Value.ToString
                 otrn_MTProblem.TransportManifestItem_Index = grdSoView_Check.CurrentRow.Cells("col_TransportManifestItem_Index").Value.ToString
                 otrn_MTProblem.IsSubManifest = _IsSubManifest
                 otrn_MTProblem.ShowDialog()
@@ -460,8 +459,15 @@ Public Class frmTransportPOD
                             W_MSG_Information("กรุณาตรวจสอบ : " & .Columns(e.ColumnIndex).HeaderText)
                             ' Puts the user back into the same cell in edit mode with its text
                             ' selected, so an invalid date must be corrected before moving on.
-                            .CurrentCell = .Rows(e.RowIndex).Cells(e.ColumnIndex)
-                            .BeginEdit(True)
+                            Dim _cell As DataGridViewCell = .Rows(e.RowIndex).Cells(e.ColumnIndex)
+                            .BeginInvoke(New MethodInvoker(Sub()
+                                                               Try
+                                                                   grdSoView_Check.CurrentCell = _cell
+                                                                   grdSoView_Check.BeginEdit(True)
+                                                               Catch ex2 As Exception
+                                                                   W_MSG_Error(ex2.Message)
+                                                               End Try
+                                                           End Sub))
                         End If
                     End If
                 End If
@@ -594,20 +600,26 @@ Public Class frmTransportPOD
 
             ' A header box that is blank or invalid leaves that column as loaded. Status and the
             ' problem flag are always overwritten.
+            If _odtManifestItem Is Nothing Then Exit Sub
+            Dim _blnDelivery As Boolean = chkMskTime(mskTime_DeliveryToDestination)
+            Dim _blnSource As Boolean = chkMskTime(mskTime_DocReturnedToSource)
+            Dim _blnDC As Boolean = chkMskTime(mskTime_DocReturnedToDC)
+            Dim _blnConfirmed As Boolean = chkMskTime(mskTime_DocConfirmedByOwner)
+            Dim _blnOwner As Boolean = chkMskTime(mskTime_DocReturnedToOwner)
             For Each dtr In _odtManifestItem.Rows
-                If chkMskTime(mskTime_DeliveryToDestination) = True Then
+                If _blnDelivery = True Then
                     dtr("Time_DeliveryToDestination") = mskTime_DeliveryToDestination.Text
                 End If
-                If chkMskTime(mskTime_DocReturnedToSource) = True Then
+                If _blnSource = True Then
                     dtr("Time_DocReturnedToSource") = mskTime_DocReturnedToSource.Text
                 End If
-                If chkMskTime(mskTime_DocReturnedToDC) = True Then
+                If _blnDC = True Then
                     dtr("Time_DocReturnedToDC") = mskTime_DocReturnedToDC.Text
                 End If
-                If chkMskTime(mskTime_DocConfirmedByOwner) = True Then
+                If _blnConfirmed = True Then
                     dtr("Time_DocConfirmedByOwner") = mskTime_DocConfirmedByOwner.Text
                 End If
-                If chkMskTime(mskTime_DocReturnedToOwner) = True Then
+                If _blnOwner = True Then
                     dtr("Time_DocReturnedToOwner") = mskTime_DocReturnedToOwner.Text
                 End If
                 dtr("chk_Problem") = chkProblam.Checked
@@ -632,6 +644,7 @@ Public Class frmTransportPOD
                 txtSaleOrder_NoSeach.Text = ""
                 txtSaleOrder_NoSeach.Focus()
             End If
+            _odtManifestItem = Nothing
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try

@@ -34,13 +34,13 @@ Partial Public Class frmTransportSO_POD
             ' TransportManifestItem_Index as one row, not two.
             dt.PrimaryKey = New DataColumn() {dt.Columns("TransportManifestItem_Index")}
 
-            ' When nothing is found, the grid row that started the lookup is removed. The removal
-            ' is skipped when the grid holds a single row.
+            ' When a sales order lookup finds nothing, the grid row that started it is removed.
+            ' The removal is skipped when the grid holds a single row.
             If dt.Rows.Count = 0 Then
 
                 W_Language.W_MSG_Information_ByIndex(13)
 
-                If grdSoView_Check.RowCount = 1 Then
+                If grdSoView_Check.RowCount = 1 OrElse Not Where_VIEW_TransportManifest_OnTruck.TrimStart().StartsWith("AND SalesOrder_No", StringComparison.OrdinalIgnoreCase) Then
                 Else
                     grdSoView_Check.Rows.RemoveAt(grdSoView_Check.CurrentRow.Index)
                 End If
@@ -365,7 +365,7 @@ Partial Public Class frmTransportSO_POD
 
 
                     objTransportManifestItem_L.TransportManifestItem_Index = .Rows(idx).Cells("col_TransportManifestItem_Index").Value.ToString()
-                    objTransportManifestItem_L.TransportManifest_Index = .Rows(idx).Cells("col_TransportManifestItem_Index").Value.ToString()
+                    objTransportManifestItem_L.TransportManifest_Index = CType(.Rows(idx).DataBoundItem, DataRowView)("TransportManifest_Index").ToString()
 
 
                     ' An empty time cell is sent as Nothing, not as an empty string.

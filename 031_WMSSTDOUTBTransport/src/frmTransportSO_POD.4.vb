@@ -66,12 +66,12 @@ Partial Public Class frmTransportSO_POD
                 ' the merge.
                 CType(grdSoView_Check.DataSource, DataTable).AcceptChanges()
                 dt = CType(grdSoView_Check.DataSource, DataTable)
-                drRow = dt.Select("SalesOrder_No = '" & txtSalesOrder_No.Text.Trim & "'")
-                ' Only the first grid row with this sales order number is removed before the
+                drRow = dt.Select("SalesOrder_No = '" & txtSalesOrder_No.Text.Trim.Replace("'", "''") & "'")
+                ' Every grid row with this sales order number is removed before the
                 ' refreshed rows are merged in.
-                If drRow.Length > 0 Then
-                    dt.Rows.Remove(drRow(0))
-                End If
+                For Each drOld As DataRow In drRow
+                    dt.Rows.Remove(drOld)
+                Next
 
                 dtResule.Merge(dt)
                 grdSoView_Check.DataSource = dtResule
@@ -228,7 +228,10 @@ Partial Public Class frmTransportSO_POD
                 dtpTime_DocReturnedToOwner.Text = DataGridFormateDate(drRow("Time_DocReturnedToOwner").ToString)
             End If
 
-            dtpTime_DocReturnedToSource.Checked = True
+            If drRow("Time_DocReturnedToSource").ToString <> "" Then
+                dtpTime_DocReturnedToSource.Text = DataGridFormateDate(drRow("Time_DocReturnedToSource").ToString)
+                dtpTime_DocReturnedToSource.Checked = True
+            End If
             If drRow("Time_DocConfirmedByOwner").ToString <> "" Then
                 dtpTime_DocConfirmedByOwner.Text = DataGridFormateDate(drRow("Time_DocConfirmedByOwner").ToString)
             End If

@@ -102,7 +102,7 @@ Public Class frmViewTransportFuelPrice
 
             ' Only the calendar day is compared, so a start and end on the same day pass whatever
             ' their time of day.
-            If CDate(pEnd_Date.ToString("dd/MM/yyyy")) < CDate(pStart_Date.ToString("dd/MM/yyyy")) Then
+            If pEnd_Date.Date < pStart_Date.Date Then
                 W_Language.W_MSG_Information("วันที่เริ่มต้นมากกว่าวันที่สิ้นสุด")
                 Return False
             End If

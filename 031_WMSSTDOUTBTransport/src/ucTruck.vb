@@ -11,9 +11,8 @@ Public Class ucTruck
             Return Me._Truct_Index
         End Get
         Set(ByVal value As String)
-            ' The field starts as Nothing, which VB string concatenation treats as empty, so the
-            ' first set stores the value itself and each later set extends it.
-            Me._Truct_Index = Me._Truct_Index + value
+            ' Each set stores the value itself, replacing any earlier index.
+            Me._Truct_Index = value
         End Set
     End Property
 

@@ -140,7 +140,7 @@ Public Class ms_ShippingCosts
         Try
             Dim strSQL As String = " select count(*) from ms_ShippingCosts where ShippingCosts_ID = @Country_Code  and  status <> -1 "
             SQLServerCommand.Parameters.Clear()
-            SQLServerCommand.Parameters.Add("@Country_Code", SqlDbType.VarChar, 15).Value = _shipping_ID
+            SQLServerCommand.Parameters.Add("@Country_Code", SqlDbType.VarChar, 50).Value = _shipping_ID
             SetSQLString = strSQL
             SetCommandType = DBType_SQLServer.enuCommandType.SQL_String
             SetEXEC_TYPE = DBType_SQLServer.EXEC.ExecuteScalar

@@ -256,7 +256,7 @@ Public Class ms_TransportFuelPrice
             connectDB()
             EXEC_DataAdapter()
             _datatable = GetDataTable
-            If _datatable.Rows.Count > 0 Then
+            If _datatable.Rows.Count > 0 AndAlso Not IsDBNull(_datatable.Rows(0).Item("PriceEnd")) Then
                 _scarlarOutput = _datatable.Rows(0).Item("PriceEnd")
             End If
         Catch ex As Exception
@@ -341,7 +341,7 @@ Public Class ms_TransportFuelPrice
             connectDB()
             EXEC_DataAdapter()
             _datatable = GetDataTable
-            If _datatable.Rows.Count > 0 Then
+            If _datatable.Rows.Count > 0 AndAlso Not IsDBNull(_datatable.Rows(0).Item("End_Date")) Then
                 strReturn = _datatable.Rows(0).Item("End_Date")
             End If
             Return strReturn

@@ -57,8 +57,8 @@ Public Class svar_TransportChargeFuel
     Dim _add_branch As Integer = 0
     Dim _update_by As String = ""
     ''' <summary>
-    ''' This is evaluated once, at construction, and reused by every later Update on this instance
-    ''' unless it is reassigned.
+    ''' This is evaluated once, at construction. Update stores the time at which it runs instead
+    ''' of this value.
     ''' </summary>
     Dim _update_date As DateTime = Now
     Dim _update_branch As Integer = 0
@@ -419,10 +419,10 @@ Public Class svar_TransportChargeFuel
             strSQL += "          VehicleType.VehicleType_ID, VehicleType.Description AS Vehicle_Desc, Cus.Customer_Id, Cus.Customer_Name, "
             strSQL += "          TransportJobType.Description AS TransportJobType_Desc, Cur.Description AS Currency_Desc,  "
             strSQL += "          CASE Trans.status_id WHEN 0 THEN 'ยังไม่ได้ตั้งค่า' WHEN 1 THEN 'ตั้งค่าเรียบร้อย' END AS  status_Desc "
-            ' The INNER JOIN on vehicle type drops headers whose VehicleType_Index matches no
+            ' The RIGHT OUTER JOIN on vehicle type keeps headers whose VehicleType_Index matches no
             ' vehicle type. This includes group 1 rows, which Insert saves with a blank vehicle
             ' type.
-            strSQL += "FROM      dbo.ms_VehicleType AS VehicleType INNER JOIN"
+            strSQL += "FROM      dbo.ms_VehicleType AS VehicleType RIGHT OUTER JOIN"
             strSQL += "          dbo.svar_TransportChargeFuel AS Trans ON VehicleType.VehicleType_Index = Trans.VehicleType_Index INNER JOIN  "
             strSQL += "          dbo.ms_Customer AS Cus ON Trans.Customer_Index = Cus.Customer_Index INNER JOIN  "
             strSQL += "          dbo.ms_TransportJobType AS TransportJobType ON Trans.TransportJobType_Index = TransportJobType.TransportJobType_Index LEFT OUTER JOIN  "
@@ -573,9 +573,9 @@ Public Class svar_TransportChargeFuel
                      "     VehicleType_Index=@VehicleType_Index," & _
                      "     TransportJobType_Index=@TransportJobType_Index," & _
                      "     Currency_Index=@Currency_Index," & _
-                     "     TransportChargeFuelGroup_Id=@TransportChargeFuelGroup_Id," & _
+                     "     TransportChargeGroup_Id=@TransportChargeFuelGroup_Id," & _
                      "     RateTransportPerTrip=@RateTransportPerTrip," & _
-                     "     Percent_TransportChargeFuelTopUp=@Percent_TransportChargeFuelTopUp,Minimum_Drop=@Minimum_Drop,Minimum_Rate=@Minimum_Rate," & _
+                     "     Percent_TransportChargeTopUp=@Percent_TransportChargeFuelTopUp,Minimum_Drop=@Minimum_Drop,Minimum_Rate=@Minimum_Rate," & _
                      "     Description=@Description," & _
                      "     Str1=@Str1," & _
                      "     Str2=@Str2," & _
@@ -633,11 +633,9 @@ Public Class svar_TransportChargeFuel
                 .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = _add_date
                 .Add("@add_branch", SqlDbType.Int, 10).Value = _add_branch
                 .Add("@update_by", SqlDbType.VarChar, 50).Value = _update_by
-                ' update_date is taken from the field, and the field is set to Now when the object
-                ' is constructed. Without an explicit assignment, it records when this instance
-                ' was created, not when Update runs. SmallDateTime also keeps the time only to the
-                ' minute.
-                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = _update_date
+                ' update_date records the time at which Update runs. SmallDateTime keeps the time
+                ' only to the minute.
+                .Add("@update_date", SqlDbType.SmallDateTime, 16).Value = Now
                 .Add("@update_branch", SqlDbType.Int, 10).Value = _update_branch
                 .Add("@status_id", SqlDbType.Int, 10).Value = _status_id
             End With
@@ -799,6 +797,7 @@ Public Class svar_TransportChargeFuel
 
             connectDB()
             EXEC_Command()
+            Return True
         Catch ex As Exception
             Throw ex
         Finally
@@ -826,6 +825,7 @@ Public Class svar_TransportChargeFuel
 
             connectDB()
             EXEC_Command()
+            Return True
         Catch ex As Exception
             Throw ex
         Finally
@@ -854,6 +854,7 @@ Public Class svar_TransportChargeFuel
 
             connectDB()
             EXEC_Command()
+            Return True
         Catch ex As Exception
             Throw ex
         Finally
@@ -881,6 +882,7 @@ Public Class svar_TransportChargeFuel
 
             connectDB()
             EXEC_Command()
+            Return True
         Catch ex As Exception
             Throw ex
         Finally

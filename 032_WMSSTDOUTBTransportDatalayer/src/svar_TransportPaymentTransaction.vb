@@ -46,6 +46,7 @@ Public Class svar_TransportPaymentTransaction
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type, ByVal Value As String)
         objStatus = Operation_Type
+        _TransportPayment_Index = Value
     End Sub
 
     Public Sub New(ByVal Operation_Type As enuOperation_Type, ByVal objTransportPayment As svar_TransportPayment, ByVal objTransportPaymentPerDropItemCollection As List(Of svar_TransportPaymentPerDropItem))

@@ -2197,6 +2197,8 @@ Public Class tb_TransportManifest
 
             Return False
 
+        Finally
+            disConnectDB()
         End Try
     End Function
 
@@ -2236,8 +2238,11 @@ Public Class tb_TransportManifest
 
         Dim strSQL As String
         strSQL = ""
+        Dim myTrans As SqlTransaction = Nothing
         Try
             Call connectDB()
+            myTrans = Connection.BeginTransaction()
+            SQLServerCommand.Transaction = myTrans
 
             Select Case pIsSubManifest
                 Case 0
@@ -2325,9 +2330,13 @@ Public Class tb_TransportManifest
                 .setEXEC_TYPE = DBType_SQLServer.EXEC.Command
                 .EXEC_Command()
             End With
+            myTrans.Commit()
             Return True
         Catch ex As Exception
+            If myTrans IsNot Nothing Then myTrans.Rollback()
             Return False
+        Finally
+            disConnectDB()
         End Try
     End Function
 
@@ -2389,6 +2398,8 @@ Public Class tb_TransportManifest
             myTrans.Rollback()
             Return False
 
+        Finally
+            disConnectDB()
         End Try
     End Function
 

@@ -1231,11 +1231,11 @@ Public Class tb_TransportManifestItem
         Dim strSQL As String = " "
         Try
 
-            ' Every row whose status_id is not -1 is loaded. The filter holds no parameters, so
+            ' Every row whose Status is not -1 is loaded. The filter holds no parameters, so
             ' the text is fixed.
             strSQL = " SELECT     *  " & _
                      "FROM tb_TransportManifestItem " & _
-                     " WHERE    status_id <> -1 "
+                     " WHERE    Status <> -1 "
             SetSQLString = strSQL
             connectDB()
             Call EXEC_DataAdapter()

@@ -244,9 +244,9 @@ Public Class x_TransportManifest_Driver
             ' The integer is embedded as a quoted string such as '1' or '0', which SQL Server
             ' converts to the bit column; only 0 and 1 can match.
             strSQL &= "  AND    x_TransportManifest_Driver.isSubDriver = '" & isSubDriver & "' "
-            strSQL &= "  AND    x_TransportManifest_Driver.Status <> -1"
+            strSQL &= "  AND    x_TransportManifest_Driver.Status_Id <> -1"
             ' Rows come back in Seq order, so Seq sets the driver order within a manifest;
-            ' rows with Status -1 are left out.
+            ' rows with Status_Id -1 are left out.
             strSQL &= " ORDER By x_TransportManifest_Driver.seq "
 
             SetSQLString = strSQL
@@ -336,10 +336,12 @@ Public Class x_TransportManifest_Driver
             & "     update_branch=@update_branch  " _
             & "     " _
             & "    WHERE  " _
-            & "        TransportManifest_Index = @TransportManifest_Index and "
+            & "        TransportManifest_Index = @TransportManifest_Index and " _
+            & "        x_TransportManifest_Driver_Index = @x_TransportManifest_Driver_Index "
 
             With SQLServerCommand.Parameters
                 .Clear()
+                .Add("@x_TransportManifest_Driver_Index", SqlDbType.VarChar, 13).Value = _x_TransportManifest_Driver_Index
                 .Add("@TransportManifest_Index", SqlDbType.VarChar, 13).Value = _TransportManifest_Index
                 .Add("@Driver_Index", SqlDbType.VarChar, 13).Value = _Driver_Index
                 .Add("@isSubDriver", SqlDbType.Bit, 1).Value = _isSubDriver

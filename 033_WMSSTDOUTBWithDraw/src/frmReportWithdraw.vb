@@ -16,6 +16,7 @@ Public Class frmReportWithdraw
     Private _scalarOutput As String
     Private objReportQuery As New Loading_Report_Withdraw
     Private mDS As DataSet
+    Private mRptDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument
     Public ParameterRPT_1 As String = ""
     Public ParameterRPT_2 As String = ""
     Public ParameterSku As String = ""
@@ -54,6 +55,7 @@ Public Class frmReportWithdraw
             Select Case Me._Report_Id
                 Case 0
                     Dim rptDoc = New rptWTH_Standard
+                    mRptDoc = rptDoc
                     mDS = objReportQuery.Report_JobWithdraw(_Document_Index)
                     Dim Dt As DataTable = mDS.Tables(0)
                     ' The pic column is added to the first table, Header, before SetDataSource so
@@ -90,6 +92,7 @@ Public Class frmReportWithdraw
                     CrystalReportViewer1.Refresh()
                 Case 1
                     Dim rptDoc As New rptTagOut_CALNETIX
+                    mRptDoc = rptDoc
                     ' The caller's table is renamed and added to a new DataSet, not copied. It
                     ' must not already belong to another DataSet.
                     mDS = objReportQuery.Report_TagOut(Me._dtTag_PrintOut)
@@ -104,6 +107,14 @@ Public Class frmReportWithdraw
             ' form stays open with an empty viewer.
             MessageBox.Show(ex.Message)
         End Try
+    End Sub
+
+    Private Sub frmReportWithdraw_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        CrystalReportViewer1.ReportSource = Nothing
+        If mRptDoc IsNot Nothing Then
+            mRptDoc.Dispose()
+            mRptDoc = Nothing
+        End If
     End Sub
 
     ''' <summary>
@@ -143,7 +154,7 @@ Public Class frmReportWithdraw
     ''' length goes through Int32, so a file over 2 GB overflows.
     ''' </summary>
     Public Function ConvertFilePathToByte(ByVal pstrPath As String) As Byte()
-        Dim stream As New FileStream(pstrPath, FileMode.Open)
+        Dim stream As New FileStream(pstrPath, FileMode.Open, FileAccess.Read)
         Dim br As BinaryReader
         Dim intLength As Integer = Convert.ToInt32(stream.Length)
         br = New BinaryReader(stream)

@@ -66,6 +66,7 @@ Public Class frmWithDrawItemGroup_Sku
 
             If (grdWithDrawItemGroup_Sku.DataSource Is Nothing) Then
                 Me.Close()
+                Exit Sub
             End If
 
             ' Commits a checkbox that is still being edited into the DataTable. Without this, the
@@ -107,6 +108,7 @@ Public Class frmWithDrawItemGroup_Sku
                     frmReport._dtTag_PrintOut = _dataTable
                     frmReport.Report_Id = 1
                     frmReport.Show()
+                    Exit Sub
 
 
                 Case "BARTENDER"
@@ -207,6 +209,16 @@ Public Class frmWithDrawItemGroup_Sku
         Catch ex As Exception
             If btApp IsNot Nothing Then btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges) : btApp = Nothing
             W_Language.W_MSG_Error(ex.Message)
+        Finally
+            If btApp IsNot Nothing Then
+                Try
+                    If btFormat IsNot Nothing Then btFormat.Close(BarTender.BtSaveOptions.btDoNotSaveChanges)
+                Finally
+                    btApp.DBtApplication_Quit(BarTender.BtSaveOptions.btDoNotSaveChanges)
+                    btApp = Nothing
+                    btFormat = Nothing
+                End Try
+            End If
         End Try
     End Sub
 #End Region
@@ -368,7 +380,7 @@ Public Class frmWithDrawItemGroup_Sku
             End If
 
         Catch ex As Exception
-            W_Language.W_MSG_Error(ex.Message)
+            Throw
         Finally
             dt = Nothing
             configCustomSetting = Nothing

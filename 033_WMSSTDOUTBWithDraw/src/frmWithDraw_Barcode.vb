@@ -217,7 +217,7 @@ Public Class frmWithDraw_Barcode
             Dim drSku As DataRow()
             ' This matches no rows when the location equals the previous one. The caller's sort is
             ' what makes that skip cover every repeat.
-            drSku = tmpDataSource.Select("LocationBalance_Index='" & LocationBalance_Index & "' and LocationBalance_Index <> '" & tmpSLocationBalance_Index & "'")
+            drSku = tmpDataSource.Select("LocationBalance_Index='" & LocationBalance_Index & "' and LocationBalance_Index <> '" & tmpSLocationBalance_Index & "'", "Sku_Index,Plot,ItemStatus_Index ASC")
             If drSku.Length = 0 Then
                 Exit Sub
             End If
@@ -234,8 +234,8 @@ Public Class frmWithDraw_Barcode
     Private Sub GroupSku(ByVal Sku_Index As String, ByVal tmpSku_Index As String, ByVal LocationBalance_Index As String)
         Try
             Dim drSku As DataRow()
-            ' This Select has no sort order, so only back-to-back repeats of a SKU within the
-            ' location are skipped here.
+            ' The caller sorts the location's rows by SKU, so every repeat of a SKU comes right
+            ' after the first and is skipped here.
             drSku = tmpDataSource.Select("Sku_Index='" & Sku_Index & "' and Sku_Index <> '" & tmpSku_Index & "' and LocationBalance_Index='" & LocationBalance_Index & "'")
             If drSku.Length = 0 Then
                 Exit Sub
@@ -524,14 +524,14 @@ Public Class frmWithDraw_Barcode
                 If Not tmp_DT Is Nothing Then
                     Dim count As Double = 0
                     If txtPlot.Text <> "" Then
-                        count = tmp_DT.Compute("count(Sku_Index)", "Sku_Index='" & SKU_Index & "' and Plot ='" & txtPlot.Text & "'")
+                        count = tmp_DT.Compute("count(Sku_Index)", "Sku_Index='" & SKU_Index & "' and Plot ='" & Replace(txtPlot.Text, "'", "''") & "'")
                     Else
                         count = tmp_DT.Compute("count(Sku_Index)", "Sku_Index='" & SKU_Index & "'")
                     End If
 
                     If count <> 0 Then
                         If txtPlot.Text <> "" Then
-                            SUM_Qty = tmp_DT.Compute("sum(Qty)", "Sku_Index='" & SKU_Index & "' and Plot ='" & txtPlot.Text & "'")
+                            SUM_Qty = tmp_DT.Compute("sum(Qty)", "Sku_Index='" & SKU_Index & "' and Plot ='" & Replace(txtPlot.Text, "'", "''") & "'")
                         Else
                             SUM_Qty = tmp_DT.Compute("sum(Qty)", "Sku_Index='" & SKU_Index & "'")
                         End If

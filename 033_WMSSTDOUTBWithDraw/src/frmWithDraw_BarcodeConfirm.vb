@@ -110,8 +110,8 @@ Public Class frmWithDraw_BarcodeConfirm
                     Return
                 End If
 
-                ' Every row with this barcode gets the quantity. The loop stops at the first row
-                ' that is full or would overflow.
+                ' Every row with this barcode gets the quantity. All rows are checked first, and the
+                ' scan is refused without changes if any row is full or would overflow.
                 For Each dr As DataRow In objResult
                     If Val(dr("chkTotal_Qty").ToString) = Val(dr("Total_Qty").ToString) Then
                         txtBarcode_No.Text = ""
@@ -127,6 +127,9 @@ Public Class frmWithDraw_BarcodeConfirm
                         Return
                     End If
 
+                Next
+
+                For Each dr As DataRow In objResult
                     dr("chkTotal_Qty") += Val(txtQty.Text)
 
                     intCurrent_Row += 1

@@ -244,6 +244,7 @@ Public Class frmWithdrawTruckOut
         Try
             Dim objFrm As New frmMainContainer
             objFrm.ShowDialog()
+            objFrm.Dispose()
             ' Reloading lets newly added container types appear, but rebinding replaces the
             ' current selection.
             getCboContainerType()
@@ -256,6 +257,7 @@ Public Class frmWithdrawTruckOut
         Try
             Dim objFrm As New frmMainVehicleType
             objFrm.ShowDialog()
+            objFrm.Dispose()
             getCboTruckType()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -269,6 +271,7 @@ Public Class frmWithdrawTruckOut
             ' Overwrites the text with whatever Transport_name holds after the popup closes,
             ' whatever the dialog result.
             txtTransport_From.Text = ofrm.Transport_name
+            ofrm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -279,6 +282,7 @@ Public Class frmWithdrawTruckOut
             Dim ofrm As New WMS_STD_Master.frmTransport_Popup
             ofrm.ShowDialog()
             txtTrasport_To.Text = ofrm.Transport_name
+            ofrm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -235,7 +235,7 @@ Public Class frmWithdraw_ItemView
             NetWeight = Me.grdWithdraw_item.Rows(Number).Cells("clWeight").Value
             Volume = Me.grdWithdraw_item.Rows(Number).Cells("clVolume").Value
 
-            Value = Data.UpdateData_Click(sWithdrawItem_Index, sItemRef, sReference, sReferent2, sPallet_No, sNote, NetWeight, Volume)
+            Value = Data.UpdateData_Click(sWithdrawItem_Index, sItemRef, sReference, sReferent2, sPallet_No, sNote, NetWeight, Volume) AndAlso Value
         Next
 
         If Value = True Then
@@ -408,8 +408,9 @@ Public Class frmWithdraw_ItemView
                     .Customer_Shipping_Index = cbAddressShipping.SelectedValue.ToString
                 End If
 
-                ' This needs a selected driver; the added "-1" row is the value for none chosen.
-                .Driver_Index = cbDriver.SelectedValue.ToString()
+                ' The added "-1" row is the value for none chosen; with no entry selected, an empty
+                ' index is saved.
+                .Driver_Index = Convert.ToString(cbDriver.SelectedValue)
                 .Round = dtpRound.Value
                 .Str10 = txtRound.Text
                 .Str6 = cbSent.Text
@@ -550,14 +551,13 @@ Public Class frmWithdraw_ItemView
     Private Sub txtRef_No1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRef_No1.TextChanged
         Dim i As Integer
         i = 0
-        ' Only the first item row is touched, and the grid must already hold at least one row or
-        ' Rows(0) throws.
-        grdWithdraw_item.Rows(i).Cells("clReference").Value = Me.txtRef_No1.Text
+        ' Only the first item row is touched, and only when the grid holds at least one row.
+        If grdWithdraw_item.Rows.Count > 0 Then grdWithdraw_item.Rows(i).Cells("clReference").Value = Me.txtRef_No1.Text
     End Sub
     Private Sub txtRef_No2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRef_No2.TextChanged
         Dim i As Integer
         i = 0
-        grdWithdraw_item.Rows(i).Cells("clReferent2").Value = Me.txtRef_No2.Text
+        If grdWithdraw_item.Rows.Count > 0 Then grdWithdraw_item.Rows(i).Cells("clReferent2").Value = Me.txtRef_No2.Text
     End Sub
 
 #End Region

@@ -272,6 +272,7 @@ Partial Public Class frmMainReport
                     Case "RPTGRAPHS"
                         Dim F As New frmSummaryInOut
                         F.ShowDialog()
+                        F.Dispose()
                         Exit Sub
                 End Select
                 Me.Text = CST.SelectedNode.Text
@@ -299,6 +300,8 @@ Partial Public Class frmMainReport
             C.CrystalReportViewer1.DisplayGroupTree = False
 
             C.ShowDialog()
+            C.CrystalReportViewer1.ReportSource = Nothing
+            C.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
         End Try

@@ -60,7 +60,7 @@ Partial Public Class frmMainReport
                                         oStore_Proc_Paramerter.Parameter_Value = IIf(oControlLock.chkLock.Checked, oControlLock.obj_FromRow, "")
                                     ElseIf Control_Parameter = "PST_TOROW" Then
                                         chkAdd = True
-                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oControlLock.chkLock.Checked, oControlLock.txtToRow, "")
+                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oControlLock.chkLock.Checked, oControlLock.obj_ToRow, "")
                                     End If
                                     ' The check runs once for each configured parameter of this
                                     ' control, after its value is read. Exit Sub abandons the
@@ -216,13 +216,12 @@ Partial Public Class frmMainReport
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "CBOMONTHNOMOVE" Then
                                         chkAdd = True
-                                        ' IIf is a function call, so both arguments are evaluated
-                                        ' whether or not the box is ticked. The CInt of
-                                        ' cboMonthNoMove.SelectedItem therefore runs even when
-                                        ' chkIncludeNewOrder is unticked. With no item selected,
+                                        ' The If operator evaluates only the chosen argument, so
+                                        ' the CInt of cboMonthNoMove.SelectedItem runs only when
+                                        ' chkIncludeNewOrder is ticked. With no item selected,
                                         ' or a non-numeric item, it throws, the catch below shows
                                         ' the error, and no report is opened.
-                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oTimeIntervalobj.chkIncludeNewOrder.Checked, CInt(oTimeIntervalobj.cboMonthNoMove.SelectedItem.ToString), "")
+                                        oStore_Proc_Paramerter.Parameter_Value = If(oTimeIntervalobj.chkIncludeNewOrder.Checked, CObj(CInt(oTimeIntervalobj.cboMonthNoMove.SelectedItem.ToString)), "")
                                     ElseIf Control_Parameter = "NUMMONTHCHECK" Then
                                         chkAdd = True
                                         ' The flag tells the procedure whether the month filter
@@ -262,12 +261,9 @@ Partial Public Class frmMainReport
                                         oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkProductType.Checked, oObjectCheck.cbProductType.SelectedIndex, "")
                                     ElseIf Control_Parameter = "PRODUCTTYPE_NAME" Then
                                         chkAdd = True
-                                        ' Both IIf arguments are evaluated, so
-                                        ' SelectedValue.ToString runs even when chkProductType is
-                                        ' unticked. If SelectedValue is Nothing, it throws a
-                                        ' NullReferenceException and the whole print stops in the
-                                        ' catch block.
-                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkProductType.Checked, oObjectCheck.cbProductType.SelectedValue.ToString, "")
+                                        ' Convert.ToString gives an empty value when nothing is
+                                        ' selected, so an unticked filter never stops the print.
+                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkProductType.Checked, Convert.ToString(oObjectCheck.cbProductType.SelectedValue), "")
                                     ElseIf Control_Parameter = "PRODUCTTYPECHECK" Then
                                         chkAdd = True
                                         oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkProductType.Checked, True, False)
@@ -644,13 +640,12 @@ Partial Public Class frmMainReport
                                     If Control_Parameter = "DTSTARTDATE" Then
                                         chkAdd = True
                                         ' The start bound is pinned to the first second of the
-                                        ' chosen day. The end bound below is pinned to 23:59:00,
-                                        ' so anything stamped later in that last minute falls past
-                                        ' the end value.
+                                        ' chosen day. The end bound below is pinned to 23:59:59,
+                                        ' the last whole second of that day.
                                         oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkDate.Checked, oObjectCheck.dtStartDate.Value.ToString("yyyy/MM/dd 00:00:00"), "")
                                     ElseIf Control_Parameter = "DTENDDATE" Then
                                         chkAdd = True
-                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkDate.Checked, oObjectCheck.dtEndDate.Value.ToString("yyyy/MM/dd 23:59:00"), "")
+                                        oStore_Proc_Paramerter.Parameter_Value = IIf(oObjectCheck.chkDate.Checked, oObjectCheck.dtEndDate.Value.ToString("yyyy/MM/dd 23:59:59"), "")
                                     ElseIf Control_Parameter = "DTSTARTTOEND" Then
                                         chkAdd = True
                                         ' This display range is built day-first and is sent

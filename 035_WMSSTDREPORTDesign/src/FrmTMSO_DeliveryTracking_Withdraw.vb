@@ -52,6 +52,7 @@ Public Class frmTMSO_DeliveryTracking_Withdraw
             DrillDown.Customer_Name = cboCustomer.Text
             DrillDown.Report_Id = "TMSO_DELIVERYTRACKING"
             DrillDown.ShowDialog()
+            DrillDown.Dispose()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
@@ -83,10 +84,10 @@ Public Class frmTMSO_DeliveryTracking_Withdraw
                 cboCustomer.DataSource = ltb_Temp
                 cboCustomer.DisplayMember = "Customer_Name"
                 cboCustomer.ValueMember = "Customer_Index"
+                cboCustomer.SelectedIndex = 0
             Else
                 cboCustomer.Refresh()
             End If
-            cboCustomer.SelectedIndex = 0
         Catch ex As Exception
             ' Errors go up to the Load handler, which shows the message.
             Throw (ex)

@@ -279,6 +279,7 @@ Public Class PickBox
 
         ' Clicking the parent now clears the selection. SelectControl is detached so that click
         ' does not select the parent when it was wired with WireControl.
+        RemoveHandler c.Parent.Click, AddressOf Parent_Click
         AddHandler c.Parent.Click, AddressOf Parent_Click
         RemoveHandler c.Parent.Click, AddressOf SelectControl
 
@@ -324,7 +325,7 @@ Public Class PickBox
     '     Control The control to remove
     Private Sub RemoveControl(ByVal c As Control)
 
-        c.Cursor = oldCursor
+        c.Cursor = CType(Me.SelectedControlCursors(c), Cursor)
         Me.SelectedControlCursors.Remove(c)
 
         ' RemoveHandler on a delegate that was never added does nothing, so this also serves
@@ -397,9 +398,9 @@ Public Class PickBox
             Dim M As Integer
             For M = 0 To 7 Step 1
 
-                ' A label is parented only once, on the first selection; after that it stays in
-                ' that container.
-                If lbl(M).Parent Is Nothing Then
+                ' A label is moved into the selection's container whenever it is not already
+                ' there.
+                If lbl(M).Parent IsNot Parent Then
                     Parent.Controls.Add(lbl(M))
                     lbl(M).BringToFront()
                 End If
@@ -486,7 +487,8 @@ Public Class PickBox
 
             Next M
 
-            ' MoveHandles is not called here, so handles show where they were last placed.
+            ' Handles are placed before being shown so they do not flash at a stale position.
+            MoveHandles()
             ShowHandles()
         End If
     End Sub
@@ -706,6 +708,7 @@ Public Class PickBox
 
             ' The new left and top are kept at or above 0.
             If x < 0 Then
+                width = width + x
                 x = 0
             Else
                 x = x

@@ -50,7 +50,7 @@ Public Class Repor_Customize_Graph
                             odtReport.Rows(i)("Qty") = GetQtyBal_ByAging(StrDateRange, StrCommand)
                         Case 1 '1-3
                             odtReport.Rows.Add()
-                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) > 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
+                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) >= 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
                             If booLanguage = True Then
                                 odtReport.Rows(i)("Aging_SKU") = " 1 - 3 เดือน"
                             Else
@@ -165,7 +165,7 @@ Public Class Repor_Customize_Graph
 
                         Case 1 '1-3
                             odtReport.Rows.Add()
-                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) > 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
+                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) >= 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
                             odtReport.Rows(i)("Aging_SKU") = " 1 - 3 เดือน"
                             odtReport.Rows(i)("Qty") = GetQtyBal_ByAging(StrDateRange, StrCommand)
                         Case 2 '3-6
@@ -247,7 +247,7 @@ Public Class Repor_Customize_Graph
 
                         Case 1 '1-3
                             odtReport.Rows.Add()
-                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) > 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
+                            StrDateRange = " AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) >= 1 AND (CAST(DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) AS float) / 30) <= 3 "
                             If booLanguage = True Then
                                 odtReport.Rows(i)("Aging_SKU") = " 1 - 3 เดือน"
                             Else
@@ -473,7 +473,7 @@ Public Class Repor_Customize_Graph
 
                 SQL = " SELECT * "
                 SQL &= " FROM VIEW_RPT_SHARP_SpaceUtilizationbyProductGroupAndGrade "
-                SQL &= " WHERE (Location_Grade1 > 0) OR (Location_Other > 0) " & strConditionString
+                SQL &= " WHERE ((Location_Grade1 > 0) OR (Location_Other > 0)) " & strConditionString
                 SQL &= " Order By ProductType "
 
 
@@ -663,7 +663,7 @@ Public Class Repor_Customize_Graph
 
             DS = New DataSet("dsComparePutAway")
             Dim odtReport As New DataTable
-            SQL = " SELECT  Qty_SugguestLocation_Alias, Total_Location, add_by, Qty_SugguestLocation_Alias / Total_Location * 100 AS Qty_Persent "
+            SQL = " SELECT  Qty_SugguestLocation_Alias, Total_Location, add_by, Qty_SugguestLocation_Alias * 100 / Total_Location AS Qty_Persent "
             SQL &= " FROM    ( SELECT     COUNT(OILC.SugguestLocation_Alias) AS Qty_SugguestLocation_Alias "
             SQL &= " , OILC.ActualLocation_Alias, OILC.add_by, OILC.SugguestLocation_Alias ,(SELECT     COUNT(OILCI.SugguestLocation_Alias) FROM dbo.tb_OrderItemPutawayCompare OILCI) AS Total_Location "
             SQL &= " FROM dbo.tb_OrderItemPutawayCompare  OILC inner join tb_OrderItemLocation OIL on OILC.OrderItemLocation_Index = OIL.OrderItemLocation_Index inner join tb_Order O on O.Order_Index = OIL.Order_Index "
@@ -824,7 +824,7 @@ Public Class Repor_Customize_Graph
             SQL &= "                      dbo.ms_ProductType ON dbo.ms_Product.ProductType_Index = dbo.ms_ProductType.ProductType_Index INNER JOIN"
             SQL &= "                      dbo.tb_Order ON dbo.tb_Order.Order_Index = dbo.tb_LocationBalance.Order_Index"
             SQL &= " WHERE     (dbo.tb_LocationBalance.Qty_Bal > 0)  AND dbo.ms_ProductType.Description = '" & psrtProduct_Type.Replace("'", "''") & "' " & psrtAND
-            SQL &= " GROUP BY dbo.ms_ProductType.Description, dbo.tb_Order.Order_Date, DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE())"
+            SQL &= " GROUP BY dbo.ms_ProductType.Description"
 
             SetSQLString = SQL
             connectDB()
@@ -865,7 +865,7 @@ Public Class Repor_Customize_Graph
             SQL &= "                      dbo.ms_ProductType ON dbo.ms_Product.ProductType_Index = dbo.ms_ProductType.ProductType_Index INNER JOIN"
             SQL &= "                      dbo.tb_Order ON dbo.tb_Order.Order_Index = dbo.tb_LocationBalance.Order_Index"
             SQL &= " WHERE     (dbo.tb_LocationBalance.Qty_Bal > 0)  AND dbo.ms_ProductType.Description = '" & psrtProduct_Type.Replace("'", "''") & "' " & psrtAND
-            SQL &= " GROUP BY dbo.ms_ProductType.Description, dbo.tb_Order.Order_Date, DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE())"
+            SQL &= " GROUP BY dbo.ms_ProductType.Description"
 
             SetSQLString = SQL
             connectDB()
@@ -877,7 +877,7 @@ Public Class Repor_Customize_Graph
 
             End If
 
-            If intMODE > 1 Then
+            If intMODE > 0 Then
                 SQL = "  SELECT DATEDIFF(d, dbo.tb_Order.Order_Date, GETDATE()) as MedianAging "
                 SQL &= " FROM         dbo.tb_LocationBalance INNER JOIN"
                 SQL &= "                      dbo.ms_SKU ON dbo.tb_LocationBalance.Sku_Index = dbo.ms_SKU.Sku_Index INNER JOIN"
@@ -894,7 +894,7 @@ Public Class Repor_Customize_Graph
                 _dataTable = GetDataTable
                 ' When Data
                 If _dataTable.Rows.Count > 0 Then
-                    Return CDbl(_dataTable.Rows(intMODE)("MedianAging"))
+                    Return CDbl(_dataTable.Rows(intMODE - 1)("MedianAging"))
 
 
                 End If

@@ -126,6 +126,9 @@ Public Class frmAverageAgingReportbyProductGroup
 
             ' An empty index means the popup returned no customer.
             If _Customer_Index = "" Then
+                txtCustomer_Id.Text = ""
+                txtCustomer_Name.Text = ""
+                frm.Dispose()
                 Exit Sub
 
             ElseIf _Customer_Index <> "" Then
@@ -140,6 +143,7 @@ Public Class frmAverageAgingReportbyProductGroup
 
             '' Close popup.
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

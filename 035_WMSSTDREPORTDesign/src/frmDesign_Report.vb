@@ -73,9 +73,9 @@ Public Class frmDesign_Report
             _PickBox.SelectControl(oControl, e)
             AddHandler oControl.Click, AddressOf Me.Control_Click
             oControl.BringToFront()
-            ' The toolbar button is passed as sender, so Control_Click matches no case. It only
-            ' stores the button in tmpObject and blanks the four parameter text boxes.
-            Me.Control_Click(sender, e)
+            ' The new control is passed as sender, so Control_Click loads it into the property
+            ' panel and stores it in tmpObject.
+            Me.Control_Click(oControl, e)
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.ToString)
         End Try
@@ -142,21 +142,20 @@ Public Class frmDesign_Report
                                 txtText2.Text = oControl.lblSortBy.Text
                                 txtText3.Text = oControl.chkSortOrder.Text
                                 txtText4.Text = ""
-                                ' Items are appended with no separator, while setProperty_Control
-                                ' splits txtText4 on commas. Items A and B show as AB and come
-                                ' back as one item unless commas are typed between them.
+                                ' Items are joined with commas, matching the split on commas in
+                                ' setProperty_Control. Items A and B show as A,B.
                                 If oControl.cbSortBy.Items.Count > 0 Then
                                     Dim nCount As Integer = 0
                                     For nCount = 0 To oControl.cbSortBy.Items.Count - 1
-                                        Me.txtText4.Text &= oControl.cbSortBy.Items(nCount)
+                                        Me.txtText4.Text &= If(nCount > 0, ",", "") & oControl.cbSortBy.Items(nCount)
                                     Next
                                 End If
                         End Select
 
                 End Select
-                ' This runs after the Select, so it also blanks the stored-procedure parameter
-                ' name just loaded for ucSort.
-                txtStoreProc_Parameter_Name1.Text = ""
+                ' This runs after the Select, so ucSort keeps the stored-procedure parameter
+                ' name just loaded.
+                If Not TypeOf sender Is ucSort Then txtStoreProc_Parameter_Name1.Text = ""
                 txtControlS1.Text = ""
                 txtReport_Parameter_Name1.Text = ""
                 txtControlP1.Text = ""
@@ -176,7 +175,7 @@ Public Class frmDesign_Report
                         If oDicStore_Parameter.ContainsKey(oKey_Str) Then
                             Dim oDic As New Store_Proc_Parameter
                             oDic = oDicStore_Parameter(oKey_Str)
-                            addDataGrid_StorePara(oDic.userControl_Name, oDic.Control_Name)
+                            addDataGrid_StorePara(oDic.Parameter, oDic.Control_Name)
                         End If
                     Next
 
@@ -190,7 +189,7 @@ Public Class frmDesign_Report
                         If oDicReport_Parameter.ContainsKey(oKey_Str) Then
                             Dim oDic As New config_ReportUserControl_Parameter_Control
                             oDic = oDicReport_Parameter(oKey_Str)
-                            addDataGrid_ReportPara(oDic.userControl_Name, oDic.Control_Name)
+                            addDataGrid_ReportPara(oDic.Report_Parameter_Name, oDic.Control_Name)
                         End If
                     Next
                     'Control Detail
@@ -370,15 +369,14 @@ Public Class frmDesign_Report
             Dim oRootControl As System.Windows.Forms.Control = _PickBox.SelectedControls(0).Parent
             If _PickBox.SelectedControls.Count > 0 Then
                 For Each oControl As Control In _PickBox.SelectedControls
+                    ' Uses the Tag of each control being removed.
+                    If Not oControl.Tag Is Nothing Then
+                        Dim oLayout As New ms_Location(ms_Location.enuOperation_Type.DELETE)
+                        oLayout.Delete_Location_Layout(oControl.Tag)
+                    End If
                     oRootControl.Controls.Remove(oControl)
                     oControl.Dispose()
                 Next
-                ' Uses the Tag of the last clicked control, not the Tags of the controls just
-                ' removed.
-                If Not tmpObject.tag Is Nothing Then
-                    Dim oLayout As New ms_Location(ms_Location.enuOperation_Type.DELETE)
-                    oLayout.Delete_Location_Layout(tmpObject.tag)
-                End If
                 _PickBox.ClearSelection()
             End If
         Catch ex As Exception
@@ -496,9 +494,15 @@ Public Class frmDesign_Report
 
     End Sub
     Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuClear.Click
-        ' Removes the controls without disposing them. Parameter lists and dictionaries are left
+        ' Removes and disposes the controls. Parameter lists and dictionaries are left
         ' as they are.
+        _PickBox.ClearSelection()
+        Dim oRemoved(pnlLayout.Controls.Count - 1) As Control
+        pnlLayout.Controls.CopyTo(oRemoved, 0)
         pnlLayout.Controls.Clear()
+        For Each oCtrl As Control In oRemoved
+            oCtrl.Dispose()
+        Next
     End Sub
     ''' <summary>
     ''' The dictionary detects duplicates, and the list keeps insertion order for the grid. Both

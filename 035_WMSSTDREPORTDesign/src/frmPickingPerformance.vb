@@ -28,8 +28,9 @@ Public Class frmPickingPerformance
             obj.Report_Name = "rptPickingPerformance"
 
             obj.ShowDialog()
+            obj.Dispose()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -17,6 +17,9 @@ Public Class frmRPTInventory_Aging_Popup
             _Customer_Index = frmPopup.Customer_Index
 
             If _Customer_Index = "" Then
+                txtCustomer_Id.Text = ""
+                txtCustomer_Name.Text = ""
+                frmPopup.Dispose()
                 Exit Sub
             ElseIf _Customer_Index <> "" Then
                 txtCustomer_Id.Text = frmPopup.strCustomer_Name_Id
@@ -28,6 +31,7 @@ Public Class frmRPTInventory_Aging_Popup
                 _Customer_Index = ""
             End If
             frmPopup.Close()
+            frmPopup.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try
@@ -101,6 +105,7 @@ Public Class frmRPTInventory_Aging_Popup
             ' WHERE clause.
             frmRPT.Document_Index = Strs_Search
             frmRPT.ShowDialog()
+            frmRPT.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

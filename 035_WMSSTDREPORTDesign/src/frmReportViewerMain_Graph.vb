@@ -195,11 +195,11 @@ Public Class frmReportViewerMain_Graph
                     ' This checks the first table by position, whatever its name.
                     If mDS.Tables(0).Rows.Count > 0 Then
                         InventoryByGrade.SetDataSource(mDS)
+                        CrystalReportViewer1.ReportSource = InventoryByGrade
                     Else
                         W_Language.W_MSG_Information_ByIndex(300038)
                         Close()
                     End If
-                    CrystalReportViewer1.ReportSource = InventoryByGrade
                 Case "rptSpaceUtilizationbyProductGroup"
                     Dim SpaceUtilizationbyProductGroup As New rptSpaceUtilizationbyProductGroup
                     mDS = objReportQuery.Report_SpaceUtilizationbyProductGroupAndGrade(_Document_Index, _conditionQuery)

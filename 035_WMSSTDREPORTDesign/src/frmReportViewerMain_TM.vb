@@ -120,6 +120,7 @@ Public Class frmReportViewerMain_TM
                         W_Language.W_MSG_Information_ByIndex(300038)
                         Close()
                     Else
+                        oCrystal.Dispose()
                         oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)
                         ' Parameters are set after GetReportInfo because it returns a new
                         ' document. Values set on the previous oCrystal would not reach the
@@ -138,6 +139,7 @@ Public Class frmReportViewerMain_TM
                         W_Language.W_MSG_Information_ByIndex(300038)
                         Close()
                     Else
+                        oCrystal.Dispose()
                         oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)
                         CrystalReportViewer1.ReportSource = oCrystal
                     End If
@@ -154,6 +156,7 @@ Public Class frmReportViewerMain_TM
                         W_Language.W_MSG_Information_ByIndex(300038)
                         Close()
                     Else
+                        oCrystal.Dispose()
                         oCrystal = oconfig_Report.GetReportInfo(Report_Name, mDS)
                         oCrystal.SetParameterValue("date", ParameterRPT_1.ToString) ' สำหรับกำหนดค่า parameter
                         oCrystal.SetParameterValue("Destination", ParameterRPT_2.ToString) ' สำหรับกำหนดค่า parameter
@@ -168,6 +171,10 @@ Public Class frmReportViewerMain_TM
         End Try
     End Sub
 
+    Private Sub frmReportViewerMain_TM_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        oCrystal.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Reads the whole file into memory. For example, a 1,024-byte file gives a 1,024-byte array.
     ''' </summary>
@@ -175,13 +182,13 @@ Public Class frmReportViewerMain_TM
         ' This constructor opens with read/write access, so a read-only file fails here, before
         ' the Try.
         Dim Istm As System.IO.Stream = New System.IO.FileStream(pstrPath, System.IO.FileMode.Open)
+        Try
         Dim lint_Lenght As Integer
         ' A file longer than Int32.MaxValue bytes throws OverflowException here.
         lint_Lenght = System.Convert.ToInt32(Istm.Length)
         Dim Ireader As New System.IO.BinaryReader(Istm)
         Dim larr_Data(lint_Lenght) As Byte
 
-        Try
             ' ReadBytes returns a new array that replaces the one declared above. The result
             ' length is therefore the number of bytes read, not lint_Lenght + 1.
             larr_Data = Ireader.ReadBytes(Ireader.BaseStream.Length)
@@ -193,6 +200,8 @@ Public Class frmReportViewerMain_TM
 
             Throw ex
 
+        Finally
+            Istm.Close()
         End Try
     End Function
 

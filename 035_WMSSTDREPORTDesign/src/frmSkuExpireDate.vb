@@ -52,9 +52,9 @@ Public Class frmSkuExpireDate
             ElseIf (RTrim(LTrim(txtSku_Begin.Text)) = "") And RTrim(LTrim(txtSku_End.Text)) <> "" Then
                 Query_Str = Query_Str & " AND Sku_Id like '" & Replace(txtSku_End.Text, "'", "''") & "%'"
             ElseIf (RTrim(LTrim(txtSku_Begin.Text)) <> "") And RTrim(LTrim(txtSku_End.Text)) <> "" Then
-                ' Between does no pattern matching, so the % is compared as part of each bound,
-                ' e.g. 'A1%' to 'B2%'.
-                Query_Str = Query_Str & " AND Sku_Id Between '" & Replace(txtSku_Begin.Text, "'", "''") & "%' AND '" & Replace(txtSku_End.Text, "'", "''") & "%'"
+                ' Between does no pattern matching, so codes that extend the end bound are taken
+                ' by a prefix match on it, e.g. 'A1' to 'B2' or like 'B2%'.
+                Query_Str = Query_Str & " AND (Sku_Id Between '" & Replace(txtSku_Begin.Text, "'", "''") & "' AND '" & Replace(txtSku_End.Text, "'", "''") & "' OR Sku_Id like '" & Replace(txtSku_End.Text, "'", "''") & "%')"
             End If
 
             Return Query_Str

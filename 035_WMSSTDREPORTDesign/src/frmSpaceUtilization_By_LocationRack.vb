@@ -168,6 +168,14 @@ Public Class frmSpaceUtilization_By_LocationRack
     End Sub
 #End Region
 
+    Private Sub cbStore_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbStore.SelectionChangeCommitted
+        Try
+            getRoom()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
         Try
             Me.Close()

@@ -46,9 +46,10 @@ Public Class frmTMSO_ManifestTracking
             If chkOverDate_DeliveryToDestination.Checked = True Then
                 objfrm.ParameterRPT_2 = chkOverDate_DeliveryToDestination.Text
             End If
-            ' Running last, this replaces the delivery label when both boxes are checked.
+            ' Running last, this adds the document-return label after the delivery label when both boxes are checked.
             If chkOverDate_DocReturnedToOwner.Checked = True Then
-                objfrm.ParameterRPT_2 = chkOverDate_DocReturnedToOwner.Text
+                If objfrm.ParameterRPT_2 <> "" Then objfrm.ParameterRPT_2 = objfrm.ParameterRPT_2 & ", "
+                objfrm.ParameterRPT_2 = objfrm.ParameterRPT_2 & chkOverDate_DocReturnedToOwner.Text
             End If
             If objfrm.ParameterRPT_2 = "" Then
                 objfrm.ParameterRPT_2 = "ทุกรายการ"
@@ -58,6 +59,7 @@ Public Class frmTMSO_ManifestTracking
 
             objfrm.Report_Id = "TMSO_MANIFESTTRACKING"
             objfrm.ShowDialog()
+            objfrm.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

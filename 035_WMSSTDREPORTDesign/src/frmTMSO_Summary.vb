@@ -19,15 +19,15 @@ Public Class frmTMSO_Summary
 
 
             ' เงื่อนไขวันที่ขอใช้รถ
-            Start_SO_Date = Format(dtStartSalesOrder_date.Value, "MM/dd/yyyy").ToString & " 00:00:00"
+            Start_SO_Date = dtStartSalesOrder_date.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
             ' Adding a day makes the upper bound midnight after the chosen end date, so orders
             ' from any time on that day fall inside Between. An end of the 15th gives the 16th at
             ' 00:00:00.
-            End_SO_Date = Format((dtEndSalesOrder_date.Value.AddDays(1)), "MM/dd/yyyy").ToString & "  00:00:00"
+            End_SO_Date = dtEndSalesOrder_date.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
 
             ' เงื่อนไขวันที่ต้องการ
-            Start_Date = Format(dtStartExpectedDeliveryDate.Value, "MM/dd/yyyy").ToString & " 00:00:00"
-            EndDate = Format((dtEndExpectedDeliveryDate.Value.AddDays(1)), "MM/dd/yyyy").ToString & "  00:00:00"
+            Start_Date = dtStartExpectedDeliveryDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
+            EndDate = dtEndExpectedDeliveryDate.Value.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "  00:00:00"
 
             ' เงื่อนไขวันที่เอกสาร
             strWhere = strWhere & " AND SalesOrder_date Between '" & Start_SO_Date & "' and '" & End_SO_Date & "'"
@@ -51,6 +51,7 @@ Public Class frmTMSO_Summary
             frm.Document_Index = strWhere
             frm.Report_Id = "TMSO_SUMMARY"
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try
@@ -122,6 +123,7 @@ Public Class frmTMSO_Summary
             End If
 
             callFrom.Close()
+            callFrom.Dispose()
 
         Catch ex As Exception
             W_MSG_Error(ex.Message)

@@ -20,8 +20,8 @@ Public Class ucByCondition
                 If (cboByCondition.ValueMember <> "") Then
 
                     _ProcessStatus_Object = New ms_ProcessStatus
-                    ' SelectedValue must convert to an integer. TxtValue is copied only here, so
-                    ' text typed afterwards is not captured.
+                    ' SelectedValue must convert to an integer. TxtValue is copied here and
+                    ' kept current as the text changes.
                     _ProcessStatus_Object.Status = CInt(cboByCondition.SelectedValue)
                     _ProcessStatus_Object.Description = cboByCondition.Text
                     _ProcessStatus_Object.TxtValue = txtByCondition.Text
@@ -47,6 +47,12 @@ Public Class ucByCondition
         If (chkByCondition.Checked) = False Then
             cboByCondition.SelectedIndex = 0
             txtByCondition.Text = ""
+        End If
+    End Sub
+
+    Private Sub txtByCondition_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtByCondition.TextChanged
+        If cboByCondition.DataSource IsNot Nothing AndAlso cboByCondition.ValueMember <> "" Then
+            _ProcessStatus_Object.TxtValue = txtByCondition.Text
         End If
     End Sub
 

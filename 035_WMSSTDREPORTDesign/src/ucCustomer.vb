@@ -52,6 +52,7 @@ Public Class ucCustomer
             Else
                 chkCustomer.Checked = False
             End If
+            frm.Dispose()
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -41,6 +41,7 @@ Public Class ucCustomer_Customer_Shipping
                 chkConsignee.Checked = False
             End If
             frm.Close()
+            frm.Dispose()
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try

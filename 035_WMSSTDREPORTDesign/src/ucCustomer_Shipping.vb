@@ -64,6 +64,7 @@ Public Class ucCustomer_Shipping
                 chkCustomer_Shipping.Checked = False
             End If
             frmPopup.Close()
+            frmPopup.Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

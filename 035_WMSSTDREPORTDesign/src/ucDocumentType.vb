@@ -44,6 +44,7 @@ Public Class ucDocumentType
         strSQL += "WHERE (Process_Id = '" & Replace(Process_Id & "", "'", "''") & "') AND (Status_id <> -1) "
         strSQL += "ORDER BY DocumentType_Index ASC"
         Try
+            cbDocumentType.DataSource = Nothing
             cbDocumentType.Items.Clear()
             objSQL.SQLComand(strSQL)
             dt = objSQL.DataTable
@@ -54,7 +55,7 @@ Public Class ucDocumentType
                 cbDocumentType.DisplayMember = "Description"
                 cbDocumentType.ValueMember = "DocumentType_Index"
             Else
-                ' When no rows come back, the DataSource and member names are left as they were.
+                ' When no rows come back, the list is left empty and unbound.
                 cbDocumentType.Refresh()
             End If
         Catch ex As Exception

@@ -24,7 +24,7 @@ Public Class ucLocationType
 
         Try
 
-            cbLocationType.Items.Clear()
+            If cbLocationType.DataSource Is Nothing Then cbLocationType.Items.Clear()
             objData.SQLComand(strSQL)
             objTable = objData.DataTable
 

@@ -38,6 +38,7 @@ Public Class ucProduct
             Else
                 chkProduct.Checked = False
             End If
+            _Form.Dispose()
         Catch ex As Exception
             WMS_STD_Master.W_Language.W_MSG_Error(ex.Message)
         End Try

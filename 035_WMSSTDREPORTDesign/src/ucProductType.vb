@@ -10,6 +10,7 @@ Public Class ucProductType
         Dim _W_Product_Type As New WMS_STD_Master_Datalayer.ms_ProductType(ms_ProductType.enuOperation_Type.Other_Type)
         Dim _Datatable As New DataTable
         Try
+            cbProductType.DataSource = Nothing
             cbProductType.Items.Clear()
 
             _W_Product_Type.SearchData("", "")

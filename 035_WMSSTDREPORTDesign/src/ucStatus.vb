@@ -25,6 +25,7 @@ Public Class ucStatus
             cTemp &= "ORDER BY Seq ASC"
 
             Try
+                cbStatus.DataSource = Nothing
                 cbStatus.Items.Clear()
                 sSQL.SQLComand(cTemp)
                 dtTemp = sSQL.DataTable
@@ -86,7 +87,7 @@ Public Class ucStatus
         Else
             ' Setting index 0 raises SelectedValueChanged, which fills the status object from the
             ' first entry.
-            cbStatus.SelectedIndex = 0
+            If cbStatus.Items.Count > 0 Then cbStatus.SelectedIndex = 0
         End If
     End Sub
 

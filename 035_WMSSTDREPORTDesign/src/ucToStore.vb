@@ -53,6 +53,7 @@ Public Class ucToStore
         Try
             ' This clears the designer's placeholder items. WinForms refuses it once DataSource is
             ' set.
+            Me.cboToStore.DataSource = Nothing
             Me.cboToStore.Items.Clear()
 
             _ms_warehouse.SearchData_Click("", "")

@@ -9,7 +9,7 @@ Public Class ucUser
         Dim _Data As New DataTable
 
         Try
-            Me.cbUser.Items.Clear()
+            If Me.cbUser.DataSource Is Nothing Then Me.cbUser.Items.Clear()
 
             _staff.SelectAll()
             _Data = _staff.DataTable

@@ -107,6 +107,7 @@ Public Class ucWhRoomZone
 
             ' Clearing the zone box raises chkZone_CheckedChanged, which also disables cbZone.
             chkZone.Checked = False
+            cbRoom.Enabled = chkStore.Checked
             cbZone.Enabled = False
         End If
     End Sub

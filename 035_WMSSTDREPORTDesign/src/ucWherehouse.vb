@@ -6,14 +6,15 @@ Public Class ucWherehouse
     End Sub
 
     ''' <summary>
-    ''' Fills cbStore from ms_Warehouse. Items.Clear is refused once DataSource is bound, and with
-    ''' no rows the list keeps what it held.
+    ''' Fills cbStore from ms_Warehouse. Items.Clear is refused once DataSource is bound, so the
+    ''' binding is dropped first; with no rows the list is left empty.
     ''' </summary>
     Public Sub Set_WareHouse()
         Dim _warehouse As ms_Warehouse = New ms_Warehouse(ms_Warehouse.enuOperation_Type.Compo_Value)
         Dim _Data As New DataTable
 
         Try
+            Me.cbStore.DataSource = Nothing
             Me.cbStore.Items.Clear()
 
             _warehouse.SearchData_Click("", "")

@@ -7,6 +7,7 @@ Public Class ucZone
         Dim dt_zone As New WMS_STD_Master_Datalayer.ms_Zone(3)
         Dim dt As New DataTable
         Try
+            Me.cbZone.DataSource = Nothing
             Me.cbZone.Items.Clear()
             dt_zone.SearchData_Click("", "")
             dt = dt_zone.DataTable

@@ -323,7 +323,7 @@ Partial Public Class frmBorrow
                 End If
                 ' Capacity is checked against the full move quantity for the target alias.
                 If cls.isOverFlow_Qty(.Cells("Col_To_Location_Alias").Value, Val(.Cells("Col_Move_Total_Qty").Value)) Then
-                    W_Language.W_MSG_Information("ตำแหน่งใหม่ " & .Cells("Col_To_Location_Index").Value & " พื้นที่ว่างไม่เพียงพอ " & vbCrLf & " กรุณาป้อนตำแหน่งใหม่")
+                    W_Language.W_MSG_Information("ตำแหน่งใหม่ " & .Cells("Col_To_Location_Alias").Value & " พื้นที่ว่างไม่เพียงพอ " & vbCrLf & " กรุณาป้อนตำแหน่งใหม่")
                     Return False
                 End If
             End With

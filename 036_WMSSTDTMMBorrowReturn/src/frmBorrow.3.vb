@@ -450,6 +450,7 @@ Partial Public Class frmBorrow
 
             objfrmPickHead.ShowDialog()
             dtWithDraw = objfrmPickHead.objTmpWithDrawItem
+            objfrmPickHead.Dispose()
 
 
             ' Nothing means the dialog returned no items, and the grid is left unchanged.

@@ -577,6 +577,7 @@ Partial Public Class frmBorrowReturn
             objPick.ShowDialog()
 
             dtSKU_Package = objPick.objTmpWithDrawItem
+            objPick.Dispose()
             ' Nothing here means the dialog returned no selection, so no rows are added.
             If dtSKU_Package Is Nothing Then Exit Sub
 

@@ -103,7 +103,10 @@ Partial Public Class frmBorrowReturn
                     .Sku_Des = grdBorrowReturnLocation.CurrentRow.Cells("Col_Sku_Description").Value
                     .ShowDialog()
                     ' An empty Borrow_No means nothing was chosen, and the row is left as it was.
-                    If .Borrow_No = "" Then Exit Sub
+                    If .Borrow_No = "" Then
+                        .Dispose()
+                        Exit Sub
+                    End If
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Borrow_No").Value = .Borrow_No
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Borrow_Name").Value = .Borrow_Name
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Remain_Qty").Value = .Remain_Qty
@@ -111,6 +114,7 @@ Partial Public Class frmBorrowReturn
                     ' The balance starts equal to the remaining quantity of the chosen borrow.
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Qty_Bal").Value = .Remain_Qty
                 End With
+                objfrm.Dispose()
             ElseIf _Col_Name = "Col_Move_Total_Qty" Then
             End If
         End With
@@ -161,8 +165,9 @@ Partial Public Class frmBorrowReturn
                     Else
                         txtPlanBorrow_NO.Tag = ""
                         txtPlanBorrow_NO.Text = ""
+                        txtBorrow_Name.Text = ""
                     End If
-                    objfrm.Close()
+                    objfrm.Dispose()
 
 
                 Case 1
@@ -235,9 +240,6 @@ Partial Public Class frmBorrowReturn
                     drBorrowItem("Price_Out") = Format((CDbl(drBorrowItem("Remain_Qty").ToString) * CDbl(drBorrowItem("Price_Per_Qty").ToString)), "#,##0.0000")
 
                 Next
-                ' The grid keeps its bound table and the new rows are merged into it, so the
-                ' grid's data source must be a DataTable.
-                dtSource.Merge(dtBorrowItem)
             End If
             Dim _volume_qty As Double, _Price_Per_Qty As Double, _qty_location As Double
             Dim _pkg_Index As String
@@ -318,6 +320,11 @@ Partial Public Class frmBorrowReturn
                 dr_Borrow("LocationBalance_Index") = _LocationBalance_Index
 
             Next
+            ' The grid keeps its bound table and the new rows are merged into it, so the
+            ' grid's data source must be a DataTable.
+            If grdBorrowReturnLocation.DataSource IsNot dtBorrowItem Then
+                CType(grdBorrowReturnLocation.DataSource, DataTable).Merge(dtBorrowItem)
+            End If
 
             ' Sequence numbers run from 1 over every grid row, including rows from earlier loads.
             For i As Integer = 0 To grdBorrowReturnLocation.Rows.Count - 1

@@ -132,8 +132,8 @@ Partial Public Class frmBorrowReturn
                     objPicking.DELETE_RESERVLOCATIONBALANCE(_To_LocationBalance_Index _
                                                , Beginning_Remain_Qty_Pack _
                                                , Beginning_Remain_Weight _
-                                               , Beginning_Remain_QtyItem _
                                                , Beginning_Remain_Volume _
+                                               , Beginning_Remain_QtyItem _
                                                , Beginning_Remain_Price
                                                )
                     BorrowReturn.UPDATEBORROW_ALLSTATUS(_BorrowLocation_Index, _gBeginEditValue_Qty, enuReturn_Borrow.CANCEL_RETURN)
@@ -148,15 +148,15 @@ Partial Public Class frmBorrowReturn
                     objPicking.UPDATE_RESERVLOCATIONBALANCE(_To_LocationBalance_Index _
                                                , Beginning_Remain_Qty_Pack _
                                                , Beginning_Remain_Weight _
-                                               , Beginning_Remain_QtyItem _
                                                , Beginning_Remain_Volume _
+                                               , Beginning_Remain_QtyItem _
                                                , Beginning_Remain_Price
                                                )
                     BorrowReturn.UPDATE_BORROWRETURNITEM(_BorrowReturnLocation_Index _
                                                     , Beginning_Remain_Qty_Pack _
                                                     , Beginning_Remain_Weight _
-                                                    , Beginning_Remain_QtyItem _
                                                     , Beginning_Remain_Volume _
+                                                    , Beginning_Remain_QtyItem _
                                                     , Beginning_Remain_Price _
                                                     )
                     BorrowReturn.UPDATEBORROW_ALLSTATUS(_BorrowLocation_Index, _Move_Total_Qty, enuReturn_Borrow.ADD_RETURN)
@@ -165,8 +165,8 @@ Partial Public Class frmBorrowReturn
                     _gBeginEditRemain_Qty = BorrowReturn.GetRemain_BorrowLocation(_BorrowLocation_Index)
 
                     grdBorrowReturnLocation.Rows(e.RowIndex).Cells("Col_Weight").Value = Beginning_Remain_Weight
-                    grdBorrowReturnLocation.Rows(e.RowIndex).Cells("Col_Volume").Value = Beginning_Remain_QtyItem
-                    grdBorrowReturnLocation.Rows(e.RowIndex).Cells("col_ItemQty").Value = Beginning_Remain_Volume
+                    grdBorrowReturnLocation.Rows(e.RowIndex).Cells("Col_Volume").Value = Beginning_Remain_Volume
+                    grdBorrowReturnLocation.Rows(e.RowIndex).Cells("col_ItemQty").Value = Beginning_Remain_QtyItem
 
                     grdBorrowReturnLocation.Rows(e.RowIndex).Cells("col_Price").Value = Beginning_Remain_Price
                     grdBorrowReturnLocation.Rows(e.RowIndex).Cells("Col_Remain_Qty").Value = _gBeginEditRemain_Qty

@@ -410,6 +410,7 @@ Public Class frmBorrowReturnView
             FrmBorrowReturn.BorrowReturn_Index = grdBorrowReturnView.Rows(grdBorrowReturnView.CurrentRow.Index).Cells("System_Index").Value
             FrmBorrowReturn.DocumentStatusValue = grdBorrowReturnView.CurrentRow.Cells("col_StatusValue").Value
             FrmBorrowReturn.ShowDialog()
+            GetBorrowReturn_Header()
         Catch ex As Exception
             W_MSG_Information(ex.Message.ToString())
         End Try
@@ -424,6 +425,7 @@ Public Class frmBorrowReturnView
             FrmBorrowReturn.BorrowReturn_Index = grdBorrowReturnView.Rows(grdBorrowReturnView.CurrentRow.Index).Cells("System_Index").Value
             FrmBorrowReturn.DocumentStatusValue = grdBorrowReturnView.CurrentRow.Cells("col_StatusValue").Value
             FrmBorrowReturn.ShowDialog()
+            GetBorrowReturn_Header()
         Catch ex As Exception
             W_MSG_Information(ex.Message.ToString())
         End Try

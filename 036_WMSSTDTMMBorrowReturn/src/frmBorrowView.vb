@@ -197,7 +197,11 @@ Public Class frmBorrowView
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        Call GetBorrow_Header()
+        Try
+            Call GetBorrow_Header()
+        Catch ex As Exception
+            W_Language.W_MSG_Error(ex.Message)
+        End Try
     End Sub
 
     Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -215,7 +219,7 @@ Public Class frmBorrowView
         ' appears.
         Call GetBorrow_Header()
         btnEdit.Enabled = True
-        btnCancel.Enabled = True
+        btnCancel.Enabled = False
     End Sub
     Private Sub getReportName(ByVal Process_Id As Integer)
         Dim conReport As New config_Report

@@ -24,10 +24,14 @@ Partial Public Class frmBorrow
     ''' </summary>
     Private Sub setDataSoucreItemLocation(ByVal dtLocationBalance As DataTable)
         Try
-            ' Numbering continues after the rows already in the grid. For example, with 3 rows
-            ' shown the new rows get seq 4, 5, and so on. The later sort on seq then keeps
+            ' Numbering continues after the highest seq already in the grid. For example, with a
+            ' highest seq of 3 the new rows get seq 4, 5, and so on. The later sort on seq then keeps
             ' existing rows first and new rows after them.
             _seq = grdBorrowLocation.RowCount + 1
+            If grdBorrowLocation.DataSource IsNot Nothing AndAlso CType(grdBorrowLocation.DataSource, DataTable).Columns.Contains("seq") Then
+                Dim objMaxSeq As Object = CType(grdBorrowLocation.DataSource, DataTable).Compute("MAX(seq)", "")
+                If Not IsDBNull(objMaxSeq) Then _seq = CInt(objMaxSeq) + 1
+            End If
             If dtLocationBalance Is Nothing Then Exit Sub
             Dim i As Integer = 0
             dtLocationBalance.Columns.Add(New DataColumn("AssetLocationBalance_Index", GetType(String)))
@@ -154,8 +158,11 @@ Partial Public Class frmBorrow
                 ' Single quotes in Borrow_Index are doubled so the value stays inside the quoted
                 ' filter literal.
                 Dim Report As New Loading_Report(index, "And Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'", Nothing)
-                frpt.CrystalReportViewer1.ReportSource = Report.LoadReport()
+                Dim rptDoc = Report.LoadReport()
+                frpt.CrystalReportViewer1.ReportSource = rptDoc
                 frpt.ShowDialog()
+                frpt.Dispose()
+                rptDoc.Dispose()
             Catch ex As Exception
                 W_Language.W_MSG_Error(ex.Message)
             Finally

@@ -436,6 +436,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             End With
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = objTrans
+            If DS.Tables.Contains("tbl") Then DS.Tables("tbl").Clear()
             DataAdapter.Fill(DS, "tbl")
             ' An existing job order has its header fields updated; a new one is inserted with
             ' status 1.
@@ -943,6 +944,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             End With
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = objTrans
+            If DS.Tables.Contains("tbl") Then DS.Tables("tbl").Clear()
             DataAdapter.Fill(DS, "tbl")
             ' The inner join with ms_Location means a row whose location no longer exists is
             ' not found. The method then commits without deleting anything.
@@ -1187,6 +1189,7 @@ Public Class ml_Packing_Receive_JobOrderTransaction
             End With
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.SelectCommand.Transaction = objTrans
+            If DS.Tables.Contains("tb_OrderItem") Then DS.Tables("tb_OrderItem").Clear()
             DataAdapter.Fill(DS, "tb_OrderItem")
             ' When the item is not found, the delete above is still committed and this
             ' computer ends with no temp rows.
@@ -1207,8 +1210,8 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                 Dim Sum_Total_Qty As Double = 0
                 For irow As Integer = 1 To itag_Qty
                     If irow * dProduct_Qty > dDevide_By_Qty Then
-                        dProduct_Qty = dDevide_By_Qty - (irow * dProduct_Qty)
-                        dProduct_total_Qty = dTotal_Qty - (irow * dProduct_total_Qty)
+                        dProduct_Qty = dDevide_By_Qty - ((irow - 1) * dProduct_Qty)
+                        dProduct_total_Qty = dTotal_Qty - ((irow - 1) * dProduct_total_Qty)
                     Else
                         dProduct_Qty = dProduct_Qty
                         dProduct_total_Qty = dProduct_total_Qty

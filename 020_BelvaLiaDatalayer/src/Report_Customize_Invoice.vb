@@ -224,7 +224,7 @@ Public Class Report_Customize_Invoice
                     For Each rowOther In rowsOtherCharge
                         _Charge_Value += rowOther("Charge_Value")
                         _Amount += (rowOther("Charge_Value") * rowOther("UnitPrice"))
-                        If _Amount = 0 Then
+                        If (rowOther("Charge_Value") * rowOther("UnitPrice")) = 0 Then
                             _Amount += rowOther("Amount")
                         End If
                     Next
@@ -514,7 +514,7 @@ Public Class Report_Customize_Invoice
                     For Each rowCharge In rowsOtherCharge
                         _Charge_Value += rowCharge("Charge_Value")
                         _Amount += FormatNumber(rowCharge("Charge_Value") * rowCharge("UnitPrice"), 2)
-                        If _Amount = 0 Then
+                        If (rowCharge("Charge_Value") * rowCharge("UnitPrice")) = 0 Then
                             _Amount += rowCharge("Amount")
                         End If
                     Next

@@ -433,8 +433,8 @@ Partial Public Class JobOrderTransaction
                     no_Qty = 0
                     For j = 1 To Tag_Qty
                         If (j * Qty > Qty_OrderItem) Then
-                            Qty = Qty_OrderItem - (j * Qty)
-                            no_Total_Qty = Total_Qty - (j * no_Total_Qty)
+                            Qty = Qty_OrderItem - ((j - 1) * Qty)
+                            no_Total_Qty = Total_Qty - ((j - 1) * no_Total_Qty)
                         Else
                             Qty = Qty
                             no_Total_Qty = no_Total_Qty

@@ -157,4 +157,87 @@ Public Class Part021Tests
             Assert.Equal("|", Convert.ToString(grd.Rows(0).Cells("col_SKU_Index").Value) & "|" & Convert.ToString(grd.Rows(0).Cells("col_SKU_Description").Value))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PackingToOrderPopup_SearchesByTheTypedNumber_ByBuddhistEraDates_AndAnEmptyKeywordDropsTheEarlierFilter()
+        Dim no = NewIndex()
+        Dim mine = SavePacking(no)
+        SavePacking(NewIndex())
+        Using frm As New frmPackingToOrder_popup
+            frm.Show()
+            Dim dates = Sub(first As Date, last As Date)
+                            CType(frm.Controls.Find("dtpDate", True)(0), DateTimePicker).Value = first
+                            CType(frm.Controls.Find("dateEnd", True)(0), DateTimePicker).Value = last
+                        End Sub
+            Dim listed = Function(searchType As Integer, key As String)
+                             CType(frm.Controls.Find("cboCase", True)(0), ComboBox).SelectedIndex = searchType
+                             frm.Controls.Find("txtKeySearch", True)(0).Text = key
+                             CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                             Return CType(CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView).DataSource, DataTable).AsEnumerable().Select(Function(r) r("Packing_Index").ToString()).ToList()
+                         End Function
+            Assert.Equal(mine, String.Join(",", listed(1, no)))
+            dates(New Date(2567, 2, 20), New Date(2567, 3, 20))
+            Assert.Contains(mine, listed(0, ""))
+            dates(New Date(2020, 1, 20), New Date(2020, 1, 21))
+            Assert.DoesNotContain(mine, listed(0, ""))
+            Assert.Contains(mine, listed(2, ""))
+            Call listed(0, "")
+            Assert.Contains(mine, listed(4, ""))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PackingList_ConfirmAndCancel_GoByTheCurrentRowsStatus_NotByButtonsLeftFromAnotherRow()
+        Dim no = NewIndex()
+        Dim saved = SavePacking(no & "A")
+        Dim received = SavePacking(no & "B")
+        Dim cancelled = SavePacking(no & "C")
+        Call New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = received}, 3)
+        Call New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = cancelled}, -1)
+        Using frm As New frmPackingView
+            frm.Show()
+            CType(frm.Controls.Find("rdbDO_No", True)(0), RadioButton).Checked = True
+            CType(frm.Controls.Find("ChkActive", True)(0), CheckBox).Checked = False
+            frm.Controls.Find("txtKeySearch", True)(0).Text = no
+            CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+            Dim grd = CType(frm.Controls.Find("grdPackingItem", True)(0), DataGridView)
+            Dim pick = Sub(index As String) grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ColIndex").Value.ToString = index).Cells("colPack_No")
+            ' The buttons as a click on the saved job leaves them; then the current row moves on.
+            Dim press = Sub(button As String, index As String)
+                            pick(saved)
+                            GetType(frmPackingView).GetMethod("ManageButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+                            pick(index)
+                            Part031Tests.MessagesClosed(frm, Sub() CType(frm.Controls.Find(button, True)(0), Button).PerformClick(), DialogResult.Yes)
+                        End Sub
+            press("btn_Cancel", received)
+            press("btnConfirm", cancelled)
+        End Using
+        Assert.Equal("3", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & received & "'"))
+        Assert.Equal("-1", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & cancelled & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub PackingScreen_ATypedKitId_IsTheChosenCustomersKit()
+        Dim ix = NewIndex()
+        Dim customer = ix.Substring(1)
+        Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Customer_Index, status_id) VALUES ('A" & ix & "', 'KIT-" & ix & "', 'Kit', 'A" & customer & "', 0), ('B" & ix & "', 'KIT-" & ix & "', 'Kit', 'B" & customer & "', 0)")
+        Scalar("INSERT INTO tb_PackingBom (PackingBom_Index, Sku_Index, Status_id) VALUES ('A" & ix & "', 'A" & ix & "', 0), ('B" & ix & "', 'B" & ix & "', 0)")
+        Dim found As String = ""
+        Dim screen As New Threading.Thread(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Using frm As New frmPacking_V2
+                    frm.Show()
+                    frm.Controls.Find("txtCustomer_Id", True)(0).Tag = "B" & customer
+                    Dim sku = frm.Controls.Find("txtSku_Id", True)(0)
+                    sku.Text = "KIT-" & ix
+                    GetType(frmPacking_V2).GetMethod("SearchSKU", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+                    found = Convert.ToString(sku.Tag)
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
+        Assert.Equal("B" & ix, found)
+    End Sub
 End Class

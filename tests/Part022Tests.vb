@@ -103,4 +103,46 @@ Public Class Part022Tests
         Assert.Equal("10|0", packing.DataTable.Rows(0)("Qty").ToString & "|" & packing.DataTable.Rows(0)("Qty_WithDraw").ToString)
         Assert.Equal("2|3", Scalar("SELECT CAST(Qty_Receive AS varchar(9)) + '|' + CAST(Qty_Bal AS varchar(9)) FROM VIEW_Packing_Popup WHERE Packing_Index = '" & ix & "'"))
     End Sub
+
+    <Fact>
+    Public Sub PutAway_WithOneObject_DeletesTheRowAskedFor_AndSavesTheNextJobOrdersHeader()
+        Dim header As New ml_Packing_Receive_Order With {.Order_Index = NewIndex(), .Order_No = NewIndex()}
+        Dim item = Line(10)
+        Call New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Add_New, header, New List(Of ml_Packing_Receive_OrderItem) From {item}).SaveData()
+        Dim locations = {NewIndex(), NewIndex()}
+        Scalar("INSERT INTO ms_Location (Location_Index, Location_Alias, Current_Qty, Current_Weight, Current_Volume) VALUES ('" & locations(0) & "', 'A', 0, 0, 0), ('" & locations(1) & "', 'B', 0, 0, 0)")
+        Dim jobs = {New ml_Packing_Receive_JobOrder With {.JobOrder_Index = NewIndex(), .JobOrder_No = "JO1", .Order_Index = header.Order_Index},
+                    New ml_Packing_Receive_JobOrder With {.JobOrder_Index = NewIndex(), .JobOrder_No = "JO2", .Order_Index = header.Order_Index}}
+        Dim trans As New ml_Packing_Receive_JobOrderTransaction(ml_Packing_Receive_JobOrderTransaction.enuOperation_Type.ADDNEW)
+        Dim put = Function(job As Integer, location As Integer, qty As Double)
+                      Dim row As New ml_Packing_Receive_OrderItemLocation With {.Order_Index = header.Order_Index, .OrderItem_Index = item.OrderItem_Index,
+                          .JobOrder_Index = jobs(job).JobOrder_Index, .Sku_Index = item.Sku_Index, .Location_Index = locations(location), .Qty = qty, .Total_Qty = qty, .Ratio = 1}
+                      trans.Insert_OrderItemLocation(New List(Of ml_Packing_Receive_OrderItemLocation) From {row}, jobs(job))
+                      Return row.OrderItemLocation_Index
+                  End Function
+        Dim stock = Function() Scalar("SELECT Current_Qty FROM ms_Location WHERE Location_Index = '" & locations(0) & "'") & "|" & Scalar("SELECT Current_Qty FROM ms_Location WHERE Location_Index = '" & locations(1) & "'")
+
+        Call put(0, 0, 4)
+        trans.Delete_ItemLocation(put(0, 1, 6))
+        Assert.Equal("4|0", stock())
+
+        Call put(1, 1, 6)
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_JobOrder WHERE JobOrder_Index = '" & jobs(1).JobOrder_Index & "'"))
+        Assert.Equal("4|6", stock())
+    End Sub
+
+    <Fact>
+    Public Sub AllocateQty_WithOneObject_SplitsTheItemAskedFor_AndTheLastTagTakesWhatTheOthersLeave()
+        Dim header As New ml_Packing_Receive_Order With {.Order_Index = NewIndex(), .Order_No = NewIndex()}
+        Dim first = Line(4)
+        Dim second = Line(29)
+        Call New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.Add_New, header, New List(Of ml_Packing_Receive_OrderItem) From {first, second}).SaveData()
+        Dim trans As New ml_Packing_Receive_JobOrderTransaction(ml_Packing_Receive_JobOrderTransaction.enuOperation_Type.CHECK_BALANCE)
+
+        trans.insert_temp_Allocate_Qty(first.OrderItem_Index, 4, 2)
+        trans.insert_temp_Allocate_Qty(second.OrderItem_Index, 29, 4.5)
+
+        ' 29 over 7 tags: about 4.14 on each, the last one included.
+        Assert.Equal("7", Scalar("SELECT COUNT(*) FROM temp_Allocate_Qty WHERE OrderItem_Index = '" & second.OrderItem_Index & "' AND Qty > 4.1 AND Qty < 4.2"))
+    End Sub
 End Class

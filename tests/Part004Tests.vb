@@ -174,6 +174,15 @@ Public Class Part004Tests
     End Sub
 
     <Fact>
+    Public Sub AllocateQty_AnUnevenSplit_GivesTheLastPalletWhatTheOthersLeave()
+        Dim order = NewOrder(29)
+        Dim line = ItemIndexes(order)(0)
+        Call New JobOrderTransaction(JobOrderTransaction.enuOperation_Type.CHECK_BALANCE).insert_temp_Allocate_Qty(line, 29, 4.5)
+        ' 29 over 7 pallets: about 4.14 on each, the last one included.
+        Assert.Equal("7", Scalar("SELECT COUNT(*) FROM temp_Allocate_Qty WHERE OrderItem_Index = '" & line & "' AND Qty > 4.1 AND Qty < 4.2"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOrderItem_RemovesTheLineAndItsTags()
         Dim order = NewOrder(3, 1)
         Dim line = ItemIndexes(order)(0)

@@ -97,4 +97,21 @@ Public Class Part025Tests
         Assert.Equal("2", Scalar("SELECT Status FROM tb_InvoiceOtherCharge WHERE Invoice_Index = '" & invoice & "'"))
     End Sub
 
+    ''' <summary>An invoice whose one charge group holds two flat charges of rate 0 on two days (100 and 50); gives its index.</summary>
+    Friend Shared Function InvoiceWithTwoFlatCharges() As String
+        Dim invoice = NewIndex()
+        Dim group = NewIndex()
+        Execute("INSERT INTO tb_Invoice (Invoice_Index, Invoice_No, Discount_Amt, Deposit_Amt, Flo5) VALUES ('" & invoice & "', '" & invoice & "', 0, 0, 0)")
+        Execute("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, ServiceChargeGroup_Index, UnitPrice, Flo5, Amount) VALUES ('" & NewIndex() & "', '" & invoice & "', '" & group & "', 0, 2, 150)")
+        Execute("INSERT INTO tb_InvoiceOtherCharge (InvoiceOtherCharge_Index, Invoice_Index, ServiceChargeGroup_Index, Transaction_Date, UnitPrice, MinimumCharge, Charge_Value, Amount) VALUES " &
+                "('" & NewIndex() & "', '" & invoice & "', '" & group & "', '2024-06-03', 0, 0, 1, 100), ('" & NewIndex() & "', '" & invoice & "', '" & group & "', '2024-06-04', 0, 0, 1, 50)")
+        Return invoice
+    End Function
+
+    <Fact>
+    Public Sub DraftDebitNote_AddsTheFlatAmountOfEveryZeroRateCharge()
+        Dim rows = New Loading_Report_Customize().getReport_DraftDebitNote("'" & InvoiceWithTwoFlatCharges() & "'").Tables(0)
+        Assert.Equal(150.0, CDbl(rows.Rows(0)("Amount")))
+    End Sub
+
 End Class

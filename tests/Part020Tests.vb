@@ -483,4 +483,10 @@ Public Class Part020InvoiceChargeTests
         Assert.Equal(1, memo.DataTable.Rows.Count)
         Assert.Equal(80.0, CDbl(memo.DataTable.Rows(0)("Amount")))
     End Sub
+
+    <Fact>
+    Public Sub DraftDebitNoteTotal_AddsTheFlatAmountOfEveryZeroRateCharge()
+        Dim rows = New Report_Customize_Invoice().getReport_DraftDebitNote("'" & Part025Tests.InvoiceWithTwoFlatCharges() & "'")
+        Assert.Equal(150.0, CDbl(rows.Rows(0)("Amount")))
+    End Sub
 End Class

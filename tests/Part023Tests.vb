@@ -78,4 +78,84 @@ Public Class Part023Tests
         Assert.Equal("80", shown("txtTotalQty2"))
     End Sub
 
+    Private Shared Function Find(Of T As Control)(frm As Form, name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    Private Shared Sub Click(frm As Form, handler As String)
+        frm.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Typing a code that is not in the product master into an order's item row blanks the product,
+    ''' but the row stays the same order item.</summary>
+    <Fact>
+    Public Sub ProductionOrder_AnUnknownCodeTypedIntoAnItemRow_KeepsTheRowsItemIndex()
+        Dim kept = ""
+        OnSta(Sub()
+                  Using frm As New frmProductionOrder With {.SaveType = 0}
+                      Dim grid = Find(Of DataGridView)(frm, "grdItemPRO")
+                      Part031Tests.MessagesClosed(frm, Sub()
+                                                           frm.Show()
+                                                           grid.Rows.Add()
+                                                           grid.Rows(0).Cells("ColIndex").Value = "T023ITEM1"
+                                                           grid.Rows(0).Cells("ColSKU_Id").Value = "T023-NO-SUCH-SKU"
+                                                       End Sub)
+                      kept = grid.Rows(0).Cells("ColIndex").Value & "|" & grid.Rows(0).Cells("ColSku_Index").Value
+                  End Using
+              End Sub)
+
+        Assert.Equal("T023ITEM1|", kept)
+    End Sub
+
+    ''' <summary>After a search the list's buttons follow the order in the first row, not the row clicked
+    ''' before the search: a confirmed order cannot be confirmed again.</summary>
+    <Fact>
+    Public Sub ProductionOrderList_AfterASearch_ButtonsFollowTheFirstRowsOrder()
+        Part030Tests.Scalar("INSERT INTO tb_ProductionOrder (ProductionOrder_Index, ProductionOrder_No, status) VALUES ('T023V1', 'PO-T023-V1', 1), ('T023V2', 'PO-T023-V2', 2)")
+        Dim confirm As New List(Of Boolean)
+        OnSta(Sub()
+                  Using frm As New frmProductionOrderView
+                      Part031Tests.MessagesClosed(frm, Sub()
+                                                           frm.Show()
+                                                           Find(Of RadioButton)(frm, "rdbDO_No").Checked = True
+                                                           Find(Of TextBox)(frm, "txtKeySearch").Text = "PO-T023-V1"
+                                                           Click(frm, "btnSearch_Click")
+                                                           frm.GetType().GetMethod("grdOrderItem_CellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                                               .Invoke(frm, {frm, New DataGridViewCellMouseEventArgs(1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                                                           confirm.Add(Find(Of Button)(frm, "btnConfirm").Enabled)
+                                                           Find(Of TextBox)(frm, "txtKeySearch").Text = "PO-T023-V2"
+                                                           Click(frm, "btnSearch_Click")
+                                                       End Sub)
+                      confirm.Add(Find(Of Button)(frm, "btnConfirm").Enabled)
+                  End Using
+              End Sub)
+
+        Assert.Equal({True, False}, confirm.ToArray)
+    End Sub
+
+    ''' <summary>An order line whose quantity, weight and volume are empty still gives a tag, carrying zeros.</summary>
+    <Fact>
+    Public Sub PalletTag_FromALineWithEmptyQtyWeightAndVolume_CarriesZeros()
+        Dim line As New DataTable
+        For Each column In {"Order_No", "ProductionOrder_No", "ProductionOrder_Date", "Customer_Index", "Supplier_Index", "Sku_Index", "PLot", "ItemStatus_Index",
+                            "Package_Index", "PalletType_Index", "str1", "str2", "Qty", "Qty_Product", "Weight", "Volume"}
+            line.Columns.Add(column)
+        Next
+        line.Rows.Add("PO-T023", "PO-T023", "2024-03-15", "T023C")
+        Dim shown As New List(Of String)
+        OnSta(Sub()
+                  Using main As New frmPallet_Slip_Main
+                      Dim tag = main.SetTagItem(line.Rows(0), New WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG(WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG.enuOperation_Type.Normal_Insert))
+                      shown.Add(tag.Qty & "|" & tag.Weight & "|" & tag.Volume)
+                  End Using
+                  Using one As New frmPallet_Slip_OneByOne(frmPallet_Slip_OneByOne.enuOperation_Type.ADDNEW)
+                      Find(Of TextBox)(one, "txtQtyPerPallet").Text = "10"
+                      Dim tag = one.SetTagItem(line.Rows(0), New WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG(WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_ProductionOrderTAG.enuOperation_Type.ADDNEW))
+                      shown.Add(tag.Weight & "|" & tag.Volume)
+                  End Using
+              End Sub)
+
+        Assert.Equal({"0|0|0", "0|0"}, shown.ToArray)
+    End Sub
+
 End Class

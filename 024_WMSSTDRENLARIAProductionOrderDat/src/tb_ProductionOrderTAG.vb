@@ -1041,7 +1041,7 @@ Public Class tb_ProductionOrderTAG
             strTmp_SQLString = " select Barcode_Print_Status  from tb_ProductionOrderTAG where ProductionOrderTAG_No = @ProductionOrderTAG_No and tag_Status <> -1"
             connectDB()
             Me._dataTable = FillParameterized(strTmp_SQLString, TextParameter("@ProductionOrderTAG_No", SqlDbType.VarChar, pstrTagNO))
-            Me._scalarOutput = GetScalarOutput
+            Me._scalarOutput = If(Me._dataTable.Rows.Count > 0, Me._dataTable.Rows(0).Item("Barcode_Print_Status").ToString, "")
             If Me._scalarOutput.Trim = "0" Or Me._scalarOutput.Trim = "" Then
                 Return False
             Else
@@ -1105,10 +1105,10 @@ Public Class tb_ProductionOrderTAG
                 connectDB()
                 Me._dataTable = FillParameterized(strSQL & strWhere, TextParameter("@ProductionOrderTAG_Index", SqlDbType.VarChar, ProductionOrderTAG_Index))
             Else
-                SetSQLString = strSQL & strWhere
+                strSQL = "SELECT " & ColumnName & " FROM       tb_ProductionOrderTAG where ProductionOrderTAG_Index = @ProductionOrderTAG_Index"
+                strWhere = pFilterValue
                 connectDB()
-                EXEC_DataAdapter()
-                Me._dataTable = GetDataTable
+                Me._dataTable = FillParameterized(strSQL & strWhere, TextParameter("@ProductionOrderTAG_Index", SqlDbType.VarChar, ProductionOrderTAG_Index))
             End If
         Catch ex As Exception
             Throw (ex)
@@ -1840,7 +1840,7 @@ Public Class tb_ProductionOrderTAG
     End Function
 
     Public Function UpdateBarcodeStatus(ByVal ProductionOrderTAG_No As String) As Boolean
-        _ProductionOrderTAG_Index = ProductionOrderTAG_Index
+        _ProductionOrderTAG_No = ProductionOrderTAG_No
 
         Dim strTmp_SQLString As String
         Try
@@ -1849,11 +1849,11 @@ Public Class tb_ProductionOrderTAG
             strTmp_SQLString = strTmp_SQLString & " Print_Status = 1 "
             strTmp_SQLString = strTmp_SQLString & ",update_branch= " & W_Module.WV_Branch_ID & " "
             strTmp_SQLString = strTmp_SQLString & ",update_by= @update_by "
-            strTmp_SQLString = strTmp_SQLString & " WHERE  ProductionOrderTAG_Index = @ProductionOrderTAG_Index "
+            strTmp_SQLString = strTmp_SQLString & " WHERE  ProductionOrderTAG_No = @ProductionOrderTAG_No "
 
             SQLServerCommand.Parameters.Clear()
             SQLServerCommand.Parameters.Add("@update_by", SqlDbType.VarChar, 50).Value = If(W_Module.WV_UserName, "")
-            SQLServerCommand.Parameters.Add("@ProductionOrderTAG_Index", SqlDbType.VarChar, 50).Value = If(_ProductionOrderTAG_Index, "")
+            SQLServerCommand.Parameters.Add("@ProductionOrderTAG_No", SqlDbType.NVarChar, 255).Value = If(_ProductionOrderTAG_No, "")
             SetSQLString = strTmp_SQLString
             SetCommandType = DBType_SQLServer.enuCommandType.SQL_Command
             SetEXEC_TYPE = DBType_SQLServer.EXEC.ExecuteNonQuery
@@ -2128,6 +2128,8 @@ Public Class tb_ProductionOrderTAG
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            disconnectDB()
         End Try
 
     End Function
@@ -2222,6 +2224,7 @@ Public Class tb_ProductionOrderTAG
 
             Me.DataAdapter.SelectCommand = Me.SQLServerCommand
             Me.DataAdapter.SelectCommand.Transaction = objTrans
+            Me._dataTable = New DataTable
             Me.DataAdapter.Fill(Me._dataTable)
 
 

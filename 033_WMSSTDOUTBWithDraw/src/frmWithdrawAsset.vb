@@ -303,6 +303,7 @@ Public Class frmWithdrawAsset
             End If
             Dim frmPick As New WMS_STD_OUTB.frmPicking_Reserv(_DocumentType_Index) With {.Customer_Index = _Customer_Index, .Customer_Name = lblDocument.Text}
             frmPick.ShowDialog()
+            frmPick.Dispose()
             If frmPick.objTmpWithDrawItem Is Nothing Then Exit Sub
             _dtLines = AddPickedLines(_dtLines, frmPick.objTmpWithDrawItem)
             _PickedFromSalesOrder = True

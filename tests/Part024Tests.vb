@@ -45,4 +45,25 @@ Public Class Part024Tests
         Assert.Equal("", Scalar("SELECT Flo1 FROM tb_ProductionOrderTAG WHERE ProductionOrderTAG_Index = '" & tagIndex & "'"))
     End Sub
 
+    ''' <summary>One print object used for several prints counts on: 1, 2, 3.</summary>
+    <Fact>
+    Public Sub CounterSlip_OnePrintObjectCountsOnEachCall()
+        Dim terminal = NewIndex()
+        Dim slip As New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE)
+        Assert.Equal({"1", "2", "3"}, {slip.CounterSlip("COUNTER_PALLETSLIP_PRINT", terminal), slip.CounterSlip("COUNTER_PALLETSLIP_PRINT", terminal), slip.CounterSlip("COUNTER_PALLETSLIP_PRINT", terminal)})
+    End Sub
+
+    ''' <summary>After a day's 999th tag come 01A, 02A ... (two digits, then the class letter).</summary>
+    <Fact>
+    Public Sub GenTagNo_AfterTheLetterClassBegan_RunsOnInIt()
+        Dim prefix = New getDateServer().GenTagNo("KK", "", 0)
+        prefix = prefix.Substring(0, prefix.Length - 3)
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No) VALUES ('" & NewIndex() & "', '" & prefix & "999'), ('" & NewIndex() & "', '" & prefix & "01A')"
+        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
+        db.EXEC_Command()
+
+        Assert.Equal(prefix & "02A", New getDateServer().GenTagNo("KK", "", 0))
+    End Sub
+
 End Class

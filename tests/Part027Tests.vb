@@ -188,4 +188,46 @@ Public Class Part027Tests
         Assert.Equal("0", deleted)
         Assert.Equal({"0", "0"}, balances.Select(reserved).ToArray)
     End Sub
+    <Fact>
+    Public Sub ReserveView_CustomerSearch_FindsTheReservationsOfThatCustomer()
+        Dim index = InsertReserve("RS-" & NewIndex(), 1)
+
+        Using view As New frmReserveView
+            Ctl(Of RadioButton)(view, "rdbCustomer").Checked = True
+            Ctl(Of TextBox)(view, "txtKeySearch").Text = "Customer " & index
+            Invoke(view, "getReserveViewSearch")
+            Dim grid = Ctl(Of DataGridView)(view, "grdReserveView")
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal(index, grid.Rows(0).Cells("Col_Reserve_Index").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Reserve_SavedAgainAfterEditing_KeepsItsLinesKeys()
+        Dim index = InsertReserve("RS-" & NewIndex(), 1)
+        InsertLine(index, 4)
+        Execute("UPDATE tb_ReserveLocation SET Order_Index = 'O1', OrderItem_Index = 'OI1' WHERE Reserve_Index = '" & index & "'")
+        Dim line = Scalar("SELECT ReserveLocation_Index FROM tb_ReserveLocation WHERE Reserve_Index = '" & index & "'")
+        Dim failure As Exception = Nothing
+        Dim screen As New Threading.Thread(
+            Sub()
+                Using answer As New Timer With {.Interval = 300}
+                    AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+                    answer.Start()
+                    Using edit As New frmReserve(frmReserve.enuOperation_Type.UPDATE, index)
+                        edit.Show()
+                        Try
+                            edit.Save_ReserveItem()
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
+                    End Using
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped")
+        If failure IsNot Nothing Then Throw failure
+        Assert.Equal(line, Scalar("SELECT ReserveLocation_Index FROM tb_ReserveLocation WHERE Reserve_Index = '" & index & "'"))
+    End Sub
 End Class

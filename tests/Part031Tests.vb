@@ -300,4 +300,109 @@ Public Class Part031Tests
         End Using
         Assert.Equal("", Part030Tests.Scalar(mileage))
     End Sub
+
+    ''' <summary>A fuel-price band (frmAddTransportFuelPrice) is refused where it shares a price with any saved band, not
+    ''' only the first one read; a band being edited is not compared with itself.</summary>
+    <Fact>
+    Public Sub FuelPriceBand_SharingAPriceWithASavedBand_IsRefused_ButNotForItsOwnRow()
+        Dim low = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO svms_TransportFuelPriceGap (TransportFuelPriceGap_Index, Price_Start, Price_End, status_id) VALUES ('" & low & "', 7010, 7020, 1), ('" & Part030Tests.NewIndex() & "', 7020.01, 7030, 1)")
+        Using frm As New frmAddTransportFuelPrice
+            Assert.Equal({True, True, False}, {frm.CheckMinMaxRange(7025, 7035), frm.CheckMinMaxRange(7012, 7015), frm.CheckMinMaxRange(7030.01, 7040)})
+            frm.SaveType = 1
+            frm.TransportFuelPriceGap_Index = low
+            Assert.False(frm.CheckMinMaxRange(7010, 7019))
+        End Using
+    End Sub
+
+    ''' <summary>The customer's fuel-rate entries (frmMainServiceTransportFuelPrice): a new entry is refused only where one
+    ''' of the same job type and vehicle type (none for a volume-based one) is there already.</summary>
+    <Fact>
+    Public Sub FuelRateEntry_IsRefusedOnlyForTheSameJobTypeAndVehicleType()
+        Dim t = Part030Tests.NewIndex(), j1 = Part030Tests.NewIndex(), j2 = Part030Tests.NewIndex(), v1 = Part030Tests.NewIndex(), v2 = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('" & t & "', 'C1', 'Customer', 0)")
+        Part030Tests.Scalar("INSERT INTO ms_TransportJobType (TransportJobType_Index, TransportJobType_Id, Description, status_id) VALUES ('" & j1 & "', 'J1', 'Job 1', 0), ('" & j2 & "', 'J2', 'Job 2', 0)")
+        Part030Tests.Scalar("INSERT INTO ms_VehicleType (VehicleType_Index, VehicleType_ID, Description, status_id) VALUES ('" & v1 & "', 'V1', 'Truck 1', 0), ('" & v2 & "', 'V2', 'Truck 2', 0)")
+        Part030Tests.Scalar("INSERT INTO svar_TransportChargeFuel (TransportChargeFuel_Index, Customer_Index, TransportJobType_Index, VehicleType_Index, TransportChargeGroup_Id, status_id) VALUES ('" & t & "', '" & t & "', '" & j1 & "', '" & v1 & "', '2', 0)")
+        Using frm As New frmMainServiceTransportFuelPrice
+            Dim add = Sub(job As String, vehicle As String, cbm As Boolean)
+                          CType(frm.Controls.Find(If(cbm, "rdbTransportChargeCBM", "rdbTransportChargeTrip"), True)(0), RadioButton).Checked = True
+                          CType(frm.Controls.Find("cboTransportJobType", True)(0), ComboBox).SelectedValue = job
+                          CType(frm.Controls.Find("cboVehicleType", True)(0), ComboBox).SelectedValue = vehicle
+                          CType(frm.Controls.Find("btnTransportFuelSetup", True)(0), Button).PerformClick()
+                      End Sub
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    frm.Customer_Index = t
+                                    frm.GetShowTransportFuelPrice()
+                                    add(j2, v1, False) ' saved
+                                    add(j1, v1, False) ' refused
+                                    add(j1, v2, False) ' saved
+                                    add(j1, v1, True)  ' saved
+                                    add(j1, v2, True)  ' refused
+                                End Sub)
+        End Using
+        Dim saved = "SELECT COUNT(*) FROM svar_TransportChargeFuel WHERE Customer_Index = '" & t & "' AND TransportJobType_Index = "
+        Assert.Equal({"1", "3"}, {Part030Tests.Scalar(saved & "'" & j2 & "'"), Part030Tests.Scalar(saved & "'" & j1 & "'")})
+    End Sub
+
+    ''' <summary>Saving a fuel-rate setup again (frmSetupTransportFuelPrice) while a cell holds text refuses the save and keeps
+    ''' the rates stored before.</summary>
+    <Fact>
+    Public Sub FuelRateSetup_SavingAgainWithTextInACell_KeepsTheStoredRates()
+        Dim t = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_Province (Province_index, Province_Id, Province) VALUES ('" & t & "', 'P1', 'Province')")
+        Part030Tests.Scalar("INSERT INTO svms_TransportFuelPriceGap (TransportFuelPriceGap_Index, Price_Start, Price_End, status_id) VALUES ('" & t & "', 9100, 9110, 1)")
+        Assert.True(New svar_TransportChargeFuel().InsertTransportFuelPrice_Item(t, 2.5, t, t))
+        Try
+            Using frm As New frmSetupTransportFuelPrice With {.SaveType = 1, .TransportChargeFuel_Index = t}
+                MessagesClosed(frm, Sub()
+                                        frm.Show()
+                                        Dim grd = CType(frm.Controls.Find("grdTransportFuelPrice", True)(0), DataGridView)
+                                        grd.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Province_Index").Value) = t).Cells(t).Value = "2.5 baht"
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    End Sub)
+            End Using
+        Finally
+            Part030Tests.Scalar("DELETE FROM ms_Province WHERE Province_index = '" & t & "'") ' the province lists of other screens stay as they were
+        End Try
+        Assert.Equal("1", Part030Tests.Scalar("SELECT status_id FROM svar_TransportChargePerFuelPriceItem WHERE TransportChargeFuel_Index = '" & t & "'"))
+    End Sub
+
+    ''' <summary>Ticking and then unticking "last tier" after a tier of 1 to 20 (service and payment rate setup) starts the
+    ''' next tier at 21.</summary>
+    <Fact>
+    Public Sub DropTiers_UntickingTheLastTierBox_StartsTheNextTierPastThePreviousOne()
+        For Each frm As Form In {New frmServiceRateTransportSetup("", "", ""), New frmPaymentRateTransportSetup("", "", "", "")}
+            Using frm
+                MessagesClosed(frm, Sub() frm.Show())
+                Dim grd = CType(frm.Controls.Find(If(TypeOf frm Is frmServiceRateTransportSetup, "grdTransportChargePerDrop", "grdTransportPaymentPerDrop"), True)(0), DataGridView)
+                Dim row = grd.Rows(grd.Rows.Add())
+                row.Cells("col_QtyDropStart").Value = "1"
+                row.Cells("col_QtyDropEnd").Value = "20"
+                Dim last = CType(frm.Controls.Find("ChkDropLast", True)(0), CheckBox)
+                last.Checked = True
+                last.Checked = False
+                Assert.Equal("21", frm.Controls.Find("txtFromDrop", True)(0).Text)
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>The truck list (frmMainTransport) gives the share of the weight in use from the whole totals, also where
+    ''' they run past 1,000.</summary>
+    <Fact>
+    Public Sub TruckList_ShareInUse_IsTakenFromTotalsOfAThousandAndMore()
+        Dim vehicle = Part030Tests.NewIndex(), manifest = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_Vehicle (Vehicle_Index, Vehicle_ID, Vehicle_No, Weight_Vehicle, status_id) VALUES ('" & vehicle & "', 'V1', '70-1', 5000, 0)")
+        Part030Tests.Scalar("INSERT INTO tb_TransportManifest (TransportManifest_Index, Vehicle_Index, Status) VALUES ('" & manifest & "', '" & vehicle & "', 6)")
+        Part030Tests.Scalar("INSERT INTO tb_TransportManifestItem (TransportManifestItem_Index, TransportManifest_Index, Weight_Shipped, Status) VALUES ('" & manifest & "', '" & manifest & "', 1250, 0)")
+        Using frm As New frmMainTransport
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    frm.Controls.Find("txtSearch", True)(0).Tag = vehicle
+                                    CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                                End Sub)
+            Assert.Equal("25.00", frm.Controls.Find("txtWeight_Percent", True)(0).Text)
+        End Using
+    End Sub
 End Class

@@ -96,4 +96,17 @@ Public Class Part032Tests
         Assert.Equal({"", "0"}, {rows(0)("TransportChargeFuel_Index").ToString, rows(0)("Trans_Header_Status_Id").ToString})
         Assert.Equal({t & "F", "1", "3"}, {rows(1)("TransportChargeFuel_Index").ToString, rows(1)("Trans_Header_Status_Id").ToString, rows(1)("Minimum_Drop").ToString})
     End Sub
+
+    ''' <summary>Cancelling a fuel-rate entry and its rates reports success, as the list's cancel button reads it, and a
+    ''' year without fuel prices has no last end date.</summary>
+    <Fact>
+    Public Sub FuelRate_CancelReportsSuccess_AndAYearWithoutPricesHasNoEndDate()
+        Dim t = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO svar_TransportChargeFuel (TransportChargeFuel_Index, Customer_Index, status_id) VALUES ('" & t & "', '" & t & "', 1)")
+        Dim fuel As New svar_TransportChargeFuel
+        Assert.True(fuel.UpdateStatusTransportChargeFuel_Cancle(t))
+        Assert.True(fuel.UpdateStatusTransportChargeFuelItem_Cancle(t))
+        Assert.Equal("-1", Part030Tests.Scalar("SELECT status_id FROM svar_TransportChargeFuel WHERE TransportChargeFuel_Index = '" & t & "'"))
+        Assert.Equal("", New ms_TransportFuelPrice(ms_TransportFuelPrice.enuOperation_Type.Search).Select_End_Date(2099))
+    End Sub
 End Class

@@ -405,4 +405,147 @@ Public Class Part031Tests
             Assert.Equal("25.00", frm.Controls.Find("txtWeight_Percent", True)(0).Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DeliveryOrderForm_ASkuWithNoPrice_IsFilledWithItsPackage_AndAFractionalPackRatioIsKept()
+        Dim sku = Part030Tests.NewIndex()
+        Dim box = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, status_id) VALUES ('" & sku & "', '" & sku & "', 'No price', '" & sku & "', 0)")
+        Part030Tests.Scalar("INSERT INTO ms_Package (Package_Index, Package_Id, Description, status_id) VALUES ('" & sku & "', 'PCS', 'PCS', 0), ('" & box & "', 'BOX', 'BOX', 0)")
+        Part030Tests.Scalar("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & sku & "', '" & sku & "', '" & sku & "', 1, 0), ('" & box & "', '" & sku & "', '" & box & "', 2.5, 0)")
+        Using frm As New frmTOItem With {.objStatus = frmTOItem.enuOperation_Type.Create}
+            Dim grd = CType(frm.Controls.Find("grdSOItem", True)(0), DataGridView)
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    grd.CurrentCell = grd.Rows(0).Cells("Col_SKU_ID")
+                                    grd.BeginEdit(True)
+                                    grd.EditingControl.Text = sku
+                                    grd.EndEdit()
+                                    Application.DoEvents()
+                                End Sub)
+            Assert.Equal("No price|0|" & sku, grd.Rows(0).Cells("Col_Description").Value & "|" & grd.Rows(0).Cells("Col_Unit_Price").Value & "|" & grd.Rows(0).Cells("Col_UOM").Value)
+            ' A line's Total_Qty is its quantity times this ratio: 2 boxes of 2.5 make 5.
+            Assert.Equal(2.5, CDbl(GetType(frmTOItem).GetMethod("getSKU_PackageRatio", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {sku, box})))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryOrderForm_TheDistrictListHoldsOnlyTheShownProvincesDistricts()
+        Dim north = Part030Tests.NewIndex()
+        Dim south = Part030Tests.NewIndex()
+        Dim west = Part030Tests.NewIndex()
+        ' The provinces are listed by name, so North is the one shown when the screen opens.
+        Part030Tests.Scalar("INSERT INTO ms_Province (Province_index, Province, Province_Id, status_id) VALUES ('" & north & "', '0031 North', 'N', 0), ('" & south & "', '0031 South', 'S', 0), ('" & west & "', '0031 West', 'W', 0)")
+        Part030Tests.Scalar("INSERT INTO ms_District (District_Index, District, District_Id, Province_Index, status_id) VALUES ('" & north & "', 'North 1', 'N1', '" & north & "', 0), ('" & west & "', 'West 1', 'W1', '" & west & "', 0)")
+        Using frm As New frmTOItem With {.objStatus = frmTOItem.enuOperation_Type.Create}
+            Dim province = CType(frm.Controls.Find("cboProvince", True)(0), ComboBox)
+            Dim district = CType(frm.Controls.Find("cboDistrict", True)(0), ComboBox)
+            MessagesClosed(frm, Sub() frm.Show())
+            Assert.Equal(north, province.SelectedValue)
+            Assert.Equal({north}, district.Items.Cast(Of DataRowView).Select(Function(r) r("District_Index").ToString))
+            province.SelectedValue = west
+            Assert.Equal(west, district.SelectedValue)
+            ' South has no districts: West's must not stay to be saved with it.
+            province.SelectedValue = south
+            Assert.Equal(0, district.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryOrderForm_AnOpenedOrder_ShowsItsThirdCopy_AndPrintWithNoReportSetShowsAMessage()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem_TO
+        Part030Tests.FillLine(line, temp, 3)
+        Dim order As New tb_SalesOrder_TO With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex(), .SalesOrder_Date = Now, .Process_Id = 25,
+            .PODDoc_Copy1 = "copy 1", .PODDoc_Copy2 = "copy 2", .PODDoc_Copy3 = "copy 3"}
+        Dim index = New TOTransaction(TOTransaction.enuOperation_Type.TO_Save, order, New List(Of tb_SalesOrderItem_TO) From {line}).SaveData()
+        Using frm As New frmTOItem With {.objStatus = frmTOItem.enuOperation_Type.Modify, .SalesOrder_Index = index, .Status = 1}
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    CType(frm.Controls.Find("btnPrint", True)(0), Button).PerformClick()
+                                End Sub)
+            Assert.Equal("copy 2|copy 3", frm.Controls.Find("txtPODDoc_Copy2", True)(0).Text & "|" & frm.Controls.Find("txtPODDoc_Copy3", True)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TruckLoadForm_OneReturnPickupOrder_TicksThePickupReturnBox()
+        Dim temp = Part030Tests.NewIndex()
+        Dim line As New tb_SalesOrderItem
+        Part030Tests.FillLine(line, temp, 4)
+        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+        Part030Tests.Scalar("UPDATE tb_SalesOrder SET Status = 2, Process_Id = 27, Status_Manifest = 1 WHERE SalesOrder_Index = '" & so & "'")
+        Using frm As New frmTransportLoadDoc(frmTransportLoadDoc.Manifest_Mode.ADD)
+            Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
+            oTM.getSO_Totruck(" AND SalesOrder_Index = '" & so & "' ", 0, "", True)
+            frm.dataTable = oTM.DataTable
+            MessagesClosed(frm, Sub() frm.Show())
+            Assert.Equal(1, oTM.DataTable.Rows.Count)
+            Assert.True(CType(frm.Controls.Find("chkPickupReturnItem", True)(0), CheckBox).Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TruckLoadForm_AnOpenManifestsDateKeepsItsDayAndTime_WhenSavedAgain()
+        Dim tripDate = New Date(2026, 3, 25, 14, 30, 0)
+        Dim header As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {
+            .TransportManifest_Date = tripDate, .Status = 6, .Vehicle_Index = Part030Tests.NewIndex()}
+        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {
+            .TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = Part030Tests.NewIndex(), .Process_Id = 10}
+        Dim index = New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, header, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' as frmMain sets it
+        Try
+            Using frm As New frmTransportLoadDoc(frmTransportLoadDoc.Manifest_Mode.ADD)
+                Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.SEARCH)
+                oTM.getSO_Totruck(" AND 1 = 0 ", 0, "", False)
+                frm.dataTable = oTM.DataTable
+                MessagesClosed(frm, Sub()
+                                        frm.Show()
+                                        frm.TransportManifest_Index = index
+                                        GetType(frmTransportLoadDoc).GetMethod("LoadVehicleTransportManifest", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {index})
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    End Sub, DialogResult.Yes)
+                Assert.Equal(tripDate, CType(frm.Controls.Find("dtpTransportManifest_Date", True)(0), DateTimePicker).Value)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(tripDate, CDate(Part030Tests.Scalar("SELECT TransportManifest_Date FROM tb_TransportManifest WHERE TransportManifest_Index = '" & index & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryConfirmation_ASecondConfirmWithoutALookup_LeavesTheListedOrdersAsTheyWere()
+        Dim numbers As New List(Of String)
+        For i = 1 To 2
+            Dim temp = Part030Tests.NewIndex()
+            Dim line As New tb_SalesOrderItem
+            Part030Tests.FillLine(line, temp, 4)
+            Dim order As New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}
+            Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+            Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10}
+            Call New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}, New List(Of tb_TransportManifestItem) From {item}).SaveData()
+            numbers.Add(order.SalesOrder_No)
+        Next
+        Using frm As New frmTransportPOD
+            Dim search = frm.Controls.Find("txtSaleOrder_NoSeach", True)(0)
+            Dim confirm = CType(frm.Controls.Find("btnConfrim", True)(0), Button)
+            Dim grd = CType(frm.Controls.Find("grdSoView_Check", True)(0), DataGridView)
+            MessagesClosed(frm, Sub()
+                                    frm.Show()
+                                    For Each number In numbers
+                                        search.Text = number
+                                        frm.LoadDataSalsOrder()
+                                        confirm.PerformClick()
+                                    Next
+                                    ' The problem box ticked and confirm pressed again, with no order looked up.
+                                    CType(frm.Controls.Find("chkProblam", True)(0), CheckBox).Checked = True
+                                    confirm.PerformClick()
+                                End Sub)
+            Dim rows = CType(grd.DataSource, DataTable).Rows.Cast(Of DataRow)
+            Assert.Equal(2, rows.Count)
+            Assert.All(rows, Sub(r) Assert.False(CBool(r("chk_Problem"))))
+        End Using
+    End Sub
 End Class

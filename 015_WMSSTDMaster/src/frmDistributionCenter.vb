@@ -296,8 +296,8 @@ Public Class frmDistributionCenter
         Dim MyS As New WMS_STD_Master_Datalayer.ms_District(3)
         Dim Province_Index As String = cboProvince.SelectedValue.ToString
         Try
-            ' This filters districts by the selected province. If no rows come back, the previous
-            ' district list stays in place.
+            ' This filters districts by the selected province. If no rows come back, the district
+            ' list is cleared.
             Call MyS.SearchData_Click("", Province_Index)
             dt = MyS.DataTable
             If dt.Rows.Count > 0 Then
@@ -310,6 +310,8 @@ Public Class frmDistributionCenter
                     RecordID += 1
                 Next
 
+            Else
+                cboCity.DataSource = Nothing
             End If
         Catch ex As Exception
             Throw ex

@@ -95,6 +95,8 @@ Partial Public Class frmCustomer_Des
                     cboCity.ValueMember = "District_Index"
                     i += 1
                 Next
+            Else
+                cboCity.DataSource = Nothing
             End If
         Catch ex As Exception
             Throw ex

@@ -325,6 +325,8 @@ Public Class frmCustomer_Receive_Location
                     cboCity.ValueMember = "District_Index"
                     rec = rec + 1
                 Next
+            Else
+                cboCity.DataSource = Nothing
             End If
         Catch ex As Exception
             Throw ex

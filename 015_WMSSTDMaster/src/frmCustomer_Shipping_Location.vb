@@ -540,7 +540,7 @@ Public Class frmCustomer_Shipping_Location
         Try
             oConn.SearchData_Click("", Province)
             dtbConn = oConn.DataTable
-            ' When the chosen province has no districts, cboCity keeps its previous list.
+            ' When the chosen province has no districts, cboCity is cleared.
             If dtbConn.Rows.Count > 0 Then
                 i = 0
 
@@ -550,6 +550,8 @@ Public Class frmCustomer_Shipping_Location
                     cboCity.ValueMember = "District_Index"
                     i += 1
                 Next
+            Else
+                cboCity.DataSource = Nothing
             End If
 
         Catch ex As Exception

@@ -150,7 +150,7 @@ Public Class Loading_Report_Customize
             strSQL = strSQL & "          ms_Driver ON x_TransportManifest_Driver.Driver_Index = ms_Driver.Driver_Index"
             strSQL = strSQL & "  WHERE    x_TransportManifest_Driver.TransportManifest_Index = '" & Replace(TransportManifest_Index, "'", "''") & "' "
             strSQL = strSQL & "  AND    x_TransportManifest_Driver.isSubDriver = '" & isSubDriver & "' "
-            strSQL = strSQL & "  AND    x_TransportManifest_Driver.Status <> -1"
+            strSQL = strSQL & "  AND    x_TransportManifest_Driver.Status_Id <> -1"
             strSQL = strSQL & " ORDER By x_TransportManifest_Driver.seq "
 
             SetSQLString = strSQL

@@ -166,6 +166,14 @@ Public Class frmSpaceUtilization_By_LocationRack2
 
     End Sub
 
+    Private Sub cbStore_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles cbStore.SelectionChangeCommitted
+        Try
+            getRoom()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Private Sub cbRoom_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cbRoom.SelectedValueChanged
         ' Also runs while getRoom binds cbRoom, so the lock list follows each room change.
         GetLock2()

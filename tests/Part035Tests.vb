@@ -148,4 +148,66 @@ Public Class Part035Tests
             Assert.Equal({"T035BA 1 4 3", "T035BB 0 3 3"}, rows.Select(Function(r) String.Join(" ", {"Lock", "Count_tag", "Max_Pallet", "FreeBin"}.Select(Function(c) r(c).ToString))).ToArray)
         End Using
     End Sub
+    ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
+    ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
+    <Fact>
+    Public Sub InventoryAging_CountsStockOfThirtyDaysInItsBar_AndTheSkuRangeTakesBothEnds()
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Name) VALUES ('T035AC', 'Aging customer')")
+        Exec("INSERT INTO tb_Order (Order_Index, Customer_Index, Order_Date) VALUES ('T035AO', 'T035AC', DATEADD(day, -30, GETDATE())), ('T035AN', 'T035AC', DATEADD(day, -2, GETDATE()))")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id) VALUES ('T035A0', 'T035-AGE'), ('T035A1', 'T035-R1'), ('T035A2', 'T035-R2'), ('T035A3', 'T035-R3X'), ('T035A4', 'T035-R4')")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Qty_Bal) VALUES ('T035AB', 'T035A0', 'T035AO', 4), " &
+             "('T035AB1', 'T035A1', 'T035AN', 1), ('T035AB2', 'T035A2', 'T035AN', 2), ('T035AB3', 'T035A3', 'T035AN', 4), ('T035AB4', 'T035A4', 'T035AN', 8)")
+        Dim graph As New Repor_Customize_Graph
+        Assert.Equal(4.0, CDbl(graph.Report_Inventory_Aging(" AND dbo.tb_Order.Order_Index = 'T035AO'", False).Tables(0).Rows(1)("Qty")))
+        Assert.Equal(4.0, CDbl(graph.Report_Inventory_StockOnHand_Aging(" AND Sku_Id = 'T035-AGE'", False).Tables(0).Rows(1)("Qty")))
+        Using frm As New frmSkuExpireDate
+            frm.Controls.Find("txtSku_Begin", True)(0).Text = "T035-R1"
+            frm.Controls.Find("txtSku_End", True)(0).Text = "T035-R3"
+            Dim condition = CStr(GetType(frmSkuExpireDate).GetMethod("ConditonQuery", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Assert.Equal(7.0, CDbl(graph.Report_Inventory_StockOnHand_Aging(condition, False).Tables(0).Rows(0)("Qty")))
+        End Using
+    End Sub
+
+    ''' <summary>Average aging by product group (btnMgntWH3): mean and median over all stock lines of the type, whatever their
+    ''' receipt dates; a type with one stock line has that line's age as median.</summary>
+    <Fact>
+    Public Sub AverageAging_TakesMeanAndMedianOverAllStockLinesOfTheType()
+        Exec("INSERT INTO ms_ProductType (ProductType_Index, Description, Status_id) VALUES ('T035MT', 'Aging type 035', 0), ('T035MU', 'Single type 035', 0)")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index) VALUES ('T035MP', 'T035MT'), ('T035MQ', 'T035MU')")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index) VALUES ('T035MS', 'T035-M', 'T035MP'), ('T035MV', 'T035-MV', 'T035MQ')")
+        Exec("INSERT INTO tb_Order (Order_Index, Order_Date) VALUES ('T035M1', DATEADD(day, -10, GETDATE())), ('T035M2', DATEADD(day, -20, GETDATE())), ('T035M3', DATEADD(day, -60, GETDATE())), ('T035M4', DATEADD(day, -15, GETDATE()))")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Order_Index, Qty_Bal) VALUES ('T035MB1', 'T035MS', 'T035M1', 1), ('T035MB2', 'T035MS', 'T035M2', 1), ('T035MB3', 'T035MS', 'T035M3', 1), ('T035MB4', 'T035MV', 'T035M4', 1)")
+        Dim rows = New Repor_Customize_Graph().Report_AverageAgingReportbyProductGroup(" AND ProductType_index IN ('T035MT', 'T035MU')", "").Tables(0).Rows.Cast(Of DataRow).ToList
+        Assert.Equal({"Aging type 035 30 20", "Single type 035 15 15"}, rows.Select(Function(r) r("Product_Type").ToString & " " & CDbl(r("Mean")) & " " & CDbl(r("Median"))).ToArray)
+    End Sub
+
+    ''' <summary>Putaway compare (btnMgntWH6): the share of putaways to another location than suggested is a percentage, not 0.</summary>
+    <Fact>
+    Public Sub ComparePutAway_ShowsTheShareOfTheTotalAsPercent()
+        Exec("INSERT INTO tb_Order (Order_Index, Customer_Index) VALUES ('T035PO', 'T035PC')")
+        Exec("INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, Order_Index) VALUES ('T035PL1', 'T035PO'), ('T035PL2', 'T035PO')")
+        Exec("INSERT INTO tb_OrderItemPutawayCompare (SugguestLocation_Alias, OrderItemLocation_Index, ActualLocation_Alias, add_by) VALUES ('A-01', 'T035PL1', 'B-01', 'T035U'), ('A-02', 'T035PL2', 'A-02', 'T035U')")
+        Dim row = New Repor_Customize_Graph().Report_rptComparePutAway("", " AND O.Order_Index = 'T035PO'").Tables(0).Rows.Cast(Of DataRow).Single
+        Assert.Equal(CInt(row("Qty_SugguestLocation_Alias")) * 100 \ CInt(row("Total_Location")), CInt(row("Qty_Persent")))
+        Assert.NotEqual(0, CInt(row("Qty_Persent")))
+    End Sub
+
+    ''' <summary>The space usage screens: picking another warehouse lists that warehouse's rooms.</summary>
+    <Theory>
+    <InlineData(GetType(frmSpaceUtilization_By_LocationRack2))>
+    <InlineData(GetType(frmSpaceUtilization_By_LocationRack))>
+    Public Sub SpaceUsage_PickingAWarehouse_ListsItsRooms(ByVal formType As Type)
+        Exec("DELETE FROM ms_Warehouse WHERE Warehouse_Index IN ('T035WA', 'T035WB')")
+        Exec("DELETE FROM ms_Room WHERE Room_Index IN ('T035RA', 'T035RB')")
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, Warehouse_Id, Description, status_id) VALUES ('T035WA', 'T035-WA', 'Store A', 0), ('T035WB', 'T035-WB', 'Store B', 0)")
+        Exec("INSERT INTO ms_Room (Room_Index, Warehouse_Index, Description, status_id) VALUES ('T035RA', 'T035WA', 'Room A', 0), ('T035RB', 'T035WB', 'Room B', 0)")
+        Using frm = CType(Activator.CreateInstance(formType), Form)
+            GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+            Dim store = CType(frm.Controls.Find("cbStore", True)(0), ComboBox)
+            store.SelectedValue = "T035WB"
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(store, {EventArgs.Empty})
+            Dim rooms = CType(CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Room_Index").ToString).ToArray
+            Assert.Equal({"T035RB"}, rooms)
+        End Using
+    End Sub
 End Class

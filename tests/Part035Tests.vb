@@ -148,6 +148,7 @@ Public Class Part035Tests
             Assert.Equal({"T035BA 1 4 3", "T035BB 0 3 3"}, rows.Select(Function(r) String.Join(" ", {"Lock", "Count_tag", "Max_Pallet", "FreeBin"}.Select(Function(c) r(c).ToString))).ToArray)
         End Using
     End Sub
+
     ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
     ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
     <Fact>
@@ -208,6 +209,26 @@ Public Class Part035Tests
             GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(store, {EventArgs.Empty})
             Dim rooms = CType(CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Room_Index").ToString).ToArray
             Assert.Equal({"T035RB"}, rooms)
+        End Using
+    End Sub
+
+    ''' <summary>Ticking the status filter of a process with no statuses leaves it empty, without an error.</summary>
+    <Fact>
+    Public Sub StatusFilter_TickedWithNoStatuses_StaysEmpty()
+        Using status As New ucStatus
+            status.LoadStatus(9037)
+            status.chkStatus.Checked = True
+            Assert.Equal("", status.cbStatus.Text)
+        End Using
+    End Sub
+
+    ''' <summary>The report's text filter sends what the box holds: typed, then wiped, it sends nothing.</summary>
+    <Fact>
+    Public Sub TextFilter_TypedThenWiped_HoldsNoText()
+        Using box As New ucTextBox
+            box.txtTextBox.Text = "T034C"
+            box.txtTextBox.Text = ""
+            Assert.Equal("", box.txtBox_Obj.txtBox)
         End Using
     End Sub
 End Class

@@ -42,6 +42,17 @@ Public Class FormulaDatabaseTests
         End Try
     End Sub
 
+    ''' <summary>A pallet-tag number whose first candidate is taken (by a tag of another document type with the same format)
+    ''' while this type has no running number yet: the next one is taken, at full width.</summary>
+    <Fact>
+    Public Sub PalletTagNumber_FirstCandidateTaken_TakesTheNextAtFullWidth()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_DocumentType_PrintPallet (DocumentTypePrintPallet_Index, Process_Id, Format_Date, Format_Running, Format_Document, Sys_Key_Name, Reset_Running_By) VALUES ('T010PP', 1, 'yyMM', '0000', 'PT[Format_Running]', '', '') " &
+            "INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No, DocumentTypePrintPallet_Index) VALUES ('T010T1', '', 'T010PP'), ('T010T2', 'PT0001', 'T010XX')"
+        db.EXEC_Command()
+        Assert.Equal("PT0002", New Sy_AutoyyyyMM_PrintPallet().Auto_DocumentType_Number_NT("T010PP", New Date(2031, 5, 2), ""))
+    End Sub
+
     <Fact>
     Public Sub NumberedMessage_ShowsItsHeaderAndText_InTheChosenLanguage()
         Assert.Equal({"แจ้งเตือน", "บันทึกข้อมูลเรียบร้อยแล้ว"}, New W_Language(W_Language.enmLanguage.Thai).GetMessage("1"))

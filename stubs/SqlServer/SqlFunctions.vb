@@ -1,5 +1,5 @@
 ' Part of the plain SQL Server stand-in for this program: the T-SQL functions the program's statements call that
-' SQLite lacks (GETDATE, LEFT, RIGHT, LEN, YEAR, MONTH, DAY, DATEPART, DATEADD, DATEDIFF, CONVERT/CAST, ISNUMERIC),
+' SQLite lacks (GETDATE, LEFT, RIGHT, LEN, YEAR, MONTH, DAY, DATEPART, DATEADD, DATEDIFF, CONVERT/CAST, ISNUMERIC, LIKE's [a-z] sets),
 ' the calls of the database script's own scalar functions (sql_udf), the text columns' collation, and the value conversions between TDS and SQLite. Dates are kept as text: yyyy-MM-dd HH:mm:ss.fff.
 Public Module SqlFunctions
     Private ReadOnly DateFormats As String() = {"yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd",
@@ -9,7 +9,7 @@ Public Module SqlFunctions
 
     Public Sub RegisterAll()
         For Each fn In {GetType(FnGetDate), GetType(FnLeft), GetType(FnRight), GetType(FnLen), GetType(FnYear), GetType(FnMonth), GetType(FnDay),
-                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric), GetType(FnUdf), GetType(CollationCaseBlind)}
+                        GetType(FnDatePart), GetType(FnDateAdd), GetType(FnDateDiff), GetType(FnConvert), GetType(FnIsNumeric), GetType(FnLike), GetType(FnUdf), GetType(CollationCaseBlind)}
             SqliteFunction.RegisterFunction(fn)
         Next
     End Sub
@@ -295,6 +295,32 @@ Public Class FnIsNumeric : Inherits SqliteFunction
         Dim v = args(0), x As Double
         If TypeOf v Is Long OrElse TypeOf v Is Double Then Return 1L
         Return If(TypeOf v Is String AndAlso Double.TryParse(CStr(v).Trim(), NumberStyles.Any, CultureInfo.InvariantCulture, x), 1L, 0L)
+    End Function
+End Class
+
+''' <summary>value LIKE pattern (SQLite calls like(pattern, value)): % and _ as in SQLite, and SQL Server's [abc], [a-z] and
+''' [^a-z] sets; case does not count.</summary>
+<SqliteFunction(Name:="like", Arguments:=2, FuncType:=FunctionType.Scalar)>
+Public Class FnLike : Inherits SqliteFunction
+    Private Shared ReadOnly Patterns As New Dictionary(Of String, Regex)
+
+    Public Overrides Function Invoke(args As Object()) As Object
+        If args.Any(Function(a) a Is Nothing OrElse TypeOf a Is DBNull) Then Return DBNull.Value
+        Dim pattern = ToText(args(0)), re As Regex = Nothing
+        SyncLock Patterns
+            If Not Patterns.TryGetValue(pattern, re) Then
+                re = New Regex("^" & Regex.Replace(pattern, "\[\^?[^\]]+\]|[%_]|[^%_]", AddressOf PatternPart) & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                Patterns(pattern) = re
+            End If
+        End SyncLock
+        Return If(re.IsMatch(ToText(args(1))), 1L, 0L)
+    End Function
+
+    Private Shared Function PatternPart(m As Match) As String
+        If m.Value = "%" Then Return ".*"
+        If m.Value = "_" Then Return "."
+        If m.Length > 1 Then Return m.Value.Replace("\", "\\")
+        Return Regex.Escape(m.Value)
     End Function
 End Class
 

@@ -38,16 +38,17 @@ Public Class Part034Tests
         Assert.Empty(messages)
     End Sub
 
-    ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a customer box.</summary>
-    Private Shared Sub WriteConfig(ByVal path As String)
+    ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a customer filter (name, type and parameter of its control; a box unless given).</summary>
+    Private Shared Sub WriteConfig(ByVal path As String, Optional ByVal customerFilter As String = "ucCustomerBox ucTextBox PST_UCTEXTBOX")
+        Dim f = customerFilter.Split(" "c)
         Dim xml = "<Report_Configuration><rptT034ABC>" &
             "<StoreProc_Name>sp_Gen_ABC_ValueReport</StoreProc_Name><Report_File>rptABCAnalysis.rpt</Report_File>" &
             "<Control><Control_Name>ucFrom</Control_Name><Control_Type>ucStartDate</Control_Type>" &
             "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@BDate</StoreProc_Parameter_Name></Parameter></Control>" &
             "<Control><Control_Name>ucTo</Control_Name><Control_Type>ucStartDate</Control_Type>" &
             "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@EDate</StoreProc_Parameter_Name></Parameter></Control>" &
-            "<Control><Control_Name>ucCustomerBox</Control_Name><Control_Type>ucTextBox</Control_Type>" &
-            "<Parameter><Control_Name_Parameter>PST_UCTEXTBOX</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
+            "<Control><Control_Name>" & f(0) & "</Control_Name><Control_Type>" & f(1) & "</Control_Type>" &
+            "<Parameter><Control_Name_Parameter>" & f(2) & "</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
             "</rptT034ABC></Report_Configuration>"
         IO.File.WriteAllText(path.Replace("\"c, IO.Path.DirectorySeparatorChar), xml)
     End Sub
@@ -83,6 +84,25 @@ Public Class Part034Tests
             Dim row = db.GetDataTable.Rows.Cast(Of DataRow).Single
             Assert.Equal("T034-S1", row("Sku_Id").ToString)
             Assert.Equal(7.0, CDbl(row("Sum_Qty")))
+        End Using
+    End Sub
+
+    ''' <summary>A product-type filter left unticked, with no type chosen in it, does not stop the print.</summary>
+    <Fact>
+    Public Sub UntickedProductTypeFilter_WithNoTypeChosen_DoesNotStopThePrint()
+        Using screen As New frmMainReport
+            screen.Show()
+            WriteConfig(CStr(GetType(frmMainReport).GetField("Directory_Report_XML_Control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(screen)),
+                        "ucType ucProductType PRODUCTTYPE_NAME")
+            Dim tree As New TreeView
+            Dim node As New TreeNode("ABC") With {.Tag = "rptT034ABC"}
+            tree.Nodes.Add(node)
+            tree.SelectedNode = node
+            WithoutMessages(screen, Sub() screen.AnyTree_DoubleClick(tree, EventArgs.Empty))
+
+            Assert.False(Find(Of ucProductType)(screen, "ucType").chkProductType.Checked)
+            WithoutMessages(screen, Sub() screen.btnPrintReport_Click(Nothing, EventArgs.Empty))
+            Assert.NotNull(Find(Of CrystalReportViewer)(screen, "CrystalReportViewer1").ReportSource)
         End Using
     End Sub
 End Class

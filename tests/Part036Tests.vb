@@ -198,4 +198,62 @@ Public Class Part036Tests
         Dim dlg As New WMS_STD_OUTB.frmPicking_Reserv("0010000000050") With {.Customer_Index = customer}
         Assert.Equal(balance, dlg.GetLocationBalance("", "").Rows(0)("LocationBalance_Index").ToString)
     End Sub
+
+    ''' <summary>
+    ''' The return screen with two borrows loaded one after the other: the second shows what remains of it, and after a line's
+    ''' quantity is changed, closing unsaved gives back every reservation (quantity, weight, volume, item count, value)
+    ''' and every return booked on the borrow lines.
+    ''' </summary>
+    <Fact>
+    Public Sub ReturnScreen_TwoBorrowsLoaded_ALineChanged_ClosingUnsavedGivesAllBack()
+        Dim customer = NewIndex(), sku = NewIndex()
+        Dim docs As New List(Of String), balances As New List(Of String), lines As New List(Of String)
+        Execute("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1) VALUES ('" & sku & "', 'SKU-" & sku & "', 'Drill')")
+        Execute("INSERT INTO ms_SKURatio (SKURatio_Index, Sku_Index, Package_Index, Ratio, status_id) VALUES ('" & NewIndex() & "', '" & sku & "', '0010000000002', 1, 0)")
+        For Each qty In {4, 3}
+            Dim doc = NewIndex(), balance = NewIndex(), line = NewIndex()
+            Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Sku_Index, Customer_Index, Package_Index, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, " &
+                    " Qty_Bal_Begin, Weight_Bal_Begin, Volume_Bal_Begin, Qty_Item_Begin, OrderItem_Price_Begin, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price) " &
+                    " VALUES ('" & balance & "', '" & sku & "', '" & customer & "', '0010000000002', 10, 20, 5, 30, 100, 10, 20, 5, 30, 100, 0, 0, 0, 0, 0)")
+            Execute("INSERT INTO tb_Borrow (Borrow_Index, Borrow_No, Borrow_Date, ExpectedReturn_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & doc & "', 'BN" & doc & "', '2024-03-01', '2024-03-15', '" & customer & "', '0019000000013', 2)")
+            Execute("INSERT INTO tb_BorrowLocation (BorrowLocation_Index, Borrow_Index, Sku_Index, Package_Index, Total_Qty, Return_Qty, Weight, Volume, Item_Qty, Price, Status, To_LocationBalance_Index) " &
+                    " VALUES ('" & line & "', '" & doc & "', '" & sku & "', '0010000000002', " & qty & ", 0, " & 2 * qty & ", " & 0.5 * qty & ", " & 3 * qty & ", " & 10 * qty & ", 2, '" & balance & "')")
+            docs.Add(doc) : balances.Add(balance) : lines.Add(line)
+        Next
+
+        Dim remain As New List(Of String)
+        ' Message boxes are closed as a user would (not No): the confirmation of the change and any note on opening.
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturn, closer As New Timer With {.Interval = 500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Dim grid = CType(frm.Controls.Find("grdBorrowReturnLocation", True)(0), DataGridView)
+            Dim plan = frm.Controls.Find("txtPlanBorrow_NO", True)(0)
+            For Each doc In docs
+                plan.Tag = doc : plan.Text = "BN" & doc
+                CType(frm.Controls.Find("btnBorrow_Item", True)(0), Button).PerformClick()
+            Next
+            remain.AddRange(grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Col_Remain_Qty").Value)))
+
+            ' The first line goes from 4 to 2.
+            grid.CurrentCell = grid.Rows(0).Cells("Col_Move_Total_Qty")
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "2"
+            grid.EndEdit()
+            frm.Close()
+        End Using
+
+        Assert.Equal({"0", "0"}, remain.ToArray)
+        For Each balance In balances
+            Assert.Equal("0|0|0|0|0", Scalar("SELECT CAST(ReserveQty AS varchar(20)) + '|' + CAST(ReserveWeight AS varchar(20)) + '|' + CAST(ReserveVolume AS varchar(20)) + '|' + " &
+                                             " CAST(ReserveQty_Item AS varchar(20)) + '|' + CAST(ReserveOrderItem_Price AS varchar(20)) FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
+        Next
+        For Each line In lines
+            Assert.Equal("0", Scalar("SELECT Return_Qty FROM tb_BorrowLocation WHERE BorrowLocation_Index = '" & line & "'"))
+        Next
+    End Sub
 End Class

@@ -1099,17 +1099,10 @@ Public Class tb_ProductionOrderTAG
         Dim strSQL As String = ""
         Dim strWhere As String = ""
         Try
-            If ColumnName = "" Then
-                strSQL = "SELECT     *    FROM       tb_ProductionOrderTAG where ProductionOrderTAG_Index = @ProductionOrderTAG_Index"
-                strWhere = pFilterValue
-                connectDB()
-                Me._dataTable = FillParameterized(strSQL & strWhere, TextParameter("@ProductionOrderTAG_Index", SqlDbType.VarChar, ProductionOrderTAG_Index))
-            Else
-                strSQL = "SELECT " & ColumnName & " FROM       tb_ProductionOrderTAG where ProductionOrderTAG_Index = @ProductionOrderTAG_Index"
-                strWhere = pFilterValue
-                connectDB()
-                Me._dataTable = FillParameterized(strSQL & strWhere, TextParameter("@ProductionOrderTAG_Index", SqlDbType.VarChar, ProductionOrderTAG_Index))
-            End If
+            strSQL = "SELECT " & If(ColumnName = "", "*", ColumnName) & " FROM       tb_ProductionOrderTAG where ProductionOrderTAG_Index = @ProductionOrderTAG_Index"
+            strWhere = pFilterValue
+            connectDB()
+            Me._dataTable = FillParameterized(strSQL & strWhere, TextParameter("@ProductionOrderTAG_Index", SqlDbType.VarChar, ProductionOrderTAG_Index))
         Catch ex As Exception
             Throw (ex)
         Finally

@@ -302,18 +302,10 @@ End Class
 ''' [^a-z] sets; case does not count.</summary>
 <SqliteFunction(Name:="like", Arguments:=2, FuncType:=FunctionType.Scalar)>
 Public Class FnLike : Inherits SqliteFunction
-    Private Shared ReadOnly Patterns As New Dictionary(Of String, Regex)
-
     Public Overrides Function Invoke(args As Object()) As Object
         If args.Any(Function(a) a Is Nothing OrElse TypeOf a Is DBNull) Then Return DBNull.Value
-        Dim pattern = ToText(args(0)), re As Regex = Nothing
-        SyncLock Patterns
-            If Not Patterns.TryGetValue(pattern, re) Then
-                re = New Regex("^" & Regex.Replace(pattern, "\[\^?[^\]]+\]|[%_]|[^%_]", AddressOf PatternPart) & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-                Patterns(pattern) = re
-            End If
-        End SyncLock
-        Return If(re.IsMatch(ToText(args(1))), 1L, 0L)
+        Dim pattern = "^" & Regex.Replace(ToText(args(0)), "\[\^?[^\]]+\]|[%_]|[^%_]", AddressOf PatternPart) & "$"
+        Return If(Regex.IsMatch(ToText(args(1)), pattern, RegexOptions.IgnoreCase Or RegexOptions.Singleline), 1L, 0L)
     End Function
 
     Private Shared Function PatternPart(m As Match) As String

@@ -76,7 +76,7 @@ Public Class BorrowReturnTransaction
     Public Sub GetBorrowLocation(ByVal Borrow_Index As String)
         Dim strSQL As String = ""
         Try
-            strSQL = " select * ,(Total_Qty-Return_Qty)as Remain_Qty,(isnull(Price_Out,0) / isnull(Qty,0)) as Price_Per_Qty "
+            strSQL = " select * ,(Total_Qty-Return_Qty)as Remain_Qty,(isnull(Price_Out,0) / nullif(Qty,0)) as Price_Per_Qty "
             strSQL &= " from VIEW_Borrow_Detail "
             strSQL &= " WHERE  Status in(2,3) "
             strSQL &= " AND Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
@@ -141,7 +141,7 @@ Public Class BorrowReturnTransaction
     Public Sub GetBorrowReturnLocation(ByVal BorrowReturn_Index As String)
         Dim strSQL As String = ""
         Try
-            strSQL = " SELECT   *,(isnull(Price_Out,0) / isnull(Qty,0)) as Price_Per_Qty "
+            strSQL = " SELECT   *,(isnull(Price_Out,0) / nullif(Qty,0)) as Price_Per_Qty "
             strSQL &= " FROM       VIEW_BorrowReturn_Detail"
             strSQL &= " WHERE BorrowReturn_Index = '" & Replace(BorrowReturn_Index, "'", "''") & "'"
 
@@ -401,7 +401,7 @@ Public Class BorrowReturnTransaction
                             '---------- Update Borrow Return's Status ---------------
                             SQLOpenQuery = "UPDATE tb_BorrowReturn "
                             SQLOpenQuery &= " SET Status = 2 "
-                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & _NewBorrowReturn_Index & "' "
+                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
                             SetSQLString = SQLOpenQuery
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
@@ -564,7 +564,7 @@ Public Class BorrowReturnTransaction
                             '---------- Update Borrow Return's Status ---------------
                             SQLOpenQuery = "UPDATE tb_BorrowReturn "
                             SQLOpenQuery &= " SET Status = 2 "
-                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & _NewBorrowReturn_Index & "' "
+                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
                             SetSQLString = SQLOpenQuery
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
@@ -674,7 +674,7 @@ Public Class BorrowReturnTransaction
                         .Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dtRowLocation("str5").ToString
 
                         .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("Order_Index").ToString
-                        .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dtRowLocation("Order_date")).ToString("yyyy/MM/dd")
+                        .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dtRowLocation("Order_date")), DBNull.Value, CObj(CDate(dtRowLocation("Order_date")).ToString("yyyy/MM/dd")))
                         .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("OrderItem_Index").ToString
 
                         .Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("ProductType_Index").ToString
@@ -708,9 +708,9 @@ Public Class BorrowReturnTransaction
                     chk_Volume_PLot_Bal = objCalculateBalance.getVolume_PLot_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot)
                     chk_Volume_ItemStatus_Bal = objCalculateBalance.getVolume_ItemStatus_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot, New_ItemStatus_Index)
 
-                    chk_Sku_Location_Bal = objCalculateBalance.getQty_Sku_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, dtRowLocation("From_Location_Index").ToString)
-                    chk_PLot_Location_Bal = objCalculateBalance.getQty_PLot_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot, dtRowLocation("From_Location_Index").ToString)
-                    chk_ItemStatus_Location_Bal = objCalculateBalance.getQty_ItemStatus_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot, Old_ItemStatus_Index, dtRowLocation("From_Location_Index").ToString)
+                    chk_Sku_Location_Bal = objCalculateBalance.getQty_Sku_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, dtRowLocation("To_Location_Index").ToString)
+                    chk_PLot_Location_Bal = objCalculateBalance.getQty_PLot_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot, dtRowLocation("To_Location_Index").ToString)
+                    chk_ItemStatus_Location_Bal = objCalculateBalance.getQty_ItemStatus_Location_Bal(Connection, myTrans, Connection_Customer_Index, Connection_Sku_Index, Connection_PLot, New_ItemStatus_Index, dtRowLocation("To_Location_Index").ToString)
                     objCalculateBalance = Nothing
 
 
@@ -770,7 +770,7 @@ Public Class BorrowReturnTransaction
                         .Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dtRowLocation("str5").ToString
 
                         .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("Order_Index").ToString
-                        .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dtRowLocation("Order_date")).ToString("yyyy/MM/dd")
+                        .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dtRowLocation("Order_date")), DBNull.Value, CObj(CDate(dtRowLocation("Order_date")).ToString("yyyy/MM/dd")))
                         .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("OrderItem_Index").ToString
 
                         .Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dtRowLocation("ProductType_Index").ToString
@@ -796,17 +796,17 @@ Public Class BorrowReturnTransaction
             myTrans.Dispose()
             myTrans = Nothing
 
-            Return _NewBorrowReturn_Index
+            Return pstrBorrowReturn_Index
 
         Catch ex As Exception
             Try
                 myTrans.Rollback()
-                Throw ex
             Catch exSQL As SqlException
                 If myTrans.Connection IsNot Nothing Then
                     Throw exSQL
                 End If
             End Try
+            Throw ex
         Finally
             disconnectDB()
 
@@ -1777,7 +1777,7 @@ Public Class BorrowReturnTransaction
                             .Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dr("str5").ToString
 
                             .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dr("Order_Index").ToString
-                            .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dr("Order_date")).ToString("yyyy/MM/dd")
+                            .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dr("Order_date")), DBNull.Value, CObj(CDate(dr("Order_date")).ToString("yyyy/MM/dd")))
                             .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dr("OrderItem_Index").ToString
 
                             .Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dr("ProductType_Index").ToString
@@ -1869,7 +1869,7 @@ Public Class BorrowReturnTransaction
                             .Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dr("str5").ToString
 
                             .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dr("Order_Index").ToString
-                            .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dr("Order_date")).ToString("yyyy/MM/dd")
+                            .Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dr("Order_date")), DBNull.Value, CObj(CDate(dr("Order_date")).ToString("yyyy/MM/dd")))
                             .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dr("OrderItem_Index").ToString
 
                             .Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dr("ProductType_Index").ToString
@@ -2022,7 +2022,7 @@ Public Class BorrowReturnTransaction
             For Each dr As DataRow In _dataTable.Rows
                 If Count = 0 Then
                     Document_No &= "-------- Picking No. --------" & vbCr
-                    Document_No = Document_No & dr("Document_No").ToString
+                    Document_No = Document_No & dr("Document_No").ToString & vbCr
                 Else
                     Document_No = Document_No & dr("Document_No").ToString & vbCr
                 End If
@@ -2043,9 +2043,9 @@ Public Class BorrowReturnTransaction
             For Each dr As DataRow In _dataTable.Rows
                 If Count = 0 Then
                     Document_No &= "-------- Transfer No. --------" & vbCr
-                    Document_No &= dr("Document_No").ToString
+                    Document_No &= dr("Document_No").ToString & vbCr
                 Else
-                    Document_No &= dr("Document_No").ToString
+                    Document_No &= dr("Document_No").ToString & vbCr
                 End If
                 Count += 1
             Next

@@ -151,9 +151,9 @@ Partial Public Class frmDetail_Layout
                     Bin.Location_Alias = RowTmp.Item("Location_Alias")
                     Bin.Action_Id = RowTmp.Item("Action_Id")
 
-                    ' IsEmpty is only ever set to False here, never back to True. Int32.Parse
-                    ' requires Current_Qty to be a whole number.
-                    If int32.Parse(RowTmp.Item("Current_Qty")) > 0 Then
+                    ' IsEmpty is only ever set to False here, never back to True. CDbl
+                    ' accepts fractional quantities, so any positive amount marks the bin.
+                    If CDbl(RowTmp.Item("Current_Qty")) > 0 Then
                         Bin.IsEmpty = False
                     End If
 
@@ -214,6 +214,11 @@ Partial Public Class frmDetail_Layout
             ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
             dtbDepth = ms_Location.GetDataTable
 
+            If IsDBNull(dtbDepth.Rows(0).Item("MaxDepth")) Or IsDBNull(dtbDepth.Rows(0).Item("MaxLevel")) Then
+                Me.Close()
+                Exit Sub
+            End If
+
             MaxDepth = dtbDepth.Rows(0).Item("MaxDepth")
             MaxLevel = dtbDepth.Rows(0).Item("MaxLevel")
 
@@ -250,7 +255,7 @@ Partial Public Class frmDetail_Layout
                     Bin.Location_Alias = RowTmp.Item("Location_Alias")
                     Bin.Action_Id = RowTmp.Item("Action_Id")
 
-                    If int32.Parse(RowTmp.Item("Current_Qty")) > 0 Then
+                    If CDbl(RowTmp.Item("Current_Qty")) > 0 Then
                         Bin.IsEmpty = False
                     End If
 
@@ -306,16 +311,16 @@ Partial Public Class frmDetail_Layout
             ShapeContainer.Shapes.Clear()
 
             ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
-            ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
+            ms_Location.Select3dMaxByLayoutIndex(_WhLayoutIndex)
             dtbRow = ms_Location.GetDataTable
-            ' A null maximum from the lock query closes the form before anything is drawn.
+            ' A null maximum from the layout query closes the form before anything is drawn.
             If IsDBNull(dtbRow.Rows(0).Item("MaxDepth")) Or IsDBNull(dtbRow.Rows(0).Item("MaxLevel")) Then
                 Me.Close()
                 Exit Sub
             End If
 
-            MaxLevel = dtbRow.Rows(0).Item("MaxRow")
-            MaxDepth = dtbRow.Rows(0).Item("MaxLevel")
+            MaxLevel = dtbRow.Rows(0).Item("MaxLevel")
+            MaxDepth = dtbRow.Rows(0).Item("MaxDepth")
 
 
             ms_Location.SelectDepthByLayoutIndex(_WhLayoutIndex)
@@ -353,7 +358,7 @@ Partial Public Class frmDetail_Layout
                     Bin.Location_Index = RowTmp.Item("Location_Index")
                     Bin.Location_Alias = RowTmp.Item("Location_Alias")
                     Bin.Action_Id = RowTmp.Item("Action_Id")
-                    If int32.Parse(RowTmp.Item("Current_Qty")) > 0 Then
+                    If CDbl(RowTmp.Item("Current_Qty")) > 0 Then
                         Bin.IsEmpty = False
                     End If
                     ' Bins are built for every depth, but only those in the selected depth start
@@ -408,6 +413,11 @@ Partial Public Class frmDetail_Layout
                 ms_Location = New ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Read)
                 ms_Location.Select3dMaxToBeRackByLock(_WhLock, _WhRoomIndex, _WareHouseIndex)
                 dtbRow = ms_Location.GetDataTable
+
+                If IsDBNull(dtbRow.Rows(0).Item("MaxRow")) Or IsDBNull(dtbRow.Rows(0).Item("MaxLevel")) Then
+                    Me.Close()
+                    Exit Sub
+                End If
 
                 MaxRow = dtbRow.Rows(0).Item("MaxRow")
                 MaxLevel = dtbRow.Rows(0).Item("MaxLevel")

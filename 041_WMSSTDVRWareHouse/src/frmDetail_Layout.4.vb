@@ -18,7 +18,9 @@ Partial Public Class frmDetail_Layout
             ' i back re-checks the control that slid into slot i.
             If i <= _db Then
                 If TypeOf (Me.SplitContainer1.Panel1.Controls.Item(i)) Is Label Then
+                    Dim oldLabel As Control = Me.SplitContainer1.Panel1.Controls.Item(i)
                     Me.SplitContainer1.Panel1.Controls.RemoveAt(i)
+                    oldLabel.Dispose()
                     _db = Me.SplitContainer1.Panel1.Controls.Count - 1
                     i = i - 1
 
@@ -137,7 +139,7 @@ Partial Public Class frmDetail_Layout
                         ' Row numbers go only under level-1 bins, one per 30 px column.
                         GENLable(bw1, bh1 + Bin2D.Height, Bin2D.Row, "")
                         bw1 = bw1 + 30
-                        If dr_2DaptD("Depth") = "1" Then
+                        If dr_2DaptD("Depth") = tscbo.ComboBox.SelectedValue Then
                             Bin2D.Visible = True
                         Else
                             Bin2D.Visible = False
@@ -157,7 +159,7 @@ Partial Public Class frmDetail_Layout
                         Bin2D.Location_Alias = dr2d("Location_Alias")
                         Bin2D.Action_Id = dr2d("Action_Id")
                         bw1 = bw1 + 30
-                        If dr_2DaptD("Depth") = "1" Then
+                        If dr_2DaptD("Depth") = tscbo.ComboBox.SelectedValue Then
                             Bin2D.Visible = True
                         Else
                             Bin2D.Visible = False

@@ -303,6 +303,7 @@ Partial Public Class frmDetail_Layout
 
             For Each R As DataRow In CType(Me.grdLocationType.DataSource, DataTable).Rows
 
+                obj_Location = New ms_Location(ms_Location.enuOperation_Type.Update_Type)
                 With obj_Location
                     .Location_Index = R("Location_Index").ToString
                     .Location_Alias = R("Location_Alias").ToString
@@ -545,9 +546,9 @@ Partial Public Class frmDetail_Layout
             If dt.Rows.Count > 0 Then
 
 
-                ' The grid's current index is used directly as a DataTable row index. This only
-                ' matches while the grid shows the table's rows unsorted and unfiltered.
-                Dim row As DataRow = dt.Rows(Me.dgwDetailItem.CurrentRow.Index)
+                ' The DataTable row is taken from the grid's current bound item, so it matches
+                ' even when the grid is sorted.
+                Dim row As DataRow = DirectCast(Me.dgwDetailItem.CurrentRow.DataBoundItem, DataRowView).Row
                 Dim ImagePath As String = row("Image_path").ToString
                 Me.txtSkuId.Text = ""
                 Me.txtproductName.Text = ""
@@ -565,7 +566,9 @@ Partial Public Class frmDetail_Layout
                     ' the file is missing, the previous picture stays shown. Image.FromFile keeps
                     ' the file locked until the image is disposed.
                     If File.Exists(Me._DEFAULT_ImagePath & row("Image_path").ToString) Then
+                        Dim oldImage As System.Drawing.Image = PicSku.BackgroundImage
                         PicSku.BackgroundImage = FromFile(Me._DEFAULT_ImagePath & row("Image_path").ToString)
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
                         PicSku.BackgroundImageLayout = ImageLayout.Stretch
                     End If
                 Else

@@ -146,7 +146,7 @@ Partial Public Class frmSetting_Layout
             Me.Box.SelectionColor = Color.FromArgb(getData("SelectionColor"))
             ' Boxes go into ShapeContainer1, not into the panel's Controls collection.
             Me.ShapeContainer1.Shapes.AddRange(New PowerPacks.Shape() {Me.Box})
-            Me.Count = Me.Count + Me.Count
+            Me.Count = Me.Count + 1
         Catch ex As Exception
             Throw ex
         End Try
@@ -164,8 +164,8 @@ Partial Public Class frmSetting_Layout
                 .Name = getData("ObjectName")
                 .Text = getData("Text")
             End With
-            Me.Label.BringToFront()
             Me.pnlLayout.Controls.Add(Me.Label)
+            Me.Label.BringToFront()
             Me.Count = Me.Count + 1
         Catch ex As Exception
             Throw ex

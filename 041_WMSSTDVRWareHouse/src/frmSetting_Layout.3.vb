@@ -125,9 +125,6 @@ Partial Public Class frmSetting_Layout
                     cloneBox.Box.BorderStyle = cloneObjShape.BorderStyle
                     cloneObjShape = Nothing
 
-                    Dim clssc As New ms_Location
-                    ' Tag holds the value returned for the new location record.
-                    cloneBox.Tag = clssc.InsertCopyLocation_Layout(Me._Layout_Index, Count - 1)
                     AddHandler cloneBox.Click, AddressOf Me.Control_Click
                     cloneBox.ContextMenuStrip = Me.cmenuControl
                     cloneBox.BringToFront()
@@ -161,8 +158,6 @@ Partial Public Class frmSetting_Layout
                     cloneCir.Circle.BorderStyle = cloneObjShape.BorderStyle
                     cloneObjShape = Nothing
 
-                    Dim clssc As New ms_Location
-                    cloneCir.Tag = clssc.InsertCopyLocation_Layout(Me._Layout_Index, Count - 1)
                     AddHandler cloneCir.Click, AddressOf Me.Control_Click
                     cloneCir.ContextMenuStrip = Me.cmenuControl
                     cloneCir.BringToFront()
@@ -221,17 +216,21 @@ Partial Public Class frmSetting_Layout
             ' The template is always SelectedControls(0). With nothing selected, the first extra
             ' cell throws and the error is shown.
             Dim frm As New frmCreateMatrix
-            Dim cloneBox As New ucBox
-            Dim cloneCir As New ucCircle
+            Dim cloneBox As ucBox = Nothing
+            Dim cloneCir As ucCircle = Nothing
 
             frm.ShowDialog()
             ' Leave before reading the inputs, so a cancelled dialog creates nothing.
-            If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then
+                frm.Dispose()
+                Exit Sub
+            End If
 
             ' The text converts implicitly to Integer. Text that is not a number throws and is
             ' reported. A value of 0 or less runs no cells.
             Dim tx As Integer = frm.txtX.Text
             Dim ty As Integer = frm.txtY.Text
+            frm.Dispose()
             i = 1
             ' x walks columns and y walks rows, while i counts cells column by column, starting at
             ' 1.
@@ -313,7 +312,7 @@ Partial Public Class frmSetting_Layout
                             cloneObjShape.BorderColor = CopyObjShape.BorderColor
 
                             Dim clssc As New ms_Location
-                            cloneObjShape.Tag = clssc.InsertCopyLocation_Layout(Me._Layout_Index, i - 1)
+                            cloneCir.Tag = clssc.InsertCopyLocation_Layout(Me._Layout_Index, i - 1)
                             AddHandler cloneCir.Click, AddressOf Me.Control_Click
                             cloneCir.ContextMenuStrip = Me.cmenuControl
                             cloneCir.BringToFront()
@@ -362,14 +361,13 @@ Partial Public Class frmSetting_Layout
             Dim pctr As Control = Me._PickBox.SelectedControls(0).Parent
             For Each ctr As Control In _PickBox.SelectedControls
                 pctr.Controls.Remove(ctr)
+                ' Each record deleted is the one keyed by the removed control's Tag.
+                If Not ctr.Tag Is Nothing Then
+                    Dim _del As New ms_Location(2)
+                    _del.Delete_Location_Layout(ctr.Tag)
+                End If
                 ctr.Dispose()
             Next
-            ' The record deleted is the one keyed by tmpObject's Tag. This is late bound, so a
-            ' missing object or property throws and is reported.
-            If Not tmpObject.tag Is Nothing Then
-                Dim _del As New ms_Location(2)
-                _del.Delete_Location_Layout(tmpObject.tag)
-            End If
 
             ' Clearing after removal stops the pick box from holding disposed controls.
             Me._PickBox.ClearSelection()

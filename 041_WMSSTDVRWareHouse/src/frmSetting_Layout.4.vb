@@ -219,7 +219,7 @@ Partial Public Class frmSetting_Layout
             AddHandler ucb.Click, AddressOf Control_Click
             ucb.BringToFront()
             'Screen UI
-            Control_Click(sender, e)
+            Control_Click(ucb, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
         Catch ex As Exception
             ' Creation errors show the full ex.ToString, stack trace included. Control_Click shows
@@ -352,7 +352,7 @@ Partial Public Class frmSetting_Layout
 
                         Me.txtBackColor.Text = CType(sender, ucCircle).Circle.BackColor.ToArgb()
                         Me.txtBackColor.BackColor = Color.FromArgb(CType(sender, ucCircle).Circle.BackColor.R, CType(sender, ucCircle).Circle.BackColor.G, CType(sender, ucCircle).Circle.BackColor.B)
-                        Me.cbobackImageLayout.SelectedItem = CType(sender, ucCircle).Circle.BackgroundImageLayout
+                        Me.cbobackImageLayout.SelectedItem = CType(sender, ucCircle).Circle.BackgroundImageLayout.ToString
                         Me.cboBackStyle.SelectedItem = CType(sender, ucCircle).Circle.BackStyle
 
                         Me.txtBorderColor.Text = CType(sender, ucCircle).Circle.BorderColor.ToArgb()

@@ -102,10 +102,12 @@ Partial Public Class frmSetting_Layout
     Private Function GetControl(ByVal poControl As System.Windows.Forms.Control)
         'Neu la ucBox thi lay Rectangle
         If poControl.GetType.ToString = "WMS_STD_VRWareHouse.ucBox" Then
+            RemoveHandler DirectCast(poControl, ucBox).Click, AddressOf Control_Click
             AddHandler DirectCast(poControl, ucBox).Click, AddressOf Control_Click
             poControl.ContextMenuStrip = cmenuControl
             Return DirectCast(poControl, ucBox).Box
         ElseIf poControl.GetType.ToString = "WMS_STD_VRWareHouse.ucCircle" Then
+            RemoveHandler DirectCast(poControl, ucCircle).Click, AddressOf Control_Click
             AddHandler DirectCast(poControl, ucCircle).Click, AddressOf Control_Click
             poControl.ContextMenuStrip = cmenuControl
             Return DirectCast(poControl, ucCircle).Circle
@@ -154,7 +156,7 @@ Partial Public Class frmSetting_Layout
                         lbObject.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog.FileName)
 
                         lsgFileNameNew = _DEFAULT_IMAGE_PATH_LAYOUT & DirectCast(lbControl, ucCircle).Tag & ".jpg"
-                        lstrImage = System.Drawing.Image.FromFile(OpenFileDialog.FileName)
+                        lstrImage = lbObject.BackgroundImage
                         If System.IO.File.Exists(lsgFileNameNew) Then
                             System.IO.File.Delete(lsgFileNameNew)
                         End If
@@ -406,7 +408,7 @@ Partial Public Class frmSetting_Layout
 
             If prType = _strType_Box OrElse prType = _strType_Circle Then
                 prctrControl.FillStyle = lngFill
-                txtLocationX.Text = lngFill
+                txtLocationX.Text = _PickBox.SelectedControls(I).Left
             End If
         Next
     End Sub

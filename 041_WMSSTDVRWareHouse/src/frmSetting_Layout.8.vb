@@ -20,6 +20,7 @@ Partial Public Class frmSetting_Layout
 
                 ' Cancelling leaves everything untouched: nothing is drawn or numbered.
                 If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then
+                    frm.Dispose()
                     Exit Sub
                 End If
                 ' An empty bin grid starts a new layout with a fresh number. Otherwise the cells
@@ -31,9 +32,11 @@ Partial Public Class frmSetting_Layout
                 Else
                     If _Layout_Index = "" Then
                         W_MSG_Information_ByIndex("300051")
+                        frm.Dispose()
                         Exit Sub
                     End If
                     If W_MSG_Confirm_ByIndex("100030") = Windows.Forms.DialogResult.No Then
+                        frm.Dispose()
                         Exit Sub
                     End If
                     frm.Layout_Index = _Layout_Index
@@ -46,6 +49,7 @@ Partial Public Class frmSetting_Layout
 
 
                 tmpObject.tag = _Layout_Index
+                SeachLocation_Layout(_Layout_Index)
 
 
 
@@ -73,6 +77,7 @@ Partial Public Class frmSetting_Layout
                         GENRightToLeft(a, Row, split, X, Y, frm, oControlCollection)
                     End If
                 Next
+                frm.Dispose()
             End If
         Catch ex As Exception
             ' Exceptions are shown, not rethrown. Boxes and bars added before the failure stay on
@@ -381,6 +386,7 @@ Partial Public Class frmSetting_Layout
                 frm.ShowDialog()
 
                 If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then
+                    frm.Dispose()
                     Exit Sub
                 End If
                 If grdBin.RowCount = 0 Then
@@ -390,9 +396,11 @@ Partial Public Class frmSetting_Layout
                 Else
                     If _Layout_Index = "" Then
                         W_MSG_Information_ByIndex("300051")
+                        frm.Dispose()
                         Exit Sub
                     End If
                     If W_MSG_Confirm_ByIndex("100030") = Windows.Forms.DialogResult.No Then
+                        frm.Dispose()
                         Exit Sub
                     End If
                     frm.Layout_Index = _Layout_Index
@@ -426,6 +434,7 @@ Partial Public Class frmSetting_Layout
                         GENDownToUp(a, Row, split, X, Y, frm, oControlCollection)
                     End If
                 Next
+                frm.Dispose()
             End If
         Catch ex As Exception
             W_MSG_Error(ex.ToString)

@@ -124,10 +124,10 @@ Partial Public Class frmSetting_Layout
             If e.KeyCode = Keys.Enter Then
                 If Not IsNumeric(txtLayer.Text) Then
                     W_Language.W_MSG_Information("กรุณาป้อน Layer เป็นตัวเลขเท่านั้น")
+                    Exit Sub
                 End If
 
-                ' With nothing selected this throws, and the empty Catch ends the handler without
-                ' a message.
+                ' With nothing selected this throws, and the Catch shows the error message.
                 Dim _ControlForm As Object = _PickBox.SelectedControls(0)
 
                 ' Equal or lower layer values send the control to the back. The new value is
@@ -143,7 +143,7 @@ Partial Public Class frmSetting_Layout
             End If
 
         Catch ex As Exception
-
+            W_Language.W_MSG_Error(ex.Message)
         End Try
 
     End Sub

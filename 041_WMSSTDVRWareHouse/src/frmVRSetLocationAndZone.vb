@@ -239,14 +239,21 @@ Public Class frmVRSetLocationAndZone
       Dim _msLocation As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.Update_Information)
       Try
          Dim i As Integer
+         Dim chkValue As Double
+         ' Every max value is converted once before any Update, so an empty cell stops the save
+         ' before any row is written.
+         For i = 0 To grdLocationType.Rows.Count - 1
+            chkValue = CDbl(grdLocationType.Rows(i).Cells("col_maxqty").Value)
+            chkValue = CDbl(grdLocationType.Rows(i).Cells("col_maxweight").Value)
+            chkValue = CDbl(grdLocationType.Rows(i).Cells("col_maxvolume").Value)
+         Next
          ' AllowUserToAddRows is False, so there is no blank new-row to skip here.
          For i = 0 To grdLocationType.Rows.Count - 1
             With _msLocation
                .Location_Index = CStr(grdLocationType.Rows(i).Cells("col_LocationIndex").Value)
                .Location_Alias = CStr(grdLocationType.Rows(i).Cells("col_Alias").Value)
                ' Column lookup by name ignores case, so "col_maxqty" finds col_MaxQty. An empty
-               ' cell makes CDbl throw. The loop then stops: rows already updated stay saved, and
-               ' later rows are not written.
+               ' cell makes CDbl throw in the check loop above, before any row is written.
                .Max_Qty = CDbl(grdLocationType.Rows(i).Cells("col_maxqty").Value)
                .Max_Weight = CDbl(grdLocationType.Rows(i).Cells("col_maxweight").Value)
                .Max_Volume = CDbl(grdLocationType.Rows(i).Cells("col_maxvolume").Value)
@@ -262,15 +269,15 @@ Public Class frmVRSetLocationAndZone
    End Sub
 
    ''' <summary>
-   ''' On text that is not numeric this shows a message and returns 0. For example, "abc" writes 0
-   ''' into every row.
+   ''' On text that is not numeric this throws with a message, so the caller shows it once and
+   ''' no row is changed.
    ''' </summary>
    Private Function isDoubel(ByVal pStr As String) As Double
       Try
          ' Parsing follows the current culture, so under en-US "1,234.5" gives 1234.5.
          Return Convert.ToDouble(pStr)
       Catch ex As Exception
-         W_MSG_Error("ข้อความต้องเป็นตัวเลขเท่านั้น")
+         Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
 
       End Try
    End Function

@@ -192,13 +192,22 @@ Partial Public Class frmVRWH_DashBoard
         Try
             ' This removes the previous ShapeContainer along with its shapes, so the shapes from
             ' the last redraw are not left under the new container.
+            Dim oldControls(pnlWareHouse.Controls.Count - 1) As Control
+            pnlWareHouse.Controls.CopyTo(oldControls, 0)
             pnlWareHouse.Controls.Clear()
+            For Each oldCtl As Control In oldControls
+                oldCtl.Dispose()
+            Next
             ' This is reset first so a room without an image does not keep the previous room's
             ' picture.
+            Dim oldImage As Image = pnlWareHouse.BackgroundImage
             pnlWareHouse.BackgroundImage = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             'DEFAULT_LAYOUT_BG_IMAGE
             If IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg") Then
-                pnlWareHouse.BackgroundImage = System.Drawing.Bitmap.FromFile(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")
+                Using fileImage As Image = System.Drawing.Bitmap.FromFile(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")
+                    pnlWareHouse.BackgroundImage = New Bitmap(fileImage)
+                End Using
             End If
 
             Dim cls As New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)

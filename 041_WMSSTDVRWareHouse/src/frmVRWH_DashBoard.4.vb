@@ -53,10 +53,10 @@ Partial Public Class frmVRWH_DashBoard
                             ElseIf msLocation.isUSE_EMPTY(getData.Item("Layout_Index").ToString) Then
                                 picLayout.BackgroundImage = My.Resources.top_empty
                             Else
+                                val = msLocation.numLayout_Used(getData.Item("Layout_Index").ToString)
                                 If val = 0 Then
                                     picLayout.BackgroundImage = My.Resources.top_empty
                                 Else
-                                    val = msLocation.numLayout_Used(getData.Item("Layout_Index").ToString)
                                     ' The used-count selects the picture file. For example, 3
                                     ' gives "\Resources\top_used_3.png" under the startup folder.
                                     ' If that file is missing, the rack keeps no background image.
@@ -167,10 +167,10 @@ Partial Public Class frmVRWH_DashBoard
                         _Label.ForeColor = Color.Red
                         _Label.Size = New Size(15, 15)
 
-                        ' One status label is kept per box position, keyed by X and Y written side
-                        ' by side. For example, (120, 45) gives "12045". A later redraw reuses
+                        ' One status label is kept per box position, keyed by X and Y joined by an
+                        ' underscore. For example, (120, 45) gives "120_45". A later redraw reuses
                         ' that label instead of adding another.
-                        Dim nameStatusBox As String = Box.Location.X.ToString + Box.Location.Y.ToString
+                        Dim nameStatusBox As String = Box.Location.X.ToString + "_" + Box.Location.Y.ToString
                         If ShapeContainer1.Controls(nameStatusBox) Is Nothing Then
                             _Label.Name = nameStatusBox
                             ShapeContainer1.Controls.Add(_Label)
@@ -179,7 +179,7 @@ Partial Public Class frmVRWH_DashBoard
                             ShapeContainer1.Controls(nameStatusBox).Text = strStatus
                         End If
                     Else
-                        Dim nameStatusBox As String = Box.Location.X.ToString + Box.Location.Y.ToString
+                        Dim nameStatusBox As String = Box.Location.X.ToString + "_" + Box.Location.Y.ToString
                         If ShapeContainer1.Controls(nameStatusBox) Is Nothing Then
                         Else
                             ' A status back at ready only hides the label; it stays in the
@@ -233,7 +233,9 @@ Partial Public Class frmVRWH_DashBoard
             ' It only reaches the screen for non-rack rows, because racks add or update picLayout,
             ' not Box.
             If File.Exists(_DEFAULT_IMAGE_PATH_LAYOUT & getData.Item("Layout_Index") & ".jpg") Then
-                Box.BackgroundImage = Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData.Item("Layout_Index") & ".jpg")
+                Using fileImage As Image = Image.FromFile(_DEFAULT_IMAGE_PATH_LAYOUT & getData.Item("Layout_Index") & ".jpg")
+                    Box.BackgroundImage = New Bitmap(fileImage)
+                End Using
             End If
             ' First draw: add the new control. Refresh: copy the image onto the existing control,
             ' then clear objects so the next row is added normally.
@@ -269,7 +271,7 @@ Partial Public Class frmVRWH_DashBoard
                 objects = Nothing
             End If
 
-            Count = Count + Count
+            Count = Count + 1
 
             ' Braces and "-1" rows are drawn but get no click handlers.
             If getData.Item("ObjectType") = "-1" OrElse getData.Item("ObjectType") = "Brace_horizontal" OrElse getData.Item("ObjectType") = "Brace_vertical" Then

@@ -226,6 +226,8 @@ Partial Public Class frmVRWH_DashBoard
                     pfrm_Detail.WhLayoutIndex = pshp_OvalControl.Tag
                     pfrm_Detail.WareHouseIndex = Me.cboWareHouse.SelectedValue
                     pfrm_Detail.WhRoomIndex = Me.cboRoom.SelectedValue
+                    pfrm_Detail.ShowDialog()
+                    pfrm_Detail.Dispose()
                 End If
 
             End If
@@ -387,6 +389,7 @@ Partial Public Class frmVRWH_DashBoard
                 txtCustomerID.Text = ""
             End If
             pfrm.Close()
+            pfrm.Dispose()
 
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -112,6 +112,7 @@ Partial Public Class frmVRWH_DashBoard
                     FRM.ShowDialog()
 
             End Select
+            If TypeOf FRM Is IDisposable Then DirectCast(FRM, IDisposable).Dispose()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

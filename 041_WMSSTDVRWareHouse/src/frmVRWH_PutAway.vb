@@ -513,7 +513,11 @@ Public Class frmVRWH_PutAway
             For i As Integer = 0 To RemoveIndex
                 If Not i > RemoveIndex Then
                     If TypeOf (pnlLocation.Controls.Item(i)) Is Label Then
+                        Dim oldLabel As Control = pnlLocation.Controls.Item(i)
+                        Dim oldFont As System.Drawing.Font = oldLabel.Font
                         pnlLocation.Controls.RemoveAt(i)
+                        oldLabel.Dispose()
+                        If oldFont IsNot pnlLocation.Font Then oldFont.Dispose()
                         RemoveIndex = pnlLocation.Controls.Count - 1
                         i = i - 1
                     End If
@@ -598,7 +602,7 @@ Public Class frmVRWH_PutAway
 
             If chkCustomer.Checked = True Then
                 If txtCustomerID.Text <> "" Then
-                    SetCondition_forSearch &= " AND (Customer_Index ='" & txtCustomerID.Text.Replace("'", "''") & "') "
+                    SetCondition_forSearch &= " AND (Customer_Index ='" & Convert.ToString(txtCustomerID.Tag).Replace("'", "''") & "') "
                 Else
                     SetCondition_forSearch &= " AND (Customer_Index is not null) "
                 End If
@@ -743,14 +747,23 @@ Public Class frmVRWH_PutAway
 
     Private Sub PaintLayout(ByVal room As String, ByVal Warehouse As String)
         Try
+            Dim oldControls(pnlWareHouse.Controls.Count - 1) As Control
+            pnlWareHouse.Controls.CopyTo(oldControls, 0)
             pnlWareHouse.Controls.Clear()
+            For Each oldControl As Control In oldControls
+                oldControl.Dispose()
+            Next
+            Dim oldBackground As System.Drawing.Image = pnlWareHouse.BackgroundImage
             pnlWareHouse.BackgroundImage = Nothing
+            If oldBackground IsNot Nothing Then oldBackground.Dispose()
             ' The file name is the configured path, then the warehouse description, then the room
             ' description, then ".jpg", with no separator. For example, "C:\bg\" & "WH1" & "R1"
             ' gives "C:\bg\WH1R1.jpg", so the configured value must end with a backslash.
             If (System.IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")) Then
 
-                pnlWareHouse.BackgroundImage = System.Drawing.Image.FromFile(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")
+                Using bgSource As System.Drawing.Image = System.Drawing.Image.FromFile(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")
+                    pnlWareHouse.BackgroundImage = New System.Drawing.Bitmap(bgSource)
+                End Using
             End If
             SetImage_Path()
             Dim l As ms_Layout = New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
@@ -924,9 +937,9 @@ Public Class frmVRWH_PutAway
                         _Label.Location = New System.Drawing.Point(Box.Location.X + 2, Box.Location.Y + 2)
                         _Label.ForeColor = Color.Red
                         _Label.Size = New System.Drawing.Size(15, 15)
-                        ' The label key is the concatenated X and Y of the box, for example X 120
-                        ' and Y 45 give "12045".
-                        Dim _Name As String = Box.Location.X.ToString + Box.Location.Y.ToString
+                        ' The label key is the X and Y of the box joined by a comma, for example X 120
+                        ' and Y 45 give "120,45".
+                        Dim _Name As String = Box.Location.X.ToString + "," + Box.Location.Y.ToString
 
                         ' A label already present under this key is reused and only its text and
                         ' visibility change.
@@ -943,7 +956,7 @@ Public Class frmVRWH_PutAway
                     Else
                         ' Action_Id "1" adds no letter and hides any letter already drawn at this
                         ' position.
-                        Dim _Name As String = Box.Location.X.ToString + Box.Location.Y.ToString
+                        Dim _Name As String = Box.Location.X.ToString + "," + Box.Location.Y.ToString
                         If ShapeContainer1.Controls(_Name) Is Nothing Then
 
                         Else

@@ -106,7 +106,7 @@ Public Class frmVR_WareHouse
             If _dt.Rows.Count > 0 Then
                 _DEFAULT_LAYOUT_BG_IMAGE = _dt.Rows(0).Item("Config_Value").ToString
             Else
-                _DEFAULT_LAYOUT_BG_IMAGE = System.Windows.Forms.Application.StartupPath
+                _DEFAULT_LAYOUT_BG_IMAGE = System.Windows.Forms.Application.StartupPath & System.IO.Path.DirectorySeparatorChar
             End If
 
         Catch ex As Exception
@@ -128,10 +128,23 @@ Public Class frmVR_WareHouse
 
 #Region " Paint "
     Private Sub PaintLayout(ByVal room As String, ByVal Warehouse As String)
+        If Me.ShapeContainer1 IsNot Nothing Then
+            For Each _oldShape As Microsoft.VisualBasic.PowerPacks.Shape In Me.ShapeContainer1.Shapes
+                If TypeOf _oldShape Is Microsoft.VisualBasic.PowerPacks.SimpleShape AndAlso CType(_oldShape, Microsoft.VisualBasic.PowerPacks.SimpleShape).BackgroundImage IsNot Nothing Then
+                    CType(_oldShape, Microsoft.VisualBasic.PowerPacks.SimpleShape).BackgroundImage.Dispose()
+                End If
+            Next
+        End If
+        For i As Integer = Me.pnlWareHouse.Controls.Count - 1 To 0 Step -1
+            Me.pnlWareHouse.Controls(i).Dispose()
+        Next
         Me.pnlWareHouse.Controls.Clear()
+        Dim _oldImage As Image = Me.pnlWareHouse.BackgroundImage
         Me.pnlWareHouse.BackgroundImage = Nothing
+        If _oldImage IsNot Nothing Then _oldImage.Dispose()
+        BufferCollection.Clear()
 
-        If System.IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg") Then
+        If cboWareHouse.SelectedItem IsNot Nothing AndAlso cboRoom.SelectedItem IsNot Nothing AndAlso System.IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg") Then
             Me.pnlWareHouse.BackgroundImage = System.Drawing.Image.FromFile(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem("Description") & cboRoom.SelectedItem("Description") & ".jpg")
         End If
 
@@ -580,8 +593,8 @@ Public Class frmVR_WareHouse
                 For Each r As DataRow In _dt.Rows
                     For Each obj As Microsoft.VisualBasic.PowerPacks.Shape In ShapeContainer1.Shapes
                         If TypeOf obj Is Microsoft.VisualBasic.PowerPacks.RectangleShape Then
-                            If obj.Name = r.Item("Layout_Index") Then
-                                BufferCollection.Add(obj.Name, CType(obj, Microsoft.VisualBasic.PowerPacks.RectangleShape).BackColor.ToArgb)
+                            If Convert.ToString(obj.Tag) = r.Item("Layout_Index").ToString Then
+                                BufferCollection.Add(Convert.ToString(obj.Tag), CType(obj, Microsoft.VisualBasic.PowerPacks.RectangleShape).BackColor.ToArgb)
                                 CType(obj, Microsoft.VisualBasic.PowerPacks.RectangleShape).BackColor = Color.Red
                             End If
                         End If
@@ -592,7 +605,7 @@ Public Class frmVR_WareHouse
                 MsgBox("ไม่มีรายการค้นหา")
             End If
         Catch ex As Exception
-
+            W_Language.W_MSG_Error(ex.Message)
         End Try
 
     End Sub
@@ -612,7 +625,7 @@ Public Class frmVR_WareHouse
                 Next
             End If
         Catch ex As Exception
-
+            W_Language.W_MSG_Error(ex.Message)
         End Try
 
     End Sub
@@ -621,12 +634,10 @@ Public Class frmVR_WareHouse
         ClearSearch()
     End Sub
     Private Sub ClearSearch()
-        Dim _index As Integer = 0
-        Dim _shape As Microsoft.VisualBasic.PowerPacks.RectangleShape
-        For Each obj In BufferCollection
-            _index = ShapeContainer1.Shapes.IndexOfKey(obj.Key)
-            _shape = CType(ShapeContainer1.Shapes(_index), Microsoft.VisualBasic.PowerPacks.RectangleShape)
-            _shape.BackColor = Color.FromArgb(obj.Value)
+        For Each obj As Microsoft.VisualBasic.PowerPacks.Shape In ShapeContainer1.Shapes
+            If TypeOf obj Is Microsoft.VisualBasic.PowerPacks.RectangleShape AndAlso BufferCollection.ContainsKey(Convert.ToString(obj.Tag)) Then
+                CType(obj, Microsoft.VisualBasic.PowerPacks.RectangleShape).BackColor = Color.FromArgb(BufferCollection(Convert.ToString(obj.Tag)))
+            End If
         Next
         BufferCollection.Clear()
     End Sub

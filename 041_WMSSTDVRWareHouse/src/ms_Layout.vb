@@ -539,7 +539,6 @@ Public Class ms_Layout
 
             Throw New Exception(ex.ToString)
         Finally
-            _dataTable = Nothing
             disconnectDB()
         End Try
     End Sub
@@ -926,7 +925,7 @@ Public Class ms_Layout
             Next
 
             SQLTrans.Commit()
-            Return _objItem.Room_Index
+            Return If(_objItem Is Nothing, "", _objItem.Room_Index)
         Catch ex As Exception
             SQLTrans.Rollback()
             Throw (ex)
@@ -990,6 +989,7 @@ Public Class ms_Layout
                 strQuery &= "     BackStyle=@BackStyle,"
                 strQuery &= "     BorderColor=@BorderColor,"
                 strQuery &= "     BorderStyle=@BorderStyle,"
+                strQuery &= "     BorderWidth=@BorderWidth,"
                 strQuery &= "     CornerRadius=@ConerRadius,"
                 strQuery &= "     Enabled=@Enabled,"
                 strQuery &= "     FillColor=@FillColor,"
@@ -1002,6 +1002,7 @@ Public Class ms_Layout
                 strQuery &= "     LocationX=@LocationX,"
                 strQuery &= "     LocationY=@LocationY,"
                 strQuery &= "     Text=@Text,"
+                strQuery &= "     TextHorizontal=@TextHorizontal,"
                 strQuery &= "     FontName=@FontName,"
                 strQuery &= "     FontSize=@FontSize,"
                 strQuery &= "     FontUnit=@FontUnit,"
@@ -1020,7 +1021,8 @@ Public Class ms_Layout
                 strQuery &= "     status_id=@status_id, "
                 strQuery &= "     Room_Index=@Room_Index, "
                 strQuery &= "     Warehouse_Index=@Warehouse_Index, "
-                strQuery &= "     Split=@Split "
+                strQuery &= "     Split=@Split, "
+                strQuery &= "     Layer=@Layer "
                 strQuery &= "           WHERE          Layout_Index = @Layout_Index"
 
                 With SQLServerCommand.Parameters
@@ -1032,6 +1034,7 @@ Public Class ms_Layout
                     .Add("@BackStyle", SqlDbType.Int, 10).Value = _BackStyle
                     .Add("@BorderColor", SqlDbType.Int, 10).Value = _BorderColor
                     .Add("@BorderStyle", SqlDbType.Int, 10).Value = _BorderStyle
+                    .Add("@BorderWidth", SqlDbType.Int, 10).Value = _BorderWidth
                     .Add("@ConerRadius", SqlDbType.Int, 10).Value = _CornerRadius
                     .Add("@Enabled", SqlDbType.Bit, 1).Value = _Enabled
                     .Add("@FillColor", SqlDbType.Int, 10).Value = _FillColor
@@ -1044,6 +1047,7 @@ Public Class ms_Layout
                     .Add("@LocationX", SqlDbType.Int, 10).Value = _LocationX
                     .Add("@LocationY", SqlDbType.Int, 10).Value = _LocationY
                     .Add("@Text", SqlDbType.VarChar, 50).Value = _Text
+                    .Add("@TextHorizontal", SqlDbType.Bit, 1).Value = _TextHorizontal
                     .Add("@FontName", SqlDbType.VarChar, 30).Value = _FontName
                     .Add("@FontSize", SqlDbType.Float, 15).Value = _FontSize
                     .Add("@FontUnit", SqlDbType.VarChar, 20).Value = _FontUnit
@@ -1063,6 +1067,7 @@ Public Class ms_Layout
                     .Add("@Room_Index", SqlDbType.VarChar, 13).Value = _Room_Index
                     .Add("@Warehouse_Index", SqlDbType.VarChar, 13).Value = _Warehouse_Index
                     .Add("@Split", SqlDbType.Int, 4).Value = _Split
+                    .Add("@Layer", SqlDbType.Int, 4).Value = _Layer
                     .Add("@Layout_Index", SqlDbType.VarChar, 13).Value = _Layout_Index
                 End With
 

@@ -317,6 +317,7 @@ Public Class ucBin2D
     ''' </summary>
     Private Sub Bin_MouseEnter(sender As Object, e As EventArgs)
         Try
+            Dim oldImage As System.Drawing.Image = Me.BackgroundImage
             Select Case Me._RackType
                 Case RType.Type_2D_blue
                     ' Every hover resets the size to the fixed value for its kind, which undoes
@@ -375,6 +376,7 @@ Public Class ucBin2D
             Me.BackStyle = BackStyle.Transparent
             Me.BorderColor = Color.Transparent
             Me.SelectionColor = Color.Transparent
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
         Catch ex As Exception
             Throw ex
         End Try
@@ -393,6 +395,7 @@ Public Class ucBin2D
     ''' </summary>
     Private Sub RefreshImage()
         Try
+            Dim oldImage As System.Drawing.Image = Me.BackgroundImage
             Select Case Me._RackType
                 Case RType.Type_2D_blue
                     Me.Size = New System.Drawing.Size(4, 48)
@@ -453,6 +456,7 @@ Public Class ucBin2D
             Me.BackStyle = BackStyle.Transparent
             Me.BorderColor = Color.Transparent
             Me.SelectionColor = Color.Transparent
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
         Catch ex As Exception
             Throw ex
         End Try

@@ -38,6 +38,30 @@ Public Class Part037Tests
         Assert.Equal("8", Scalar("SELECT SUM(Total_Qty) FROM tb_BorrowLocation WHERE Borrow_Index = '" & index & "'"))
     End Sub
 
+    ''' <summary>The borrow screen's Confirm, then its Cancel, on a line of a whole balance of 5 (weight 10, volume 2).</summary>
+    <Fact>
+    Public Sub BorrowConfirmAndCancel_BookTheWeightAndVolumeComingInAndTheirReversal()
+        Dim no = NewIndex(), balance = NewIndex(), order = NewIndex()
+        Scalar("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & order & "', '2024-02-01', '0010000000001', 2)")
+        Scalar("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Tag_No, ItemStatus_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, " &
+               " OrderItem_Price_Bal, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio) VALUES ('" & balance & "', '" & order & "', 'LOC-FROM', '0010000000007', 'TAG-" & balance & "', '0010000000001', 5, 5, 10, 2, 5, 0, 5, 10, 2, 5, 0, 1)")
+        Dim item = Line(NewIndex(), 5)
+        With item
+            .Weight = 10 : .Volume = 2 : .Order_Index = order : .From_LocationBalance_Index = balance : .Tag_No = "TAG-" & balance : .Item_Package_Index = "0010000000002"
+            .From_Location_Index = "LOC-FROM" : .To_Location_Index = "LOC-BORROW" : .Old_ItemStatus_Index = "0010000000001" : .New_ItemStatus_Index = "0010000000001"
+        End With
+        Dim index = New BorrowTransaction().SaveBorrow(Header(no), {item})
+        Dim trans As New BorrowTransaction With {.NewBorrow_Index = index}
+        trans.Confirm_Transaction(New tb_Borrow With {.Borrow_Index = index, .Borrow_Date = New Date(2024, 3, 1)})
+
+        Assert.Equal("10", Scalar("SELECT Weight_In FROM tb_Transaction WHERE Transaction_Id = '" & no & "' AND Qty_In > 0"))
+        Assert.Equal("2", Scalar("SELECT Volume_In FROM tb_Transaction WHERE Transaction_Id = '" & no & "' AND Qty_In > 0"))
+
+        Assert.True(New BorrowTransaction().Cancel_Borrow_Transaction(index))
+        Assert.Equal("-10", Scalar("SELECT Weight_In FROM tb_Transaction WHERE Transaction_Id = '" & no & "' AND Qty_In < 0"))
+        Assert.Equal("-2", Scalar("SELECT Volume_In FROM tb_Transaction WHERE Transaction_Id = '" & no & "' AND Qty_In < 0"))
+    End Sub
+
     <Fact>
     Public Sub SaveBorrow_LineThatFails_RollsBackTheHeaderAndReturnsEmpty()
         Dim no = NewIndex()

@@ -229,6 +229,18 @@ Public Class Part006Tests
         End Using
     End Sub
 
+    ''' <summary>A warehouse whose locations hold nothing yet (no current quantity) is charted all free.</summary>
+    <Fact>
+    Public Sub SpaceUtilization_AWarehouseWithNothingStoredIsAllFree()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T006W2', 0, 'T006 empty store', 'T006W2')")
+        Exec("INSERT INTO ms_Location (Location_Index, Warehouse_Index, Max_Qty, status_id) VALUES ('T006L3', 'T006W2', 100, 0), ('T006L4', 'T006W2', 50, 0)")
+        Dim space As New VR_SpaceUtilization
+        space.GetSpaceUtiliztion("Qty")
+        Dim row = space.DataTable.Select("Warehouse_Index = 'T006W2'").Single
+        Assert.Equal(0.0, CDbl(row("Use_Qty")))
+        Assert.Equal(150.0, CDbl(row("Free_Qty")))
+    End Sub
+
     ''' <summary>The stock-age chart (opened from the inventory menu) puts a customer's SKU in the age bands of its receipts.</summary>
     <Fact>
     Public Sub StockAgeChart_PutsTheCustomersStockInTheAgeBandsOfItsReceipts()

@@ -213,9 +213,9 @@ Partial Public Class frmDetail_Layout
 
         GetMatrix2DDepthToBeRackBinByLockV2()
         If tscbo.Items.Count > 0 Then
-            ' WhDepth is 1-based and the combo index is 0-based; for example, depth 3 selects
-            ' index 2. A WhDepth above the item count throws.
-            tscbo.ComboBox.SelectedIndex = CInt(WhDepth) - 1
+            ' The rack's depth is selected by its value, so depths that do not start at 1
+            ' still select the opened rack's own depth.
+            tscbo.ComboBox.SelectedValue = CInt(WhDepth)
 
         End If
 

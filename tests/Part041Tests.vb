@@ -270,6 +270,57 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    Private Shared Sub AddLocation(ByVal index As String, ByVal lock As String, ByVal row As String, ByVal depth As Integer, ByVal level As Integer, ByVal currentQty As String, Optional ByVal maxWeight As String = "NULL")
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Max_Weight, Current_Qty, Action_Id, Split, status_id) " &
+             "VALUES ('" & index & "', '" & index & "', 'T041W', 'T041R', '" & lock & "L', '" & lock & "', '" & row & "', " & depth & ", " & level & ", 10, " & maxWeight & ", " & currentQty & ", 1, 1, 0)")
+    End Sub
+
+    Private Shared Function Bins(Of T As Microsoft.VisualBasic.PowerPacks.Shape)(ByVal frm As Form) As IEnumerable(Of T)
+        Return CType(frm.Controls.Find("ShapeContainer1", True)(0), Microsoft.VisualBasic.PowerPacks.ShapeContainer).Shapes.OfType(Of T)()
+    End Function
+
+    ''' <summary>The rack detail's split view (depth, then bay) marks a bin holding a fractional quantity as used.</summary>
+    <Fact>
+    Public Sub RackDetailSplitView_MarksABinWithAFractionalQuantityAsUsed()
+        AddLocation("T041F11", "T041F", "1", 1, 1, "2.5")
+        AddLocation("T041F21", "T041F", "2", 1, 1, "0")
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041F", .WhDepth = "1", .WhLayoutIndex = "T041FL", .WareHouseIndex = "T041W", .WhRoomIndex = "T041R"}
+            frm.Show()
+            Dim menu = CType(frm.Controls.Find("tsMenu2D", True)(0), ToolStrip)
+            menu.Items("tstxt3DSplit").PerformClick()
+            Assert.Equal({"T041F11"}, Bins(Of ucBin)(frm).Where(Function(b) Not b.IsEmpty).Select(Function(b) b.Location_Index).ToArray)
+            CType(menu.Items("tscboSelection"), ToolStripComboBox).SelectedIndex = 0
+            Assert.Equal({"T041F11"}, Bins(Of ucBin)(frm).Where(Function(b) Not b.IsEmpty).Select(Function(b) b.Location_Index).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>A layout opened in normal mode (a circle on the dashboard: no rack lock) stays open, and its split view draws the layout's locations.</summary>
+    <Fact>
+    Public Sub LayoutDetail_NormalMode_SplitViewDrawsTheLayoutsLocations()
+        AddLocation("T041M1", "T041M", "1", 1, 1, "0")
+        AddLocation("T041M2", "T041M", "2", 1, 1, "0")
+        Using frm As New frmDetail_Layout With {.WhLayoutIndex = "T041ML", .WareHouseIndex = "T041W", .WhRoomIndex = "T041R"}
+            frm.Show()
+            Assert.False(frm.IsDisposed)
+            CType(frm.Controls.Find("tsMenu2D", True)(0), ToolStrip).Items("tstxt3DSplit").PerformClick()
+            Assert.Equal({"T041M1", "T041M2"}, Bins(Of ucBin)(frm).Select(Function(b) b.Location_Index).OrderBy(Function(i) i).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>The rack detail's 2D view shows the bins of the opened rack's depth, also when the rack's depths start above 1.</summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(3)>
+    Public Sub RackDetail2D_ShowsTheOpenedDepthsBins_WhenTheDepthsStartAbove1(ByVal depth As Integer)
+        For Each dl In {"21", "22", "31", "32"}
+            AddLocation("T041G" & depth & dl, "T041G" & depth, "1", CInt(dl(0).ToString), CInt(dl(1).ToString), "0")
+        Next
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041G" & depth, .WhDepth = CStr(depth), .WhLayoutIndex = "T041G" & depth & "L", .WareHouseIndex = "T041W", .WhRoomIndex = "T041R"}
+            frm.Show()
+            Assert.Equal({"T041G" & depth & depth & "1", "T041G" & depth & depth & "2"}, Bins(Of ucBin2D)(frm).Where(Function(b) b.Location_Index <> "" AndAlso b.Visible).Select(Function(b) b.Location_Index).OrderBy(Function(i) i).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The rack detail's setting grid names each location's warehouse and room.</summary>
     <Fact>
     Public Sub RackDetailSettingGrid_NamesTheWarehouseAndRoom()

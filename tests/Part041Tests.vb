@@ -321,6 +321,40 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    ''' <summary>Saving the rack detail's setting grid keeps a blank maximum of a location blank instead of giving it the row before's.</summary>
+    <Fact>
+    Public Sub RackDetailSave_KeepsABlankMaximumBlank()
+        AddLocation("T041S1", "T041S", "1", 1, 1, "0", "500")
+        AddLocation("T041S2", "T041S", "2", 1, 1, "0")
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041S", .WhDepth = "1", .WhLayoutIndex = "T041SL", .WareHouseIndex = "T041W", .WhRoomIndex = "T041R"}
+            Part015MasterDataTests.ClosingMessages(frm, Sub()
+                frm.Show()
+                CType(frm.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+                GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.Controls.Find("btnSave", True)(0), {EventArgs.Empty})
+            End Sub)
+        End Using
+        Dim saved As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.SEARCH)
+        saved.SearchLocation_Layout("T041SL")
+        Assert.Equal({"500", "0"}, saved.GetDataTable.AsEnumerable.Select(Function(r) If(IsDBNull(r("Max_Weight")), 0, CDbl(r("Max_Weight"))).ToString).ToArray)
+    End Sub
+
+    ''' <summary>Clicking a row of the rack detail's item grid, sorted by a column, shows that row's item.</summary>
+    <Fact>
+    Public Sub RackDetailItemGrid_SortedByAColumn_ClickShowsTheClickedRowsItem()
+        AddLocation("T041J1", "T041J", "1", 1, 1, "5")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, status_id) VALUES ('T041JA', 'T041J-A', 0), ('T041JB', 'T041J-B', 0)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041JB1', 'T041J1', 'T041JA', 2), ('T041JB2', 'T041J1', 'T041JB', 3)")
+        Using frm As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041J", .WhDepth = "1", .WhLayoutIndex = "T041JL", .WareHouseIndex = "T041W", .WhRoomIndex = "T041R"}
+            frm.Show()
+            CType(frm.Controls.Find("tsMenu2D", True)(0), ToolStrip).Items("tsbtn3D").PerformClick()
+            Dim grid = CType(frm.Controls.Find("dgwDetailItem", True)(0), DataGridView)
+            grid.Sort(grid.Columns("sku_Id"), System.ComponentModel.ListSortDirection.Descending)
+            grid.CurrentCell = grid.Rows(0).Cells("sku_Id")
+            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellMouseEventArgs(grid.Columns("sku_Id").Index, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal({"T041J-B", "T041J-B"}, {CStr(grid.Rows(0).Cells("sku_Id").Value), frm.Controls.Find("txtSkuId", True)(0).Text})
+        End Using
+    End Sub
+
     ''' <summary>The rack detail's setting grid names each location's warehouse and room.</summary>
     <Fact>
     Public Sub RackDetailSettingGrid_NamesTheWarehouseAndRoom()

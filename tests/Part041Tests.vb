@@ -399,4 +399,77 @@ Public Class Part041Tests
         Assert.Equal({WMS_STD_Master.W_Language.GetMessage("1")(0)}, messages)
     End Sub
 
+    ''' <summary>
+    ''' The layout editor: a box made from the toolbar shows its name with no message; copying it once it holds bins copies
+    ''' them once, to the copy's layout; deleting the box and its copy together gives up the bins of both.
+    ''' </summary>
+    <Fact>
+    Public Sub LayoutEditor_ANewBoxShowsItsName_ItsCopyTakesItsBinsOnce_AndDeletingBothFreesAllTheirBins()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Action_Id, status_id) VALUES " &
+             "('T041E1', 'E-1', 'T041EW', 'T041ER', 'T041EL', 1, 0), ('T041E2', 'E-2', 'T041EW', 'T041ER', 'T041EL', 1, 0)")
+        Dim bins = Function()
+                       Dim db As New DBType_SQLServer
+                       db.SetSQLString = "SELECT Location_Alias FROM ms_Location WHERE Room = 'T041ER' AND status_id <> -1 ORDER BY Location_Alias"
+                       db.EXEC_DataAdapter()
+                       Return String.Join(" ", db.GetDataTable.AsEnumerable.Select(Function(r) r(0).ToString))
+                   End Function
+        Using frm As New frmSetting_Layout
+            Part015MasterDataTests.ClosingMessages(frm, Sub() frm.Show())
+            Dim messages = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+                Dim press = Sub(strip As String, item As String) CType(find(strip), ToolStrip).Items(item).PerformClick()
+                press("ToolStrip2", "tsbmenuBox")
+                Assert.Equal("ObjectName", find("txtName").Text)
+                Dim box = find("pnlLayout").Controls.OfType(Of ucBox).Single
+                box.Tag = "T041EL"
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                press("tsMainMenu", "mnuCopy")
+                Dim copy = find("pnlLayout").Controls.OfType(Of ucBox).Single(Function(b) b IsNot box)
+                Assert.Equal("E-1 E-1-0 E-2 E-2-0", bins())
+                Dim copied As New WMS_STD_Master_Datalayer.ms_Location
+                copied.SearchLocation_Layout(CStr(copy.Tag))
+                Assert.Equal(2, copied.GetDataTable.Rows.Count)
+                Dim pick = CType(GetType(frmSetting_Layout).GetField("_PickBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), PickBox)
+                pick.SelectControlMouseSelect(box, EventArgs.Empty)
+                press("tsMainMenu", "mnuDelete")
+                Assert.Empty(find("pnlLayout").Controls.OfType(Of ucBox))
+                Assert.Equal("", bins())
+            End Sub)
+            Assert.Empty(messages)
+        End Using
+    End Sub
+
+    ''' <summary>The layout editor's matrix of a circle that holds bins: the new circle carries the layout its bins were copied to.</summary>
+    <Fact>
+    Public Sub LayoutEditor_AMatrixOfACircle_TagsTheNewCircleWithItsCopiedBins()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Action_Id, status_id) VALUES ('T041X1', 'M-1', 'T041XW', 'T041XR', 'T041XL', 1, 0)")
+        Using frm As New frmSetting_Layout, answer As New Timer With {.Interval = 200}
+            Part015MasterDataTests.ClosingMessages(frm, Sub() frm.Show())
+            Dim messages As New List(Of String)
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            If TypeOf box Is frmCreateMatrix Then
+                                                CType(box, frmCreateMatrix).txtX.Text = "2"
+                                                CType(box.Controls.Find("OK_Button", True)(0), Button).PerformClick()
+                                            Else
+                                                messages.Add(box.Text)
+                                                box.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            answer.Start()
+            Dim panel = frm.Controls.Find("pnlLayout", True)(0)
+            Dim menu = Function(strip As String) CType(frm.Controls.Find(strip, True)(0), ToolStrip)
+            menu("ToolStrip2").Items("tsbmenucircle").PerformClick()
+            Dim circle = panel.Controls.OfType(Of ucCircle).Single
+            circle.Tag = "T041XL"
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(circle, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            menu("tsMainMenu").Items("mnuMatrix").PerformClick()
+            Dim made As New WMS_STD_Master_Datalayer.ms_Location
+            made.SearchLocation_Layout(CStr(panel.Controls.OfType(Of ucCircle).Single(Function(c) c IsNot circle).Tag))
+            Assert.Equal({"M-1-1"}, made.GetDataTable.AsEnumerable.Select(Function(r) r("Location_Alias").ToString).ToArray)
+            Assert.Empty(messages)
+        End Using
+    End Sub
+
 End Class

@@ -161,7 +161,7 @@ Partial Public Class frmVRWH_DashBoard
         Try
             Dim Ser As Global.C1.Win.C1Chart.ChartDataSeries = dat.SeriesList.AddNewSeries
             Ser.PointData.Length = 1
-            Ser.PointData(0) = New PointF(1, SliceValue)
+            Ser.PointData(0) = New PointF(1, CSng(CDbl(Percent)))
             Ser.LineStyle.Color = ColorValue
             Ser.Label = Name.ToString()
             Ser.Tag = Name

@@ -515,8 +515,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 For Each dtr As DataRow In dtb_Top4.Rows
                     Text_ProductType = dtr("ProductType_Des").ToString
 
-                    ' Format keeps two decimals for the label. SliceValue then rounds the slice to
-                    ' a whole number, as in the status chart.
+                    ' Format keeps two decimals for the label and the slice.
                     dblValue = Format(CDbl((CDbl(dtr("Percent_All_ProductType").ToString) / Percent_All_ProductType) * 100), "#,##0.##")
 
                     ' Each colour component falls in 1 to 255. Colours are not tied to the product
@@ -546,7 +545,7 @@ Partial Public Class frmVRWH_DashBoard_Print
 
             Dim dts As ChartDataSeries = dat.SeriesList.AddNewSeries
             dts.PointData.Length = 1
-            dts.PointData(0) = New PointF(1, SliceValue)
+            dts.PointData(0) = New PointF(1, CSng(CDbl(Percent)))
             dts.LineStyle.Color = ColorValue
             dts.Label = Name.ToString
             ' Tag holds the product type description next to the legend label.

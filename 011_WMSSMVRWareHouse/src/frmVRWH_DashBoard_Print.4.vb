@@ -125,6 +125,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 frmRack.WhLayoutIndex = objOval.Tag
                 frmRack.WareHouseIndex = cboWareHouse.SelectedValue
                 frmRack.WhRoomIndex = cboRoom.SelectedValue
+                frmRack.ShowDialog()
 
 
             End If

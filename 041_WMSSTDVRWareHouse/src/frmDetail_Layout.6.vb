@@ -33,6 +33,7 @@ Partial Public Class frmDetail_Layout
             Try
                 ' An empty box leaves the column untouched, even when its check box is ticked.
                 If txtMax_Qty.Text <> "" Then
+                    If Not Double.TryParse(txtMax_Qty.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
                     For index = 0 To grdLocationType.Rows.Count - 1
                         grdLocationType.Rows(index).Cells("col_MaxQty").Value = isDoubel(txtMax_Qty.Text.ToString())
                     Next
@@ -47,6 +48,7 @@ Partial Public Class frmDetail_Layout
             index = 0
             Try
                 If txtMax_Volume.Text <> "" Then
+                    If Not Double.TryParse(txtMax_Volume.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
                     For index = 0 To grdLocationType.Rows.Count - 1
                         grdLocationType.Rows(index).Cells("col_MaxVolume").Value = isDoubel(txtMax_Volume.Text.ToString())
                     Next
@@ -61,6 +63,7 @@ Partial Public Class frmDetail_Layout
             index = 0
             Try
                 If txtMax_Weight.Text <> "" Then
+                    If Not Double.TryParse(txtMax_Weight.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
                     For index = 0 To grdLocationType.Rows.Count - 1
                         grdLocationType.Rows(index).Cells("col_MaxWeight").Value = isDoubel(txtMax_Weight.Text.ToString())
                     Next

@@ -472,4 +472,74 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    ''' <summary>The location settings (the rack detail's setting tab and the location and zone screen): a max quantity that is not
+    ''' a number gives one message and leaves every row's maximum as it was.</summary>
+    <Fact>
+    Public Sub MaxQtySetting_NotANumber_ShowsOneMessage_AndLeavesTheRows()
+        For Each rl In {"11", "21"}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, Split, status_id) " &
+                 "VALUES ('T041Z" & rl & "', 'M-" & rl & "', 'T041ZW', 'T041ZR', 'T041ZL', 'T041Z', '" & rl(0) & "', 1, 1, 100, 0, 1, 1, 0)")
+        Next
+        Dim maxima = Function(frm As Form) CType(frm.Controls.Find("grdLocationType", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CDbl(r.Cells("col_MaxQty").Value)).ToArray
+        Using detail As New frmDetail_Layout With {.AppMode = frmDetail_Layout.Mode.Rack, .WhLock = "T041Z", .WhDepth = "1", .WhLayoutIndex = "T041ZL", .WareHouseIndex = "T041ZW", .WhRoomIndex = "T041ZR"}
+            Dim messages = Part015MasterDataTests.ClosingMessages(detail, Sub()
+                detail.Show()
+                CType(detail.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+                CType(detail.Controls.Find("chbMax_Qty", True)(0), CheckBox).Checked = True
+                detail.Controls.Find("txtMax_Qty", True)(0).Text = "abc"
+                GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(detail.Controls.Find("btnOkSetting", True)(0), {EventArgs.Empty})
+            End Sub)
+            Assert.Equal(1, messages.Count)
+            Assert.Equal({100.0, 100.0}, maxima(detail))
+        End Using
+        Using zones As New frmVRSetLocationAndZone With {.WareHouseIndex = "T041ZW", .WhRoom = "T041ZR", .WhLock = "T041Z"}
+            Dim messages = Part015MasterDataTests.ClosingMessages(zones, Sub()
+                zones.Show()
+                zones.Controls.Find("txtMax_Qty", True)(0).Text = "abc"
+                CType(zones.Controls.Find("chbMax_Qty", True)(0), CheckBox).Checked = True
+            End Sub)
+            Assert.Equal(1, messages.Count)
+            Assert.Equal({100.0, 100.0}, maxima(zones))
+        End Using
+    End Sub
+
+    ''' <summary>The dashboard, a room with a circle whose three locations hold stock of two product types (one location and two): the product-type pie
+    ''' gives each type its share as shown on its label, not the share rounded; a double-click on the circle opens its detail.</summary>
+    <Fact>
+    Public Sub Dashboard_ProductTypeSlicesKeepTheirShare_AndACircleOpensItsDetail()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041GW', 0, 'T041 pie', 'T041GW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041GR', 0, 'T041GW', 'G1', 'Room G', 1)")
+        Exec("INSERT INTO ms_Layout (Layout_Index, ControlType, ObjectName, ObjectType, BackColor, BackGroundImageLayout, BackStyle, BorderStyle, BorderWidth, FillColor, FillGradientColor, FillGradientStyle, FillStyle, SelectionColor, " &
+             "SizeWidth, SizeHeight, LocationX, LocationY, status_id, Room_Index, Warehouse_Index) " &
+             "VALUES ('T041GC', 'CIRCLE', 'Pillar', 'Allthing', -1, 0, 1, 0, 1, -16777216, -1, 0, 1, -16776961, 40, 40, 100, 100, 0, 'T041GR', 'T041GW')")
+        Exec("INSERT INTO ms_Product (Product_Index, ProductType_Index, status_id) VALUES ('T041GA', 'T041GTA', 0), ('T041GB', 'T041GTB', 0)")
+        Exec("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Product_Index, status_id) VALUES ('T041GSA', 'T041-GA', 'T041GA', 0), ('T041GSB', 'T041-GB', 'T041GB', 0)")
+        For Each l In {"1A", "2B", "3B"}
+            Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Lock, Row, Depth, Level, Max_Qty, Current_Qty, Action_Id, status_id) " &
+                 "VALUES ('T041GL" & l(0) & "', 'G-" & l(0) & "', 'T041GW', 'T041GR', 'T041GC', 'T041G', '" & l(0) & "', 1, 1, 100, 5, 1, 0)")
+            Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal) VALUES ('T041GB" & l(0) & "', 'T041GL" & l(0) & "', 'T041GS" & l(1) & "', 5)")
+        Next
+        Dim opened As New List(Of String)
+        Using frm As New frmVRWH_DashBoard, closer As New Timer With {.Interval = 1500}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            opened.Add(box.GetType.Name)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            frm.Show()
+            Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+            DirectCast(find("cboWareHouse"), ComboBox).SelectedValue = "T041GW"
+            DirectCast(find("cboRoom"), ComboBox).SelectedValue = "T041GR"
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(find("cboRoom"), {EventArgs.Empty})
+            Dim pie = DirectCast(find("C1Chart_ProductType"), C1.Win.C1Chart.C1Chart).ChartGroups(0).ChartData.SeriesList
+            Assert.Equal({66.67, 33.33}, Enumerable.Range(0, pie.Count).Select(Function(i) Math.Round(CDbl(DirectCast(pie(i).PointData(0), PointF).Y), 2)).ToArray)
+            Assert.Empty(opened)
+            Dim shapes = find("pnlWareHouse").Controls.OfType(Of Microsoft.VisualBasic.PowerPacks.ShapeContainer).Single
+            GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(shapes, {New MouseEventArgs(MouseButtons.Left, 2, 120, 120, 0)})
+        End Using
+        Assert.Equal({"frmDetail_Layout"}, opened)
+    End Sub
+
 End Class

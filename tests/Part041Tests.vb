@@ -39,6 +39,38 @@ Public Class Part041Tests
         Assert.Equal({"T041L3"}, read.GetDataTable.AsEnumerable.Select(Function(r) r("Layout_Index").ToString).ToArray)
     End Sub
 
+    ''' <summary>Saving a room whose layout has no objects left clears it without an error.</summary>
+    <Fact>
+    Public Sub LayoutSave_OfARoomWithNoObjectsLeft_ClearsItWithoutAnError()
+        Dim save As New ms_Layout(ms_Layout.enuOperation_Type.ADDNEW, New List(Of ms_Layout) From {LayoutItem("T041E1", "RECTANGLE", "Rack_horizontal", 0), LayoutItem("T041E2", "CIRCLE", "Allthing", 0)})
+        save.DELETE_LAYOUT("T041R", "T041W")
+        save.SaveData()
+        Dim empty As New ms_Layout(ms_Layout.enuOperation_Type.ADDNEW, New List(Of ms_Layout))
+        empty.DELETE_LAYOUT("T041R", "T041W")
+        Assert.Equal("", empty.SaveData())
+        Dim read As New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
+        read.SelectAllObjectInLayout("T041R", "T041W")
+        Assert.Empty(read.GetDataTable.Rows)
+    End Sub
+
+    ''' <summary>Moving the pointer over and off a stocked free bin releases each picture it replaces.</summary>
+    <Fact>
+    Public Sub Bin2D_PointerOverAndOffAStockedBin_ReleasesThePicturesItReplaces()
+        Using container As New Microsoft.VisualBasic.PowerPacks.ShapeContainer With {.Size = New Size(100, 100)}
+            Dim bin As New ucBin2D(ucBin2D.RType.Type_2D_WithRack, 1, "T041B1", "1", "1", "1", 40) With {.Location = New Point(10, 10), .Parent = container}
+            Dim move = GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim replaced As New List(Of Image)
+            For Each p In {New Point(20, 20), New Point(90, 90), New Point(20, 20), New Point(90, 90)}
+                replaced.Add(bin.BackgroundImage)
+                move.Invoke(container, {New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0)})
+            Next
+            Assert.True(bin.BackgroundImage.Width > 0)
+            For Each img In replaced
+                Assert.Throws(Of ArgumentException)(Function() img.Width)
+            Next
+        End Using
+    End Sub
+
     ''' <summary>The layout screen tells boxes and circles apart by these type names and reads the shape at Shapes(0).</summary>
     <Fact>
     Public Sub BoxAndCircle_AreTheTypesTheLayoutScreenMatches()

@@ -186,6 +186,7 @@ Public Class ucBin
 
     Private Sub Bin_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
+            Dim oldImage As System.Drawing.Image = Me.BackgroundImage
 
             ' Only in-use bins with stock have a roll-over picture. Every other state redraws its
             ' normal image.
@@ -219,6 +220,7 @@ Public Class ucBin
                     Me.BackgroundImage = My.Resources.blocked
 
             End Select
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
 
         Catch ex As Exception
 
@@ -239,6 +241,7 @@ Public Class ucBin
     ''' </summary>
     Private Sub RefreshImage()
         Try
+            Dim oldImage As System.Drawing.Image = Me.BackgroundImage
 
             Select Case CInt(Action_Id)
                 Case 0
@@ -270,6 +273,7 @@ Public Class ucBin
                     Me.BackgroundImage = My.Resources.blocked
 
             End Select
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
         Catch ex As Exception
             Throw ex
         End Try

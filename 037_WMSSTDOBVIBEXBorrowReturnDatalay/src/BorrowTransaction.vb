@@ -593,7 +593,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                     cmd.Parameters.Add("@Reference1", SqlDbType.VarChar, 100).Value = dr.Item("str4").ToString
                     cmd.Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dr.Item("str5").ToString
                     cmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dr.Item("Order_Index").ToString
-                    cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dr.Item("Order_date")).ToString("yyyy/MM/dd")
+                    cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dr.Item("Order_date")), DBNull.Value, CObj(CDate(dr.Item("Order_date")).ToString("yyyy/MM/dd")))
                     cmd.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dr.Item("OrderItem_Index").ToString
                     cmd.Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dr.Item("ProductType_Index").ToString
                     cmd.Parameters.Add("@Location_Alias_To", SqlDbType.VarChar, 50).Value = dr.Item("To_Location_Alias").ToString
@@ -677,7 +677,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                     cmd.Parameters.Add("@Reference1", SqlDbType.VarChar, 100).Value = dr.Item("str4").ToString
                     cmd.Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = dr.Item("str5").ToString
                     cmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = dr.Item("Order_Index").ToString
-                    cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(dr.Item("Order_date")).ToString("yyyy/MM/dd")
+                    cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(dr.Item("Order_date")), DBNull.Value, CObj(CDate(dr.Item("Order_date")).ToString("yyyy/MM/dd")))
                     cmd.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = dr.Item("OrderItem_Index").ToString
                     cmd.Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = dr.Item("ProductType_Index").ToString
                     cmd.Parameters.Add("@Location_Alias_To", SqlDbType.VarChar, 50).Value = dr.Item("To_Location_Alias").ToString
@@ -1457,7 +1457,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         cmd.Parameters.Add("@Reference1", SqlDbType.VarChar, 100).Value = r("str4").ToString
                         cmd.Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = r("str5").ToString
                         cmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = r("Order_Index").ToString
-                        cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(r("Order_date")).ToString("yyyy/MM/dd")
+                        cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(r("Order_date")), DBNull.Value, CObj(CDate(r("Order_date")).ToString("yyyy/MM/dd")))
                         cmd.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = r("OrderItem_Index").ToString
                         cmd.Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = r("ProductType_Index").ToString
                         cmd.Parameters.Add("@Location_Alias_To", SqlDbType.VarChar, 50).Value = r("To_Location_Alias").ToString
@@ -1542,7 +1542,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         cmd.Parameters.Add("@Reference1", SqlDbType.VarChar, 100).Value = r("str4").ToString
                         cmd.Parameters.Add("@Reference2", SqlDbType.VarChar, 100).Value = r("str5").ToString
                         cmd.Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = r("Order_Index").ToString
-                        cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = CDate(r("Order_date")).ToString("yyyy/MM/dd")
+                        cmd.Parameters.Add("@Order_date", SqlDbType.SmallDateTime, 4).Value = If(IsDBNull(r("Order_date")), DBNull.Value, CObj(CDate(r("Order_date")).ToString("yyyy/MM/dd")))
                         cmd.Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = r("OrderItem_Index").ToString
                         cmd.Parameters.Add("@ProductType_Index", SqlDbType.VarChar, 13).Value = r("ProductType_Index").ToString
                         cmd.Parameters.Add("@Location_Alias_To", SqlDbType.VarChar, 50).Value = r("To_Location_Alias").ToString

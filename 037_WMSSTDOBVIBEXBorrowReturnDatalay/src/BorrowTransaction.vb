@@ -623,9 +623,9 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                     volume_ItemStatus_bal = objCalBal.getVolume_ItemStatus_Bal(Connection, trans, Customer_Index, Sku_Index, PLot, New_ItemStatus_Index)
 
                     '''cal from Transaction--------------
-                    Qty_sku_location_bal = objCalBal.getQty_Sku_Location_Bal(Connection, trans, Customer_Index, Sku_Index, From_Location_Index)
-                    Qty_PLot_location_bal = objCalBal.getQty_PLot_Location_Bal(Connection, trans, Customer_Index, Sku_Index, PLot, From_Location_Index)
-                    Qty_ItemStatus_location_bal = objCalBal.getQty_ItemStatus_Location_Bal(Connection, trans, Customer_Index, Sku_Index, PLot, Old_ItemStatus_Index, From_Location_Index)
+                    Qty_sku_location_bal = objCalBal.getQty_Sku_Location_Bal(Connection, trans, Customer_Index, Sku_Index, To_Location_Index)
+                    Qty_PLot_location_bal = objCalBal.getQty_PLot_Location_Bal(Connection, trans, Customer_Index, Sku_Index, PLot, To_Location_Index)
+                    Qty_ItemStatus_location_bal = objCalBal.getQty_ItemStatus_Location_Bal(Connection, trans, Customer_Index, Sku_Index, PLot, New_ItemStatus_Index, To_Location_Index)
 
                     objCalBal = Nothing
 

@@ -318,7 +318,7 @@ Partial Public Class frmDetail_Layout
                     Bin.Location_Index = dr2d("Location_Index")
                     Bin.Location_Alias = dr2d("Location_Alias")
                     Bin.Action_Id = dr2d("Action_Id")
-                    If Integer.Parse(dr2d("Current_Qty")) > 0 Then
+                    If CDbl(dr2d("Current_Qty")) > 0 Then
                         Bin.IsEmpty = False
                     End If
                     Me.ShapeContainer.Shapes.AddRange(New PowerPacks.Shape() {Me.Bin})

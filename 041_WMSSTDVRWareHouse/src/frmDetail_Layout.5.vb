@@ -72,9 +72,8 @@ Partial Public Class frmDetail_Layout
                         Me.Bin.Location_Alias = row("Location_Alias")
 
                         Me.Bin.Action_Id = row("Action_Id")
-                        ' Current_Qty must parse as a whole number here. IsEmpty is only ever set
-                        ' to False, so a zero-quantity bin keeps whatever value ucBin starts with.
-                        If (Int32.Parse(row("Current_Qty")) > 0) Then
+                        ' IsEmpty is only ever set to False, so a zero-quantity bin keeps whatever value ucBin starts with.
+                        If (CDbl(row("Current_Qty")) > 0) Then
 
                             Me.Bin.IsEmpty = False
                         End If

@@ -359,7 +359,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 _DEFAULT_LAYOUT_BG_IMAGE = dt.Rows(0).Item("Config_Value").ToString
 
             Else
-                _DEFAULT_LAYOUT_BG_IMAGE = System.Windows.Forms.Application.StartupPath
+                _DEFAULT_LAYOUT_BG_IMAGE = System.Windows.Forms.Application.StartupPath & System.IO.Path.DirectorySeparatorChar
 
             End If
 

@@ -574,4 +574,52 @@ Public Class Part041Tests
         Assert.Equal({"frmDetail_Layout"}, opened)
     End Sub
 
+    ''' <summary>
+    ''' The put-away location picker (job order's location button): the search with the customer picked in the filter
+    ''' finds the rack holding that customer's stock (the condition it runs per rack), and two floor areas whose X and Y
+    ''' run together alike (1,230 and 12,30) each show their own status letter. No message shows.
+    ''' </summary>
+    <Fact>
+    Public Sub PutAwayPicker_CustomerSearchFindsItsRack_AndEachFloorAreaShowsItsOwnLetter()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041UW', 0, 'T041 put-away', 'T041UW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041UR', 0, 'T041UW', 'U1', 'Room U', 1)")
+        Exec("INSERT INTO ms_Customer (Customer_Index, Customer_Id, Customer_Name, status_id) VALUES ('T041UC', 'T041-CU', 'Put-away customer', 0)")
+        For Each l In {"T041UL Rack_horizontal 40 100", "T041UF1 Floor_load 1 230", "T041UF2 Floor_load 12 30"}.Select(Function(t) t.Split(" "c))
+            Exec("INSERT INTO ms_Layout (Layout_Index, ControlType, ObjectType, LocationX, LocationY, ObjectName, BackColor, BackGroundImageLayout, BackStyle, BorderColor, BorderStyle, BorderWidth, " &
+                 "CornerRadius, FillColor, FillGradientColor, FillGradientStyle, FillStyle, SelectionColor, SizeWidth, SizeHeight, status_id, Room_Index, Warehouse_Index) " &
+                 "VALUES ('" & l(0) & "', 'RECTANGLE', '" & l(1) & "', " & l(2) & ", " & l(3) & ", 'Area', -1, 3, 1, -16777216, 0, 1, 0, -1, -1, 0, 0, -1, 10, 10, 0, 'T041UR', 'T041UW')")
+        Next
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Layout_Index, Max_Qty, Current_Qty, Action_Id, status_id) VALUES " &
+             "('T041UL', 'U-01', 'T041UW', 'T041UR', 'T041UL', 100, 10, 1, 0), ('T041UF1', 'U-F1', 'T041UW', 'T041UR', 'T041UF1', 100, 0, 2, 0), ('T041UF2', 'U-F2', 'T041UW', 'T041UR', 'T041UF2', 100, 0, 3, 0)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Sku_Index, Qty_Bal, Customer_Index) VALUES ('T041UB', 'T041UL', 'T041US', 10, 'T041UC')")
+        Dim messages As New List(Of String)
+        Using frm As New frmVRWH_PutAway, picker As New Timer With {.Interval = 300}
+            AddHandler picker.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            If TypeOf box Is WMS_STD_Master.frmCustmer_Popup Then
+                                                Dim list = CType(box.Controls.Find("grdPopupList", True)(0), DataGridView)
+                                                list.CurrentCell = list.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Customer_Id").Value) = "T041-CU").Cells("Customer_Id")
+                                                CType(box.Controls.Find("btn_select", True)(0), Button).PerformClick()
+                                            Else
+                                                messages.Add(box.Text)
+                                                box.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            picker.Start()
+            frm.Show()
+            messages.Clear()
+            Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+            CType(find("cboWareHouse"), ComboBox).SelectedValue = "T041UW"
+            Assert.Equal({"B", "R"}, find("ShapeContainer1").Controls.OfType(Of Label).Select(Function(b) b.Text).OrderBy(Function(t) t).ToArray)
+            CType(find("chkCustomer"), CheckBox).Checked = True
+            CType(find("btnCustomer"), Button).PerformClick()
+            CType(find("btnSearch"), Button).PerformClick()
+            Dim rack As New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
+            rack.SelechDataLayout_ByCondition(" and Layout_Index ='T041UL'" & frm.SetCondition_forSearch())
+            Assert.Equal({"U-01"}, rack.GetDataTable.AsEnumerable.Select(Function(r) r("Location_Alias").ToString).ToArray)
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
 End Class

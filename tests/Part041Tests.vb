@@ -622,4 +622,19 @@ Public Class Part041Tests
         Assert.Empty(messages)
     End Sub
 
+    ''' <summary>The layout view opens, and choosing a warehouse that has no rooms yet leaves the room list empty, with no error.</summary>
+    <Fact>
+    Public Sub LayoutView_AWarehouseWithoutRooms_ShowsNoError()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041VW', 0, 'T041 no rooms', 'T041VW')")
+        Dim messages As List(Of String)
+        Using frm As New frmVR_WareHouse
+            messages = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                frm.Show()
+                CType(frm.Controls.Find("cboWareHouse", True)(0), ComboBox).SelectedValue = "T041VW"
+                Assert.Equal(0, CType(frm.Controls.Find("cboRoom", True)(0), ComboBox).Items.Count)
+            End Sub)
+        End Using
+        Assert.Empty(messages)
+    End Sub
+
 End Class

@@ -38,11 +38,11 @@ Public Class Part037Tests
         Assert.Equal("8", Scalar("SELECT SUM(Total_Qty) FROM tb_BorrowLocation WHERE Borrow_Index = '" & index & "'"))
     End Sub
 
-    ''' <summary>The borrow screen's Confirm, then its Cancel, on a line of a whole balance of 5 (weight 10, volume 2).</summary>
-    <Fact>
-    Public Sub BorrowConfirmAndCancel_BookTheWeightAndVolumeComingInAndTheirReversal()
-        Dim no = NewIndex(), balance = NewIndex(), order = NewIndex()
-        Scalar("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & order & "', '2024-02-01', '0010000000001', 2)")
+    ''' <summary>The borrow screen's Confirm, then its Cancel, on a line of a whole balance of 5 (weight 10, volume 2); withOrder: the balance carries a receive order.</summary>
+    <Theory, InlineData(True), InlineData(False)>
+    Public Sub BorrowConfirmAndCancel_BookTheWeightAndVolumeComingInAndTheirReversal(withOrder As Boolean)
+        Dim no = NewIndex(), balance = NewIndex(), order = If(withOrder, NewIndex(), "")
+        If withOrder Then Scalar("INSERT INTO tb_Order (Order_Index, Order_Date, Customer_Index, Status) VALUES ('" & order & "', '2024-02-01', '0010000000001', 2)")
         Scalar("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Tag_No, ItemStatus_Index, Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, " &
                " OrderItem_Price_Bal, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio) VALUES ('" & balance & "', '" & order & "', 'LOC-FROM', '0010000000007', 'TAG-" & balance & "', '0010000000001', 5, 5, 10, 2, 5, 0, 5, 10, 2, 5, 0, 1)")
         Dim item = Line(NewIndex(), 5)
@@ -101,25 +101,19 @@ Public Class Part037Tests
         Assert.Equal(CInt(no.Substring(6)) + 1, CInt(Scalar("SELECT Borrow_No FROM tb_Borrow WHERE Borrow_Index = '" & second & "'").Substring(6)))
         Assert.Equal("0", Scalar("SELECT Return_Qty FROM tb_BorrowLocation WHERE BorrowLocation_Index = '" & lineIndex & "'"))
     End Sub
-    Private Shared Sub Execute(sql As String)
-        Dim db As New DBType_SQLServer
-        db.SetSQLString = sql
-        db.SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery
-        db.EXEC_Command()
-    End Sub
 
     ''' <summary>A saved return (its index) of a whole borrowed balance of 5 (in balance) from LOC-BORROW back to LOC-BACK;
     ''' withOrder: the balance and the line carry a receive order of the customer, else none.</summary>
     Private Shared Function SavedReturn(ByRef balance As String, withOrder As Boolean) As String
         Dim customer = NewIndex(), doc = NewIndex(), order = If(withOrder, NewIndex(), "")
         balance = NewIndex()
-        If withOrder Then Execute("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & order & "', 'RC" & order & "', '2024-02-01', '" & customer & "', 2)")
-        Execute("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Customer_Index, Package_Index, Item_Package_Index, Tag_No, Lot_No, PLot, ItemStatus_Index, " &
+        If withOrder Then Scalar("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index, Status) VALUES ('" & order & "', 'RC" & order & "', '2024-02-01', '" & customer & "', 2)")
+        Scalar("INSERT INTO tb_LocationBalance (LocationBalance_Index, Order_Index, Location_Index, Sku_Index, Customer_Index, Package_Index, Item_Package_Index, Tag_No, Lot_No, PLot, ItemStatus_Index, " &
                 " Qty_Recieve_Package, Qty_Bal, Weight_Bal, Volume_Bal, Qty_Item_Bal, OrderItem_Price_Bal, ReserveQty, ReserveWeight, ReserveVolume, ReserveQty_Item, ReserveOrderItem_Price, Ratio, Mfg_Date, Exp_Date) " &
                 " VALUES ('" & balance & "', '" & order & "', 'LOC-BORROW', '0010000000007', '" & customer & "', '0010000000002', '0010000000002', 'TAG-" & balance & "', 'L1', 'P1', '0010000000001', " &
                 " 5, 5, 10, 0, 5, 0, 5, 10, 0, 5, 0, 1, '2024-01-01', '2025-01-01')")
-        Execute("INSERT INTO tb_BorrowReturn (BorrowReturn_Index, BorrowReturn_No, BorrowReturn_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & doc & "', 'RN" & doc & "', '2024-03-10', '" & customer & "', '0010000000050', 1)")
-        Execute("INSERT INTO tb_BorrowReturnLocation (BorrowReturnLocation_Index, BorrowReturn_Index, BorrowLocation_Index, Sku_Index, Order_Index, Lot_No, Plot, Old_ItemStatus_Index, New_ItemStatus_Index, Tag_No, " &
+        Scalar("INSERT INTO tb_BorrowReturn (BorrowReturn_Index, BorrowReturn_No, BorrowReturn_Date, Customer_Index, DocumentType_Index, Status) VALUES ('" & doc & "', 'RN" & doc & "', '2024-03-10', '" & customer & "', '0010000000050', 1)")
+        Scalar("INSERT INTO tb_BorrowReturnLocation (BorrowReturnLocation_Index, BorrowReturn_Index, BorrowLocation_Index, Sku_Index, Order_Index, Lot_No, Plot, Old_ItemStatus_Index, New_ItemStatus_Index, Tag_No, " &
                 " Total_Qty, Weight, Volume, Item_Qty, Price, From_Location_Index, To_Location_Index, From_LocationBalance_Index, Package_Index, Item_Package_Index, Status) " &
                 " VALUES ('" & NewIndex() & "', '" & doc & "', '" & NewIndex() & "', '0010000000007', '" & order & "', 'L1', 'P1', '0010000000001', '0010000000001', 'TAG-" & balance & "', " &
                 " 5, 10, 0, 5, 0, 'LOC-BORROW', 'LOC-BACK', '" & balance & "', '0010000000002', '0010000000002', 1)")
@@ -133,6 +127,7 @@ Public Class Part037Tests
 
         Assert.Equal(doc, New BorrowReturnTransaction().ConfirmBorrowRetrun_Transaction(doc))
         Assert.Equal("2", Scalar("SELECT Status FROM tb_BorrowReturn WHERE BorrowReturn_Index = '" & doc & "'"))
+        Assert.Equal({"10", "10"}, {Scalar("SELECT Weight_Out FROM tb_Transaction WHERE Tag_No = 'TAG-" & balance & "' AND Qty_out > 0"), Scalar("SELECT Weight_In FROM tb_Transaction WHERE Tag_No = 'TAG-" & balance & "' AND Qty_In > 0")})
         Assert.Equal("LOC-BACK", Scalar("SELECT Location_Index FROM tb_LocationBalance WHERE LocationBalance_Index = '" & balance & "'"))
     End Sub
 
@@ -151,14 +146,14 @@ Public Class Part037Tests
     <Fact>
     Public Sub CancelCheck_ListsEachPickingAndTransferOfTheReturnedStockOnItsOwnLine()
         Dim doc = NewIndex(), balance = NewIndex()
-        Execute("INSERT INTO tb_BorrowReturnLocation (BorrowReturnLocation_Index, BorrowReturn_Index, To_LocationBalance_Index, Total_Qty) VALUES ('" & NewIndex() & "', '" & doc & "', '" & balance & "', 5)")
+        Scalar("INSERT INTO tb_BorrowReturnLocation (BorrowReturnLocation_Index, BorrowReturn_Index, To_LocationBalance_Index, Total_Qty) VALUES ('" & NewIndex() & "', '" & doc & "', '" & balance & "', 5)")
         Dim names As New List(Of String)
         For n = 1 To 2
             Dim wd = NewIndex(), tr = NewIndex()
-            Execute("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('" & wd & "', 'WD" & wd & "', 1)")
-            Execute("INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, LocationBalance_Index) VALUES ('" & NewIndex() & "', '" & wd & "', '" & balance & "')")
-            Execute("INSERT INTO tb_TransferStatus (TransferStatus_Index, TransferStatus_No, Status) VALUES ('" & tr & "', 'TS" & tr & "', 1)")
-            Execute("INSERT INTO tb_TransferStatusLocation (TransferStatusLocation_Index, TransferStatus_Index, From_LocationBalance_Index) VALUES ('" & NewIndex() & "', '" & tr & "', '" & balance & "')")
+            Scalar("INSERT INTO tb_Withdraw (Withdraw_Index, Withdraw_No, Status) VALUES ('" & wd & "', 'WD" & wd & "', 1)")
+            Scalar("INSERT INTO tb_WithdrawItemLocation (WithdrawItemLocation_Index, Withdraw_Index, LocationBalance_Index) VALUES ('" & NewIndex() & "', '" & wd & "', '" & balance & "')")
+            Scalar("INSERT INTO tb_TransferStatus (TransferStatus_Index, TransferStatus_No, Status) VALUES ('" & tr & "', 'TS" & tr & "', 1)")
+            Scalar("INSERT INTO tb_TransferStatusLocation (TransferStatusLocation_Index, TransferStatus_Index, From_LocationBalance_Index) VALUES ('" & NewIndex() & "', '" & tr & "', '" & balance & "')")
             names.AddRange({"WD" & wd, "TS" & tr})
         Next
 

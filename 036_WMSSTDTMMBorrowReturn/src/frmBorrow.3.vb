@@ -61,9 +61,9 @@ Partial Public Class frmBorrow
                     .To_LocationBalance_Index = grdBorrowLocation.Rows(x).Cells("Col_LocationBalance_Index").Value
                     .From_LocationBalance_Index = grdBorrowLocation.Rows(x).Cells("Col_LocationBalance_Index").Value
                     .Sku_Index = grdBorrowLocation.Rows(x).Cells("Col_SKU_Index").Value
-                    .Order_Index = grdBorrowLocation.Rows(x).Cells("Col_Order_Index").Value
+                    .Order_Index = grdBorrowLocation.Rows(x).Cells("Col_Order_Index").Value.ToString
 
-                    .OrderItem_Index = grdBorrowLocation.Rows(x).Cells("Col_OrderItem_Index").Value
+                    .OrderItem_Index = grdBorrowLocation.Rows(x).Cells("Col_OrderItem_Index").Value.ToString
 
                     .Old_ItemStatus_Index = grdBorrowLocation.Rows(x).Cells("Col_ItemStatus_Index").Value
 

@@ -389,10 +389,8 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                                                 IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
 
                             ' The QR image is stored as bytes in the Barcode column, which the report
-                            ' prints. A failed encoding, already shown, stops the print.
-                            Dim _barcode As Byte() = GenQRCodeToByte(strdata)
-                            If _barcode Is Nothing Then Exit Sub
-                            dsBarcode.Tables(0).Rows(i).Item("Barcode") = _barcode
+                            ' prints. A failed encoding stops the print.
+                            dsBarcode.Tables(0).Rows(i).Item("Barcode") = GenQRCodeToByte(strdata)
 
                             ' Rows at or under 170 kg attach to lst(0), the 200 pallet reservation;
                             ' heavier rows attach to lst(1), the 400 one. This shares the 170 kg limit

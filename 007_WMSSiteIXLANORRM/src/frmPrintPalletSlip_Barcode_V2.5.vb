@@ -91,9 +91,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                             Dim pStr As String = _str & Guid.NewGuid().ToString.Replace("-", "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
 
                             strItem = pStr
-                            Dim _barcode As Byte() = GenQRCodeToByte(strItem)
-                            If _barcode Is Nothing Then Exit Sub
-                            dr.Item("Barcode") = _barcode
+                            dr.Item("Barcode") = GenQRCodeToByte(strItem)
                             dr.Item("Package_Name") = _PackageName
                             dr.Item("Total_Weight") = _WeightAll
 
@@ -129,9 +127,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                             Dim pStr As String = _str & Format(CDbl(txtWeightBox.Text.Trim) & "|" & Format(dtpMfgDate.Value, "dd/MM/yyyy") & "|" & Format(dtpExpDate.Value, "dd/MM/yyyy") & "|" & Guid.NewGuid().ToString.Replace("-", ""), "") & "|" & IIf(chkMfgDate.Checked = True, 1, 0) & "|" & IIf(chkExpDate.Checked = True, 1, 0)
 
                             strItem = pStr
-                            Dim _barcode As Byte() = GenQRCodeToByte(strItem)
-                            If _barcode Is Nothing Then Exit Sub
-                            dr.Item("Barcode") = _barcode
+                            dr.Item("Barcode") = GenQRCodeToByte(strItem)
                             dr.Item("Package_Name") = _PackageName
                             dr.Item("Total_Weight") = CDbl(txtWeightBox.Text.Trim)
                             dt.Rows.Add(dr)
@@ -162,7 +158,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
     End Sub
 
     ''' <summary>
-    ''' Returns Nothing after showing the error. The caller then stops without printing.
+    ''' A failure is passed to the caller, which shows the message and prints nothing.
     ''' </summary>
     Private Function GenQRCodeToByte(ByVal pText As String) As Byte()
         Try
@@ -182,8 +178,7 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
             img.Dispose()
             Return ImageSave
         Catch ex As Exception
-            W_MSG_Error(ex.Message)
-            Return Nothing
+            Throw
         End Try
 
     End Function

@@ -353,13 +353,13 @@ Public Class frmExcel_Calc_Location_By_Customer
 
     Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
         Try
-            Using fcp As New WMS_STD_Master.frmCustmer_Popup
-                fcp.ShowDialog()
-                If fcp.Customer_Index <> Nothing Then
-                    txtCustomer.Tag = fcp.Customer_Index
-                    txtCustomer.Text = fcp.customerName
-                End If
-            End Using
+            Dim fcp As New WMS_STD_Master.frmCustmer_Popup
+            fcp.ShowDialog()
+            If fcp.Customer_Index <> Nothing Then
+                txtCustomer.Tag = fcp.Customer_Index
+                txtCustomer.Text = fcp.customerName
+            End If
+            fcp.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -163,7 +163,7 @@ Public Class frmExcel_Calc_Location_By_Customer
     ''' Converts a 1-based index to an Excel column letter: 1 gives A, 26 gives Z, 27 gives AA, 28
     ''' gives AB. Zero or a negative index gives an empty string.
     ''' </summary>
-    Private Function ColumnIndexToColumnLetter(ByVal colIndex As Integer) As String
+    Friend Shared Function ColumnIndexToColumnLetter(ByVal colIndex As Integer) As String
         Dim div As Integer = colIndex
         Dim colLetter As String = String.Empty
         Dim modnum As Integer

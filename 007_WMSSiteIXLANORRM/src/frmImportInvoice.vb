@@ -128,7 +128,7 @@ Public Class frmImportInvoice
             c_chr = "A"
             Dim c_Acsi As Integer = 65
             For r_Excel = 0 To (grdExport.ColumnCount - 1)
-                c_chr = ColumnLetter(c_Acsi - 64)
+                c_chr = frmExcel_Calc_Location_By_Customer.ColumnIndexToColumnLetter(c_Acsi - 64)
                 If grdExport.Columns(r_Excel).Visible = False Then
                     '--Do Notthing
                 Else
@@ -156,7 +156,7 @@ Public Class frmImportInvoice
                 c_Acsi = 65
                 r_Excel = 0
                 For r_Excel = 0 To (grdExport.ColumnCount - 1)
-                    c_chr = ColumnLetter(c_Acsi - 64)
+                    c_chr = frmExcel_Calc_Location_By_Customer.ColumnIndexToColumnLetter(c_Acsi - 64)
                     If grdExport.Columns(r_Excel).Visible = False Then
                         '--Do Notthing
                     Else
@@ -191,13 +191,4 @@ Public Class frmImportInvoice
             Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub
-
-    Private Function ColumnLetter(ByVal n As Integer) As String
-        Dim s As String = ""
-        Do While n > 0
-            s = Chr(65 + ((n - 1) Mod 26)) & s
-            n = (n - 1) \ 26
-        Loop
-        Return s
-    End Function
 End Class

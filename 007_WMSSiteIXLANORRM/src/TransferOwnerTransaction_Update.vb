@@ -189,8 +189,6 @@ Partial Public Class TransferOwnerTransaction_Update
                         ' takes the split path.
                         If Total_Qty = CDbl(l_drLB("Qty_Bal").ToString) Then
                             'UpDate เปลี่ยนสถานะ
-                            lstr_LocationBalance_Index = str_LocationBalance_Index
-                            lstr_Tag_No = Tag_No
 
 
                             l_strSQL = "  UPDATE tb_LocationBalance    "

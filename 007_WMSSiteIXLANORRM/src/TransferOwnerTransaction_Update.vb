@@ -970,7 +970,6 @@ Partial Public Class TransferOwnerTransaction_Update
             ' The connection is closed on every path, including after commit and after rollback.
             Call disconnectDB()
         End Try
-        Return ""
     End Function
 
 End Class

@@ -335,13 +335,13 @@ Partial Public Class frmInvoice
         End If
 
         Begindate = Format(dtpBegindate.Value, "yyyy/MM/dd").ToString()
-        Enddate = Format(dtpEndDate.Value, "yyyy/MM/dd").ToString()
+        Enddate = Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString()
 
         ' Different dates select withdrawals from 00:00:00 on the begin date to the end of the
         ' end date. When the two pickers show the same text, the condition matches year, month and
         ' day of the begin date instead.
         If Not dtpBegindate.Text.Trim() = dtpEndDate.Text.Trim() Then
-            condition = "   VIEW_ChargeStorageLoad.Withdraw_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageLoad.Withdraw_Date < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString() & " 00:00:00'"
+            condition = "   VIEW_ChargeStorageLoad.Withdraw_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageLoad.Withdraw_Date < '" & Enddate & " 00:00:00'"
         Else
             condition = "  DatePart(yyyy,VIEW_ChargeStorageLoad.Withdraw_Date)=" & YearFrom & "  AND  DatePart(MM,VIEW_ChargeStorageLoad.Withdraw_Date)=" & MonthFrom & "  AND  DatePart(dd,VIEW_ChargeStorageLoad.Withdraw_Date)=" & DateFrom & "  "
         End If
@@ -425,11 +425,11 @@ Partial Public Class frmInvoice
         End If
 
         Begindate = Format(dtpBegindate.Value, "yyyy/MM/dd").ToString()
-        Enddate = Format(dtpEndDate.Value, "yyyy/MM/dd").ToString()
+        Enddate = Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString()
 
         ' Same two date forms as for the load charge, applied to Order_Date.
         If Not dtpBegindate.Text.Trim() = dtpEndDate.Text.Trim() Then
-            condition = "   VIEW_ChargeStorageUnLoad.Order_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageUnLoad.Order_Date < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy/MM/dd").ToString() & " 00:00:00'"
+            condition = "   VIEW_ChargeStorageUnLoad.Order_Date >= '" & Begindate & " 00:00:00 ' and VIEW_ChargeStorageUnLoad.Order_Date < '" & Enddate & " 00:00:00'"
         Else
             condition = "  DatePart(yyyy,VIEW_ChargeStorageUnLoad.Order_Date)=" & YearFrom & "  AND  DatePart(MM,VIEW_ChargeStorageUnLoad.Order_Date)=" & MonthFrom & "  AND  DatePart(dd,VIEW_ChargeStorageUnLoad.Order_Date)=" & DateFrom & "  "
         End If

@@ -180,14 +180,12 @@ Public Class frmInvoice_AdjustOtherChargeItem
             _dtReturnData = _dtDataSource.Clone
             _UnitCharge_Movement_Index = CStr(cboUnitStorageCharge.SelectedValue)
 
-            Dim count As Integer = 0
             For Each dr As DataRow In _drArrReturnData
                 ' Matches the table row bound to the grid's current row, so the grid may be sorted
                 ' in any order. Only that one row is copied.
                 If dr Is CType(grdServiceCharge.CurrentRow.DataBoundItem, DataRowView).Row Then
                     _dtReturnData.Rows.Add(dr.ItemArray)
                 End If
-                count = count + 1
             Next
 
             Select Case objStatus

@@ -1699,10 +1699,6 @@ Public Class MemoTransaction
                         pRateService = drService("rate")
                         pMinimum = drService("Minimumrate")
                         pServiceCharge_Value = pRateService
-                        If pServiceCharge_Value < pMinimum Then
-                        Else
-                            pServiceCharge_Value = pRateService
-                        End If
 
                         drDataMemoItemRef("Charge_Value") = 1
                         drService("DocumentRef") = dtOrder.Rows(0)("ref_no")

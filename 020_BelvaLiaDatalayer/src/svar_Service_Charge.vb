@@ -317,15 +317,9 @@ Public Class svar_Service_Charge
         Dim strSQL As String = ""
         Dim strSQL_Search As String = ""
         Try
-            If ColumnName = "" Then
-                strSQL = "SELECT     *  " & _
-               "  FROM       svar_Service_Charge where ServiceCharge_Index ='" & Replace(_Index, "'", "''") & "' And Status_id <> -1"
-                strSQL_Search = pFilterValue
-            Else
-                strSQL = "SELECT     *  " & _
-               "  FROM       svar_Service_Charge where ServiceCharge_Index ='" & Replace(_Index, "'", "''") & "' And Status_id <> -1"
-                strSQL_Search = pFilterValue
-            End If
+            strSQL = "SELECT     *  " & _
+           "  FROM       svar_Service_Charge where ServiceCharge_Index ='" & Replace(_Index, "'", "''") & "' And Status_id <> -1"
+            strSQL_Search = pFilterValue
             SetSQLString = strSQL & strSQL_Search
 
             connectDB()
@@ -396,15 +390,9 @@ Public Class svar_Service_Charge
         Dim strSQL_Search As String = ""
         Dim strOrderBy As String = ""
         Try
-            If ColumnName = "" Then
-                strSQL = " SELECT     *  " & _
-               "  FROM       svar_Service_Charge  where status_id <> -1 "
-                strSQL_Search = pFilterValue
-            Else
-                strSQL = " SELECT     *  " & _
-               "  FROM       svar_Service_Charge  where status_id <> -1 "
-                strSQL_Search = pFilterValue
-            End If
+            strSQL = " SELECT     *  " & _
+           "  FROM       svar_Service_Charge  where status_id <> -1 "
+            strSQL_Search = pFilterValue
 
             If pFilterValue = "" Then
                 strOrderBy = " Order by Description"

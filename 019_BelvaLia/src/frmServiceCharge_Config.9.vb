@@ -70,12 +70,12 @@ Partial Public Class frmServiceCharge_Config
             ' With the setting on, a cancelled or wrong password leaves before any confirm prompt
             ' or deletion.
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
-                Using objenterpass As New WMS_STD_Master.PopupEnterPassword
-                    objenterpass.ShowDialog()
-                    If objenterpass.passwordistrue = False Then
-                        Exit Sub
-                    End If
-                End Using
+                Dim objenterpass As New WMS_STD_Master.PopupEnterPassword
+                objenterpass.ShowDialog()
+                objenterpass.Dispose()
+                If objenterpass.passwordistrue = False Then
+                    Exit Sub
+                End If
             End If
             If grdServiceCharge.Rows.Count > 0 Then
                 If W_Language.W_MSG_Confirm_ByIndex(5) = System.Windows.Forms.DialogResult.No Then Exit Sub
@@ -110,12 +110,12 @@ Partial Public Class frmServiceCharge_Config
     Private Sub btnEditStorageCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditStorageCharge.Click
         Try
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
-                Using objenterpass As New WMS_STD_Master.PopupEnterPassword
-                    objenterpass.ShowDialog()
-                    If objenterpass.passwordistrue = False Then
-                        Exit Sub
-                    End If
-                End Using
+                Dim objenterpass As New WMS_STD_Master.PopupEnterPassword
+                objenterpass.ShowDialog()
+                objenterpass.Dispose()
+                If objenterpass.passwordistrue = False Then
+                    Exit Sub
+                End If
             End If
             ' Editing only unlocks the save button and unit box. Nothing is written until save.
             btnSaveStorageCharge.Enabled = True
@@ -127,12 +127,12 @@ Partial Public Class frmServiceCharge_Config
     Private Sub btnEditHandling_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditHandling.Click
         Try
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
-                Using objenterpass As New WMS_STD_Master.PopupEnterPassword
-                    objenterpass.ShowDialog()
-                    If objenterpass.passwordistrue = False Then
-                        Exit Sub
-                    End If
-                End Using
+                Dim objenterpass As New WMS_STD_Master.PopupEnterPassword
+                objenterpass.ShowDialog()
+                objenterpass.Dispose()
+                If objenterpass.passwordistrue = False Then
+                    Exit Sub
+                End If
             End If
             ' Only unlocks saving. The handling grid itself is not changed here.
             btnSaveHandling.Enabled = True
@@ -171,12 +171,12 @@ Partial Public Class frmServiceCharge_Config
     Private Sub btnDeleteStorageCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteStorageCharge.Click
         Try
             If objConfig_Invoice.USE_SERVICECHARGE_PASSWORD_CONFIRM = True Then
-                Using objenterpass As New WMS_STD_Master.PopupEnterPassword
-                    objenterpass.ShowDialog()
-                    If objenterpass.passwordistrue = False Then
-                        Exit Sub
-                    End If
-                End Using
+                Dim objenterpass As New WMS_STD_Master.PopupEnterPassword
+                objenterpass.ShowDialog()
+                objenterpass.Dispose()
+                If objenterpass.passwordistrue = False Then
+                    Exit Sub
+                End If
             End If
             ' In fee mode single rows cannot be deleted. The message tells the user to clear the
             ' list instead.

@@ -322,7 +322,6 @@ Public Class ms_LocationServiceCharge
     End Sub
     Public Sub Update()
         Dim strSQL As String = " "
-        Dim dbAutonumber As New WMS_STD_Formula.Sy_AutoNumber
         Try
             strSQL = " UPDATE ms_LocationServiceCharge SET ServiceCharge_Index=@ServiceCharge_Index,Location_Index=@Location_Index,Customer_Index=@Customer_Index,Str1=@Str1,Str2=@Str2,Str3=@Str3,Str4=@Str4,Str5=@Str5,Flo1=@Flo1,Flo2=@Flo2,Flo3=@Flo3,Flo4=@Flo4,Flo5=@Flo5  " & _
                      "     WHERE LocationServiceCharge_Index=@LocationServiceCharge_Index"
@@ -343,9 +342,6 @@ Public Class ms_LocationServiceCharge
                 .Add(New SqlParameter("@Flo3", SqlDbType.Float, 15)).Value = _Flo3
                 .Add(New SqlParameter("@Flo4", SqlDbType.Float, 15)).Value = _Flo4
                 .Add(New SqlParameter("@Flo5", SqlDbType.Float, 15)).Value = _Flo5
-                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = WMS_STD_Formula.W_Module.WV_UserName
-                .Add(New SqlParameter("@add_branch", SqlDbType.Int, 10)).Value = WMS_STD_Formula.W_Module.WV_Branch_ID
-                .Add(New SqlParameter("@Status_Id", SqlDbType.Int, 10)).Value = 0
             End With
 
             SetSQLString = strSQL

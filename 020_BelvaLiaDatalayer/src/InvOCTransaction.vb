@@ -575,7 +575,6 @@ Public Class InvOCTransaction
     ''' do not cause a failure.
     ''' </summary>
     Private Function UpdateData() As String
-        Dim strSql As New StringBuilder
         Dim mySQLServerTransaction As SqlTransaction
         connectDB()
         mySQLServerTransaction = Connection.BeginTransaction

@@ -336,12 +336,11 @@ Partial Public Class frmInvoice
                     Else
                         Dim formpass As New PopupEnterPassword
                         formpass.ShowDialog()
+                        formpass.Dispose()
                         ' A closed or wrong password stops the save and keeps the typed number.
                         If formpass.passwordistrue = False Then
-                            formpass.Dispose()
                             Return
                         End If
-                        formpass.Dispose()
 
                         Me.txtInvoice_No.Text = ""
                     End If

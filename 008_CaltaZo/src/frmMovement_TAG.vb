@@ -256,12 +256,12 @@ Public Class frmMovement_TAG
 
         Dim objReport As New config_Report
         Try
-            Using frm = New frmReportViewerMain
-                ' The index is placed inside a quoted filter string, so single quotes are doubled to
-                ' keep it inside the literal. For example, a'b becomes a''b.
-                frm.CrystalReportViewer1.ReportSource = objReport.GetReportInfo("MOV_PrintOut", "And Movement_Index ='" & Replace(lblMovement_Index.Text, "'", "''") & "'")
-                frm.ShowDialog()
-            End Using
+            Dim frm = New frmReportViewerMain
+            ' The index is placed inside a quoted filter string, so single quotes are doubled to
+            ' keep it inside the literal. For example, a'b becomes a''b.
+            frm.CrystalReportViewer1.ReportSource = objReport.GetReportInfo("MOV_PrintOut", "And Movement_Index ='" & Replace(lblMovement_Index.Text, "'", "''") & "'")
+            frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally

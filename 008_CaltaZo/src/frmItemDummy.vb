@@ -55,8 +55,8 @@ Public Class frmItemDummy
     End Function
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim frmOrdItemSku As frmOrderItemSku = Nothing
         Try
+            Dim frmOrdItemSku As frmOrderItemSku
             Dim strOrderitemIndex As String = ""
             frmOrdItemSku = New frmOrderItemSku
 
@@ -70,10 +70,9 @@ Public Class frmItemDummy
             frmOrdItemSku.Sku_Volume = CDbl(grdOrderItem.CurrentRow.Cells("colVolume").Value.ToString)
             frmOrdItemSku.Order_ItemIndex = strOrderitemIndex
             frmOrdItemSku.ShowDialog()
+            frmOrdItemSku.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-        Finally
-            If frmOrdItemSku IsNot Nothing Then frmOrdItemSku.Dispose()
         End Try
     End Sub
 

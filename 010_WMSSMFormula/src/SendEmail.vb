@@ -86,8 +86,6 @@ Public Class SendEmail
             MySmtpClient.Credentials = New NetworkCredential(MyEmailAddress, MyEmailPassword)
             MySmtpClient.Host = MyEmailHostServer
 
-            MyMailMessage.Dispose()
-            MyMailMessage = New MailMessage
             MyMailMessage.From = New System.Net.Mail.MailAddress(MyEmailAddress)
 
             ' MailAddressCollection.Add takes a comma-separated list, so "a@x;b@y" becomes

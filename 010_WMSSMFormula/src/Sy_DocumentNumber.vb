@@ -215,7 +215,7 @@ Public Class Sy_DocumentNumber
                         strSql_running = strSql_running & "		Running_Name ,"
                         strSql_running = strSql_running & "     Running_no"
                         strSql_running = strSql_running & "	) VALUES ("
-                        strSql_running = strSql_running & "	    '" & Replace(Desc, "'", "''") & "',"
+                        strSql_running = strSql_running & "	    @Running_Name,"
                         strSql_running = strSql_running & "     " & _Irunno & ""
                         strSql_running = strSql_running & " )"
                         strSql_running = strSql_running & "; SELECT TOP 1 Running_no FROM sy_temprunning WHERE Running_Name = @Running_Name; COMMIT TRAN;"
@@ -241,7 +241,7 @@ Public Class Sy_DocumentNumber
                         strSql_running = " SET NOCOUNT ON; SET XACT_ABORT ON; BEGIN TRAN;  UPDATE  sy_temprunning WITH (UPDLOCK, HOLDLOCK) SET "
 
                         strSql_running = strSql_running & " Running_no = Running_no + 1"
-                        strSql_running = strSql_running & " WHERE  Running_Name ='" & Replace(Desc, "'", "''") & "'"
+                        strSql_running = strSql_running & " WHERE  Running_Name = @Running_Name"
                         strSql_running = strSql_running & "; SELECT TOP 1 Running_no FROM sy_temprunning WHERE Running_Name = @Running_Name; COMMIT TRAN;"
                         connectDB()
                         SetSQLString = strSql_running

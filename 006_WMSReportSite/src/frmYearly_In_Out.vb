@@ -118,14 +118,14 @@ Public Class frmYearly_In_Out
         strSQL += "SELECT convert(int,temp_ID) as tempID,* FROM temp_value LEFT JOIN ("
         strSQL += " SELECT *  "
         strSQL += " FROM  VIEW_RPT_YearlyInOut  "
-        If chkCustomer.Checked = False OrElse cboCustomer.SelectedValue.ToString = "-11" Then
+        If chkCustomer.Checked = False OrElse Convert.ToString(cboCustomer.SelectedValue) = "-11" Then
             strCustomer = ""
         Else
             Dim customer As String = cboCustomer.SelectedValue.ToString
             strCustomer = " And  Customer_Index = '" & customer.Replace("'", "''") & "' "
         End If
 
-        If chkSKU.Checked = False OrElse cbSKU.SelectedValue.ToString = "-11" Then
+        If chkSKU.Checked = False OrElse Convert.ToString(cbSKU.SelectedValue) = "-11" Then
             strSKU = ""
         Else
             Dim sku As String = cbSKU.SelectedValue.ToString

@@ -242,7 +242,7 @@ Public Class frmScore
 
 
             If cboLock.SelectedValue Is Nothing Then Exit Sub
-            Warehouse = cboWarehouse.SelectedValue.ToString
+            Warehouse = Convert.ToString(cboWarehouse.SelectedValue)
             ' These fields are read again by dgvRow_CellClick, so a row click uses the room and
             ' lock last chosen here.
             Room = cboRoom.SelectedValue.ToString

@@ -53,17 +53,12 @@ Public Class frmVehicle_Popup
     End Property
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        ' Cleared keys and a Nothing table tell the calling screen that no vehicle was chosen.
-        _Vehicle_Index = ""
-        _Vehicle_Id = ""
-        _Vehicle_No = ""
-        _dataSource_Property = Nothing
-
         Me.Close()
     End Sub
 
     Private Sub frmVehicle_Popup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing without choosing a row leaves the same cleared keys as the exit button.
+        ' Closing without choosing a row, by the exit button or the window's close button, leaves
+        ' cleared keys and a Nothing table, which tell the calling screen that no vehicle was chosen.
         If Not _Selected Then
             _Vehicle_Index = ""
             _Vehicle_Id = ""

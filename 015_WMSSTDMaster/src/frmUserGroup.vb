@@ -117,12 +117,6 @@ Public Class frmUserGroup
                     txtgroupid.Text = objData.Group_Id
                     txtgroupid.ReadOnly = True
                 Case 1  ' Modify data
-                    ' A description of only spaces is stopped here as well as in
-                    ' btnSave_Click.
-                    If txtgroupdes.Text.Trim = "" Then
-                        W_Language.W_MSG_Information("กรุณาป้อนรายละเอียดกลุ่ม")
-                        Exit Sub
-                    End If
                     objData.Operation = WMS_STD_Master_Datalayer.se_Group.enuOperation_Type.Update_Data
                     objData.Group_Index = _Group_Index
                     objData.UpdateGroup_Master()

@@ -493,13 +493,12 @@ Partial Public Class frmDeposit_WMS
             Dim frm As New frmOrderBarcode
             frm.Customer_Index = _CustomerIndex
             frm.ShowDialog()
-            Dim dtResult As DataTable = frm.DataTable
             frm.Dispose()
             Dim dt As DataTable
             dt = New DataTable
             ' A Nothing table leaves the grid untouched and skips the totals.
-            If dtResult Is Nothing Then Exit Sub
-            dt = dtResult
+            If frm.DataTable Is Nothing Then Exit Sub
+            dt = frm.DataTable
             Dim cc As Integer
             cc = grdOrderItem.Rows.Count - 1
             For Each row As DataRow In dt.Rows

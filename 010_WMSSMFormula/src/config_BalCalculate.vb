@@ -28,9 +28,8 @@ Public Class config_BalCalculate
 
             If dtTable.Rows.Count > 0 Then
                 ' An empty or DBNull IsUse turns into "" here and is treated as False.
-                Dim strIsUse As String = dtTable.Rows(0).Item("IsUse").ToString()
-                If strIsUse = "" Then Return False
-                Return CBool(strIsUse)
+                If dtTable.Rows(0).Item("IsUse").ToString() = "" Then Return False
+                Return CBool(dtTable.Rows(0).Item("IsUse").ToString())
 
             End If
 

@@ -65,9 +65,6 @@ Public Class Barcode
             ' without it.
             dtAddreaa.Rows.Add(dtRowAddress)
 
-            objRead.Close()
-            fs.Close()
-
         Catch ex As Exception
             MsgBox("Missing 10157.jpg or nophoto.jpg in application folder")
         Finally

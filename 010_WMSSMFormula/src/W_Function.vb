@@ -85,7 +85,6 @@ Public Class W_Function
             Dim _BinaryReader As New System.IO.BinaryReader(_FileStream)
             Dim _Data(_FileSize) As Byte
             _Data = _BinaryReader.ReadBytes(_BinaryReader.BaseStream.Length)
-            _FileStream.Close()
             _BinaryReader.Close()
             Return _Data
         Catch ex As Exception

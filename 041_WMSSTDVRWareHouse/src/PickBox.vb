@@ -48,7 +48,6 @@ Public Class PickBox
     Cursors.SizeNESW, _
     Cursors.SizeWE}
 
-    Private oldCursor As Cursor 'storage cursor
     ''' <summary>
     ''' Smallest width or height a handle drag leaves for the selection box.
     ''' </summary>

@@ -135,14 +135,8 @@ Partial Public Class frmASN_Old
 
                     Dim Sku_Id As String = dgvASNItem.Rows(e.RowIndex).Cells("ColItemCode").Value.ToString
 
-                    Dim chk As Integer = 0
-
                     For c As Integer = 0 To dgvASNItem.Rows.Count - 1
                         If c <> e.RowIndex AndAlso Sku_Id <> "" AndAlso dgvASNItem.Rows(c).Cells("ColItemCode").Value IsNot Nothing AndAlso Sku_Id = dgvASNItem.Rows(c).Cells("ColItemCode").Value.ToString Then
-                            chk = 1
-
-                        End If
-                        If chk = 1 Then
 
                             W_Language.W_MSG_Information("ไม่สามารถป้อนข้อมูล SKU ซ้ำได้ : " & Sku_Id)
                             dgvASNItem.Rows(e.RowIndex).Cells("ColItemCode").Value = ""

@@ -156,15 +156,12 @@ Partial Public Class frmDeposit_WMS
             Dim frm As New frmOrderBarcode
             frm.Customer_Index = _Customer_Index
             frm.ShowDialog()
-            Dim dtResult As DataTable = frm.DataTable
+            Dim dt As DataTable = frm.DataTable
             frm.Dispose()
 
-            Dim dt As New DataTable
-
             ' A dialog that returns no table adds nothing and leaves the totals as they were.
-            If dtResult Is Nothing Then Exit Sub
+            If dt Is Nothing Then Exit Sub
 
-            dt = dtResult
             Dim intRow As Integer = grdOrderItem.Rows.Count - 1
 
             ' Each scanned row must supply Qty, Plot, Status and Sku_Id. If one is missing, an

@@ -399,12 +399,6 @@ Partial Public Class frmPackingToOrder
             End If
             '*******************
 
-            If (grdOrderItem.Rows(RowIndex).Cells("col_Qty").Value IsNot Nothing) Then
-                .Total_Qty = grdOrderItem.Rows(RowIndex).Cells("col_Qty").Value.ToString
-            Else
-                .Total_Qty = 0
-            End If
-
             ' Total_Qty is the grid quantity multiplied by the package ratio, as on the item line.
             Dim objSkuRatio As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.OrderDataLayer)
             .Ratio = objSkuRatio.getRatio(.Sku_Index, .Package_Index)

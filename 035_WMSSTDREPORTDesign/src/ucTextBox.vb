@@ -32,9 +32,7 @@ Public Class ucTextBox
     Private Sub txtTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTextBox.TextChanged
         Try
             If txtTextBox IsNot Nothing Then
-                If txtTextBox.Text IsNot Nothing Then
-                    _txtBox_Obj.txtBox = txtTextBox.Text
-                End If
+                _txtBox_Obj.txtBox = txtTextBox.Text
             Else
                 _txtBox_Obj = New ucTextBox_class
             End If

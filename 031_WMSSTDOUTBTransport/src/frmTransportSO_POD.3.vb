@@ -365,7 +365,7 @@ Partial Public Class frmTransportSO_POD
 
 
                     objTransportManifestItem_L.TransportManifestItem_Index = .Rows(idx).Cells("col_TransportManifestItem_Index").Value.ToString()
-                    objTransportManifestItem_L.TransportManifest_Index = CType(.Rows(idx).DataBoundItem, DataRowView)("TransportManifest_Index").ToString()
+                    objTransportManifestItem_L.TransportManifest_Index = .Rows(idx).Cells("col_TransportManifest_Index").Value.ToString()
 
 
                     ' An empty time cell is sent as Nothing, not as an empty string.

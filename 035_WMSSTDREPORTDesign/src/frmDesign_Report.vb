@@ -93,6 +93,7 @@ Public Class frmDesign_Report
                 Dim oControl = New Object()
 
                 Dim oFlag_Problem_Sort As Boolean = False
+                txtStoreProc_Parameter_Name1.Text = ""
                 ' Matching is on the full type name, so these controls must stay in the
                 ' WMS_STD_REPORT_Design namespace for a click to do anything.
                 Select Case sender.GetType().ToString.ToUpper
@@ -153,9 +154,6 @@ Public Class frmDesign_Report
                         End Select
 
                 End Select
-                ' This runs after the Select, so ucSort keeps the stored-procedure parameter
-                ' name just loaded.
-                If Not TypeOf sender Is ucSort Then txtStoreProc_Parameter_Name1.Text = ""
                 txtControlS1.Text = ""
                 txtReport_Parameter_Name1.Text = ""
                 txtControlP1.Text = ""

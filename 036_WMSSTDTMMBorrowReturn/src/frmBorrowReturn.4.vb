@@ -222,8 +222,6 @@ Partial Public Class frmBorrowReturn
                 Next
                 grdBorrowReturnLocation.DataSource = dtBorrowItem
             Else
-                Dim dtSource As New DataTable
-                dtSource = CType(grdBorrowReturnLocation.DataSource, DataTable)
                 For Each drBorrowItem As DataRow In dtBorrowItem.Rows
                     drBorrowItem("BorrowReturnLocation_Index") = drBorrowItem("BorrowReturnLocation_Index").ToString
                     drBorrowItem("chkBorrow") = True

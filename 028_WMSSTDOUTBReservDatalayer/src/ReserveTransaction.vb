@@ -735,7 +735,6 @@ Public Class ReserveTransaction
         Catch ex As Exception
             Try
                 tx.Rollback()
-                Throw ex
             Catch ex2 As SqlException
                 If Not tx.Connection Is Nothing Then
                     Throw ex2

@@ -453,10 +453,10 @@ Partial Public Class frmReserve
             frmObj.ShowDialog()
 
             tb = frmObj.objTmpWithDrawItem
+            frmObj.Dispose()
             ' Nothing comes back when the dialog is closed without picking, and the grid is left
             ' unchanged.
             If tb Is Nothing Then
-                frmObj.Dispose()
                 Exit Sub
             End If
             ' These fields are copied into every added row by setDataSoucreReserveItemLocation, so
@@ -472,7 +472,6 @@ Partial Public Class frmReserve
             _NewItem = 1
 
             setDataSoucreReserveItemLocation(tb)
-            frmObj.Close()
         Catch ex As Exception
             W_MSG_Error(ex.Message)
         End Try

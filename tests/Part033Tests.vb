@@ -204,25 +204,21 @@ Public Class Part033Tests
             Exec("INSERT INTO tb_WithdrawItem (WithdrawItem_Index, Withdraw_Index, Sku_Index, Qty, Total_Qty, Status) VALUES ('" & NewIndex() & "', '" & wth & "', '" & line.Sku & "', " & line.Qty & ", " & line.Qty & ", 1)")
         Next
 
-        Using frm As New WMS_STD_OUTB_WithDraw.frmWithDraw_BarcodeConfirm With {.WithDraw_Index = wth}, closer As New Timer With {.Interval = 500}
+        Using frm As New WMS_STD_OUTB_WithDraw.frmWithDraw_BarcodeConfirm With {.WithDraw_Index = wth}
             ' Message boxes are closed as a user would.
-            AddHandler closer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            frm.Show()
-            Dim lines = CType(CType(frm.Controls.Find("grdWithDrawItem_Barcode", True)(0), DataGridView).DataSource, DataTable)
-            Dim scan = frm.Controls.Find("txtBarcode_No", True)(0)
-            ' 3 fits both lines; 5 more would overfill the line of 3.
-            For Each qty In {"3", "5"}
-                frm.Controls.Find("txtQty", True)(0).Text = qty
-                scan.Text = barcode
-                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(scan, {New KeyEventArgs(Keys.Enter)})
-            Next
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 Dim lines = CType(CType(frm.Controls.Find("grdWithDrawItem_Barcode", True)(0), DataGridView).DataSource, DataTable)
+                                                 Dim scan = frm.Controls.Find("txtBarcode_No", True)(0)
+                                                 ' 3 fits both lines; 5 more would overfill the line of 3.
+                                                 For Each qty In {"3", "5"}
+                                                     frm.Controls.Find("txtQty", True)(0).Text = qty
+                                                     scan.Text = barcode
+                                                     GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(scan, {New KeyEventArgs(Keys.Enter)})
+                                                 Next
 
-            Assert.Equal({3.0, 3.0}, lines.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("chkTotal_Qty"))).ToArray)
+                                                 Assert.Equal({3.0, 3.0}, lines.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("chkTotal_Qty"))).ToArray)
+                                             End Sub)
         End Using
     End Sub
 End Class

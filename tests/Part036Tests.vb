@@ -223,28 +223,24 @@ Public Class Part036Tests
 
         Dim remain As New List(Of String)
         ' Message boxes are closed as a user would (not No): the confirmation of the change and any note on opening.
-        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturn, closer As New Timer With {.Interval = 500}
-            AddHandler closer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            frm.Show()
-            Dim grid = CType(frm.Controls.Find("grdBorrowReturnLocation", True)(0), DataGridView)
-            Dim plan = frm.Controls.Find("txtPlanBorrow_NO", True)(0)
-            For Each doc In docs
-                plan.Tag = doc : plan.Text = "BN" & doc
-                CType(frm.Controls.Find("btnBorrow_Item", True)(0), Button).PerformClick()
-            Next
-            remain.AddRange(grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Col_Remain_Qty").Value)))
+        Using frm As New WMS_STD_TMM_BorrowReturn.frmBorrowReturn
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 Dim grid = CType(frm.Controls.Find("grdBorrowReturnLocation", True)(0), DataGridView)
+                                                 Dim plan = frm.Controls.Find("txtPlanBorrow_NO", True)(0)
+                                                 For Each doc In docs
+                                                     plan.Tag = doc : plan.Text = "BN" & doc
+                                                     CType(frm.Controls.Find("btnBorrow_Item", True)(0), Button).PerformClick()
+                                                 Next
+                                                 remain.AddRange(grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Col_Remain_Qty").Value)))
 
-            ' The first line goes from 4 to 2.
-            grid.CurrentCell = grid.Rows(0).Cells("Col_Move_Total_Qty")
-            grid.BeginEdit(True)
-            grid.EditingControl.Text = "2"
-            grid.EndEdit()
-            frm.Close()
+                                                 ' The first line goes from 4 to 2.
+                                                 grid.CurrentCell = grid.Rows(0).Cells("Col_Move_Total_Qty")
+                                                 grid.BeginEdit(True)
+                                                 grid.EditingControl.Text = "2"
+                                                 grid.EndEdit()
+                                                 frm.Close()
+                                             End Sub)
         End Using
 
         Assert.Equal({"0", "0"}, remain.ToArray)

@@ -255,8 +255,8 @@ Partial Public Class frmReserve
                     objReserveitems.LocationBalance_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("Col_LocationBalance_Index").Value)
                     objReserveitems.Sku_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("col_Sku_Index").Value)
 
-                    objReserveitems.Order_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("Col_Order_Index").Value)
-                    objReserveitems.OrderItem_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("Col_OrderItem_Index").Value)
+                    objReserveitems.Order_Index = Convert.ToString(Me.grdReserveItemLocation.Rows(icount).Cells("Col_Order_Index").Value)
+                    objReserveitems.OrderItem_Index = Convert.ToString(Me.grdReserveItemLocation.Rows(icount).Cells("Col_OrderItem_Index").Value)
 
                     objReserveitems.ItemStatus_Index = CStr(Me.grdReserveItemLocation.Rows(icount).Cells("Col_ItemStatus_Index").Value)
 

@@ -776,6 +776,8 @@ INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, P
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000015', 'TRC', N'โอนรหัสสินค้า', 15, 0, 'admin')
 -- Item-status transfers (5) are numbered TRN + running by their data layer (008 TransferStatusTransaction).
 INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000005', 'TRN', N'โอนสถานะสินค้า', 5, 0, 'admin')
+-- Reservations (17) are numbered REV + running by their data layer (028 ReserveTransaction).
+INSERT INTO ms_DocumentType (DocumentType_Index, DocumentType_Id, Description, Process_Id, status_id, add_by) VALUES ('0019000000017', 'REV', N'จองสินค้า', 17, 0, 'admin')
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Order_No', '0', 1)
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Adjust_No', '0', 1)
 INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value, Branch_ID) VALUES ('Borrow_No', '0', 1)

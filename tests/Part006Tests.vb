@@ -330,7 +330,7 @@ Public Class Part006Tests
 
 End Class
 
-''' <summary>Part 006 report screens of issue 31: the stock card and stock-age reports read the movements and balances
+''' <summary>Part 006 report screens: the stock card and stock-age reports read the movements and balances
 ''' entered, the audit log takes its clause, and a report with no rows closes its viewer once Show has returned.</summary>
 <Collection("Database")>
 Public Class Part006ReportViewTests
@@ -416,7 +416,7 @@ Public Class Part006ReportViewTests
     End Sub
 End Class
 
-''' <summary>Part 006 stock, audit and register reports of issue 31 (job 5): the rows each screen's query gives the viewer.</summary>
+''' <summary>Part 006 stock, audit and register reports: the rows each screen's query gives the viewer.</summary>
 <Collection("Database")>
 Public Class Part006StockReportTests
 

@@ -255,7 +255,7 @@ Public Class Part020Tests
     End Sub
 End Class
 
-''' <summary>Part 020 billing jobs of issues 31 and 33: an invoice numbered from its document type and read back
+''' <summary>Part 020 billing jobs: an invoice numbered from its document type and read back
 ''' through VIEW_InvoiceItem, a part payment numbered and left owing, a customer's rate, and a memo's lines.</summary>
 <Collection("Database")>
 Public Class Part020BillingJobTests
@@ -376,7 +376,7 @@ Public Class Part020BillingJobTests
     End Sub
 End Class
 
-''' <summary>Part 020 jobs of issue 40: an invoice's storage charge loads the day-end balance of the stock moved, and its
+''' <summary>Part 020 jobs: an invoice's storage charge loads the day-end balance of the stock moved, and its
 ''' handling lines take a receipt's quantity at the customer's rate.</summary>
 <Collection("Database")>
 Public Class Part020InvoiceChargeTests

@@ -1,12 +1,12 @@
 ''' <summary>
 ''' The report menu's items: each opens its report screen of part 006 (WMS_Report_Site), 008 or 035 as a child
 ''' window through ShowReport (035's management-report launcher, a UserControl, in a plain window), in the order
-''' the other menu items in frmMain.4.vb follow; 035's graph viewer, which closes itself in its Load when it finds
+''' the other menu items in frmMain.MenuHandlers.vb follow; 035's graph viewer, which closes itself in its Load when it finds
 ''' nothing, opens as a dialog (ShowDialogOf).
 ''' </summary>
 Partial Class frmMain
 
-    ''' <summary>Opens the screen as the only child window (frmMain.4.vb's single-screen items call it too).</summary>
+    ''' <summary>Opens the screen as the only child window (frmMain.MenuHandlers.vb's single-screen items call it too).</summary>
     Private Sub ShowReport(ByVal newForm As Func(Of Form))
         Try
             Call CloseAllChildForm()

@@ -20,7 +20,7 @@ CREATE TABLE IF NOT EXISTS "InventoryFR" (
     PRIMARY KEY ("FR_No", "Line_No")
 );
 
--- Returns, read by frmPrintPalletSlip_Barcode_V2.6 when a reference is not a receipt.
+-- Returns, read by frmPrintPalletSlip_Barcode_V2.SalesOrderAndWeights.vb when a reference is not a receipt.
 CREATE TABLE IF NOT EXISTS "InventoryRT" (LIKE "InventoryFR" INCLUDING ALL);
 
 -- Invoices of sales orders, read by frmImportInvoice (interface_SOTrasaction).

@@ -18,7 +18,7 @@ Partial Public Class TransferOwnerTransaction_Update
     ''' connection.
     ''' </summary>
     Public Function SaveTransferOwner(ByVal objHeader As WMS_STD_TMM_Transfer_Datalayer.tb_TransferOwner, ByVal objLocation() As tb_TransferOwnerLocation_Update) As String
-        Dim u As String = ""
+        Dim strSQL As String = ""
         Dim result As String = ""
         Dim objTransaction As System.Data.SqlClient.SqlTransaction
 
@@ -32,23 +32,23 @@ Partial Public Class TransferOwnerTransaction_Update
         SQLServerCommand.Transaction = objTransaction
 
         Try
-            u = " INSERT INTO tb_TransferOwner (TransferOwner_Index,TransferOwner_No,TransferOwner_Date,Customer_Index,  "
+            strSQL = " INSERT INTO tb_TransferOwner (TransferOwner_Index,TransferOwner_No,TransferOwner_Date,Customer_Index,  "
 
-            u &= " Times,Ref_No1,Ref_No2,Comment ,Status,"
+            strSQL &= " Times,Ref_No1,Ref_No2,Comment ,Status,"
 
-            u &= " Str1,Str2,Str3,Str4,Str5, "
+            strSQL &= " Str1,Str2,Str3,Str4,Str5, "
 
-            u &= " Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_branch,DocumentType_Index,New_Customer_Index"
-            u &= " ) "
-            u &= " Values "
-            u &= "  (@TransferOwner_Index,@TransferOwner_No,@TransferOwner_Date,@Customer_Index,"
+            strSQL &= " Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_branch,DocumentType_Index,New_Customer_Index"
+            strSQL &= " ) "
+            strSQL &= " Values "
+            strSQL &= "  (@TransferOwner_Index,@TransferOwner_No,@TransferOwner_Date,@Customer_Index,"
 
-            u &= " @Times,@Ref_No1,@Ref_No2,@Comment ,@Status,"
+            strSQL &= " @Times,@Ref_No1,@Ref_No2,@Comment ,@Status,"
 
-            u &= " @Str1,@Str2,@Str3,@Str4,@Str5, "
+            strSQL &= " @Str1,@Str2,@Str3,@Str4,@Str5, "
 
-            u &= " @Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,@add_branch,@DocumentType_Index,@New_Customer_Index "
-            u &= " )"
+            strSQL &= " @Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,@add_branch,@DocumentType_Index,@New_Customer_Index "
+            strSQL &= " )"
             ' A blank or whitespace-only number gets an automatic one from the document type.
             ' Otherwise the caller's number is kept unchanged.
             If Trim(objHeader.TransferOwner_No) = "" Then
@@ -97,7 +97,7 @@ Partial Public Class TransferOwnerTransaction_Update
                 .Parameters.Add("@New_Customer_Index", SqlDbType.VarChar, 13).Value = objHeader.New_Customer_Index
             End With
 
-            Me.SetSQLString = u
+            Me.SetSQLString = strSQL
             Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
             Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
             Me.EXEC_Command()
@@ -110,13 +110,13 @@ Partial Public Class TransferOwnerTransaction_Update
             ' back the header and returns "".
             While idx < vLocationList.Length
                 vLocation = vLocationList(idx)
-                u = " insert into tb_TransferOwnerLocation(TransferOwnerLocation_Index,TransferOwner_Index,Old_Sku_Index,New_Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Asset_No,Tag_No,Total_Qty,Weight,Volume,Item_Qty,Price,Package_Index,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,To_LocationBalance_Index,From_LocationBalance_Index,MfgDate,ExpDate,Pallet_No,Item_Package_Index  "
+                strSQL = " insert into tb_TransferOwnerLocation(TransferOwnerLocation_Index,TransferOwner_Index,Old_Sku_Index,New_Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Asset_No,Tag_No,Total_Qty,Weight,Volume,Item_Qty,Price,Package_Index,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,To_LocationBalance_Index,From_LocationBalance_Index,MfgDate,ExpDate,Pallet_No,Item_Package_Index  "
 
-                u &= "  ,Plan_Process,DocumentPlan_No,DocumentPlanItem_Index,DocumentPlan_Index,new_Plot,TAG_Index,ERP_Location,IsMfg_Date,IsExp_Date  ) "
+                strSQL &= "  ,Plan_Process,DocumentPlan_No,DocumentPlanItem_Index,DocumentPlan_Index,new_Plot,TAG_Index,ERP_Location,IsMfg_Date,IsExp_Date  ) "
 
-                u &= " values (@TransferOwnerLocation_Index,@TransferOwner_Index,@Old_Sku_Index,@New_Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Asset_No,@Tag_No,@Total_Qty,@Weight,@Volume,@Item_Qty,@Price,@Package_Index,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@To_LocationBalance_Index,@From_LocationBalance_Index,@MfgDate,@ExpDate,@Pallet_No,@Item_Package_Index "
+                strSQL &= " values (@TransferOwnerLocation_Index,@TransferOwner_Index,@Old_Sku_Index,@New_Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Asset_No,@Tag_No,@Total_Qty,@Weight,@Volume,@Item_Qty,@Price,@Package_Index,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@To_LocationBalance_Index,@From_LocationBalance_Index,@MfgDate,@ExpDate,@Pallet_No,@Item_Package_Index "
 
-                u &= " ,@Plan_Process,@DocumentPlan_No,@DocumentPlanItem_Index,@DocumentPlan_Index,@new_Plot,@TAG_Index,@ERP_Location,@IsMfg_Date,@IsExp_Date  ) "
+                strSQL &= " ,@Plan_Process,@DocumentPlan_No,@DocumentPlanItem_Index,@DocumentPlan_Index,@new_Plot,@TAG_Index,@ERP_Location,@IsMfg_Date,@IsExp_Date  ) "
                 With SQLServerCommand
                     .Parameters.Clear()
                     ' Line keys are supplied by the caller, not generated here.
@@ -187,7 +187,7 @@ Partial Public Class TransferOwnerTransaction_Update
                     .Parameters.Add("@IsExp_Date", SqlDbType.Bit).Value = vLocation.IsExp_Date
                 End With
 
-                Me.SetSQLString = u
+                Me.SetSQLString = strSQL
                 Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
                 Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
                 Me.EXEC_Command()
@@ -198,32 +198,32 @@ Partial Public Class TransferOwnerTransaction_Update
                     StatusWithdraw_Document = vLocation.Plan_Process
                     Select Case StatusWithdraw_Document
                         Case Withdraw_Document.SalesOrder_N
-                            u = "  UPDATE tb_SalesOrderItem "
+                            strSQL = "  UPDATE tb_SalesOrderItem "
                             ' isnull lets the first withdrawal start from 0. A NULL column
                             ' plus 24 becomes 24 rather than staying NULL.
-                            u &= " SET Qty_WithDraw =isnull(Qty_WithDraw,0)+@Qty "
-                            u &= " , Total_Qty_Withdraw =isnull(Total_Qty_Withdraw,0)+@Total_Qty "
-                            u &= " , Weight_Withdraw =isnull(Weight_Withdraw,0)+@Weight "
-                            u &= " , Volume_Withdraw =isnull(Volume_Withdraw,0)+@Volume "
-                            u &= " WHERE SalesOrderItem_Index=@DocumentPlanItem_Index "
+                            strSQL &= " SET Qty_WithDraw =isnull(Qty_WithDraw,0)+@Qty "
+                            strSQL &= " , Total_Qty_Withdraw =isnull(Total_Qty_Withdraw,0)+@Total_Qty "
+                            strSQL &= " , Weight_Withdraw =isnull(Weight_Withdraw,0)+@Weight "
+                            strSQL &= " , Volume_Withdraw =isnull(Volume_Withdraw,0)+@Volume "
+                            strSQL &= " WHERE SalesOrderItem_Index=@DocumentPlanItem_Index "
                         Case Withdraw_Document.PackingPlan
-                            u = "  UPDATE tb_PackingItem"
-                            u &= " SET Qty_WithDraw =Qty_WithDraw+@Qty "
-                            u &= " WHERE PackingItem_Index =@DocumentPlanItem_Index"
+                            strSQL = "  UPDATE tb_PackingItem"
+                            strSQL &= " SET Qty_WithDraw =Qty_WithDraw+@Qty "
+                            strSQL &= " WHERE PackingItem_Index =@DocumentPlanItem_Index"
                         Case Withdraw_Document.ReservationPlan
-                            u = " UPDATE tb_Reserve SET  "
+                            strSQL = " UPDATE tb_Reserve SET  "
                             ' Reservation lines update the reservation by the plan header key,
                             ' not the item key. Every line of the same reservation sets Status
                             ' 4 again.
-                            u &= " Status=4 "
-                            u &= " WHERE Reserve_Index =@DocumentPlan_Index"
+                            strSQL &= " Status=4 "
+                            strSQL &= " WHERE Reserve_Index =@DocumentPlan_Index"
                         Case Withdraw_Document.ProjectSalesOrder_N
-                            u = "  UPDATE tb_SalesOrderItem "
-                            u &= " SET Qty_WithDraw =isnull(Qty_WithDraw,0)+@Qty "
-                            u &= " , Total_Qty_Withdraw =isnull(Total_Qty_Withdraw,0)+@Total_Qty "
-                            u &= " , Weight_Withdraw =isnull(Weight_Withdraw,0)+@Weight "
-                            u &= " , Volume_Withdraw =isnull(Volume_Withdraw,0)+@Volume "
-                            u &= " WHERE SalesOrderItem_Index=@DocumentPlanItem_Index "
+                            strSQL = "  UPDATE tb_SalesOrderItem "
+                            strSQL &= " SET Qty_WithDraw =isnull(Qty_WithDraw,0)+@Qty "
+                            strSQL &= " , Total_Qty_Withdraw =isnull(Total_Qty_Withdraw,0)+@Total_Qty "
+                            strSQL &= " , Weight_Withdraw =isnull(Weight_Withdraw,0)+@Weight "
+                            strSQL &= " , Volume_Withdraw =isnull(Volume_Withdraw,0)+@Volume "
+                            strSQL &= " WHERE SalesOrderItem_Index=@DocumentPlanItem_Index "
                     End Select
 
 
@@ -240,7 +240,7 @@ Partial Public Class TransferOwnerTransaction_Update
                         .Parameters.Add("@Volume", SqlDbType.Float, 8).Value = vLocation.Volume
                     End With
 
-                    Me.SetSQLString = u
+                    Me.SetSQLString = strSQL
                     Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
                     Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
                     Me.EXEC_Command()
@@ -255,15 +255,15 @@ Partial Public Class TransferOwnerTransaction_Update
                             ' The sums run after this line's increment and inside the same
                             ' transaction. They therefore include this line and earlier lines
                             ' of the same save.
-                            u = " SELECT SUM(Qty_Withdraw) as Qty_Withdraw ,SUM(Total_Qty) as Total_Qty"
-                            u &= " FROM tb_SalesOrderItem  "
-                            u &= " WHERE SalesOrder_Index =@PlanDocument_Index"
+                            strSQL = " SELECT SUM(Qty_Withdraw) as Qty_Withdraw ,SUM(Total_Qty) as Total_Qty"
+                            strSQL &= " FROM tb_SalesOrderItem  "
+                            strSQL &= " WHERE SalesOrder_Index =@PlanDocument_Index"
                             SQLServerCommand.Parameters.Clear()
                             SQLServerCommand.Parameters.Add("@PlanDocument_Index", SqlDbType.VarChar, 13).Value = vLocation.DocumentPlan_Index
                             With SQLServerCommand
                                 .Connection = Connection
                                 .Transaction = objTransaction
-                                .CommandText = u
+                                .CommandText = strSQL
                                 ' A timeout of 0 lets the query wait without limit.
                                 .CommandTimeout = 0
                             End With
@@ -284,20 +284,20 @@ Partial Public Class TransferOwnerTransaction_Update
                                 ' of 100 gives 6 and 100 of 100 gives 6, while 120 of 100
                                 ' leaves the status unchanged.
                                 If QtyWithdraw = 0 Then
-                                    u = " UPDATE  tb_SalesOrder"
-                                    u &= " SET Status = 2  "
-                                    u &= " WHERE SalesOrder_Index =@PlanDocument_Index"
+                                    strSQL = " UPDATE  tb_SalesOrder"
+                                    strSQL &= " SET Status = 2  "
+                                    strSQL &= " WHERE SalesOrder_Index =@PlanDocument_Index"
                                     ' These updates reuse the @PlanDocument_Index parameter
                                     ' still on the command from the select.
-                                    Me.SetSQLString = u
+                                    Me.SetSQLString = strSQL
                                     Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
                                     Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
                                     Me.EXEC_Command()
                                 ElseIf QtyWithdraw <= TotalQTY Then
-                                    u = " UPDATE  tb_SalesOrder"
-                                    u &= " SET Status = 6  "
-                                    u &= " WHERE SalesOrder_Index=@PlanDocument_Index"
-                                    Me.SetSQLString = u
+                                    strSQL = " UPDATE  tb_SalesOrder"
+                                    strSQL &= " SET Status = 6  "
+                                    strSQL &= " WHERE SalesOrder_Index=@PlanDocument_Index"
+                                    Me.SetSQLString = strSQL
                                     Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
                                     Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
                                     Me.EXEC_Command()
@@ -357,18 +357,18 @@ Partial Public Class TransferOwnerTransaction_Update
             DataAdapter.SelectCommand = SQLServerCommand
             DataAdapter.Fill(dt)
             For Each dr As DataRow In dt.Rows
-                Dim u As String
+                Dim strSQL As String
                 Dim lstr_LocationBalance_Index As String = dr("From_LocationBalance_Index").ToString
                 If CDbl(dr("Total_Qty")) >= CDbl(dr("Qty_Bal")) Then
-                    u = " UPDATE tb_LocationBalance SET Customer_Index=@New_Customer_Index WHERE LocationBalance_Index=@From_LocationBalance_Index "
+                    strSQL = " UPDATE tb_LocationBalance SET Customer_Index=@New_Customer_Index WHERE LocationBalance_Index=@From_LocationBalance_Index "
                 Else
                     Dim autoNum As New WMS_STD_Formula.Sy_AutoNumber
                     lstr_LocationBalance_Index = autoNum.getSys_Value("LocationBalance_Index")
-                    u = " INSERT INTO tb_LocationBalance (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Qty_Item_Bal,OrderItem_Price_Bal,Qty_Recieve_Package,ReserveQty,ReserveWeight,ReserveVolume,Location_Index_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Item_Package_Index,Customer_Index,ERP_Location) " & _
+                    strSQL = " INSERT INTO tb_LocationBalance (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Qty_Item_Bal,OrderItem_Price_Bal,Qty_Recieve_Package,ReserveQty,ReserveWeight,ReserveVolume,Location_Index_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Item_Package_Index,Customer_Index,ERP_Location) " & _
                         " SELECT @LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,@Total_Qty,@Weight,@Volume,@Item_Qty,OrderItem_Price_Bal,@Total_Qty,0,0,0,Location_Index,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Item_Package_Index,@New_Customer_Index,ERP_Location FROM tb_LocationBalance WHERE LocationBalance_Index=@From_LocationBalance_Index " & _
                         " UPDATE tb_LocationBalance SET Qty_Bal=Qty_Bal-@Total_Qty,Weight_Bal=Weight_Bal-@Weight,Volume_Bal=Volume_Bal-@Volume,Qty_Item_Bal=Qty_Item_Bal-@Item_Qty WHERE LocationBalance_Index=@From_LocationBalance_Index "
                 End If
-                u &= " UPDATE tb_TransferOwnerLocation SET Status=2,To_LocationBalance_Index=@LocationBalance_Index WHERE TransferOwnerLocation_Index=@TransferOwnerLocation_Index "
+                strSQL &= " UPDATE tb_TransferOwnerLocation SET Status=2,To_LocationBalance_Index=@LocationBalance_Index WHERE TransferOwnerLocation_Index=@TransferOwnerLocation_Index "
                 With SQLServerCommand
                     .Parameters.Clear()
                     .Parameters.Add("@New_Customer_Index", SqlDbType.VarChar, 13).Value = dr("New_Customer_Index").ToString
@@ -380,7 +380,7 @@ Partial Public Class TransferOwnerTransaction_Update
                     .Parameters.Add("@Volume", SqlDbType.Float, 8).Value = dr("Volume")
                     .Parameters.Add("@Item_Qty", SqlDbType.Float, 8).Value = dr("Item_Qty")
                 End With
-                Me.SetSQLString = u
+                Me.SetSQLString = strSQL
                 Me.SetCommandType = WMS_STD_Formula.DBType_SQLServer.enuCommandType.Sql_Text
                 Me.SetEXEC_TYPE = WMS_STD_Formula.DBType_SQLServer.EXEC.EXEC_NonQuery
                 Me.EXEC_Command()

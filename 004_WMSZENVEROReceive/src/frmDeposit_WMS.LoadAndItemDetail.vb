@@ -450,7 +450,7 @@ Partial Public Class frmDeposit_WMS
     End Sub
     '******************* Begin Form Order Return *********************
     Private Sub getDocumentTypeReturn(ByVal Process_Id As Integer)
-        Dim odb_DocumentType As New ms_DocumentType(3)
+        Dim odb_DocumentType As New ms_DocumentType(ms_DocumentType.enuOperation_Type.SEARCH)
         Dim odt_Table As New DataTable
         Try
             odb_DocumentType.getDocumentType(Process_Id)
@@ -476,7 +476,7 @@ Partial Public Class frmDeposit_WMS
     ''' This fills the return order contact list from the customer's stored contact persons.
     ''' </summary>
     Private Sub getCustomerContactReturn(ByVal Cuntomer_Index As String)
-        Dim odb_Customer As New ms_Customer(3)
+        Dim odb_Customer As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
         Dim odt_Table As New DataTable
         Try
             odb_Customer.getCustomerContact(Cuntomer_Index)
@@ -512,7 +512,7 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
     Private Sub getCustomerReturn()
-        Dim odb_Customer As New ms_Customer(3)
+        Dim odb_Customer As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
         Dim odt_Table As New DataTable
         Try
             ' txtCusIDOrderReturn.Tag must already hold a customer index, because ToString on a
@@ -543,7 +543,7 @@ Partial Public Class frmDeposit_WMS
         If txtDeIdOrderReturn.Tag Is Nothing Then
             Exit Sub
         End If
-        Dim odb_Dept As New ms_Department(3)
+        Dim odb_Dept As New ms_Department(ms_Department.enuOperation_Type.SEARCH)
         Dim odt_Table As New DataTable
         Try
             odb_Dept.getPopup_Department("Department_Index", txtDeIdOrderReturn.Tag.ToString())

@@ -138,14 +138,14 @@ Partial Public Class frmDeposit_WMS
                 Dim frmPO As New frmPopUp_PO
                 frmPO.ShowDialog()
 
-                Dim Pain As String = ""
+                Dim strPo_No As String = ""
 
-                Pain = frmPO.Po_No
+                strPo_No = frmPO.Po_No
 
                 ' Closing the PO popup without a choice clears the plan reference, so a stale
                 ' document is never kept.
-                If Pain <> "" Then
-                    txtPlanReceive.Text = Pain
+                If strPo_No <> "" Then
+                    txtPlanReceive.Text = strPo_No
                     txtPlanReceive.Tag = frmPO.Po_Index
                     Call getPO_PopUp()
                 Else

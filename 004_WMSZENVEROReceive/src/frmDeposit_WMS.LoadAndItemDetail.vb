@@ -69,8 +69,8 @@ Partial Public Class frmDeposit_WMS
                     ' A null Is_SN leaves the row editable. A serial-numbered row gets its
                     ' quantity locked and greyed, and its SKU cell turns pink.
                     If Not IsDBNull(odt_Table.Rows(Row_Count).Item("Is_SN")) Then
-                        Dim x = odt_Table.Rows(Row_Count).Item("Is_SN")
-                        If (x = True) Then
+                        Dim Is_SN = odt_Table.Rows(Row_Count).Item("Is_SN")
+                        If (Is_SN = True) Then
                             grdOrderItem.Rows(Row_Count).Cells("col_Qty").ReadOnly = True
                             grdOrderItem.Rows(Row_Count).Cells("col_Qty").Style.BackColor = Color.Gainsboro
                             grdOrderItem.Rows(Row_Count).Cells("col_SKU_Id").Style.BackColor = Color.Pink

@@ -315,8 +315,8 @@ Partial Public Class frmDeposit_WMS
                                 .Total_Qty = .Qty * item.Ratio
                                 ' Weight and Volume come from the tag's Weight_per_TAG and
                                 ' Volume_per_TAG, so each unit row carries one unit's share.
-                                .Weight = CType(objitemtag.Weight_per_TAG, Double)
-                                .Volume = CType(objitemtag.Volume_per_TAG, Double)
+                                .Weight = objitemtag.Weight_per_TAG
+                                .Volume = objitemtag.Volume_per_TAG
 
                                 If CInt(item.MixPallet) Then
                                     .MixPallet = False

@@ -26,7 +26,7 @@ Partial Public Class frmJobOrderProductList
             moOrderDetailDA = getProductSelection(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index_Top").Value)
             objtb_OrderItemLocation_Collection.Clear()
 
-            Dim objms_Location As New ms_Location(3)
+            Dim objms_Location As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
 
             Dim mlSum As Double
             Dim mlSumTotal As Double
@@ -168,7 +168,7 @@ Partial Public Class frmJobOrderProductList
             Dim mlSumTotal As Double
             Dim mltotal_Location As Double
 
-            Dim objms_Location As New ms_Location(3)
+            Dim objms_Location As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
 
 
             mlGridCount = Val(grdOrderItem.Rows(RowIndex).Cells("col_Qty_Top").Value)
@@ -238,7 +238,7 @@ Partial Public Class frmJobOrderProductList
                 End If
 
                 .Qty = grdOrderItem.Rows(RowIndex).Cells("col_Qty_Top").Value
-                Dim ms_Sku As New WMS_STD_Master_Datalayer.ms_SKU(3)
+                Dim ms_Sku As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
                 Dim ratio As Double = 0
                 ' The ratio comes from the SKU and package master, not from the grid totals as in
                 ' SetLocation_fromitem.

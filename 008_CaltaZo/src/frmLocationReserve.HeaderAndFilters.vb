@@ -139,7 +139,7 @@ Partial Public Class frmLocationReserve
 #Region "Function"
 
     Sub AddcbWarehouse()
-        Dim mc As New ms_Warehouse(CType(3, ms_Warehouse.enuOperation_Type))
+        Dim mc As New ms_Warehouse(ms_Warehouse.enuOperation_Type.SEARCH)
         Dim pdt As New DataTable
         Try
 
@@ -159,7 +159,7 @@ Partial Public Class frmLocationReserve
     End Sub
 
     Sub AddcbRoom()
-        Dim mc As New ms_Room(CType(3, ms_Room.enuOperation_Type))
+        Dim mc As New ms_Room(ms_Room.enuOperation_Type.SEARCH)
         Dim pdt As New DataTable
         Try
             ' The data source is cleared first and bound again only after DisplayMember and
@@ -200,7 +200,7 @@ Partial Public Class frmLocationReserve
     End Sub
 
     Sub AddcbZone()
-        Dim mc As New ms_Zone(CType(3, ms_Zone.enuOperation_Type))
+        Dim mc As New ms_Zone(ms_Zone.enuOperation_Type.SEARCH)
         Dim pdt As New DataTable
         Try
             mc.SearchData_Click("", "")

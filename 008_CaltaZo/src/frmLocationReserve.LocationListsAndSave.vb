@@ -379,14 +379,14 @@ Partial Public Class frmLocationReserve
     End Function
 
     Private Sub num_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRow.KeyPress, txtRow_End.KeyPress, txtLevel.KeyPress, txtLevel_End.KeyPress, txtDepth.KeyPress, txtDepth_End.KeyPress
-        Dim token As TextBox
+        Dim txtBox As TextBox
 
         Try
-            token = New TextBox
-            token = CType(sender, TextBox)
+            txtBox = New TextBox
+            txtBox = CType(sender, TextBox)
             ' Setting Handled to True rejects the typed key, so these range boxes accept only what
             ' CurrencyOnly allows.
-            e.Handled = CurrencyTextBox.CurrencyOnly(token, e.KeyChar, True)
+            e.Handled = CurrencyTextBox.CurrencyOnly(txtBox, e.KeyChar, True)
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

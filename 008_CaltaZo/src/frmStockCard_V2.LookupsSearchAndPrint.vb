@@ -10,12 +10,12 @@ Partial Public Class frmStockCard_V2
     Dim strSKUIndex As String
 
     Private Sub GetReference(ByVal intProcess_Id As Integer)
-        Dim _PropertyUnit As New ms_DocumentType(ms_DocumentType.enuOperation_Type.NO_INSERT_UPDATE_DELETE)
+        Dim _DocumentType As New ms_DocumentType(ms_DocumentType.enuOperation_Type.NO_INSERT_UPDATE_DELETE)
         Dim _DataTable As New DataTable
 
         Try
-            _PropertyUnit.getReference_Order(intProcess_Id)
-            _DataTable = _PropertyUnit.DataTable
+            _DocumentType.getReference_Order(intProcess_Id)
+            _DataTable = _DocumentType.DataTable
 
             ' Only English and Thai pick a column. Any other language leaves DisplayMember
             ' unchanged.
@@ -32,7 +32,7 @@ Partial Public Class frmStockCard_V2
         Catch ex As Exception
             Throw ex
         Finally
-            _PropertyUnit = Nothing
+            _DocumentType = Nothing
             _DataTable = Nothing
         End Try
     End Sub
@@ -82,11 +82,11 @@ Partial Public Class frmStockCard_V2
     ''' thrown, unlike the other loaders.
     ''' </summary>
     Public Sub SetDEFAULT_CUSTOMER_INDEX()
-        Dim _NAME As New config_CustomSetting
+        Dim _CustomSetting As New config_CustomSetting
         Dim _DataTable As New DataTable
         Try
-            _NAME.GetDEFAULT_CUSTOMER_INDEX()
-            _DataTable = _NAME.DataTable
+            _CustomSetting.GetDEFAULT_CUSTOMER_INDEX()
+            _DataTable = _CustomSetting.DataTable
             If _DataTable.Rows.Count > 0 Then
                 txtCustomerID.Tag = _DataTable.Rows(0)("Customer_Index").ToString
                 txtCustomerID.Text = _DataTable.Rows(0)("Customer_Id").ToString
@@ -96,7 +96,7 @@ Partial Public Class frmStockCard_V2
             MessageBox.Show(ex.Message)
         Finally
             _DataTable = Nothing
-            _NAME = Nothing
+            _CustomSetting = Nothing
         End Try
     End Sub
 
@@ -299,12 +299,12 @@ Partial Public Class frmStockCard_V2
     ''' Call only after txtCustomerID.Tag holds an index. ToString on a Nothing Tag would throw.
     ''' </summary>
     Private Sub getCustomer()
-        Dim _PropertyUnit As New ms_Customer(ms_Customer.enuOperation_Type.NO_INSERT_UPDATE_DELETE)
+        Dim _Customer As New ms_Customer(ms_Customer.enuOperation_Type.NO_INSERT_UPDATE_DELETE)
         Dim _DataTable As New DataTable
 
         Try
-            _PropertyUnit.getPopup_Customer("Customer_Index", txtCustomerID.Tag.ToString)
-            _DataTable = _PropertyUnit.DataTable
+            _Customer.getPopup_Customer("Customer_Index", txtCustomerID.Tag.ToString)
+            _DataTable = _Customer.DataTable
 
             If _DataTable.Rows.Count > 0 Then
                 txtCustomerID.Tag = _DataTable.Rows(0)("Customer_Index").ToString
@@ -319,7 +319,7 @@ Partial Public Class frmStockCard_V2
         Catch ex As Exception
             Throw ex
         Finally
-            _PropertyUnit = Nothing
+            _Customer = Nothing
             _DataTable = Nothing
         End Try
     End Sub

@@ -453,9 +453,8 @@ Partial Public Class frmStockCard_V2
                     bc = grdOrder
             End Select
             ExportToExcel(bc)
-            ' 0 + 64 means an OK button with an information icon. The message appears only after
-            ' ExportToExcel returns without an exception.
-            MsgBox("Export Completed", 0 + 64)
+            ' The message appears only after ExportToExcel returns without an exception.
+            MsgBox("Export Completed", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
         Catch ex As Exception
             Call W_MSG_Error(ex.Message)
         End Try

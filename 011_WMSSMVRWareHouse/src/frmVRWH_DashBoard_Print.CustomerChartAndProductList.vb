@@ -55,7 +55,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 With .ChartGroups.Group0
                     .ChartType = C1.Win.C1Chart.Chart2DTypeEnum.Pie
                     .Pie.OtherOffset = 0
-                    .Pie.Start = Int32.Parse(55)
+                    .Pie.Start = 55
 
                     cDS = .ChartData
 

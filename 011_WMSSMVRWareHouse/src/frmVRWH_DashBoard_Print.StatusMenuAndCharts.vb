@@ -224,7 +224,7 @@ Partial Public Class frmVRWH_DashBoard_Print
                 .Pie.OtherOffset = 0
                 ' The first slice starts at a 55 degree angle. Both charts use the same value, so
                 ' their slices line up the same way.
-                .Pie.Start = Integer.Parse(CStr(55))
+                .Pie.Start = 55
                 dat = .ChartData
                 ' Old series and labels are cleared on every redraw, so a refresh after a
                 ' context-menu command replaces the slices rather than adding to them.
@@ -474,7 +474,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             With C1Chart_ProductType.ChartGroups(0)
                 .ChartType = Chart2DTypeEnum.Pie
                 .Pie.OtherOffset = 0
-                .Pie.Start = Integer.Parse(CStr(55))
+                .Pie.Start = 55
                 dat = .ChartData
                 dat.SeriesList.Clear()
             End With

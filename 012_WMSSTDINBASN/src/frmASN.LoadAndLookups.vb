@@ -84,7 +84,7 @@ Partial Public Class frmASN
     End Sub
 
     Private Sub getProcessStatus()
-        Dim ms_DocumentType_ItemStatus As New ms_DocumentType_ItemStatus(3)
+        Dim ms_DocumentType_ItemStatus As New ms_DocumentType_ItemStatus(ms_DocumentType_ItemStatus.enuOperation_Type.SEARCH)
         Dim TmpDT = New DataTable
         Try
             ms_DocumentType_ItemStatus.getProcessStatus(16)
@@ -158,7 +158,7 @@ Partial Public Class frmASN
 
     Public Sub SET_DEFAULT_CUSTOMER_BYUSER()
         Try
-            Dim configCustomerByUser As New config_UserByCustomer(3)
+            Dim configCustomerByUser As New config_UserByCustomer(config_UserByCustomer.enuOperation_Type.SEARCH)
             configCustomerByUser.GetCustomerDefault(WV_User_Index)
             Dim Tmp = configCustomerByUser.ScalarOutput
 

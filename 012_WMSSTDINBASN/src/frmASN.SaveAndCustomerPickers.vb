@@ -414,7 +414,7 @@ Partial Public Class frmASN
             dt_Headder = objASN_Header.DataTable
             ' If no header row is found, the number box keeps its current text.
             If dt_Headder.Rows.Count > 0 Then
-                txtASN_No.Text = CStr(dt_Headder.Rows(0)("AdvanceShipNotice_No").ToString)
+                txtASN_No.Text = dt_Headder.Rows(0)("AdvanceShipNotice_No").ToString
             End If
         Catch ex As Exception
             Throw ex

@@ -243,7 +243,7 @@ Partial Class frmDeposit_WMS
         _WithdrawStatus = False
         _CustomerID = ""
         _CustomerName = ""
-        _status = CStr(0)
+        _status = "0"
         _USE_Gen_SystemLOT = False
         _USE_PACKING_NEW_PRODUCTION = False
         _USE_RECEIVED_QTY = False
@@ -279,7 +279,7 @@ Partial Class frmDeposit_WMS
         _WithdrawStatus = False
         _CustomerID = ""
         _CustomerName = ""
-        _status = CStr(0)
+        _status = "0"
         _USE_Gen_SystemLOT = False
         _USE_PACKING_NEW_PRODUCTION = False
         _USE_RECEIVED_QTY = False
@@ -328,18 +328,18 @@ Partial Class frmDeposit_WMS
         btnEdit_TruckIn.Enabled = False
         btnDelete_TruckIn.Enabled = False
         Select Case status
-            Case CStr(1), CStr(4), CStr(5), CStr(10)
+            Case "1", "4", "5", "10"
                 btnTag.Enabled = True
                 btnSave.Enabled = False
                 btnEdit.Enabled = True
                 btnPrintReport.Enabled = True
                 cboPrint.Enabled = True
-            Case CStr(-1)
+            Case "-1"
                 btnSave.Enabled = False
                 btnEdit.Enabled = False
                 btnPrintReport.Enabled = False
                 cboPrint.Enabled = False
-            Case CStr(2)
+            Case "2"
                 btnSave.Enabled = False
                 btnEdit.Enabled = False
                 btnPrintReport.Enabled = True

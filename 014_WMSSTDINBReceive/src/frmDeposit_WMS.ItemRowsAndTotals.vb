@@ -128,8 +128,8 @@ Partial Public Class frmDeposit_WMS
                 If grdOrderItem.Rows(trnI).Cells("ColumnPO_Remain").Value = "" Then
                     CheckPO_use = True
                 Else
-                    strPO = CStr(grdOrderItem.Rows(trnI).Cells("ColumnPO_Remain").Value.ToString)
-                    strC = CStr(grdOrderItem.Rows(trnI).Cells("col_SKU_Id").Value.ToString)
+                    strPO = grdOrderItem.Rows(trnI).Cells("ColumnPO_Remain").Value.ToString
+                    strC = grdOrderItem.Rows(trnI).Cells("col_SKU_Id").Value.ToString
                     Dim objPO As New WMS_STD_INB_Receive_Datalayer.ml_Receive_PO
 
                     objPO.Select_OrderID(strPO, strC)

@@ -123,13 +123,13 @@ Partial Public Class frmDeposit_WMS
         Dim dt As New DataTable
         Try
             Dim OffsetTime As Double = 0
-            Dim l_GenTagType_string As String
-            l_GenTagType_string = l_config.GetOther_Where("CUTOFF_TIME_OFFSET", "")
+            Dim l_CutoffOffset_string As String
+            l_CutoffOffset_string = l_config.GetOther_Where("CUTOFF_TIME_OFFSET", "")
             ' The offset is in minutes and is subtracted from now. "360" at 02:00 sets 20:00 of
             ' the previous day. An empty value leaves dtOrder unchanged, and a non-numeric value
             ' throws.
-            If l_GenTagType_string <> "" Then
-                OffsetTime = CType(l_GenTagType_string, Double)
+            If l_CutoffOffset_string <> "" Then
+                OffsetTime = CType(l_CutoffOffset_string, Double)
                 dtOrder.Value = Now.AddMinutes(OffsetTime * -1)
             End If
 

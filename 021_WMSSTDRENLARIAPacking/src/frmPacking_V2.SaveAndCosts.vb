@@ -112,24 +112,24 @@ Partial Public Class frmPacking_V2
 
 
             R_First = 3
-            Dim sline As New List(Of TextBox)
-            Dim add As New List(Of TextBox)
-            Dim mvt As New List(Of TextBox)
-            Dim qofw As New List(Of TextBox)
+            Dim _TimeWork As New List(Of TextBox)
+            Dim _Numem As New List(Of TextBox)
+            Dim _HperEm As New List(Of TextBox)
+            Dim _CostTotal As New List(Of TextBox)
 
             ' The four lists are parallel: position j in each is the same work round, 1 to 3.
-            sline.Add(txtTimework1)
-            sline.Add(txtTimework2)
-            sline.Add(txtTimework3)
-            add.Add(txtNumEm1)
-            add.Add(txtNumEm2)
-            add.Add(txtNumEm3)
-            mvt.Add(txtHperEm1)
-            mvt.Add(txtHperEm2)
-            mvt.Add(txtHperEm3)
-            qofw.Add(txtCosttotal1)
-            qofw.Add(txtCosttotal2)
-            qofw.Add(txtCosttotal3)
+            _TimeWork.Add(txtTimework1)
+            _TimeWork.Add(txtTimework2)
+            _TimeWork.Add(txtTimework3)
+            _Numem.Add(txtNumEm1)
+            _Numem.Add(txtNumEm2)
+            _Numem.Add(txtNumEm3)
+            _HperEm.Add(txtHperEm1)
+            _HperEm.Add(txtHperEm2)
+            _HperEm.Add(txtHperEm3)
+            _CostTotal.Add(txtCosttotal1)
+            _CostTotal.Add(txtCosttotal2)
+            _CostTotal.Add(txtCosttotal3)
 
             Dim oWorkTime_Doc As New tb_Packing_WorkTime
 
@@ -148,7 +148,7 @@ Partial Public Class frmPacking_V2
                 With tb_Packing_WorkTime
                     ' A round whose shift hours read exactly "0" is skipped and not saved. Any
                     ' other text goes on to be converted and saved below.
-                    If sline(j).Text = "0" Or sline(j).Text Is Nothing Then
+                    If _TimeWork(j).Text = "0" Or _TimeWork(j).Text Is Nothing Then
                     Else
                         tb_Packing_WorkTime = New tb_Packing_WorkTime
 
@@ -170,18 +170,18 @@ Partial Public Class frmPacking_V2
                         ' round is still saved, but with all four values zeroed, and the on-screen
                         ' boxes are cleared too.
                         If rbtNum.Checked = True And chkServiceRate.Checked = True Or chkServiceRate.Checked = False Then
-                            sline(j).Text = "0"
-                            add(j).Text = "0"
-                            mvt(j).Text = "0"
-                            qofw(j).Text = "0"
+                            _TimeWork(j).Text = "0"
+                            _Numem(j).Text = "0"
+                            _HperEm(j).Text = "0"
+                            _CostTotal(j).Text = "0"
                         End If
                         tb_Packing_WorkTime.Packing_WorkTime_No = sTmp.Packing_WorkTime_No
                         ' Rounds are numbered from 1.
                         tb_Packing_WorkTime.Work_Round = j + 1
-                        tb_Packing_WorkTime.Work_house = CType(sline(j).Text, Double)
-                        tb_Packing_WorkTime.Employee_num = CType(add(j).Text, Integer)
-                        tb_Packing_WorkTime.House_perEmployee = CType(mvt(j).Text, Double)
-                        tb_Packing_WorkTime.ServiceRate = CType(qofw(j).Text, Double)
+                        tb_Packing_WorkTime.Work_house = CType(_TimeWork(j).Text, Double)
+                        tb_Packing_WorkTime.Employee_num = CType(_Numem(j).Text, Integer)
+                        tb_Packing_WorkTime.House_perEmployee = CType(_HperEm(j).Text, Double)
+                        tb_Packing_WorkTime.ServiceRate = CType(_CostTotal(j).Text, Double)
                         lst_tb_Packing_WorkTime.Add(tb_Packing_WorkTime)
                     End If
 

@@ -352,10 +352,10 @@ Partial Public Class frmPacking_V2
             End If
             Dim otb_Packing As New tb_Packing
             Dim dtt As New DataTable
-            Dim tmpB152 As String
-            tmpB152 = txtSku_Id.Tag
+            Dim tmpBom As String
+            tmpBom = txtSku_Id.Tag
             ' The BOM is re-read by the SKU index held in txtSku_Id.Tag.
-            otb_Packing.getPackingBomItem("", tmpB152)
+            otb_Packing.getPackingBomItem("", tmpBom)
             dtt = otb_Packing.DataTable
 
             ' Grid row i is paired with BOM row i, so the grid must hold the BOM lines in the

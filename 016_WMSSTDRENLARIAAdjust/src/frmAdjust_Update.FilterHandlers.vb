@@ -286,8 +286,8 @@ Partial Public Class frmAdjust_Update
     End Sub
 
     Private Sub chk1_CheckedChanged(sender As Object, e As EventArgs) Handles chk1.CheckedChanged
-        Dim von As Integer
-        Dim Ende As Integer
+        Dim rowIndex As Integer
+        Dim endRow As Integer
         Dim start As Integer
         Dim i As Integer
         Try
@@ -329,14 +329,14 @@ Partial Public Class frmAdjust_Update
             ' Example: start "3", end "5" ticks grid indexes 2 to 4. An empty end box runs to the
             ' last row.
             start = CInt(txtChkStart.Text) - 1
-            Ende = grdAdjustItem.Rows.Count - 1
+            endRow = grdAdjustItem.Rows.Count - 1
             If txtChkEnd.Text <> "" Then
-                Ende = CInt(txtChkEnd.Text) - 1
-                If Ende > grdAdjustItem.Rows.Count - 1 Then Ende = grdAdjustItem.Rows.Count - 1
+                endRow = CInt(txtChkEnd.Text) - 1
+                If endRow > grdAdjustItem.Rows.Count - 1 Then endRow = grdAdjustItem.Rows.Count - 1
             End If
 
-            For von = start To Ende
-                grdAdjustItem.Rows(von).Cells("chkSelect").Value = chk1.Checked
+            For rowIndex = start To endRow
+                grdAdjustItem.Rows(rowIndex).Cells("chkSelect").Value = chk1.Checked
             Next
         Catch ex As Exception
             W_MSG_Error(ex.Message)

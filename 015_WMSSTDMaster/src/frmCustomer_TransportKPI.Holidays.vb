@@ -60,11 +60,11 @@ Partial Public Class frmCustomer_TransportKPI
             ' With no rows the grid has no current row, so this exit keeps the row lookup below
             ' from failing.
             If Me.grdHoliday.RowCount = 0 Then Exit Sub
-            Dim _Nodoe As New ms_Holiday_Customer
+            Dim _HolidayCustomer As New ms_Holiday_Customer
             ' The key is read from the hidden holiday-customer index cell of the current row, not
             ' from any selected rows.
-            _Nodoe.Holiday_customer_index = Me.grdHoliday.Rows(Me.grdHoliday.CurrentRow.Index).Cells("col_holiday_cus_index").Value.ToString
-            Call _Nodoe.Delete()
+            _HolidayCustomer.Holiday_customer_index = Me.grdHoliday.Rows(Me.grdHoliday.CurrentRow.Index).Cells("col_holiday_cus_index").Value.ToString
+            Call _HolidayCustomer.Delete()
             Call Me.getHoliday()
         Catch ex As Exception
             MsgBox(ex.Message)

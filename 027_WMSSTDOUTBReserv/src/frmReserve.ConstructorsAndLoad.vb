@@ -173,7 +173,7 @@ Partial Public Class frmReserve
             dr = dtAll.Select("NewItem=1")
 
             For Each i As DataRow In dr
-                Dim ktb As New PICKING(PICKING.enmPicking_Type.Add)
+                Dim oPickingLayer As New PICKING(PICKING.enmPicking_Type.Add)
                 Dim LocationBalance_Index As String
                 Dim Qty As Double
                 Dim Weight As Double
@@ -191,14 +191,14 @@ Partial Public Class frmReserve
                 Price_Out = i("Price_Out").ToString
                 ' The stock release and the asset release below get the same quantities, weight,
                 ' volume and price.
-                ktb.DELETE_RESERVLOCATIONBALANCE(LocationBalance_Index, Qty, Weight, Volume, _
+                oPickingLayer.DELETE_RESERVLOCATIONBALANCE(LocationBalance_Index, Qty, Weight, Volume, _
                                                  Package_Qty, Price_Out)
                 ' Only rows tied to an asset balance release an asset reservation.
                 If i("AssetLocationBalance_Index").ToString <> "" Then
                     Dim asset As New tb_AssetLocationBalance
                     Dim AssetLocationBalance_Index As String
                     AssetLocationBalance_Index = i("AssetLocationBalance_Index").ToString
-                    ktb.DELETE_RESERV_ASSETLOCATIONBALANCE(AssetLocationBalance_Index, Qty, Weight, Volume, _
+                    oPickingLayer.DELETE_RESERV_ASSETLOCATIONBALANCE(AssetLocationBalance_Index, Qty, Weight, Volume, _
                     Package_Qty, Price_Out)
 
                 End If
@@ -220,11 +220,11 @@ Partial Public Class frmReserve
     ''' columns. Errors are passed back to Load's handler.
     ''' </summary>
     Private Sub getDocumentType(ByVal Process_Id As Integer)
-        Dim ktb As New ms_DocumentType(ms_DocumentType.enuOperation_Type.SEARCH)
+        Dim oDocumentTypeLayer As New ms_DocumentType(ms_DocumentType.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
-            ktb.getDocumentType(Process_Id)
-            dt = ktb.DataTable
+            oDocumentTypeLayer.getDocumentType(Process_Id)
+            dt = oDocumentTypeLayer.DataTable
             With cboDocumentType
                 .DisplayMember = "Description"
                 .ValueMember = "DocumentType_Index"
@@ -233,7 +233,7 @@ Partial Public Class frmReserve
         Catch ex As Exception
             Throw ex
         Finally
-            ktb = Nothing
+            oDocumentTypeLayer = Nothing
             dt = Nothing
         End Try
     End Sub
@@ -246,11 +246,11 @@ Partial Public Class frmReserve
     ''' or ToString throws. No match clears the Id, name and Tag.
     ''' </summary>
     Private Sub getCustomer()
-        Dim ktb As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
+        Dim oCustomerLayer As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
-            ktb.getPopup_Customer("Customer_Index", txtCustomer_Id.Tag.ToString)
-            dt = ktb.DataTable
+            oCustomerLayer.getPopup_Customer("Customer_Index", txtCustomer_Id.Tag.ToString)
+            dt = oCustomerLayer.DataTable
             If dt.Rows.Count > 0 Then
                 txtCustomer_Id.Tag = dt.Rows(0)("Customer_Index").ToString
                 txtCustomer_Id.Text = dt.Rows(0)("Customer_Id").ToString
@@ -266,7 +266,7 @@ Partial Public Class frmReserve
             Throw ex
 
         Finally
-            ktb = Nothing
+            oCustomerLayer = Nothing
             dt = Nothing
         End Try
     End Sub
@@ -276,11 +276,11 @@ Partial Public Class frmReserve
     ''' clears all three fields.
     ''' </summary>
     Private Sub getCustomer_SearchID()
-        Dim ktb As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
+        Dim oCustomerLayer As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
-            ktb.getPopup_Customer("Customer_Id", txtCustomer_Id.Text.ToString)
-            dt = ktb.DataTable
+            oCustomerLayer.getPopup_Customer("Customer_Id", txtCustomer_Id.Text.ToString)
+            dt = oCustomerLayer.DataTable
             If dt.Rows.Count > 0 Then
                 txtCustomer_Id.Tag = dt.Rows(0)("Customer_Index").ToString
                 txtCustomer_Id.Text = dt.Rows(0)("Customer_Id").ToString
@@ -294,7 +294,7 @@ Partial Public Class frmReserve
             Throw ex
 
         Finally
-            ktb = Nothing
+            oCustomerLayer = Nothing
             dt = Nothing
         End Try
     End Sub

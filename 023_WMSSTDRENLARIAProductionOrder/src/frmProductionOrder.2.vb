@@ -1,4 +1,0 @@
-Partial Public Class frmProductionOrder
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -703,7 +703,7 @@ Partial Class frmTOItem
         Me.btnExit.Size = New System.Drawing.Size(90, 28)
         Me.btnExit.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.Controls.Add(Me.btnExit)
-        ' The order number, customer code and document type (declared in frmTOItem.5.vb).
+        ' The order number, customer code and document type (declared in frmTOItem.OrderLinesAndValidation.vb).
         Me.lblDocumentType = New System.Windows.Forms.Label With {.Name = "lblDocumentType", .Text = "DocumentType", .Location = New System.Drawing.Point(8, 512), .Size = New System.Drawing.Size(110, 20)}
         Me.cboDocumentType = New System.Windows.Forms.ComboBox With {.Name = "cboDocumentType", .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .Location = New System.Drawing.Point(120, 512), .Size = New System.Drawing.Size(118, 21)}
         Me.txtSO_No = New System.Windows.Forms.TextBox With {.Name = "txtSO_No", .Location = New System.Drawing.Point(248, 512), .Size = New System.Drawing.Size(230, 20)}

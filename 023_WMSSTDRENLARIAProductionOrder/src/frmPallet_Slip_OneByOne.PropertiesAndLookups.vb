@@ -394,7 +394,7 @@ Partial Public Class frmPallet_Slip_OneByOne
         Try
             Dim tagBarcodeDL As New config_TagBarcode
             Dim tagDL As New tb_TAG(tb_TAG.enuOperation_Type.Tranction)
-            Dim labelNameFiquid As String = ""
+            Dim labelName As String = ""
             Dim _fieldName1 As String = ""
             Dim _fieldName2 As String = ""
 
@@ -408,43 +408,43 @@ Partial Public Class frmPallet_Slip_OneByOne
             ' takes effect on the next label.
             Call SetDEFAULT_ViewTagBarcode()
             tagDL.getConfig_View(DEFAULT_ViewTagBarcode, PTag_No)
-            Dim _dtFiquid As DataTable = tagDL.GetDataTable
+            Dim _dtTagView As DataTable = tagDL.GetDataTable
             ' Only row 0 of the view is used; any further rows for the same tag are ignored.
-            If _dtFiquid.Rows.Count = 0 Then
+            If _dtTagView.Rows.Count = 0 Then
                 Exit Sub
             End If
             With btFormat
                 For i As Integer = 0 To _dt.Rows.Count - 1
-                    labelNameFiquid = _dt.Rows(i)("Lable_Name").ToString
+                    labelName = _dt.Rows(i)("Lable_Name").ToString
                     _fieldName1 = _dt.Rows(i)("Field_Name1").ToString
                     _fieldName2 = _dt.Rows(i)("Field_Name2").ToString
                     Select Case _fieldName1
                         Case "Weight"
                             ' This tests the view's column named by _fieldName1. A value that is
                             ' not numeric, or not above zero, prints " - KGS." instead of a weight.
-                            If IsNumeric(_dtFiquid.Rows(0)(_fieldName1).ToString) Then
-                                If _dtFiquid.Rows(0)(_fieldName1).ToString > 0 Then
+                            If IsNumeric(_dtTagView.Rows(0)(_fieldName1).ToString) Then
+                                If _dtTagView.Rows(0)(_fieldName1).ToString > 0 Then
                                     ' A positive weight is formatted with grouping and two
                                     ' decimals, so 1234.5 prints as "1,234.50 KGS.". Like the
-                                    ' other branches, this passes labelNameFiquid as the substring name.
-                                    .SetNamedSubStringValue(labelNameFiquid, CDbl(_dtFiquid.Rows(0)(_fieldName1)).ToString("##,##0.00") & " KGS.")
+                                    ' other branches, this passes labelName as the substring name.
+                                    .SetNamedSubStringValue(labelName, CDbl(_dtTagView.Rows(0)(_fieldName1)).ToString("##,##0.00") & " KGS.")
                                 Else
-                                    .SetNamedSubStringValue(labelNameFiquid, " - KGS.")
+                                    .SetNamedSubStringValue(labelName, " - KGS.")
                                 End If
                             Else
-                                .SetNamedSubStringValue(labelNameFiquid, " - KGS.")
+                                .SetNamedSubStringValue(labelName, " - KGS.")
                             End If
                         Case "Order_Date"
                             ' CDate throws on an empty or unparseable value; the catch below then
                             ' marks the status as failed and rethrows.
-                            .SetNamedSubStringValue(labelNameFiquid, CDate(_dtFiquid.Rows(0)(_fieldName1).ToString).ToString("dd/MM/yyyy"))
+                            .SetNamedSubStringValue(labelName, CDate(_dtTagView.Rows(0)(_fieldName1).ToString).ToString("dd/MM/yyyy"))
                         Case Else
                             ' A second field name means the label shows both values joined by a
                             ' single space.
                             If _fieldName2 <> "" Then
-                                .SetNamedSubStringValue(labelNameFiquid, _dtFiquid.Rows(0)(_fieldName1).ToString & " " & _dtFiquid.Rows(0)(_fieldName2).ToString)
+                                .SetNamedSubStringValue(labelName, _dtTagView.Rows(0)(_fieldName1).ToString & " " & _dtTagView.Rows(0)(_fieldName2).ToString)
                             Else
-                                .SetNamedSubStringValue(labelNameFiquid, _dtFiquid.Rows(0)(_fieldName1).ToString)
+                                .SetNamedSubStringValue(labelName, _dtTagView.Rows(0)(_fieldName1).ToString)
                             End If
                     End Select
                 Next

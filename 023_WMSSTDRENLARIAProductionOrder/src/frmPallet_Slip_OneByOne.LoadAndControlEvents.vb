@@ -94,11 +94,11 @@ Partial Public Class frmPallet_Slip_OneByOne
     ''' Errors go to the caller; Load reports them.
     ''' </summary>
     Private Sub getReportName(ByVal Process_Id As Integer)
-        Dim mfg As New config_Report
+        Dim configReport As New config_Report
         Dim tmpTable As New DataTable
         Try
-            mfg.GetListReportName((Process_Id))
-            tmpTable = mfg.DataTable
+            configReport.GetListReportName((Process_Id))
+            tmpTable = configReport.DataTable
 
 
             ' Members are set before DataSource so the combo binds once with the right columns.
@@ -112,7 +112,7 @@ Partial Public Class frmPallet_Slip_OneByOne
             Throw ex
 
         Finally
-            mfg = Nothing
+            configReport = Nothing
             tmpTable = Nothing
         End Try
 

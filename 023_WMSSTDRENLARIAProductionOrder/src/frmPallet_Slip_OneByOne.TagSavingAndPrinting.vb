@@ -360,10 +360,10 @@ Partial Public Class frmPallet_Slip_OneByOne
                     PrinterCount = System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count
                     Dim tb_tag18 As tb_TAG = New tb_TAG(tb_TAG.enuOperation_Type.UPDATE)
 
-                    Dim g As config_CustomSetting = New config_CustomSetting
+                    Dim configSetting As config_CustomSetting = New config_CustomSetting
                     ' Either the barcode printer becomes the default printer, or the user picks
                     ' one.
-                    If g.getConfig_Key_USE("USE_DEFAULT_PRINTER") Then
+                    If configSetting.getConfig_Key_USE("USE_DEFAULT_PRINTER") Then
                         SetDefaultPrinter(_Printer_Barcode_Name, "", "")
                     Else
 

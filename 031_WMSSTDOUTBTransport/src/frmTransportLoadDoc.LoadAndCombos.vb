@@ -208,11 +208,11 @@ Partial Public Class frmTransportLoadDoc
     ''' than passed to the caller.
     ''' </summary>
     Public Sub SetDEFAULT_CUSTOMER_INDEX()
-        Dim graph As New config_CustomSetting
+        Dim objConfig As New config_CustomSetting
         Dim dtResult As New DataTable
         Try
-            graph.GetDEFAULT_CUSTOMER_INDEX()
-            dtResult = graph.DataTable
+            objConfig.GetDEFAULT_CUSTOMER_INDEX()
+            dtResult = objConfig.DataTable
 
             If dtResult.Rows.Count > 0 Then
                 txtCustomer_Id.Tag = dtResult.Rows(0).Item("Customer_Index").ToString
@@ -223,7 +223,7 @@ Partial Public Class frmTransportLoadDoc
             MessageBox.Show(ex.Message)
         Finally
             dtResult = Nothing
-            graph = Nothing
+            objConfig = Nothing
         End Try
     End Sub
 

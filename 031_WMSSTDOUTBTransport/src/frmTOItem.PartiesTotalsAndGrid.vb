@@ -191,7 +191,7 @@ Partial Public Class frmTOItem
                 ' in the percent or amount boxes therefore throws out of this method rather than
                 ' counting as zero.
                 If txtDiscount_Percent.Text <> "" And txtDiscount_Percent.Text <> "0" Then
-                    mdblDiscount_amount = CDbl(txtDiscount_Percent.Text.ToString) * CDbl(mdblSubTotal) / 100
+                    mdblDiscount_amount = CDbl(txtDiscount_Percent.Text.ToString) * mdblSubTotal / 100
                     txtDiscount_Amt.Text = mdblDiscount_amount.ToString("#,##0.00")
                 End If
             Else
@@ -204,7 +204,7 @@ Partial Public Class frmTOItem
             ' VAT does not look at chkVAT. It applies whenever the percent text is neither "" nor
             ' "0".
             If txtVAT_Percent.Text <> "" And txtVAT_Percent.Text <> "0" Then
-                mdblVAT_amount = CDbl(txtVAT_Percent.Text.ToString) * (CDbl(mdblSubTotal) - CDbl(mdblDiscount_amount)) / 100
+                mdblVAT_amount = CDbl(txtVAT_Percent.Text.ToString) * (mdblSubTotal - mdblDiscount_amount) / 100
             End If
 
             If txtDeposit_Amt.Text <> "" And txtDeposit_Amt.Text <> "0" Then
@@ -233,7 +233,7 @@ Partial Public Class frmTOItem
                 txtVAT_Percent.Text = Format(CDbl(txtVAT_Percent.Text.ToString), "#,##0.00")
             End If
 
-            txtNet_Amt.Text = Format(CDbl(mdblSubTotal) - CDbl(mdblDiscount_amount) + CDbl(mdblVAT_amount) - CDbl(mdblDeposit_amount), "#,##0.00")
+            txtNet_Amt.Text = Format(mdblSubTotal - mdblDiscount_amount + mdblVAT_amount - mdblDeposit_amount, "#,##0.00")
 
         Catch ex As Exception
             Throw ex
@@ -251,7 +251,7 @@ Partial Public Class frmTOItem
             For intIndex As Integer = 0 To grdSOItem.Rows.Count - 1
                 If IsNumeric(grdSOItem.Rows(intIndex).Cells("Col_Amount").Value) = True Then
                     mdblQty = CDbl(grdSOItem.Rows(intIndex).Cells("Col_Amount").Value)
-                    mdblSubTotal = mdblSubTotal + CDbl(mdblQty)
+                    mdblSubTotal = mdblSubTotal + mdblQty
                 End If
             Next
 

@@ -529,7 +529,7 @@ Partial Public Class frmTransportSO_POD
                         ' A blank mask leaves only slashes, a colon or spaces. With the slashes
                         ' removed and the text trimmed, such a cell counts as empty and is not
                         ' validated.
-                        strDate = CStr(.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString().Replace("/", "").Trim())
+                        strDate = .Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString().Replace("/", "").Trim()
                         If Not strDate = "" And Not strDate = ":" And Not strDate = "::" Then
                             If IsDate(.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString()) = False Then
                                 W_Language.W_MSG_Information("กรุณาตรวจสอบ : " & .Columns(e.ColumnIndex).HeaderText)

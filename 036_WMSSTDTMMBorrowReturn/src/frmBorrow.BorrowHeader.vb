@@ -29,8 +29,7 @@ Partial Public Class frmBorrow
         Try
             command.getDocumentType(_intDefaultProcess_ID)
             dtb = command.DataTable
-            Dim r As ComboBox = cboDocumentType
-            With r
+            With cboDocumentType
                 .DisplayMember = "Description"
                 .ValueMember = "DocumentType_Index"
                 .DataSource = dtb
@@ -93,8 +92,7 @@ Partial Public Class frmBorrow
             command.SearchData_Click("", "")
             dtb = DirectCast(command, DBType_SQLServer).GetDataTable
 
-            Dim c As DataGridViewComboBoxColumn = Col_New_ItemStatus_Des
-            With c
+            With Col_New_ItemStatus_Des
                 .DisplayMember = "Description"
                 .ValueMember = "ItemStatus_Index"
                 .DataSource = dtb
@@ -235,8 +233,7 @@ Partial Public Class frmBorrow
         Try
             cmd.getItemStatus()
             dtb = cmd.DataTable
-            Dim c As DataGridViewComboBoxColumn = Col_New_ItemStatus_Des
-            With c
+            With Col_New_ItemStatus_Des
                 .DataSource = dtb
                 .DisplayMember = "ItemStatus"
                 .ValueMember = "ItemStatus_Index"

@@ -52,7 +52,7 @@ Partial Public Class frmBorrow
         Dim dtb_ItemStatus As DataTable
         Try
             cmd.getStatusAndLocationByDocumentType(_intDefaultProcess_ID, strDocumentType_index)
-            dtb_ItemStatus = DirectCast(cmd, DBType_SQLServer).GetDataTable
+            dtb_ItemStatus = cmd.GetDataTable
             If dtb_ItemStatus.Rows.Count > 0 Then
                 _strDefaultStatus_Index = dtb_ItemStatus.Rows(0)("ItemStatus_Index").ToString
                 _strDefaultItemStatus = dtb_ItemStatus.Rows(0)("ItemStatusDes").ToString
@@ -90,7 +90,7 @@ Partial Public Class frmBorrow
             Dim command As New WMS_STD_Master_Datalayer.ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Show)
             dtb = New DataTable
             command.SearchData_Click("", "")
-            dtb = DirectCast(command, DBType_SQLServer).GetDataTable
+            dtb = command.GetDataTable
 
             With Col_New_ItemStatus_Des
                 .DisplayMember = "Description"

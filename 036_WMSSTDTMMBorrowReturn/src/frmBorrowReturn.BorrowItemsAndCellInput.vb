@@ -272,7 +272,7 @@ Partial Public Class frmBorrowReturn
                 _qty_location = 0
                 _Volume_Per_ctn = 0
 
-                pcList = New PICKING(0)
+                pcList = New PICKING(PICKING.enmPicking_Type.NONE_TYPE)
 
                 dtAllLocationDetail = New DataTable
                 ' Single quotes are doubled so the index stays inside the SQL string literal.

@@ -62,8 +62,8 @@ Partial Public Class frmDetail_Layout
                         ' Screen y grows downward, so higher levels and higher rows are drawn
                         ' further up. For example, iW 300, iH 400, steps 20/15/5, Row 2 and Level
                         ' 3 give (340, 345). CInt throws unless each box holds a number.
-                        DirectCast(Me.Bin, SimpleShape).Location = New Point(iW + (CInt(Me.TextBox1.Text) * Integer.Parse(row.Item("Row"))), iH - (CInt(Me.TextBox2.Text) * Integer.Parse(row.Item("LEVEL"))) - (CInt(Me.TextBox3.Text) * Integer.Parse(row.Item("Row"))))
-                        DirectCast(Me.Bin, Shape).Name = "name"
+                        Me.Bin.Location = New Point(iW + (CInt(Me.TextBox1.Text) * Integer.Parse(row.Item("Row"))), iH - (CInt(Me.TextBox2.Text) * Integer.Parse(row.Item("LEVEL"))) - (CInt(Me.TextBox3.Text) * Integer.Parse(row.Item("Row"))))
+                        Me.Bin.Name = "name"
                         Me.Bin.Row = row("Row")
                         Me.Bin.Level = row("Level")
                         Me.Bin.Depth = rowDepth("Depth")
@@ -79,8 +79,8 @@ Partial Public Class frmDetail_Layout
                         End If
                         Me.ShapeContainer.Shapes.AddRange(New Shape() {Me.Bin})
 
-                        AddHandler DirectCast(Me.Bin, Shape).MouseEnter, AddressOf Mybin_MouseEnter
-                        AddHandler DirectCast(Me.Bin, Shape).MouseClick, AddressOf Mybin_MouseClick
+                        AddHandler Me.Bin.MouseEnter, AddressOf Mybin_MouseEnter
+                        AddHandler Me.Bin.MouseClick, AddressOf Mybin_MouseClick
 
 
                     Next

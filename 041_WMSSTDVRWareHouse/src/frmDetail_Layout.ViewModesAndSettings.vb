@@ -131,7 +131,7 @@ Partial Public Class frmDetail_Layout
         txtBay.Text = ""
         txtLocation_alias.Text = ""
         PicSku.BackgroundImage = Nothing
-        If AppMode = 0 Then
+        If AppMode = Mode.Normal Then
             GetMatrix3DBinByLayoutIndex()
         Else
             GetMatrix3DBinToBeRackByLock()
@@ -209,8 +209,8 @@ Partial Public Class frmDetail_Layout
         txtBay.Text = ""
         txtLocation_alias.Text = ""
         PicSku.BackgroundImage = Nothing
-        ' In AppMode 0 the view is cleared but nothing is drawn.
-        If AppMode = 0 Then
+        ' In Normal mode the view is cleared but nothing is drawn.
+        If AppMode = Mode.Normal Then
             Exit Sub
         End If
 

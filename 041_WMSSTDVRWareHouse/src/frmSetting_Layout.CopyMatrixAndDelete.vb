@@ -363,7 +363,7 @@ Partial Public Class frmSetting_Layout
                 pctr.Controls.Remove(ctr)
                 ' Each record deleted is the one keyed by the removed control's Tag.
                 If Not ctr.Tag Is Nothing Then
-                    Dim _del As New ms_Location(2)
+                    Dim _del As New ms_Location(ms_Location.enuOperation_Type.DELETE)
                     _del.Delete_Location_Layout(ctr.Tag)
                 End If
                 ctr.Dispose()

@@ -170,8 +170,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				var exDB = ex;
-				throw exDB;
+				throw ex;
 			}
 		}
 
@@ -192,8 +191,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				var exDB = ex;
-				throw exDB;
+				throw ex;
 			}
 			finally
 			{
@@ -225,8 +223,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				var exDB = ex;
-				throw exDB;
+				throw ex;
 			}
 			finally
 			{
@@ -249,8 +246,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				var exDB = ex;
-				throw exDB;
+				throw ex;
 			}
 			finally
 			{

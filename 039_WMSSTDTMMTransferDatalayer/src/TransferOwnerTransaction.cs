@@ -28,8 +28,8 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 
 		private void UpdatePlanDocument_Status(string PlanDocument_Index, Withdraw_Document Process_Id, SqlTransaction myTrans)
 		{
-			var Total = 0.0;
-			var remain = 0.0;
+			var withdrawnQty = 0.0;
+			var totalQty = 0.0;
 			string sql_status = "";
 			string escapedIndex = (PlanDocument_Index ?? "").Replace("'", "''");
 			try
@@ -52,9 +52,9 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 						DataAdapter.Fill(tbso, "tbso");
 						if (tbso.Tables["tbso"].Rows.Count != 0)
 						{
-							Total = Conversion.Val(tbso.Tables["tbso"].Rows[0]["Qty_Withdraw"].ToString());
-							remain = Conversion.Val(tbso.Tables["tbso"].Rows[0]["Total_Qty"].ToString());
-							if (Total == 0.0)
+							withdrawnQty = Conversion.Val(tbso.Tables["tbso"].Rows[0]["Qty_Withdraw"].ToString());
+							totalQty = Conversion.Val(tbso.Tables["tbso"].Rows[0]["Total_Qty"].ToString());
+							if (withdrawnQty == 0.0)
 							{
 								sql_status = " UPDATE  tb_SalesOrder";
 								sql_status += " SET Status = 2  ";
@@ -64,7 +64,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 								SetEXEC_TYPE = EXEC.EXEC_NonQuery;
 								EXEC_Command();
 							}
-							else if (Total <= remain)
+							else if (withdrawnQty <= totalQty)
 							{
 								sql_status = " UPDATE  tb_SalesOrder";
 								sql_status += " SET Status = 6  ";
@@ -93,9 +93,9 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 						DataAdapter.Fill(tbpack, "tbpack");
 						if (tbpack.Tables["tbpack"].Rows.Count != 0)
 						{
-							Total = Conversion.Val(tbpack.Tables["tbpack"].Rows[0]["Qty_Withdraw"].ToString());
-							remain = Conversion.Val(tbpack.Tables["tbpack"].Rows[0]["Total_Qty"].ToString());
-							if (Total == 0.0)
+							withdrawnQty = Conversion.Val(tbpack.Tables["tbpack"].Rows[0]["Qty_Withdraw"].ToString());
+							totalQty = Conversion.Val(tbpack.Tables["tbpack"].Rows[0]["Total_Qty"].ToString());
+							if (withdrawnQty == 0.0)
 							{
 								sql_status = " UPDATE  tb_Packing";
 								sql_status += " SET Status = 2  ";
@@ -105,7 +105,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 								SetEXEC_TYPE = EXEC.EXEC_NonQuery;
 								EXEC_Command();
 							}
-							else if (Total < remain)
+							else if (withdrawnQty < totalQty)
 							{
 								sql_status = " UPDATE  tb_Packing";
 								sql_status += " SET Status = 6  ";
@@ -134,9 +134,9 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 						DataAdapter.Fill(tbso1, "tbso");
 						if (tbso1.Tables["tbso"].Rows.Count != 0)
 						{
-							Total = Conversion.Val(tbso1.Tables["tbso"].Rows[0]["Qty_Withdraw"].ToString());
-							remain = Conversion.Val(tbso1.Tables["tbso"].Rows[0]["Total_Qty"].ToString());
-							if (Total == 0.0)
+							withdrawnQty = Conversion.Val(tbso1.Tables["tbso"].Rows[0]["Qty_Withdraw"].ToString());
+							totalQty = Conversion.Val(tbso1.Tables["tbso"].Rows[0]["Total_Qty"].ToString());
+							if (withdrawnQty == 0.0)
 							{
 								sql_status = " UPDATE  tb_SalesOrder";
 								sql_status += " SET Status = 2  ";
@@ -146,7 +146,7 @@ namespace WMS_STD_TMM_Transfer_Datalayer
 								SetEXEC_TYPE = EXEC.EXEC_NonQuery;
 								EXEC_Command();
 							}
-							else if (Total <= remain)
+							else if (withdrawnQty <= totalQty)
 							{
 								sql_status = " UPDATE  tb_SalesOrder";
 								sql_status += " SET Status = 6  ";

@@ -237,14 +237,14 @@ namespace WMS_STD_TMM_TransferCode
         {
             int Row = 0;
 
-            double Receipt_Qty = 0.0;
-            string Destination_DocumentDetail_LocationBalance = "";
-            double Destination_Length = 0.0;
-            double Destination_Width = 0.0;
-            double Destination_Height = 0.0;
-            double Destination_Weight = 0.0;
+            double price = 0.0;
+            string locationBalance_Index = "";
+            double totalQty = 0.0;
+            double itemQty = 0.0;
+            double volume = 0.0;
+            double weight = 0.0;
 
-            string Pack_Code = "";
+            string package_Index = "";
             string old_SKU_Index = "";
             WMS_STD_OUTB_Datalayer.PICKING objPicking_Function = default;
             double Ratio = 0.0;
@@ -266,26 +266,26 @@ namespace WMS_STD_TMM_TransferCode
                     if ((grdTransferCodeLocation.Rows[Row].Cells["col_TransferCodeLocation_Index"].Value?.ToString() ?? "") == "")
                     {
                         objPicking_Function = new WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.PICKING);
-                        Destination_DocumentDetail_LocationBalance = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["Col_LocationBalance_Index"].Value);
-                        Destination_Length = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Move_Total_Qty"].Value);
-                        Destination_Weight = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Weight"].Value);
-                        Destination_Height = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Volume"].Value);
+                        locationBalance_Index = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["Col_LocationBalance_Index"].Value);
+                        totalQty = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Move_Total_Qty"].Value);
+                        weight = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Weight"].Value);
+                        volume = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Volume"].Value);
                         // Ratio starts at 1, but getRatio overwrites it at once, so the pack ratio
                         // always comes from ms_SKU and the 1 is only a starting value.
-                        Destination_Width = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_ItemQty"].Value);
-                        Receipt_Qty = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_Price"].Value);
-                        Pack_Code = grdTransferCodeLocation.Rows[Row].Cells["col_Package_Index"].Value.ToString();
+                        itemQty = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_ItemQty"].Value);
+                        price = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_Price"].Value);
+                        package_Index = grdTransferCodeLocation.Rows[Row].Cells["col_Package_Index"].Value.ToString();
                         old_SKU_Index = grdTransferCodeLocation.Rows[Row].Cells["Col_Old_SKU_Index"].Value.ToString();
 
                         Ratio = 1d;
 
                         objSKU_NewRatio = new WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH);
-                        Ratio = objSKU_NewRatio.getRatio(old_SKU_Index, Pack_Code);
+                        Ratio = objSKU_NewRatio.getRatio(old_SKU_Index, package_Index);
                         objSKU_NewRatio = null;
                         // Col_Move_Total_Qty is held in the line's pack unit, so it is multiplied
                         // by the pack ratio before the release. For example, 3 packs at a ratio of
                         // 12 release 36.
-                        Destination_Length = Destination_Length * Ratio;
+                        totalQty = totalQty * Ratio;
 
                         // Conn and Trans are passed in as null, so
                         // UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN works without a caller's
@@ -293,13 +293,13 @@ namespace WMS_STD_TMM_TransferCode
                         // the location release that ran before it is not rolled back.
                         SqlConnection Conn = null;
                         SqlTransaction Trans = null;
-                        objPicking_Function.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(ref Conn, ref Trans, WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Action.Reserve_LocationBalance, 5, Conversions.ToString(cboDocumentType.SelectedValue), "ยกเลิกจอง", Destination_DocumentDetail_LocationBalance, 0d, 0d, 0d, 0d, 0d, 0d, Destination_Length, Destination_Weight, Destination_Height, Destination_Width, Receipt_Qty);
+                        objPicking_Function.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(ref Conn, ref Trans, WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Action.Reserve_LocationBalance, 5, Conversions.ToString(cboDocumentType.SelectedValue), "ยกเลิกจอง", locationBalance_Index, 0d, 0d, 0d, 0d, 0d, 0d, totalQty, weight, volume, itemQty, price);
 
                         // ปลดล๊อคจอง -> Assetlocationbalance
                         if (grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value is object)
                         {
-                            string destination_DOCUMENT_DETAIL_ASSETLOCATIONBALANCE = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value);
-                            objPicking_Function.DELETE_RESERV_ASSETLOCATIONBALANCE(destination_DOCUMENT_DETAIL_ASSETLOCATIONBALANCE, Destination_Length, Destination_Weight, Destination_Height, Destination_Width, Receipt_Qty);
+                            string assetLocationBalance_Index = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value);
+                            objPicking_Function.DELETE_RESERV_ASSETLOCATIONBALANCE(assetLocationBalance_Index, totalQty, weight, volume, itemQty, price);
                         }
                     }
                 }

@@ -270,13 +270,13 @@ namespace WMS_STD_TMM_TransferCode
                         totalQty = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Move_Total_Qty"].Value);
                         weight = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Weight"].Value);
                         volume = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["Col_Volume"].Value);
-                        // Ratio starts at 1, but getRatio overwrites it at once, so the pack ratio
-                        // always comes from ms_SKU and the 1 is only a starting value.
                         itemQty = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_ItemQty"].Value);
                         price = Conversion.Val(grdTransferCodeLocation.Rows[Row].Cells["col_Price"].Value);
                         package_Index = grdTransferCodeLocation.Rows[Row].Cells["col_Package_Index"].Value.ToString();
                         old_SKU_Index = grdTransferCodeLocation.Rows[Row].Cells["Col_Old_SKU_Index"].Value.ToString();
 
+                        // Ratio starts at 1, but getRatio overwrites it at once, so the pack ratio
+                        // always comes from ms_SKU and the 1 is only a starting value.
                         Ratio = 1d;
 
                         objSKU_NewRatio = new WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH);

@@ -298,8 +298,7 @@ namespace WMS_STD_TMM_TransferCode
                         // ปลดล๊อคจอง -> Assetlocationbalance
                         if (grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value is object)
                         {
-                            string assetLocationBalance_Index = Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value);
-                            objPicking_Function.DELETE_RESERV_ASSETLOCATIONBALANCE(assetLocationBalance_Index, totalQty, weight, volume, itemQty, price);
+                            objPicking_Function.DELETE_RESERV_ASSETLOCATIONBALANCE(Conversions.ToString(grdTransferCodeLocation.Rows[Row].Cells["col_AssetLocationBalance_Index"].Value), totalQty, weight, volume, itemQty, price);
                         }
                     }
                 }

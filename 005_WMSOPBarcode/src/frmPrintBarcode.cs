@@ -285,15 +285,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnClear_Search_Click);
+				EventHandler handler = new EventHandler(this.btnClear_Search_Click);
 				if (this._btnClear_Search != null)
 				{
-					this._btnClear_Search.Click -= value2;
+					this._btnClear_Search.Click -= handler;
 				}
 				this._btnClear_Search = value;
 				if (this._btnClear_Search != null)
 				{
-					this._btnClear_Search.Click += value2;
+					this._btnClear_Search.Click += handler;
 				}
 			}
 		}
@@ -308,15 +308,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnSearch_Click);
+				EventHandler handler = new EventHandler(this.btnSearch_Click);
 				if (this._btnSearch != null)
 				{
-					this._btnSearch.Click -= value2;
+					this._btnSearch.Click -= handler;
 				}
 				this._btnSearch = value;
 				if (this._btnSearch != null)
 				{
-					this._btnSearch.Click += value2;
+					this._btnSearch.Click += handler;
 				}
 			}
 		}
@@ -583,15 +583,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnPageLast_Click);
+				EventHandler handler = new EventHandler(this.btnPageLast_Click);
 				if (this._btnPageLast != null)
 				{
-					this._btnPageLast.Click -= value2;
+					this._btnPageLast.Click -= handler;
 				}
 				this._btnPageLast = value;
 				if (this._btnPageLast != null)
 				{
-					this._btnPageLast.Click += value2;
+					this._btnPageLast.Click += handler;
 				}
 			}
 		}
@@ -606,15 +606,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnPageNext_Click);
+				EventHandler handler = new EventHandler(this.btnPageNext_Click);
 				if (this._btnPageNext != null)
 				{
-					this._btnPageNext.Click -= value2;
+					this._btnPageNext.Click -= handler;
 				}
 				this._btnPageNext = value;
 				if (this._btnPageNext != null)
 				{
-					this._btnPageNext.Click += value2;
+					this._btnPageNext.Click += handler;
 				}
 			}
 		}
@@ -629,15 +629,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnPagePrev_Click);
+				EventHandler handler = new EventHandler(this.btnPagePrev_Click);
 				if (this._btnPagePrev != null)
 				{
-					this._btnPagePrev.Click -= value2;
+					this._btnPagePrev.Click -= handler;
 				}
 				this._btnPagePrev = value;
 				if (this._btnPagePrev != null)
 				{
-					this._btnPagePrev.Click += value2;
+					this._btnPagePrev.Click += handler;
 				}
 			}
 		}
@@ -652,15 +652,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnPageFirst_Click);
+				EventHandler handler = new EventHandler(this.btnPageFirst_Click);
 				if (this._btnPageFirst != null)
 				{
-					this._btnPageFirst.Click -= value2;
+					this._btnPageFirst.Click -= handler;
 				}
 				this._btnPageFirst = value;
 				if (this._btnPageFirst != null)
 				{
-					this._btnPageFirst.Click += value2;
+					this._btnPageFirst.Click += handler;
 				}
 			}
 		}
@@ -689,15 +689,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.cboRowPerPage_SelectionChangeCommitted);
+				EventHandler handler = new EventHandler(this.cboRowPerPage_SelectionChangeCommitted);
 				if (this._cboRowPerPage != null)
 				{
-					this._cboRowPerPage.SelectionChangeCommitted -= value2;
+					this._cboRowPerPage.SelectionChangeCommitted -= handler;
 				}
 				this._cboRowPerPage = value;
 				if (this._cboRowPerPage != null)
 				{
-					this._cboRowPerPage.SelectionChangeCommitted += value2;
+					this._cboRowPerPage.SelectionChangeCommitted += handler;
 				}
 			}
 		}
@@ -754,15 +754,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnExit_Click);
+				EventHandler handler = new EventHandler(this.btnExit_Click);
 				if (this._btnExit != null)
 				{
-					this._btnExit.Click -= value2;
+					this._btnExit.Click -= handler;
 				}
 				this._btnExit = value;
 				if (this._btnExit != null)
 				{
-					this._btnExit.Click += value2;
+					this._btnExit.Click += handler;
 				}
 			}
 		}
@@ -777,17 +777,17 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				DataGridViewCellMouseEventHandler value2 = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseClick);
+				DataGridViewCellMouseEventHandler handler = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseClick);
 				DataGridViewCellMouseEventHandler value3 = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseDoubleClick);
 				if (this._grdSKU != null)
 				{
-					this._grdSKU.CellMouseClick -= value2;
+					this._grdSKU.CellMouseClick -= handler;
 					this._grdSKU.CellMouseDoubleClick -= value3;
 				}
 				this._grdSKU = value;
 				if (this._grdSKU != null)
 				{
-					this._grdSKU.CellMouseClick += value2;
+					this._grdSKU.CellMouseClick += handler;
 					this._grdSKU.CellMouseDoubleClick += value3;
 				}
 			}
@@ -803,15 +803,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				DataGridViewCellEventHandler value2 = new DataGridViewCellEventHandler(this.grdlistOfSelectedSKU_CellEndEdit);
+				DataGridViewCellEventHandler handler = new DataGridViewCellEventHandler(this.grdlistOfSelectedSKU_CellEndEdit);
 				if (this._grdListOfSelectedSKU != null)
 				{
-					this._grdListOfSelectedSKU.CellEndEdit -= value2;
+					this._grdListOfSelectedSKU.CellEndEdit -= handler;
 				}
 				this._grdListOfSelectedSKU = value;
 				if (this._grdListOfSelectedSKU != null)
 				{
-					this._grdListOfSelectedSKU.CellEndEdit += value2;
+					this._grdListOfSelectedSKU.CellEndEdit += handler;
 				}
 			}
 		}
@@ -826,15 +826,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				EventHandler value2 = new EventHandler(this.btnPrint_Click);
+				EventHandler handler = new EventHandler(this.btnPrint_Click);
 				if (this._btnPrint != null)
 				{
-					this._btnPrint.Click -= value2;
+					this._btnPrint.Click -= handler;
 				}
 				this._btnPrint = value;
 				if (this._btnPrint != null)
 				{
-					this._btnPrint.Click += value2;
+					this._btnPrint.Click += handler;
 				}
 			}
 		}
@@ -2423,15 +2423,15 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				PrintPageEventHandler value2 = new PrintPageEventHandler(this.document_PrintPage);
+				PrintPageEventHandler handler = new PrintPageEventHandler(this.document_PrintPage);
 				if (this._docToPrint != null)
 				{
-					this._docToPrint.PrintPage -= value2;
+					this._docToPrint.PrintPage -= handler;
 				}
 				this._docToPrint = value;
 				if (this._docToPrint != null)
 				{
-					this._docToPrint.PrintPage += value2;
+					this._docToPrint.PrintPage += handler;
 				}
 			}
 		}

@@ -2204,7 +2204,7 @@ namespace WMS_OP_Barcode
 						}
 						i++;
 					}
-					((IBtFormat)this.btFormat).Close(BtSaveOptions.btDoNotSaveChanges);
+					this.btFormat.Close(BtSaveOptions.btDoNotSaveChanges);
 					this.btApp.DBtApplication_Quit(BtSaveOptions.btSaveChanges);
 					this.btApp = null;
 					this.btFormat = null;

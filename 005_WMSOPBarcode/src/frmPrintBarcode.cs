@@ -1991,8 +1991,7 @@ namespace WMS_OP_Barcode
 		{
 			try
 			{
-				TextBox pageIndexBox = this.txtPageIndex;
-				pageIndexBox.Text = Conversions.ToString(Conversions.ToDouble(pageIndexBox.Text) - 1.0);
+				this.txtPageIndex.Text = Conversions.ToString(Conversions.ToDouble(this.txtPageIndex.Text) - 1.0);
 				this.ShowGrdSKU();
 			}
 			catch (Exception ex)
@@ -2007,8 +2006,7 @@ namespace WMS_OP_Barcode
 		{
 			try
 			{
-				TextBox pageIndexBox = this.txtPageIndex;
-				pageIndexBox.Text = Conversions.ToString(Conversions.ToDouble(pageIndexBox.Text) + 1.0);
+				this.txtPageIndex.Text = Conversions.ToString(Conversions.ToDouble(this.txtPageIndex.Text) + 1.0);
 				this.ShowGrdSKU();
 			}
 			catch (Exception ex)
@@ -2182,14 +2180,12 @@ namespace WMS_OP_Barcode
 			checked
 			{
 				string templateFile = Conversions.ToString(this.GetItemBarcode_TemplateFile());
-				string baseDirectory = AppDomain.CurrentDomain.BaseDirectory;
-				string templatePath = baseDirectory + templateFile;
+				string templatePath = AppDomain.CurrentDomain.BaseDirectory + templateFile;
 				try
 				{
 					this.btApp = new ApplicationClass();
 					this.btFormat = this.btApp.Formats.Open(templatePath, false, "");
-					int rowCount = this.grdListOfSelectedSKU.Rows.Count;
-					int lastRow = rowCount - 1;
+					int lastRow = this.grdListOfSelectedSKU.Rows.Count - 1;
 					int i = 0;
 					while (i <= lastRow)
 					{
@@ -2352,7 +2348,6 @@ namespace WMS_OP_Barcode
 		{
 			checked
 			{
-				bool result;
 				try
 				{
 					int lastRow = this.grdListOfSelectedSKU.Rows.Count - 1;
@@ -2361,19 +2356,17 @@ namespace WMS_OP_Barcode
 					{
 						if (Operators.ConditionalCompareObjectEqual(pstrSKU_Index, this.grdListOfSelectedSKU.Rows[i].Cells["col_SKU_Index"].Value, false))
 						{
-							result = true;
-							return result;
+							return true;
 						}
 						i++;
 					}
-					result = false;
+					return false;
 				}
 				catch (Exception ex)
 				{
 					ProjectData.SetProjectError(ex);
 					throw ex;
 				}
-				return result;
 			}
 		}
 

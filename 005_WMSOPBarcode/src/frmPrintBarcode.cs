@@ -2309,13 +2309,13 @@ namespace WMS_OP_Barcode
 						{
 							if (!this.CheckDuplicateData(Conversions.ToString(this.grdSKU.Rows[e.RowIndex].Cells["ColumnSKU_ID"].Value)))
 							{
-								DataGridView dataGridView = this.grdListOfSelectedSKU;
-								int index = dataGridView.Rows.Add();
-								dataGridView.Rows[index].Cells["col_NO"].Value = dataGridView.Rows.Count;
-								dataGridView.Rows[index].Cells["col_SKU_Index"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnSKU_ID"].Value);
-								dataGridView.Rows[index].Cells["col_Product_Name"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnProduct"].Value);
-								dataGridView.Rows[index].Cells["col_Selected_Barcode"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnBarcode1"].Value);
-								dataGridView.Rows[index].Cells["col_count"].Value = 1;
+								DataGridView selectedGrid = this.grdListOfSelectedSKU;
+								int index = selectedGrid.Rows.Add();
+								selectedGrid.Rows[index].Cells["col_NO"].Value = selectedGrid.Rows.Count;
+								selectedGrid.Rows[index].Cells["col_SKU_Index"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnSKU_ID"].Value);
+								selectedGrid.Rows[index].Cells["col_Product_Name"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnProduct"].Value);
+								selectedGrid.Rows[index].Cells["col_Selected_Barcode"].Value = RuntimeHelpers.GetObjectValue(this.grdSKU.Rows[e.RowIndex].Cells["ColumnBarcode1"].Value);
+								selectedGrid.Rows[index].Cells["col_count"].Value = 1;
 							}
 							this.grdSKU.EndEdit();
 						}

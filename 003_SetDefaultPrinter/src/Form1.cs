@@ -35,22 +35,18 @@ namespace SetDefaultPrinter
                 dt.Rows.Add(dr);
             }
 
-            var cb1 = ComboBox1;
-            cb1.DataSource = dt;
-            cb1.ValueMember = "Name";
-            cb1.DisplayMember = "Name";
-            cb1 = null;
+            ComboBox1.DataSource = dt;
+            ComboBox1.ValueMember = "Name";
+            ComboBox1.DisplayMember = "Name";
 
             DataTable dtt = new DataTable();
             // Each combo box gets its own copy of the table. If both were bound to the same table
             // they would share one position, so picking a pallet printer would also change the box
             // printer.
             dtt = dt.Copy();
-            var cb2 = ComboBox2;
-            cb2.DataSource = dtt;
-            cb2.ValueMember = "Name";
-            cb2.DisplayMember = "Name";
-            cb2 = null;
+            ComboBox2.DataSource = dtt;
+            ComboBox2.ValueMember = "Name";
+            ComboBox2.DisplayMember = "Name";
         }
         #endregion
         #region "Button"

@@ -499,15 +499,15 @@ Inherits DBType_SQLServer
   Public Sub Insert()
     Dim strSQL As String = " "
     Try
-      Dim clsGPJC As Sy_AutoNumber
+      Dim objNumber As Sy_AutoNumber
       ' This inner Try sits inside the outer Finally, so disconnectDB still runs when
       ' Sy_AutoNumber or the command throws.
       Try
-        clsGPJC = New Sy_AutoNumber
+        objNumber = New Sy_AutoNumber
         ' The key is taken before the INSERT runs and stored in the field, so
         ' CustomerTransportKPI_IOD_Index holds the new key after a successful call. It is taken
         ' even if the INSERT then fails.
-        _CustomerTransportKPI_IOD_Index = clsGPJC.getSys_Value("CustomerTransportKPI_IOD_Index")
+        _CustomerTransportKPI_IOD_Index = objNumber.getSys_Value("CustomerTransportKPI_IOD_Index")
         strSQL = " INSERT INTO ms_CustomerTransportKPI_IOD(CustomerTransportKPI_IOD_Index,CustomerTransportKPI_Index,Customer_Index,Route_Index," & _
                  "SubRoute_Index,Province_Index,TimeUnit_Option,Time_Value_Option1,Time_Value_Option2,Time_UrgentJob,KPI_Value," & _
                  "Flo1,Flo2,Flo3,Flo4,Flo5,Flo6,Flo7,Flo8,Flo9,Flo10," & _

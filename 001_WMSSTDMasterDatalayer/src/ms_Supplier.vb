@@ -722,9 +722,9 @@ Public Class ms_Supplier
         Dim sql As String
         Try
             If Trim(_supplier_Id) = "" Then
-                Dim r As New WMS_STD_Formula.Sy_AutoNumber
-                _supplier_Id = r.getSys_ID("supplier_Id")
-                r = Nothing
+                Dim objAutoNumber As New WMS_STD_Formula.Sy_AutoNumber
+                _supplier_Id = objAutoNumber.getSys_ID("supplier_Id")
+                objAutoNumber = Nothing
             End If
 
             sql = " insert into ms_Supplier (Supplier_Index,Supplier_Id,title,Supplier_Name,billing_Location,Supplier_Type_Id,address,district_Index,province_Index,postcode,tel,fax,mobile,email,contact_Person,contact_Person2,contact_Person3,barcode,Billing_Type_Index,credit_Term,vat_Inc,billing_Date,remark,price1,price_Unit1,status,add_by,add_date,add_branch,str1,str2,str3,str4,str5,str6,Customer_Index) "
@@ -1046,9 +1046,9 @@ Public Class ms_Supplier
 
         Select Case Me.objStatus
             Case enuOperation_Type.ADDNEW
-                Dim objASS As New WMS_STD_Formula.Sy_AutoNumber
-                Me._supplier_Index = objASS.getSys_Value("Supplier_Index")
-                objASS = Nothing
+                Dim objAutoNumber As New WMS_STD_Formula.Sy_AutoNumber
+                Me._supplier_Index = objAutoNumber.getSys_Value("Supplier_Index")
+                objAutoNumber = Nothing
 
             Case enuOperation_Type.UPDATE
                 Me._supplier_Index = _Supplier_Index

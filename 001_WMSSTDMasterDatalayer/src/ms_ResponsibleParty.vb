@@ -249,9 +249,9 @@ Public Class ms_ResponsibleParty
             'Get Auto Number
             If Trim(_ResponsibleParty_Id) = "" Then
 
-                Dim buyAutonumber As New Sy_AutoNumber
-                _ResponsibleParty_Id = buyAutonumber.getSys_ID("ResponsibleParty_Id")
-                buyAutonumber = Nothing
+                Dim objAutoNumber As New Sy_AutoNumber
+                _ResponsibleParty_Id = objAutoNumber.getSys_ID("ResponsibleParty_Id")
+                objAutoNumber = Nothing
             End If
 
 

@@ -411,11 +411,11 @@ Public Class tb_WithdrawItemLocation : Inherits DBType_SQLServer
         Dim Success As Boolean = True
 
         Try
-            Dim u As New Sy_AutoNumber
-            With u
+            Dim objAutoNumber As New Sy_AutoNumber
+            With objAutoNumber
                 getID = .getSys_Value("WithdrawItemLocation_Index")
             End With
-            u = Nothing
+            objAutoNumber = Nothing
 
             strSql = "Insert into tb_WithdrawItemLocation (WithdrawItemLocation_Index,Withdraw_Index,WithdrawItem_Index,Order_Index,Sku_Index,Lot_No,Plot,ItemStatus_Index,Tag_No,LocationBalance_Index,Location_Index,Serial_No,Qty,Package_Index,Total_Qty,Weight,Volume,Status,add_by,add_date,add_branch,Pallet_Qty,Item_Qty,Price) " _
                     & " values('" & QuoteSql(getID) & "','" & QuoteSql(Withdraw_Index) & "','" & QuoteSql(WithdrawItem_Index) & "','" & QuoteSql(Order_Index) & "','" & QuoteSql(Sku_Index) & "','" & QuoteSql(Lot_No) & "','" & QuoteSql(PLot) & "','" & QuoteSql(ItemStatus_Index) & "','" & QuoteSql(Tag_No) & "','" & QuoteSql(LocationBalance_Index) & "','" & QuoteSql(Location_Index) & "' ,'" & QuoteSql(Serial_No) & "'," & Qty_Recieve_Package & ",'" & QuoteSql(Withdraw_Package_Index) & "'," & Qty_Bal & "," & Weight_Bal & "," & Volume_Bal & ",-9,'" & QuoteSql(WV_UserName) & "',getdate()," & WV_Branch_ID & "," & Pallet_Qty & "," & ItemQty_Bal & "," & Price_Bal & ")"

@@ -330,11 +330,11 @@ Public Class tb_WithDrawSN
 
         Dim strSql As String = ""
         Try
-            Dim u As New Sy_AutoNumber
-            With u
+            Dim objAutoNumber As New Sy_AutoNumber
+            With objAutoNumber
                 Me._WithdrawSN_Index = .getSys_Value("WithdrawSN_Index")
             End With
-            u = Nothing
+            objAutoNumber = Nothing
 
             strSql = "  INSERT INTO tb_WithdrawSN                       "
             strSql &= "  (                                              "

@@ -43,11 +43,11 @@ Public Class ms_SKU_ManageData
             End Select
 
             Dim i As Integer
-            Dim k As String
+            Dim strSku_Index As String
             ' An empty list skips the loop; a Nothing list throws here, and the exception goes to
             ' the caller.
             For i = 0 To _objSKURatioItem.Count - 1
-                k = _objSKURatioItem(i).Sku_Index
+                strSku_Index = _objSKURatioItem(i).Sku_Index
             Next
             ' Every path that doesn't throw returns False.
             Return False

@@ -50,11 +50,11 @@ Public Class W_Module
     End Function
     Public Shared Function GetHostIPAddress() As String
         Try
-            Dim hen As System.Net.IPHostEntry
-            hen = Dns.GetHostByName(Dns.GetHostName)
+            Dim hostEntry As System.Net.IPHostEntry
+            hostEntry = Dns.GetHostByName(Dns.GetHostName)
             ' Only the first address is used. Address works only for IPv4, so an IPv6 first entry
             ' throws and the result is empty.
-            Dim myIPAddr As New IPAddress(hen.AddressList(0).Address)
+            Dim myIPAddr As New IPAddress(hostEntry.AddressList(0).Address)
             Dim myIP As String = myIPAddr.ToString
 
             Return myIP

@@ -79,8 +79,8 @@ Public Class Sy_AutoyyyyMM_PrintPallet
                 stc_Command.SQLComand(strSQL_Max)
                 Dim dt_Maxi As New DataTable
                 dt_Maxi = stc_Command.DataTable
-                Dim paymentday As String = dt_Maxi.Rows(0)("Maxi")
-                lngMax_No = Val(paymentday) + 1
+                Dim strMax_No As String = dt_Maxi.Rows(0)("Maxi")
+                lngMax_No = Val(strMax_No) + 1
                 Dim subText As Integer = 0
                 If lngMax_No.Length = 5 Then
                     subText = 1

@@ -140,8 +140,8 @@ Public Class frmNewLastRecal
     Public Sub SET_DEFAULT_CUSTOMER()
         Try
             '----- ตรวจสอบ Config ลูกค้าหลัก
-            Dim config_Customersure As New config_CustomSetting()
-            Dim strCustomer_Index As String = config_Customersure.getConfig_Key_DEFUALT("DEFAULT_CUSTOMER_INDEX")
+            Dim config_CustomSetting As New config_CustomSetting()
+            Dim strCustomer_Index As String = config_CustomSetting.getConfig_Key_DEFUALT("DEFAULT_CUSTOMER_INDEX")
             If Not strCustomer_Index = "" Then
                 _Customer_Index = strCustomer_Index
                 getCustomer()

@@ -482,7 +482,7 @@ Public Class frmReCalculate
                     Dim strSkuDitanceNow_Index As String = ""
                     Dim TmpStrTransaction_Index As String = ""
                     Dim strCustomer_Index As String = ""
-                    Dim strChitAndTime As String = ""
+                    Dim strCustomerDitanceNow_Index As String = ""
                     Dim BooblSameSkuItemOut As Boolean = False
                     'First Loop Sku
                     For Each tableNext As DataRow In TmpDataTable.Rows
@@ -491,7 +491,7 @@ Public Class frmReCalculate
                         strCustomer_Index = tableNext.Item("Customer_Index").ToString 'Daily
                         tmpCurrent = CDate(dtProcess(dtValue).ToString)
                         'Sum Sku
-                        If strSkuDitanceNow_Index = strSku_Index And strChitAndTime = strCustomer_Index Then
+                        If strSkuDitanceNow_Index = strSku_Index And strCustomerDitanceNow_Index = strCustomer_Index Then
                         Else
                             tb_TransactionSum.selectSumSkuDailyBalance(strCustomer_Index, strSku_Index)
                             Tb_DtSkuDitanceNow = tb_TransactionSum.GetDataTable
@@ -613,7 +613,7 @@ Public Class frmReCalculate
                                     ' therefore applies to pairs seeded from daily balances, not
                                     ' to rows saved in the branch above.
                                     strSkuDitanceNow_Index = strSku_Index
-                                    strChitAndTime = strCustomer_Index
+                                    strCustomerDitanceNow_Index = strCustomer_Index
                                 Next
                             End If
                         End If
@@ -621,7 +621,7 @@ Public Class frmReCalculate
                         ' seed Sku_QtyBal of 100 and a row with Qty_In 20 and Qty_Out 5 save
                         ' Qty_Sku_Bal 115. A next row of the same SKU with Qty_Out 15 then saves
                         ' 100.
-                        If (strSku_Index = strSkuDitanceNow_Index) And (strCustomer_Index = strChitAndTime) Then
+                        If (strSku_Index = strSkuDitanceNow_Index) And (strCustomer_Index = strCustomerDitanceNow_Index) Then
                             Dim tb_Transaction_Edit As New tb_Transaction(tb_Transaction.enuOperation_Type.C_Operation_Save)
                             tb_Transaction_Edit.Transaction_Index = tableNext.Item("Transaction_Index").ToString
                             tb_Transaction_Edit.OrderItem_Index = tableNext.Item("OrderItem_Index").ToString

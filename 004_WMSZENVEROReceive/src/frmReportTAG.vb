@@ -95,10 +95,10 @@ Public Class frmReportTAG
     ''' branch, so a new filter checkbox needs its own Tag and Case.
     ''' </summary>
     Private Sub Item_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbTAG.Click, chbSkuID.Click, chbProductName.Click, chbOrderNO.Click, chbLotNO.Click, chbDate.Click, chbCus.Click
-        Dim jalrinexChk As New CheckBox
-        jalrinexChk = sender
-        Dim strText As String = jalrinexChk.Text.ToString
-        Select Case jalrinexChk.Tag
+        Dim chk As New CheckBox
+        chk = sender
+        Dim strText As String = chk.Text.ToString
+        Select Case chk.Tag
             Case "1"
                 If chbTAG.Checked Then
                     txtTAG_Index_to.Enabled = True
@@ -353,7 +353,7 @@ Public Class frmReportTAG
         End Try
     End Sub
     Private Sub btnProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProduct.Click
-        Dim Order As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.ByIndex)
+        Dim objSKU As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.ByIndex)
         Dim dtb As New DataTable
         Dim frm_order_popup As New frmOrderTag_Popup
         Try
@@ -361,8 +361,8 @@ Public Class frmReportTAG
             ' The popup returns only an index, so the product row is looked up to get its str1
             ' name.
             If frm_order_popup.Sku_Index <> "" Then
-                Order.SearchData_ByIndex(frm_order_popup.Sku_Index)
-                dtb = Order.GetDataTable
+                objSKU.SearchData_ByIndex(frm_order_popup.Sku_Index)
+                dtb = objSKU.GetDataTable
                 ' If the lookup returns no rows, Rows(0) throws, and the Catch below reports it.
                 txtProduct.Text = dtb.Rows(0)("str1").ToString
             End If

@@ -54,9 +54,9 @@ Partial Public Class frmDeposit_WMS
                 End If
                 obj = Nothing
 
-                Dim sql As New ms_DimensionType()
+                Dim objDimensionType As New ms_DimensionType()
                 Dim DimensionType As New DataTable
-                DimensionType = sql.GetPackageDimensionTypeData(Package_Code)
+                DimensionType = objDimensionType.GetPackageDimensionTypeData(Package_Code)
                 ' Only the first dimension row is used. With no match, all three dimensions become
                 ' 0.
                 If Not DimensionType.Rows.Count <= 0 Then
@@ -132,12 +132,12 @@ Partial Public Class frmDeposit_WMS
         Try
 
             If Sku_id = "" Then Return 0
-            Dim Builder As New SQLCommands
+            Dim SQL As New SQLCommands
             Dim Count As Integer = 1
             ' Single quotes in the SKU id are doubled so the SQL string literal is not cut short.
-            Builder.SQLComand("select count(*) as Count from ms_sku where sku_id='" & Sku_id.Replace("'", "''") & "' and str10 = '3' ")
+            SQL.SQLComand("select count(*) as Count from ms_sku where sku_id='" & Sku_id.Replace("'", "''") & "' and str10 = '3' ")
 
-            If Builder.DataTable.Rows(0).Item("Count").ToString = "0" Then
+            If SQL.DataTable.Rows(0).Item("Count").ToString = "0" Then
                 grdOrderItem.Rows(Grdrow).Cells("col_Group_No").Value = Nothing
                 grdOrderItem.Rows(Grdrow).Cells("col_Group_No").ReadOnly = True
                 grdOrderItem.Rows(Grdrow).Cells("col_Group_No").Style.BackColor = Color.WhiteSmoke
@@ -181,11 +181,11 @@ Partial Public Class frmDeposit_WMS
         Try
 
             If Sku_id = "" Then Exit Function
-            Dim Builder As New SQLCommands
+            Dim SQL As New SQLCommands
             Dim Count As Integer = 1
-            Builder.SQLComand("select count(*) as Count from ms_sku where sku_id='" & Sku_id.Replace("'", "''") & "' and str10 = '2' ")
+            SQL.SQLComand("select count(*) as Count from ms_sku where sku_id='" & Sku_id.Replace("'", "''") & "' and str10 = '2' ")
 
-            If Builder.DataTable.Rows(0).Item("Count").ToString = "0" Then
+            If SQL.DataTable.Rows(0).Item("Count").ToString = "0" Then
                 Dim _dtCell As New DataGridViewTextBoxCell
                 _dtCell.Value = " "
                 ' Assigning a new cell object replaces the cell type for this row only.
@@ -253,11 +253,11 @@ Partial Public Class frmDeposit_WMS
                 ' cast to TextBox below.
                 Case "cbo_Package_ItemQty", "cbo_Receive_Package", "cbo_PalletType", "cbo_ItemStatus", "cbo_HandlingType", "Col_Mfg_Date", "col_Exp_Date"
                 Case Else
-                    Dim GetCode As TextBox = DirectCast(e.Control, TextBox)
+                    Dim tb As TextBox = DirectCast(e.Control, TextBox)
                     ' The grid reuses its editing TextBox, so the handler is removed before it is
                     ' added to keep txtEdit_Keypress attached once.
-                    RemoveHandler GetCode.KeyPress, AddressOf txtEdit_Keypress
-                    AddHandler GetCode.KeyPress, AddressOf txtEdit_Keypress
+                    RemoveHandler tb.KeyPress, AddressOf txtEdit_Keypress
+                    AddHandler tb.KeyPress, AddressOf txtEdit_Keypress
             End Select
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -96,7 +96,7 @@ Partial Public Class frmDeposit_WMS
                                         ' the chosen SKU differs from the row's current SKU index.
                                         If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value <> frm_SKU_PopUp.Sku_Index Then
 
-                                            Dim tmp As New OrderTransaction(OrderTransaction.enuOperation_Type.DELETE)
+                                            Dim _objTransaction As New OrderTransaction(OrderTransaction.enuOperation_Type.DELETE)
 
                                             ' A missing OrderItem_Index compares equal to "" in VB, so
                                             ' unsaved rows skip the put-away check and go straight to
@@ -105,10 +105,10 @@ Partial Public Class frmDeposit_WMS
                                                 ' Once items of this line are stored in a location,
                                                 ' the SKU may not be changed, and the row is left as
                                                 ' it was.
-                                                If tmp.isItemLocation(CStr(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value)) Then
+                                                If _objTransaction.isItemLocation(CStr(grdOrderItem.CurrentRow.Cells("col_OrderItem_Index").Value)) Then
 
                                                     MessageBox.Show("ไม่สามารถเปลี่ยนข้อมูล SKU ได้ เนื่องจากสินค้ามีการจัดเก็บแล้วกรุณาตรวจสอบสินค้าในคลัง", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                                                    tmp = Nothing
+                                                    _objTransaction = Nothing
                                                     Exit Sub
                                                 End If
 
@@ -195,21 +195,21 @@ Partial Public Class frmDeposit_WMS
                         '--- Open Split LOT ---
                         If grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value <> 0 Then
 
-                            Dim LOT As New frmSplitLot_Popup
+                            Dim _frmSplit As New frmSplitLot_Popup
 
-                            LOT.SKU_Id = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value
-                            LOT.SKU_Index = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value
-                            LOT.SKU_Name = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Description").Value
-                            LOT.SKU_Package = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Package").Value
+                            _frmSplit.SKU_Id = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value
+                            _frmSplit.SKU_Index = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value
+                            _frmSplit.SKU_Name = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Description").Value
+                            _frmSplit.SKU_Package = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Package").Value
 
-                            LOT.intQty = grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value
+                            _frmSplit.intQty = grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value
 
-                            LOT.ShowDialog()
+                            _frmSplit.ShowDialog()
                             ' An intQty of 0 after the dialog means no split, and the grid is left
                             ' unchanged. Otherwise the source row keeps the popup's intQty and a
                             ' new row gets LOTSplit.
-                            If LOT.intQty <> 0 Then
-                                grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = LOT.intQty
+                            If _frmSplit.intQty <> 0 Then
+                                grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = _frmSplit.intQty
 
                                 ''Insert GrideView LOT
                                 Dim _index As Integer
@@ -222,17 +222,17 @@ Partial Public Class frmDeposit_WMS
 
                                 With grdOrderItem
                                     grdOrderItem.Rows.Add()  'Add Empty rows
-                                    grdOrderItem.Rows(_index).Cells("col_SKU_Id").Value = LOT.SKU_Id
+                                    grdOrderItem.Rows(_index).Cells("col_SKU_Id").Value = _frmSplit.SKU_Id
                                     ' Violet marks rows created by a split. Only SKU, quantity,
                                     ' lot and status are filled; all other cells start empty.
                                     grdOrderItem.Rows(_index).Cells("col_SKU_Id").Style.BackColor = Color.Violet
-                                    grdOrderItem.Rows(_index).Cells("col_Qty").Value = LOT.LOTSplit
-                                    grdOrderItem.Rows(_index).Cells("col_Plot").Value = LOT.PLOT
-                                    grdOrderItem.Rows(_index).Cells("cbo_ItemStatus").Value = LOT.strItemStatus
+                                    grdOrderItem.Rows(_index).Cells("col_Qty").Value = _frmSplit.LOTSplit
+                                    grdOrderItem.Rows(_index).Cells("col_Plot").Value = _frmSplit.PLOT
+                                    grdOrderItem.Rows(_index).Cells("cbo_ItemStatus").Value = _frmSplit.strItemStatus
                                     grdOrderItem.Update()
                                 End With
                             End If
-                            LOT.Dispose()
+                            _frmSplit.Dispose()
                         Else
                             W_Language.W_MSG_Information("กรุณากรอกจำนวนสินค้า")
                             Exit Sub
@@ -247,21 +247,21 @@ Partial Public Class frmDeposit_WMS
                         '--- Open Split QTY ---
                         If grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value <> 0 Then
 
-                            Dim SKU As New frmSplitQty_Popup
+                            Dim _frmSplit As New frmSplitQty_Popup
 
-                            SKU.SKU_Id = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value
-                            SKU.SKU_Index = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value
-                            SKU.SKU_Name = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Description").Value
-                            SKU.SKU_Package = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Package").Value
+                            _frmSplit.SKU_Id = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Id").Value
+                            _frmSplit.SKU_Index = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value
+                            _frmSplit.SKU_Name = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Description").Value
+                            _frmSplit.SKU_Package = grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Package").Value
 
-                            SKU.intQty = grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value
-                            SKU.strPlot = grdOrderItem.Rows(e.RowIndex).Cells("col_Plot").Value
-                            SKU.intWeight = grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value
-                            SKU.intVolume = grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value
-                            SKU.ShowDialog()
+                            _frmSplit.intQty = grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value
+                            _frmSplit.strPlot = grdOrderItem.Rows(e.RowIndex).Cells("col_Plot").Value
+                            _frmSplit.intWeight = grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value
+                            _frmSplit.intVolume = grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value
+                            _frmSplit.ShowDialog()
 
                             ' An intSplit_Qty of 0 means nothing was split, and no row is copied.
-                            If SKU.intSplit_Qty <> 0 Then
+                            If _frmSplit.intSplit_Qty <> 0 Then
                                 ' RowCopyGrd places the copy directly under the source row, at
                                 ' e.RowIndex + 1, where the lines below expect it.
                                 Call RowCopyGrd(grdOrderItem, e.RowIndex + 1)
@@ -271,25 +271,25 @@ Partial Public Class frmDeposit_WMS
                                     Dim _tempindex As Integer = e.RowIndex + 1
                                     ' The split row keeps the source row's sequence number.
                                     grdOrderItem.Rows(_tempindex).Cells("col_Seq").Value = grdOrderItem.Rows(e.RowIndex).Cells("col_Seq").Value
-                                    grdOrderItem.Rows(_tempindex).Cells("col_SKU_Id").Value = SKU.SKU_Id
+                                    grdOrderItem.Rows(_tempindex).Cells("col_SKU_Id").Value = _frmSplit.SKU_Id
                                     grdOrderItem.Rows(_tempindex).Cells("col_SKU_Id").Style.BackColor = Color.Violet
-                                    grdOrderItem.Rows(_tempindex).Cells("col_Qty").Value = SKU.intSplit_Qty
-                                    grdOrderItem.Rows(_tempindex).Cells("col_Weight").Value = SKU.intSplit_Weight
-                                    grdOrderItem.Rows(_tempindex).Cells("col_Volume").Value = SKU.intSplit_Volume
-                                    grdOrderItem.Rows(_tempindex).Cells("col_Plot").Value = SKU.strPlot
-                                    grdOrderItem.Rows(_tempindex).Cells("cbo_ItemStatus").Value = SKU.strItemStatus
+                                    grdOrderItem.Rows(_tempindex).Cells("col_Qty").Value = _frmSplit.intSplit_Qty
+                                    grdOrderItem.Rows(_tempindex).Cells("col_Weight").Value = _frmSplit.intSplit_Weight
+                                    grdOrderItem.Rows(_tempindex).Cells("col_Volume").Value = _frmSplit.intSplit_Volume
+                                    grdOrderItem.Rows(_tempindex).Cells("col_Plot").Value = _frmSplit.strPlot
+                                    grdOrderItem.Rows(_tempindex).Cells("cbo_ItemStatus").Value = _frmSplit.strItemStatus
 
                                     ' The source row takes back the popup's intQty, intWeight and
                                     ' intVolume, as they stand after the dialog.
-                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = SKU.intQty
-                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value = SKU.intWeight
-                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value = SKU.intVolume
+                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Qty").Value = _frmSplit.intQty
+                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Weight").Value = _frmSplit.intWeight
+                                    grdOrderItem.Rows(e.RowIndex).Cells("col_Volume").Value = _frmSplit.intVolume
 
                                 End With
 
 
                             End If
-                            SKU.Dispose()
+                            _frmSplit.Dispose()
                         Else
                             W_Language.W_MSG_Information("กรุณากรอกจำนวนสินค้า")
                             Exit Sub
@@ -300,15 +300,15 @@ Partial Public Class frmDeposit_WMS
                         If grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value = "" Then
                             Exit Select
                         End If
-                        Dim s As New SQLCommands
+                        Dim _sqlFormula As New SQLCommands
                         ' The popup opens only for SKUs with str10 = '2'. Single quotes in the
                         ' index are doubled so it stays one SQL literal.
-                        s.SQLComand("Select count(*) as Count from ms_sku where sku_index = '" & Replace(grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value.ToString(), "'", "''") & "' and str10='2'")
+                        _sqlFormula.SQLComand("Select count(*) as Count from ms_sku where sku_index = '" & Replace(grdOrderItem.Rows(e.RowIndex).Cells("col_SKU_Index").Value.ToString(), "'", "''") & "' and str10='2'")
                         ' The string count is compared numerically with 0.
-                        If s.DataTable.Rows(0)("Count").ToString() = 0 Then
+                        If _sqlFormula.DataTable.Rows(0)("Count").ToString() = 0 Then
                             Exit Select
                         End If
-                        s = Nothing
+                        _sqlFormula = Nothing
                         Dim OrderItem_Sku As New frmOrderItemSku
                         OrderItem_Sku.Order_ItemIndex = grdOrderItem.Rows(e.RowIndex).Cells("col_OrderItem_Index").Value
                         OrderItem_Sku.OrderItem_RowIndex = e.RowIndex

@@ -21,10 +21,10 @@ Partial Public Class frmDeposit_WMS
                     Dim frm As New frmPopUp_PO
                     frm.Customer_Index = _CustomerIndex.ToString
                     frm.ShowDialog()
-                    Dim frmPopPO As String = ""
-                    frmPopPO = frm.Po_No
-                    If frmPopPO <> "" Then
-                        txtPlanReceive.Text = frmPopPO
+                    Dim strPo_No As String = ""
+                    strPo_No = frm.Po_No
+                    If strPo_No <> "" Then
+                        txtPlanReceive.Text = strPo_No
                         txtPlanReceive.Tag = frm.Po_Index
                         ' The tag keeps the chosen PO index even when the lookup finds no row and
                         ' clears the text.

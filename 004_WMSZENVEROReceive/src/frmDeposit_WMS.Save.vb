@@ -301,47 +301,47 @@ Partial Public Class frmDeposit_WMS
 
             ' One tb_OrderItem is built per grid row, excluding the blank entry row. The list
             ' keeps row order.
-            For _rowding As Integer = 0 To grdOrderItem.Rows.Count - 2
+            For _iRow As Integer = 0 To grdOrderItem.Rows.Count - 2
                 With grdOrderItem
                     _OrderItem = New tb_OrderItem
                     ' A new line gets its index from Sy_AutoNumber, and the index is written back
                     ' into the grid cell. A later save of the same form then sends the existing
                     ' index instead of numbering the line again.
-                    If .Rows(_rowding).Cells("col_OrderItem_Index").Value = "" Then
+                    If .Rows(_iRow).Cells("col_OrderItem_Index").Value = "" Then
                         Dim _Sy_AutoNum As New Sy_AutoNumber
-                        .Rows(_rowding).Cells("col_OrderItem_Index").Value = _Sy_AutoNum.getSys_Value("OrderItem_Index")
-                        _OrderItem.OrderItem_Index = .Rows(_rowding).Cells("col_OrderItem_Index").Value
+                        .Rows(_iRow).Cells("col_OrderItem_Index").Value = _Sy_AutoNum.getSys_Value("OrderItem_Index")
+                        _OrderItem.OrderItem_Index = .Rows(_iRow).Cells("col_OrderItem_Index").Value
                         OrderItem_Id = _OrderItem.OrderItem_Index
                         _Sy_AutoNum = Nothing
                     Else
-                        _OrderItem.OrderItem_Index = .Rows(_rowding).Cells("col_OrderItem_Index").Value.ToString
+                        _OrderItem.OrderItem_Index = .Rows(_iRow).Cells("col_OrderItem_Index").Value.ToString
                     End If
                     _OrderItem.Order_Index = _Order.Order_Index
 
-                    If .Rows(_rowding).Cells("col_Plan_Qty").Value Is Nothing = False Then
-                        _OrderItem.Plan_Qty = .Rows(_rowding).Cells("col_Plan_Qty").Value.ToString
+                    If .Rows(_iRow).Cells("col_Plan_Qty").Value Is Nothing = False Then
+                        _OrderItem.Plan_Qty = .Rows(_iRow).Cells("col_Plan_Qty").Value.ToString
                     End If
-                    If .Rows(_rowding).Cells("col_SKU_Index").Value Is Nothing = False Then
-                        _OrderItem.Sku_Index = .Rows(_rowding).Cells("col_SKU_Index").Value.ToString
+                    If .Rows(_iRow).Cells("col_SKU_Index").Value Is Nothing = False Then
+                        _OrderItem.Sku_Index = .Rows(_iRow).Cells("col_SKU_Index").Value.ToString
                     End If
-                    If .Rows(_rowding).Cells("Col_Consignee").Tag Is Nothing = False Then
-                        _OrderItem.Consignee_Index = .Rows(_rowding).Cells("Col_Consignee").Tag.ToString
-                    End If
-
-                    If .Rows(_rowding).Cells("col_Coment").Value Is Nothing = False Then
-                        _OrderItem.Comment = .Rows(_rowding).Cells("col_Coment").Value.ToString
+                    If .Rows(_iRow).Cells("Col_Consignee").Tag Is Nothing = False Then
+                        _OrderItem.Consignee_Index = .Rows(_iRow).Cells("Col_Consignee").Tag.ToString
                     End If
 
-                    _OrderItem.Qty = .Rows(_rowding).Cells("col_Qty").Value
+                    If .Rows(_iRow).Cells("col_Coment").Value Is Nothing = False Then
+                        _OrderItem.Comment = .Rows(_iRow).Cells("col_Coment").Value.ToString
+                    End If
+
+                    _OrderItem.Qty = .Rows(_iRow).Cells("col_Qty").Value
                     ' A zero quantity stops the whole save and selects the offending row. Lines
                     ' built before it are discarded with the list.
                     If _OrderItem.Qty = 0 Then
                         MessageBox.Show("กรุณากรอกจำนวนสินค้า", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        grdOrderItem.Rows(_rowding).Selected = True
+                        grdOrderItem.Rows(_iRow).Selected = True
                         Exit Sub
                     End If
-                    If .Rows(_rowding).Cells("cbo_Receive_Package").Value Is Nothing = False Then
-                        _OrderItem.Package_Index = .Rows(_rowding).Cells("cbo_Receive_Package").Value
+                    If .Rows(_iRow).Cells("cbo_Receive_Package").Value Is Nothing = False Then
+                        _OrderItem.Package_Index = .Rows(_iRow).Cells("cbo_Receive_Package").Value
                     End If
 
                     Dim _ms_Sku As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.READ)
@@ -352,84 +352,84 @@ Partial Public Class frmDeposit_WMS
                     _OrderItem.Total_Qty = _OrderItem.Qty * _OrderItem.Ratio
 
 
-                    If .Rows(_rowding).Cells("col_Weight").Value Is Nothing = False Then
-                        _OrderItem.Weight = .Rows(_rowding).Cells("col_Weight").Value
+                    If .Rows(_iRow).Cells("col_Weight").Value Is Nothing = False Then
+                        _OrderItem.Weight = .Rows(_iRow).Cells("col_Weight").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Net_Weight").Value Is Nothing = False Then
-                        _OrderItem.Flo1 = .Rows(_rowding).Cells("col_Net_Weight").Value
+                    If .Rows(_iRow).Cells("col_Net_Weight").Value Is Nothing = False Then
+                        _OrderItem.Flo1 = .Rows(_iRow).Cells("col_Net_Weight").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Volume").Value Is Nothing = False Then
-                        _OrderItem.Volume = .Rows(_rowding).Cells("col_Volume").Value
+                    If .Rows(_iRow).Cells("col_Volume").Value Is Nothing = False Then
+                        _OrderItem.Volume = .Rows(_iRow).Cells("col_Volume").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Pallet_No").Tag Is Nothing = False Then
-                        _OrderItem.PalletType_Index = .Rows(_rowding).Cells("col_Pallet_No").Tag.ToString
+                    If .Rows(_iRow).Cells("col_Pallet_No").Tag Is Nothing = False Then
+                        _OrderItem.PalletType_Index = .Rows(_iRow).Cells("col_Pallet_No").Tag.ToString
                     End If
-                    If .Rows(_rowding).Cells("col_Pallet_Qty").Value Is Nothing = False Then
-                        _OrderItem.Pallet_Qty = .Rows(_rowding).Cells("col_Pallet_Qty").Value
+                    If .Rows(_iRow).Cells("col_Pallet_Qty").Value Is Nothing = False Then
+                        _OrderItem.Pallet_Qty = .Rows(_iRow).Cells("col_Pallet_Qty").Value
                     End If
-                    If grdOrderItem.Rows(_rowding).Cells("Col_location").Value Is Nothing = True Then
-                        _OrderItem.Str4 = .Rows(_rowding).Cells("Col_location").Tag & ""
+                    If grdOrderItem.Rows(_iRow).Cells("Col_location").Value Is Nothing = True Then
+                        _OrderItem.Str4 = .Rows(_iRow).Cells("Col_location").Tag & ""
                     Else
-                        _LocationID = .Rows(_rowding).Cells("Col_location").Value
-                        _OrderItem.Str4 = .Rows(_rowding).Cells("Col_location").Value.ToString
+                        _LocationID = .Rows(_iRow).Cells("Col_location").Value
+                        _OrderItem.Str4 = .Rows(_iRow).Cells("Col_location").Value.ToString
                     End If
-                    _OrderItem.ItemStatus_Index = .Rows(_rowding).Cells("cbo_ItemStatus").Value
+                    _OrderItem.ItemStatus_Index = .Rows(_iRow).Cells("cbo_ItemStatus").Value
                     ' These cells are read with ToString without a null check. Convert.ToBoolean
                     ' and Convert.ToDateTime throw on text they cannot parse, and the exception
                     ' ends in the Catch below.
-                    Dim _boolcheck As String = .Rows(_rowding).Cells("chk_Mfg_Date").Value.ToString
+                    Dim _boolcheck As String = .Rows(_iRow).Cells("chk_Mfg_Date").Value.ToString
                     _OrderItem.IsMfg_Date = Convert.ToBoolean(_boolcheck)
-                    _boolcheck = .Rows(_rowding).Cells("chkExp_Date").Value.ToString
+                    _boolcheck = .Rows(_iRow).Cells("chkExp_Date").Value.ToString
                     _OrderItem.IsExp_Date = Convert.ToBoolean(_boolcheck)
                     Dim _DataLine As String
-                    _DataLine = .Rows(_rowding).Cells("Col_Mfg_Date").Value.ToString
+                    _DataLine = .Rows(_iRow).Cells("Col_Mfg_Date").Value.ToString
                     _OrderItem.Mfg_Date = Convert.ToDateTime(_DataLine)
-                    _DataLine = .Rows(_rowding).Cells("col_Exp_Date").Value.ToString
+                    _DataLine = .Rows(_iRow).Cells("col_Exp_Date").Value.ToString
                     _OrderItem.Exp_date = Convert.ToDateTime(_DataLine)
 
 
                     ' A read-only quantity cell marks the line as serial-numbered. An editable one
                     ' marks it as not serial-numbered.
-                    If .Rows(_rowding).Cells("col_Qty").ReadOnly = False Then
+                    If .Rows(_iRow).Cells("col_Qty").ReadOnly = False Then
                         _OrderItem.Is_SN = False
-                    ElseIf .Rows(_rowding).Cells("col_Qty").ReadOnly = _truefalse Then
+                    ElseIf .Rows(_iRow).Cells("col_Qty").ReadOnly = _truefalse Then
                         _OrderItem.Is_SN = True
                     Else
                         _OrderItem.Is_SN = False
                     End If
 
                     'Item Package 
-                    If .Rows(_rowding).Cells("col_Width_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Flo2 = CDbl(.Rows(_rowding).Cells("col_Width_PerPackage").Value.ToString)
+                    If .Rows(_iRow).Cells("col_Width_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Flo2 = CDbl(.Rows(_iRow).Cells("col_Width_PerPackage").Value.ToString)
                     End If
-                    If .Rows(_rowding).Cells("col_Long_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Flo3 = CDbl(.Rows(_rowding).Cells("col_Long_PerPackage").Value.ToString)
+                    If .Rows(_iRow).Cells("col_Long_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Flo3 = CDbl(.Rows(_iRow).Cells("col_Long_PerPackage").Value.ToString)
                     End If
-                    If .Rows(_rowding).Cells("col_Height_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Flo4 = CDbl(.Rows(_rowding).Cells("col_Height_PerPackage").Value.ToString)
+                    If .Rows(_iRow).Cells("col_Height_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Flo4 = CDbl(.Rows(_iRow).Cells("col_Height_PerPackage").Value.ToString)
                     End If
                     ' ปริมาตรน้ำหนักของแพกเกจ
 
-                    If .Rows(_rowding).Cells("col_Qty_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Qty_Per_Pck = .Rows(_rowding).Cells("col_Qty_PerPackage").Value
+                    If .Rows(_iRow).Cells("col_Qty_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Qty_Per_Pck = .Rows(_iRow).Cells("col_Qty_PerPackage").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Item_Qty").Value Is Nothing = False Then
-                        _OrderItem.Item_Qty = .Rows(_rowding).Cells("col_Item_Qty").Value
+                    If .Rows(_iRow).Cells("col_Item_Qty").Value Is Nothing = False Then
+                        _OrderItem.Item_Qty = .Rows(_iRow).Cells("col_Item_Qty").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Weight_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Weight_Per_Pck = .Rows(_rowding).Cells("col_Weight_PerPackage").Value
+                    If .Rows(_iRow).Cells("col_Weight_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Weight_Per_Pck = .Rows(_iRow).Cells("col_Weight_PerPackage").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Volume_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Volume_Per_Pck = .Rows(_rowding).Cells("col_Volume_PerPackage").Value
+                    If .Rows(_iRow).Cells("col_Volume_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Volume_Per_Pck = .Rows(_iRow).Cells("col_Volume_PerPackage").Value
                     End If
-                    If .Rows(_rowding).Cells("col_ItemPrice").Value Is Nothing = False Then
-                        _OrderItem.OrderItem_Price = .Rows(_rowding).Cells("col_ItemPrice").Value.ToString
+                    If .Rows(_iRow).Cells("col_ItemPrice").Value Is Nothing = False Then
+                        _OrderItem.OrderItem_Price = .Rows(_iRow).Cells("col_ItemPrice").Value.ToString
                     End If
-                    If .Rows(_rowding).Cells("col_ItemPrice_PerPackage").Value Is Nothing = False Then
-                        _OrderItem.Price_Per_Pck = .Rows(_rowding).Cells("col_ItemPrice_PerPackage").Value.ToString
+                    If .Rows(_iRow).Cells("col_ItemPrice_PerPackage").Value Is Nothing = False Then
+                        _OrderItem.Price_Per_Pck = .Rows(_iRow).Cells("col_ItemPrice_PerPackage").Value.ToString
                     End If
-                    If .Rows(_rowding).Cells("cbo_Package_ItemQty").Value Is Nothing = False Then
-                        _OrderItem.Item_Package_Index = .Rows(_rowding).Cells("cbo_Package_ItemQty").Value.ToString
+                    If .Rows(_iRow).Cells("cbo_Package_ItemQty").Value Is Nothing = False Then
+                        _OrderItem.Item_Package_Index = .Rows(_iRow).Cells("cbo_Package_ItemQty").Value.ToString
                     End If
 
                     _OrderItem.Lot_No = _Order.Lot_No
@@ -438,89 +438,89 @@ Partial Public Class frmDeposit_WMS
                     ' stores neither.
                     Select Case cboPlanReceive.SelectedValue
                         Case 9
-                            If .Rows(_rowding).Cells("col_PO_Number").Value Is Nothing = False Then
-                                _OrderItem.PO_No = .Rows(_rowding).Cells("col_PO_Number").Value.ToString
+                            If .Rows(_iRow).Cells("col_PO_Number").Value Is Nothing = False Then
+                                _OrderItem.PO_No = .Rows(_iRow).Cells("col_PO_Number").Value.ToString
                             End If
                         Case 7
 
-                            If .Rows(_rowding).Cells("col_PO_Number").Value Is Nothing = False Then
-                                _OrderItem.PO_No = .Rows(_rowding).Cells("col_PO_Number").Value.ToString
+                            If .Rows(_iRow).Cells("col_PO_Number").Value Is Nothing = False Then
+                                _OrderItem.PO_No = .Rows(_iRow).Cells("col_PO_Number").Value.ToString
                             End If
                         Case 16
-                            If .Rows(_rowding).Cells("col_PO_Number").Value Is Nothing = False Then
-                                _OrderItem.ASN_No = .Rows(_rowding).Cells("col_PO_Number").Value.ToString
+                            If .Rows(_iRow).Cells("col_PO_Number").Value Is Nothing = False Then
+                                _OrderItem.ASN_No = .Rows(_iRow).Cells("col_PO_Number").Value.ToString
                             End If
                         Case 103
 
                     End Select
-                    If .Rows(_rowding).Cells("col_Plot").Value Is Nothing = False Then
-                        _OrderItem.Plot = .Rows(_rowding).Cells("col_Plot").Value
+                    If .Rows(_iRow).Cells("col_Plot").Value Is Nothing = False Then
+                        _OrderItem.Plot = .Rows(_iRow).Cells("col_Plot").Value
                     End If
-                    If .Rows(_rowding).Cells("col_Invoice").Value Is Nothing = False Then
-                        _OrderItem.Invoice_No = .Rows(_rowding).Cells("col_Invoice").Value.ToString
+                    If .Rows(_iRow).Cells("col_Invoice").Value Is Nothing = False Then
+                        _OrderItem.Invoice_No = .Rows(_iRow).Cells("col_Invoice").Value.ToString
                     End If
                     ' เพิ่ม column ช่อง Pallet No
-                    If .Rows(_rowding).Cells("col_Pallet_No").Value Is Nothing = False Then
-                        _OrderItem.Str5 = .Rows(_rowding).Cells("col_Pallet_No").Value.ToString
+                    If .Rows(_iRow).Cells("col_Pallet_No").Value Is Nothing = False Then
+                        _OrderItem.Str5 = .Rows(_iRow).Cells("col_Pallet_No").Value.ToString
                     End If
 
 
                     ' เพิ่ม PO_Item
-                    If .Rows(_rowding).Cells("ColumnPO_Item").Value Is Nothing = False Then
-                        _OrderItem.Str7 = .Rows(_rowding).Cells("ColumnPO_Item").Value.ToString
+                    If .Rows(_iRow).Cells("ColumnPO_Item").Value Is Nothing = False Then
+                        _OrderItem.Str7 = .Rows(_iRow).Cells("ColumnPO_Item").Value.ToString
                     End If
 
                     ' เพิ่มให้รับค่า model ที่ริ่ม
-                    If .Rows(_rowding).Cells("col_Group_No").Value Is Nothing = False Then
-                        _OrderItem.Str9 = .Rows(_rowding).Cells("col_Group_No").Value.ToString
+                    If .Rows(_iRow).Cells("col_Group_No").Value Is Nothing = False Then
+                        _OrderItem.Str9 = .Rows(_iRow).Cells("col_Group_No").Value.ToString
                     End If
 
                     ' เพิ่ม part no
-                    If .Rows(_rowding).Cells("ColumnPO_Item").Value Is Nothing = False Then
-                        _OrderItem.Str10 = .Rows(_rowding).Cells("ColumnPO_Item").Value.ToString
+                    If .Rows(_iRow).Cells("ColumnPO_Item").Value Is Nothing = False Then
+                        _OrderItem.Str10 = .Rows(_iRow).Cells("ColumnPO_Item").Value.ToString
                     End If
 
-                    If .Rows(_rowding).Cells("col_Declaration_No").Value Is Nothing = False Then
+                    If .Rows(_iRow).Cells("col_Declaration_No").Value Is Nothing = False Then
 
-                        _OrderItem.Declaration_No = .Rows(_rowding).Cells("col_Declaration_No").Value.ToString
+                        _OrderItem.Declaration_No = .Rows(_iRow).Cells("col_Declaration_No").Value.ToString
                     End If
 
                     ' เพิ่ม เงื่อนไขการ set อ้างอิงรายการเบิก
                     If SetAUTO_REFERENCE() = 1 Then
-                        If .Rows(_rowding).Cells("Col_Reference").Value = "" Then
+                        If .Rows(_iRow).Cells("Col_Reference").Value = "" Then
                             MessageBox.Show("Reference", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            grdOrderItem.Rows(_rowding).Selected = True
+                            grdOrderItem.Rows(_iRow).Selected = True
                             Exit Sub
                         Else
-                            _OrderItem.Str1 = .Rows(_rowding).Cells("Col_Reference").Value
+                            _OrderItem.Str1 = .Rows(_iRow).Cells("Col_Reference").Value
                         End If
-                        If .Rows(_rowding).Cells("col_Reference2").Value = "" Then
+                        If .Rows(_iRow).Cells("col_Reference2").Value = "" Then
                             MessageBox.Show("Reference2", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            grdOrderItem.Rows(_rowding).Selected = True
+                            grdOrderItem.Rows(_iRow).Selected = True
                             Exit Sub
 
                         Else
-                            _OrderItem.Str2 = .Rows(_rowding).Cells("col_Reference2").Value
+                            _OrderItem.Str2 = .Rows(_iRow).Cells("col_Reference2").Value
                         End If
-                        If .Rows(_rowding).Cells("col_ItemDefinition").Tag Is Nothing = False Then
-                            _OrderItem.ItemDefinition_Index = .Rows(_rowding).Cells("col_ItemDefinition").Tag.ToString
+                        If .Rows(_iRow).Cells("col_ItemDefinition").Tag Is Nothing = False Then
+                            _OrderItem.ItemDefinition_Index = .Rows(_iRow).Cells("col_ItemDefinition").Tag.ToString
                         Else
                             _OrderItem.ItemDefinition_Index = ""
                         End If
 
                     Else
-                        If .Rows(_rowding).Cells("col_Reference").Value Is Nothing = False Then
-                            _OrderItem.Str1 = .Rows(_rowding).Cells("col_Reference").Value
+                        If .Rows(_iRow).Cells("col_Reference").Value Is Nothing = False Then
+                            _OrderItem.Str1 = .Rows(_iRow).Cells("col_Reference").Value
                         Else
                             _OrderItem.Str1 = ""
                         End If
-                        If .Rows(_rowding).Cells("col_Reference2").Value Is Nothing = False Then
-                            _OrderItem.Str2 = .Rows(_rowding).Cells("col_Reference2").Value
+                        If .Rows(_iRow).Cells("col_Reference2").Value Is Nothing = False Then
+                            _OrderItem.Str2 = .Rows(_iRow).Cells("col_Reference2").Value
                         Else
                             _OrderItem.Str2 = ""
                         End If
-                        If .Rows(_rowding).Cells("col_ItemDefinition").Tag Is Nothing = False Then
-                            _OrderItem.ItemDefinition_Index = .Rows(_rowding).Cells("col_ItemDefinition").Tag.ToString
+                        If .Rows(_iRow).Cells("col_ItemDefinition").Tag Is Nothing = False Then
+                            _OrderItem.ItemDefinition_Index = .Rows(_iRow).Cells("col_ItemDefinition").Tag.ToString
                         Else
                             _OrderItem.ItemDefinition_Index = ""
                         End If
@@ -529,10 +529,10 @@ Partial Public Class frmDeposit_WMS
 
                     ' The row position is stored so each saved line can be matched back to its
                     ' grid row.
-                    _OrderItem.OrderItem_RowIndex = _rowding
+                    _OrderItem.OrderItem_RowIndex = _iRow
 
-                    If .Rows(_rowding).Cells("col_Serial_No").Value Is Nothing = False Then
-                        _OrderItem.Serial_No = .Rows(_rowding).Cells("col_Serial_No").Value
+                    If .Rows(_iRow).Cells("col_Serial_No").Value Is Nothing = False Then
+                        _OrderItem.Serial_No = .Rows(_iRow).Cells("col_Serial_No").Value
                     End If
                     ' ถ้า SKU นั้น Plot_value ต้องกรอก Lot ผลิต
                     Dim _msSku As New ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.READ)
@@ -541,7 +541,7 @@ Partial Public Class frmDeposit_WMS
                     If _msSku.isPlot_Value(_OrderItem.Sku_Index) = True Then
                         If Trim(_OrderItem.Plot).ToString = "" Then
                             MessageBox.Show("กรุณากรอก Lot ผลิตด้วย", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            grdOrderItem.Rows(_rowding).Selected = True
+                            grdOrderItem.Rows(_iRow).Selected = True
                             Exit Sub
                         End If
                     End If
@@ -549,79 +549,79 @@ Partial Public Class frmDeposit_WMS
                     If ReceiveType = 2 Then
                         ' Return orders require a production lot on every line, whatever the SKU
                         ' setting.
-                        If .Rows(_rowding).Cells("col_Plot").Value = "" Then
+                        If .Rows(_iRow).Cells("col_Plot").Value = "" Then
                             MessageBox.Show("กรุณากรอก Lot ผลิตด้วย", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            grdOrderItem.Rows(_rowding).Selected = True
+                            grdOrderItem.Rows(_iRow).Selected = True
                             Exit Sub
                         Else
-                            If .Rows(_rowding).Cells("col_Plot").Value Is Nothing = False Then
-                                _OrderItem.Plot = .Rows(_rowding).Cells("col_Plot").Value
+                            If .Rows(_iRow).Cells("col_Plot").Value Is Nothing = False Then
+                                _OrderItem.Plot = .Rows(_iRow).Cells("col_Plot").Value
                             End If
                         End If
                     End If
                     'HandlingType_Index
-                    If .Rows(_rowding).Cells("cbo_HandlingType").Value Is Nothing = False Then
-                        _OrderItem.HandlingType_Index = .Rows(_rowding).Cells("cbo_HandlingType").Value.ToString
+                    If .Rows(_iRow).Cells("cbo_HandlingType").Value Is Nothing = False Then
+                        _OrderItem.HandlingType_Index = .Rows(_iRow).Cells("cbo_HandlingType").Value.ToString
                     End If
                     'DocumentPlan_Index ,DocumentPlanItem_Index ,DocumentPlan_No
-                    If .Rows(_rowding).Cells("col_DocumentPlan_Index").Value Is Nothing = False Then
-                        _OrderItem.DocumentPlan_Index = .Rows(_rowding).Cells("col_DocumentPlan_Index").Value.ToString
+                    If .Rows(_iRow).Cells("col_DocumentPlan_Index").Value Is Nothing = False Then
+                        _OrderItem.DocumentPlan_Index = .Rows(_iRow).Cells("col_DocumentPlan_Index").Value.ToString
                     Else
                         _OrderItem.DocumentPlan_Index = ""
                     End If
 
-                    If .Rows(_rowding).Cells("col_DocumentPlanItem_Index").Value Is Nothing = False Then
-                        _OrderItem.DocumentPlanItem_Index = .Rows(_rowding).Cells("col_DocumentPlanItem_Index").Value.ToString
+                    If .Rows(_iRow).Cells("col_DocumentPlanItem_Index").Value Is Nothing = False Then
+                        _OrderItem.DocumentPlanItem_Index = .Rows(_iRow).Cells("col_DocumentPlanItem_Index").Value.ToString
                     Else
                         _OrderItem.DocumentPlanItem_Index = ""
                     End If
 
-                    If .Rows(_rowding).Cells("col_DocumentPlan_No").Value Is Nothing = False Then
-                        _OrderItem.DocumentPlan_No = .Rows(_rowding).Cells("col_DocumentPlan_No").Value.ToString
+                    If .Rows(_iRow).Cells("col_DocumentPlan_No").Value Is Nothing = False Then
+                        _OrderItem.DocumentPlan_No = .Rows(_iRow).Cells("col_DocumentPlan_No").Value.ToString
                     Else
                         _OrderItem.DocumentPlan_No = ""
                     End If
 
                     ' -9 is stored when the line has no plan process value.
-                    If .Rows(_rowding).Cells("col_Plan_Process").Value Is Nothing = False Then
-                        _OrderItem.Plan_Process = CInt(.Rows(_rowding).Cells("col_Plan_Process").Value.ToString)
+                    If .Rows(_iRow).Cells("col_Plan_Process").Value Is Nothing = False Then
+                        _OrderItem.Plan_Process = CInt(.Rows(_iRow).Cells("col_Plan_Process").Value.ToString)
                     Else
                         _OrderItem.Plan_Process = -9
                     End If
 
-                    If .Rows(_rowding).Cells("col_str6").Value Is Nothing = False Then
-                        _OrderItem.Str6 = .Rows(_rowding).Cells("col_str6").Value.ToString
+                    If .Rows(_iRow).Cells("col_str6").Value Is Nothing = False Then
+                        _OrderItem.Str6 = .Rows(_iRow).Cells("col_str6").Value.ToString
                     End If
                     'tax..
-                    If .Rows(_rowding).Cells("col_tax1").Value.ToString <> "" Then
-                        _OrderItem.Tax1 = .Rows(_rowding).Cells("col_tax1").Value
+                    If .Rows(_iRow).Cells("col_tax1").Value.ToString <> "" Then
+                        _OrderItem.Tax1 = .Rows(_iRow).Cells("col_tax1").Value
                     End If
-                    If .Rows(_rowding).Cells("col_tax2").Value.ToString <> "" Then
-                        _OrderItem.Tax2 = .Rows(_rowding).Cells("col_tax2").Value
+                    If .Rows(_iRow).Cells("col_tax2").Value.ToString <> "" Then
+                        _OrderItem.Tax2 = .Rows(_iRow).Cells("col_tax2").Value
                     End If
-                    If .Rows(_rowding).Cells("col_tax3").Value.ToString <> "" Then
-                        _OrderItem.Tax3 = .Rows(_rowding).Cells("col_tax3").Value
+                    If .Rows(_iRow).Cells("col_tax3").Value.ToString <> "" Then
+                        _OrderItem.Tax3 = .Rows(_iRow).Cells("col_tax3").Value
                     End If
-                    If .Rows(_rowding).Cells("col_tax4").Value.ToString <> "" Then
-                        _OrderItem.Tax4 = .Rows(_rowding).Cells("col_tax4").Value
+                    If .Rows(_iRow).Cells("col_tax4").Value.ToString <> "" Then
+                        _OrderItem.Tax4 = .Rows(_iRow).Cells("col_tax4").Value
                     End If
-                    If .Rows(_rowding).Cells("col_tax5").Value.ToString <> "" Then
-                        _OrderItem.Tax5 = .Rows(_rowding).Cells("col_tax5").Value
-                    End If
-
-                    If .Rows(_rowding).Cells("col_HS_Code").Value Is Nothing = False Then
-                        _OrderItem.HS_Code = .Rows(_rowding).Cells("col_HS_Code").Value
+                    If .Rows(_iRow).Cells("col_tax5").Value.ToString <> "" Then
+                        _OrderItem.Tax5 = .Rows(_iRow).Cells("col_tax5").Value
                     End If
 
-                    If .Rows(_rowding).Cells("col_ItemDescription").Value Is Nothing = False Then
-                        _OrderItem.ItemDescription = .Rows(_rowding).Cells("col_ItemDescription").Value
+                    If .Rows(_iRow).Cells("col_HS_Code").Value Is Nothing = False Then
+                        _OrderItem.HS_Code = .Rows(_iRow).Cells("col_HS_Code").Value
+                    End If
+
+                    If .Rows(_iRow).Cells("col_ItemDescription").Value Is Nothing = False Then
+                        _OrderItem.ItemDescription = .Rows(_iRow).Cells("col_ItemDescription").Value
                     End If
                     'เลขที่รายการ
-                    If .Rows(_rowding).Cells("col_Seq").Value Is Nothing = False Then
-                        _OrderItem.Seq = .Rows(_rowding).Cells("col_Seq").Value
+                    If .Rows(_iRow).Cells("col_Seq").Value Is Nothing = False Then
+                        _OrderItem.Seq = .Rows(_iRow).Cells("col_Seq").Value
                     End If
 
-                    _OrderItem.iRow_OrderItem_Index = _rowding
+                    _OrderItem.iRow_OrderItem_Index = _iRow
                 End With
                 _lsOrderItem.Add(_OrderItem)
             Next

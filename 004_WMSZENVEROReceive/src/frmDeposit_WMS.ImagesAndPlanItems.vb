@@ -17,9 +17,9 @@ Partial Public Class frmDeposit_WMS
     ''' caller.
     ''' </summary>
     Private Sub InsertOrderImage(ByVal pstrOrder_Image_Index As String, ByVal pstrPathName As String)
-        Dim OpOrder_Image As New tb_Order_Image
+        Dim _OrderImage As New tb_Order_Image
         Try
-            With OpOrder_Image
+            With _OrderImage
                 .Order_Image_Index = pstrOrder_Image_Index
                 .Order_Index = _order_index
                 .Image_Path = pstrPathName

@@ -556,21 +556,21 @@ Partial Public Class frmDeposit_WMS
         Dim Qty As Double
 
         Dim Qty_PerPck As Double
-        Dim Amount As Double
+        Dim Volume_PerPck As Double
         Dim Net_Weight_PerPck As Double
 
         Try
 
 
             Qty_PerPck = 0
-            Amount = 0
+            Volume_PerPck = 0
             Net_Weight_PerPck = 0
             If Not grdOrderItem.CurrentRow.Cells("col_Qty").Value Is Nothing Then
                 Qty_PerPck = grdOrderItem.CurrentRow.Cells("col_Qty").Value
             End If
 
             If Not grdOrderItem.CurrentRow.Cells("col_Volume_PerPackage").Value Is Nothing Then
-                Amount = grdOrderItem.CurrentRow.Cells("col_Volume_PerPackage").Value
+                Volume_PerPck = grdOrderItem.CurrentRow.Cells("col_Volume_PerPackage").Value
             End If
 
             ' The cell value is used as a Boolean, so an empty or zero weight is skipped and the
@@ -581,7 +581,7 @@ Partial Public Class frmDeposit_WMS
             End If
 
             ' Volume
-            grdOrderItem.CurrentRow.Cells("col_Volume").Value = (Amount * Qty_PerPck).ToString
+            grdOrderItem.CurrentRow.Cells("col_Volume").Value = (Volume_PerPck * Qty_PerPck).ToString
 
             ' Net weight
 
@@ -596,17 +596,17 @@ Partial Public Class frmDeposit_WMS
     End Sub
 
     Private Sub GetOrderImage(ByVal pstrOrder_Index As String)
-        Dim ogtOrderImage As New tb_Order_Image
+        Dim _OrderImage As New tb_Order_Image
         Try
             
 
             grdOrderImage.AutoGenerateColumns = False
             ' Single quotes in the order index are doubled because the value is embedded in the
             ' WHERE text.
-            ogtOrderImage.GetAllDataTable(" WHERE Order_Index = '" & Replace(pstrOrder_Index, "'", "''") & "'")
+            _OrderImage.GetAllDataTable(" WHERE Order_Index = '" & Replace(pstrOrder_Index, "'", "''") & "'")
 
             ' btnAddPic_Click appends new image rows to this same table.
-            odtOrderImage = ogtOrderImage.GetDataTable
+            odtOrderImage = _OrderImage.GetDataTable
             With grdOrderImage
                 .DataSource = odtOrderImage
             End With
@@ -635,7 +635,7 @@ Partial Public Class frmDeposit_WMS
 
                 Dim oSys_AUtonumber As New WMS_SM_Formula.Sy_AutoNumber
                 Dim strOrder_Image_Index As String
-                Dim nPosition() As String
+                Dim str() As String
 
                 strOrder_Image_Index = ""
                 ' Each accepted file asks getSys_Value for a new Order_Image_Index, which also
@@ -645,8 +645,8 @@ Partial Public Class frmDeposit_WMS
                 ' The extension is the text after the last dot, so "box.photo.jpg" with index 42
                 ' becomes "42.jpg". _DEFAULT_ImagePath is joined without a separator, so it must
                 ' end with one.
-                nPosition = OpenFileDialog1.FileName.Split(".")
-                _strFileName = strOrder_Image_Index & "." & nPosition(nPosition.Length - 1)
+                str = OpenFileDialog1.FileName.Split(".")
+                _strFileName = strOrder_Image_Index & "." & str(str.Length - 1)
                 _strPathName = _DEFAULT_ImagePath & _strFileName
 
                 ' The row is added to the grid after the file copy and the database insert. If

@@ -187,11 +187,11 @@ Partial Public Class frmJobOrderProductList
 
 
     Private Sub getPalletType()
-        Dim objPayType As New ms_PalletType(ms_PalletType.enuOperation_Type.SEARCH)
+        Dim objPalletType As New ms_PalletType(ms_PalletType.enuOperation_Type.SEARCH)
         Dim objDt As New DataTable
         Try
-            objPayType.getPalletType()
-            objDt = objPayType.DataTable
+            objPalletType.getPalletType()
+            objDt = objPalletType.DataTable
             With Me.col_PalletType_Top
                 .DisplayMember = "Pallet_Name"
                 .ValueMember = "PalletType_Index"
@@ -200,7 +200,7 @@ Partial Public Class frmJobOrderProductList
         Catch ex As Exception
             Throw ex
         Finally
-            objPayType = Nothing
+            objPalletType = Nothing
             objDt = Nothing
         End Try
     End Sub

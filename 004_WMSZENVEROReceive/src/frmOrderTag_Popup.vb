@@ -70,7 +70,7 @@ Public Class frmOrderTag_Popup
     ''' Refills the grid from the order's ready-for-tag items.
     ''' </summary>
     Private Sub getOrderItem()
-        Dim ST As New tb_OrderItem
+        Dim objOrderItem As New tb_OrderItem
         Dim DT As New DataTable
 
         Dim wCondition As String = ""
@@ -83,8 +83,8 @@ Public Class frmOrderTag_Popup
                         wCondition = " AND ms_Product.Product_Name_th Like '%" & txtCondition.Text & "%'"
                 End Select
             End If
-            ST.GetOrderReadyCreteTag(Order_Index)
-            DT = ST.DataTable
+            objOrderItem.GetOrderReadyCreteTag(Order_Index)
+            DT = objOrderItem.DataTable
 
             ' Clearing first keeps wRowIdx equal to the new row's index and stops repeated
             ' searches from appending.
@@ -107,7 +107,7 @@ Public Class frmOrderTag_Popup
         Catch ex As Exception
             Throw ex
         Finally
-            ST = Nothing : DT = Nothing
+            objOrderItem = Nothing : DT = Nothing
         End Try
     End Sub
     Private Sub grdPopupList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPopupList.CellDoubleClick

@@ -127,7 +127,6 @@ Partial Public Class frmDeposit_WMS
 
     Private Sub btnPrintReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintReport.Click
         Dim Report As New WMS_STD_Master.config_Report
-        Dim dbl As Boolean = 1
         Dim reportname As String
         Try
             reportname = cboPrint.SelectedValue.ToString
@@ -140,7 +139,7 @@ Partial Public Class frmDeposit_WMS
                     objRP_Recive_Note.CrystalReportViewer1.ReportSource = (Report.GetReportInfo(reportname, "And Order_Index ='" & Replace(_order_index, "'", "''") & "'"))
                     objRP_Recive_Note.ShowDialog()
 
-                Case dbl
+                Case True
 
                     ' Only the receive note entry uses the bond report form with a fixed report
                     ' id. Every other entry prints through the same viewer as case 0.

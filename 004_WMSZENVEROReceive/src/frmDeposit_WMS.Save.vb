@@ -15,7 +15,6 @@ Partial Public Class frmDeposit_WMS
     ''' blocked-lot list.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim _truefalse As Boolean = True
         Dim _Order As New tb_Order
         Dim _OrderItem As New tb_OrderItem
         Dim _lsOrderItem As New List(Of tb_OrderItem)
@@ -392,7 +391,7 @@ Partial Public Class frmDeposit_WMS
                     ' marks it as not serial-numbered.
                     If .Rows(_iRow).Cells("col_Qty").ReadOnly = False Then
                         _OrderItem.Is_SN = False
-                    ElseIf .Rows(_iRow).Cells("col_Qty").ReadOnly = _truefalse Then
+                    ElseIf .Rows(_iRow).Cells("col_Qty").ReadOnly = True Then
                         _OrderItem.Is_SN = True
                     Else
                         _OrderItem.Is_SN = False

@@ -113,10 +113,10 @@ Public Class frmASNview
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
 
-            Dim epsASN As New frmASN()
-            epsASN.Icon = Me.Icon
-            epsASN.objStatus = frmASN.enuOperation_Type.ADDNEW
-            epsASN.ShowDialog()
+            Dim frm As New frmASN()
+            frm.Icon = Me.Icon
+            frm.objStatus = frmASN.enuOperation_Type.ADDNEW
+            frm.ShowDialog()
             getASNViewSearch()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
@@ -130,23 +130,23 @@ Public Class frmASNview
             If Me.grdASNView.CurrentRow.Cells("Col_Status").Value = "2" Or _
                Me.grdASNView.CurrentRow.Cells("Col_Status").Value = "3" Or _
                Me.grdASNView.CurrentRow.Cells("Col_Status").Value = "-1" Then
-                Dim epsASN As New frmASN()
-                epsASN.AdvanceShipNotice_Index = Me.grdASNView.Rows(Me.grdASNView.CurrentRow.Index).Cells("Col_ASN_Index").Value.ToString()
-                epsASN.objStatus = frmASN.enuOperation_Type.UPDATE
-                epsASN.AdvanceShipNoticeStatus = True
-                epsASN.Icon = Me.Icon
-                epsASN.ShowDialog()
+                Dim frm As New frmASN()
+                frm.AdvanceShipNotice_Index = Me.grdASNView.Rows(Me.grdASNView.CurrentRow.Index).Cells("Col_ASN_Index").Value.ToString()
+                frm.objStatus = frmASN.enuOperation_Type.UPDATE
+                frm.AdvanceShipNoticeStatus = True
+                frm.Icon = Me.Icon
+                frm.ShowDialog()
                 Call getASNViewSearch()
                 Exit Sub
             End If
 
 
             If Me.grdASNView.Rows.Count > 0 Then
-                Dim epsASN As New frmASN()
-                epsASN.AdvanceShipNotice_Index = Me.grdASNView.Rows(Me.grdASNView.CurrentRow.Index).Cells("Col_ASN_Index").Value.ToString()
-                epsASN.objStatus = frmASN.enuOperation_Type.UPDATE
-                epsASN.Icon = Me.Icon
-                epsASN.ShowDialog()
+                Dim frm As New frmASN()
+                frm.AdvanceShipNotice_Index = Me.grdASNView.Rows(Me.grdASNView.CurrentRow.Index).Cells("Col_ASN_Index").Value.ToString()
+                frm.objStatus = frmASN.enuOperation_Type.UPDATE
+                frm.Icon = Me.Icon
+                frm.ShowDialog()
                 Call getASNViewSearch()
             End If
         Catch ex As Exception
@@ -330,16 +330,16 @@ Public Class frmASNview
     End Sub
     Public Sub getASNView(Optional ByVal pstrStatus As String = "")
         Try
-            Dim epsGrdView As New tb_AdvanceShipNotice
+            Dim AdvanceShipNotice As New tb_AdvanceShipNotice
             Try
-                epsGrdView.GetASN_View(pstrStatus)
+                AdvanceShipNotice.GetASN_View(pstrStatus)
 
                 Me.grdASNView.Refresh()
 
             Catch ex As System.Exception
                 Throw ex
             Finally
-                epsGrdView = Nothing
+                AdvanceShipNotice = Nothing
             End Try
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)

@@ -43,21 +43,21 @@ Partial Public Class frmASN
                      .Cells("ColQty").Value = CDbl(.Cells("ColQty").Value).ToString
                      If IsNumeric(.Cells("ColQty").Value) = True Then
 
-                        Dim U As Double
+                        Dim dblQty As Double
                         ' Each per-unit weight or volume that holds a number is multiplied by this
                         ' quantity and written with four decimals (0.25 per unit times 12 gives
                         ' "3.0000"); the unit price is copied. A per-unit cell that is empty or not
                         ' numeric leaves its target cell unchanged.
-                        U = CDbl(.Cells("ColQty").Value)
+                        dblQty = CDbl(.Cells("ColQty").Value)
                         If IsNumeric(.Cells("col_Weight_Per_Unit").Value) = True Then
-                           .Cells("Col_Netweight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * U).ToString("#,##0.0000")
+                           .Cells("Col_Netweight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Weight_Per_Unit").Value) = True Then
-                           .Cells("ColWeight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * U).ToString("#,##0.0000")
+                           .Cells("ColWeight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
 
                         If IsNumeric(.Cells("col_Volume_Per_Unit").Value) = True Then
-                           .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * U).ToString("#,##0.0000")
+                           .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Price_Per_Unit").Value) = True Then
                            .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value).ToString("#,##0.0000")
@@ -81,16 +81,16 @@ Partial Public Class frmASN
                   Else
                      .Cells("ColQty").Value = CDbl(.Cells("ColQty").Value).ToString
                      If IsNumeric(.Cells("ColQty").Value) = True Then
-                        Dim V As Double
-                        V = CDbl(.Cells("ColQty").Value)
+                        Dim dblQty As Double
+                        dblQty = CDbl(.Cells("ColQty").Value)
                         If IsNumeric(.Cells("col_Weight_Per_Unit").Value) = True Then
-                           .Cells("Col_Netweight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * V).ToString("#,##0.0000")
+                           .Cells("Col_Netweight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Weight_Per_Unit").Value) = True Then
-                           .Cells("ColWeight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * V).ToString("#,##0.0000")
+                           .Cells("ColWeight").Value = CDbl(.Cells("col_Weight_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Volume_Per_Unit").Value) = True Then
-                           .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * V).ToString("#,##0.0000")
+                           .Cells("ColVolume").Value = CDbl(.Cells("col_Volume_Per_Unit").Value * dblQty).ToString("#,##0.0000")
                         End If
                         If IsNumeric(.Cells("col_Price_Per_Unit").Value) = True Then
                            .Cells("ColUnitPrice").Value = CDbl(.Cells("col_Price_Per_Unit").Value).ToString("#,##0.0000")

@@ -6,13 +6,13 @@ Partial Public Class frmASN
     Inherits System.Windows.Forms.Form
 
     Private Sub getSKU_Detail(ByVal Sku_Id As String, ByVal RowIndex As Integer)
-        Dim Al As New ms_SKU(ms_SKU.enuOperation_Type.Nothing)
+        Dim objSKU As New ms_SKU(ms_SKU.enuOperation_Type.Nothing)
         Dim dt As New DataTable
         Dim NewSKU_Index As String = ""
         Try
-            Al.getSKU_Detail(Sku_Id)
+            objSKU.getSKU_Detail(Sku_Id)
 
-            dt = Al.DataTable
+            dt = objSKU.DataTable
             ' An empty SKU code with no match returns silently, with no message and no cell
             ' changes. An unknown non-empty code shows the message and clears the lookup cells.
             If dt.Rows.Count = 0 Then
@@ -85,7 +85,7 @@ Partial Public Class frmASN
         Catch ex As Exception
             Throw ex
         Finally
-            Al = Nothing
+            objSKU = Nothing
             dt = Nothing
         End Try
     End Sub

@@ -158,7 +158,7 @@ Public Class frmASNview
     Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirm.Click
         If Me.grdASNView.Rows.Count <= 0 Then Exit Sub
 
-        Dim AdvanceShipNotice As New AdvanceShipNoticeTransaction(CType(1, AdvanceShipNoticeTransaction.enuOperation_Type), Nothing, Nothing)
+        Dim AdvanceShipNotice As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, Nothing, Nothing)
 
         Try
 
@@ -180,7 +180,7 @@ Public Class frmASNview
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         If Me.grdASNView.Rows.Count <= 0 Then Exit Sub
 
-        Dim AdvanceShipNotice As New AdvanceShipNoticeTransaction(CType(1, AdvanceShipNoticeTransaction.enuOperation_Type), Nothing, Nothing)
+        Dim AdvanceShipNotice As New AdvanceShipNoticeTransaction(AdvanceShipNoticeTransaction.enuOperation_Type.UPDATE, Nothing, Nothing)
 
         Try
 

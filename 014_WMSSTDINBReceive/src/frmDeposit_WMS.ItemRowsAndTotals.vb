@@ -111,45 +111,45 @@ Partial Public Class frmDeposit_WMS
     Public Function CheckPO_use() As Boolean
 
         Try
-            Dim troTotal As Integer = grdOrderItem.Rows.Count
+            Dim intRowCount As Integer = grdOrderItem.Rows.Count
             CheckPO_use = False
-            Dim trnI As Integer = 0
+            Dim intRow As Integer = 0
             ' The last grid row is skipped. This form treats it as the blank entry row.
-            For trnI = 0 To troTotal - 2
+            For intRow = 0 To intRowCount - 2
 
                 Dim strPO As String
-                Dim strC As String
-                Dim Num1 As Double
-                Dim Num2 As Double
+                Dim strSkuId As String
+                Dim dblPlan_Qty As Double
+                Dim dblQty As Double
                 ' The flag is reset for each row, so a True set for a row with no PO does not
                 ' survive. The result is True only when the loop reaches the end, and every
                 ' message exit returns False.
                 CheckPO_use = False
-                If grdOrderItem.Rows(trnI).Cells("ColumnPO_Remain").Value = "" Then
+                If grdOrderItem.Rows(intRow).Cells("ColumnPO_Remain").Value = "" Then
                     CheckPO_use = True
                 Else
-                    strPO = grdOrderItem.Rows(trnI).Cells("ColumnPO_Remain").Value.ToString
-                    strC = grdOrderItem.Rows(trnI).Cells("col_SKU_Id").Value.ToString
+                    strPO = grdOrderItem.Rows(intRow).Cells("ColumnPO_Remain").Value.ToString
+                    strSkuId = grdOrderItem.Rows(intRow).Cells("col_SKU_Id").Value.ToString
                     Dim objPO As New WMS_STD_INB_Receive_Datalayer.ml_Receive_PO
 
-                    objPO.Select_OrderID(strPO, strC)
+                    objPO.Select_OrderID(strPO, strSkuId)
                     Dim dtt As DataTable = objPO.DataTable
                     If dtt.Rows.Count = 0 Then
                         MessageBox.Show(" PO ไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Function
 
                     Else
-                        ' Num1 and Num2 are Double, so fractional quantities are compared as they
-                        ' are.
-                        Num1 = CDbl(grdOrderItem.Rows(trnI).Cells("col_Plan_Qty").Value.ToString)
-                        If grdOrderItem.Rows(trnI).Cells("col_Qty").Value Is Nothing Then
+                        ' dblPlan_Qty and dblQty are Double, so fractional quantities are compared as
+                        ' they are.
+                        dblPlan_Qty = CDbl(grdOrderItem.Rows(intRow).Cells("col_Plan_Qty").Value.ToString)
+                        If grdOrderItem.Rows(intRow).Cells("col_Qty").Value Is Nothing Then
                             MessageBox.Show(" จำนวนไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Exit Function
                         Else
-                            Num2 = CDbl(grdOrderItem.Rows(trnI).Cells("col_Qty").Value.ToString)
+                            dblQty = CDbl(grdOrderItem.Rows(intRow).Cells("col_Qty").Value.ToString)
                         End If
                         ' Received quantity may not exceed plan quantity. Equal is allowed.
-                        If Num1 < Num2 Then
+                        If dblPlan_Qty < dblQty Then
                             MessageBox.Show(" จำนวนไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Exit Function
 
@@ -409,7 +409,7 @@ Partial Public Class frmDeposit_WMS
     Public Sub getDocumentType_Itemstatus(ByVal RowIndex As Integer)
         Dim objDocument_ItemStatus As New ms_DocumentType_ItemStatus(ms_DocumentType_ItemStatus.enuOperation_Type.SearchData)
         Dim dtbResult2 As DataTable
-        Dim OBJitem As New ms_DocumentType(ms_DocumentType.enuOperation_Type.SearchData)
+        Dim objDocType As New ms_DocumentType(ms_DocumentType.enuOperation_Type.SearchData)
         Try
             objDocument_ItemStatus.SearchDocumentType("", "", Me.cboDocumentType.SelectedValue)
             Dim dtt As New DataTable
@@ -429,9 +429,9 @@ Partial Public Class frmDeposit_WMS
             ' Under Mono the grid has no new row yet when Load asks for row 0.
             If RowIndex >= grdOrderItem.Rows.Count Then Exit Sub
 
-            OBJitem.SearchDocumentType(Me.cboDocumentType.SelectedValue)
+            objDocType.SearchDocumentType(Me.cboDocumentType.SelectedValue)
             dtbResult2 = New DataTable
-            dtbResult2 = OBJitem.DataTable
+            dtbResult2 = objDocType.DataTable
 
             ' The document type's own default status wins. If it has none, the first allowed
             ' status is used.

@@ -127,12 +127,12 @@ Partial Public Class frmDeposit_WMS
                 Return 0
             End If
 
-            Dim z As New DataGridViewButtonCell
+            Dim cell As New DataGridViewButtonCell
             ' The new button shows the column's NullValue text, so it looks like the column's
             ' other buttons.
-            z.Value = grdOrderItem.Columns("col_SkuItem").DefaultCellStyle.NullValue
-            WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", z)
-            z.Dispose()
+            cell.Value = grdOrderItem.Columns("col_SkuItem").DefaultCellStyle.NullValue
+            WMS_SM_Formula.W_Function.SetGridCell(grdOrderItem.Rows(Grdrow), "col_SkuItem", cell)
+            cell.Dispose()
 
             Return 1
         Catch ex As Exception

@@ -48,39 +48,39 @@ Partial Public Class frmDeposit_WMS
         End Try
     End Sub
     Private Sub getItemStatus()
-        Dim objOrderItem As New ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Only_MasterData)
-        Dim odtOrderItem As New DataTable
+        Dim objItemStatus As New ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Only_MasterData)
+        Dim odtItemStatus As New DataTable
         Try
 
-            objOrderItem.getItemStatus()
-            odtOrderItem = objOrderItem.DataTable
+            objItemStatus.getItemStatus()
+            odtItemStatus = objItemStatus.DataTable
             ' Display and value members are set before DataSource so the combo binds to the right
             ' columns from the start.
             With cbo_ItemStatus
                 .DisplayMember = "ItemStatus"
                 .ValueMember = "ItemStatus_Index"
-                .DataSource = odtOrderItem
+                .DataSource = odtItemStatus
             End With
 
         Catch ex As Exception
             Throw (ex)
         Finally
-            objOrderItem = Nothing
-            odtOrderItem = Nothing
+            objItemStatus = Nothing
+            odtItemStatus = Nothing
         End Try
     End Sub
     Private Sub getItemDefinition()
-        Dim objOrderItem As New ms_ItemDefinition(ms_ItemDefinition.enuOperation_Type.Only_MasterData)
-        Dim odtOrderItem As New DataTable
+        Dim objItemDefinition As New ms_ItemDefinition(ms_ItemDefinition.enuOperation_Type.Only_MasterData)
+        Dim odtItemDefinition As New DataTable
         Try
-            objOrderItem.getItemDefinition()
-            odtOrderItem = objOrderItem.DataTable
+            objItemDefinition.getItemDefinition()
+            odtItemDefinition = objItemDefinition.DataTable
 
         Catch ex As Exception
             Throw (ex)
         Finally
-            objOrderItem = Nothing
-            odtOrderItem = Nothing
+            objItemDefinition = Nothing
+            odtItemDefinition = Nothing
         End Try
     End Sub
     ''' <summary>

@@ -40,21 +40,21 @@ Partial Public Class frmDeposit_WMS
 
             Dim _autoNumber As Sy_AutoNumber
             Dim str() As String
-            Dim strxNumber As String
+            Dim strOrder_Image_Index As String
             grdOrderImage.AutoGenerateColumns = False
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 imgPreview.ImageLocation = OpenFileDialog1.FileName
                 _strLongFilePath = OpenFileDialog1.FileName
                 _autoNumber = New Sy_AutoNumber
-                strxNumber = ""
+                strOrder_Image_Index = ""
                 ' The same number becomes both the row key and the stored file's base name.
-                strxNumber = _autoNumber.getSys_Value("Order_Image_Index")
+                strOrder_Image_Index = _autoNumber.getSys_Value("Order_Image_Index")
                 Dim newrw As DataRow
                 ' Only the text after the last dot is kept as the extension. For example,
                 ' "C:\pics\box.front.jpg" splits into three parts, so "jpg" is used and the stored
                 ' name becomes the number plus ".jpg".
                 str = OpenFileDialog1.FileName.Split(".")
-                _strFileName = strxNumber & "." & str(str.Length - 1)
+                _strFileName = strOrder_Image_Index & "." & str(str.Length - 1)
                 ' No separator is inserted here, so _DEFAULT_ImagePath must end with one.
                 _strPathName = _DEFAULT_ImagePath & _strFileName
 
@@ -63,11 +63,11 @@ Partial Public Class frmDeposit_WMS
                     ' no database record. An existing file with the same name is overwritten.
                     System.IO.File.Copy(_strLongFilePath, _strPathName, True)
                 End If
-                InsertOrderImage(strxNumber, _strPathName)
+                InsertOrderImage(strOrder_Image_Index, _strPathName)
                 ' The row goes into the bound table after the copy and the insert, so no row is
                 ' shown if either throws.
                 newrw = odtOrderImage.Rows.Add()
-                newrw.Item("Order_Image_Index") = strxNumber
+                newrw.Item("Order_Image_Index") = strOrder_Image_Index
                 newrw.Item("Image_Path") = _strPathName
                 With grdOrderImage
                     .DataSource = odtOrderImage

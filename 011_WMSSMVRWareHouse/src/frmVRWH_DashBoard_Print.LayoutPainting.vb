@@ -70,7 +70,7 @@ Partial Public Class frmVRWH_DashBoard_Print
             lblText.Visible = False
             Dim _statusLocation As Integer = 1
 
-            Dim _ms_Layout As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
+            Dim msLocation As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
 
             Select Case getData("ObjectType")
                 Case "Rack_horizontal"
@@ -89,15 +89,15 @@ Partial Public Class frmVRWH_DashBoard_Print
                         Case 2 '-- Reserved
                             Box.BackgroundImage = My.Resources.top_resv
                         Case 1 '-- Using 
-                            If _ms_Layout.isUSE_FULL(getData("Layout_Index").ToString) Then
+                            If msLocation.isUSE_FULL(getData("Layout_Index").ToString) Then
                                 Box.BackgroundImage = My.Resources.top_used_full
-                            ElseIf _ms_Layout.isUSE_EMPTY(getData("Layout_Index").ToString) Then
+                            ElseIf msLocation.isUSE_EMPTY(getData("Layout_Index").ToString) Then
                                 Box.BackgroundImage = My.Resources.top_empty
                             Else
                                 ' _statusLayout now holds a count of used slots, not a status
                                 ' code. A non-zero count is shown in the label over a blank
                                 ' background on ucBox.
-                                _statusLayout = _ms_Layout.numLayout_Used(getData("Layout_Index").ToString)
+                                _statusLayout = msLocation.numLayout_Used(getData("Layout_Index").ToString)
                                 If _statusLayout = 0 Then
                                     Box.BackgroundImage = My.Resources.top_empty
                                 Else
@@ -133,14 +133,14 @@ Partial Public Class frmVRWH_DashBoard_Print
                         Case 2 '-- Reserved
                             Box.BackgroundImage = My.Resources.topv_resv
                         Case 1 '-- Using
-                            If _ms_Layout.isUSE_FULL(getData("Layout_Index").ToString) Then
+                            If msLocation.isUSE_FULL(getData("Layout_Index").ToString) Then
                                 Box.BackgroundImage = My.Resources.topv_used_full
-                            ElseIf _ms_Layout.isUSE_EMPTY(getData("Layout_Index").ToString) Then
+                            ElseIf msLocation.isUSE_EMPTY(getData("Layout_Index").ToString) Then
                                 Box.BackgroundImage = My.Resources.topv_empty
                             Else
                                 ' This is the same count-and-label rule as for horizontal racks,
                                 ' using the vertical images.
-                                _statusLayout = _ms_Layout.numLayout_Used(getData("Layout_Index").ToString)
+                                _statusLayout = msLocation.numLayout_Used(getData("Layout_Index").ToString)
                                 If _statusLayout = 0 Then
                                     Box.BackgroundImage = My.Resources.topv_empty
                                 Else
@@ -170,9 +170,9 @@ Partial Public Class frmVRWH_DashBoard_Print
             ' BackColor when it holds stock, and black when no quantity row comes back.
             If getData("ObjectType") = "Floor_load" Then
                 Dim _dt As DataTable
-                Dim _ms_Dash As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
-                _ms_Dash.SelectCurQtyByFloorloadLayoutIndex(getData("Layout_Index").ToString)
-                _dt = _ms_Dash.GetDataTable
+                Dim objLocation As New ms_Location(ms_Location.enuOperation_Type.SEARCH)
+                objLocation.SelectCurQtyByFloorloadLayoutIndex(getData("Layout_Index").ToString)
+                _dt = objLocation.GetDataTable
                 If _dt.Rows.Count > 0 Then
                     If CInt(_dt.Rows(0)("Current_Qty")) = 0 Then
                         Box.BackColor = System.Drawing.Color.White

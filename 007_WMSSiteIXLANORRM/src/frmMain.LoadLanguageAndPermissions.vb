@@ -400,10 +400,10 @@ Partial Public Class frmMain
 
     Private Sub AutoInsertMenuToDB(ByVal poMenu As ToolStripMenuItem)
         Try
-            Dim ASConnect As New Sy_AutoNumber
+            Dim objAutoNumber As New Sy_AutoNumber
             Dim str_Class As New se_menuItem(se_menuItem.enuOperation_Type.ADDNEW)
             Dim sstKeyMenuItem As String
-            sstKeyMenuItem = ASConnect.getSys_Value("menuItem_index")
+            sstKeyMenuItem = objAutoNumber.getSys_Value("menuItem_index")
             Select Case poMenu.Name.ToLower
                 Case "tsmi_username", "tsmi_timer", "tsmi_shotcutmenu"   '<== Show Always
                     Exit Sub

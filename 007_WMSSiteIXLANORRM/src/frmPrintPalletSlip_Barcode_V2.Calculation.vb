@@ -319,10 +319,10 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 ' pallets and LocationLow the small ones, and a shortfall leaves printing
                 ' disabled.
                 If chbReserveLocation.Checked Then
-                    Dim dw As New clsPrintBarcode
+                    Dim cls As New clsPrintBarcode
                     Dim dt As New DataTable
-                    dw.GetLocationBlank()
-                    dt = dw.DataTable
+                    cls.GetLocationBlank()
+                    dt = cls.DataTable
                     If CInt(dt.Rows(0)("LocationHI").ToString) < CInt(txtStickPallet.Text) Then
                         W_Language.W_MSG_Information("พื้นที่ไม่พอจัดเก็บ")
                         txtStickPallet.Focus()

@@ -130,11 +130,11 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
             Call GetLocationBlank()
             Call ReadOnLyControl(True)
 
-            Dim Formula As New config_CustomSetting
+            Dim config As New config_CustomSetting
 
             ' Reservation is ticked at load only when the USE_RESERVE_LOCATION key is "1"; any
             ' other value leaves it off.
-            If Formula.getConfig_Key_USE("USE_RESERVE_LOCATION") = "1" Then
+            If config.getConfig_Key_USE("USE_RESERVE_LOCATION") = "1" Then
                 chbReserveLocation.Checked = True
             Else
                 chbReserveLocation.Checked = False

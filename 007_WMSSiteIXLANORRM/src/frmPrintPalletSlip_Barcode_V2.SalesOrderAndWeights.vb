@@ -117,17 +117,17 @@ Partial Public Class frmPrintPalletSlip_Barcode_V2
                 StrCek += ")  "
 
                 'SHOW_SKU ------------------------------------------
-                Dim svd As New frmProduct_Popup_Update(frmProduct_Popup_Update.enuOperation_Type.SEARCH, "")
+                Dim SKU_Popup As New frmProduct_Popup_Update(frmProduct_Popup_Update.enuOperation_Type.SEARCH, "")
                 ' Limits the popup search to the SKU indexes gathered above.
-                svd.ConditionSql = StrCek
-                svd.ShowDialog()
+                SKU_Popup.ConditionSql = StrCek
+                SKU_Popup.ShowDialog()
 
                 ' Clears earlier results before the chosen product's weight and ratio are loaded.
                 ClearDataCalc()
-                _SKU_ID = svd.Sku_ID
+                _SKU_ID = SKU_Popup.Sku_ID
                 Me.txtSKU_ID.Text = _SKU_ID
-                _Sku_Index = svd.Sku_Index
-                _SKU_NAME = svd.Sku_Des_th
+                _Sku_Index = SKU_Popup.Sku_Index
+                _SKU_NAME = SKU_Popup.Sku_Des_th
                 Me.txtSKU_Name.Text = _SKU_NAME
 
                 GetWeigthSku(_Sku_Index)

@@ -34,11 +34,11 @@ Public Class frmLocationSplitCustomer
 
     Private Sub getReservLocation()
         Dim oDataTable As DataTable
-        Dim oConVehicle As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
+        Dim oCustomer As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.SEARCH)
         ' This call sits outside the Try, so its failures go to the caller's handler.
-        oConVehicle.GetReservCustomerLocationSet()
+        oCustomer.GetReservCustomerLocationSet()
         Try
-            oDataTable = oConVehicle.DataTable
+            oDataTable = oCustomer.DataTable
             ' Clearing raises RowsRemoved when rows exist, which resets the label before
             ' reloading.
             grdSettingReservLocation.Rows.Clear()

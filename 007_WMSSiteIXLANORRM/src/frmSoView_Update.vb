@@ -48,7 +48,7 @@ Public Class frmSoView_Update
     ''' default is therefore no document-type filter.
     ''' </summary>
     Private Sub getDocType()
-        Dim DocTypeService As New WMS_STD_Master_Datalayer.ms_DocumentType(3)
+        Dim DocTypeService As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
 
         Try

@@ -98,19 +98,19 @@ Public Class frmDepositReport
     End Sub
 
     Public Sub Set_ComboWarehouse()
-        Dim Address As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.Reference)
+        Dim Warehouse As New WMS_STD_Master_Datalayer.ms_Warehouse(WMS_STD_Master_Datalayer.ms_Warehouse.enuOperation_Type.Reference)
         Dim objData As New DataTable
         Try
             cbStore.Items.Clear()
-            Address.SearchData_Click("", "")
-            objData = Address.DataTable
+            Warehouse.SearchData_Click("", "")
+            objData = Warehouse.DataTable
             cbStore.DisplayMember = "Description"
             cbStore.ValueMember = "Warehouse_Index"
             cbStore.DataSource = objData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            Address = Nothing
+            Warehouse = Nothing
             objData = Nothing
         End Try
 

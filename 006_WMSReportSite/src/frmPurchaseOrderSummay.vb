@@ -9,9 +9,9 @@ Public Class frmPurchaseOrderSummay
 
     Private Sub frmPurchaseOrderSummay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim k As New WMS_SM_Formula.W_Language(WMS_SM_Formula.W_Language.enmLanguage.Thai)
-        k.SwitchLanguage(Me)
-        k = Nothing
+        Dim objLanguage As New WMS_SM_Formula.W_Language(WMS_SM_Formula.W_Language.enmLanguage.Thai)
+        objLanguage.SwitchLanguage(Me)
+        objLanguage = Nothing
 
         Me.LoadSupplier()
 

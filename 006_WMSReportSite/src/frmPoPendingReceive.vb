@@ -4,11 +4,11 @@ Imports WMS_SM_Formula
 Public Class frmPoPendingReceive
 
     Private Sub frmPoPendingReceive_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim mod_class As New W_Language(W_Language.enmLanguage.Thai_Language)
+        Dim objLanguage As New W_Language(W_Language.enmLanguage.Thai_Language)
 
-        mod_class.SwitchLanguage(CType(Me, System.Windows.Forms.Form))
+        objLanguage.SwitchLanguage(CType(Me, System.Windows.Forms.Form))
 
-        mod_class = Nothing
+        objLanguage = Nothing
 
         LoadSupplier()
 

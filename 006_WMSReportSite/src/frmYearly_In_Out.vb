@@ -91,8 +91,8 @@ Public Class frmYearly_In_Out
     End Sub
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
-        Dim sched As New frmReportViewerMain
-        sched.Report_Name = "rptYearlyInOut"
+        Dim frmViewer As New frmReportViewerMain
+        frmViewer.Report_Name = "rptYearlyInOut"
 
         Dim MonthDate As New DateTime
         Dim strMonth As String
@@ -103,8 +103,8 @@ Public Class frmYearly_In_Out
             MonthDate = MonthDate.AddMonths(1)
         Next
         ' The viewer receives the full query text through Document_Index.
-        sched.Document_Index = Set_strSQL()
-        sched.Show()
+        frmViewer.Document_Index = Set_strSQL()
+        frmViewer.Show()
     End Sub
     Public Function Set_strSQL() As String
         Dim strSQL As String = ""

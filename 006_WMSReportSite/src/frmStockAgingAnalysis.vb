@@ -84,7 +84,7 @@ Public Class frmStockAgingAnalysis
         Dim chk As New CheckStock_By_Order
         Dim dt As New DataTable
         Dim frm As New frmReportViewerMain
-        Dim Pack As String
+        Dim strDayUnit As String
 
         'Get Interval
         chk.getLocation_Interval()
@@ -92,21 +92,21 @@ Public Class frmStockAgingAnalysis
 
         If rthai.Checked Then
             frm.Report_Name = "rptStockAgingAnalysis"
-            Pack = " วัน "
+            strDayUnit = " วัน "
         Else
             frm.Report_Name = "rptStockAgingAnalysis_Eng"
-            Pack = " day(s) "
+            strDayUnit = " day(s) "
         End If
 
         ' With no interval row, the four bracket labels are not set on the viewer.
         If dt.Rows.Count > 0 Then
-            frm.Interval1 = "<= " & dt.Rows(0)("Interval1").ToString & Pack
+            frm.Interval1 = "<= " & dt.Rows(0)("Interval1").ToString & strDayUnit
             ' Each bracket starts one day after the previous upper bound. For example,
             ' Interval1=30, Interval2=60 and Interval3=90 give "<= 30", "31 - 60", "61 - 90" and
             ' "> 90". The bounds must parse as integers or this line throws.
-            frm.Interval2 = (CType(dt.Rows(0)("Interval1").ToString, Integer) + 1) & " - " & dt.Rows(0)("Interval2").ToString & Pack
-            frm.Interval3 = (CType(dt.Rows(0)("Interval2").ToString, Integer) + 1) & " - " & dt.Rows(0)("Interval3").ToString & Pack
-            frm.Interval4 = "> " & dt.Rows(0)("Interval3").ToString & Pack
+            frm.Interval2 = (CType(dt.Rows(0)("Interval1").ToString, Integer) + 1) & " - " & dt.Rows(0)("Interval2").ToString & strDayUnit
+            frm.Interval3 = (CType(dt.Rows(0)("Interval2").ToString, Integer) + 1) & " - " & dt.Rows(0)("Interval3").ToString & strDayUnit
+            frm.Interval4 = "> " & dt.Rows(0)("Interval3").ToString & strDayUnit
         End If
 
         frm.PCusName = ""

@@ -61,8 +61,8 @@ Public Class frmStockAge_Analysis
     Private Sub LoadGraph()
         Try
 
-            Dim sOrder As String = ""
-            Dim sCriteria As String = ""
+            Dim sWhere As String = ""
+            Dim sDirection As String = ""
             Dim sSort As String = ""
             Dim oService As Object = New StockAge_Analysis
             Dim dt As DataTable = New DataTable
@@ -70,16 +70,16 @@ Public Class frmStockAge_Analysis
             Dim STR_Top As String = ""
 
             If chkCustomer.Checked Then
-                sOrder = " WHERE Customer_index = '" & cboCustomer.SelectedValue.ToString & "'"
+                sWhere = " WHERE Customer_index = '" & cboCustomer.SelectedValue.ToString & "'"
             End If
 
             If chkProducttype.Checked Then
-                If sOrder = "" Then
-                    sOrder = " WHERE "
+                If sWhere = "" Then
+                    sWhere = " WHERE "
                 Else
-                    sOrder &= " AND "
+                    sWhere &= " AND "
                 End If
-                sOrder &= "ProductType_Index = '" & Convert.ToString(cboProducttype.SelectedValue) & "'"
+                sWhere &= "ProductType_Index = '" & Convert.ToString(cboProducttype.SelectedValue) & "'"
             End If
 
             ' The indexes follow the item order given in the designer, so reordering those items
@@ -103,17 +103,17 @@ Public Class frmStockAge_Analysis
 
             Select Case cboOrderBy.SelectedIndex
                 Case 0
-                    sCriteria = " ASC"
+                    sDirection = " ASC"
                 Case 1
-                    sCriteria = " DESC"
+                    sDirection = " DESC"
             End Select
 
             If rdbOrderDate.Checked Then
                 ' Clause order matters: filter, then sort column, then direction. With no
                 ' customer, sort 0 and order 0, the string is " ORDER BY SKU_ID ASC".
-                oService.GetStockAgeAnalysisByOrderDate(STR_Top, sOrder & sSort & sCriteria)
+                oService.GetStockAgeAnalysisByOrderDate(STR_Top, sWhere & sSort & sDirection)
             Else
-                oService.GetStockAgeAnalysisByMfgDate(STR_Top, sOrder & sSort & sCriteria)
+                oService.GetStockAgeAnalysisByMfgDate(STR_Top, sWhere & sSort & sDirection)
             End If
 
             dt = oService.GetDataTable()

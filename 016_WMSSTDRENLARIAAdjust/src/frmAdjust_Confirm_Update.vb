@@ -642,10 +642,10 @@ Public Class frmAdjust_Confirm_Update
         Dim strTitle As String = " Input Password For Unlock "
         Dim strPromt As String = "Password"
         Dim strResult As String = ""
-        Dim TextBox As String = ""
+        Dim strPassword As String = ""
         ' InputBox takes prompt, title, default, X and Y in that order. strTitle is therefore
         ' shown as the prompt, strPromt as the caption, and the box opens with 1 filled in.
-        TextBox = InputBox(strTitle, strPromt, 1, 100, 100)
+        strPassword = InputBox(strTitle, strPromt, 1, 100, 100)
 
         Dim dt As New config_CustomSetting
 
@@ -653,7 +653,7 @@ Public Class frmAdjust_Confirm_Update
         ' without a message.
         strResult = dt.getConfig_Key_DEFUALT("Default_PasswordUnlock_Adjust")
 
-        If TextBox = strResult Then
+        If strPassword = strResult Then
             For i As Integer = 0 To grdAdjustItem.Rows.Count - 1
                 If grdAdjustItem.Rows(i).Cells("chkSelect").Value = 1 Then
                     old = grdAdjustItem.Rows(i).Cells("Col_Old_Action_Id").Value

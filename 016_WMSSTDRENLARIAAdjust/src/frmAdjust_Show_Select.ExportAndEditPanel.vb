@@ -28,8 +28,8 @@ Partial Public Class frmAdjust_Show_Select
             ' The thread culture is switched to en-US before any Excel call. It is not restored
             ' afterwards, so later formatting on this thread, such as QtyAdj shown in txtQtyAdj,
             ' also uses en-US.
-            Dim currentCulture As System.Threading.Thread = System.Threading.Thread.CurrentThread
-            currentCulture.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+            Dim thread As System.Threading.Thread = System.Threading.Thread.CurrentThread
+            thread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
             ' Excel is shown to the user and left open. The user owns the workbook from here on.
             oXL.Visible = True
@@ -234,8 +234,8 @@ Partial Public Class frmAdjust_Show_Select
             Dim oWB As Microsoft.Office.Interop.Excel.Workbook
             Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
 
-            Dim currentCulture As System.Threading.Thread = System.Threading.Thread.CurrentThread
-            currentCulture.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+            Dim thread As System.Threading.Thread = System.Threading.Thread.CurrentThread
+            thread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
 
             oXL.Visible = True
 

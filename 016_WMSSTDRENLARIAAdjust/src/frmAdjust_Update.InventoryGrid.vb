@@ -157,11 +157,11 @@ Partial Public Class frmAdjust_Update
                 lbCountRows.Text = "ไม่พบรายการ"
                 W_Language.W_MSG_Information("ไม่พบข้อมูล")
             Else
-                Dim DataRow As Integer = 0
+                Dim Count_Row As Integer = 0
                 ' The count shown is taken from the grid after binding.
-                DataRow = grdAdjustItem.Rows.Count
-                If DataRow > 0 Then
-                    lbCountRows.Text = "พบจำนวน " & DataRow & " รายการ" & " แสดง " & DataRow & " รายการ"
+                Count_Row = grdAdjustItem.Rows.Count
+                If Count_Row > 0 Then
+                    lbCountRows.Text = "พบจำนวน " & Count_Row & " รายการ" & " แสดง " & Count_Row & " รายการ"
                 Else
                     lbCountRows.Text = "ไม่พบรายการ"
                 End If
@@ -280,10 +280,10 @@ Partial Public Class frmAdjust_Update
             If dt.Rows.Count = 0 Then
                 W_Language.W_MSG_Information("ไม่พบข้อมูล")
             Else
-                Dim DataRow As Integer = 0
-                DataRow = grdAdjustItem.Rows.Count
-                If DataRow > 0 Then
-                    lbCountRows.Text = "พบจำนวน " & DataRow & " รายการ" & " แสดง " & DataRow & " รายการ"
+                Dim Count_Row As Integer = 0
+                Count_Row = grdAdjustItem.Rows.Count
+                If Count_Row > 0 Then
+                    lbCountRows.Text = "พบจำนวน " & Count_Row & " รายการ" & " แสดง " & Count_Row & " รายการ"
                 Else
                     lbCountRows.Text = "ไม่พบรายการ"
                 End If
@@ -376,11 +376,11 @@ Partial Public Class frmAdjust_Update
             If dt.Rows.Count = 0 Then
                 W_Language.W_MSG_Information("ไม่พบข้อมูล")
             Else
-                Dim DataRow As Integer = 0
-                DataRow = grdAdjustItem.Rows.Count
+                Dim Count_Row As Integer = 0
+                Count_Row = grdAdjustItem.Rows.Count
 
-                If DataRow > 0 Then
-                    lbCountRows.Text = "พบจำนวน " & DataRow & " รายการ" & " แสดง " & DataRow & " รายการ"
+                If Count_Row > 0 Then
+                    lbCountRows.Text = "พบจำนวน " & Count_Row & " รายการ" & " แสดง " & Count_Row & " รายการ"
                 Else
                     lbCountRows.Text = "ไม่พบรายการ"
                 End If
@@ -432,9 +432,9 @@ Partial Public Class frmAdjust_Update
 
                     ' A new document reserves its Adjust_Index from the auto-number table on load,
                     ' before anything is saved.
-                    Dim Formula As Sy_Temp_AutoNumber = New Sy_Temp_AutoNumber()
-                    _Adjust_Index = Formula.getSys_Value("Adjust_Index")
-                    Formula = Nothing      'ยุบข้อมูลออกจาก memory
+                    Dim objAutoNumber As Sy_Temp_AutoNumber = New Sy_Temp_AutoNumber()
+                    _Adjust_Index = objAutoNumber.getSys_Value("Adjust_Index")
+                    objAutoNumber = Nothing      'ยุบข้อมูลออกจาก memory
 
                     txtTimes.Text = DateTime.Now.ToString("HH:mm")
                     With grdAdjustItem

@@ -186,10 +186,10 @@ Public Class frmCurrency
     Sub saveCurrency(ByVal Index As String, ByVal ID As String, ByVal Description As String, ByVal Exrate As String, ByVal Symbol As String)
         Try
             Dim isExistID As Boolean
-            Dim sex, Name As String
+            Dim strBaseCurrencyIndex, Name As String
             Dim svms_currency2, svms_currency1, svms_currency3 As svms_Currency
             Dim flatbase As String
-            sex = ""
+            strBaseCurrencyIndex = ""
             flatbase = ""
             Name = ""
 
@@ -210,14 +210,14 @@ Public Class frmCurrency
                         ' A base currency stores "0" as its comparison index; otherwise the
                         ' selected comparison currency's index is stored.
                         If _ChkBase = True Then
-                            sex = "0"
+                            strBaseCurrencyIndex = "0"
                             Name = "0"
                         Else
-                            sex = CStr(cbCurrency.SelectedValue)
+                            strBaseCurrencyIndex = CStr(cbCurrency.SelectedValue)
                             Name = "1"
                         End If
                         ' An empty index tells SaveData to add a new record.
-                        svms_currency2.SaveData("", ID, Description, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
+                        svms_currency2.SaveData("", ID, Description, CDbl(txtExrate.Text), strBaseCurrencyIndex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
 
 
                         W_MSG_Information_ByIndex(1)
@@ -236,13 +236,13 @@ Public Class frmCurrency
                         End If
                     End If
                     If _ChkBase = True Then
-                        sex = "0"
+                        strBaseCurrencyIndex = "0"
                         Name = "0"
                     Else
-                        sex = CStr(cbCurrency.SelectedValue)
+                        strBaseCurrencyIndex = CStr(cbCurrency.SelectedValue)
                         Name = "1"
                     End If
-                    svms_currency1.SaveData(Me.Currency_Index, ID, Description, CDbl(txtExrate.Text), sex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
+                    svms_currency1.SaveData(Me.Currency_Index, ID, Description, CDbl(txtExrate.Text), strBaseCurrencyIndex, dtStart.Value, dtEnd.Value, _ChkBase, Symbol)
 
                     W_MSG_Information_ByIndex(1)
                     Me.Close()

@@ -35,8 +35,8 @@ Public Class frmItemStatus
         Dim _table As DataTable
 
         Try
-            Dim textToChinese As New W_Language(W_Language.enmLanguage.Thai)
-            textToChinese.SwitchLanguage(Me)
+            Dim objLanguage As New W_Language(W_Language.enmLanguage.Thai)
+            objLanguage.SwitchLanguage(Me)
 
             Select Case SaveType
                 Case enuOpretion_Type.Add

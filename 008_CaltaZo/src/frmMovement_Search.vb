@@ -162,9 +162,9 @@ Public Class frmMovement_Search
     End Sub
 
     Private Sub frmMovement_Search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim mLanguageuages As New W_Language(W_Language.enmLanguage.Thai)
-        mLanguageuages.SwitchLanguage(Me)
-        mLanguageuages.SW_Language_Column(Me, grdInventory)
+        Dim mLanguage As New W_Language(W_Language.enmLanguage.Thai)
+        mLanguage.SwitchLanguage(Me)
+        mLanguage.SW_Language_Column(Me, grdInventory)
         ' Set before any binding so only the designer columns appear.
         grdInventory.AutoGenerateColumns = False
 
@@ -253,24 +253,24 @@ Public Class frmMovement_Search
     End Sub
 
     Private Sub grdInventory_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdInventory.EditingControlShowing
-        Dim drawTextBox As TextBox
+        Dim txtEditControl As TextBox
         ' Limits typing to decimals for quantity, weight and volume, and to whole numbers for the
         ' pallet count.
         Select Case CType(sender, DataGridView).CurrentCell.OwningColumn.Name
             Case "Move_Total_Qty"
 
-                drawTextBox = CType(e.Control, TextBox)
-                AddHandler drawTextBox.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
+                txtEditControl = CType(e.Control, TextBox)
+                AddHandler txtEditControl.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
             Case "Move_Weight"
-                drawTextBox = CType(e.Control, TextBox)
-                AddHandler drawTextBox.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
+                txtEditControl = CType(e.Control, TextBox)
+                AddHandler txtEditControl.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
             Case "Move_Volume"
-                drawTextBox = CType(e.Control, TextBox)
-                AddHandler drawTextBox.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
+                txtEditControl = CType(e.Control, TextBox)
+                AddHandler txtEditControl.KeyPress, AddressOf W_Function.editingcontrol_Decimal_Keypress
 
             Case "Move_with_Pallet_Qty"
-                drawTextBox = CType(e.Control, TextBox)
-                AddHandler drawTextBox.KeyPress, AddressOf W_Function.editingcontrol_INT_Keypress
+                txtEditControl = CType(e.Control, TextBox)
+                AddHandler txtEditControl.KeyPress, AddressOf W_Function.editingcontrol_INT_Keypress
 
             Case "Move_with_PalletType_Index"
 

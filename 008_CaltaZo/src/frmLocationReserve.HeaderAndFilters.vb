@@ -68,8 +68,8 @@ Partial Public Class frmLocationReserve
         Try
             Dim mc As tb_LocationReserve = New tb_LocationReserve
             ' Single quotes in the index are doubled so the value stays inside the SQL literal.
-            Dim pa As String = " AND LocationReserve_Index ='" & Replace(Reserve_Index, "'", "''") & "'"
-            mc.getVIEW_LocationReserve_VIEW(pa)
+            Dim strCri As String = " AND LocationReserve_Index ='" & Replace(Reserve_Index, "'", "''") & "'"
+            mc.getVIEW_LocationReserve_VIEW(strCri)
 
             Dim pdt As New DataTable
             pdt = mc.GetDataTable

@@ -193,14 +193,14 @@ Partial Public Class frmLocationReserve
 
     Public Sub SkuDes()
         Try
-            Dim obj_Cus As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
+            Dim obj_Sku As New WMS_STD_Master_Datalayer.ms_SKU(WMS_STD_Master_Datalayer.ms_SKU.enuOperation_Type.SEARCH)
 
             Dim ldtb As New DataTable
             Dim str1 As String = ""
             Dim _Sku_Id As String = ""
             _Sku_Id = txtSKU_ID.Text
-            obj_Cus.getSKU_Detail(_Sku_Id)
-            ldtb = obj_Cus.DataTable()
+            obj_Sku.getSKU_Detail(_Sku_Id)
+            ldtb = obj_Sku.DataTable()
 
             ' When no product matches, the name and Tag keep their previous values.
             If ldtb.Rows.Count > 0 Then
@@ -256,11 +256,11 @@ Partial Public Class frmLocationReserve
             ' come first.
             If Not chk_dataSave() Then Exit Sub
 
-            Dim ldtb_Menge As New DataTable
-            ldtb_Menge = CType(grdLocation_R.DataSource, DataTable)
+            Dim ldtb_Location_R As New DataTable
+            ldtb_Location_R = CType(grdLocation_R.DataSource, DataTable)
 
             ' A reservation needs at least one location in the reserved list.
-            If ldtb_Menge.Rows.Count = 0 Then
+            If ldtb_Location_R.Rows.Count = 0 Then
                 W_Language.W_MSG_Information("กรุณาระบุตำแหน่งที่จะจอง")
                 Exit Sub
             End If

@@ -87,10 +87,10 @@ Public Class frmSubCarrier
             Select Case SaveType
                 ' save
                 Case 0
-                    Dim objport As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Show_action)
+                    Dim Objms_SubCarrier As New WMS_STD_Master_Datalayer.ms_SubCarrier(WMS_STD_Master_Datalayer.ms_SubCarrier.enuOperation_Type.Show_action)
                     ' Duplicate codes are checked only when inserting. The update path saves
                     ' without this check.
-                    Dim chk As Boolean = objport.isChckID(txtid.Text)
+                    Dim chk As Boolean = Objms_SubCarrier.isChckID(txtid.Text)
                     If chk = True Then
                         WMS_SM_Formula.W_Language.W_MSG_Information_ByIndex(45)
                         Me.btnSave.Enabled = True

@@ -172,9 +172,9 @@ Public Class frmDistributionCenter
                            New ms_DistributionCenter(ms_DistributionCenter.enuOperation_Type.Add_New)
 
                     ' A duplicate ID stops the add before anything is written.
-                    Dim Ac As Boolean = data_new.isExistID(Me.txtDistributionCenterID.Text.Trim)
+                    Dim IsExist As Boolean = data_new.isExistID(Me.txtDistributionCenterID.Text.Trim)
 
-                    If Ac Then
+                    If IsExist Then
                         W_Language.W_MSG_Information_ByIndex(45)
                         Exit Sub
                     End If

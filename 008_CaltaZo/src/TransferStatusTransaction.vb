@@ -406,8 +406,8 @@ Public Class TransferStatusTransaction
                             Me.EXEC_Command()
 
                             '' Acc Total
-                            Dim objACCTA As New PICKING(PICKING.enmPicking_Type.PICKING)
-                            objACCTA.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Cancel, 5, "", "ยืนยันการโอน,คืนค่าจอง", strFromLocationBalanceIndex, 0, 0, 0, 0, 0, 0, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice)
+                            Dim objPicking As New PICKING(PICKING.enmPicking_Type.PICKING)
+                            objPicking.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Cancel, 5, "", "ยืนยันการโอน,คืนค่าจอง", strFromLocationBalanceIndex, 0, 0, 0, 0, 0, 0, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice)
 
                             strSQL = " UPDATE ms_Location  SET  "
                             strSQL = strSQL & " Space_Used =1,Current_Qty=Current_Qty+" & dblTotalQty & ",Current_Weight=Current_Weight+" & dblWeight & ",Current_Volume=Current_Volume+" & dblVolume & "  "
@@ -472,8 +472,8 @@ Public Class TransferStatusTransaction
                         Else
 
                             '' Acc Total
-                            Dim objACCTA As New PICKING(PICKING.enmPicking_Type.PICKING)
-                            objACCTA.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Accept, 5, "", "ยืนยันการโอน", strFromLocationBalanceIndex, dblQty, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice)
+                            Dim objPicking As New PICKING(PICKING.enmPicking_Type.PICKING)
+                            objPicking.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Accept, 5, "", "ยืนยันการโอน", strFromLocationBalanceIndex, dblQty, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice, dblTotalQty, dblWeight, dblVolume, dblItemQty, dblPrice)
 
                             Dim objAutoTAG As New Sy_AutoNumber
                             strNewTagNo = objAutoTAG.getSys_Value("Tag_No")
@@ -1622,8 +1622,8 @@ Public Class TransferStatusTransaction
                     dblITNetPrice = CDbl(FormatNumber(RowItem("Price"), 4))
                     LocationBalanceIndex = RowItem("From_LocationBalance_Index").ToString
                     '' Acc Total
-                    Dim objACCTA As New PICKING(PICKING.enmPicking_Type.PICKING)
-                    objACCTA.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Cancel, 5, TransferStatus_Index, "ยกเลิกจอง", LocationBalanceIndex, 0, 0, 0, 0, 0, 0, dblITNetQty, dblITNetWeight, dblITNetCBM, dblITNetItemQty, dblITNetPrice)
+                    Dim objPicking As New PICKING(PICKING.enmPicking_Type.PICKING)
+                    objPicking.UPDATE_RESERVLOCATIONBALANCE_TRANSACTION_TRAN(Connection, Sqltran, PICKING.enmPicking_Action.Cancel, 5, TransferStatus_Index, "ยกเลิกจอง", LocationBalanceIndex, 0, 0, 0, 0, 0, 0, dblITNetQty, dblITNetWeight, dblITNetCBM, dblITNetItemQty, dblITNetPrice)
 
                 Next
 

@@ -370,12 +370,12 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                 ' With an empty collection it stays empty and the order update matches
                 ' nothing.
                 strOrderIndex = objCollection(intLoop).Order_Index
-                Dim ass As New Sy_AutoNumber
+                Dim objAutoNumber As New Sy_AutoNumber
                 ' The new index is written back into the caller's object before the commit, so
                 ' after a rollback the caller's items still carry indexes that were never
                 ' saved.
-                objCollection(intLoop).OrderItemLocation_Index = ass.getSys_Value("OrderItemLocation_Index")
-                ass = Nothing
+                objCollection(intLoop).OrderItemLocation_Index = objAutoNumber.getSys_Value("OrderItemLocation_Index")
+                objAutoNumber = Nothing
 
                 With SQLServerCommand
                     .Parameters.Clear()
@@ -684,9 +684,9 @@ Public Class ml_Packing_Receive_JobOrderTransaction
 
                     With SQLServerCommand
                         .Parameters.Clear()
-                        Dim ams As New Sy_AutoNumber
-                        .Parameters.Add("@LocationBalance_Index", SqlDbType.VarChar, 13).Value = ams.getSys_Value("LocationBalance_Index")
-                        ams = Nothing
+                        Dim objAutoBalanceIndex As New Sy_AutoNumber
+                        .Parameters.Add("@LocationBalance_Index", SqlDbType.VarChar, 13).Value = objAutoBalanceIndex.getSys_Value("LocationBalance_Index")
+                        objAutoBalanceIndex = Nothing
 
                         .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = DS.Tables("tbl").Rows(iRowCount)("OrderItem_Index").ToString
                         .Parameters.Add("@Order_Index", SqlDbType.VarChar, 13).Value = DS.Tables("tbl").Rows(iRowCount)("Order_Index").ToString
@@ -749,9 +749,9 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                     ' the same transaction, after the Pallet_Remain change above.
                     strSQL &= " (@PalletType_History_Index,@PalletType_Index,@Process_Id,@From_PalletType_Location_Index,@To_PalletType_Location_Index,@Destination_PalletType_Location_Index,@Tag_No,@Order_Index,@Qty_Out,dbo.udf_PalletType_Location_Balance(@PalletType_Index,@Destination_PalletType_Location_Index,0,@Qty_Out) ,@add_by,@add_branch) "
 
-                    Dim asq As New Sy_AutoNumber
-                    Dim strPalletType_History_Index As String = asq.getSys_Value("PalletType_History_Index ")
-                    asq = Nothing
+                    Dim objAutoHistoryIndex As New Sy_AutoNumber
+                    Dim strPalletType_History_Index As String = objAutoHistoryIndex.getSys_Value("PalletType_History_Index ")
+                    objAutoHistoryIndex = Nothing
                     Dim dQty_Bal_PalletType As Double = 0
 
                     With SQLServerCommand
@@ -788,9 +788,9 @@ Public Class ml_Packing_Receive_JobOrderTransaction
                     strSQL &= " (@PalletType_History_Index,@PalletType_Index,@Process_Id,@From_PalletType_Location_Index,@To_PalletType_Location_Index,@Destination_PalletType_Location_Index,@Tag_No,@Order_Index,@Qty_In,dbo.udf_PalletType_Location_Balance(@PalletType_Index,@Destination_PalletType_Location_Index,@Qty_In,0),@add_by,@add_branch) "
 
 
-                    Dim Ai As New Sy_AutoNumber
-                    Dim strPalletType_History_IndexAdd As String = Ai.getSys_Value("PalletType_History_Index")
-                    Ai = Nothing
+                    Dim objAutoHistoryIndexAdd As New Sy_AutoNumber
+                    Dim strPalletType_History_IndexAdd As String = objAutoHistoryIndexAdd.getSys_Value("PalletType_History_Index")
+                    objAutoHistoryIndexAdd = Nothing
 
                     With SQLServerCommand
                         .Parameters.Clear()
@@ -848,12 +848,12 @@ Public Class ml_Packing_Receive_JobOrderTransaction
 
                     With SQLServerCommand
                         .Parameters.Clear()
-                        Dim amt As New Sy_AutoNumber
-                        .Parameters.Add("@Transaction_Index", SqlDbType.VarChar, 13).Value = amt.getSys_Value("Transaction_Index")
+                        Dim objAutoTransactionIndex As New Sy_AutoNumber
+                        .Parameters.Add("@Transaction_Index", SqlDbType.VarChar, 13).Value = objAutoTransactionIndex.getSys_Value("Transaction_Index")
                         ' Two indexes are always drawn. The second is used only when the
                         ' outgoing row is appended for the matching document type.
-                        .Parameters.Add("@Transaction_IndexOut", SqlDbType.VarChar, 13).Value = amt.getSys_Value("Transaction_Index")
-                        amt = Nothing
+                        .Parameters.Add("@Transaction_IndexOut", SqlDbType.VarChar, 13).Value = objAutoTransactionIndex.getSys_Value("Transaction_Index")
+                        objAutoTransactionIndex = Nothing
 
                         .Parameters.Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = DS.Tables("tbl").Rows(iRowCount)("OrderItem_Index").ToString
                         .Parameters.Add("@Transaction_Id", SqlDbType.VarChar, 13).Value = DS.Tables("tbl").Rows(iRowCount)("Order_No").ToString

@@ -1965,8 +1965,8 @@ Public Class tb_ProductionOrderTAG
 
 
         Dim strSQL As String = ""
-        Dim cmtObj As tb_ProductionOrderTAG
-        cmtObj = New tb_ProductionOrderTAG(enuOperation_Type.ADDNEW)
+        Dim objItem As tb_ProductionOrderTAG
+        objItem = New tb_ProductionOrderTAG(enuOperation_Type.ADDNEW)
 
 
         connectDB()
@@ -1975,61 +1975,61 @@ Public Class tb_ProductionOrderTAG
         SQLServerCommand.Transaction = objTrans
 
         Try
-            For Each cmtObj In Me._objItemCollection
+            For Each objItem In Me._objItemCollection
                 strSQL = " INSERT INTO tb_ProductionOrderTAG(ProductionOrderTAG_Index,ProductionOrderTAG_No,LinkOrderFlag,ProductionOrder_No,ProductionOrder_Index,ProductionOrder_Date,ProductionOrder_Time,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No,Qty,Weight,Volume,Qty_per_TAG,Weight_per_TAG,Volume_per_TAG,TAG_Status,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_branch,Str1,DocumentPlan_Index,str2,ERP_Location,Process_id,Plant_Index,Machinery_Index,Shift_Index,DocumentTypePrintPallet_Index,Pallet_Seq,Exp_Date,Mfg_Date,ProductionLine_Index,str6,str7)    VALUES(@ProductionOrderTAG_Index,@ProductionOrderTAG_No,@LinkOrderFlag,@ProductionOrder_No,@ProductionOrder_Index,@ProductionOrder_Date,@ProductionOrder_Time,@Customer_Index,@Supplier_Index,@Sku_Index,@PLot,@ItemStatus_Index,@Package_Index,@Unit_Weight,@Size_Index,@Pallet_No,@Qty,@Weight,@Volume,@Qty_per_TAG,@Weight_per_TAG,@Volume_per_TAG,@TAG_Status,@Ref_No1,@Ref_No2,@Ref_No3,@Ref_No4,@Ref_No5,@add_by,@add_branch,@Str1,@DocumentPlan_Index,@str2,@ERP_Location,@Process_id,@Plant_Index,@Machinery_Index,@Shift_Index,@DocumentTypePrintPallet_Index,@Pallet_Seq,@Exp_Date,@Mfg_Date,@ProductionLine_Index,@str6,@str7)"
 
                 With SQLServerCommand
                     .Parameters.Clear()
-                    .Parameters.Add("@ProductionOrderTAG_Index", SqlDbType.VarChar, 13).Value = cmtObj._ProductionOrderTAG_Index
-                    .Parameters.Add("@ProductionOrderTAG_No", SqlDbType.VarChar, 13).Value = cmtObj.ProductionOrderTAG_No
-                    .Parameters.Add("@LinkOrderFlag", SqlDbType.Bit, 1).Value = cmtObj._LinkOrderFlag
-                    .Parameters.Add("@ProductionOrder_No", SqlDbType.VarChar, 50).Value = cmtObj._ProductionOrder_No
-                    .Parameters.Add("@ProductionOrder_Index", SqlDbType.VarChar, 13).Value = cmtObj._ProductionOrder_Index
-                    .Parameters.Add("@ProductionOrder_Date", SqlDbType.SmallDateTime, 16).Value = cmtObj._ProductionOrder_Date
-                    .Parameters.Add("@ProductionOrder_Time", SqlDbType.VarChar, 50).Value = cmtObj._ProductionOrder_Time
-                    .Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = cmtObj._Customer_Index
-                    .Parameters.Add("@Supplier_Index", SqlDbType.VarChar, 13).Value = cmtObj._Supplier_Index
-                    .Parameters.Add("@Sku_Index", SqlDbType.Char, 13).Value = cmtObj._Sku_Index
-                    .Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = cmtObj._PLot
-                    .Parameters.Add("@ItemStatus_Index", SqlDbType.VarChar, 13).Value = cmtObj._ItemStatus_Index
-                    .Parameters.Add("@Package_Index", SqlDbType.VarChar, 13).Value = cmtObj._Package_Index
-                    .Parameters.Add("@Unit_Weight", SqlDbType.Float, 15).Value = cmtObj._Unit_Weight
-                    .Parameters.Add("@Size_Index", SqlDbType.VarChar, 13).Value = cmtObj._Size_Index
-                    .Parameters.Add("@Pallet_No", SqlDbType.VarChar, 50).Value = cmtObj._Pallet_No
-                    .Parameters.Add("@Qty", SqlDbType.Float, 15).Value = cmtObj._Qty
-                    .Parameters.Add("@Weight", SqlDbType.Float, 15).Value = cmtObj._Weight
-                    .Parameters.Add("@Volume", SqlDbType.Float, 15).Value = cmtObj._Volume
-                    .Parameters.Add("@Qty_per_TAG", SqlDbType.Float, 15).Value = cmtObj._Qty_per_TAG
-                    .Parameters.Add("@Weight_per_TAG", SqlDbType.Float, 15).Value = cmtObj._Weight_per_TAG
-                    .Parameters.Add("@Volume_per_TAG", SqlDbType.Float, 15).Value = cmtObj._Volume_per_TAG
+                    .Parameters.Add("@ProductionOrderTAG_Index", SqlDbType.VarChar, 13).Value = objItem._ProductionOrderTAG_Index
+                    .Parameters.Add("@ProductionOrderTAG_No", SqlDbType.VarChar, 13).Value = objItem.ProductionOrderTAG_No
+                    .Parameters.Add("@LinkOrderFlag", SqlDbType.Bit, 1).Value = objItem._LinkOrderFlag
+                    .Parameters.Add("@ProductionOrder_No", SqlDbType.VarChar, 50).Value = objItem._ProductionOrder_No
+                    .Parameters.Add("@ProductionOrder_Index", SqlDbType.VarChar, 13).Value = objItem._ProductionOrder_Index
+                    .Parameters.Add("@ProductionOrder_Date", SqlDbType.SmallDateTime, 16).Value = objItem._ProductionOrder_Date
+                    .Parameters.Add("@ProductionOrder_Time", SqlDbType.VarChar, 50).Value = objItem._ProductionOrder_Time
+                    .Parameters.Add("@Customer_Index", SqlDbType.VarChar, 13).Value = objItem._Customer_Index
+                    .Parameters.Add("@Supplier_Index", SqlDbType.VarChar, 13).Value = objItem._Supplier_Index
+                    .Parameters.Add("@Sku_Index", SqlDbType.Char, 13).Value = objItem._Sku_Index
+                    .Parameters.Add("@PLot", SqlDbType.NVarChar, 50).Value = objItem._PLot
+                    .Parameters.Add("@ItemStatus_Index", SqlDbType.VarChar, 13).Value = objItem._ItemStatus_Index
+                    .Parameters.Add("@Package_Index", SqlDbType.VarChar, 13).Value = objItem._Package_Index
+                    .Parameters.Add("@Unit_Weight", SqlDbType.Float, 15).Value = objItem._Unit_Weight
+                    .Parameters.Add("@Size_Index", SqlDbType.VarChar, 13).Value = objItem._Size_Index
+                    .Parameters.Add("@Pallet_No", SqlDbType.VarChar, 50).Value = objItem._Pallet_No
+                    .Parameters.Add("@Qty", SqlDbType.Float, 15).Value = objItem._Qty
+                    .Parameters.Add("@Weight", SqlDbType.Float, 15).Value = objItem._Weight
+                    .Parameters.Add("@Volume", SqlDbType.Float, 15).Value = objItem._Volume
+                    .Parameters.Add("@Qty_per_TAG", SqlDbType.Float, 15).Value = objItem._Qty_per_TAG
+                    .Parameters.Add("@Weight_per_TAG", SqlDbType.Float, 15).Value = objItem._Weight_per_TAG
+                    .Parameters.Add("@Volume_per_TAG", SqlDbType.Float, 15).Value = objItem._Volume_per_TAG
                     .Parameters.Add("@TAG_Status", SqlDbType.Int, 10).Value = 1
-                    .Parameters.Add("@Ref_No1", SqlDbType.VarChar, 50).Value = cmtObj._Ref_No1
-                    .Parameters.Add("@Ref_No2", SqlDbType.VarChar, 50).Value = cmtObj._Ref_No2
-                    .Parameters.Add("@Ref_No3", SqlDbType.VarChar, 50).Value = cmtObj._Ref_No3
-                    .Parameters.Add("@Ref_No4", SqlDbType.VarChar, 50).Value = cmtObj._Ref_No4
-                    .Parameters.Add("@Ref_No5", SqlDbType.VarChar, 50).Value = cmtObj._Ref_No5
+                    .Parameters.Add("@Ref_No1", SqlDbType.VarChar, 50).Value = objItem._Ref_No1
+                    .Parameters.Add("@Ref_No2", SqlDbType.VarChar, 50).Value = objItem._Ref_No2
+                    .Parameters.Add("@Ref_No3", SqlDbType.VarChar, 50).Value = objItem._Ref_No3
+                    .Parameters.Add("@Ref_No4", SqlDbType.VarChar, 50).Value = objItem._Ref_No4
+                    .Parameters.Add("@Ref_No5", SqlDbType.VarChar, 50).Value = objItem._Ref_No5
                     .Parameters.Add("@add_by", SqlDbType.VarChar, 50).Value = W_Module.WV_UserName
                     .Parameters.Add("@add_branch", SqlDbType.Int, 10).Value = W_Module.WV_Branch_ID
-                    .Parameters.Add("@DocumentPlan_Index", SqlDbType.VarChar, 13).Value = cmtObj.DocumentPlan_Index
-                    .Parameters.Add("@str1", SqlDbType.VarChar).Value = cmtObj.Str1
-                    .Parameters.Add("@str2", SqlDbType.VarChar).Value = cmtObj.Str2
-                    .Parameters.Add("@str6", SqlDbType.VarChar, 100).Value = cmtObj.Str6
-                    .Parameters.Add("@str7", SqlDbType.VarChar, 100).Value = cmtObj.Str7
-                    .Parameters.Add("@ERP_Location", SqlDbType.VarChar, 50).Value = cmtObj._ERP_Location
+                    .Parameters.Add("@DocumentPlan_Index", SqlDbType.VarChar, 13).Value = objItem.DocumentPlan_Index
+                    .Parameters.Add("@str1", SqlDbType.VarChar).Value = objItem.Str1
+                    .Parameters.Add("@str2", SqlDbType.VarChar).Value = objItem.Str2
+                    .Parameters.Add("@str6", SqlDbType.VarChar, 100).Value = objItem.Str6
+                    .Parameters.Add("@str7", SqlDbType.VarChar, 100).Value = objItem.Str7
+                    .Parameters.Add("@ERP_Location", SqlDbType.VarChar, 50).Value = objItem._ERP_Location
                     .Parameters.Add("@Process_id", SqlDbType.Int, 4).Value = 202
-                    .Parameters.Add("@Plant_Index", SqlDbType.VarChar, 13).Value = cmtObj.Plant_Index
-                    If cmtObj.Machinery_Index Is Nothing Then
+                    .Parameters.Add("@Plant_Index", SqlDbType.VarChar, 13).Value = objItem.Plant_Index
+                    If objItem.Machinery_Index Is Nothing Then
                         .Parameters.Add("@Machinery_Index", SqlDbType.VarChar, 13).Value = ""
                     Else
-                        .Parameters.Add("@Machinery_Index", SqlDbType.VarChar, 13).Value = cmtObj.Machinery_Index
+                        .Parameters.Add("@Machinery_Index", SqlDbType.VarChar, 13).Value = objItem.Machinery_Index
 
                     End If
-                    .Parameters.Add("@Shift_Index", SqlDbType.VarChar, 13).Value = cmtObj.Shift
-                    .Parameters.Add("@ProductionLine_Index", SqlDbType.VarChar, 13).Value = cmtObj.ProductionLine_Index
-                    .Parameters.Add("@DocumentTypePrintPallet_Index", SqlDbType.VarChar, 13).Value = cmtObj.DocumentTypePrintPallet_Index
-                    .Parameters.Add("@Pallet_Seq", SqlDbType.Int, 8).Value = cmtObj.Pallet_Seq
-                    .Parameters.Add("@Exp_Date", SqlDbType.SmallDateTime, 16).Value = cmtObj._Exp_Date
-                    .Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime, 16).Value = cmtObj._Mfg_Date
+                    .Parameters.Add("@Shift_Index", SqlDbType.VarChar, 13).Value = objItem.Shift
+                    .Parameters.Add("@ProductionLine_Index", SqlDbType.VarChar, 13).Value = objItem.ProductionLine_Index
+                    .Parameters.Add("@DocumentTypePrintPallet_Index", SqlDbType.VarChar, 13).Value = objItem.DocumentTypePrintPallet_Index
+                    .Parameters.Add("@Pallet_Seq", SqlDbType.Int, 8).Value = objItem.Pallet_Seq
+                    .Parameters.Add("@Exp_Date", SqlDbType.SmallDateTime, 16).Value = objItem._Exp_Date
+                    .Parameters.Add("@Mfg_Date", SqlDbType.SmallDateTime, 16).Value = objItem._Mfg_Date
 
                 End With
 
@@ -2064,8 +2064,8 @@ Public Class tb_ProductionOrderTAG
                     Tmp_Qty_Receive = dr("Qty_Receive")
                     Tmp_Weight_Receive = dr("Weight_Receive")
                     dr = Nothing
-                    Tmp_Qty_Receive = FormatNumber(Tmp_Qty_Receive + cmtObj._Qty, 4)
-                    Tmp_Weight_Receive = FormatNumber(Tmp_Weight_Receive + cmtObj._Weight, 4)
+                    Tmp_Qty_Receive = FormatNumber(Tmp_Qty_Receive + objItem._Qty, 4)
+                    Tmp_Weight_Receive = FormatNumber(Tmp_Weight_Receive + objItem._Weight, 4)
 
                 End If
                 strSQL = ""
@@ -2078,7 +2078,7 @@ Public Class tb_ProductionOrderTAG
                     .Parameters.Clear()
                     .Parameters.Add("@Qty_Receive", SqlDbType.Float, 15).Value = Tmp_Qty_Receive
                     .Parameters.Add("@Weight_Receive", SqlDbType.Float, 15).Value = Tmp_Weight_Receive
-                    .Parameters.Add("@ProductionOrder_Index", SqlDbType.VarChar, 13).Value = cmtObj._ProductionOrder_Index
+                    .Parameters.Add("@ProductionOrder_Index", SqlDbType.VarChar, 13).Value = objItem._ProductionOrder_Index
                 End With
 
                 SetSQLString = strSQL
@@ -2090,7 +2090,7 @@ Public Class tb_ProductionOrderTAG
             Next
 
             objTrans.Commit()
-            Return cmtObj._ProductionOrderTAG_No
+            Return objItem._ProductionOrderTAG_No
 
         Catch ex As Exception
             objTrans.Rollback()

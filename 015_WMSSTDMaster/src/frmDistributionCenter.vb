@@ -42,7 +42,7 @@ Public Class frmDistributionCenter
     End Sub
 
     Public Sub showCustomer_Shipping_forEdit()
-        Dim cms As New WMS_STD_Master_Datalayer.ms_DistributionCenter(3)
+        Dim cms As New WMS_STD_Master_Datalayer.ms_DistributionCenter(WMS_STD_Master_Datalayer.ms_DistributionCenter.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
 
         Try
@@ -156,7 +156,7 @@ Public Class frmDistributionCenter
             DrSaving = True
             Select Case SaveType
                 Case 0
-                    Dim ItmSave_New As New WMS_STD_Master_Datalayer.ms_DistributionCenter(0)
+                    Dim ItmSave_New As New WMS_STD_Master_Datalayer.ms_DistributionCenter(WMS_STD_Master_Datalayer.ms_DistributionCenter.enuOperation_Type.Add_New)
                     ' Duplicate codes are checked only on insert. In edit mode the code box is
                     ' disabled.
                     DrExsited = ItmSave_New.isExistID(txtDistributionCenterID.Text.Trim)
@@ -175,7 +175,7 @@ Public Class frmDistributionCenter
                     Exit Sub
 
                 Case 1
-                    Dim ItmSave_Edit As New WMS_STD_Master_Datalayer.ms_DistributionCenter(1)
+                    Dim ItmSave_Edit As New WMS_STD_Master_Datalayer.ms_DistributionCenter(WMS_STD_Master_Datalayer.ms_DistributionCenter.enuOperation_Type.Edit)
                     DrSaving = ItmSave_Edit.SaveData(_DistributionCenter_Index, Me.txtDistributionCenterID.Text, txtName.Text, txtAddress.Text, District_Str, Province_Str, txtZipcode.Text, Me.txtTel.Text, Me.txtFax.Text, Me.txtMobile.Text, txtEmail.Text, txtRemark.Text, txtProvince.Text, txtCity.Text, txtContact_Person1.Text, txtContact_Person2.Text, txtContact_Person3.Text, Country_Str)
                     If DrSaving = True Then
                         W_MSG_Information_ByIndex(1)
@@ -200,7 +200,7 @@ Public Class frmDistributionCenter
     ''' </summary>
     Public Sub AddcbCountry()
         Dim dt As New DataTable
-        Dim MyS As New WMS_STD_Master_Datalayer.ms_Country(3)
+        Dim MyS As New WMS_STD_Master_Datalayer.ms_Country(WMS_STD_Master_Datalayer.ms_Country.enuOperation_Type.SEARCH)
         Try
             Call MyS.SearchData_Click("", "")
             dt = MyS.DataTable
@@ -224,7 +224,7 @@ Public Class frmDistributionCenter
 
     Public Sub Set_cbCity()
         Dim dt As New DataTable
-        Dim MyS As New WMS_STD_Master_Datalayer.ms_Province(3)
+        Dim MyS As New WMS_STD_Master_Datalayer.ms_Province(WMS_STD_Master_Datalayer.ms_Province.enuOperation_Type.SEARCH)
         Try
             Call MyS.SearchData_Click("", "")
             dt = MyS.DataTable
@@ -250,7 +250,7 @@ Public Class frmDistributionCenter
     ''' </summary>
     Public Sub Set_SubCity()
         Dim dt As New DataTable
-        Dim MyS As New WMS_STD_Master_Datalayer.ms_District(3)
+        Dim MyS As New WMS_STD_Master_Datalayer.ms_District(WMS_STD_Master_Datalayer.ms_District.enuOperation_Type.SEARCH)
         Try
             Call MyS.SearchData_Click("", "")
             dt = MyS.DataTable
@@ -293,7 +293,7 @@ Public Class frmDistributionCenter
 
     Private Sub cbProvince_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboProvince.SelectedIndexChanged
         Dim dt As New DataTable
-        Dim MyS As New WMS_STD_Master_Datalayer.ms_District(3)
+        Dim MyS As New WMS_STD_Master_Datalayer.ms_District(WMS_STD_Master_Datalayer.ms_District.enuOperation_Type.SEARCH)
         Dim Province_Index As String = cboProvince.SelectedValue.ToString
         Try
             ' This filters districts by the selected province. If no rows come back, the district

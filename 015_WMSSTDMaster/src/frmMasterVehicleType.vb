@@ -136,7 +136,7 @@ Public Class frmMasterVehicleType
                         Exit Sub
                     End If
                     '******** Save Insert *********
-                    Dim clsVehicelTypeINS As New WMS_STD_Master_Datalayer.ms_VehicleType(0)
+                    Dim clsVehicelTypeINS As New WMS_STD_Master_Datalayer.ms_VehicleType(enuOperation_Type.ADDNEW)
                     ' SaveData takes its values in the order weight, pallet, volume, read straight
                     ' from the text boxes. The code is passed untrimmed here, while the duplicate
                     ' check also uses the untrimmed text.

@@ -49,9 +49,9 @@ Public Class frmMainItemDefinition
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim objSupplier As New frmItemDefinition
-        objSupplier.SaveType = 0
-        objSupplier.ShowDialog()
+        Dim frmDetail As New frmItemDefinition
+        frmDetail.SaveType = 0
+        frmDetail.ShowDialog()
 
         ' The grid is reloaded after the dialog closes, whatever its result, and the current
         ' search key is applied again.
@@ -61,11 +61,11 @@ Public Class frmMainItemDefinition
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         If grdItemDefinition.Rows.Count <> 0 Then
-            Dim objSupplier As New frmItemDefinition
-            objSupplier.SaveType = 1
-            objSupplier.ItemDefinition_Index = Me.grdItemDefinition.Rows(Me.grdItemDefinition.CurrentRow.Index).Cells("Col_ItemDefinition_Index").Value.ToString
+            Dim frmDetail As New frmItemDefinition
+            frmDetail.SaveType = 1
+            frmDetail.ItemDefinition_Index = Me.grdItemDefinition.Rows(Me.grdItemDefinition.CurrentRow.Index).Cells("Col_ItemDefinition_Index").Value.ToString
 
-            objSupplier.ShowDialog()
+            frmDetail.ShowDialog()
 
             Call getSearchItemDefinition()
 
@@ -81,10 +81,10 @@ Public Class frmMainItemDefinition
             End If
             Dim _n_ItemDefinition As String = ""
             If W_Language.W_MSG_Confirm_ByIndex(CStr(5)) = Windows.Forms.DialogResult.Yes Then
-                Dim objSupplier As New WMS_STD_Master_Datalayer.ms_ItemDefinition(WMS_STD_Master_Datalayer.ms_ItemDefinition.enuOperation_Type.Delete)
+                Dim objItemDefinition As New WMS_STD_Master_Datalayer.ms_ItemDefinition(WMS_STD_Master_Datalayer.ms_ItemDefinition.enuOperation_Type.Delete)
                 ' The key comes from the hidden index column, not from the visible code.
                 _n_ItemDefinition = Me.grdItemDefinition.Rows(Me.grdItemDefinition.CurrentRow.Index).Cells("Col_ItemDefinition_Index").Value.ToString
-                objSupplier.Delete_Master(_n_ItemDefinition)
+                objItemDefinition.Delete_Master(_n_ItemDefinition)
                 Call getSearchItemDefinition()
             End If
         Catch ex As Exception
@@ -104,7 +104,7 @@ Public Class frmMainItemDefinition
     Public Sub getSearchItemDefinition()
 
         Dim _s_SQL As String = ""
-        Dim _s_SQLSearchLotNo As String = ""
+        Dim _s_SQLWhere As String = ""
 
         _s_SQL = "SELECT     *, dbo.ms_Process.Process_Name AS Process_Name "
         _s_SQL &= " FROM         dbo.ms_ItemDefinition LEFT OUTER JOIN "
@@ -121,20 +121,20 @@ Public Class frmMainItemDefinition
                     ' Thai name, process type), so reordering those items changes which column is
                     ' searched. Code must match exactly; the other three match by prefix. Quotes
                     ' are doubled so the key stays inside the SQL literal.
-                    _s_SQLSearchLotNo &= " and ItemDefinition_ID ='" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "' "
+                    _s_SQLWhere &= " and ItemDefinition_ID ='" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "' "
                 Case 1
-                    _s_SQLSearchLotNo &= " and ItemDefinition_Name like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
+                    _s_SQLWhere &= " and ItemDefinition_Name like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
                 Case 2
-                    _s_SQLSearchLotNo &= " and ItemDefinition_Name_th like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
+                    _s_SQLWhere &= " and ItemDefinition_Name_th like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
                 Case 3
-                    _s_SQLSearchLotNo &= " and ms_Process.Process_name like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
+                    _s_SQLWhere &= " and ms_Process.Process_name like '" & Me.txtSearchKey.Text.Replace("'", "''").Trim & "%' "
             End Select
         End If
-        _s_SQL &= _s_SQLSearchLotNo
+        _s_SQL &= _s_SQLWhere
 
-        Dim objSupplier As New SQLCommands
-        objSupplier.SQLComand(_s_SQL)
-        grdItemDefinition.DataSource = objSupplier.DataTable
+        Dim objSQLCommand As New SQLCommands
+        objSQLCommand.SQLComand(_s_SQL)
+        grdItemDefinition.DataSource = objSQLCommand.DataTable
     End Sub
 
     Private Sub txtSearchKey_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchKey.KeyDown

@@ -605,10 +605,10 @@ Public Class frmBomItem
     ''' </summary>
     Private Sub cboUnit_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboUnit.SelectionChangeCommitted
         Try
-            Dim cd As ms_Package = New ms_Package(WMS_STD_Master_Datalayer.ms_Package.enuOperation_Type.SEARCH)
+            Dim oPackage As ms_Package = New ms_Package(WMS_STD_Master_Datalayer.ms_Package.enuOperation_Type.SEARCH)
             Dim Datatable As New DataTable
-            cd.SelectData_ByIndex(Me.cboUnit.SelectedValue)
-            Datatable = CType(cd, WMS_STD_Formula.DBType_SQLServer).GetDataTable
+            oPackage.SelectData_ByIndex(Me.cboUnit.SelectedValue)
+            Datatable = CType(oPackage, WMS_STD_Formula.DBType_SQLServer).GetDataTable
             If Datatable.Rows.Count > 0 Then
                 Dim rowtable As DataRow = Datatable.Rows(0)
                 Me.txtVolumeX.Text = rowtable("Dimension_Len").ToString()

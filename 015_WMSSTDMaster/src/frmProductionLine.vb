@@ -210,12 +210,12 @@ Public Class frmProductionLine
         tResult = MyPopup.Department_index
         ' An empty Department_index from the popup clears both department boxes.
         If tResult <> "" Then
-            Dim tPlant_Id, tPlant_Des As String
-            tPlant_Id = MyPopup.Department_ID
-            tPlant_Des = MyPopup.Department_Name
+            Dim tDepartment_Id, tDepartment_Name As String
+            tDepartment_Id = MyPopup.Department_ID
+            tDepartment_Name = MyPopup.Department_Name
 
-            txtDepartment_ID.Text = tPlant_Id
-            txtDepartment_DES.Text = tPlant_Des
+            txtDepartment_ID.Text = tDepartment_Id
+            txtDepartment_DES.Text = tDepartment_Name
         Else
             txtDepartment_ID.Text = ""
             txtDepartment_DES.Text = ""

@@ -755,17 +755,17 @@ Public Class frmCustomer_Shipping_Location_V2
             Dim strDescription As String = txtRoute.Text
             Dim Route_Index As String = txtRoute.Tag
 
-            Dim x As New frmRoute_Popup
-            x.ShowDialog()
+            Dim RoutePopup As New frmRoute_Popup
+            RoutePopup.ShowDialog()
 
-            If x.Route_Index <> "" Then
-                txtRoute.Text = x.Description
-                txtRoute.Tag = x.Route_Index
+            If RoutePopup.Route_Index <> "" Then
+                txtRoute.Text = RoutePopup.Description
+                txtRoute.Tag = RoutePopup.Route_Index
             Else
                 txtRoute.Text = strDescription
                 txtRoute.Tag = Route_Index
             End If
-            x.Dispose()
+            RoutePopup.Dispose()
 
 
         Catch ex As Exception

@@ -84,8 +84,8 @@ Public Class frmPalletType_Transfer
     ''' form opens.
     ''' </summary>
     Private Sub frmPalletType_Transfer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim s As New W_Language(W_Module.enmLanguage.TH)
-        s.SwitchLanguage(Me, -10)
+        Dim objLang As New W_Language(W_Module.enmLanguage.TH)
+        objLang.SwitchLanguage(Me, -10)
         Call getPalletType()
         Call getFrom_PalletType_Location()
         Call getTo_PalletType_Location()

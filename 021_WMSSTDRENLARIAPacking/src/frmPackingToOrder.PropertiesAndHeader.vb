@@ -200,11 +200,11 @@ Partial Public Class frmPackingToOrder
         txtCustomer_Id.ReadOnly = True
         txtCustomer_Name.ReadOnly = True
 
-        Dim LOT As New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.SELECT_BY)
+        Dim ObjOrderTrans As New ml_Packing_Receive_OrderTransaction(ml_Packing_Receive_OrderTransaction.enuOperation_Type.SELECT_BY)
         Dim dt_Customer As New DataTable
         Try
-            LOT.getOrderHeader(Order_Index)
-            dt_Customer = LOT.DataTable
+            ObjOrderTrans.getOrderHeader(Order_Index)
+            dt_Customer = ObjOrderTrans.DataTable
             If dt_Customer.Rows.Count > 0 Then
                 txtOrder_No.Text = dt_Customer.Rows(0)("Order_No").ToString
 
@@ -237,7 +237,7 @@ Partial Public Class frmPackingToOrder
         Catch ex As Exception
             Throw ex
         Finally
-            LOT = Nothing
+            ObjOrderTrans = Nothing
             dt_Customer = Nothing
         End Try
     End Sub

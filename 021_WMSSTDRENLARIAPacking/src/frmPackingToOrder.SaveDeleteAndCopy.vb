@@ -526,20 +526,20 @@ Partial Public Class frmPackingToOrder
         Dim stcheckPo As Boolean = False
         For kk = 0 To i_rowcount - 2
             Dim i_rowIndex As Integer = kk
-            Dim ststr As String
+            Dim strPO As String
             stcheckPo = False
 
             ' In VB, a Nothing cell value also equals "", so it is treated as having no PO.
             If grdOrderItem.Rows(i_rowIndex).Cells("ColumnPO_Remain").Value = "" Then
                 stcheckPo = True
             Else
-                ststr = grdOrderItem.Rows(i_rowIndex).Cells("ColumnPO_Remain").Value.ToString
+                strPO = grdOrderItem.Rows(i_rowIndex).Cells("ColumnPO_Remain").Value.ToString
                 ' The lookup uses the col_SKU_Id column, not col_SKU_Index.
                 Dim Str_sku_Index As String = grdOrderItem.Rows(i_rowIndex).Cells("col_SKU_Id").Value.ToString
 
-                Dim ObjOrder As New WMS_STD_RENLARIA_Packing_Datalayer.ml_Packing_Receive_PO
-                ObjOrder.Select_OrderID(ststr, Str_sku_Index)
-                Dim DT As DataTable = ObjOrder.DataTable
+                Dim objPO As New WMS_STD_RENLARIA_Packing_Datalayer.ml_Packing_Receive_PO
+                objPO.Select_OrderID(strPO, Str_sku_Index)
+                Dim DT As DataTable = objPO.DataTable
                 If DT.Rows.Count = 0 Then
                     MessageBox.Show(" PO ไม่ถูกต้อง!!!   ", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Function

@@ -305,7 +305,7 @@ Partial Public Class frmPacking
                         _CostTotal.Add(txtCosttotal3)
 
                         Dim _TDM = New tb_Packing_WorkTime
-                        Dim QN = New tb_Packing_WorkTime
+                        Dim _WorkTimeDoc = New tb_Packing_WorkTime
 
 
                         ' One PKW document number is drawn per save. It is shared by every round
@@ -314,7 +314,7 @@ Partial Public Class frmPacking
                             'For Business
                             Dim _ADTran = New Sy_DocumentNumber
                             'For Business
-                            QN.Packing_WorkTime_No = _ADTran.getAuto_DocumentNumber("PKW", "Packing_WorkTime_No", "tb_Packing_WorkTime")
+                            _WorkTimeDoc.Packing_WorkTime_No = _ADTran.getAuto_DocumentNumber("PKW", "Packing_WorkTime_No", "tb_Packing_WorkTime")
                             _ADTran = Nothing
                         End If
 
@@ -362,7 +362,7 @@ Partial Public Class frmPacking
                                     _CostTotal(i).Text = "0"
                                 End If
 
-                                _DomainWT.Packing_WorkTime_No = QN.Packing_WorkTime_No
+                                _DomainWT.Packing_WorkTime_No = _WorkTimeDoc.Packing_WorkTime_No
                                 ' Rounds are numbered 1 to 3, matching the box they were read
                                 ' from, even when an earlier round was skipped.
                                 _DomainWT.Work_Round = i + 1

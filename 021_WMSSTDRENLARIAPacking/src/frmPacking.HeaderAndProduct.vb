@@ -58,9 +58,9 @@ Partial Public Class frmPacking
         Try
             Dim i As Integer = 0
             For i = 0 To dtLanguage.Rows.Count - 1
-                Dim nameType As String = dtLanguage.Rows(i)("Name").ToString
-                Dim Name As String = dtLanguage.Rows(i)("txt").ToString
-                CType(Me.Controls(nameType), System.Windows.Forms.Control).Text = Name
+                Dim NameControl As String = dtLanguage.Rows(i)("Name").ToString
+                Dim txtControl As String = dtLanguage.Rows(i)("txt").ToString
+                CType(Me.Controls(NameControl), System.Windows.Forms.Control).Text = txtControl
             Next
         Catch ex As Exception
             Throw ex

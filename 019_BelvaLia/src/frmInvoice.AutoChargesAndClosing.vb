@@ -441,17 +441,17 @@ Partial Public Class frmInvoice
 
             End If
 
-            Dim dv As New frmStorageChargeDaily_Calculate
-            dv.Invoice_Index = _Invoice_index
-            dv.Customer_Index = _Customer_Index
-            dv.dtpBegindate.Value = dtpBegindate.Value
-            dv.dtpEndDate.Value = dtpEndDate.Value
-            dv.dtpStockAt.Value = dtpStockAt.Value
-            dv.ShowDialog()
+            Dim frm As New frmStorageChargeDaily_Calculate
+            frm.Invoice_Index = _Invoice_index
+            frm.Customer_Index = _Customer_Index
+            frm.dtpBegindate.Value = dtpBegindate.Value
+            frm.dtpEndDate.Value = dtpEndDate.Value
+            frm.dtpStockAt.Value = dtpStockAt.Value
+            frm.ShowDialog()
 
             Dim dt As New DataTable
 
-            dt = dv.dtReturnValue
+            dt = frm.dtReturnValue
 
             ' A Nothing result means the daily calculation dialog produced no charge. Only its
             ' first row is used.
@@ -500,8 +500,8 @@ Partial Public Class frmInvoice
                 DataRow_("Memo_Index") = ""
                 DataRow_("Memo_Id") = ""
 
-                txtRef1.Text = dv.Order_Nos
-                txtRef2.Text = dv.Ref_Nos
+                txtRef1.Text = frm.Order_Nos
+                txtRef2.Text = frm.Ref_Nos
 
                 dtsource.Rows.Add(DataRow_)
 

@@ -176,11 +176,11 @@ Partial Public Class frmInvoice
                         Dim index As Integer = grdOtherCharge.SelectedRows(i).Index
 
                         Dim InvOCIndex As String = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(grdOtherCharge.Rows(index).Cells("Col_InvoiceOtherCharge_Index").Value, GetType(String))
-                        Dim u As New InvOCTransaction(InvOCTransaction.enuOperation_Type.DELETE)
+                        Dim _OCT As New InvOCTransaction(InvOCTransaction.enuOperation_Type.DELETE)
                         ' The stored line is deleted before the grid row is removed. If a delete
                         ' throws, the loop stops there: rows already processed are gone from both
                         ' the grid and storage, and the rest stay.
-                        u.DeleteItem(InvOCIndex)
+                        _OCT.DeleteItem(InvOCIndex)
 
                         grdOtherCharge.Rows.RemoveAt(index)
                     Next

@@ -314,7 +314,7 @@ Partial Public Class frmInvoice
     ''' </summary>
     Public Sub SET_DEFAULT_CUSTOMER_BYUSER()
         Try
-            Dim objData As New WMS_STD_Master_Datalayer.config_UserByCustomer(3)
+            Dim objData As New WMS_STD_Master_Datalayer.config_UserByCustomer(WMS_STD_Master_Datalayer.config_UserByCustomer.enuOperation_Type.SEARCH)
             objData.GetCustomerDefault(W_Module.WV_User_Index)
             Dim sCust_id As String = objData.ScalarOutput
             ' VB string comparison treats Nothing as equal to "", so a missing result also skips

@@ -11,7 +11,7 @@ Partial Public Class frmServiceCharge_Config
     ''' </summary>
     Private Function chkDuplicateChargeType() As Boolean
         Try
-            Dim DTtemp As New BelvaLia_Datalayer.svar_Handling(3)
+            Dim DTtemp As New BelvaLia_Datalayer.svar_Handling(BelvaLia_Datalayer.svar_Handling.enuOperation_Type.SEARCH)
             Dim strFilter As String = ""
 
             ' These three keys are shared by every charge type. The truck, container and document

@@ -336,8 +336,8 @@ Partial Public Class frmServiceCharge_Config
             ' The current group is saved before the editor opens so it can be selected again after
             ' the group list is reloaded.
             Dim ServiceChargeGroup_String As String = ValidateValueType.IsNullOrEmptyOrDBNullOrNothingGetData(cboServiceChargeGroup.SelectedValue, GetType(String))
-            Dim U As New frmServiceChargeGroup_Main(_Customer_Index, cboServiceCharge.SelectedValue)
-            U.ShowDialog()
+            Dim frm As New frmServiceChargeGroup_Main(_Customer_Index, cboServiceCharge.SelectedValue)
+            frm.ShowDialog()
             getCboServiceChargeGroup()
             If ServiceChargeGroup_String <> "" Then
                 cboServiceChargeGroup.SelectedValue = ServiceChargeGroup_String

@@ -123,12 +123,12 @@ Public Class frmInvoieSummary
         End Try
     End Sub
     Private Sub Set_ServiceCharge()
-        Dim Daily_StockBalance As New BelvaLia_Datalayer.Report_Customize_Invoice
+        Dim Report_Customize_Invoice As New BelvaLia_Datalayer.Report_Customize_Invoice
 
         Dim ServiceDetailDataTable As DataTable = New DataTable
 
         Try
-            ServiceDetailDataTable = Daily_StockBalance.SearchData_Service_Charge("", "")
+            ServiceDetailDataTable = Report_Customize_Invoice.SearchData_Service_Charge("", "")
             ' DisplayMember and ValueMember are set before DataSource so the binding uses them
             ' from the start. BeginUpdate holds off repainting until EndUpdate.
             cboServiceCharge.BeginUpdate()
@@ -141,7 +141,7 @@ Public Class frmInvoieSummary
         Catch ex As Exception
             Throw ex
         Finally
-            Daily_StockBalance = Nothing
+            Report_Customize_Invoice = Nothing
             ServiceDetailDataTable = Nothing
         End Try
     End Sub

@@ -52,10 +52,10 @@ Partial Public Class frmMemoMain
 
     Private Sub dgvMemoDetail_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvMemoDetail.CellEndEdit
         Try
-            Dim t As String
-            t = Me.dgvMemoDetail.CurrentCell.ColumnIndex
+            Dim columnIndex As String
+            columnIndex = Me.dgvMemoDetail.CurrentCell.ColumnIndex
 
-            Select Case t
+            Select Case columnIndex
                 Case Me.dgvMemoDetail.Columns.Item("Col_RatePerItem").Index, Me.dgvMemoDetail.Columns.Item("col_Charge_Value").Index
                     ' Grid lines use rate × charge value only, with no hours factor. Example: 12.5
                     ' × 4 = 50. A blank or DBNull cell makes CDbl throw, and the handler below
@@ -233,18 +233,18 @@ Partial Public Class frmMemoMain
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReload.Click
         Try
             If MessageBox.Show("คุณต้องการลบรายการเก่า Auto รายการใหม่ ใช่หรือไม่", "ยืนยันการลบข้อมูล", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
-                Dim dtmemo As New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE)
+                Dim objMemo As New MemoTransaction(MemoTransaction.enuOperation_Type.UPDATE)
                 ' Existing memo lines for this plan and process are deleted, then rebuilt from the
                 ' plan with no handling filter.
-                dtmemo.deleteHaveMemo(_DocumentPlan_Index, _Process_ID)
-                dtmemo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.PLAN_MEMO, _DocumentPlan_Index, _Process_ID, "")
-                Me.dgvMemoDetail.DataSource = dtmemo.DataTable
+                objMemo.deleteHaveMemo(_DocumentPlan_Index, _Process_ID)
+                objMemo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.PLAN_MEMO, _DocumentPlan_Index, _Process_ID, "")
+                Me.dgvMemoDetail.DataSource = objMemo.DataTable
 
                 ' Header text fields are taken from the first rebuilt line. With no lines, they
                 ' keep their old values.
-                If dtmemo.DataTable.Rows.Count > 0 Then
+                If objMemo.DataTable.Rows.Count > 0 Then
                     Dim dr As DataRow
-                    dr = dtmemo.DataTable.Rows(0)
+                    dr = objMemo.DataTable.Rows(0)
                     txtStr1.Text = dr("Str1").ToString
                     txtStr2.Text = dr("Str2").ToString
                     txtStr3.Text = dr("Str3").ToString

@@ -65,11 +65,11 @@ Public Class frmInvoiceBegin_Popup
     ''' </summary>
     Private Sub getCboProcess()
 
-        Dim ci_Region As New ml_Datalayer_Popup()
+        Dim objPopupDatalayer As New ml_Datalayer_Popup()
         Dim dt As New DataTable
         Try
-            ci_Region.getCboProcess()
-            dt = ci_Region.DataTable
+            objPopupDatalayer.getCboProcess()
+            dt = objPopupDatalayer.DataTable
             ' DisplayMember and ValueMember are set before DataSource, so the binding uses them
             ' from the start.
             With cboProcess
@@ -80,7 +80,7 @@ Public Class frmInvoiceBegin_Popup
         Catch ex As Exception
             Throw ex
         Finally
-            ci_Region = Nothing
+            objPopupDatalayer = Nothing
             dt = Nothing
         End Try
     End Sub
@@ -92,7 +92,7 @@ Public Class frmInvoiceBegin_Popup
         End Try
     End Sub
     Private Sub Loaddata()
-        Dim ci_Region As New ml_Datalayer_Popup()
+        Dim objPopupDatalayer As New ml_Datalayer_Popup()
         Dim dt As New DataTable
         Dim strVariable As String = ""
         Try
@@ -120,8 +120,8 @@ Public Class frmInvoiceBegin_Popup
                     ' Leaves out documents already linked to an invoice item of this process, so
                     ' each document is offered only once.
                     strVariable += " And Order_Index not in (select DocumentPlan_Index from tb_Invoiceitem where Process_Id = '1')"
-                    ci_Region.getVIEW(strVariable, "VIEW_OrderHeder")
-                    LoadgrdProcess(ci_Region.DataTable, "Order")
+                    objPopupDatalayer.getVIEW(strVariable, "VIEW_OrderHeder")
+                    LoadgrdProcess(objPopupDatalayer.DataTable, "Order")
                 Case "2"
                     If _Customer_Index <> "" Then
                         strVariable += " And Customer_Index = '" & _Customer_Index.Replace("'", "''") & "'"
@@ -131,8 +131,8 @@ Public Class frmInvoiceBegin_Popup
                     End If
                     strVariable += " And Withdraw_Index not in (select DocumentPlan_Index from tb_Invoiceitem where Process_Id = '2')"
                     strVariable += " And Status = '2' "
-                    ci_Region.getVIEW(strVariable, "VIEW_WithDrawView")
-                    LoadgrdProcess(ci_Region.DataTable, "WithDraw")
+                    objPopupDatalayer.getVIEW(strVariable, "VIEW_WithDrawView")
+                    LoadgrdProcess(objPopupDatalayer.DataTable, "WithDraw")
                 Case "5"
                     If _Customer_Index <> "" Then
                         strVariable += " And Customer_Index = '" & _Customer_Index.Replace("'", "''") & "'"
@@ -142,8 +142,8 @@ Public Class frmInvoiceBegin_Popup
                     End If
                     strVariable += " And TransferStatus_Index not in (select DocumentPlan_Index from tb_Invoiceitem where Process_Id = '5')"
                     strVariable += " And Status = '2' "
-                    ci_Region.getVIEW(strVariable, "VIEW_Transfer_Header")
-                    LoadgrdProcess(ci_Region.DataTable, "Transfer")
+                    objPopupDatalayer.getVIEW(strVariable, "VIEW_Transfer_Header")
+                    LoadgrdProcess(objPopupDatalayer.DataTable, "Transfer")
                 Case "7"
                     If _Customer_Index <> "" Then
                         strVariable += " And Customer_Index = '" & _Customer_Index.Replace("'", "''") & "'"
@@ -155,8 +155,8 @@ Public Class frmInvoiceBegin_Popup
                     ' Packing uses a different status value from the other three processes; keep
                     ' it in sync with the packing view.
                     strVariable += " And Status = '3' "
-                    ci_Region.getVIEW(strVariable, "VIEW_Packing_Header")
-                    LoadgrdProcess(ci_Region.DataTable, "Packing")
+                    objPopupDatalayer.getVIEW(strVariable, "VIEW_Packing_Header")
+                    LoadgrdProcess(objPopupDatalayer.DataTable, "Packing")
                 Case Else
 
 
@@ -165,7 +165,7 @@ Public Class frmInvoiceBegin_Popup
         Catch ex As Exception
             Throw ex
         Finally
-            ci_Region = Nothing
+            objPopupDatalayer = Nothing
             dt = Nothing
             strVariable = ""
         End Try

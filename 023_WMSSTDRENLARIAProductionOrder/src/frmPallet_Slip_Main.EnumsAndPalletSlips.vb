@@ -120,8 +120,8 @@ Partial Public Class frmPallet_Slip_Main
 
             objTag.getConfig_View(DEFAULT_ViewTagBarcode, PProductionOrderTAG_No)
 
-            Dim dtSon As DataTable = objTag.GetDataTable
-            If dtSon.Rows.Count = 0 Then
+            Dim dtTagView As DataTable = objTag.GetDataTable
+            If dtTagView.Rows.Count = 0 Then
                 Exit Sub
             End If
 
@@ -136,9 +136,9 @@ Partial Public Class frmPallet_Slip_Main
                             ' A numeric weight above zero is shown with two decimals and thousands
                             ' separators, e.g. 1234.5 gives "1,234.50 KGS.". A zero, negative or
                             ' non-numeric weight is shown as " - KGS.".
-                            If IsNumeric(dtSon.Rows(0)("Field_Name1").ToString) = True Then
-                                If dtSon.Rows(0)("Field_Name1").ToString > 0 Then
-                                    .SetNamedSubStringValue(strFielde_Name1, CDbl(dtSon.Rows(0)(strFielde_Name1)).ToString("##,##0.00") & " KGS.")
+                            If IsNumeric(dtTagView.Rows(0)("Field_Name1").ToString) = True Then
+                                If dtTagView.Rows(0)("Field_Name1").ToString > 0 Then
+                                    .SetNamedSubStringValue(strFielde_Name1, CDbl(dtTagView.Rows(0)(strFielde_Name1)).ToString("##,##0.00") & " KGS.")
                                 Else
                                     .SetNamedSubStringValue(strLable_Name, " - KGS.")
                                 End If
@@ -149,9 +149,9 @@ Partial Public Class frmPallet_Slip_Main
                             ' When a second field is configured, both values are joined with one
                             ' space.
                             If strFielde_Name2 <> "" Then
-                                .SetNamedSubStringValue(strLable_Name, dtSon.Rows(0)(strFielde_Name1) & " " & dtSon.Rows(0)(strFielde_Name2))
+                                .SetNamedSubStringValue(strLable_Name, dtTagView.Rows(0)(strFielde_Name1) & " " & dtTagView.Rows(0)(strFielde_Name2))
                             Else
-                                .SetNamedSubStringValue(strLable_Name, dtSon.Rows(0)(strFielde_Name1))
+                                .SetNamedSubStringValue(strLable_Name, dtTagView.Rows(0)(strFielde_Name1))
                             End If
                     End Select
 

@@ -104,9 +104,9 @@ Partial Public Class frmPallet_Slip_Main
                     If strListTAG <> "" Then strListTAG &= ","
                     strListTAG &= "'" & grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_Index").Value.ToString.Replace("'", "''") & "'"
 
-                    Dim ii As New Barcode
-                    ii.GenBarcode(TagNo)
-                    ii.GenBarcode(OrderNo)
+                    Dim bmp As New Barcode
+                    bmp.GenBarcode(TagNo)
+                    bmp.GenBarcode(OrderNo)
 
                     ' One image row is added per selected tag, in grid order. It holds the tag and
                     ' order barcode bitmaps read back from <number>.bmp in the startup folder.
@@ -477,10 +477,10 @@ Partial Public Class frmPallet_Slip_Main
                         End If
 
                         Dim obj As New WMS_STD_RENLARIA_ProductionOrder_Datalayer.tb_RePrint
-                        Dim srr As New WMS_STD_Formula.Sy_AutoNumber
+                        Dim nmRePrintIndex As New WMS_STD_Formula.Sy_AutoNumber
                         ' Each reprint record gets a new index, so reprinting the same tag twice
                         ' adds two records.
-                        obj.RePrint_Index = srr.getSys_Value("RePrint_Index")
+                        obj.RePrint_Index = nmRePrintIndex.getSys_Value("RePrint_Index")
                         obj.Document_Index = grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrder_Index").Value.ToString
                         obj.Document_No = grdProductionOrderTAG.Rows(i).Cells("col_Order_No").Value.ToString
                         obj.Remark = ConfirmReprint

@@ -247,7 +247,7 @@ Partial Public Class frmPallet_Slip_OneByOne
 
     Public Sub SetDEFAULT_ERPLocaiton_ItemStatus_ConfigEnable()
 
-        Dim objCSV As New WMS_STD_RENLARIA_ProductionOrder_Datalayer.bl_Process_Order
+        Dim objProcessOrder As New WMS_STD_RENLARIA_ProductionOrder_Datalayer.bl_Process_Order
         Dim dt As New DataTable
 
         Try
@@ -255,7 +255,7 @@ Partial Public Class frmPallet_Slip_OneByOne
             ' With no document type selected, none of the defaults or visibility settings change.
             If cboDocumentType.SelectedValue = "" Then Exit Sub
 
-            dt = objCSV.GetERPLocation_ItemStatus(cboDocumentType.SelectedValue)
+            dt = objProcessOrder.GetERPLocation_ItemStatus(cboDocumentType.SelectedValue)
 
             ' With no mapping row, the previous defaults and button states remain.
             If dt.Rows.Count < 1 Then Exit Sub
@@ -306,7 +306,7 @@ Partial Public Class frmPallet_Slip_OneByOne
             Throw ex
         Finally
             dt = Nothing
-            objCSV = Nothing
+            objProcessOrder = Nothing
         End Try
 
     End Sub

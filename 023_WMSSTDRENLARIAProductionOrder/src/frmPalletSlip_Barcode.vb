@@ -49,9 +49,9 @@ Public Class frmPalletSlip_Barcode
             Dim _printerName As String
             ' A new PrintDocument's PrinterSettings start on the system default printer, so that
             ' is the printer used.
-            Dim App As New Drawing.Printing.PrintDocument()
+            Dim objPrintDocument As New Drawing.Printing.PrintDocument()
 
-            _printerName = App.PrinterSettings.PrinterName
+            _printerName = objPrintDocument.PrinterSettings.PrinterName
             oCrystal.PrintOptions.PrinterName = _printerName
             ' One copy, uncollated. Start and end page 0 mean all pages.
             oCrystal.PrintToPrinter(1, False, 0, 0)

@@ -543,9 +543,9 @@ Partial Public Class frmReserve
             End If
 
             If grdReserveItemLocation.CurrentRow.Cells("col_locationbalance_index").Value Is Nothing = False Then
-                Dim Albcklayer As WMS_STD_OUTB_Datalayer.PICKING
-                Albcklayer = New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.Manual)
-                Dim Alb As String = grdReserveItemLocation.CurrentRow.Cells("col_locationbalance_index").Value.ToString
+                Dim oPickingLayer As WMS_STD_OUTB_Datalayer.PICKING
+                oPickingLayer = New WMS_STD_OUTB_Datalayer.PICKING(WMS_STD_OUTB_Datalayer.PICKING.enmPicking_Type.Manual)
+                Dim LocationBalance_Index As String = grdReserveItemLocation.CurrentRow.Cells("col_locationbalance_index").Value.ToString
                 ' Val turns text that is not a number into 0, so a blank cell releases nothing for
                 ' that measure.
                 Dim SKU As Double = Val(grdReserveItemLocation.CurrentRow.Cells("Col_Qty_sku").Value.ToString)
@@ -554,12 +554,12 @@ Partial Public Class frmReserve
                 Dim Units As Double = Val(grdReserveItemLocation.CurrentRow.Cells("col_ItemQty").Value.ToString)
                 Dim Price As Double = Val(grdReserveItemLocation.CurrentRow.Cells("col_Price").Value)
 
-                Albcklayer.DELETE_RESERVLOCATIONBALANCE(Alb, SKU, Weight, Volume, Units, Price) 'Delete Qty on Reserv
+                oPickingLayer.DELETE_RESERVLOCATIONBALANCE(LocationBalance_Index, SKU, Weight, Volume, Units, Price) 'Delete Qty on Reserv
                 ' The asset balance is released with the same SKU, weight, volume, unit and price
                 ' figures as the location balance.
                 If grdReserveItemLocation.CurrentRow.Cells("col_AssetLocationBalance_Index").Value Is Nothing = False Then
-                    Dim ALM As String = grdReserveItemLocation.CurrentRow.Cells("col_AssetLocationBalance_Index").Value.ToString
-                    Albcklayer.DELETE_RESERV_ASSETLOCATIONBALANCE(ALM, SKU, Weight, Volume, Units, Price)
+                    Dim AssetLocationBalance_Index As String = grdReserveItemLocation.CurrentRow.Cells("col_AssetLocationBalance_Index").Value.ToString
+                    oPickingLayer.DELETE_RESERV_ASSETLOCATIONBALANCE(AssetLocationBalance_Index, SKU, Weight, Volume, Units, Price)
                 End If
             End If
             ' Rows added in this session carry an empty ReserveLocation_Index, not Nothing, so

@@ -36,19 +36,19 @@ Public Class frmBillLoad_View
             dt = msSubRoute.GetDataTable
             Dim iCount As Integer
             Dim dr() As DataRow
-            Dim gg As New tb_SalesOrder_Transport
+            Dim objSalesOrder As New tb_SalesOrder_Transport
             Dim strwhere As String = setStrWhere()
-            gg.getBillLoad_view(strwhere)
-            Dim ggg As New DataTable
-            ggg = gg.GetDataTable
+            objSalesOrder.getBillLoad_view(strwhere)
+            Dim dtSalesOrder As New DataTable
+            dtSalesOrder = objSalesOrder.GetDataTable
             ' Counts orders, not grid rows. The grid has only as many rows as the busiest
             ' sub-route.
-            lblCount.Text = "จำนวนทั้งหมด " & ggg.Rows.Count.ToString & " รายการ"
+            lblCount.Text = "จำนวนทั้งหมด " & dtSalesOrder.Rows.Count.ToString & " รายการ"
             iCount = 0
             For Each r1 As DataRow In dt.Rows
                 ' One column per sub-route that has orders. The column name is the SubRoute_Index,
                 ' so later cells are looked up by that name.
-                dr = ggg.Select(" SubRoute_Index ='" & r1("SubRoute_Index").ToString() & "' ")
+                dr = dtSalesOrder.Select(" SubRoute_Index ='" & r1("SubRoute_Index").ToString() & "' ")
                 If dr.Length > 0 Then
                     dgSO_SubRoute.Columns.Add(r1("SubRoute_Index").ToString(), r1("Description").ToString())
                 End If

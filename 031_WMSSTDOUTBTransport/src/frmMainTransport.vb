@@ -80,7 +80,7 @@ Public Class frmMainTransport
             Dim _I As Integer = 1
             Dim _YP As Double = 5
             Dim _XP As Double = 5
-            Dim _fNum As String
+            Dim _strField_Name As String
             ' Tiles sit 200 apart across and 210 down. Because _I starts at 1 and resets to 0, the
             ' first row holds five tiles and each later row six.
             For Each dtrTruckManifest As DataRow In dtp_SumTruckManifest.Rows
@@ -104,10 +104,10 @@ Public Class frmMainTransport
 
                     Dim row As Integer = 0
                     For Each dtrBind As DataRow In dtpBind.Rows
-                        _fNum = Trim(dtrBind("Field_Name")).ToString
+                        _strField_Name = Trim(dtrBind("Field_Name")).ToString
                         ' Each setting hides both the tile's figures and the matching totals above
                         ' the tiles.
-                        If _fNum = "USE_VOLUME_TRANSPORT" Then
+                        If _strField_Name = "USE_VOLUME_TRANSPORT" Then
                             _ucTruck.lblPercent_Volume.Visible = False
                             _ucTruck.RectangleShape_Percent_Volume.Visible = False
                             _ucTruck.lblVolume_Total.Visible = False
@@ -120,7 +120,7 @@ Public Class frmMainTransport
                             Me.txtVolume_Sum.Visible = False
                             Me.txtVolume_Use.Visible = False
 
-                        ElseIf _fNum = "USE_WEIGHT_TRANSPORT" Then
+                        ElseIf _strField_Name = "USE_WEIGHT_TRANSPORT" Then
                             _ucTruck.lblPercent_Weight.Visible = False
                             _ucTruck.RectangleShape_Percent_Weight.Visible = False
                             _ucTruck.lblWeight_Total.Visible = False

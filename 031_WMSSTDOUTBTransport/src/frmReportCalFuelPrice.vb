@@ -295,15 +295,15 @@ Public Class frmReportCalFuelPrice
         End Try
     End Function
     Private Sub getCustomer()
-        Dim conn As New ms_Customer(ms_Customer.enuOperation_Type.SELECT_DB)
+        Dim objCustomer As New ms_Customer(ms_Customer.enuOperation_Type.SELECT_DB)
         Dim objDt As New DataTable
 
         Try
 
             ' The customer is looked up by index. When there is no match, the index and both text
             ' boxes are cleared together.
-            conn.getPopup_Customer("Customer_Index", Me._Customer_Index.ToString)
-            objDt = conn.DataTable
+            objCustomer.getPopup_Customer("Customer_Index", Me._Customer_Index.ToString)
+            objDt = objCustomer.DataTable
 
 
             If objDt.Rows.Count > 0 Then
@@ -323,7 +323,7 @@ Public Class frmReportCalFuelPrice
         Catch ex As Exception
             Throw ex
         Finally
-            conn = Nothing
+            objCustomer = Nothing
             objDt = Nothing
         End Try
     End Sub

@@ -129,12 +129,12 @@ Public Class frmMainServiceRateTransport
         End Try
     End Sub
     Public Sub SETDEFAULT_CUSTOMER_INDEX()
-        Dim ms_LoadType As New WMS_STD_Formula.config_CustomSetting
+        Dim objConfig As New WMS_STD_Formula.config_CustomSetting
         Dim dtb As New DataTable
         Try
-            ms_LoadType.GetDEFAULT_CUSTOMER_INDEX()
+            objConfig.GetDEFAULT_CUSTOMER_INDEX()
 
-            dtb = ms_LoadType.DataTable
+            dtb = objConfig.DataTable
             If dtb.Rows.Count > 0 Then
                 ' Only the first row of the setting is used. getCustomer may still clear the index
                 ' if that customer is not found.
@@ -145,7 +145,7 @@ Public Class frmMainServiceRateTransport
             Throw ex
         Finally
             dtb = Nothing
-            ms_LoadType = Nothing
+            objConfig = Nothing
         End Try
     End Sub
     Private Sub btnSeachCustomer_Click(sender As System.Object, e As System.EventArgs) Handles btnSeachCustomer.Click

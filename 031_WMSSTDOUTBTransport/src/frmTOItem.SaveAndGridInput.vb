@@ -429,8 +429,8 @@ Handles grdSOItem.EditingControlShowing
                             ' is dropped when the cell is empty or already holds one: "12" +
                             ' "." gives "12.", while "12.5" + "." is rejected.
                             If grdSOItem.CurrentRow.Cells(Column_Index).EditedFormattedValue <> "" Then
-                                Dim Sm As String = grdSOItem.CurrentRow.Cells(Column_Index).EditedFormattedValue
-                                If Sm.IndexOf(".") >= 0 Then
+                                Dim Number As String = grdSOItem.CurrentRow.Cells(Column_Index).EditedFormattedValue
+                                If Number.IndexOf(".") >= 0 Then
                                     Return True
                                 End If
                             Else

@@ -207,7 +207,7 @@ Public Class frmServiceRateTransportSetup
         End Try
     End Sub
     Private Sub getTransportJobType()
-        Dim clsTransportJobType As New ms_TransportJobType(3)
+        Dim clsTransportJobType As New ms_TransportJobType(ms_TransportJobType.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             clsTransportJobType.GetAllAsDataTable()
@@ -227,7 +227,7 @@ Public Class frmServiceRateTransportSetup
         End Try
     End Sub
     Private Sub getCurrency()
-        Dim clsCurrency As New svms_Currency(3)
+        Dim clsCurrency As New svms_Currency(svms_Currency.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             clsCurrency.SearchData_Click("", "")
@@ -245,7 +245,7 @@ Public Class frmServiceRateTransportSetup
         End Try
     End Sub
     Private Sub getTransportRegion()
-        Dim clsTransportRegion As New ms_TransportRegion(3)
+        Dim clsTransportRegion As New ms_TransportRegion(ms_TransportRegion.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             clsTransportRegion.GetAllAsDataTable("")
@@ -265,7 +265,7 @@ Public Class frmServiceRateTransportSetup
 
 
     Private Sub getCustomer()
-        Dim clsCustomer As New ms_Customer(3)
+        Dim clsCustomer As New ms_Customer(ms_Customer.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
 
         Try

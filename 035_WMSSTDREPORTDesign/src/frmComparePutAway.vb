@@ -15,10 +15,10 @@ Public Class frmComparePutAway
             frm.Report_Name = "rptComparePutAway"
             frm.Document_Index = ""
 
-            Dim currentCountry As System.Threading.Thread = System.Threading.Thread.CurrentThread
+            Dim currentThread As System.Threading.Thread = System.Threading.Thread.CurrentThread
             ' Forces en-US so ToShortDateString writes month/day/year in the query text. The
             ' culture stays set on this thread afterwards.
-            currentCountry.CurrentCulture = New System.Globalization.CultureInfo("en-US") 'ใช้สำหรับ Format วันที่ ถ้าไม่มีการกำหนด ให้เป็น Culture:en-US
+            currentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US") 'ใช้สำหรับ Format วันที่ ถ้าไม่มีการกำหนด ให้เป็น Culture:en-US
 
             ' This is appended to the report query, which must alias the order table as O. BETWEEN
             ' keeps both end dates.

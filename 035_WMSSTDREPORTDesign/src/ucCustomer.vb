@@ -22,7 +22,7 @@ Public Class ucCustomer
     End Property
 
     'Customer Object
-    Private _Customer_Object As New WMS_STD_Master_Datalayer.ms_Customer(4)
+    Private _Customer_Object As New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.NULL)
     Public Property Customer_Object() As WMS_STD_Master_Datalayer.ms_Customer
         Get
             Return _Customer_Object
@@ -42,7 +42,7 @@ Public Class ucCustomer
                 chkCustomer.Checked = True
                 ' A new object replaces the old one rather than being edited, so a caller holding
                 ' the previous reference keeps the earlier selection.
-                _Customer_Object = New WMS_STD_Master_Datalayer.ms_Customer(4)
+                _Customer_Object = New WMS_STD_Master_Datalayer.ms_Customer(WMS_STD_Master_Datalayer.ms_Customer.enuOperation_Type.NULL)
                 _Customer_Object.Customer_Index = frm.Customer_Index
                 _Customer_Object.Customer_Id = frm.strCustomer_Name_Id
                 _Customer_Object.Customer_Name = frm.customerName

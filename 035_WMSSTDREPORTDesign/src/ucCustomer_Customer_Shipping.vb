@@ -1,6 +1,6 @@
 Public Class ucCustomer_Customer_Shipping
     'Customer Shipping Object
-    Private _Customer_Shipping_Object As New WMS_STD_Master_Datalayer.ms_Customer_Shipping(4)
+    Private _Customer_Shipping_Object As New WMS_STD_Master_Datalayer.ms_Customer_Shipping(WMS_STD_Master_Datalayer.ms_Customer_Shipping.enuOperation_Type.NULL)
     Public Property Customer_Shipping_Object() As WMS_STD_Master_Datalayer.ms_Customer_Shipping
         Get
             Return _Customer_Shipping_Object
@@ -27,7 +27,7 @@ Public Class ucCustomer_Customer_Shipping
             ' An empty index means no consignee was picked, so only the tick box is cleared.
             If Customer_Shipping_Index <> "" Then
                 chkConsignee.Checked = True
-                _Customer_Shipping_Object = New WMS_STD_Master_Datalayer.ms_Customer_Shipping(4)
+                _Customer_Shipping_Object = New WMS_STD_Master_Datalayer.ms_Customer_Shipping(WMS_STD_Master_Datalayer.ms_Customer_Shipping.enuOperation_Type.NULL)
                 _Customer_Shipping_Object.Customer_Index = frm.Customer_Index
                 _Customer_Shipping_Object.Customer_Shipping_Index = Customer_Shipping_Index
                 _Customer_Shipping_Object.Str1 = frm.Consignee_ID

@@ -4,7 +4,7 @@ Public Class ucZone
     End Sub
 #Region "Comboxbox"
     Public Sub Set_Zone()
-        Dim dt_zone As New WMS_STD_Master_Datalayer.ms_Zone(3)
+        Dim dt_zone As New WMS_STD_Master_Datalayer.ms_Zone(WMS_STD_Master_Datalayer.ms_Zone.enuOperation_Type.SEARCH)
         Dim dt As New DataTable
         Try
             Me.cbZone.DataSource = Nothing

@@ -23,9 +23,9 @@ Partial Public Class frmMainReport
                     ' Find with searchAllChildren True also looks inside nested panels and group
                     ' boxes. If nothing matches, the configured control is skipped without any
                     ' message, so its parameters are not sent. When several controls share the
-                    ' name, only att(0) is used.
-                    Dim att As Control() = Me.Controls.Find(oControlReport.Control_Name, True)
-                    If att.Length > 0 Then
+                    ' name, only oControls(0) is used.
+                    Dim oControls As Control() = Me.Controls.Find(oControlReport.Control_Name, True)
+                    If oControls.Length > 0 Then
                         For Each oPatameter As config_ReportUserControl_Parameter_Control In oControlReport.StoreProc_Parameter
                             ' chkAdd starts False for each configured parameter and is set only
                             ' when a branch recognises Control_Name_Parameter. A name that matches
@@ -53,7 +53,7 @@ Partial Public Class frmMainReport
                                     ' CType throws an InvalidCastException when the control found
                                     ' by name is not of the type given in Control_Type. The catch
                                     ' below reports it, and the report is not opened.
-                                    oControlLock = CType(att(0), ucLock)
+                                    oControlLock = CType(oControls(0), ucLock)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_FROMROW" Then
                                         chkAdd = True
@@ -75,7 +75,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCPRODUCT" Then
                                     Dim oPObject As New ucProduct
-                                    oPObject = CType(att(0), ucProduct)
+                                    oPObject = CType(oControls(0), ucProduct)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PRODUCT_INDEX" Then
                                         chkAdd = True
@@ -110,7 +110,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCTEXTBOX" Then
                                     Dim oTextBoxObj As New ucTextBox
-                                    oTextBoxObj = CType(att(0), ucTextBox)
+                                    oTextBoxObj = CType(oControls(0), ucTextBox)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_UCTEXTBOX" Then
                                         chkAdd = True
@@ -121,7 +121,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCSKU_BEETWEEN" Then
                                     Dim oSkuObj As New ucSKU_Beetween
-                                    oSkuObj = CType(att(0), ucSKU_Beetween)
+                                    oSkuObj = CType(oControls(0), ucSKU_Beetween)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_BEGINSKU" Then
                                         chkAdd = True
@@ -135,7 +135,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCLANGUAGE" Then
                                     Dim oLangObj As New ucLanguage
-                                    oLangObj = CType(att(0), ucLanguage)
+                                    oLangObj = CType(oControls(0), ucLanguage)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "STATUS" Then
                                         chkAdd = True
@@ -145,7 +145,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCITEMSTATUS" Then
                                     Dim oItemStatusObject As New ucItemStatus
-                                    oItemStatusObject = CType(att(0), ucItemStatus)
+                                    oItemStatusObject = CType(oControls(0), ucItemStatus)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_ITEMSTATUS_VALUE" Then
                                         chkAdd = True
@@ -167,7 +167,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCPRODUCTTYPEGRD" Then
                                     Dim oObjectCheck As New ucProductTypeGrd
-                                    oObjectCheck = CType(att(0), ucProductTypeGrd)
+                                    oObjectCheck = CType(oControls(0), ucProductTypeGrd)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PRODUCTTYPEGRD" Then
                                         chkAdd = True
@@ -177,7 +177,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCAGEREMAIN" Then
                                     Dim oAgeRemainObject As New ucAgeRemain
-                                    oAgeRemainObject = CType(att(0), ucAgeRemain)
+                                    oAgeRemainObject = CType(oControls(0), ucAgeRemain)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "STARTDATE" Then
                                         chkAdd = True
@@ -194,7 +194,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCFROMSTORE" Then
                                     Dim oObjectCheck As New ucFromStore
-                                    oObjectCheck = CType(att(0), ucFromStore)
+                                    oObjectCheck = CType(oControls(0), ucFromStore)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "WAREHOUSE_INDEX" Then
                                         chkAdd = True
@@ -212,7 +212,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCTIMEINTERVAL" Then
                                     Dim oTimeIntervalobj As New ucTimeInterval
-                                    oTimeIntervalobj = CType(att(0), ucTimeInterval)
+                                    oTimeIntervalobj = CType(oControls(0), ucTimeInterval)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "CBOMONTHNOMOVE" Then
                                         chkAdd = True
@@ -239,7 +239,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCSHOWREPORTBYDATE" Then
                                     Dim oShowReportByDateobj As New ucShowReportbyDate
-                                    oShowReportByDateobj = CType(att(0), ucShowReportbyDate)
+                                    oShowReportByDateobj = CType(oControls(0), ucShowReportbyDate)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "ISCHECKREPORT" Then
                                         chkAdd = True
@@ -249,7 +249,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCPRODUCTTYPE" Then
                                     Dim oObjectCheck As New ucProductType
-                                    oObjectCheck = CType(att(0), ucProductType)
+                                    oObjectCheck = CType(oControls(0), ucProductType)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PRODUCTTYPE_INDEX" Then
                                         chkAdd = True
@@ -276,7 +276,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCZONE" Then
                                     Dim ouczone As New ucZone
-                                    ouczone = CType(att(0), ucZone)
+                                    ouczone = CType(oControls(0), ucZone)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_ZONE_INDEX" Then
                                         chkAdd = True
@@ -290,7 +290,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCUSER" Then
                                     Dim ouser As New ucUser
-                                    ouser = CType(att(0), ucUser)
+                                    ouser = CType(oControls(0), ucUser)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_USER_INDEX" Then
                                         chkAdd = True
@@ -304,7 +304,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCROOM" Then
                                     Dim oobjectcheck As New ucRoom
-                                    oobjectcheck = CType(att(0), ucRoom)
+                                    oobjectcheck = CType(oControls(0), ucRoom)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_ROOM_INDEX" Then
                                         chkAdd = True
@@ -318,7 +318,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCWHEREHOUSE" Then
                                     Dim oobjectcheck As New ucWherehouse
-                                    oobjectcheck = CType(att(0), ucWherehouse)
+                                    oobjectcheck = CType(oControls(0), ucWherehouse)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_STORE_INDEX" Then
                                         chkAdd = True
@@ -332,7 +332,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UC_LOCATIONFROMTO" Then
                                     Dim oobjectcheck As New uc_LocationFromTo
-                                    oobjectcheck = CType(att(0), uc_LocationFromTo)
+                                    oobjectcheck = CType(oControls(0), uc_LocationFromTo)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     ' The keys "FROMLACATION" and "TOLACATION" are matched against
                                     ' the configured Control_Name_Parameter text exactly as
@@ -348,7 +348,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UC_STATUSFROMTO" Then
                                     Dim oobjectcheck As New uc_StatusFromTo
-                                    oobjectcheck = CType(att(0), uc_StatusFromTo)
+                                    oobjectcheck = CType(oControls(0), uc_StatusFromTo)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "STATUSFROM" Then
                                         chkAdd = True
@@ -362,7 +362,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UC_FROMSTORE_LOCATION" Then
                                     Dim oobjectcheck As New uc_FromStore_Location
-                                    oobjectcheck = CType(att(0), uc_FromStore_Location)
+                                    oobjectcheck = CType(oControls(0), uc_FromStore_Location)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "FROMSTORE" Then
                                         chkAdd = True
@@ -376,7 +376,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UC_TOSTORE_LOCATION" Then
                                     Dim oobjectcheck As New uc_ToStore_Location
-                                    oobjectcheck = CType(att(0), uc_ToStore_Location)
+                                    oobjectcheck = CType(oControls(0), uc_ToStore_Location)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "TOSTORE" Then
                                         chkAdd = True
@@ -390,7 +390,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCSEARCHBY" Then
                                     Dim ouc As New ucSearchBy
-                                    ouc = CType(att(0), ucSearchBy)
+                                    ouc = CType(oControls(0), ucSearchBy)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_BYCONDITION" Then
                                         chkAdd = True
@@ -422,7 +422,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCBYCONDITION" Then
                                     Dim oObjectCheck As New ucByCondition
-                                    oObjectCheck = CType(att(0), ucByCondition)
+                                    oObjectCheck = CType(oControls(0), ucByCondition)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_SEARCHBY" Then
                                         chkAdd = True
@@ -443,7 +443,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCSKU" Then
                                     Dim oObjectCheck As New ucSKU
-                                    oObjectCheck = CType(att(0), ucSKU)
+                                    oObjectCheck = CType(oControls(0), ucSKU)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_SKU" Then
                                         chkAdd = True
@@ -458,7 +458,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCWHROOM" Then
                                     Dim oObjectCheck As New ucWhRoom
-                                    oObjectCheck = CType(att(0), ucWhRoom)
+                                    oObjectCheck = CType(oControls(0), ucWhRoom)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     ' The mixed-case literal is upper-cased so it compares like
                                     ' the other keys. The warehouse and room parameters each
@@ -473,7 +473,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCWHROOMZONE" Then
                                     Dim oObjectCheck As New ucWhRoomZone
-                                    oObjectCheck = CType(att(0), ucWhRoomZone)
+                                    oObjectCheck = CType(oControls(0), ucWhRoomZone)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     ' The store, room and zone values are gated independently by
                                     ' chkStore, chkRoom and chkZone. None of them is checked for
@@ -490,7 +490,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCLOCATIONTYPE" Then
                                     Dim oObjectCheck As New ucLocationType
-                                    oObjectCheck = CType(att(0), ucLocationType)
+                                    oObjectCheck = CType(oControls(0), ucLocationType)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "LOCATIONTYPE_INDEX" Then
                                         chkAdd = True
@@ -504,7 +504,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCDOCUMENTTYPE" Then
                                     Dim oObjectCheck As New ucDocumentType
-                                    oObjectCheck = CType(att(0), ucDocumentType)
+                                    oObjectCheck = CType(oControls(0), ucDocumentType)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "DOCUMENTTYPE_INDEX" Then
                                         chkAdd = True
@@ -518,7 +518,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCSTATUS" Then
                                     Dim oObjectCheck As New ucStatus
-                                    oObjectCheck = CType(att(0), ucStatus)
+                                    oObjectCheck = CType(oControls(0), ucStatus)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "PST_STATUS" Then
                                         chkAdd = True
@@ -532,7 +532,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCCUSTOMER_SHIPPING" Then
                                     Dim oObjectCheck As New ucCustomer_Shipping
-                                    oObjectCheck = CType(att(0), ucCustomer_Shipping)
+                                    oObjectCheck = CType(oControls(0), ucCustomer_Shipping)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "CUSTOMER_SHIPPING_INDEX" Then
                                         chkAdd = True
@@ -552,7 +552,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCSORT" Then
                                     Dim oObjectCheck As New ucSort
-                                    oObjectCheck = CType(att(0), ucSort)
+                                    oObjectCheck = CType(oControls(0), ucSort)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "CHKSORTORDER" Then
                                         chkAdd = True
@@ -565,7 +565,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCCHECK" Then
                                     Dim oObjectCheck As New ucCheck
-                                    oObjectCheck = CType(att(0), ucCheck)
+                                    oObjectCheck = CType(oControls(0), ucCheck)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "ISCHECK" Then
                                         chkAdd = True
@@ -578,7 +578,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCSUPPLIER" Then
                                     Dim oObjectCheck As New ucSupplier
-                                    oObjectCheck = CType(att(0), ucSupplier)
+                                    oObjectCheck = CType(oControls(0), ucSupplier)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "SUPPLIER_INDEX" Then
                                         chkAdd = True
@@ -598,7 +598,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCCUSTOMER" Then
                                     Dim oObjectCheck As New ucCustomer
-                                    oObjectCheck = CType(att(0), ucCustomer)
+                                    oObjectCheck = CType(oControls(0), ucCustomer)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "CUSTOMER_INDEX" Then
                                         chkAdd = True
@@ -625,7 +625,7 @@ Partial Public Class frmMainReport
 
                                 ElseIf Control_Type = "UCSTARTDATE" Then
                                     Dim oObjectCheck As New ucStartDate
-                                    oObjectCheck = CType(att(0), ucStartDate)
+                                    oObjectCheck = CType(oControls(0), ucStartDate)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "DTSTARTDATE" Then
                                         chkAdd = True
@@ -635,7 +635,7 @@ Partial Public Class frmMainReport
                                     End If
                                 ElseIf Control_Type = "UCDATESTART_END" Then
                                     Dim oObjectCheck As New ucDateStart_End
-                                    oObjectCheck = CType(att(0), ucDateStart_End)
+                                    oObjectCheck = CType(oControls(0), ucDateStart_End)
                                     Dim Control_Parameter As String = oPatameter.Control_Name_Parameter.ToUpper
                                     If Control_Parameter = "DTSTARTDATE" Then
                                         chkAdd = True

@@ -263,9 +263,9 @@ Partial Public Class frmMainReport
 
     Public Sub AnyTree_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim CST As TreeView = DirectCast(sender, TreeView)
-            If CST.SelectedNode.Tag <> "" Then
-                _Report_Name = CST.SelectedNode.Tag
+            Dim tree As TreeView = DirectCast(sender, TreeView)
+            If tree.SelectedNode.Tag <> "" Then
+                _Report_Name = tree.SelectedNode.Tag
                 ' ToUpper makes the RPTGRAPHS check case-insensitive; that entry opens the chart
                 ' window modally and never touches the viewer.
                 Select Case _Report_Name.ToUpper
@@ -275,7 +275,7 @@ Partial Public Class frmMainReport
                         F.Dispose()
                         Exit Sub
                 End Select
-                Me.Text = CST.SelectedNode.Text
+                Me.Text = tree.SelectedNode.Text
                 _Report_Master = True
                 LoadControl()
 

@@ -24,11 +24,11 @@ Partial Public Class frmBorrow
     ''' least one document type.
     ''' </summary>
     Private Sub LoadDocumentType()
-        Dim command As New ms_DocumentType(ms_DocumentType.enuOperation_Type.Show)
+        Dim objDocumentType As New ms_DocumentType(ms_DocumentType.enuOperation_Type.Show)
         Dim dtb As DataTable
         Try
-            command.getDocumentType(_intDefaultProcess_ID)
-            dtb = command.DataTable
+            objDocumentType.getDocumentType(_intDefaultProcess_ID)
+            dtb = objDocumentType.DataTable
             With cboDocumentType
                 .DisplayMember = "Description"
                 .ValueMember = "DocumentType_Index"
@@ -87,10 +87,10 @@ Partial Public Class frmBorrow
     Private Sub LoadItemStatus()
         Dim dtb As DataTable
         Try
-            Dim command As New WMS_STD_Master_Datalayer.ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Show)
+            Dim objItemStatus As New WMS_STD_Master_Datalayer.ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Show)
             dtb = New DataTable
-            command.SearchData_Click("", "")
-            dtb = command.GetDataTable
+            objItemStatus.SearchData_Click("", "")
+            dtb = objItemStatus.GetDataTable
 
             With Col_New_ItemStatus_Des
                 .DisplayMember = "Description"
@@ -312,9 +312,9 @@ Partial Public Class frmBorrow
                 Dim cls As New ms_Location(ms_Location.enuOperation_Type.Show)
                 ' The resolved index is written to the row before it is checked, so a failed
                 ' lookup leaves "" in Col_To_Location_Index.
-                Dim secondLocation_index As String = cls.getLocation_Index(.Cells("Col_To_Location_Alias").Value)
-                .Cells("Col_To_Location_Index").Value = secondLocation_index
-                If secondLocation_index = "" Then
+                Dim strLocation_Index As String = cls.getLocation_Index(.Cells("Col_To_Location_Alias").Value)
+                .Cells("Col_To_Location_Index").Value = strLocation_Index
+                If strLocation_Index = "" Then
                     W_Language.W_MSG_Information("กรุณาป้อนตำแหน่งใหม่ ไม่พบตำแหน่งที่ระบุ  " & .Cells("Col_To_Location_Alias").Value)
                     Return False
                 End If

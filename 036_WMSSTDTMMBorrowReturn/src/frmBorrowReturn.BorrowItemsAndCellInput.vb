@@ -252,7 +252,7 @@ Partial Public Class frmBorrowReturn
             Dim drResult As DataRow
             Dim _weight_per_ctn As Double
             Dim _Volume_Per_ctn As Double
-            Dim _qtm As Double
+            Dim _ratio As Double
             Dim objSKU As ms_SKU
 
             ' Only the rows just loaded are posted; rows already in the grid from an earlier load
@@ -288,15 +288,15 @@ Partial Public Class frmBorrowReturn
                 _weight_per_ctn = FormatNumber((CType(drResult("Weight_Bal_Begin"), Double) / CType(drResult("Qty_Bal_Begin"), Double)), 4)
                 _Volume_Per_ctn = FormatNumber((CType(drResult("Volume_Bal_Begin"), Double) / CType(drResult("Qty_Bal_Begin"), Double)), 4)
                 _qty_location = FormatNumber((CType(drResult("Qty_Item_Begin"), Double) / CType(drResult("Qty_Bal_Begin"), Double)), 4)
-                _qtm = 1
+                _ratio = 1
                 objSKU = New ms_SKU(ms_SKU.enuOperation_Type.Move)
-                _qtm = objSKU.getRatio(_Sku_Index, _pkg_Index)
+                _ratio = objSKU.getRatio(_Sku_Index, _pkg_Index)
                 objSKU = Nothing
 
                 ' Converts the entered package quantity to base units with the SKU ratio. Every
                 ' weight, volume and cost below is scaled from this converted figure, e.g. 2 packs
                 ' at ratio 12 give 24.
-                _Borrow_QtyOut = (_Borrow_QtyOut * _qtm)
+                _Borrow_QtyOut = (_Borrow_QtyOut * _ratio)
                 ' With 0.75 weight per unit and 24 units, 18 is posted. _volumeOut is scaled from
                 ' the volume per unit and _volume_qty from the item ratio. They go to the update,
                 ' and to VolumeOut and QtyItemOut, in that order.

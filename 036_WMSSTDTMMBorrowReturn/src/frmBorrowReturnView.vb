@@ -146,14 +146,14 @@ Public Class frmBorrowReturnView
         End Try
     End Sub
     Private Sub GetDocumentType()
-        Dim _ClsBorrowReturn As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.SEARCH)
+        Dim _ClsDocumentType As New WMS_STD_Master_Datalayer.ms_DocumentType(WMS_STD_Master_Datalayer.ms_DocumentType.enuOperation_Type.SEARCH)
         Dim _dt As New DataTable
         Try
 
 
             ' This uses the same process id 14 as the language and report lookups in Load.
-            _ClsBorrowReturn.getDocumentType(14)
-            _dt = _ClsBorrowReturn.DataTable()
+            _ClsDocumentType.getDocumentType(14)
+            _dt = _ClsDocumentType.DataTable()
             With cboDocument_Type
                 .DisplayMember = "Description" ' แสดงชื่อ
                 .ValueMember = "DocumentType_Index" ' รหัส
@@ -163,7 +163,7 @@ Public Class frmBorrowReturnView
         Catch ex As Exception
             Throw ex
         Finally
-            _ClsBorrowReturn = Nothing
+            _ClsDocumentType = Nothing
             _dt = Nothing
         End Try
     End Sub
@@ -243,29 +243,29 @@ Public Class frmBorrowReturnView
         End If
         Try
             If W_MSG_Confirm("คุณต้องการยกเลิกรายการเลขที่เอกสาร " & Me.grdBorrowReturnView.CurrentRow.Cells("Col_Document_No").Value & "   ใช่หรือไม่ ") = Windows.Forms.DialogResult.Yes Then
-                Dim _ClsTranfer_Zone As New WMS_STD_TMM_BorrowReturn_Datalayer.BorrowReturnTransaction
+                Dim _ClsBorrowReturn As New WMS_STD_TMM_BorrowReturn_Datalayer.BorrowReturnTransaction
 
                 Dim _result As String = ""
                 Dim _DocNo As String
                 ' A non-empty result lists the documents that block the cancel, and the cancel
                 ' stops here.
-                _DocNo = _ClsTranfer_Zone.getDocument_NoCancel(CStr(Me.grdBorrowReturnView.CurrentRow.Cells("System_Index").Value))
+                _DocNo = _ClsBorrowReturn.getDocument_NoCancel(CStr(Me.grdBorrowReturnView.CurrentRow.Cells("System_Index").Value))
                 If _DocNo <> "" Then
                     _DocNo = " ไม่สามารถยกเลิกได้ เนื่องจากติดเอกสารดังนี้." + vbCr + _DocNo
                     W_MSG_Information(_DocNo)
-                    _ClsTranfer_Zone = Nothing
+                    _ClsBorrowReturn = Nothing
                     Exit Sub
                 End If
 
 
                 ' The cancel is keyed by the hidden System_Index, not the visible document number.
-                If _ClsTranfer_Zone.Cancel_BorrowReturn_Transaction(CStr(Me.grdBorrowReturnView.CurrentRow.Cells("System_Index").Value)) = True Then
+                If _ClsBorrowReturn.Cancel_BorrowReturn_Transaction(CStr(Me.grdBorrowReturnView.CurrentRow.Cells("System_Index").Value)) = True Then
                     W_MSG_Information("ยกเลิกรายการเรียบร้อยแล้ว")
-                    _ClsTranfer_Zone = Nothing
+                    _ClsBorrowReturn = Nothing
                     GetBorrowReturn_Header()
                 Else
                     W_MSG_Information("ไม่สามารถยกเลิกรายการได้ ระบบทำงานผิดพลาด")
-                    _ClsTranfer_Zone = Nothing
+                    _ClsBorrowReturn = Nothing
                     Exit Sub
                 End If
             End If

@@ -6,7 +6,7 @@ Public Class frmBorrowView
     Private Sub GetBorrow_Header()
         Dim objConn As New BorrowTransaction
         Dim dt As New DataTable
-        Dim sqlTable As String = ""
+        Dim strWhere As String = ""
         Try
             '--------------------เวลาค้นหาตามวัน
             If rdbBorrow_Date.Checked = True Then
@@ -14,7 +14,7 @@ Public Class frmBorrowView
                 Dim Enddate As String = Format(CDate(dtpEndDate.Value), "yyyy/MM/dd").ToString()
                 ' BETWEEN includes both ends. If the start date is after the end date, no rows
                 ' come back.
-                sqlTable = "  AND tb_Borrow.Borrow_Date between '" & Startdate & "' AND  '" & Enddate & "'"
+                strWhere = "  AND tb_Borrow.Borrow_Date between '" & Startdate & "' AND  '" & Enddate & "'"
             Else
                 '--------------------เวลาค้นหาตามเลขที่เอกสาร
                 If rdbBorrow_No.Checked = True Then
@@ -22,19 +22,19 @@ Public Class frmBorrowView
                         ' Single quotes are doubled so the keyword stays inside the SQL string
                         ' literal. An empty keyword adds no condition, so only the status and type
                         ' filters apply.
-                        sqlTable = " AND tb_Borrow.Borrow_No='" & txtKeySearch.Text.Replace("'", "''") & "'"
+                        strWhere = " AND tb_Borrow.Borrow_No='" & txtKeySearch.Text.Replace("'", "''") & "'"
                     End If
                 Else
                     '--------------------เวลาค้นหาตามชื่อผู้นำของออก
                     If Rad_Borrow_Name.Checked = True Then
                         If txtKeySearch.Text <> "" Then
                             ' This is a prefix match: names that start with the keyword.
-                            sqlTable = " AND tb_Borrow.Borrow_Name LIKE '" & txtKeySearch.Text.Replace("'", "''") & "%'"
+                            strWhere = " AND tb_Borrow.Borrow_Name LIKE '" & txtKeySearch.Text.Replace("'", "''") & "%'"
                         End If
                     Else
                         If Rad_Ref1.Checked = True Then
                             If txtKeySearch.Text <> "" Then
-                                sqlTable = " AND tb_Borrow.Ref_No1='" & txtKeySearch.Text.Replace("'", "''") & "'"
+                                strWhere = " AND tb_Borrow.Ref_No1='" & txtKeySearch.Text.Replace("'", "''") & "'"
                             End If
                         End If
 
@@ -46,19 +46,19 @@ Public Class frmBorrowView
             ' Status values 0 and -11 both mean no status filter. Any other value filters on that
             ' exact status, and the value is concatenated into the SQL unquoted.
             If Status_Selected <> 0 AndAlso Status_Selected <> -11 Then
-                sqlTable &= " AND tb_Borrow.Status=" & cboDocumentStatus.SelectedValue
+                strWhere &= " AND tb_Borrow.Status=" & cboDocumentStatus.SelectedValue
             Else
-                sqlTable &= " "
+                strWhere &= " "
             End If
 
             Dim Document_type = cboDocument_Type.SelectedValue
             If Document_type = 0 Then
-                sqlTable &= " "
+                strWhere &= " "
             Else
                 ' The type index is quoted as text in the SQL, unlike the status filter.
-                sqlTable &= " AND tb_Borrow.documentType_index='" & cboDocument_Type.SelectedValue & "'"
+                strWhere &= " AND tb_Borrow.documentType_index='" & cboDocument_Type.SelectedValue & "'"
             End If
-            objConn.GetBorrowView(sqlTable)
+            objConn.GetBorrowView(strWhere)
             dt = objConn.GetDataTable
             ' The grid must be empty before the loop, because each new row is reached as Rows(i)
             ' and so must line up with dt.Rows(i).
@@ -260,18 +260,18 @@ Public Class frmBorrowView
 
             If W_Language.W_MSG_Confirm("คุณต้องการยกเลิกรายการเลขที่เอกสาร " & grdBorrowView.CurrentRow.Cells("Col_Document_No").Value & "   ใช่หรือไม่ ") = Windows.Forms.DialogResult.Yes Then
 
-                Dim tmMovement As New BorrowTransaction
+                Dim objBorrowTran As New BorrowTransaction
                 Dim Temp As String = ""
                 ' Cancel works on the hidden System_Index value, not the displayed document
                 ' number.
-                If tmMovement.Cancel_Borrow_Transaction(grdBorrowView.CurrentRow.Cells("System_Index").Value) Then
+                If objBorrowTran.Cancel_Borrow_Transaction(grdBorrowView.CurrentRow.Cells("System_Index").Value) Then
 
                     W_Language.W_MSG_Information("ยกเลิกรายการเรียบร้อยแล้ว")
-                    tmMovement = Nothing
+                    objBorrowTran = Nothing
                     Call GetBorrow_Header()
                 Else
                     W_Language.W_MSG_Information("ไม่สามารถยกเลิกรายการได้ ระบบทำงานผิดพลาด")
-                    tmMovement = Nothing
+                    objBorrowTran = Nothing
                     Exit Sub
                 End If
             End If
@@ -369,13 +369,13 @@ Public Class frmBorrowView
         End If
     End Sub
     Sub SetnumRows()
-        Dim dem As Integer = 0
+        Dim rowCount As Integer = 0
         ''เอาตัวนี้ไปใส่ใน Sub GetBorrow_Header ไม่งั้น label จะไม่เปลี่ยนจำนวนรายการเมื่อ Query
-        dem = grdBorrowView.Rows.Count
-        If dem > 0 Then
+        rowCount = grdBorrowView.Rows.Count
+        If rowCount > 0 Then
             ' Every row returned is shown, so the found count and the shown count are the same
             ' number. For example, 5 rows gives "5 found, 5 shown".
-            lbCountRows.Text = "พบจำนวน " & dem & " รายการ" & " แสดง " & dem & " รายการ"
+            lbCountRows.Text = "พบจำนวน " & rowCount & " รายการ" & " แสดง " & rowCount & " รายการ"
         Else
             lbCountRows.Text = "ไม่พบรายการ"
         End If

@@ -249,18 +249,18 @@ Public Class BorrowReturnTransaction
             Dim Connection_From_Location_Index As String, Connection_To_Location_Index As String
             Dim Connection_Tag_No As String
 
-            Dim SQLOpenQuery As String
+            Dim strSQL As String
 
             Dim dtRowLocation As DataRow
 
 
-            SQLOpenQuery = "  SELECT  *"
-            SQLOpenQuery &= "  FROM   VIEW_BorrowReturn_Confirm"
-            SQLOpenQuery &= "   WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
+            strSQL = "  SELECT  *"
+            strSQL &= "  FROM   VIEW_BorrowReturn_Confirm"
+            strSQL &= "   WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
             With SQLServerCommand
                 .Connection = Me.Connection
                 .Transaction = myTrans
-                .CommandText = SQLOpenQuery
+                .CommandText = strSQL
                 .CommandTimeout = 0
             End With
             DataAdapter.SelectCommand = SQLServerCommand
@@ -309,13 +309,13 @@ Public Class BorrowReturnTransaction
 
                     Weight = Qty / Ratio
 
-                    SQLOpenQuery = "   SELECT  * "
-                    SQLOpenQuery &= "   FROM  tb_LocationBalance   "
-                    SQLOpenQuery &= "  WHERE  LocationBalance_Index ='" & From_LocationBalance_Index & "'"
+                    strSQL = "   SELECT  * "
+                    strSQL &= "   FROM  tb_LocationBalance   "
+                    strSQL &= "  WHERE  LocationBalance_Index ='" & From_LocationBalance_Index & "'"
                     With SQLServerCommand
                         .Connection = Me.Connection
                         .Transaction = myTrans
-                        .CommandText = SQLOpenQuery
+                        .CommandText = strSQL
                         .CommandTimeout = 0
                     End With
                     DataAdapter.SelectCommand = SQLServerCommand
@@ -328,25 +328,25 @@ Public Class BorrowReturnTransaction
                         If Qty = Val(LBRow("Qty_Bal").ToString) Then
                             Connection_LocationBalance_Index = From_LocationBalance_Index
                             Tag_No = Connection_Tag_No
-                            SQLOpenQuery = "  UPDATE tb_LocationBalance    "
-                            SQLOpenQuery &= " SET "
+                            strSQL = "  UPDATE tb_LocationBalance    "
+                            strSQL &= " SET "
                             '-----------------------
-                            SQLOpenQuery &= " Location_Index =@ToLocation_Index"
-                            SQLOpenQuery &= " ,ItemStatus_Index =@New_ItemStatus_Index"
-                            SQLOpenQuery &= " ,Qty_Recieve_Package=@Qty"
-                            SQLOpenQuery &= " ,Qty_Bal=@Total_Qty"
-                            SQLOpenQuery &= " ,Weight_Bal=@Weight"
-                            SQLOpenQuery &= " ,Volume_Bal=@Volume "
-                            SQLOpenQuery &= " ,Qty_Item_Bal =@ItemQty"
-                            SQLOpenQuery &= " ,OrderItem_Price_Bal=@Price"
-                            SQLOpenQuery &= " ,ReserveQty = ReserveQty-@Total_Qty"
-                            SQLOpenQuery &= " ,ReserveWeight = ReserveWeight-@Weight"
-                            SQLOpenQuery &= " ,ReserveVolume = ReserveVolume-@Volume"
-                            SQLOpenQuery &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
-                            SQLOpenQuery &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
+                            strSQL &= " Location_Index =@ToLocation_Index"
+                            strSQL &= " ,ItemStatus_Index =@New_ItemStatus_Index"
+                            strSQL &= " ,Qty_Recieve_Package=@Qty"
+                            strSQL &= " ,Qty_Bal=@Total_Qty"
+                            strSQL &= " ,Weight_Bal=@Weight"
+                            strSQL &= " ,Volume_Bal=@Volume "
+                            strSQL &= " ,Qty_Item_Bal =@ItemQty"
+                            strSQL &= " ,OrderItem_Price_Bal=@Price"
+                            strSQL &= " ,ReserveQty = ReserveQty-@Total_Qty"
+                            strSQL &= " ,ReserveWeight = ReserveWeight-@Weight"
+                            strSQL &= " ,ReserveVolume = ReserveVolume-@Volume"
+                            strSQL &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
+                            strSQL &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
                             '-----------------------
 
-                            SQLOpenQuery &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
+                            strSQL &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
                             With SQLServerCommand
                                 .Parameters.Clear()
                                 .Parameters.Add("@New_ItemStatus_Index", SqlDbType.VarChar, 50).Value = New_ItemStatus_Index
@@ -364,75 +364,75 @@ Public Class BorrowReturnTransaction
                                 .Parameters.Add("@Price", SqlDbType.Float, 8).Value = ItemPrice
 
                             End With
-                            SetSQLString = SQLOpenQuery
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                             '------ Update Space from  ( Location Iventory ) ----
-                            SQLOpenQuery = " UPDATE ms_Location  SET  "
-                            SQLOpenQuery &= " Space_Used =1"
-                            SQLOpenQuery &= ",Current_Qty=Current_Qty+" & Qty
-                            SQLOpenQuery &= ",Current_Weight=Current_Weight+" & ItemWeight
-                            SQLOpenQuery &= ",Current_Volume=Current_Volume+" & ItemVolume & "  "
-                            SQLOpenQuery &= " WHERE  Location_Index ='" & Connection_To_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = " UPDATE ms_Location  SET  "
+                            strSQL &= " Space_Used =1"
+                            strSQL &= ",Current_Qty=Current_Qty+" & Qty
+                            strSQL &= ",Current_Weight=Current_Weight+" & ItemWeight
+                            strSQL &= ",Current_Volume=Current_Volume+" & ItemVolume & "  "
+                            strSQL &= " WHERE  Location_Index ='" & Connection_To_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
-                            SQLOpenQuery = " UPDATE ms_Location  SET  "
-                            SQLOpenQuery &= " Current_Qty=Current_Qty-" & Qty
-                            SQLOpenQuery &= ",Current_Weight=Current_Weight-" & ItemWeight
-                            SQLOpenQuery &= ",Current_Volume=Current_Volume-" & ItemVolume & "  "
-                            SQLOpenQuery &= " WHERE  Location_Index ='" & Connection_From_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = " UPDATE ms_Location  SET  "
+                            strSQL &= " Current_Qty=Current_Qty-" & Qty
+                            strSQL &= ",Current_Weight=Current_Weight-" & ItemWeight
+                            strSQL &= ",Current_Volume=Current_Volume-" & ItemVolume & "  "
+                            strSQL &= " WHERE  Location_Index ='" & Connection_From_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
 
-                            SQLOpenQuery = "UPDATE ms_Location "
-                            SQLOpenQuery &= " SET Space_Used =0 "
-                            SQLOpenQuery &= " WHERE  Current_Qty <=0 AND Location_Index ='" & Connection_From_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE ms_Location "
+                            strSQL &= " SET Space_Used =0 "
+                            strSQL &= " WHERE  Current_Qty <=0 AND Location_Index ='" & Connection_From_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                             '---------- Update Borrow Return's Status ---------------
-                            SQLOpenQuery = "UPDATE tb_BorrowReturn "
-                            SQLOpenQuery &= " SET Status = 2 "
-                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE tb_BorrowReturn "
+                            strSQL &= " SET Status = 2 "
+                            strSQL &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                             '---------- Update Borrow Return Location's Status ---------------
-                            SQLOpenQuery = "UPDATE tb_BorrowReturnLocation SET "
-                            SQLOpenQuery &= " Status = 2 "
-                            SQLOpenQuery &= " ,To_LocationBalance_Index = '" & Connection_LocationBalance_Index & "'"
-                            SQLOpenQuery &= " WHERE  BorrowReturnLocation_Index ='" & dtRowLocation("BorrowReturnLocation_Index").ToString & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE tb_BorrowReturnLocation SET "
+                            strSQL &= " Status = 2 "
+                            strSQL &= " ,To_LocationBalance_Index = '" & Connection_LocationBalance_Index & "'"
+                            strSQL &= " WHERE  BorrowReturnLocation_Index ='" & dtRowLocation("BorrowReturnLocation_Index").ToString & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                         Else
-                            SQLOpenQuery = "  UPDATE tb_LocationBalance    "
-                            SQLOpenQuery &= " SET "
+                            strSQL = "  UPDATE tb_LocationBalance    "
+                            strSQL &= " SET "
                             '-----------------------
-                            SQLOpenQuery &= " Qty_Recieve_Package=Qty_Recieve_Package-@Qty"
-                            SQLOpenQuery &= " ,Qty_Bal=Qty_Bal-@Total_Qty"
-                            SQLOpenQuery &= " ,Weight_Bal=Weight_Bal-@Weight"
-                            SQLOpenQuery &= " ,Volume_Bal=Volume_Bal-@Volume "
-                            SQLOpenQuery &= " ,Qty_Item_Bal = Qty_Item_Bal-@ItemQty"
-                            SQLOpenQuery &= " ,OrderItem_Price_Bal=OrderItem_Price_Bal-@Price"
-                            SQLOpenQuery &= " ,ReserveQty = ReserveQty-@Total_Qty"
-                            SQLOpenQuery &= " ,ReserveWeight = ReserveWeight-@Weight"
-                            SQLOpenQuery &= " ,ReserveVolume = ReserveVolume-@Volume"
-                            SQLOpenQuery &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
-                            SQLOpenQuery &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
+                            strSQL &= " Qty_Recieve_Package=Qty_Recieve_Package-@Qty"
+                            strSQL &= " ,Qty_Bal=Qty_Bal-@Total_Qty"
+                            strSQL &= " ,Weight_Bal=Weight_Bal-@Weight"
+                            strSQL &= " ,Volume_Bal=Volume_Bal-@Volume "
+                            strSQL &= " ,Qty_Item_Bal = Qty_Item_Bal-@ItemQty"
+                            strSQL &= " ,OrderItem_Price_Bal=OrderItem_Price_Bal-@Price"
+                            strSQL &= " ,ReserveQty = ReserveQty-@Total_Qty"
+                            strSQL &= " ,ReserveWeight = ReserveWeight-@Weight"
+                            strSQL &= " ,ReserveVolume = ReserveVolume-@Volume"
+                            strSQL &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
+                            strSQL &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
                             '-----------------------
 
-                            SQLOpenQuery &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
+                            strSQL &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
                             With SQLServerCommand
                                 .Parameters.Clear()
                                 .Parameters.Add("@New_ItemStatus_Index", SqlDbType.VarChar, 50).Value = New_ItemStatus_Index
@@ -450,7 +450,7 @@ Public Class BorrowReturnTransaction
                                 .Parameters.Add("@Price", SqlDbType.Float, 8).Value = ItemPrice
 
                             End With
-                            SetSQLString = SQLOpenQuery
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
@@ -462,24 +462,24 @@ Public Class BorrowReturnTransaction
                             Dim objAutoTagIndex As New Sy_AutoNumber
                             Dim Connection_Tag_Index As String = objAutoTagIndex.getSys_Value("Tag_Index")
 
-                            SQLOpenQuery = " INSERT INTO 	tb_Tag(Process_Id,Document_Index,TAG_Index,TAG_No,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No,Qty,Weight,Volume,Qty_per_TAG,Weight_per_TAG,Volume_per_TAG,TAG_Status,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch )"
+                            strSQL = " INSERT INTO 	tb_Tag(Process_Id,Document_Index,TAG_Index,TAG_No,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No,Qty,Weight,Volume,Qty_per_TAG,Weight_per_TAG,Volume_per_TAG,TAG_Status,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch )"
 
-                            SQLOpenQuery &= "             (SELECT top 1 14, '" & Replace(pstrBorrowReturn_Index, "'", "''") & "', '" & Connection_Tag_Index & "','" & Tag_No & "'"
-                            SQLOpenQuery &= "             ,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No"
-                            SQLOpenQuery &= "             ," & Val(dtRowLocation("Total_Qty").ToString) & "," & Val(dtRowLocation("Weight").ToString) & "," & Val(dtRowLocation("Volume").ToString) & "," & Val(dtRowLocation("Total_Qty").ToString) & "," & Val(dtRowLocation("Weight").ToString) & "," & Val(dtRowLocation("Volume").ToString) & ",1"
-                            SQLOpenQuery &= "             ,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch "
-                            SQLOpenQuery &= "     FROM tb_Tag "
+                            strSQL &= "             (SELECT top 1 14, '" & Replace(pstrBorrowReturn_Index, "'", "''") & "', '" & Connection_Tag_Index & "','" & Tag_No & "'"
+                            strSQL &= "             ,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No"
+                            strSQL &= "             ," & Val(dtRowLocation("Total_Qty").ToString) & "," & Val(dtRowLocation("Weight").ToString) & "," & Val(dtRowLocation("Volume").ToString) & "," & Val(dtRowLocation("Total_Qty").ToString) & "," & Val(dtRowLocation("Weight").ToString) & "," & Val(dtRowLocation("Volume").ToString) & ",1"
+                            strSQL &= "             ,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch "
+                            strSQL &= "     FROM tb_Tag "
 
-                            SQLOpenQuery &= "     WHERE  Tag_No='" & Connection_Tag_No & "' AND sku_Index ='" & LBRow("Sku_Index").ToString & "' "
-                            SQLOpenQuery &= "             AND  OrderItem_Index ='" & LBRow("OrderItem_Index").ToString & "')"
-                            SetSQLString = SQLOpenQuery
+                            strSQL &= "     WHERE  Tag_No='" & Connection_Tag_No & "' AND sku_Index ='" & LBRow("Sku_Index").ToString & "' "
+                            strSQL &= "             AND  OrderItem_Index ='" & LBRow("OrderItem_Index").ToString & "')"
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
-                            SQLOpenQuery = " INSERT INTO tb_LocationBalance    "
-                            SQLOpenQuery &= " (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Location_Index_Begin,Qty_Bal_Begin,Weight_Bal_Begin,Volume_Bal_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Qty_Recieve_Package,Qty_Item_Bal,OrderItem_Price_Bal,Item_Package_Index) VALUES "
-                            SQLOpenQuery &= " (@LocationBalance_Index,@Location_Index,@Tag_No,@Sku_Index,@Order_Index,@OrderItem_Index,@Lot_No,@PLot,@ItemStatus_Index,@Serial_No,@PalletType_Index,@Pallet_Qty,@Ratio,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Location_Index_Begin,@Qty_Bal_Begin,@Weight_Bal_Begin,@Volume_Bal_Begin,@Mfg_Date,@Exp_Date,@IsMfg_Date,@IsExp_Date,@Package_Index,@add_by,@add_branch,@MixPallet,@Qty_Recieve_Package,@Qty_Item_Bal,@OrderItem_Price_Bal,@Item_Package_Index) "
+                            strSQL = " INSERT INTO tb_LocationBalance    "
+                            strSQL &= " (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Location_Index_Begin,Qty_Bal_Begin,Weight_Bal_Begin,Volume_Bal_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Qty_Recieve_Package,Qty_Item_Bal,OrderItem_Price_Bal,Item_Package_Index) VALUES "
+                            strSQL &= " (@LocationBalance_Index,@Location_Index,@Tag_No,@Sku_Index,@Order_Index,@OrderItem_Index,@Lot_No,@PLot,@ItemStatus_Index,@Serial_No,@PalletType_Index,@Pallet_Qty,@Ratio,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Location_Index_Begin,@Qty_Bal_Begin,@Weight_Bal_Begin,@Volume_Bal_Begin,@Mfg_Date,@Exp_Date,@IsMfg_Date,@IsExp_Date,@Package_Index,@add_by,@add_branch,@MixPallet,@Qty_Recieve_Package,@Qty_Item_Bal,@OrderItem_Price_Bal,@Item_Package_Index) "
 
                             With SQLServerCommand
                                 .Parameters.Clear()
@@ -527,55 +527,55 @@ Public Class BorrowReturnTransaction
 
                             End With
 
-                            SetSQLString = SQLOpenQuery
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
                             '------ Update Space from  ( Location Iventory ) ----
-                            SQLOpenQuery = " UPDATE ms_Location  SET  "
-                            SQLOpenQuery &= " Space_Used =1"
-                            SQLOpenQuery &= ",Current_Qty=Current_Qty+" & Qty
-                            SQLOpenQuery &= ",Current_Weight=Current_Weight+" & ItemWeight
-                            SQLOpenQuery &= ",Current_Volume=Current_Volume+" & ItemVolume & "  "
-                            SQLOpenQuery &= " WHERE  Location_Index ='" & Connection_To_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = " UPDATE ms_Location  SET  "
+                            strSQL &= " Space_Used =1"
+                            strSQL &= ",Current_Qty=Current_Qty+" & Qty
+                            strSQL &= ",Current_Weight=Current_Weight+" & ItemWeight
+                            strSQL &= ",Current_Volume=Current_Volume+" & ItemVolume & "  "
+                            strSQL &= " WHERE  Location_Index ='" & Connection_To_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
-                            SQLOpenQuery = " UPDATE ms_Location  SET  "
-                            SQLOpenQuery &= " Current_Qty=Current_Qty-" & Qty
-                            SQLOpenQuery &= ",Current_Weight=Current_Weight-" & ItemWeight
-                            SQLOpenQuery &= ",Current_Volume=Current_Volume-" & ItemVolume & "  "
-                            SQLOpenQuery &= " WHERE  Location_Index ='" & Connection_From_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = " UPDATE ms_Location  SET  "
+                            strSQL &= " Current_Qty=Current_Qty-" & Qty
+                            strSQL &= ",Current_Weight=Current_Weight-" & ItemWeight
+                            strSQL &= ",Current_Volume=Current_Volume-" & ItemVolume & "  "
+                            strSQL &= " WHERE  Location_Index ='" & Connection_From_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
 
-                            SQLOpenQuery = "UPDATE ms_Location "
-                            SQLOpenQuery &= " SET Space_Used =0 "
-                            SQLOpenQuery &= " WHERE  Current_Qty <=0 AND Location_Index ='" & Connection_From_Location_Index & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE ms_Location "
+                            strSQL &= " SET Space_Used =0 "
+                            strSQL &= " WHERE  Current_Qty <=0 AND Location_Index ='" & Connection_From_Location_Index & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                             '---------- Update Borrow Return's Status ---------------
-                            SQLOpenQuery = "UPDATE tb_BorrowReturn "
-                            SQLOpenQuery &= " SET Status = 2 "
-                            SQLOpenQuery &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE tb_BorrowReturn "
+                            strSQL &= " SET Status = 2 "
+                            strSQL &= " WHERE  BorrowReturn_Index ='" & Replace(pstrBorrowReturn_Index, "'", "''") & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
                             '---------- Update Borrow Return Location's Status ---------------
-                            SQLOpenQuery = "UPDATE tb_BorrowReturnLocation SET "
-                            SQLOpenQuery &= " Status = 2 "
-                            SQLOpenQuery &= " ,To_LocationBalance_Index = '" & Connection_LocationBalance_Index & "'"
-                            SQLOpenQuery &= " ,Tag_No = '" & Tag_No & "'"
-                            SQLOpenQuery &= " WHERE  BorrowReturnLocation_Index ='" & dtRowLocation("BorrowReturnLocation_Index").ToString & "' "
-                            SetSQLString = SQLOpenQuery
+                            strSQL = "UPDATE tb_BorrowReturnLocation SET "
+                            strSQL &= " Status = 2 "
+                            strSQL &= " ,To_LocationBalance_Index = '" & Connection_LocationBalance_Index & "'"
+                            strSQL &= " ,Tag_No = '" & Tag_No & "'"
+                            strSQL &= " WHERE  BorrowReturnLocation_Index ='" & dtRowLocation("BorrowReturnLocation_Index").ToString & "' "
+                            SetSQLString = strSQL
                             SetCommandType() = enuCommandType.Text
                             SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                             EXEC_Command()
@@ -620,9 +620,9 @@ Public Class BorrowReturnTransaction
                     objCalculateBalance = Nothing
 
                     '-----------------CUT OUT FROM SOURCE LOCATION----------------
-                    SQLOpenQuery = " INSERT INTO tb_Transaction    "
-                    SQLOpenQuery &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_Out,OrderItem_Price_Out,Item_Package_Index) VALUES "
-                    SQLOpenQuery &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_Out,@OrderItem_Price_Out,@Item_Package_Index)"
+                    strSQL = " INSERT INTO tb_Transaction    "
+                    strSQL &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_Out,OrderItem_Price_Out,Item_Package_Index) VALUES "
+                    strSQL &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_Out,@OrderItem_Price_Out,@Item_Package_Index)"
 
                     With SQLServerCommand
                         .Parameters.Clear()
@@ -687,7 +687,7 @@ Public Class BorrowReturnTransaction
                         .Parameters.Add("@Qty_ItemStatus_Location_Bal", SqlDbType.Float, 8).Value = chk_ItemStatus_Location_Bal
                     End With
 
-                    SetSQLString = SQLOpenQuery
+                    SetSQLString = strSQL
                     SetCommandType() = enuCommandType.Text
                     SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
 
@@ -715,9 +715,9 @@ Public Class BorrowReturnTransaction
 
 
                     '-----------------CHECK IN TO DESTINATION LOCATION-----------
-                    SQLOpenQuery = " INSERT INTO tb_Transaction    "
-                    SQLOpenQuery &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
-                    SQLOpenQuery &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
+                    strSQL = " INSERT INTO tb_Transaction    "
+                    strSQL &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
+                    strSQL &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
 
 
                     With SQLServerCommand
@@ -784,7 +784,7 @@ Public Class BorrowReturnTransaction
 
                     End With
 
-                    SetSQLString = SQLOpenQuery
+                    SetSQLString = strSQL
                     SetCommandType() = enuCommandType.Text
                     SetEXEC_TYPE() = DBType_SQLServer.EXEC.NonQuery
                     EXEC_Command()

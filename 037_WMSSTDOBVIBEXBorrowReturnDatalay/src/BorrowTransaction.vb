@@ -141,7 +141,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
         Dim objCalBal As WMS_STD_Master_Datalayer.CalculateBalance
         Dim objSku As WMS_STD_Master_Datalayer.ms_SKU
         Dim objAutoNumber As WMS_STD_Formula.Sy_AutoNumber
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Dim dr As DataRow
         Dim cmd As SqlCommand
         Dim strBorrowLocation_Index As String
@@ -151,15 +151,15 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
         trans = Connection.BeginTransaction
         SQLServerCommand.Transaction = trans
         Try
-            strMessage = "  SELECT    *"
-            strMessage &= "  FROM    VIEW_Borrow_Confirm"
-            strMessage &= "   WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
+            StrSql = "  SELECT    *"
+            StrSql &= "  FROM    VIEW_Borrow_Confirm"
+            StrSql &= "   WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
 
             cmd = SQLServerCommand
             With cmd
                 .Connection = Connection
                 .Transaction = trans
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .CommandTimeout = 0
             End With
 
@@ -201,16 +201,16 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                     '----------cal(qty)-----------
 
-                    strMessage = "   SELECT  * "
-                    strMessage &= "   FROM  tb_LocationBalance   "
-                    strMessage &= "  WHERE  LocationBalance_Index ='" & From_LocationBalance_Index & "'"
+                    StrSql = "   SELECT  * "
+                    StrSql &= "   FROM  tb_LocationBalance   "
+                    StrSql &= "  WHERE  LocationBalance_Index ='" & From_LocationBalance_Index & "'"
 
                     cmd = SQLServerCommand
 
                     With cmd
                         .Connection = Connection
                         .Transaction = trans
-                        .CommandText = strMessage
+                        .CommandText = StrSql
                         .CommandTimeout = 0
                     End With
 
@@ -227,22 +227,22 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                             New_LocationBalance_Index = From_LocationBalance_Index
                             strTag_No = Tag_No
 
-                            strMessage = "  UPDATE tb_LocationBalance    "
-                            strMessage &= " SET "
-                            strMessage &= " Location_Index =@ToLocation_Index"
-                            strMessage &= " ,ItemStatus_Index =@New_ItemStatus_Index"
-                            strMessage &= " ,Qty_Recieve_Package=@Qty"
-                            strMessage &= " ,Qty_Bal=@Total_Qty"
-                            strMessage &= " ,Weight_Bal=@Weight"
-                            strMessage &= " ,Volume_Bal=@Volume "
-                            strMessage &= " ,Qty_Item_Bal =@ItemQty"
-                            strMessage &= " ,OrderItem_Price_Bal=@Price"
-                            strMessage &= " ,ReserveQty = ReserveQty-@Total_Qty"
-                            strMessage &= " ,ReserveWeight = ReserveWeight-@Weight"
-                            strMessage &= " ,ReserveVolume = ReserveVolume-@Volume"
-                            strMessage &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
-                            strMessage &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
-                            strMessage &= " WHERE  LocationBalance_Index=@LocationBalance_Index"
+                            StrSql = "  UPDATE tb_LocationBalance    "
+                            StrSql &= " SET "
+                            StrSql &= " Location_Index =@ToLocation_Index"
+                            StrSql &= " ,ItemStatus_Index =@New_ItemStatus_Index"
+                            StrSql &= " ,Qty_Recieve_Package=@Qty"
+                            StrSql &= " ,Qty_Bal=@Total_Qty"
+                            StrSql &= " ,Weight_Bal=@Weight"
+                            StrSql &= " ,Volume_Bal=@Volume "
+                            StrSql &= " ,Qty_Item_Bal =@ItemQty"
+                            StrSql &= " ,OrderItem_Price_Bal=@Price"
+                            StrSql &= " ,ReserveQty = ReserveQty-@Total_Qty"
+                            StrSql &= " ,ReserveWeight = ReserveWeight-@Weight"
+                            StrSql &= " ,ReserveVolume = ReserveVolume-@Volume"
+                            StrSql &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
+                            StrSql &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
+                            StrSql &= " WHERE  LocationBalance_Index=@LocationBalance_Index"
 
                             cmd = SQLServerCommand
                             cmd.Parameters.Clear()
@@ -262,80 +262,80 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                             cmd = Nothing
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
                             '''''Location To
-                            strMessage = " UPDATE ms_Location  SET  "
-                            strMessage &= " Space_Used =1,Current_Qty=Current_Qty+" & Total_Qty_Default & ",Current_Weight=Current_Weight+" & Weight & ",Current_Volume=Current_Volume+" & Volume & "  "
-                            strMessage &= " WHERE  Location_Index ='" & To_Location_Index & "' "
+                            StrSql = " UPDATE ms_Location  SET  "
+                            StrSql &= " Space_Used =1,Current_Qty=Current_Qty+" & Total_Qty_Default & ",Current_Weight=Current_Weight+" & Weight & ",Current_Volume=Current_Volume+" & Volume & "  "
+                            StrSql &= " WHERE  Location_Index ='" & To_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
 
                             '''Location From
-                            strMessage = " UPDATE ms_Location  SET  "
-                            strMessage &= " Current_Qty=Current_Qty-" & Total_Qty_Default & ",Current_Weight=Current_Weight-" & Weight & ",Current_Volume=Current_Volume-" & Volume & "  "
-                            strMessage &= " WHERE  Location_Index ='" & From_Location_Index & "' "
+                            StrSql = " UPDATE ms_Location  SET  "
+                            StrSql &= " Current_Qty=Current_Qty-" & Total_Qty_Default & ",Current_Weight=Current_Weight-" & Weight & ",Current_Volume=Current_Volume-" & Volume & "  "
+                            StrSql &= " WHERE  Location_Index ='" & From_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
                             ''''cal space used off From Location
-                            strMessage = "UPDATE ms_Location "
-                            strMessage &= " SET Space_Used =0 "
-                            strMessage &= " WHERE  Current_Qty <=0 AND Location_Index ='" & From_Location_Index & "' "
+                            StrSql = "UPDATE ms_Location "
+                            StrSql &= " SET Space_Used =0 "
+                            StrSql &= " WHERE  Current_Qty <=0 AND Location_Index ='" & From_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
-                            strMessage = "UPDATE tb_Borrow "
-                            strMessage &= " SET Status = 2 "
-                            strMessage &= " WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
+                            StrSql = "UPDATE tb_Borrow "
+                            StrSql &= " SET Status = 2 "
+                            StrSql &= " WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
 
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
 
-                            strMessage = "UPDATE tb_BorrowLocation SET "
-                            strMessage &= " Status = 2 "
-                            strMessage &= " ,To_LocationBalance_Index = '" & New_LocationBalance_Index & "'"
-                            strMessage &= " WHERE  BorrowLocation_Index ='" & dr.Item("BorrowLocation_Index").ToString & "' "
+                            StrSql = "UPDATE tb_BorrowLocation SET "
+                            StrSql &= " Status = 2 "
+                            StrSql &= " ,To_LocationBalance_Index = '" & New_LocationBalance_Index & "'"
+                            StrSql &= " WHERE  BorrowLocation_Index ='" & dr.Item("BorrowLocation_Index").ToString & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
                         Else
                             '' Different Qty---------------------
-                            strMessage = "  UPDATE tb_LocationBalance    "
-                            strMessage &= " SET "
-                            strMessage &= " Location_Index =@FromLocation_Index"
-                            strMessage &= " ,ItemStatus_Index =@Old_ItemStatus_Index"
-                            strMessage &= " ,Qty_Recieve_Package=Qty_Recieve_Package-@Qty"
-                            strMessage &= " ,Qty_Bal=Qty_Bal-@Total_Qty"
-                            strMessage &= " ,Weight_Bal=Weight_Bal-@Weight"
-                            strMessage &= " ,Volume_Bal=Volume_Bal-@Volume "
-                            strMessage &= " ,Qty_Item_Bal = Qty_Item_Bal-@ItemQty"
-                            strMessage &= " ,OrderItem_Price_Bal=OrderItem_Price_Bal-@Price"
-                            strMessage &= " ,ReserveQty = ReserveQty-@Total_Qty"
-                            strMessage &= " ,ReserveWeight = ReserveWeight-@Weight"
-                            strMessage &= " ,ReserveVolume = ReserveVolume-@Volume"
-                            strMessage &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
-                            strMessage &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
-                            strMessage &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
+                            StrSql = "  UPDATE tb_LocationBalance    "
+                            StrSql &= " SET "
+                            StrSql &= " Location_Index =@FromLocation_Index"
+                            StrSql &= " ,ItemStatus_Index =@Old_ItemStatus_Index"
+                            StrSql &= " ,Qty_Recieve_Package=Qty_Recieve_Package-@Qty"
+                            StrSql &= " ,Qty_Bal=Qty_Bal-@Total_Qty"
+                            StrSql &= " ,Weight_Bal=Weight_Bal-@Weight"
+                            StrSql &= " ,Volume_Bal=Volume_Bal-@Volume "
+                            StrSql &= " ,Qty_Item_Bal = Qty_Item_Bal-@ItemQty"
+                            StrSql &= " ,OrderItem_Price_Bal=OrderItem_Price_Bal-@Price"
+                            StrSql &= " ,ReserveQty = ReserveQty-@Total_Qty"
+                            StrSql &= " ,ReserveWeight = ReserveWeight-@Weight"
+                            StrSql &= " ,ReserveVolume = ReserveVolume-@Volume"
+                            StrSql &= " ,ReserveQty_Item = ReserveQty_Item-@ItemQty"
+                            StrSql &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price-@Price"
+                            StrSql &= "  WHERE  LocationBalance_Index=@LocationBalance_Index"
 
                             cmd = SQLServerCommand
                             cmd.Parameters.Clear()
@@ -355,7 +355,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                             cmd = Nothing
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
@@ -368,24 +368,24 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                             strTagIndex = objAutoNumber.getSys_Value("Tag_Index")
 
                             '''''''Create New Tag---------------
-                            strMessage = " INSERT INTO " & vbTab & "tb_Tag(Process_Id,Document_Index,TAG_Index,TAG_No,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No,Qty,Weight,Volume,Qty_per_TAG,Weight_per_TAG,Volume_per_TAG,TAG_Status,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch )"
-                            strMessage &= "             (SELECT top 1 13, '" & Replace(_NewBorrow_Index, "'", "''") & "', '" & strTagIndex & "','" & strTag_No & "'"
-                            strMessage &= "             ,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No"
-                            strMessage &= "             ," & Val(dr.Item("Total_Qty").ToString) & "," & Val(dr.Item("Weight").ToString) & "," & Val(dr.Item("Volume").ToString) & "," & Val(dr.Item("Total_Qty").ToString) & "," & Val(dr.Item("Weight").ToString) & "," & Val(dr.Item("Volume").ToString) & ",1"
-                            strMessage &= "             ,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch "
-                            strMessage &= "     FROM tb_Tag "
-                            strMessage &= "     WHERE  Tag_No='" & Tag_No & "' AND sku_Index ='" & DS.Tables("LB").Rows(0).Item("Sku_Index").ToString & "' "
-                            strMessage &= "             AND  OrderItem_Index ='" & DS.Tables("LB").Rows(0).Item("OrderItem_Index").ToString & "')"
+                            StrSql = " INSERT INTO " & vbTab & "tb_Tag(Process_Id,Document_Index,TAG_Index,TAG_No,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No,Qty,Weight,Volume,Qty_per_TAG,Weight_per_TAG,Volume_per_TAG,TAG_Status,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch )"
+                            StrSql &= "             (SELECT top 1 13, '" & Replace(_NewBorrow_Index, "'", "''") & "', '" & strTagIndex & "','" & strTag_No & "'"
+                            StrSql &= "             ,LinkOrderFlag,Order_No,Order_Index,Order_Date,Order_Time,OrderItem_Index,OrderItemLocation_Index,Customer_Index,Supplier_Index,Sku_Index,PLot,ItemStatus_Index,Package_Index,Unit_Weight,Size_Index,Pallet_No"
+                            StrSql &= "             ," & Val(dr.Item("Total_Qty").ToString) & "," & Val(dr.Item("Weight").ToString) & "," & Val(dr.Item("Volume").ToString) & "," & Val(dr.Item("Total_Qty").ToString) & "," & Val(dr.Item("Weight").ToString) & "," & Val(dr.Item("Volume").ToString) & ",1"
+                            StrSql &= "             ,Ref_No1,Ref_No2,Ref_No3,Ref_No4,Ref_No5,add_by,add_date,add_branch "
+                            StrSql &= "     FROM tb_Tag "
+                            StrSql &= "     WHERE  Tag_No='" & Tag_No & "' AND sku_Index ='" & DS.Tables("LB").Rows(0).Item("Sku_Index").ToString & "' "
+                            StrSql &= "             AND  OrderItem_Index ='" & DS.Tables("LB").Rows(0).Item("OrderItem_Index").ToString & "')"
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
                             '''end Create New Tag-----------------
 
-                            strMessage = " INSERT INTO tb_LocationBalance    "
-                            strMessage &= " (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Qty_Item_Begin,OrderItem_Price_Begin,Qty_Item_Bal,OrderItem_Price_Bal,Location_Index_Begin,Qty_Bal_Begin,Weight_Bal_Begin,Volume_Bal_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Qty_Recieve_Package,Item_Package_Index) VALUES "
-                            strMessage &= " (@LocationBalance_Index,@Location_Index,@Tag_No,@Sku_Index,@Order_Index,@OrderItem_Index,@Lot_No,@PLot,@ItemStatus_Index,@Serial_No,@PalletType_Index,@Pallet_Qty,@Ratio,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Qty_Item_Begin,@OrderItem_Price_Begin,@Qty_Item_Bal,@OrderItem_Price_Bal,@Location_Index_Begin,@Qty_Bal_Begin,@Weight_Bal_Begin,@Volume_Bal_Begin,@Mfg_Date,@Exp_Date,@IsMfg_Date,@IsExp_Date,@Package_Index,@add_by,@add_branch,@MixPallet,@Qty_Recieve_Package,@Item_Package_Index) "
+                            StrSql = " INSERT INTO tb_LocationBalance    "
+                            StrSql &= " (LocationBalance_Index,Location_Index,Tag_No,Sku_Index,Order_Index,OrderItem_Index,Lot_No,PLot,ItemStatus_Index,Serial_No,PalletType_Index,Pallet_Qty,Ratio,Qty_Bal,Weight_Bal,Volume_Bal,Qty_Item_Begin,OrderItem_Price_Begin,Qty_Item_Bal,OrderItem_Price_Bal,Location_Index_Begin,Qty_Bal_Begin,Weight_Bal_Begin,Volume_Bal_Begin,Mfg_Date,Exp_Date,IsMfg_Date,IsExp_Date,Package_Index,add_by,add_branch,MixPallet,Qty_Recieve_Package,Item_Package_Index) VALUES "
+                            StrSql &= " (@LocationBalance_Index,@Location_Index,@Tag_No,@Sku_Index,@Order_Index,@OrderItem_Index,@Lot_No,@PLot,@ItemStatus_Index,@Serial_No,@PalletType_Index,@Pallet_Qty,@Ratio,@Qty_Bal,@Weight_Bal,@Volume_Bal,@Qty_Item_Begin,@OrderItem_Price_Begin,@Qty_Item_Bal,@OrderItem_Price_Bal,@Location_Index_Begin,@Qty_Bal_Begin,@Weight_Bal_Begin,@Volume_Bal_Begin,@Mfg_Date,@Exp_Date,@IsMfg_Date,@IsExp_Date,@Package_Index,@add_by,@add_branch,@MixPallet,@Qty_Recieve_Package,@Item_Package_Index) "
 
                             cmd = SQLServerCommand
                             cmd.Parameters.Clear()
@@ -428,7 +428,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                             cmd.Parameters.Add("@Qty_Recieve_Package", SqlDbType.Float, 8).Value = dr.Item("Total_Qty")
                             cmd = Nothing
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
@@ -436,54 +436,54 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                             'Insert Transaction Process---To-----
                             '''''Location To
-                            strMessage = " UPDATE ms_Location  SET  "
-                            strMessage &= " Space_Used =1,Current_Qty=Current_Qty+" & Total_Qty_Default & ",Current_Weight=Current_Weight+" & Weight & ",Current_Volume=Current_Volume+" & Volume & "  "
-                            strMessage &= " WHERE  Location_Index ='" & To_Location_Index & "' "
+                            StrSql = " UPDATE ms_Location  SET  "
+                            StrSql &= " Space_Used =1,Current_Qty=Current_Qty+" & Total_Qty_Default & ",Current_Weight=Current_Weight+" & Weight & ",Current_Volume=Current_Volume+" & Volume & "  "
+                            StrSql &= " WHERE  Location_Index ='" & To_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
 
                             '''Location From
-                            strMessage = " UPDATE ms_Location  SET  "
-                            strMessage &= " Current_Qty=Current_Qty-" & Total_Qty_Default & ",Current_Weight=Current_Weight-" & Weight & ",Current_Volume=Current_Volume-" & Volume & "  "
-                            strMessage &= " WHERE  Location_Index ='" & From_Location_Index & "' "
+                            StrSql = " UPDATE ms_Location  SET  "
+                            StrSql &= " Current_Qty=Current_Qty-" & Total_Qty_Default & ",Current_Weight=Current_Weight-" & Weight & ",Current_Volume=Current_Volume-" & Volume & "  "
+                            StrSql &= " WHERE  Location_Index ='" & From_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
                             ''''cal space used off From Location
-                            strMessage = "UPDATE ms_Location "
-                            strMessage &= " SET Space_Used =0 "
-                            strMessage &= " WHERE  Current_Qty <=0 AND Location_Index ='" & From_Location_Index & "' "
+                            StrSql = "UPDATE ms_Location "
+                            StrSql &= " SET Space_Used =0 "
+                            StrSql &= " WHERE  Current_Qty <=0 AND Location_Index ='" & From_Location_Index & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
-                            strMessage = "UPDATE tb_Borrow "
-                            strMessage &= " SET Status = 2 "
-                            strMessage &= " WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
+                            StrSql = "UPDATE tb_Borrow "
+                            StrSql &= " SET Status = 2 "
+                            StrSql &= " WHERE  Borrow_Index ='" & Replace(_NewBorrow_Index, "'", "''") & "' "
 
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
 
 
-                            strMessage = "UPDATE tb_BorrowLocation SET "
-                            strMessage &= " Status = 2 "
-                            strMessage &= " ,To_LocationBalance_Index = '" & New_LocationBalance_Index & "'"
-                            strMessage &= " ,Tag_No = '" & strTag_No & "'"
-                            strMessage &= " WHERE  BorrowLocation_Index ='" & dr.Item("BorrowLocation_Index").ToString & "' "
+                            StrSql = "UPDATE tb_BorrowLocation SET "
+                            StrSql &= " Status = 2 "
+                            StrSql &= " ,To_LocationBalance_Index = '" & New_LocationBalance_Index & "'"
+                            StrSql &= " ,Tag_No = '" & strTag_No & "'"
+                            StrSql &= " WHERE  BorrowLocation_Index ='" & dr.Item("BorrowLocation_Index").ToString & "' "
 
-                            Me.SetSQLString = strMessage
+                            Me.SetSQLString = StrSql
                             Me.SetCommandType = enuCommandType.StoredProcedure
                             Me.SetEXEC_TYPE = EXEC.Non_Query
                             Me.EXEC_Command()
@@ -544,9 +544,9 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                     '----------------end cal Location Weight------------
 
-                    strMessage = " INSERT INTO tb_Transaction    "
-                    strMessage &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Qty_Item_Out,OrderItem_Price_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Item_Package_Index) VALUES "
-                    strMessage &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Qty_Item_Out,@OrderItem_Price_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Item_Package_Index)"
+                    StrSql = " INSERT INTO tb_Transaction    "
+                    StrSql &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Qty_Item_Out,OrderItem_Price_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Item_Package_Index) VALUES "
+                    StrSql &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Qty_Item_Out,@OrderItem_Price_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Item_Package_Index)"
 
                     cmd = SQLServerCommand
                     cmd.Parameters.Clear()
@@ -604,7 +604,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                     cmd = Nothing
 
 
-                    Me.SetSQLString = strMessage
+                    Me.SetSQLString = StrSql
                     Me.SetCommandType = enuCommandType.StoredProcedure
                     Me.SetEXEC_TYPE = EXEC.Non_Query
                     Me.EXEC_Command()
@@ -629,9 +629,9 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                     objCalBal = Nothing
 
-                    strMessage = " INSERT INTO tb_Transaction    "
-                    strMessage &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
-                    strMessage &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
+                    StrSql = " INSERT INTO tb_Transaction    "
+                    StrSql &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
+                    StrSql &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
 
                     cmd = SQLServerCommand
                     cmd.Parameters.Clear()
@@ -688,7 +688,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                     cmd = Nothing
 
 
-                    Me.SetSQLString = strMessage
+                    Me.SetSQLString = StrSql
                     Me.SetCommandType = enuCommandType.StoredProcedure
                     Me.SetEXEC_TYPE = EXEC.Non_Query
                     Me.EXEC_Command()
@@ -723,27 +723,27 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                             ByVal objLocation As tb_BorrowLocation()) As String
 
         Dim trans As SqlTransaction
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Me.connectDB()
         trans = Connection.BeginTransaction
         SQLServerCommand.Transaction = trans
         Try
-            strMessage = " INSERT INTO tb_Borrow (Borrow_Index,Borrow_No,Borrow_Date,Customer_Index,  "
-            strMessage &= " Times,Ref_No1,Ref_No2,Comment ,Status,"
-            strMessage &= " Str1,Str2,Str3,Str4,Str5, "
-            strMessage &= " Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_branch,DocumentType_Index"
+            StrSql = " INSERT INTO tb_Borrow (Borrow_Index,Borrow_No,Borrow_Date,Customer_Index,  "
+            StrSql &= " Times,Ref_No1,Ref_No2,Comment ,Status,"
+            StrSql &= " Str1,Str2,Str3,Str4,Str5, "
+            StrSql &= " Flo1,Flo2,Flo3,Flo4,Flo5,add_by,add_branch,DocumentType_Index"
 
-            strMessage &= " ,Email, Borrow_Name, Tel,Department_index,Department_Name,ExpectedReturn_Date"
+            StrSql &= " ,Email, Borrow_Name, Tel,Department_index,Department_Name,ExpectedReturn_Date"
 
-            strMessage &= " ) "
-            strMessage &= " Values "
-            strMessage &= "  (@Borrow_Index,@Borrow_No,@Borrow_Date,@Customer_Index,"
-            strMessage &= " @Times,@Ref_No1,@Ref_No2,@Comment ,@Status,"
-            strMessage &= " @Str1,@Str2,@Str3,@Str4,@Str5, "
-            strMessage &= " @Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,@add_branch,@DocumentType_Index"
-            strMessage &= " ,@Email, @Borrow_Name, @Tel,@Department_index,@Department_Name,@ExpectedReturn_Date"
+            StrSql &= " ) "
+            StrSql &= " Values "
+            StrSql &= "  (@Borrow_Index,@Borrow_No,@Borrow_Date,@Customer_Index,"
+            StrSql &= " @Times,@Ref_No1,@Ref_No2,@Comment ,@Status,"
+            StrSql &= " @Str1,@Str2,@Str3,@Str4,@Str5, "
+            StrSql &= " @Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@add_by,@add_branch,@DocumentType_Index"
+            StrSql &= " ,@Email, @Borrow_Name, @Tel,@Department_index,@Department_Name,@ExpectedReturn_Date"
 
-            strMessage &= " )"
+            StrSql &= " )"
 
             If Trim(objHeader.Borrow_No) = "" Then
                 Dim _strReceiptNo As String = ""
@@ -793,14 +793,14 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             cmd.Parameters.Add("@ExpectedReturn_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.ExpectedReturn_Date.ToString("yyyy/MM/dd")
             cmd = Nothing
 
-            Me.SetSQLString = strMessage
+            Me.SetSQLString = StrSql
             Me.SetCommandType = enuCommandType.StoredProcedure
             Me.SetEXEC_TYPE = EXEC.Non_Query
             Me.EXEC_Command()
 
             For Each objItem As tb_BorrowLocation In objLocation
-                strMessage = " insert into tb_BorrowLocation(BorrowLocation_Index,Borrow_Index,Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Tag_No,Total_Qty,Weight,Volume,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,From_LocationBalance_Index,To_LocationBalance_Index,MfgDate,ExpDate,PallNo,Asset_No,Item_Qty,Price,Package_Index,Item_Package_Index) "
-                strMessage &= " values (@BorrowLocation_Index,@Borrow_Index,@Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Tag_No,@Total_Qty,@Weight,@Volume,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@From_LocationBalance_Index,@To_LocationBalance_Index,@MfgDate,@ExpDate,@PallNo,@Asset_No,@Item_Qty,@Price,@Package_Index,@Item_Package_Index)"
+                StrSql = " insert into tb_BorrowLocation(BorrowLocation_Index,Borrow_Index,Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Tag_No,Total_Qty,Weight,Volume,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,From_LocationBalance_Index,To_LocationBalance_Index,MfgDate,ExpDate,PallNo,Asset_No,Item_Qty,Price,Package_Index,Item_Package_Index) "
+                StrSql &= " values (@BorrowLocation_Index,@Borrow_Index,@Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Tag_No,@Total_Qty,@Weight,@Volume,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@From_LocationBalance_Index,@To_LocationBalance_Index,@MfgDate,@ExpDate,@PallNo,@Asset_No,@Item_Qty,@Price,@Package_Index,@Item_Package_Index)"
 
                 cmd = SQLServerCommand
                 cmd.Parameters.Clear()
@@ -856,7 +856,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                 cmd.Parameters.Add("@Asset_No", SqlDbType.VarChar, 100).Value = objItem.Asset_No
                 cmd = Nothing
 
-                Me.SetSQLString = strMessage
+                Me.SetSQLString = StrSql
                 Me.SetCommandType = enuCommandType.StoredProcedure
                 Me.SetEXEC_TYPE = EXEC.Non_Query
                 Me.EXEC_Command()
@@ -883,7 +883,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                              ByVal objLocation As tb_BorrowLocation()) As String
 
         Dim trans As SqlTransaction
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Dim dtData As New DataTable
         Me.connectDB()
         trans = Connection.BeginTransaction
@@ -892,13 +892,13 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
             Dim cmd As SqlCommand
             '''' Get Old Data 
-            strMessage = " select * from tb_BorrowLocation "
-            strMessage &= " WHERE Borrow_Index ='" & Replace(objHeader.Borrow_Index, "'", "''") & "' "
+            StrSql = " select * from tb_BorrowLocation "
+            StrSql &= " WHERE Borrow_Index ='" & Replace(objHeader.Borrow_Index, "'", "''") & "' "
             cmd = SQLServerCommand
             With cmd
                 .Connection = Connection
                 .Transaction = trans
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .CommandTimeout = 0
             End With
 
@@ -906,15 +906,15 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             DataAdapter.SelectCommand.Transaction = trans
             Me.DataAdapter.Fill(dtData)
 
-            strMessage = "  Update tb_Borrow  SET"
-            strMessage &= " Borrow_No=@Borrow_No,Borrow_Date=@Borrow_Date,Customer_Index=@Customer_Index,  "
-            strMessage &= " Times=@Times,Ref_No1=@Ref_No1,Ref_No2=@Ref_No2,Comment=@Comment ,Status=@Status,"
-            strMessage &= " Str1=@Str1,Str2=@Str2,Str3=@Str3,Str4=@Str4,Str5=@Str5, "
-            strMessage &= " Flo1=@Flo1,Flo2=@Flo2,Flo3=@Flo3,Flo4=@Flo4,Flo5=@Flo5,update_by=@update_by,update_branch=@update_branch,update_date=GetDate()"
+            StrSql = "  Update tb_Borrow  SET"
+            StrSql &= " Borrow_No=@Borrow_No,Borrow_Date=@Borrow_Date,Customer_Index=@Customer_Index,  "
+            StrSql &= " Times=@Times,Ref_No1=@Ref_No1,Ref_No2=@Ref_No2,Comment=@Comment ,Status=@Status,"
+            StrSql &= " Str1=@Str1,Str2=@Str2,Str3=@Str3,Str4=@Str4,Str5=@Str5, "
+            StrSql &= " Flo1=@Flo1,Flo2=@Flo2,Flo3=@Flo3,Flo4=@Flo4,Flo5=@Flo5,update_by=@update_by,update_branch=@update_branch,update_date=GetDate()"
 
-            strMessage &= ",Email=@Email,Borrow_Name=@Borrow_Name,Tel=@Tel,Department_Index=@Department_Index,Department_name=@Department_name,ExpectedReturn_Date=@ExpectedReturn_Date"
+            StrSql &= ",Email=@Email,Borrow_Name=@Borrow_Name,Tel=@Tel,Department_Index=@Department_Index,Department_name=@Department_name,ExpectedReturn_Date=@ExpectedReturn_Date"
 
-            strMessage &= " WHERE Borrow_Index=@Borrow_Index "
+            StrSql &= " WHERE Borrow_Index=@Borrow_Index "
 
             cmd = SQLServerCommand
             cmd.Parameters.Clear()
@@ -948,23 +948,23 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             cmd.Parameters.Add("@ExpectedReturn_Date", SqlDbType.SmallDateTime, 4).Value = objHeader.ExpectedReturn_Date
             cmd = Nothing
 
-            Me.SetSQLString = strMessage
+            Me.SetSQLString = StrSql
             Me.SetCommandType = enuCommandType.StoredProcedure
             Me.SetEXEC_TYPE = EXEC.Non_Query
             Me.EXEC_Command()
 
             ''Delete Item -- Insert Again
-            strMessage = "DELETE FROM tb_BorrowLocation "
-            strMessage &= " WHERE Borrow_Index ='" & Replace(objHeader.Borrow_Index, "'", "''") & "' "
+            StrSql = "DELETE FROM tb_BorrowLocation "
+            StrSql &= " WHERE Borrow_Index ='" & Replace(objHeader.Borrow_Index, "'", "''") & "' "
             Me.connectDB()
-            Me.SetSQLString = strMessage
+            Me.SetSQLString = StrSql
             Me.SetCommandType = enuCommandType.StoredProcedure
             Me.SetEXEC_TYPE = EXEC.Non_Query
             Me.EXEC_Command()
 
             For Each objItem As tb_BorrowLocation In objLocation
-                strMessage = " insert into tb_BorrowLocation(BorrowLocation_Index,Borrow_Index,Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Tag_No,Total_Qty,Weight,Volume,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,From_LocationBalance_Index,To_LocationBalance_Index,MfgDate,ExpDate,PallNo,Asset_No,Item_Qty,Price,Package_Index,Item_Package_Index) "
-                strMessage &= " values (@BorrowLocation_Index,@Borrow_Index,@Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Tag_No,@Total_Qty,@Weight,@Volume,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@From_LocationBalance_Index,@To_LocationBalance_Index,@MfgDate,@ExpDate,@PallNo,@Asset_No,@Item_Qty,@Price,@Package_Index,@Item_Package_Index)"
+                StrSql = " insert into tb_BorrowLocation(BorrowLocation_Index,Borrow_Index,Sku_Index,Order_Index,Lot_No,Plot,Old_ItemStatus_Index,New_ItemStatus_Index,Serial_No,Tag_No,Total_Qty,Weight,Volume,From_Location_Index,To_Location_Index,Str1,Str2,Str3,Str4,Str5,Flo1,Flo2,Flo3,Flo4,Flo5,PalletType_Index,Pallet_Qty,Status,add_by,add_date,add_branch,OrderItem_Index,AssetLocationBalance_Index,From_LocationBalance_Index,To_LocationBalance_Index,MfgDate,ExpDate,PallNo,Asset_No,Item_Qty,Price,Package_Index,Item_Package_Index) "
+                StrSql &= " values (@BorrowLocation_Index,@Borrow_Index,@Sku_Index,@Order_Index,@Lot_No,@Plot,@Old_ItemStatus_Index,@New_ItemStatus_Index,@Serial_No,@Tag_No,@Total_Qty,@Weight,@Volume,@From_Location_Index,@To_Location_Index,@Str1,@Str2,@Str3,@Str4,@Str5,@Flo1,@Flo2,@Flo3,@Flo4,@Flo5,@PalletType_Index,@Pallet_Qty,@Status,@add_by,getdate(),@add_branch,@OrderItem_Index,@AssetLocationBalance_Index,@From_LocationBalance_Index,@To_LocationBalance_Index,@MfgDate,@ExpDate,@PallNo,@Asset_No,@Item_Qty,@Price,@Package_Index,@Item_Package_Index)"
 
                 cmd = SQLServerCommand
                 cmd.Parameters.Clear()
@@ -1019,7 +1019,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                 cmd.Parameters.Add("@Asset_No", SqlDbType.VarChar, 100).Value = objItem.Asset_No
                 cmd = Nothing
 
-                Me.SetSQLString = strMessage
+                Me.SetSQLString = StrSql
                 Me.SetCommandType = enuCommandType.StoredProcedure
                 Me.SetEXEC_TYPE = EXEC.Non_Query
                 Me.EXEC_Command()
@@ -1045,7 +1045,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
     Public Sub Delete_BorrowLocation(ByVal BorrowLocation_Index As String)
         Dim trans As SqlTransaction
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Dim dtData As New DataTable
         Me.connectDB()
         trans = Connection.BeginTransaction
@@ -1053,14 +1053,14 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
         Try
             ''''Get Old Data
-            strMessage = " select * from tb_BorrowLocation "
-            strMessage &= " WHERE BorrowLocation_Index ='" & Replace(BorrowLocation_Index, "'", "''") & "' "
+            StrSql = " select * from tb_BorrowLocation "
+            StrSql &= " WHERE BorrowLocation_Index ='" & Replace(BorrowLocation_Index, "'", "''") & "' "
             Dim cmd As SqlCommand
             cmd = SQLServerCommand
             With cmd
                 .Connection = Connection
                 .Transaction = trans
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .CommandTimeout = 0
             End With
 
@@ -1069,11 +1069,11 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             Me.DataAdapter.Fill(dtData)
 
             ''Delete
-            strMessage = "DELETE FROM tb_BorrowLocation  "
-            strMessage &= " WHERE BorrowLocation_Index ='" & Replace(BorrowLocation_Index, "'", "''") & "' "
+            StrSql = "DELETE FROM tb_BorrowLocation  "
+            StrSql &= " WHERE BorrowLocation_Index ='" & Replace(BorrowLocation_Index, "'", "''") & "' "
 
             Me.connectDB()
-            Me.SetSQLString = strMessage
+            Me.SetSQLString = StrSql
             Me.SetCommandType = enuCommandType.StoredProcedure
             Me.SetEXEC_TYPE = EXEC.Non_Query
             Me.EXEC_Command()
@@ -1096,7 +1096,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
     Public Function Cancel_Borrow(ByVal Borrow_Index As String) As Boolean
 
         Dim trans As SqlTransaction
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Dim dtLocation As New DataTable
         Me.connectDB()
         trans = Connection.BeginTransaction
@@ -1104,14 +1104,14 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
         Try
             ''''Get Old Data
-            strMessage = " select * from tb_BorrowLocation "
-            strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "' "
+            StrSql = " select * from tb_BorrowLocation "
+            StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "' "
             Dim cmd As SqlCommand
             cmd = SQLServerCommand
             With cmd
                 .Connection = Connection
                 .Transaction = trans
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .CommandTimeout = 0
             End With
 
@@ -1121,52 +1121,52 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             '''end Get Old Data
 
             ''Update Location --status
-            strMessage = "UPDATE tb_BorrowLocation "
-            strMessage &= " SET status =-1 "
-            strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+            StrSql = "UPDATE tb_BorrowLocation "
+            StrSql &= " SET status =-1 "
+            StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
             With cmd
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .ExecuteNonQuery()
             End With
 
-            strMessage = "UPDATE tb_Borrow "
-            strMessage &= " SET status =-1 "
-            strMessage &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
-            strMessage &= " ,cancel_date = getdate()"
-            strMessage &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
-            strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+            StrSql = "UPDATE tb_Borrow "
+            StrSql &= " SET status =-1 "
+            StrSql &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
+            StrSql &= " ,cancel_date = getdate()"
+            StrSql &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
+            StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
             With cmd
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .ExecuteNonQuery()
             End With
 
             For Each r As DataRow In dtLocation.Rows
-                strMessage = "UPDATE tb_AssetLocationBalance "
-                strMessage &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
-                strMessage &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
-                strMessage &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
-                strMessage &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
-                strMessage &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
-                strMessage &= " ,Str1 ='',Str2 =''"
-                strMessage &= " WHERE AssetLocationBalance_Index ='" & r("AssetLocationBalance_Index").ToString & "'"
+                StrSql = "UPDATE tb_AssetLocationBalance "
+                StrSql &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
+                StrSql &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
+                StrSql &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
+                StrSql &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
+                StrSql &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
+                StrSql &= " ,Str1 ='',Str2 =''"
+                StrSql &= " WHERE AssetLocationBalance_Index ='" & r("AssetLocationBalance_Index").ToString & "'"
 
                 With cmd
-                    .CommandText = strMessage
+                    .CommandText = StrSql
                     .ExecuteNonQuery()
                 End With
 
-                strMessage = "UPDATE tb_LocationBalance "
-                strMessage &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
-                strMessage &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
-                strMessage &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
-                strMessage &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
-                strMessage &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
-                strMessage &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
+                StrSql = "UPDATE tb_LocationBalance "
+                StrSql &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
+                StrSql &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
+                StrSql &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
+                StrSql &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
+                StrSql &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
+                StrSql &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
 
                 With cmd
-                    .CommandText = strMessage
+                    .CommandText = StrSql
                     .ExecuteNonQuery()
                 End With
             Next
@@ -1193,7 +1193,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
     Public Function Cancel_Borrow_Transaction(ByVal Borrow_Index As String) As Boolean
 
         Dim trans As SqlTransaction
-        Dim strMessage As String = ""
+        Dim StrSql As String = ""
         Dim dt As New DataTable
         Dim Qty_sku_bal, Qty_sku_location_Bal, Qty_ItemStatus_bal, Qty_ItemStatus_Location_Bal, Qty_PLot_bal, Qty_PLot_Location_bal As Double
         Dim volume_sku_bal, volume_ItemStatus_bal, volume_PLot_bal As Double
@@ -1209,23 +1209,23 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
         New_ItemStatus_Index = ""
         PLot = ""
         Try
-            strMessage = " select  BR.Status,BR.Borrow_No,BR.Borrow_Date,BR.Customer_Index,BR.DocumentType_Index,BR.Str4,BR.Str5,O.Order_Date "
-            strMessage &= "         ,L1.Location_Alias as From_Location_Alias,L2.Location_Alias as To_Location_Alias,ProductType.ProductType_index,BRL.* "
-            strMessage &= " from" & vbTab & "tb_BorrowLocation BRL inner join "
-            strMessage &= "         tb_Borrow BR ON BR.Borrow_Index = BRL.Borrow_Index left outer join "
-            strMessage &= "         tb_Order O ON O.Order_Index = BRL.Order_Index left outer join "
-            strMessage &= "         ms_Location L1 ON L1.Location_Index = BRL.From_Location_Index  left outer join "
-            strMessage &= "         ms_Location L2 ON L2.Location_Index = BRL.To_Location_Index  left outer join "
-            strMessage &= "         ms_Sku SKU ON SKU.Sku_Index = BRL.Sku_Index left outer join "
-            strMessage &= "         ms_Product Product ON Product.Product_Index = SKU.Product_Index  left outer join "
-            strMessage &= "         ms_ProductType ProductType ON ProductType.ProductType_Index = Product.ProductType_Index "
+            StrSql = " select  BR.Status,BR.Borrow_No,BR.Borrow_Date,BR.Customer_Index,BR.DocumentType_Index,BR.Str4,BR.Str5,O.Order_Date "
+            StrSql &= "         ,L1.Location_Alias as From_Location_Alias,L2.Location_Alias as To_Location_Alias,ProductType.ProductType_index,BRL.* "
+            StrSql &= " from" & vbTab & "tb_BorrowLocation BRL inner join "
+            StrSql &= "         tb_Borrow BR ON BR.Borrow_Index = BRL.Borrow_Index left outer join "
+            StrSql &= "         tb_Order O ON O.Order_Index = BRL.Order_Index left outer join "
+            StrSql &= "         ms_Location L1 ON L1.Location_Index = BRL.From_Location_Index  left outer join "
+            StrSql &= "         ms_Location L2 ON L2.Location_Index = BRL.To_Location_Index  left outer join "
+            StrSql &= "         ms_Sku SKU ON SKU.Sku_Index = BRL.Sku_Index left outer join "
+            StrSql &= "         ms_Product Product ON Product.Product_Index = SKU.Product_Index  left outer join "
+            StrSql &= "         ms_ProductType ProductType ON ProductType.ProductType_Index = Product.ProductType_Index "
 
-            strMessage &= " WHERE   BR.Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "' "
+            StrSql &= " WHERE   BR.Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "' "
 
             With SQLServerCommand
                 .Connection = Connection
                 .Transaction = trans
-                .CommandText = strMessage
+                .CommandText = StrSql
                 .CommandTimeout = 0
             End With
 
@@ -1235,62 +1235,62 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
             Select Case dt.Rows(0)("Status")
                 Case 1
                     ''Update Location --status
-                    strMessage = "UPDATE tb_BorrowLocation "
-                    strMessage &= " SET status =-1 "
-                    strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+                    StrSql = "UPDATE tb_BorrowLocation "
+                    StrSql &= " SET status =-1 "
+                    StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
                     With SQLServerCommand
-                        .CommandText = strMessage
+                        .CommandText = StrSql
                         .ExecuteNonQuery()
                     End With
 
-                    strMessage = "UPDATE tb_Borrow "
-                    strMessage &= " SET status =-1 "
-                    strMessage &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
-                    strMessage &= " ,cancel_date = getdate()"
-                    strMessage &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
-                    strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+                    StrSql = "UPDATE tb_Borrow "
+                    StrSql &= " SET status =-1 "
+                    StrSql &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
+                    StrSql &= " ,cancel_date = getdate()"
+                    StrSql &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
+                    StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
                     With SQLServerCommand
-                        .CommandText = strMessage
+                        .CommandText = StrSql
                         .ExecuteNonQuery()
                     End With
 
                     For Each r As DataRow In dt.Rows
-                        strMessage = "UPDATE tb_LocationBalance "
-                        strMessage &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
-                        strMessage &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
-                        strMessage &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
-                        strMessage &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
-                        strMessage &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
-                        strMessage &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
+                        StrSql = "UPDATE tb_LocationBalance "
+                        StrSql &= " SET ReserveQty = ReserveQty - " & r("Total_Qty").ToString
+                        StrSql &= " ,ReserveWeight = ReserveWeight - " & r("Weight").ToString
+                        StrSql &= " ,ReserveVolume = ReserveVolume - " & r("Volume").ToString
+                        StrSql &= " ,ReserveQty_Item = ReserveQty_Item - " & r("Item_Qty").ToString
+                        StrSql &= " ,ReserveOrderItem_Price = ReserveOrderItem_Price - " & r("Price").ToString
+                        StrSql &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
 
                         With SQLServerCommand
-                            .CommandText = strMessage
+                            .CommandText = StrSql
                             .ExecuteNonQuery()
                         End With
                     Next
 
                 Case 2
                     ''Update Location --status
-                    strMessage = "UPDATE tb_BorrowLocation "
-                    strMessage &= " SET status =-1 "
-                    strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+                    StrSql = "UPDATE tb_BorrowLocation "
+                    StrSql &= " SET status =-1 "
+                    StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
                     With SQLServerCommand
-                        .CommandText = strMessage
+                        .CommandText = StrSql
                         .ExecuteNonQuery()
                     End With
 
-                    strMessage = "UPDATE tb_Borrow "
-                    strMessage &= " SET status =-1 "
-                    strMessage &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
-                    strMessage &= " ,cancel_date = getdate()"
-                    strMessage &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
-                    strMessage &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
+                    StrSql = "UPDATE tb_Borrow "
+                    StrSql &= " SET status =-1 "
+                    StrSql &= " ,cancel_by = '" & WMS_STD_Formula.W_Module.WV_UserName.Replace("'", "''") & "'"
+                    StrSql &= " ,cancel_date = getdate()"
+                    StrSql &= " ,cancel_branch = " & WMS_STD_Formula.W_Module.WV_Branch_ID
+                    StrSql &= " WHERE Borrow_Index ='" & Replace(Borrow_Index, "'", "''") & "'"
 
                     With SQLServerCommand
-                        .CommandText = strMessage
+                        .CommandText = StrSql
                         .ExecuteNonQuery()
                     End With
 
@@ -1303,44 +1303,44 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                         If r("From_LocationBalance_Index").ToString = r("To_LocationBalance_Index").ToString Then
 
-                            strMessage = "UPDATE tb_LocationBalance "
-                            strMessage &= " SET ItemStatus_Index = '" & r("Old_ItemStatus_Index").ToString & "'"
-                            strMessage &= "     ,Location_Index =  '" & r("From_Location_Index").ToString & "'"
-                            strMessage &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
+                            StrSql = "UPDATE tb_LocationBalance "
+                            StrSql &= " SET ItemStatus_Index = '" & r("Old_ItemStatus_Index").ToString & "'"
+                            StrSql &= "     ,Location_Index =  '" & r("From_Location_Index").ToString & "'"
+                            StrSql &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
 
                             With SQLServerCommand
-                                .CommandText = strMessage
+                                .CommandText = StrSql
                                 .ExecuteNonQuery()
                             End With
 
                         Else
-                            strMessage = "UPDATE tb_LocationBalance "
-                            strMessage &= " SET Qty_Bal = Qty_Bal - " & r("Total_Qty").ToString
-                            strMessage &= "     ,Weight_Bal = Weight_Bal - " & r("Weight").ToString
-                            strMessage &= "     ,Volume_Bal = Volume_Bal - " & r("Volume").ToString
-                            strMessage &= "     ,Qty_Item_Bal = Qty_Item_Bal - " & r("Item_Qty").ToString
-                            strMessage &= "     ,OrderItem_Price_Bal = OrderItem_Price_Bal - " & r("Price").ToString
-                            strMessage &= " WHERE LocationBalance_Index ='" & r("To_LocationBalance_Index").ToString & "'"
+                            StrSql = "UPDATE tb_LocationBalance "
+                            StrSql &= " SET Qty_Bal = Qty_Bal - " & r("Total_Qty").ToString
+                            StrSql &= "     ,Weight_Bal = Weight_Bal - " & r("Weight").ToString
+                            StrSql &= "     ,Volume_Bal = Volume_Bal - " & r("Volume").ToString
+                            StrSql &= "     ,Qty_Item_Bal = Qty_Item_Bal - " & r("Item_Qty").ToString
+                            StrSql &= "     ,OrderItem_Price_Bal = OrderItem_Price_Bal - " & r("Price").ToString
+                            StrSql &= " WHERE LocationBalance_Index ='" & r("To_LocationBalance_Index").ToString & "'"
 
                             With SQLServerCommand
-                                .CommandText = strMessage
+                                .CommandText = StrSql
                                 .ExecuteNonQuery()
                             End With
 
                             Dim objCalQtyRec As New WMS_STD_Master_Datalayer.CalculateBalance
                             objCalQtyRec.setQty_Recieve_Package(Connection, trans, r("To_LocationBalance_Index").ToString)
-                            strMessage = "UPDATE tb_LocationBalance "
-                            strMessage &= " SET Qty_Bal = Qty_Bal + " & r("Total_Qty").ToString
-                            strMessage &= "     ,Weight_Bal = Weight_Bal + " & r("Weight").ToString
-                            strMessage &= "     ,Volume_Bal = Volume_Bal + " & r("Volume").ToString
-                            strMessage &= "     ,Qty_Item_Bal = Qty_Item_Bal + " & r("Item_Qty").ToString
-                            strMessage &= "     ,OrderItem_Price_Bal = OrderItem_Price_Bal + " & r("Price").ToString
-                            strMessage &= "     ,ItemStatus_Index = '" & r("Old_ItemStatus_Index").ToString & "'"
-                            strMessage &= "     ,Location_Index =  '" & r("From_Location_Index").ToString & "'"
-                            strMessage &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
+                            StrSql = "UPDATE tb_LocationBalance "
+                            StrSql &= " SET Qty_Bal = Qty_Bal + " & r("Total_Qty").ToString
+                            StrSql &= "     ,Weight_Bal = Weight_Bal + " & r("Weight").ToString
+                            StrSql &= "     ,Volume_Bal = Volume_Bal + " & r("Volume").ToString
+                            StrSql &= "     ,Qty_Item_Bal = Qty_Item_Bal + " & r("Item_Qty").ToString
+                            StrSql &= "     ,OrderItem_Price_Bal = OrderItem_Price_Bal + " & r("Price").ToString
+                            StrSql &= "     ,ItemStatus_Index = '" & r("Old_ItemStatus_Index").ToString & "'"
+                            StrSql &= "     ,Location_Index =  '" & r("From_Location_Index").ToString & "'"
+                            StrSql &= " WHERE LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'"
 
                             With SQLServerCommand
-                                .CommandText = strMessage
+                                .CommandText = StrSql
                                 .ExecuteNonQuery()
                             End With
                             objCalQtyRec.setQty_Recieve_Package(Connection, trans, r("From_LocationBalance_Index").ToString)
@@ -1390,11 +1390,11 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         '''''''''end Cal Qty
 
                         '''''''''Create New Transaction
-                        strMessage = " SELECT   TAG_NO  FROM  tb_LocationBalance   where LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'  "
+                        StrSql = " SELECT   TAG_NO  FROM  tb_LocationBalance   where LocationBalance_Index ='" & r("From_LocationBalance_Index").ToString & "'  "
                         With SQLServerCommand
                             .Connection = Connection
                             .Transaction = trans
-                            .CommandText = strMessage
+                            .CommandText = StrSql
                             .CommandTimeout = 0
                         End With
 
@@ -1408,9 +1408,9 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         DataAdapter.Fill(DS, "tbl0")
 
 
-                        strMessage = " INSERT INTO tb_Transaction    "
-                        strMessage &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Qty_Item_Out,OrderItem_Price_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Item_Package_Index) VALUES "
-                        strMessage &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Qty_Item_Out,@OrderItem_Price_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Item_Package_Index)"
+                        StrSql = " INSERT INTO tb_Transaction    "
+                        StrSql &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_out,Weight_Out,Volume_Out,Qty_Item_Out,OrderItem_Price_Out,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index ,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Item_Package_Index) VALUES "
+                        StrSql &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_out,@Weight_Out,@Volume_Out,@Qty_Item_Out,@OrderItem_Price_Out,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Item_Package_Index)"
 
                         cmd = SQLServerCommand
                         cmd.Parameters.Clear()
@@ -1468,7 +1468,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         cmd = Nothing
 
 
-                        Me.SetSQLString = strMessage
+                        Me.SetSQLString = StrSql
                         Me.SetCommandType = enuCommandType.StoredProcedure
                         Me.SetEXEC_TYPE = EXEC.Non_Query
                         Me.EXEC_Command()
@@ -1494,9 +1494,9 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
 
                         objCalBal = Nothing
 
-                        strMessage = " INSERT INTO tb_Transaction    "
-                        strMessage &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
-                        strMessage &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
+                        StrSql = " INSERT INTO tb_Transaction    "
+                        StrSql &= " (Transaction_Index,Transaction_Id,Sku_Index,Lot_No,PLot,ItemStatus_Index,Process_Id,Transation_Date,Tag_No,From_Location_Index,To_Location_Index,Qty_Sku_Bal,Qty_PLot_Bal,Qty_ItemStatus_Bal,Weight_Sku_Bal,Weight_PLot_Bal,Weight_ItemStatus_Bal,Volume_Sku_Bal,Volume_PLot_Bal,Volume_ItemStatus_Bal,add_by,add_branch,Customer_Index,ItemDefinition_Index,DocumentType_Index,Referent_1,Referent_2,Qty_In,Weight_In,Volume_In,Order_Index,Order_Date,OrderItem_Index,ProductType_Index,New_ItemStatus_Index,Location_Alias_To,Location_Alias_From,Serial_No,Qty_Sku_Location_Bal,Qty_ItemStatus_Location_Bal,Qty_PLot_Location_Bal,Qty_Item_In,OrderItem_Price_In,Item_Package_Index) VALUES "
+                        StrSql &= " (@Transaction_Index,@Transaction_Id,@Sku_Index,@Lot_No,@PLot,@ItemStatus_Index,@Process_Id,@Transation_Date,@Tag_No,@From_Location_Index,@To_Location_Index,@Qty_Sku_Bal,@Qty_PLot_Bal,@Qty_ItemStatus_Bal,@Weight_Sku_Bal,@Weight_PLot_Bal,@Weight_ItemStatus_Bal,@Volume_Sku_Bal,@Volume_PLot_Bal,@Volume_ItemStatus_Bal,@add_by,@add_branch,@Customer_Index,@ItemDefinition_Index,@DocumentType_Index,@Reference1,@Reference2,@Qty_In,@Weight_In,@Volume_In,@Order_Index,@Order_Date,@OrderItem_Index,@ProductType_Index,@New_ItemStatus_Index,@Location_Alias_To,@Location_Alias_From,@Serial_No,@Qty_Sku_Location_Bal,@Qty_ItemStatus_Location_Bal,@Qty_PLot_Location_Bal,@Qty_Item_In,@OrderItem_Price_In,@Item_Package_Index)"
 
                         cmd = SQLServerCommand
                         cmd.Parameters.Clear()
@@ -1551,7 +1551,7 @@ Public Class BorrowTransaction : Inherits WMS_STD_Formula.DBType_SQLServer
                         cmd.Parameters.Add("@Qty_PLot_Location_Bal", SqlDbType.Float, 8).Value = Qty_PLot_location_bal
                         cmd.Parameters.Add("@Qty_ItemStatus_Location_Bal", SqlDbType.Float, 8).Value = Qty_ItemStatus_location_bal
                         cmd = Nothing
-                        Me.SetSQLString = strMessage
+                        Me.SetSQLString = StrSql
                         Me.SetCommandType = enuCommandType.StoredProcedure
                         Me.SetEXEC_TYPE = EXEC.Non_Query
                         Me.EXEC_Command()

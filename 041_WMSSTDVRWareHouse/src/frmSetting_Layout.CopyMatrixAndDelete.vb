@@ -164,21 +164,21 @@ Partial Public Class frmSetting_Layout
 
                     clonelist.Add(cloneCir)
                 ElseIf type = "System.Windows.Forms.TextBox" Then
-                    Dim clonecommand As New TextBox
-                    clonecommand.Text = _PickBox.SelectedControls(I).Text
-                    clonecommand.Size = _PickBox.SelectedControls(I).Size
-                    clonecommand.Location = New Point(_PickBox.SelectedControls(I).Location.X + 5, _PickBox.SelectedControls(I).Location.Y + 5)
+                    Dim cloneText As New TextBox
+                    cloneText.Text = _PickBox.SelectedControls(I).Text
+                    cloneText.Size = _PickBox.SelectedControls(I).Size
+                    cloneText.Location = New Point(_PickBox.SelectedControls(I).Location.X + 5, _PickBox.SelectedControls(I).Location.Y + 5)
 
                     Dim CopyObjShape = CType(_PickBox.SelectedControls(I), TextBox)
-                    clonecommand.Font = CopyObjShape.Font
-                    clonecommand.BackColor = CopyObjShape.BackColor
-                    clonecommand.BorderStyle = CopyObjShape.BorderStyle
-                    clonecommand.ForeColor = CopyObjShape.ForeColor
+                    cloneText.Font = CopyObjShape.Font
+                    cloneText.BackColor = CopyObjShape.BackColor
+                    cloneText.BorderStyle = CopyObjShape.BorderStyle
+                    cloneText.ForeColor = CopyObjShape.ForeColor
 
-                    AddHandler clonecommand.Click, AddressOf Me.Control_Click
-                    clonecommand.ContextMenuStrip = Me.cmenuControl
-                    clonecommand.BringToFront()
-                    clonelist.Add(clonecommand)
+                    AddHandler cloneText.Click, AddressOf Me.Control_Click
+                    cloneText.ContextMenuStrip = Me.cmenuControl
+                    cloneText.BringToFront()
+                    clonelist.Add(cloneText)
                 End If
 
             Next
@@ -317,22 +317,22 @@ Partial Public Class frmSetting_Layout
                             cloneCir.ContextMenuStrip = Me.cmenuControl
                             cloneCir.BringToFront()
                         ElseIf type = "System.Windows.Forms.TextBox" Then
-                            Dim clonecommand As New TextBox
-                            clonecommand.Text = _PickBox.SelectedControls(0).Text
-                            clonecommand.Size = _PickBox.SelectedControls(0).Size
-                            clonecommand.Location = New Point(CalPoint(clonecommand.Size.Width, tx, x, _PickBox.SelectedControls(0).Location.X) _
-                                                          , CalPoint(clonecommand.Size.Height, ty, y, _PickBox.SelectedControls(0).Location.Y))
+                            Dim cloneText As New TextBox
+                            cloneText.Text = _PickBox.SelectedControls(0).Text
+                            cloneText.Size = _PickBox.SelectedControls(0).Size
+                            cloneText.Location = New Point(CalPoint(cloneText.Size.Width, tx, x, _PickBox.SelectedControls(0).Location.X) _
+                                                          , CalPoint(cloneText.Size.Height, ty, y, _PickBox.SelectedControls(0).Location.Y))
                             Dim CopyObjShape = CType(_PickBox.SelectedControls(0), TextBox)
-                            clonecommand.Font = CopyObjShape.Font
-                            clonecommand.BackColor = CopyObjShape.BackColor
-                            clonecommand.BorderStyle = CopyObjShape.BorderStyle
-                            clonecommand.ForeColor = CopyObjShape.ForeColor
+                            cloneText.Font = CopyObjShape.Font
+                            cloneText.BackColor = CopyObjShape.BackColor
+                            cloneText.BorderStyle = CopyObjShape.BorderStyle
+                            cloneText.ForeColor = CopyObjShape.ForeColor
 
-                            pnlLayout.Controls.Add(clonecommand)
-                            _PickBox.WireControl(clonecommand)
-                            AddHandler clonecommand.Click, AddressOf Me.Control_Click
-                            clonecommand.ContextMenuStrip = Me.cmenuControl
-                            clonecommand.BringToFront()
+                            pnlLayout.Controls.Add(cloneText)
+                            _PickBox.WireControl(cloneText)
+                            AddHandler cloneText.Click, AddressOf Me.Control_Click
+                            cloneText.ContextMenuStrip = Me.cmenuControl
+                            cloneText.BringToFront()
                         End If
 
                     End If

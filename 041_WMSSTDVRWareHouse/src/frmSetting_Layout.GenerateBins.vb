@@ -499,15 +499,15 @@ Partial Public Class frmSetting_Layout
         box.Size = _PickBox.SelectedControls(0).Size
         box.Location = New Point(x, y)
         Dim oRect As Microsoft.VisualBasic.PowerPacks.RectangleShape
-        Dim tmpOCustomer As ucBox
+        Dim tmpBox As ucBox
         oRect = box.ShapeContainer1.Shapes(0)
-        tmpOCustomer = _PickBox.SelectedControls(0)
-        box.ObjectBoxName = tmpOCustomer.ObjectBoxName
-        box.ObjectBoxType = tmpOCustomer.ObjectBoxType
-        box.ControlBoxType = tmpOCustomer.ControlBoxType
-        box.Split = tmpOCustomer.Split
+        tmpBox = _PickBox.SelectedControls(0)
+        box.ObjectBoxName = tmpBox.ObjectBoxName
+        box.ObjectBoxType = tmpBox.ObjectBoxType
+        box.ControlBoxType = tmpBox.ControlBoxType
+        box.Split = tmpBox.Split
         Dim tmpRect As Microsoft.VisualBasic.PowerPacks.RectangleShape
-        tmpRect = tmpOCustomer.ShapeContainer1.Shapes(0)
+        tmpRect = tmpBox.ShapeContainer1.Shapes(0)
         oRect.BackStyle = tmpRect.BackStyle
         oRect.FillColor = tmpRect.FillColor
         oRect.FillGradientColor = tmpRect.FillGradientColor
@@ -541,14 +541,14 @@ Partial Public Class frmSetting_Layout
         box.Size = _PickBox.SelectedControls(0).Size
         box.Location = New Point(x, y)
         Dim oRect As Microsoft.VisualBasic.PowerPacks.RectangleShape
-        Dim tmpOCustomer As ucBox
+        Dim tmpBox As ucBox
         oRect = box.ShapeContainer1.Shapes(0)
-        tmpOCustomer = _PickBox.SelectedControls(0)
-        box.ObjectBoxName = tmpOCustomer.ObjectBoxName
-        box.ObjectBoxType = tmpOCustomer.ObjectBoxType
-        box.ControlBoxType = tmpOCustomer.ControlBoxType
+        tmpBox = _PickBox.SelectedControls(0)
+        box.ObjectBoxName = tmpBox.ObjectBoxName
+        box.ObjectBoxType = tmpBox.ObjectBoxType
+        box.ControlBoxType = tmpBox.ControlBoxType
         Dim tmpRect As Microsoft.VisualBasic.PowerPacks.RectangleShape
-        tmpRect = tmpOCustomer.ShapeContainer1.Shapes(0)
+        tmpRect = tmpBox.ShapeContainer1.Shapes(0)
         oRect.BackStyle = tmpRect.BackStyle
         oRect.FillColor = tmpRect.FillColor
         oRect.FillGradientColor = tmpRect.FillGradientColor

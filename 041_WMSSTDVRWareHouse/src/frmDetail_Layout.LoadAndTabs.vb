@@ -46,14 +46,14 @@ Partial Public Class frmDetail_Layout
             tsMenu2D.Visible = False
             SplitContainer1.Panel2Collapsed = False
 
-            Dim mols As New Panel
+            Dim pnlFloors As New Panel
             ' Each floor row docks to the top inside this scrolling panel. With DockStyle.Top, the
             ' control added last docks first, so the last data row appears at the top.
-            mols.Size = New System.Drawing.Size(362, 449)
-            mols.Dock = DockStyle.Top
-            mols.BackColor = Color.WhiteSmoke
-            mols.AutoScroll = True
-            SplitContainer1.Panel1.Controls.Add(mols)
+            pnlFloors.Size = New System.Drawing.Size(362, 449)
+            pnlFloors.Dock = DockStyle.Top
+            pnlFloors.BackColor = Color.WhiteSmoke
+            pnlFloors.AutoScroll = True
+            SplitContainer1.Panel1.Controls.Add(pnlFloors)
 
             Dim vis As New Visual_Warehouse
             vis.SelectDataGroupByIndexandLot(WhLayoutIndex)
@@ -77,7 +77,7 @@ Partial Public Class frmDetail_Layout
                 floor.SKU = rw("Sku_Id").ToString
                 floor.Lot = rw("PLot").ToString
                 floor.Location_Index = rw("Location_Index").ToString
-                mols.Controls.Add(floor)
+                pnlFloors.Controls.Add(floor)
                 ' The picture inside the row gets its own handler because a click on a child
                 ' control does not reach the parent's MouseClick.
                 AddHandler floor.MouseClick, AddressOf floor_MouseEnter

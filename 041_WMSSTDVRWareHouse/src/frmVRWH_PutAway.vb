@@ -647,7 +647,7 @@ Public Class frmVRWH_PutAway
             Dim l As ms_Layout = New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
             Dim _warehouse As New WMS_STD_Master_Datalayer.ms_Location(WMS_STD_Master_Datalayer.ms_Location.enuOperation_Type.LOAD)
             Dim pic As System.Windows.Forms.PictureBox
-            Dim U_Qty As Integer = 1
+            Dim l_Status As Integer = 1
             'Search All Shelf
             l.SelectAllObjectInLayout(cboRoom.SelectedValue, cboWareHouse.SelectedValue, " AND ObjectType in ('Rack_vertical','Rack_horizontal')")
             For Each row As DataRow In l.GetDataTable.Rows
@@ -662,11 +662,11 @@ Public Class frmVRWH_PutAway
                         Case "Rack_horizontal"
                             pic = CType(pnlWareHouse.Controls.Find(row("Layout_Index"), True)(0), System.Windows.Forms.PictureBox)
 
-                            U_Qty = getStatus_Layout(row("Layout_Index").ToString)
+                            l_Status = getStatus_Layout(row("Layout_Index").ToString)
                             ' Blocked, reserved and shut racks are drawn as empty when their show
                             ' box is unchecked. In-use racks turn "found" only when a row matches
                             ' the filter, otherwise they are drawn empty.
-                            Select Case U_Qty
+                            Select Case l_Status
                                 Case 3
                                     If chkBlock.Checked = True Then
                                         pic.BackgroundImage = My.Resources.Resources.top_blocked
@@ -702,8 +702,8 @@ Public Class frmVRWH_PutAway
                                     End If
                             End Select
                         Case "Rack_vertical"
-                            U_Qty = getStatus_Layout(row("Layout_Index").ToString)
-                            Select Case U_Qty
+                            l_Status = getStatus_Layout(row("Layout_Index").ToString)
+                            Select Case l_Status
                                 Case 3
                                     If chkBlock.Checked = True Then
                                         pic.BackgroundImage = My.Resources.Resources.topv_blocked
@@ -1284,13 +1284,13 @@ Public Class frmVRWH_PutAway
             Dim oldTagy As Integer
             oldTagx = CountX
             oldTagy = CountY
-            Dim reSetX As Boolean = True
+            Dim sortAsc As Boolean = True
             For Each dr As DataRow In dtb_Depth.Rows
                 CountX = oldTagx
                 CountY = oldTagy
                 ' The sort direction is re-read for each depth and passed to the bin query.
-                reSetX = W_Location.getSortAsc_Lock(_WhLock, _WhRoomIndex, _WareHouseIndex)
-                W_Location.Select2DToBeRackByDepthV2(_WhLock, dr("Depth"), _WhRoomIndex, _WareHouseIndex, reSetX)
+                sortAsc = W_Location.getSortAsc_Lock(_WhLock, _WhRoomIndex, _WareHouseIndex)
+                W_Location.Select2DToBeRackByDepthV2(_WhLock, dr("Depth"), _WhRoomIndex, _WareHouseIndex, sortAsc)
                 Dim dtb_Yaxis As DataTable
                 dtb_Yaxis = W_Location.GetDataTable
 

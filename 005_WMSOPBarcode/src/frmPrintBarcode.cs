@@ -777,18 +777,18 @@ namespace WMS_OP_Barcode
 			[MethodImpl(MethodImplOptions.Synchronized), CompilerGenerated]
 			set
 			{
-				DataGridViewCellMouseEventHandler handler = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseClick);
-				DataGridViewCellMouseEventHandler value3 = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseDoubleClick);
+				DataGridViewCellMouseEventHandler clickHandler = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseClick);
+				DataGridViewCellMouseEventHandler doubleClickHandler = new DataGridViewCellMouseEventHandler(this.grdSKU_CellMouseDoubleClick);
 				if (this._grdSKU != null)
 				{
-					this._grdSKU.CellMouseClick -= handler;
-					this._grdSKU.CellMouseDoubleClick -= value3;
+					this._grdSKU.CellMouseClick -= clickHandler;
+					this._grdSKU.CellMouseDoubleClick -= doubleClickHandler;
 				}
 				this._grdSKU = value;
 				if (this._grdSKU != null)
 				{
-					this._grdSKU.CellMouseClick += handler;
-					this._grdSKU.CellMouseDoubleClick += value3;
+					this._grdSKU.CellMouseClick += clickHandler;
+					this._grdSKU.CellMouseDoubleClick += doubleClickHandler;
 				}
 			}
 		}

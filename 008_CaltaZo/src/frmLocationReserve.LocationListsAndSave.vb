@@ -382,7 +382,6 @@ Partial Public Class frmLocationReserve
         Dim txtBox As TextBox
 
         Try
-            txtBox = New TextBox
             txtBox = CType(sender, TextBox)
             ' Setting Handled to True rejects the typed key, so these range boxes accept only what
             ' CurrencyOnly allows.

@@ -60,7 +60,7 @@ Partial Public Class frmPacking
             For i = 0 To dtLanguage.Rows.Count - 1
                 Dim NameControl As String = dtLanguage.Rows(i)("Name").ToString
                 Dim txtControl As String = dtLanguage.Rows(i)("txt").ToString
-                CType(Me.Controls(NameControl), System.Windows.Forms.Control).Text = txtControl
+                Me.Controls(NameControl).Text = txtControl
             Next
         Catch ex As Exception
             Throw ex

@@ -608,7 +608,7 @@ Public Class frmBomItem
             Dim oPackage As ms_Package = New ms_Package(WMS_STD_Master_Datalayer.ms_Package.enuOperation_Type.SEARCH)
             Dim Datatable As New DataTable
             oPackage.SelectData_ByIndex(Me.cboUnit.SelectedValue)
-            Datatable = CType(oPackage, WMS_STD_Formula.DBType_SQLServer).GetDataTable
+            Datatable = oPackage.GetDataTable
             If Datatable.Rows.Count > 0 Then
                 Dim rowtable As DataRow = Datatable.Rows(0)
                 Me.txtVolumeX.Text = rowtable("Dimension_Len").ToString()
@@ -637,7 +637,7 @@ Public Class frmBomItem
 
             oPackingItem.getPackingBomItem_BySKU_Package(Me.txtSku_Id.Tag, Me.cboUnit.SelectedValue)
 
-            DataTablea = CType(oPackingItem, WMS_STD_Formula.DBType_SQLServer).GetDataTable
+            DataTablea = oPackingItem.GetDataTable
             If DataTablea.Rows.Count > 0 Then
                 ' Loads that recipe's header and items into the screen.
                 Me.Bom_Index = DataTablea.Rows(0)("PackingBom_Index").ToString

@@ -17,9 +17,10 @@ Partial Public Class frmTransportSO_POD
 
     ''' <summary>
     ''' Adds the manifest items matching the filter to grdSoView_Check, merging them with the rows
-    ''' already shown.
+    ''' already shown. pSalesOrderLookup is True when the filter comes from a sales order typed
+    ''' into the grid.
     ''' </summary>
-    Private Sub LoadgrdItem_OnTruck(ByVal Where_VIEW_TransportManifest_OnTruck As String)
+    Private Sub LoadgrdItem_OnTruck(ByVal Where_VIEW_TransportManifest_OnTruck As String, Optional ByVal pSalesOrderLookup As Boolean = False)
         Dim objSODeliveryResult As New WMS_STD_OUTB_Transport_Datalayer.tb_TransportManifest(tb_TransportManifest.enuOperation_Type.READ_DELIVERY_RESULT)
         Try
             Dim dt As DataTable
@@ -40,7 +41,7 @@ Partial Public Class frmTransportSO_POD
 
                 W_Language.W_MSG_Information_ByIndex(13)
 
-                If grdSoView_Check.RowCount = 1 OrElse Not Where_VIEW_TransportManifest_OnTruck.TrimStart().StartsWith("AND SalesOrder_No", StringComparison.OrdinalIgnoreCase) Then
+                If grdSoView_Check.RowCount = 1 OrElse Not pSalesOrderLookup Then
                 Else
                     grdSoView_Check.Rows.RemoveAt(grdSoView_Check.CurrentRow.Index)
                 End If
@@ -575,7 +576,7 @@ Partial Public Class frmTransportSO_POD
 
                 End If
 
-                LoadgrdItem_OnTruck((" AND SalesOrder_No = '" + strSalesOrder_No.Trim().Replace("'", "''") + "'"))
+                LoadgrdItem_OnTruck((" AND SalesOrder_No = '" + strSalesOrder_No.Trim().Replace("'", "''") + "'"), True)
 
 
             End If

@@ -63,12 +63,12 @@ Public Class frmPopUp_Cancel_PalletSlip
 
     Private Sub btnOK_Click(sender As Object, e As System.EventArgs) Handles btnOK.Click
         Try
-            Dim Transfer_Index As String = ""
-            Transfer_Index = Convert.ToString(cboReason.SelectedValue)
+            Dim strReason As String = ""
+            strReason = Convert.ToString(cboReason.SelectedValue)
             ' The selected reason's English text (the ValueMember) is appended to whatever was
             ' typed, with no separator. When no reasons were loaded, SelectedValue is Nothing and
             ' nothing is appended.
-            txtRemark.Text &= Transfer_Index.Trim
+            txtRemark.Text &= strReason.Trim
             If txtRemark.Text <> "" Then
                 Dim obj As New tb_ProductionOrderTAG(tb_ProductionOrderTAG.enuOperation_Type.UPDATE)
                 obj.ProductionOrderTAG_Index = Me.ProductionOrderTAG_Index

@@ -356,15 +356,15 @@ Partial Public Class frmDetail_Layout
 
     End Sub
     ''' <summary>
-    ''' After the error message, the function returns 0, the Double default. Conversion follows the
-    ''' current culture.
+    ''' On text that is not numeric this throws with a message, so the caller shows it once and
+    ''' no row is changed. Conversion follows the current culture.
     ''' </summary>
     Private Function isDoubel(ByVal pStr As String) As Double
         Try
             isDoubel = Convert.ToDouble(pStr)
         Catch ex As Exception
 
-            W_Language.W_MSG_Error("ข้อความต้องเป็นตัวเลขเท่านั้น")
+            Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
         End Try
 
     End Function

@@ -33,9 +33,9 @@ Partial Public Class frmDetail_Layout
             Try
                 ' An empty box leaves the column untouched, even when its check box is ticked.
                 If txtMax_Qty.Text <> "" Then
-                    If Not Double.TryParse(txtMax_Qty.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
+                    Dim maxQty As Double = isDoubel(txtMax_Qty.Text)
                     For index = 0 To grdLocationType.Rows.Count - 1
-                        grdLocationType.Rows(index).Cells("col_MaxQty").Value = isDoubel(txtMax_Qty.Text.ToString())
+                        grdLocationType.Rows(index).Cells("col_MaxQty").Value = maxQty
                     Next
                 End If
             Catch ex As Exception
@@ -48,9 +48,9 @@ Partial Public Class frmDetail_Layout
             index = 0
             Try
                 If txtMax_Volume.Text <> "" Then
-                    If Not Double.TryParse(txtMax_Volume.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
+                    Dim maxVolume As Double = isDoubel(txtMax_Volume.Text)
                     For index = 0 To grdLocationType.Rows.Count - 1
-                        grdLocationType.Rows(index).Cells("col_MaxVolume").Value = isDoubel(txtMax_Volume.Text.ToString())
+                        grdLocationType.Rows(index).Cells("col_MaxVolume").Value = maxVolume
                     Next
                 End If
             Catch ex As Exception
@@ -63,9 +63,9 @@ Partial Public Class frmDetail_Layout
             index = 0
             Try
                 If txtMax_Weight.Text <> "" Then
-                    If Not Double.TryParse(txtMax_Weight.Text, New Double) Then Throw New Exception("ข้อความต้องเป็นตัวเลขเท่านั้น")
+                    Dim maxWeight As Double = isDoubel(txtMax_Weight.Text)
                     For index = 0 To grdLocationType.Rows.Count - 1
-                        grdLocationType.Rows(index).Cells("col_MaxWeight").Value = isDoubel(txtMax_Weight.Text.ToString())
+                        grdLocationType.Rows(index).Cells("col_MaxWeight").Value = maxWeight
                     Next
                 End If
             Catch ex As Exception

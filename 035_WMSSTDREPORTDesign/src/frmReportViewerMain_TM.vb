@@ -183,11 +183,11 @@ Public Class frmReportViewerMain_TM
         ' the Try.
         Dim Istm As System.IO.Stream = New System.IO.FileStream(pstrPath, System.IO.FileMode.Open)
         Try
-        Dim lint_Lenght As Integer
-        ' A file longer than Int32.MaxValue bytes throws OverflowException here.
-        lint_Lenght = System.Convert.ToInt32(Istm.Length)
-        Dim Ireader As New System.IO.BinaryReader(Istm)
-        Dim larr_Data(lint_Lenght) As Byte
+            Dim lint_Lenght As Integer
+            ' A file longer than Int32.MaxValue bytes throws OverflowException here.
+            lint_Lenght = System.Convert.ToInt32(Istm.Length)
+            Dim Ireader As New System.IO.BinaryReader(Istm)
+            Dim larr_Data(lint_Lenght) As Byte
 
             ' ReadBytes returns a new array that replaces the one declared above. The result
             ' length is therefore the number of bytes read, not lint_Lenght + 1.

@@ -472,7 +472,6 @@ Partial Public Class frmBorrow
                     .Cells("colseq").Value = (intseq + 1)
                 End With
             Next
-            objfrmPickHead.Close()
             Call Cal()
 
         Catch ex As Exception

@@ -588,7 +588,6 @@ Partial Public Class frmBorrowReturn
             Me._Asset_No = ""
             Me._AssetSerial_No = ""
             setDataSoucreItemLocation(dtSKU_Package)
-            objPick.Close()
 
             ' The totals are recalculated because rows were added.
             Call Cal()

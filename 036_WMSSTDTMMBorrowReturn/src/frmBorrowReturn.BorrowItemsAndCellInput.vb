@@ -102,11 +102,9 @@ Partial Public Class frmBorrowReturn
                     .Sku_ID = grdBorrowReturnLocation.CurrentRow.Cells("Col_Sku_ID").Value
                     .Sku_Des = grdBorrowReturnLocation.CurrentRow.Cells("Col_Sku_Description").Value
                     .ShowDialog()
+                    .Dispose()
                     ' An empty Borrow_No means nothing was chosen, and the row is left as it was.
-                    If .Borrow_No = "" Then
-                        .Dispose()
-                        Exit Sub
-                    End If
+                    If .Borrow_No = "" Then Exit Sub
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Borrow_No").Value = .Borrow_No
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Borrow_Name").Value = .Borrow_Name
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Remain_Qty").Value = .Remain_Qty
@@ -114,7 +112,6 @@ Partial Public Class frmBorrowReturn
                     ' The balance starts equal to the remaining quantity of the chosen borrow.
                     grdBorrowReturnLocation.CurrentRow.Cells("Col_Qty_Bal").Value = .Remain_Qty
                 End With
-                objfrm.Dispose()
             ElseIf _Col_Name = "Col_Move_Total_Qty" Then
             End If
         End With

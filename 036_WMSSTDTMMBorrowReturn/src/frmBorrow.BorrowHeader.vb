@@ -48,11 +48,11 @@ Partial Public Class frmBorrow
         If cboDocumentType.SelectedValue Is Nothing Then Return
         If cboDocumentType.SelectedValue.ToString.Trim = "" Then Return
         Dim strDocumentType_index As String = cboDocumentType.SelectedValue
-        Dim cmd As New ms_DocumentType(ms_DocumentType.enuOperation_Type.Show)
+        Dim objDocumentType As New ms_DocumentType(ms_DocumentType.enuOperation_Type.Show)
         Dim dtb_ItemStatus As DataTable
         Try
-            cmd.getStatusAndLocationByDocumentType(_intDefaultProcess_ID, strDocumentType_index)
-            dtb_ItemStatus = cmd.GetDataTable
+            objDocumentType.getStatusAndLocationByDocumentType(_intDefaultProcess_ID, strDocumentType_index)
+            dtb_ItemStatus = objDocumentType.GetDataTable
             If dtb_ItemStatus.Rows.Count > 0 Then
                 _strDefaultStatus_Index = dtb_ItemStatus.Rows(0)("ItemStatus_Index").ToString
                 _strDefaultItemStatus = dtb_ItemStatus.Rows(0)("ItemStatusDes").ToString
@@ -62,7 +62,7 @@ Partial Public Class frmBorrow
         Catch ex As Exception
             Throw ex
         Finally
-            cmd = Nothing
+            objDocumentType = Nothing
             dtb_ItemStatus = Nothing
         End Try
     End Sub
@@ -228,11 +228,11 @@ Partial Public Class frmBorrow
     ''' ItemStatus text is what is shown.
     ''' </summary>
     Private Sub GetItemStatus_To_Gridview()
-        Dim cmd As New ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Show)
+        Dim objItemStatus As New ms_ItemStatus(ms_ItemStatus.enuOperation_Type.Show)
         Dim dtb As New DataTable
         Try
-            cmd.getItemStatus()
-            dtb = cmd.DataTable
+            objItemStatus.getItemStatus()
+            dtb = objItemStatus.DataTable
             With Col_New_ItemStatus_Des
                 .DataSource = dtb
                 .DisplayMember = "ItemStatus"
@@ -241,7 +241,7 @@ Partial Public Class frmBorrow
         Catch ex As Exception
             Throw ex
         Finally
-            cmd = Nothing
+            objItemStatus = Nothing
             dtb = Nothing
         End Try
     End Sub

@@ -211,17 +211,15 @@ Public Class Part027Tests
         Dim failure As Exception = Nothing
         Dim screen As New Threading.Thread(
             Sub()
-                Using answer As New Timer With {.Interval = 300}
-                    AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
-                    answer.Start()
-                    Using edit As New frmReserve(frmReserve.enuOperation_Type.UPDATE, index)
-                        edit.Show()
-                        Try
-                            edit.Save_ReserveItem()
-                        Catch ex As Exception
-                            failure = ex
-                        End Try
-                    End Using
+                Using edit As New frmReserve(frmReserve.enuOperation_Type.UPDATE, index)
+                    Part031Tests.MessagesClosed(edit, Sub()
+                                                          edit.Show()
+                                                          Try
+                                                              edit.Save_ReserveItem()
+                                                          Catch ex As Exception
+                                                              failure = ex
+                                                          End Try
+                                                      End Sub)
                 End Using
             End Sub)
         screen.SetApartmentState(Threading.ApartmentState.STA)

@@ -38,17 +38,18 @@ Public Class Part034Tests
         Assert.Empty(messages)
     End Sub
 
-    ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a customer filter (name, type and parameter of its control; a box unless given).</summary>
-    Private Shared Sub WriteConfig(ByVal path As String, Optional ByVal customerFilter As String = "ucCustomerBox ucTextBox PST_UCTEXTBOX")
-        Dim f = customerFilter.Split(" "c)
+    ''' <summary>The report list the screen reads beside the program: the ABC report with two date filters and a filter for
+    ''' @Customer_Index (its control's name, type and parameter; a customer box unless given).</summary>
+    Private Shared Sub WriteConfig(ByVal path As String, Optional ByVal filterName As String = "ucCustomerBox", Optional ByVal filterType As String = "ucTextBox",
+                                   Optional ByVal filterParameter As String = "PST_UCTEXTBOX")
         Dim xml = "<Report_Configuration><rptT034ABC>" &
             "<StoreProc_Name>sp_Gen_ABC_ValueReport</StoreProc_Name><Report_File>rptABCAnalysis.rpt</Report_File>" &
             "<Control><Control_Name>ucFrom</Control_Name><Control_Type>ucStartDate</Control_Type>" &
             "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@BDate</StoreProc_Parameter_Name></Parameter></Control>" &
             "<Control><Control_Name>ucTo</Control_Name><Control_Type>ucStartDate</Control_Type>" &
             "<Parameter><Control_Name_Parameter>DTSTARTDATE</Control_Name_Parameter><StoreProc_Parameter_Name>@EDate</StoreProc_Parameter_Name></Parameter></Control>" &
-            "<Control><Control_Name>" & f(0) & "</Control_Name><Control_Type>" & f(1) & "</Control_Type>" &
-            "<Parameter><Control_Name_Parameter>" & f(2) & "</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
+            "<Control><Control_Name>" & filterName & "</Control_Name><Control_Type>" & filterType & "</Control_Type>" &
+            "<Parameter><Control_Name_Parameter>" & filterParameter & "</Control_Name_Parameter><StoreProc_Parameter_Name>@Customer_Index</StoreProc_Parameter_Name></Parameter></Control>" &
             "</rptT034ABC></Report_Configuration>"
         IO.File.WriteAllText(path.Replace("\"c, IO.Path.DirectorySeparatorChar), xml)
     End Sub
@@ -93,7 +94,7 @@ Public Class Part034Tests
         Using screen As New frmMainReport
             screen.Show()
             WriteConfig(CStr(GetType(frmMainReport).GetField("Directory_Report_XML_Control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(screen)),
-                        "ucType ucProductType PRODUCTTYPE_NAME")
+                        "ucType", "ucProductType", "PRODUCTTYPE_NAME")
             Dim tree As New TreeView
             Dim node As New TreeNode("ABC") With {.Tag = "rptT034ABC"}
             tree.Nodes.Add(node)

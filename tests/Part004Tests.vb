@@ -474,4 +474,31 @@ Public Class Part004Tests
         po.GetPOItem(ix & "-1")
         Assert.Equal(6.0, CDbl(po.DataTable.Rows(0)("Total_Qty")))
     End Sub
+
+    ''' <summary>The tag screens' pick-list of an order's untagged lines (frmOrderTag_Popup) lists, after a search, only
+    ''' the lines whose product code, or product name, holds the searched text.</summary>
+    <Fact>
+    Public Sub OrderTagPopup_ListsOnlyTheLinesMatchingTheSearch()
+        Dim ix = "G" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim order = NewOrder(4, 6)
+        For Each Statement As String In {"INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, status_id) VALUES ('" & ix & "0', '" & ix & "-NUT', 'Nut', 0), ('" & ix & "1', '" & ix & "-BOLT', 'Bolt', 0)",
+                                         "UPDATE tb_OrderItem SET Sku_Index = '" & ix & "' + CAST(Seq - 1 AS varchar(1)) WHERE Order_Index = '" & order.Order_Index & "'"}
+            Dim db As New DBType_SQLServer With {.SetSQLString = Statement, .SetEXEC_TYPE = DBType_SQLServer.EXEC.NonQuery}
+            db.EXEC_Command()
+        Next
+        Dim found As New List(Of String)
+        Using frm As New WMS_ZENVERO_Receive.frmOrderTag_Popup With {.Order_Index = order.Order_Index}
+            Dim grd = CType(frm.Controls.Find("grdPopupList", True)(0), DataGridView)
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 For Each search In {(0, "BOLT"), (1, "Nut")}
+                                                     CType(frm.Controls.Find("cboCondition", True)(0), ComboBox).SelectedIndex = search.Item1
+                                                     frm.Controls.Find("txtCondition", True)(0).Text = search.Item2
+                                                     CType(frm.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                                                     found.Add(String.Join(",", grd.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColSku_Id").Value))))
+                                                 Next
+                                             End Sub)
+        End Using
+        Assert.Equal({ix & "-BOLT", ix & "-NUT"}, found.ToArray)
+    End Sub
 End Class

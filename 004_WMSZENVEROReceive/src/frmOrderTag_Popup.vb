@@ -67,7 +67,8 @@ Public Class frmOrderTag_Popup
 #End Region
 
     ''' <summary>
-    ''' Refills the grid from the order's ready-for-tag items.
+    ''' Refills the grid from the order's ready-for-tag items, narrowed to the product code or the
+    ''' product name (the name the grid shows) that holds the typed text.
     ''' </summary>
     Private Sub getOrderItem()
         Dim objOrderItem As New tb_OrderItem
@@ -78,12 +79,12 @@ Public Class frmOrderTag_Popup
             If Trim(txtCondition.Text) <> "" Then
                 Select Case cboCondition.SelectedIndex
                     Case 0 ' รหัสสินค้า
-                        wCondition = " AND ms_Sku.Sku_Id Like '%" & txtCondition.Text & "%'"
+                        wCondition = " AND S.Sku_Id Like '%' + @Condition + '%'"
                     Case 1 'ชื่อสินค้า
-                        wCondition = " AND ms_Product.Product_Name_th Like '%" & txtCondition.Text & "%'"
+                        wCondition = " AND S.Str1 Like '%' + @Condition + '%'"
                 End Select
             End If
-            objOrderItem.GetOrderReadyCreteTag(Order_Index)
+            objOrderItem.GetOrderReadyCreteTag(Order_Index, wCondition, txtCondition.Text)
             DT = objOrderItem.DataTable
 
             ' Clearing first keeps wRowIdx equal to the new row's index and stops repeated

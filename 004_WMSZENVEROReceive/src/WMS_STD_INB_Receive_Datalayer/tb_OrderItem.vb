@@ -121,17 +121,19 @@ Public Class tb_OrderItem
         End Try
     End Sub
 
-    ' The lines of an order that may still get tags (no tag made for them yet).
-    Public Sub GetOrderReadyCreteTag(ByVal Order_Index As String)
+    ' The lines of an order that may still get tags (no tag made for them yet), narrowed by
+    ' wCondition (" AND ..." on OI and S), which reads the searched text from @Condition.
+    Public Sub GetOrderReadyCreteTag(ByVal Order_Index As String, Optional ByVal wCondition As String = "", Optional ByVal Condition As String = "")
         Try
             With SQLServerCommand
                 .Parameters.Clear()
                 .Parameters.Add("@Order_Index", SqlDbType.VarChar, 50).Value = Order_Index
+                .Parameters.Add("@Condition", SqlDbType.NVarChar, 255).Value = Condition
             End With
             SetSQLString = " SELECT OI.OrderItem_Index, OI.Sku_Index, S.Sku_Id, S.Str1 AS Product_Name, OI.Comment " & _
                            " FROM tb_OrderItem OI LEFT OUTER JOIN ms_SKU S ON OI.Sku_Index = S.Sku_Index " & _
                            " WHERE OI.Order_Index = @Order_Index " & _
-                           " AND NOT EXISTS (SELECT 1 FROM tb_Tag T WHERE T.OrderItem_Index = OI.OrderItem_Index) " & _
+                           " AND NOT EXISTS (SELECT 1 FROM tb_Tag T WHERE T.OrderItem_Index = OI.OrderItem_Index) " & wCondition & _
                            " ORDER BY OI.Seq "
             connectDB()
             EXEC_DataAdapter()

@@ -260,7 +260,7 @@ Public Class frmTag_Main
             Dim intTagStatus As Object = grdTag.CurrentRow.Cells("col_TAG_Status").Value
             If intTagStatus = -1 OrElse intTagStatus = 2 Then
                 btnCancel.Enabled = False
-            Else
+            ElseIf intOrderStatus = 1 OrElse intOrderStatus = 4 Then
                 btnCancel.Enabled = True
             End If
         Catch ex As Exception
@@ -370,7 +370,8 @@ Public Class frmTag_Main
             End If
             ' Counts rows after the search and status filters, not all tags of the order.
             txtTAGCount.Text = dt.Rows.Count
-            btnEditTAG.Enabled = True
+            ' Edit stays locked with add, which order status 2 locks (here or in getOrder).
+            btnEditTAG.Enabled = btnNewTAG.Enabled
 
             If grdTag.Rows.Count > 0 Then
                 grdTag.Rows(0).Selected = False

@@ -190,6 +190,16 @@ Public Class Part006Tests
         Assert.Equal(3.0, CDbl(grid.Rows(2)("Col_4")))
     End Sub
 
+    ''' <summary>The yearly in/out of a year after the first: each month's balance also counts every month of the years before.</summary>
+    <Fact>
+    Public Sub YearlyInOut_EachMonthsBalance_CountsAllOfTheYearsBefore()
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Customer_Index, Transation_Date, Qty_In, Qty_Out) VALUES ('T006YT1', 'T006YC', '2020-11-10', 10, 0), ('T006YT2', 'T006YC', '2021-02-05', 5, 0), ('T006YT3', 'T006YC', '2021-03-08', 0, 2)")
+        Dim inOut As New RPT_In_Out
+        inOut.GetYearly_IN_OUT_CrossTab("2021", " AND Customer_Index = 'T006YC'", "", "QTY", 1, 2021)
+        Dim balance = inOut.DataTable.Rows(2)
+        Assert.Equal({10.0, 15.0, 13.0, 13.0}, {CDbl(balance("Col_1")), CDbl(balance("Col_2")), CDbl(balance("Col_3")), CDbl(balance("Col_12"))})
+    End Sub
+
     <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")

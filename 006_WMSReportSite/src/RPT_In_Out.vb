@@ -347,7 +347,7 @@ Public Class RPT_In_Out
 
 
             For i As Integer = 0 To TodayMonth - 1
-                Dim strWhere As String = "AND YEAR(Transation_Date) <= '" & Integer.Parse(strYear) & "' AND  MONTH(Transation_Date) <= '" & (i + 1) & "'"
+                Dim strWhere As String = "AND (YEAR(Transation_Date) < " & Integer.Parse(strYear) & " OR (YEAR(Transation_Date) = " & Integer.Parse(strYear) & " AND  MONTH(Transation_Date) <= " & (i + 1) & "))"
                 Dim NewWhere As String = pstrWHERE & strWhere
 
 

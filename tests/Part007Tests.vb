@@ -51,6 +51,28 @@ Public Class Part007Tests
     End Sub
 
     <Fact>
+    Public Sub MainMenu_KeepsTheShortcutMenuItemEnabled_WithoutAnEnabledRow()
+        Assert.True(New frmLogin1().CheckLogin("admin", "admin"))
+        SetEnable("tsmi_ShortcutMenu", False)
+        Try
+            Dim enabled As Boolean = False
+            Dim opening As New Threading.Thread(
+                Sub()
+                    Using frm As New frmMain
+                        GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {EventArgs.Empty})
+                        enabled = frm.MainMenuStrip.Items("tsmi_ShortcutMenu").Enabled
+                    End Using
+                End Sub) With {.IsBackground = True}
+            opening.SetApartmentState(Threading.ApartmentState.STA)
+            opening.Start()
+            Assert.True(opening.Join(60000), "frmMain stopped opening (an error message?)")
+            Assert.True(enabled)
+        Finally
+            SetEnable("tsmi_ShortcutMenu", True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReportsItemsWithNoScreen_ShipHidden_TheJoinedOnesShown()
         Dim menu As New WMS_STD_Master_Datalayer.se_menuItem_Setting(WMS_STD_Master_Datalayer.se_menuItem_Setting.enuOperation_Type.SEARCH)
         menu.SelectAllMenuByGroup(AdminGroup)

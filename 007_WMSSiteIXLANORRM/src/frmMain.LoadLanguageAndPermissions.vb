@@ -364,7 +364,7 @@ Partial Public Class frmMain
         ' This runs after the table lookup, so these three items are always enabled, even with no
         ' row. Their visibility still comes from the table.
         Select Case poMenu.Name.ToLower
-            Case "tsmi_username", "tsmi_timer", "tsmi_shotcutmenu"           '<== Show Always
+            Case "tsmi_username", "tsmi_timer", "tsmi_shortcutmenu"           '<== Show Always
                 poMenu.Enabled = True
         End Select
 
@@ -405,7 +405,7 @@ Partial Public Class frmMain
             Dim sstKeyMenuItem As String
             sstKeyMenuItem = objAutoNumber.getSys_Value("menuItem_index")
             Select Case poMenu.Name.ToLower
-                Case "tsmi_username", "tsmi_timer", "tsmi_shotcutmenu"   '<== Show Always
+                Case "tsmi_username", "tsmi_timer", "tsmi_shortcutmenu"   '<== Show Always
                     Exit Sub
             End Select
             With str_Class

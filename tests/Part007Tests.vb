@@ -443,6 +443,35 @@ Public Class Part007Tests
                                                  "INNER JOIN tb_SalesOrder S ON S.SalesOrder_Index = I.SalesOrder_Index WHERE S.Str2 = '" & invoiceNo & "'"))
     End Sub
 
+    ''' <summary>interface_SOTrasaction.InterfaceSO fed the same invoice twice (its sales order number is not the
+    ''' invoice number) makes its sales order once.</summary>
+    <Fact>
+    Public Sub InterfaceSO_FedTheSameInvoiceAgain_MakesNoSecondOrder()
+        Dim invoiceNo As String = "IV-D" & DateTime.Now.Ticks
+        Dim sku As String = "D" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Part030Tests.Scalar("INSERT INTO ms_SKU (Sku_Index, Sku_Id, Str1, Package_Index, Customer_Index, status_id) VALUES ('" & sku & "', '" & sku & "', N'Import item', '0010000000001', '0010000000001', 0)")
+        Using cn As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.AppSettings("ConnectionString_PostgreSQL"))
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("INSERT INTO interface_so (Owner_ID, Invoice_No, Sales_Order_No, dateinvoiced, Seq_Item, SKU_ID, Qty, Creator_By) VALUES ('OW1', @inv, 'SO-1', now(), 1, @sku, 5, 'erp')", cn)
+                cmd.Parameters.AddWithValue("inv", invoiceNo)
+                cmd.Parameters.AddWithValue("sku", sku)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                For i As Integer = 1 To 2
+                    Dim import As New interface_SOTrasaction(WMS_STD_OUTB_SO_Datalayer.SOTransaction.enuOperation_Type.NULL)
+                    Assert.True(import.InterfaceSO(New clsPostgreSQL().GetDataIV_Datatable(String.Format(" AND Invoice_No ='{0}' ", invoiceNo))))
+                Next
+            Finally
+                Using cmd As New Npgsql.NpgsqlCommand("DELETE FROM interface_so WHERE Invoice_No = @inv", cn)
+                    cmd.Parameters.AddWithValue("inv", invoiceNo)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+        Assert.Equal("1", Part030Tests.Scalar("SELECT COUNT(*) FROM tb_SalesOrder WHERE Str1 = '" & invoiceNo & "' AND status <> -1"))
+    End Sub
+
     ''' <summary>Pallet-slip printing reserves blank locations by pallet size (clsPrintBarcode.FncLocationReserve) and
     ''' the un-reserve screen gives them back; VIEW_LocationBlank counts them.</summary>
     <Fact>

@@ -213,9 +213,9 @@ Public Class interface_SOTrasaction
                 Else
                     Dim dtrIV_SO() As DataRow = dt.Select(String.Format("Invoice_No = '{0}'", strInvoiceNo))
                     If dtrIV_SO.Length > 0 Then
-                        ' The list has exactly one entry here, so the first row's Sales_Order_No
-                        ' stands for the whole group.
-                        If CheckIV_SO(strInvoiceNo, dtrIV_SO(0)("Sales_Order_No")) Then
+                        ' The list has exactly one entry here, so the whole invoice is one group.
+                        ' InsertSO keeps the invoice number in Str2, so that is what is looked for.
+                        If CheckIV_SO(strInvoiceNo, strInvoiceNo) Then
                             Call InsertSO(dtrIV_SO)
                         End If
 

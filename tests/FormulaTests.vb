@@ -53,6 +53,31 @@ Public Class FormulaDatabaseTests
         Assert.Equal("PT0002", New Sy_AutoyyyyMM_PrintPallet().Auto_DocumentType_Number_NT("T010PP", New Date(2031, 5, 2), ""))
     End Sub
 
+    ''' <summary>Several users saving documents of one type at the same moment each get a number of their own.</summary>
+    <Fact>
+    Public Sub DocumentTypeNumber_AskedForAtOnce_IsGivenOnceEach()
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "INSERT INTO ms_DocumentType (DocumentType_Index, Description, Process_Id, Format_Document, Format_Date, Format_Running, Sys_Key_Name) " &
+                          "VALUES ('T010DN', 'Receive', 1, 'RC[Format_Running]', 'yyMM', '0000', 'T010DN_No') " &
+                          "INSERT INTO Sy_AutoNumber (Sys_Key, Sys_Value) VALUES ('T010DN_No', '0')"
+        db.EXEC_Command()
+        Dim numbers As New Concurrent.ConcurrentBag(Of String)
+        Dim start As New Threading.Barrier(8)
+        Dim user As Threading.ThreadStart = Sub()
+                                                start.SignalAndWait()
+                                                Try
+                                                    numbers.Add(CStr(New Sy_DocumentNumber().Auto_DocumentType_Number("T010DN", "", "")))
+                                                Catch ex As Exception
+                                                    numbers.Add(ex.Message)
+                                                End Try
+                                            End Sub
+        Dim users = Enumerable.Range(0, 8).Select(Function(i) New Threading.Thread(user)).ToList()
+        users.ForEach(Sub(t) t.Start())
+        users.ForEach(Sub(t) t.Join())
+        Assert.Equal(Enumerable.Range(1, 8).Select(Function(i) "RC" & i.ToString("0000")), numbers.OrderBy(Function(n) n))
+        Assert.Equal("RC0009", New Sy_DocumentNumber().Auto_DocumentType_Number("T010DN", "", ""))
+    End Sub
+
     <Fact>
     Public Sub NumberedMessage_ShowsItsHeaderAndText_InTheChosenLanguage()
         Assert.Equal({"แจ้งเตือน", "บันทึกข้อมูลเรียบร้อยแล้ว"}, New W_Language(W_Language.enmLanguage.Thai).GetMessage("1"))

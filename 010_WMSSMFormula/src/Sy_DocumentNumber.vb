@@ -140,10 +140,13 @@ Public Class Sy_DocumentNumber
                 ' strWhere is added as given after AND, so it must be a complete SQL condition.
                 ' The space before the closing quote does not change the match, because SQL Server
                 ' ignores trailing spaces in = comparisons.
-                strsqlsys = "select * from Sy_AutoNumber where Sys_Key = '" & Replace(strsyskey, "'", "''") & " '  And " & strWhere & ""
+                strsqlsys = " where Sys_Key = '" & Replace(strsyskey, "'", "''") & " '  And " & strWhere & ""
             Else
-                strsqlsys = "select * from Sy_AutoNumber where Sys_Key = '" & Replace(strsyskey, "'", "''") & " ' "
+                strsqlsys = " where Sys_Key = '" & Replace(strsyskey, "'", "''") & " ' "
             End If
+            ' The counter is advanced and read back in one transaction, so users asking at the same
+            ' time each read a value of their own.
+            strsqlsys = " SET NOCOUNT ON; SET XACT_ABORT ON; BEGIN TRAN; UPDATE Sy_AutoNumber SET Sys_Value = CONVERT(bigint, Sys_Value) + 1" & strsqlsys & "; select * from Sy_AutoNumber" & strsqlsys & "; COMMIT TRAN;"
             SetSQLString = strsqlsys
             SetEXEC_TYPE = EXEC.Reader
             SetCommandType = enuCommandType.Text
@@ -152,22 +155,22 @@ Public Class Sy_DocumentNumber
             ' With no Sy_AutoNumber row, strformatDocumentType stays "" and [Format_Running] is
             ' replaced by nothing.
             If dr.Read() Then
-                curReceiptNumber = CDbl(dr("Sys_Value")) + 1
+                curReceiptNumber = CDbl(dr("Sys_Value"))
                 ' Right keeps only as many digits as Format_Running has characters. With "0000", a
-                ' stored 41 gives "0042", and 12345 would give "2345".
+                ' stored 41, advanced to 42, gives "0042", and 12345 would give "2345".
                 strformatDocumentType = Right(curReceiptNumber.ToString(StrDup(strFormatRunning.Length, "0")), strFormatRunning.Length)
                 Dim maxDoc As Integer = 9
                 ' A 9 in a custom numeric format is copied as a literal, so this is N nines, for
                 ' example "9999".
                 Dim max As String = maxDoc.ToString(StrDup(strFormatRunning.Length, "9"))
                 ' When the next counter is all nines, it restarts at 1. With four digits, 9998 is
-                ' followed by 0001, and 9999 is never issued.
+                ' followed by 0001, and 9999 is never issued. Only then is the counter written back.
                 If strformatDocumentType = max Then
                     curReceiptNumber = 1
                     strformatDocumentType = curReceiptNumber.ToString(StrDup(strFormatRunning.Length, "0"))
+                    _Cls_Sy_autoNumber = New Sy_AutoNumber
+                    _Cls_Sy_autoNumber.UpdateSys_Value(strsyskey, curReceiptNumber)
                 End If
-                _Cls_Sy_autoNumber = New Sy_AutoNumber
-                _Cls_Sy_autoNumber.UpdateSys_Value(strsyskey, curReceiptNumber)
                 dr.Close()
             End If
             If strFile <> "" Then

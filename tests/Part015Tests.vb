@@ -577,4 +577,18 @@ Public Class Part015MasterDataTests
             Assert.Equal("", frm.Vehicle_Index)
         End Using
     End Sub
+
+    ''' <summary>Receive location dialog (customer dialog, receive locations tab) edit: a location abroad shows its country, and saving keeps it.</summary>
+    <Fact>
+    Public Sub ReceiveLocationDialog_EditShowsTheLocationsCountry_AndSavingKeepsIt()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015RTH','TH','THAILAND',0),('T015RJP','JP','JAPAN',0)")
+        Exec("INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, Receive_Location_Name, Str3, Str4, Str5, status_id) " &
+             "VALUES ('T015RL1','T015RL1','T015RC','Tokyo site','T015RJP','Tokyo','Shinjuku',0)")
+        Using frm As New frmCustomer_Receive_Location With {.SaveType = 1, .Customer_Receive_Location_Index = "T015RL1", .Customer_Index = "T015RC"}
+            Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+            Assert.Equal("T015RJP", Find(Of ComboBox)(frm, "cboCountry").SelectedValue.ToString)
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Assert.Equal({"T015RJP"}, Rows("SELECT Str3 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = 'T015RL1'"))
+    End Sub
 End Class

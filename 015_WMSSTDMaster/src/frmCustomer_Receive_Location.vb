@@ -102,6 +102,9 @@ Public Class frmCustomer_Receive_Location
                     txtContact_Person1.Text = dr.Item("Contact_Person1").ToString
                     txtContact_Person2.Text = dr.Item("Contact_Person2").ToString
                     txtContact_Person3.Text = dr.Item("Contact_Person3").ToString
+                    ' The stored country (Str3) replaces the THAILAND default; a record with none
+                    ' keeps the default.
+                    If dr.Item("Str3").ToString <> "" Then cboCountry.SelectedValue = dr.Item("Str3").ToString
                     ' Both free-typed fields (str4 for province, str5 for district) must be
                     ' non-empty to count as a non-Thai address. The text boxes sit at the same
                     ' spot as the combos, so only one pair is shown at a time.

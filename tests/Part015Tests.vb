@@ -591,4 +591,25 @@ Public Class Part015MasterDataTests
         End Using
         Assert.Equal({"T015RJP"}, Rows("SELECT Str3 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = 'T015RL1'"))
     End Sub
+
+    ''' <summary>Receive location dialog: a location abroad added with its province and district shows them in their boxes on edit, and saving keeps them.</summary>
+    <Fact>
+    Public Sub ReceiveLocationDialog_AbroadKeepsItsProvinceAndDistrictThroughAnEdit()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015PTH','TH','THAILAND',0),('T015PJP','JP','JAPAN',0)")
+        Using frm As New frmCustomer_Receive_Location With {.Customer_Index = "T015PC"}
+            ClosingMessages(frm, AddressOf frm.Show)
+            Find(Of ComboBox)(frm, "cboCountry").SelectedValue = "T015PJP"
+            Find(Of TextBox)(frm, "txtCustomerShippingID").Text = "T015PRL"
+            Find(Of TextBox)(frm, "txtProvince").Text = "Aichi"
+            Find(Of TextBox)(frm, "txtCity").Text = "Naka"
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Dim index = Rows("SELECT Customer_Receive_Location_Index FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Id = 'T015PRL'")(0)
+        Using frm As New frmCustomer_Receive_Location With {.SaveType = 1, .Customer_Receive_Location_Index = index, .Customer_Index = "T015PC"}
+            ClosingMessages(frm, AddressOf frm.Show)
+            Assert.Equal({"Aichi", "Naka"}, {Find(Of TextBox)(frm, "txtProvince").Text, Find(Of TextBox)(frm, "txtCity").Text})
+            ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSave").PerformClick())
+        End Using
+        Assert.Equal({"Aichi|Naka"}, Rows("SELECT Str4, Str5 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = '" & index & "'"))
+    End Sub
 End Class

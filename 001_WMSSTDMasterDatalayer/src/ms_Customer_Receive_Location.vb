@@ -69,7 +69,7 @@ Public Class ms_Customer_Receive_Location
 
     ''' <summary>
     ''' Adds the receive location when Index is empty, else updates it. The country is kept in
-    ''' Str3, the city and province texts in Str4 and Str5.
+    ''' Str3, the province and city (district) texts in Str4 and Str5.
     ''' </summary>
     Public Function SaveData(ByVal Index As String, ByVal Id As String, ByVal Customer_Index As String, ByVal Name As String, _
                              ByVal Address As String, ByVal District_Index As String, ByVal Province_Index As String, ByVal Postcode As String, _
@@ -79,7 +79,7 @@ Public Class ms_Customer_Receive_Location
         Dim isNew As Boolean = (Index = "")
         If isNew Then Index = New Sy_AutoNumber().getSys_Value("Customer_Receive_Location_Index")
         Dim values() As Object = {Index, Id, Customer_Index, Name, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, _
-                                  Email, Remark, City, Province, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
+                                  Email, Remark, Province, City, Contact_Person1, Contact_Person2, Contact_Person3, Country_Index, W_Module.WV_UserName}
         If isNew Then
             ExecSql(" INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, " & _
                     " Receive_Location_Name, Address, District_Index, Province_Index, Postcode, Tel, Fax, Mobile, Email, Remark, Str4, Str5, " & _

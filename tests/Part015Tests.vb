@@ -612,4 +612,17 @@ Public Class Part015MasterDataTests
         End Using
         Assert.Equal({"Aichi|Naka"}, Rows("SELECT Str4, Str5 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = '" & index & "'"))
     End Sub
+
+    ''' <summary>Receive location picker (ASN screen): a search by code lists the locations whose code starts with the typed text.</summary>
+    <Fact>
+    Public Sub ReceiveLocationPicker_SearchByCodeListsTheCodesStartingWithTheText()
+        Exec("INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, Receive_Location_Name, status_id) " &
+             "VALUES ('T015SRL1','T015SRL-01','T015SC','Dock 1',0),('T015SRL2','X-T015SRL','T015SC','Dock 2',0)")
+        Using frm As New frmCustomer_Receive_Location_PopUp With {.Customer_Index = "T015SC"}
+            frm.Show()
+            Find(Of TextBox)(frm, "txtCondition").Text = "T015SRL"
+            Assert.Empty(ClosingMessages(frm, Sub() Find(Of Button)(frm, "btnSearch").PerformClick()))
+            Assert.Equal({"T015SRL-01"}, Find(Of DataGridView)(frm, "grdShipping_Location").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Col_CarrieId").Value.ToString).ToArray)
+        End Using
+    End Sub
 End Class

@@ -66,10 +66,9 @@ Public Class frmCustomer_Receive_Location_PopUp
                 ' changes which column is searched.
                 Select Case cboCondition.SelectedIndex
                     Case 0
-                        ' Id search matches codes that end with the text, while name and address
-                        ' searches match codes that start with it. Single quotes are doubled
-                        ' because the text is concatenated into the WHERE clause.
-                        _Where &= " AND  Customer_Receive_Location_Id Like '%" & Replace(txtCondition.Text, "'", "''") & "' "
+                        ' Each search matches values that start with the text. Single quotes are
+                        ' doubled because the text is concatenated into the WHERE clause.
+                        _Where &= " AND  Customer_Receive_Location_Id Like '" & Replace(txtCondition.Text, "'", "''") & "%' "
                     Case 1
                         _Where &= " AND Receive_Location_Name Like '" & Replace(txtCondition.Text, "'", "''") & "%'"
                     Case 2

@@ -380,4 +380,17 @@ Public Class Part008Tests
         Assert.Equal({"ผลการบันทึกข้อมูล"}, messages)
         Assert.Equal("12.5|0.75", Scalar("SELECT CAST(Weight AS varchar(9)) + '|' + CAST(Volume AS varchar(9)) FROM tb_MovementItemLocation WHERE Tag_No = '" & k & "1'"))
     End Sub
+
+    ''' <summary>Receive location dialog: editing a location abroad shows its stored country, and saving keeps it.</summary>
+    <Fact>
+    Public Sub ReceiveLocationDialog_EditKeepsTheLocationsCountry()
+        Scalar("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T008RTH','TH','THAILAND',0),('T008RJP','JP','JAPAN',0)")
+        Scalar("INSERT INTO ms_Customer_Receive_Location (Customer_Receive_Location_Index, Customer_Receive_Location_Id, Customer_Index, Receive_Location_Name, Str3, Str4, Str5, status_id) " &
+               "VALUES ('T008RL1','T008RL1','T008RC','Tokyo site','T008RJP','Tokyo','Shinjuku',0)")
+        Using frm As New frmCustomer_Receive_Location With {.SaveType = 1, .Customer_Receive_Location_Index = "T008RL1", .Customer_Index = "T008RC"}
+            Part015MasterDataTests.ClosingMessages(frm, AddressOf frm.Show)
+            Part015MasterDataTests.ClosingMessages(frm, Sub() DirectCast(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
+        End Using
+        Assert.Equal("T008RJP", Scalar("SELECT Str3 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = 'T008RL1'"))
+    End Sub
 End Class

@@ -114,6 +114,9 @@ Public Class frmCustomer_Receive_Location
                     txtContact_Person1.Text = ndr("Contact_Person1").ToString
                     txtContact_Person2.Text = ndr("Contact_Person2").ToString
                     txtContact_Person3.Text = ndr("Contact_Person3").ToString
+                    ' The stored country (Str3) replaces the THAILAND default; a record with none
+                    ' keeps the default.
+                    If ndr("Str3").ToString <> "" Then cboCountry.SelectedValue = ndr("Str3").ToString
 
                     ' Free-text mode is used only when both str4 and str5 hold text. If either is
                     ' empty, the province and district lists are shown.

@@ -203,7 +203,8 @@ Public Class interface_SOTrasaction
                         Dim dtrIV_SO() As DataRow = dt.Select(String.Format("Invoice_No = '{0}' AND Sales_Order_No = '{1}'", strInvoiceNo, slsoNo))
                         If dtrIV_SO.Length > 0 Then
                             ' Groups that already match an order with status other than -1 are
-                            ' skipped, so feeding the same rows again does not create them twice.
+                            ' skipped. InsertSO keeps no sales order number (Str2 holds the
+                            ' invoice number), so a group fed again is not matched here.
                             If CheckIV_SO(strInvoiceNo, slsoNo) Then
                                 Call InsertSO(dtrIV_SO)
                             End If

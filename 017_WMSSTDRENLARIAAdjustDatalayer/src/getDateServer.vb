@@ -128,7 +128,7 @@ Public Class getDateServer
         MonCode2(7) = "G"
         MonCode2(8) = "H"
         MonCode2(9) = "I"
-        MonCode2(10) = "G"
+        MonCode2(10) = "J"
         MonCode2(11) = "K"
         MonCode2(12) = "L"
 

@@ -253,6 +253,21 @@ Public Class Part020Tests
         Assert.Equal("Forklift 2h", Scalar("SELECT Description FROM tb_InvoiceOtherCharge WHERE InvoiceOtherCharge_Index = '" & line.InvoiceOtherCharge_Index & "'"))
         Assert.Equal(50.0, CDbl(Scalar("SELECT Amount FROM tb_InvoiceOtherCharge WHERE InvoiceOtherCharge_Index = '" & line.InvoiceOtherCharge_Index & "'")))
     End Sub
+
+    <Fact>
+    Public Sub InvoiceDelete_ReleasesOnlyItsOwnOrdersUnloadAndStorageCharge()
+        Dim k = NewKey(), other = NewKey()
+        Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, DocumentPlan_Index, Charge_Status) VALUES ('" & k & "', '" & k & "', '" & k & "O', 0)")
+        For Each o In {k, other}
+            Exec("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Charge_Status) VALUES ('" & o & "I', '" & o & "O', 3)")
+            Exec("INSERT INTO svar_DailyBalance (add_date, Order_Index, Charge_Status) VALUES ('2031-01-01', '" & o & "O', 1)")
+        Next
+        Call New tb_Invoice(tb_Invoice.enuOperation_Type.DELETE) With {.Invoice_Index = k}.SaveData()
+        Assert.Equal("0", Scalar("SELECT Charge_Status FROM tb_OrderItem WHERE Order_Index = '" & k & "O'"))
+        Assert.Equal("0", Scalar("SELECT Charge_Status FROM svar_DailyBalance WHERE Order_Index = '" & k & "O'"))
+        Assert.Equal("3", Scalar("SELECT Charge_Status FROM tb_OrderItem WHERE Order_Index = '" & other & "O'"))
+        Assert.Equal("1", Scalar("SELECT Charge_Status FROM svar_DailyBalance WHERE Order_Index = '" & other & "O'"))
+    End Sub
 End Class
 
 ''' <summary>Part 020 billing jobs: an invoice numbered from its document type and read back

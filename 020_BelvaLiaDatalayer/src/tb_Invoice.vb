@@ -1301,8 +1301,8 @@ Public Class tb_Invoice
 
             If WithDraw_Charge = 0 Then
                 tmpSQLString = " UPDATE tb_Invoice SET Status=-1 WHERE Invoice_Index=@Invoice_Index"
-                tmpSQLString &= " UPDATE tb_OrderItem  SET Charge_Status=0 where  Charge_Status= 3"
-                tmpSQLString &= " UPDATE svar_DailyBalance  SET Charge_Status=0  where  Charge_Status= 1"
+                tmpSQLString &= " UPDATE tb_OrderItem  SET Charge_Status=0 where  Charge_Status= 3 AND Order_Index IN (SELECT DocumentPlan_Index FROM tb_InvoiceItem WHERE Invoice_Index=@Invoice_Index)"
+                tmpSQLString &= " UPDATE svar_DailyBalance  SET Charge_Status=0  where  Charge_Status= 1 AND Order_Index IN (SELECT DocumentPlan_Index FROM tb_InvoiceItem WHERE Invoice_Index=@Invoice_Index)"
                 Me.SetSQLString = tmpSQLString
                 Me.SetCommandType = enuCommandType.Text
                 Me.SetEXEC_TYPE = EXEC.ExecuteNonQuery

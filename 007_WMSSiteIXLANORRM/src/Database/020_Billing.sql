@@ -1161,3 +1161,6 @@ CREATE PROCEDURE [dbo].[sp_PreviousDailyLocation_DayEnd]
 AS
 EXEC sp_PreviousDailyLocation_DayEnd_Customer @Transaction_Date, NULL
 GO
+-- The unload-charge mark of a receipt's lines (InvTransaction.UpdateOrderItemStatusUnLoad sets it, tb_Invoice.Delete clears it).
+ALTER TABLE [dbo].[tb_OrderItem] ADD [Charge_Status] int NULL
+GO

@@ -268,6 +268,18 @@ Public Class Part020Tests
         Assert.Equal("3", Scalar("SELECT Charge_Status FROM tb_OrderItem WHERE Order_Index = '" & other & "O'"))
         Assert.Equal("1", Scalar("SELECT Charge_Status FROM svar_DailyBalance WHERE Order_Index = '" & other & "O'"))
     End Sub
+
+    <Fact>
+    Public Sub InvoiceDelete_ReleasesOnlyItsOwnPackingCharge()
+        Dim k = NewKey(), other = NewKey()
+        Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, DocumentPlan_Index, Charge_Status) VALUES ('" & k & "', '" & k & "', '" & k & "', 2)")
+        For Each p In {k, other}
+            Exec("INSERT INTO tb_Packing (Packing_Index, Charge_Status) VALUES ('" & p & "', 2)")
+        Next
+        Call New tb_Invoice(tb_Invoice.enuOperation_Type.DELETE) With {.Invoice_Index = k}.SaveData()
+        Assert.Equal("0", Scalar("SELECT Charge_Status FROM tb_Packing WHERE Packing_Index = '" & k & "'"))
+        Assert.Equal("2", Scalar("SELECT Charge_Status FROM tb_Packing WHERE Packing_Index = '" & other & "'"))
+    End Sub
 End Class
 
 ''' <summary>Part 020 billing jobs: an invoice numbered from its document type and read back

@@ -1346,7 +1346,7 @@ Public Class tb_Invoice
 
                             tmpSQLString &= " WHERE  Invoice_Index_StorageCharge=@Invoice_Index"
                         Case 2      'Charge_Type=2 Unload Charge
-                            tmpSQLString &= " UPDATE tb_Packing  SET Charge_Status=0  where  Charge_Status = 2"
+                            tmpSQLString &= " UPDATE tb_Packing  SET Charge_Status=0  where  Charge_Status = 2 AND Packing_Index IN (SELECT DocumentPlan_Index FROM tb_InvoiceItem WHERE Invoice_Index=@Invoice_Index AND Charge_Status = 2 AND (@InvoiceItem_Index = '' OR InvoiceItem_Index=@InvoiceItem_Index))"
 
                         Case 3      'Charge_Type=3 Loading Charge, Unpack Charge
                             tmpSQLString &= " UPDATE tb_WithDraw    "

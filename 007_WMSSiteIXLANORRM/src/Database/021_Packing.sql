@@ -39,6 +39,7 @@ CREATE TABLE [dbo].[tb_Packing](
 	[OrderItem_Index] varchar(13) NULL,
 	[currency_index] varchar(13) NULL,
 	[Cost_Time_Total] float NULL,
+	[Charge_Status] int NULL,
 	[add_by] varchar(50) NULL,
 	[add_date] datetime NULL DEFAULT (getdate()),
 	[add_branch] int NULL,

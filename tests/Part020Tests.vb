@@ -255,6 +255,17 @@ Public Class Part020Tests
     End Sub
 
     <Fact>
+    Public Sub MemoItemDetailList_HoldsTheDetailASavedMemoWrote()
+        Dim key = NewKey()
+        Dim item As New tb_MemoItem With {.Memo_Index = key, .Memo_Item_Index = NewKey(), .ServiceCharge_Index = "SC1", .start_date = Date.Today, .end_date = Date.Today}
+        Dim detail As New tb_MemoItemDetail With {.Memo_Index = key, .Memo_Item_Index = item.Memo_Item_Index, .ServiceCharge_Index = "SC1", .Process_Id = 1, .DocumentPlan_Index = "D1", .Total_Qty = 3}
+        Call New MemoTransaction(MemoTransaction.enuOperation_Type.Save, New tb_MemoHeader With {.Memo_Index = key, .Memo_Date = Date.Today}, New List(Of tb_MemoItem) From {item}, New List(Of tb_MemoItemDetail) From {detail}).SaveData()
+        Dim list As New tb_MemoItemDetail
+        list.GetAllAsDataTable()
+        Assert.Single(list.DataTable.Select("Memo_Index = '" & key & "'"))
+    End Sub
+
+    <Fact>
     Public Sub InvoiceDelete_ReleasesOnlyItsOwnOrdersUnloadAndStorageCharge()
         Dim k = NewKey(), other = NewKey()
         Exec("INSERT INTO tb_InvoiceItem (InvoiceItem_Index, Invoice_Index, DocumentPlan_Index, Charge_Status) VALUES ('" & k & "', '" & k & "', '" & k & "O', 0)")

@@ -394,8 +394,7 @@ Public Class tb_MemoItemDetail
         End Set
     End Property
     ''' <summary>
-    ''' Loads only rows whose status_id is 0. Rows that Delete marks -1 are left out, and so are
-    ''' rows with any other status.
+    ''' Loads every row whose status_id is not -1. Rows that Delete marks -1 are left out.
     ''' </summary>
     Public Sub GetAllAsDataTable()
         Dim wSql As String = " "
@@ -403,7 +402,7 @@ Public Class tb_MemoItemDetail
         Try
             'SQL String
             wSql = " SELECT     *  FROM tb_MemoItemDetail " & _
-                    " WHERE    status_id = 0 "
+                    " WHERE    status_id <> -1 "
 
 
             ' The SQL text has to be set before connectDB and EXEC_DataAdapter, because those

@@ -99,10 +99,10 @@ Partial Public Class frmMemoMain
 
     Public Property Memo_ItemDetail_Index() As String
         Get
-            Return _Memo_Item_Index
+            Return _Memo_ItemDetail_Index
         End Get
         Set(ByVal value As String)
-            _Memo_Item_Index = value
+            _Memo_ItemDetail_Index = value
         End Set
     End Property
 

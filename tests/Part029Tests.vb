@@ -19,12 +19,12 @@ Public Class Part029Tests
     End Sub
 
     ' Runs a form's method where a message box (none found, an error) can't hold the tests.
-    Private Shared Sub Invoke(target As Object, name As String)
+    Private Shared Sub Invoke(target As Object, name As String, Optional args As Object() = Nothing)
         Dim failure As Exception = Nothing
         Dim run As New Threading.Thread(
             Sub()
                 Try
-                    target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, Nothing)
+                    target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
                 Catch ex As Reflection.TargetInvocationException
                     failure = ex.InnerException
                 End Try
@@ -110,6 +110,21 @@ Public Class Part029Tests
             Assert.Equal(1, rows.Count)
             Assert.Equal(onDay, rows(0)("SalesOrder_Index").ToString)
             Assert.Equal(7.0, CDbl(rows(0)("Total_Qty")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SoTracking_SearchButton_SearchesByDateAlone_WithTheCustomerFilterUnticked()
+        Dim customer = NewIndex()
+        Dim onDay = InsertOrder("SO" & customer, customer, InsertCustomer(customer, "Day " & customer), 1, "2031-07-19", "0010000000007", 4)
+
+        Using tracking As New frmSO_Tracking
+            Ctl(Of CheckBox)(tracking, "chkCustomer").Checked = False
+            Ctl(Of CheckBox)(tracking, "chkDate").Checked = True
+            Ctl(Of DateTimePicker)(tracking, "dtpDate").Value = New Date(2031, 7, 19)
+            Invoke(tracking, "btnSearch_Click", {Nothing, EventArgs.Empty})
+            Dim rows = CType(Ctl(Of DataGridView)(tracking, "grdSOItem").DataSource, DataTable).Rows
+            Assert.Equal({onDay}, rows.Cast(Of DataRow).Select(Function(r) r("SalesOrder_Index").ToString).ToArray())
         End Using
     End Sub
 

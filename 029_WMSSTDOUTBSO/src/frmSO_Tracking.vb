@@ -95,14 +95,14 @@ Public Class frmSO_Tracking
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Try
-            ' A search runs only while the customer filter is checked and a customer ID is shown.
+            ' A checked customer filter needs a customer ID shown before the search runs.
             If chkCustomer.Checked = True Then
                 If txtCustomerID.Text = "" Then
                     W_Language.W_MSG_Information("กรุณาเลือกเงือนไขที่ต้องการค้นหา")
                     Exit Sub
                 End If
-                SearchSO_Item()
             End If
+            SearchSO_Item()
         Catch ex As Exception
             W_Language.W_MSG_Error(ex.Message)
         End Try

@@ -109,4 +109,14 @@ Public Class Part032Tests
         Assert.Equal("-1", Part030Tests.Scalar("SELECT status_id FROM svar_TransportChargeFuel WHERE TransportChargeFuel_Index = '" & t & "'"))
         Assert.Equal("", New ms_TransportFuelPrice(ms_TransportFuelPrice.enuOperation_Type.Search).Select_End_Date(2099))
     End Sub
+    ''' <summary>The by-trip charge list takes the fuel-price band that holds the price, fraction and all.</summary>
+    <Fact>
+    Public Sub TransportChargeByTrip_MatchesTheBandOfAFractionalFuelPrice()
+        Dim no = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO VIEW_TransportCharge_ByFuelRate_Trip_Top (SalesOrder_No, Count_SO, SalesOrder_Date, Price_Start, Price_End, Total_Charge) VALUES ('" & no & "', '1', '2031-07-19', 30.1, 30.9, 500)")
+        Dim calc As New ms_CalculateTransportFuelPrice With {.CheckDateDocType = 1, .Start_Date = New Date(2031, 7, 19), .End_Date = New Date(2031, 7, 19)}
+        Dim rows = calc.GetDataTrasportCharge_By_Trip(30.5, " AND SalesOrder_No = '" & no & "'")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(500.0, CDbl(rows.Rows(0)("Total_Charge")))
+    End Sub
 End Class

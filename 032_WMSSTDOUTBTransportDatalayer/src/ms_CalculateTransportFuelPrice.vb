@@ -208,7 +208,7 @@ Public Class ms_CalculateTransportFuelPrice
             disconnectDB()
         End Try
     End Function
-    Public Function GetDataTrasportCharge_By_Trip(ByVal pintPriceRate As Integer, ByVal pstrAnd As String) As DataTable
+    Public Function GetDataTrasportCharge_By_Trip(ByVal pintPriceRate As Double, ByVal pstrAnd As String) As DataTable
         Try
             Dim strSQL As String = ""
             Dim strGROUPBY As String = ""

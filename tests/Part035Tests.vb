@@ -149,6 +149,20 @@ Public Class Part035Tests
         End Using
     End Sub
 
+    ''' <summary>Space Usage by Bay with the lock filter ticked and no lock picked (or every lock unticked): every bay of the room.</summary>
+    <Fact>
+    Public Sub SpaceUsageByBay_LockFilterWithNoLockPicked_ListsEveryBayOfTheRoom()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Max_Pallet, status_id) VALUES ('T035K1', 'K-1', 'T035W', 'T035K', 'T035KA', 2, 0), ('T035K2', 'K-2', 'T035W', 'T035K', 'T035KB', 3, 0)")
+        Using frm As New frmSpaceUtilization_By_LocationRack2
+            CType(frm.Controls.Find("chkStore", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("chbLock", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource = New List(Of String) From {"T035K"}
+            Dim condition = CStr(GetType(frmSpaceUtilization_By_LocationRack2).GetMethod("ConditionQueryString", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim rows = New Repor_Customize_Graph().Report_SpaceUtilization_By_LocationRack2("", condition).Tables(0).Rows.Cast(Of DataRow)
+            Assert.Equal({"T035KA", "T035KB"}, rows.Select(Function(r) r("Lock").ToString).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
     ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
     <Fact>

@@ -40,7 +40,7 @@ Public Class frmSpaceUtilization_By_LocationRack2
             ' Doubling single quotes keeps the room value inside the SQL literal, e.g. O'B becomes
             ' 'O''B'.
             If chkStore.Checked = True Then conditionString += " and ml.Room = '" + cbRoom.SelectedValue.ToString.Replace("'", "''") + "'"
-            If chbLock.Checked = True Then
+            If chbLock.Checked = True AndAlso strLock <> "" Then
                 ' strLock is already quoted and comma-separated by btnChooesLock_Click, so it is
                 ' inserted as is.
                 conditionString += " and ml.Lock in (" & strLock & ")"

@@ -163,6 +163,23 @@ Public Class Part035Tests
         End Using
     End Sub
 
+    ''' <summary>Space Usage by Bay: the locks picked for one room are dropped, as the lock box is, when another room is chosen.</summary>
+    <Fact>
+    Public Sub SpaceUsageByBay_ChoosingAnotherRoom_DropsTheLocksPickedBefore()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Max_Pallet, status_id) VALUES ('T035J1', 'J-1', 'T035W', 'T035J', 'T035JA', 2, 0), ('T035J2', 'J-2', 'T035W', 'T035J', 'T035JB', 3, 0)")
+        Using frm As New frmSpaceUtilization_By_LocationRack2
+            CType(frm.Controls.Find("chkStore", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("chbLock", True)(0), CheckBox).Checked = True
+            Dim room = CType(frm.Controls.Find("cbRoom", True)(0), ComboBox)
+            room.DataSource = New List(Of String) From {"T035X", "T035J"}
+            GetType(frmSpaceUtilization_By_LocationRack2).GetField("strLock", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, "'T035JA'")
+            room.SelectedIndex = 1
+            Dim condition = CStr(GetType(frmSpaceUtilization_By_LocationRack2).GetMethod("ConditionQueryString", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim rows = New Repor_Customize_Graph().Report_SpaceUtilization_By_LocationRack2("", condition).Tables(0).Rows.Cast(Of DataRow)
+            Assert.Equal({"T035JA", "T035JB"}, rows.Select(Function(r) r("Lock").ToString).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
     ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
     <Fact>

@@ -150,6 +150,7 @@ Public Class frmSpaceUtilization_By_LocationRack2
             _DtLock.Columns.Add(dtColumn_Upd)
 
             txtLock.Text = ""
+            strLock = ""
         Catch ex As Exception
             Throw ex
         Finally

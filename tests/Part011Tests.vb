@@ -104,4 +104,19 @@ Public Class Part011Tests
         Assert.Equal({"Used 50%", "Blocked 0%", "Free 50%", "Reserved 0%", "Shutdown 50%"}, labels)
     End Sub
 
+    ''' <summary>A text label of the layout stored struck out and not underlined shows so on the dashboard.</summary>
+    <Fact>
+    Public Sub TextLabel_StoredStruckOut_ShowsStruckOutAndNotUnderlined()
+        Execute("INSERT INTO ms_Layout (Layout_Index, ControlType, Text, FontName, FontSize, FontUnit, FontGdiCharSet, FontGdiVerticalFont, FontBold, FonrItalic, FontStrikeOut, FontUnderLine, " &
+                "FillColor, BackColor, BorderStyle, SizeWidth, SizeHeight, LocationX, LocationY, status_id) VALUES ('P011TL0000001', 'TEXT', 'P011 label', 'Tahoma', 12, '3', 0, 0, 0, 0, 1, 0, -16777216, -1, 0, 100, 30, 10, 10, 0)")
+        Dim db As New DBType_SQLServer
+        db.SetSQLString = "SELECT * FROM ms_Layout WHERE Layout_Index = 'P011TL0000001'"
+        db.EXEC_DataAdapter()
+        Using frm As New frmVRWH_DashBoard_Print
+            GetType(frmVRWH_DashBoard_Print).GetMethod("CreateText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {db.GetDataTable.Rows(0)})
+            Dim font = frm.Controls.Find("pnlWareHouse", True)(0).Controls.OfType(Of Label).Single(Function(l) l.Text = "P011 label").Font
+            Assert.Equal("True False", font.Strikeout & " " & font.Underline)
+        End Using
+    End Sub
+
 End Class

@@ -622,6 +622,36 @@ Public Class Part041Tests
         Assert.Empty(messages)
     End Sub
 
+    ''' <summary>A text label stored struck out and not underlined shows so in the layout editor, the dashboard and the put-away picker.</summary>
+    <Fact>
+    Public Sub TextLabel_StoredStruckOut_ShowsStruckOutAndNotUnderlined()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041TW', 0, 'T041 labels', 'T041TW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041TR', 0, 'T041TW', 'RT', 'Room T', 1)")
+        Exec("INSERT INTO ms_Layout (Layout_Index, ControlType, Text, FontName, FontSize, FontUnit, FontGdiCharSet, FontGdiVerticalFont, FontBold, FonrItalic, FontStrikeOut, FontUnderLine, " &
+             "FillColor, BackColor, BorderStyle, SizeWidth, SizeHeight, LocationX, LocationY, status_id, Room_Index, Warehouse_Index) " &
+             "VALUES ('T041TL', 'TEXT', 'T041 label', 'Tahoma', 12, '3', 0, 0, 0, 0, 1, 0, -16777216, -1, 0, 100, 30, 10, 10, 0, 'T041TR', 'T041TW')")
+        Dim styles As New List(Of String)
+        Dim read As New ms_Layout(ms_Layout.enuOperation_Type.SEARCH)
+        read.SelectAllObjectInLayout("T041TR", "T041TW")
+        For Each screen As Form In {New frmVRWH_DashBoard, New frmVRWH_PutAway}
+            Using screen
+                screen.GetType.GetMethod("CreateText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(screen, {read.GetDataTable.Rows(0)})
+                Dim font = screen.Controls.Find("pnlWareHouse", True)(0).Controls.OfType(Of Label).Single(Function(l) l.Text = "T041 label").Font
+                styles.Add(font.Strikeout & " " & font.Underline)
+            End Using
+        Next
+        Using frm As New frmSetting_Layout
+            Part015MasterDataTests.ClosingMessages(frm, Sub() frm.Show())
+            Dim messages = Part015MasterDataTests.ClosingMessages(frm, Sub()
+                CType(frm.Controls.Find("cboWareHouse", True)(0), ComboBox).SelectedValue = "T041TW"
+                Dim font = frm.Controls.Find("pnlLayout", True)(0).Controls.OfType(Of TextBox).Single(Function(t) t.Text = "T041 label").Font
+                styles.Add(font.Strikeout & " " & font.Underline)
+            End Sub)
+            Assert.Empty(messages)
+        End Using
+        Assert.Equal({"True False", "True False", "True False"}, styles.ToArray)
+    End Sub
+
     ''' <summary>The layout view opens, and choosing a warehouse that has no rooms yet leaves the room list empty, with no error.</summary>
     <Fact>
     Public Sub LayoutView_AWarehouseWithoutRooms_ShowsNoError()

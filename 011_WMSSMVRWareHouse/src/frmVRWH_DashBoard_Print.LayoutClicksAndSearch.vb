@@ -31,12 +31,12 @@ Partial Public Class frmVRWH_DashBoard_Print
 
                 strTemp = podrData("FontStrikeOut").ToString
                 If Boolean.Parse(strTemp) Then
-                    intFontStlye += 4 'fontstyle.StrikeOut
+                    intFontStlye += 8 'fontstyle.StrikeOut
                 End If
 
                 strTemp = podrData("FontUnderLine").ToString
                 If Boolean.Parse(strTemp) Then
-                    intFontStlye += 8 'fontstyle.UnderLine
+                    intFontStlye += 4 'fontstyle.UnderLine
                 End If
 
                 Dim m_Font As System.Drawing.Font

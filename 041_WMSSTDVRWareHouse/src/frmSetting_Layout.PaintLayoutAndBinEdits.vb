@@ -155,11 +155,11 @@ Partial Public Class frmSetting_Layout
                     End If
 
                     If Boolean.Parse(row("FontStrikeOut").ToString) = True Then ' Strikeout Style
-                        FontStyle += 4
+                        FontStyle += 8
                     End If
 
                     If Boolean.Parse(row("FontUnderLine").ToString) = True Then ' Underline Style
-                        FontStyle += 8
+                        FontStyle += 4
                     End If
 
                     ' Every column here must hold parseable text. An empty or DBNull value makes

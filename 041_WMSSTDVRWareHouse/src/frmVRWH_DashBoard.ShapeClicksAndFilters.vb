@@ -83,8 +83,8 @@ Partial Public Class frmVRWH_DashBoard
                 ' The column name is read exactly as spelled here, so it must match the stored
                 ' column name.
                 If Boolean.Parse(podrData("FonrItalic").ToString) Then : pint_FontStyle += 2 : End If
-                If Boolean.Parse(podrData("FontStrikeOut").ToString) Then : pint_FontStyle += 4 : End If
-                If Boolean.Parse(podrData("FontUnderLine").ToString) Then : pint_FontStyle += 8 : End If
+                If Boolean.Parse(podrData("FontStrikeOut").ToString) Then : pint_FontStyle += 8 : End If
+                If Boolean.Parse(podrData("FontUnderLine").ToString) Then : pint_FontStyle += 4 : End If
                 ' FontUnit is cast to a GraphicsUnit value, and FontGdiCharSet must fit in a byte
                 ' (0 to 255), or parsing throws.
                 pobj_Font = New Font(podrData("FontName").ToString, Double.Parse(podrData("FontSize").ToString), pint_FontStyle, Integer.Parse(podrData("FontUnit").ToString), Byte.Parse(podrData("FontGdiCharSet").ToString), Boolean.Parse(podrData("FontGdiVerticalFont").ToString))

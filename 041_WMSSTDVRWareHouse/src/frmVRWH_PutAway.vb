@@ -1111,13 +1111,13 @@ Public Class frmVRWH_PutAway
             With lblText
                 .Location = New System.Drawing.Point(podrData.Item("LocationX").ToString, podrData.Item("LocationY").ToString)
                 .Size = New System.Drawing.Size(podrData.Item("SizeWidth").ToString, podrData.Item("SizeHeight"))
-                ' These bits match System.Drawing.FontStyle: Bold 1, Italic 2, Strikeout 4,
-                ' Underline 8. For example, bold with underline gives 9. Boolean.Parse needs the
+                ' These bits match System.Drawing.FontStyle: Bold 1, Italic 2, Underline 4,
+                ' Strikeout 8. For example, bold with underline gives 5. Boolean.Parse needs the
                 ' text "True" or "False".
                 If Boolean.Parse(podrData.Item("FontBold").ToString) Then iStyle += 1
                 If Boolean.Parse(podrData.Item("FonrItalic").ToString) Then iStyle += 2
-                If Boolean.Parse(podrData.Item("FontStrikeOut").ToString) Then iStyle += 4
-                If Boolean.Parse(podrData.Item("FontUnderLine").ToString) Then iStyle += 8
+                If Boolean.Parse(podrData.Item("FontStrikeOut").ToString) Then iStyle += 8
+                If Boolean.Parse(podrData.Item("FontUnderLine").ToString) Then iStyle += 4
 
                 fontStyle = New System.Drawing.Font(podrData.Item("FontName").ToString _
                   , CType(Double.Parse(podrData.Item("FontSize").ToString), Single) _

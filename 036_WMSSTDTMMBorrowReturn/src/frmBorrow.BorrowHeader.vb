@@ -56,7 +56,7 @@ Partial Public Class frmBorrow
             If dtb_ItemStatus.Rows.Count > 0 Then
                 _strDefaultStatus_Index = dtb_ItemStatus.Rows(0)("ItemStatus_Index").ToString
                 _strDefaultItemStatus = dtb_ItemStatus.Rows(0)("ItemStatusDes").ToString
-                _strDefaultLocation_Index = dtb_ItemStatus.Rows(0)("Location_Alias").ToString
+                _strDefaultLocation_Index = dtb_ItemStatus.Rows(0)("Location_Index").ToString
                 _strDefaultLocation_Alias = dtb_ItemStatus.Rows(0)("Location_Alias").ToString
             End If
         Catch ex As Exception

@@ -64,8 +64,7 @@ Partial Public Class frmBorrowReturn
             If dtDocumentType.Rows.Count > 0 Then
                 _strDefaultStatus_Index = dtDocumentType.Rows(0).Item("ItemStatus_Index").ToString()
                 _strDefaultItemStatus = dtDocumentType.Rows(0).Item("ItemStatusDes").ToString()
-                ' Both default location fields are filled from Location_Alias.
-                _strDefaultLocation_Index = dtDocumentType.Rows(0).Item("Location_Alias").ToString()
+                _strDefaultLocation_Index = dtDocumentType.Rows(0).Item("Location_Index").ToString()
                 _strDefaultLocation_Alias = dtDocumentType.Rows(0).Item("Location_Alias").ToString()
             End If
         Catch ex As Exception

@@ -200,6 +200,13 @@ Public Class Part006Tests
         Assert.Equal({10.0, 15.0, 13.0, 13.0}, {CDbl(balance("Col_1")), CDbl(balance("Col_2")), CDbl(balance("Col_3")), CDbl(balance("Col_12"))})
     End Sub
 
+    ''' <summary>A month's opening balance is the balance of the last day of the month before.</summary>
+    <Fact>
+    Public Sub SummaryInOut_LastBalance_IsTheDayBeforeTheFirstOfTheMonth()
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Sum_QtyBal) VALUES ('2033-02-28', 'T006LB', 7), ('2033-01-02', 'T006LB', 9)")
+        Assert.Equal(7.0, New RPT_In_Out().GetLastBalance(New Date(2033, 3, 1), " AND Customer_Index = 'T006LB'", "QTY"))
+    End Sub
+
     <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")

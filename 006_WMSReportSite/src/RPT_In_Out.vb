@@ -161,7 +161,7 @@ Public Class RPT_In_Out
                     strSQL = " SELECT ISNULL(SUM(sum_VolumeBal),0) as LastBalance  "
             End Select
             strSQL &= " FROM svar_DailyBalance "
-            strSQL &= " WHERE svar_DailyBalance.add_date = DATEADD(DAY,-1, '" & pstrFirstDateOfMonth.ToString("dd/MM/yyyy") & "')"
+            strSQL &= " WHERE svar_DailyBalance.add_date = DATEADD(DAY,-1, '" & pstrFirstDateOfMonth.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "')"
             Me.SetSQLString = strSQL & pstrWHERE
 
             Me.connectDB()

@@ -208,6 +208,12 @@ Public Class Part006Tests
     End Sub
 
     <Fact>
+    Public Sub YearlyInOut_VolumeBalance_KeepsItsFraction()
+        Exec("INSERT INTO tb_Transaction (Transaction_Index, Customer_Index, Transation_Date, Volume_In, Volume_Out) VALUES ('T006YV1', 'T006YV', '2021-02-05', 0.75, 0.25)")
+        Assert.Equal(0.5, CDbl(New RPT_In_Out().SumQtyBal("Vol", " AND Customer_Index = 'T006YV'")))
+    End Sub
+
+    <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K2', 'PK2')")

@@ -52,7 +52,7 @@ Public Class RPT_In_Out
             Me.disconnectDB()
         End Try
     End Sub
-    Public Function SumQtyBal(ByVal pstrRequest As String, ByVal strAnd As String) As Integer
+    Public Function SumQtyBal(ByVal pstrRequest As String, ByVal strAnd As String) As Double
 
         Try
             Dim strSQL As String
@@ -74,7 +74,7 @@ Public Class RPT_In_Out
             Me.EXEC_DataAdapter()
             _dataTable = Me.GetDataTable
 
-            Return CInt(_dataTable.Rows(0).Item("Sum_Bal"))
+            Return CDbl(_dataTable.Rows(0).Item("Sum_Bal"))
         Catch ex As Exception
             Throw ex
         Finally

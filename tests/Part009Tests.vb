@@ -162,4 +162,13 @@ Public Class Part009Tests
         stock.getWithdrawItemLocationDetail(ix, ix, "P1", "G1")
         Assert.Equal("WD-" & ix & "|3", stock.DataTable.Rows(0)("Withdraw_No").ToString & "|" & stock.DataTable.Rows(0)("Total_Qty").ToString)
     End Sub
+
+    ''' <summary>A handling type saved with its dates left unset takes the time of the save.</summary>
+    <Fact>
+    Public Sub HandlingType_InsertWithoutDates_IsSaved()
+        Dim ix = NewIndex()
+        Dim handling As New tb_HandlingType With {.HandlingType_Index = ix, .Description = "Pallet"}
+        handling.Insert()
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tb_HandlingType WHERE HandlingType_Index = '" & ix & "' AND YEAR(add_date) > 2000"))
+    End Sub
 End Class

@@ -45,13 +45,13 @@ Public Class tb_HandlingType
     '=========================================================
     Private _add_by As String
     '=========================================================
-    Private _add_date As Date
+    Private _add_date As Date = Now
     '=========================================================
     Private _add_branch As Integer
     '=========================================================
     Private _update_by As String
     '=========================================================
-    Private _update_date As Date
+    Private _update_date As Date = Now
     '=========================================================
     Private _update_branch As Integer
     '=========================================================

@@ -373,20 +373,20 @@ Public Class tb_HandlingType
                 .Clear()
                 .Add(New SqlParameter("@HandlingType_Index", SqlDbType.VarChar, 13)).Value = Me._HandlingType_Index
                 .Add(New SqlParameter("@Description", SqlDbType.NVarChar, 200)).Value = Me._Description
-                .Add(New SqlParameter("@Str1", SqlDbType.NVarChar, 100)).Value = Me._Str1
-                .Add(New SqlParameter("@Str2", SqlDbType.NVarChar, 100)).Value = Me._Str2
-                .Add(New SqlParameter("@Str3", SqlDbType.NVarChar, 100)).Value = Me._Str3
-                .Add(New SqlParameter("@Str4", SqlDbType.NVarChar, 2000)).Value = Me._Str4
-                .Add(New SqlParameter("@Str5", SqlDbType.NVarChar, 2000)).Value = Me._Str5
+                .Add(New SqlParameter("@Str1", SqlDbType.NVarChar, 100)).Value = If(CObj(Me._Str1), DBNull.Value)
+                .Add(New SqlParameter("@Str2", SqlDbType.NVarChar, 100)).Value = If(CObj(Me._Str2), DBNull.Value)
+                .Add(New SqlParameter("@Str3", SqlDbType.NVarChar, 100)).Value = If(CObj(Me._Str3), DBNull.Value)
+                .Add(New SqlParameter("@Str4", SqlDbType.NVarChar, 2000)).Value = If(CObj(Me._Str4), DBNull.Value)
+                .Add(New SqlParameter("@Str5", SqlDbType.NVarChar, 2000)).Value = If(CObj(Me._Str5), DBNull.Value)
                 .Add(New SqlParameter("@Flo1", SqlDbType.Float, 15)).Value = Me._Flo1
                 .Add(New SqlParameter("@Flo2", SqlDbType.Float, 15)).Value = Me._Flo2
                 .Add(New SqlParameter("@Flo3", SqlDbType.Float, 15)).Value = Me._Flo3
                 .Add(New SqlParameter("@Flo4", SqlDbType.Float, 15)).Value = Me._Flo4
                 .Add(New SqlParameter("@Flo5", SqlDbType.Float, 15)).Value = Me._Flo5
-                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = Me._add_by
+                .Add(New SqlParameter("@add_by", SqlDbType.VarChar, 50)).Value = If(CObj(Me._add_by), DBNull.Value)
                 .Add(New SqlParameter("@add_date", SqlDbType.SmallDateTime, 16)).Value = Me._add_date
                 .Add(New SqlParameter("@add_branch", SqlDbType.Int, 10)).Value = Me._add_branch
-                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = Me._update_by
+                .Add(New SqlParameter("@update_by", SqlDbType.VarChar, 50)).Value = If(CObj(Me._update_by), DBNull.Value)
                 .Add(New SqlParameter("@update_date", SqlDbType.SmallDateTime, 16)).Value = Me._update_date
                 .Add(New SqlParameter("@update_branch", SqlDbType.Int, 10)).Value = Me._update_branch
                 .Add(New SqlParameter("@status_id", SqlDbType.Int, 10)).Value = Me._status_id

@@ -136,8 +136,8 @@ Partial Public Class frmPallet_Slip_Main
                             ' A numeric weight above zero is shown with two decimals and thousands
                             ' separators, e.g. 1234.5 gives "1,234.50 KGS.". A zero, negative or
                             ' non-numeric weight is shown as " - KGS.".
-                            If IsNumeric(dtTagView.Rows(0)("Field_Name1").ToString) = True Then
-                                If dtTagView.Rows(0)("Field_Name1").ToString > 0 Then
+                            If IsNumeric(dtTagView.Rows(0)(strFielde_Name1).ToString) = True Then
+                                If dtTagView.Rows(0)(strFielde_Name1).ToString > 0 Then
                                     .SetNamedSubStringValue(strFielde_Name1, CDbl(dtTagView.Rows(0)(strFielde_Name1)).ToString("##,##0.00") & " KGS.")
                                 Else
                                     .SetNamedSubStringValue(strLable_Name, " - KGS.")

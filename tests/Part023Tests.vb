@@ -158,4 +158,26 @@ Public Class Part023Tests
         Assert.Equal({"0|0|0", "0|0"}, shown.ToArray)
     End Sub
 
+    ''' <summary>A pallet sticker's template row for the weight fills its label with the tag's weight, e.g. 1234.5
+    ''' as "1,234.50 KGS.".</summary>
+    <Fact>
+    Public Sub PalletSticker_ThePositiveWeight_FillsTheTemplatesWeightLabel()
+        Part030Tests.Scalar("INSERT INTO config_TagBarcode (TEMPLATE_Name, IsUse, Lable_Name, Field_Name1, Field_Name2) VALUES ('T023W.btw', 1, 'T023WeightLabel', 'Weight', '')")
+        Part030Tests.Scalar("INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No, Weight) VALUES ('T023W', 'T023W-TAG', 1234.5)")
+        Part030Tests.Scalar("INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('DEFAULT_VIEW_TAGBARCODE', 'tb_ProductionOrderTAG')")
+        Dim label As New BarTender.FormatClass
+        Try
+            OnSta(Sub()
+                      Using main As New frmPallet_Slip_Main
+                          GetType(frmPallet_Slip_Main).GetField("btFormat", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(main, label)
+                          GetType(frmPallet_Slip_Main).GetMethod("setTagBarcode", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {"T023W-TAG", "T023W.btw"})
+                      End Using
+                  End Sub)
+        Finally
+            Part030Tests.Scalar("DELETE FROM config_CustomSetting WHERE Config_Key = 'DEFAULT_VIEW_TAGBARCODE'")
+        End Try
+        Dim values = CType(GetType(BarTender.FormatClass).GetField("_values", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(label), Dictionary(Of String, String))
+        Assert.Equal(CDbl(1234.5).ToString("##,##0.00") & " KGS.", values("T023WeightLabel"))
+    End Sub
+
 End Class

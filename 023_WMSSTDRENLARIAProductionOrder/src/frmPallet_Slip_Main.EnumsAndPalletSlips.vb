@@ -138,7 +138,7 @@ Partial Public Class frmPallet_Slip_Main
                             ' non-numeric weight is shown as " - KGS.".
                             If IsNumeric(dtTagView.Rows(0)(strFielde_Name1).ToString) = True Then
                                 If dtTagView.Rows(0)(strFielde_Name1).ToString > 0 Then
-                                    .SetNamedSubStringValue(strFielde_Name1, CDbl(dtTagView.Rows(0)(strFielde_Name1)).ToString("##,##0.00") & " KGS.")
+                                    .SetNamedSubStringValue(strLable_Name, CDbl(dtTagView.Rows(0)(strFielde_Name1)).ToString("##,##0.00") & " KGS.")
                                 Else
                                     .SetNamedSubStringValue(strLable_Name, " - KGS.")
                                 End If

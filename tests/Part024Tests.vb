@@ -66,4 +66,17 @@ Public Class Part024Tests
         Assert.Equal(prefix & "02A", New getDateServer().GenTagNo("KK", "", 0))
     End Sub
 
+    ''' <summary>A production order made for an order item keeps that item, on its first save and when saved again.</summary>
+    <Fact>
+    Public Sub SaveData_AnOrderLinkedToAnOrderItem_StoresTheOrderItem()
+        Dim header As New tb_ProductionOrder With {.ProductionOrder_Index = NewIndex(), .ProductionOrder_No = NewIndex(), .ProductionOrder_date = New Date(2024, 3, 1),
+            .MfgDate = "2024-03-01", .ExpDate = "2025-03-01", .OrderIndex = "ORD1", .OrderItemIndex = "ITEM1"}
+        Call New ProductionOrderTransaction(ProductionOrderTransaction.enuOperation_Type.ADDNEW, header, New List(Of tb_ProductionOrderItem)).SaveData()
+        Assert.Equal("ITEM1", Scalar("SELECT OrderItem_Index FROM tb_ProductionOrder WHERE ProductionOrder_Index = '" & header.ProductionOrder_Index & "'"))
+
+        header.OrderItemIndex = "ITEM2"
+        Call New ProductionOrderTransaction(ProductionOrderTransaction.enuOperation_Type.UPDATE, header, New List(Of tb_ProductionOrderItem)).SaveData()
+        Assert.Equal("ITEM2", Scalar("SELECT OrderItem_Index FROM tb_ProductionOrder WHERE ProductionOrder_Index = '" & header.ProductionOrder_Index & "'"))
+    End Sub
+
 End Class

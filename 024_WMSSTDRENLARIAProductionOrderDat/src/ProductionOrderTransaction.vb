@@ -203,7 +203,7 @@ Public Class ProductionOrderTransaction
                 .Add("@Exp_date", SqlDbType.SmallDateTime, 15).Value = _objHeader.ExpDate
                 .Add("@Order_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
                 .Add("@currency_index", SqlDbType.VarChar, 13).Value = _objHeader.CurrencyIndex
-                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
+                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderItemIndex
 
                 .Add("@Plant_Index", SqlDbType.VarChar, 13).Value = _objHeader.Plant_Index
                 .Add("@Machinery_Index", SqlDbType.VarChar, 13).Value = _objHeader.Machinery_Index
@@ -356,7 +356,7 @@ Public Class ProductionOrderTransaction
                 .Add("@Exp_date", SqlDbType.SmallDateTime, 15).Value = _objHeader.ExpDate
                 .Add("@currency_index", SqlDbType.VarChar, 13).Value = _objHeader.CurrencyIndex
                 .Add("@Order_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
-                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
+                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderItemIndex
 
                 .Add("@Plant_Index", SqlDbType.VarChar, 13).Value = _objHeader.Plant_Index
                 .Add("@Machinery_Index", SqlDbType.VarChar, 13).Value = _objHeader.Machinery_Index

@@ -240,4 +240,24 @@ Public Class Part021Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("B" & ix, found)
     End Sub
+
+    ''' <summary>The old packing screen's print button shows its packing-out report in the report viewer.</summary>
+    <Fact>
+    Public Sub PackingScreen_Print_ShowsTheReportInTheViewer()
+        Dim job = SavePacking(NewIndex())
+        Scalar("INSERT INTO config_Report (Report_Name, DataSet_Name, DataTable_Name, View_Name, Report_Path, Process_Id, IsVisible) " &
+               "VALUES ('PCK_PrintOut', 'dsPacking', 'VIEW_rptPacking', 'VIEW_rptPacking', 'rptPacking.rpt', 7, 0)")
+        Dim shown As New List(Of String)
+        Using frm As New frmPacking With {.Packing_Index = job}, closer As New Timer With {.Interval = 300}
+            AddHandler closer.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot frm AndAlso o.Modal).ToList
+                                            shown.Add(f.GetType.Name)
+                                            f.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            GetType(frmPacking).GetMethod("btnPrint_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+        End Using
+        Assert.Equal({"frmReportViewerMain"}, shown.ToArray)
+    End Sub
 End Class

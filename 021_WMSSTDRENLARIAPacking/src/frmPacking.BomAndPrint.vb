@@ -88,7 +88,7 @@ Partial Public Class frmPacking
         Try
             Dim Config_Report As New WMS_STD_Master.config_Report
             Try
-                Dim frmReport As Object = New Object
+                Dim frmReport As New WMS_STD_RENLARIA_Report.frmReportViewerMain
                 ' Apostrophes are doubled so the packing index cannot break out of the quoted
                 ' filter.
                 frmReport.CrystalReportViewer1.ReportSource = Config_Report.GetReportInfo("PCK_PrintOut", "And Packing_Index ='" & Replace(Me._Packing_Index, "'", "''") & "'")

@@ -14,7 +14,8 @@ Partial Public Class frmPackingToOrder
     ''' <summary>
     ''' Checks the customer and that item lines exist, then saves the order header and one item per
     ''' grid row. It then writes each row's location and job order and marks each row's packing
-    ''' record with status 3. After a successful save, the Save, Delete and Copy buttons stay off.
+    ''' record with status 3; a row whose location is refused (its tag already exists) stops it there.
+    ''' After a successful save, the Save, Delete and Copy buttons stay off.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If txtCustomer_Id.Tag = "" Then
@@ -258,7 +259,7 @@ Partial Public Class frmPackingToOrder
                     ' SetLocation_fromitemAll reads the item through the form field OrderItem_Id,
                     ' so this field must be set for each row before the call.
                     OrderItem_Id = grdOrderItem.Rows(i_Delete_RowIndex).Cells("col_OrderItem_Index").Value.ToString
-                    SetLocation_fromitemAll(i_Delete_RowIndex)
+                    If Not SetLocation_fromitemAll(i_Delete_RowIndex) Then Exit Sub
                     Dim objJobOrderTrans As New ml_Packing_Receive_JobOrderTransaction(ml_Packing_Receive_JobOrderTransaction.enuOperation_Type.JobOrder_Add)
                     ' The job order is saved once per row that has a location, always under the
                     ' same _order_index.
@@ -296,9 +297,10 @@ Partial Public Class frmPackingToOrder
 
     ''' <summary>
     ''' Builds a single location record that puts the row's whole quantity in one location. RowIndex
-    ''' is a String and is converted to the row number when used to index Rows.
+    ''' is a String and is converted to the row number when used to index Rows. False when the row
+    ''' stops before the insert.
     ''' </summary>
-    Sub SetLocation_fromitemAll(ByVal RowIndex As String)
+    Function SetLocation_fromitemAll(ByVal RowIndex As String) As Boolean
 
         Dim ObjOrderItemLocation As New ml_Packing_Receive_OrderItemLocation
         Dim ObjOrderItem As New ml_Packing_Receive_OrderItem
@@ -332,7 +334,7 @@ Partial Public Class frmPackingToOrder
             Else
                 If objLocation.isExistTag_Number(.Cells("COL_Tag").Value) Then
                     MessageBox.Show("กรุณากรอก Tag No. ใหม่อีกครั้ง(Tag No ซ้ำกัน)  " & .Cells("COL_Tag").Value & "", "การตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Exit Sub
+                    Return False
                 End If
             End If
 
@@ -417,15 +419,16 @@ Partial Public Class frmPackingToOrder
         ' stops the row before the insert.
         If Not QtyCriterion = sum_Qty_total Then
             MessageBox.Show("รายการสินค้าที่เข้ากับรายการทึ่จัดเก็บไม่เท่ากัน (หน่วยสินค้ารับเข้า)", "ตรวจสอบข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Exit Sub
+            Return False
         End If
 
 
         Dim ObjOrderItemLocationTrans As New ml_Packing_Receive_JobOrderTransaction(ml_Packing_Receive_JobOrderTransaction.enuOperation_Type.OrderItemLocation_Add)
         Call ObjOrderItemLocationTrans.Insert_OrderItemLocation(colObjOrderItemLocation, objsJobOrder)
         ObjOrderItemLocationTrans = Nothing
+        Return True
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Both JobOrder_Index and Order_Index take _order_index, so this is only meaningful after the

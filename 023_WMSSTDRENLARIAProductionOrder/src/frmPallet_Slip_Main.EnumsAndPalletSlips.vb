@@ -120,7 +120,7 @@ Partial Public Class frmPallet_Slip_Main
 
             objTag.getConfig_View(DEFAULT_ViewTagBarcode, PProductionOrderTAG_No)
 
-            Dim dtTagView As DataTable = objTag.GetDataTable
+            Dim dtTagView As DataTable = objTag.DataTable
             If dtTagView.Rows.Count = 0 Then
                 Exit Sub
             End If

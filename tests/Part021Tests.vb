@@ -261,24 +261,27 @@ Public Class Part021Tests
         Assert.Equal({"frmReportViewerMain"}, shown.ToArray)
     End Sub
 
-    ''' <summary>A receipt line whose typed tag number is already in stock gets no location, so the save stops
-    ''' there and its packing job stays confirmed (status 2) instead of being marked received.</summary>
+    ''' <summary>Saving packing-to-order marks a line's packing job received (status 3); a line whose typed tag number
+    ''' is already in stock gets no location, so the save stops there and leaves its job confirmed (status 2).</summary>
     <Fact>
-    Public Sub PackingToOrder_ALineWhoseTagIsTaken_LeavesItsJobConfirmed()
+    Public Sub PackingToOrder_Save_MarksJobsReceived_UpToALineWhoseTagIsTaken()
         Dim tag = NewIndex()
-        Dim job = SavePacking(NewIndex())
-        Call New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = job}, 2)
-        Scalar("INSERT INTO tb_Tag (TAG_Index, TAG_No, TAG_Status) VALUES ('" & tag & "', '" & tag & "', 1)")
+        Dim received = SavePacking(NewIndex())
+        Dim taken = SavePacking(NewIndex())
         Dim jobs As New DataTable
         jobs.Columns.Add("Packing_Index")
-        jobs.Rows.Add(job)
+        For Each job In {received, taken}
+            Call New PackingTransaction().UpdateStatus(New tb_Packing With {.Packing_Index = job}, 2)
+            jobs.Rows.Add(job)
+        Next
+        Scalar("INSERT INTO tb_Tag (TAG_Index, TAG_No, TAG_Status) VALUES ('" & tag & "', '" & tag & "', 1)")
         Dim screen As New Threading.Thread(
             Sub()
                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
                 Using frm As New frmPackingToOrder(frmPackingToOrder.enuOperation_Type.ADDNEW) With {.CustomerIndex = "0010000000001", .Packing_No = jobs}
                     Part031Tests.MessagesClosed(frm, Sub()
                                                          frm.Show()
-                                                         Dim row = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView).Rows(0)
+                                                         Dim row = CType(frm.Controls.Find("grdOrderItem", True)(0), DataGridView).Rows(1)
                                                          row.Cells("Col_location").Value = "A-01"
                                                          row.Cells("COL_Tag").Value = tag
                                                          CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
@@ -288,6 +291,6 @@ Public Class Part021Tests
         screen.SetApartmentState(Threading.ApartmentState.STA)
         screen.Start()
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
-        Assert.Equal("2", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & job & "'"))
+        Assert.Equal("3|2", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & received & "'") & "|" & Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & taken & "'"))
     End Sub
 End Class

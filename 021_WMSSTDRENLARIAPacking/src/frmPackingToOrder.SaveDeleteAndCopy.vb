@@ -183,7 +183,7 @@ Partial Public Class frmPackingToOrder
                         End If
                     End If
                     'ItemStatus
-                    ObjOrderItem.ItemStatus_Index = .Rows(i_RowIndex).Cells("cbo_ItemStatus").Value
+                    ObjOrderItem.ItemStatus_Index = .Rows(i_RowIndex).Cells("col_ItemStatus").Tag
 
 
                     'Serial_No

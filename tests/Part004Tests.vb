@@ -434,6 +434,19 @@ Public Class Part004Tests
         Assert.Equal({4.0, 2.25}, {split(0), split(1)})
     End Sub
 
+    ''' <summary>A fractional split quantity leaves the exact rest, so the two lines still add up to the quantity received.</summary>
+    <Fact>
+    Public Sub SplittingALine_ByAFractionalQuantity_LeavesTheExactRest()
+        Using frm As New WMS_ZENVERO_Receive.frmSplitQty_Popup With {.intQty = 10, .intWeight = 10, .intVolume = 2}
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 frm.Controls.Find("txtSplitQty", True)(0).Text = "2.5"
+                                                 CType(frm.Controls.Find("btn_select", True)(0), Button).PerformClick()
+                                             End Sub)
+            Assert.Equal({2.5, 7.5}, {frm.intSplit_Qty, frm.intQty})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ReceivingForm_AReopenedReceipt_ShowsAnUndatedLine_AndTheWeightsAsTheGrossTotal()
         Dim ix = "U" & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -229,11 +229,11 @@ Public Class frmSplitQty_Popup
                 txtSplitQty.Text = ""
                 Exit Sub
             Else
-                Dim intRest As Integer = 0
-                Dim intQtyRec, intQty_Change As Integer
+                Dim intRest As Double = 0
+                Dim intQtyRec, intQty_Change As Double
                 intQtyRec = intQty
-                ' Assigning to Integer rounds, so the remainder is a whole number. For example, 10
-                ' received and 2.6 split gives 10 - 3 = 7.
+                ' Fractions are kept, so split and remainder add up to the received quantity. For
+                ' example, 10 received and 2.6 split gives 7.4.
                 intQty_Change = Val(txtSplitQty.Text)
                 intRest = intQtyRec - intQty_Change
                 txtQty.Text = intRest

@@ -57,4 +57,38 @@ Public Class Part018Tests
         Assert.Equal("2024-03-11..2024-03-20", Range(customer))
     End Sub
 
+    ''' <summary>A closing keeps the customer it was started for: the customer search is locked while it runs, and
+    ''' unlocked when it ends.</summary>
+    <Fact>
+    Public Sub Closing_WhileItRuns_KeepsItsCustomer()
+        Dim customer = NewIndex()
+        AddTransaction(customer, "2019-03-02")
+        AddTransaction(customer, "2019-04-20")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim customerDuringTheRun As String = Nothing
+        ' The program runs in en-GB (dates are parsed day first), as Load sets it.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Using frm As New frmReCalculate With {.Customer_Index = customer}
+            Dim search = CType(frm.Controls.Find("btnSeachCustomer", True)(0), Button)
+            Dim status = frm.Controls.Find("Label1", True)(0)
+            Part031Tests.MessagesClosed(frm, Sub()
+                                                 frm.Show()
+                                                 CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+                                                 CType(frm.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                                                 ' The search popup, when it opens, is closed with no customer picked.
+                                                 search.PerformClick()
+                                                 customerDuringTheRun = frm.Customer_Index
+                                                 Dim deadline = Now.AddMinutes(2)
+                                                 Do Until status.Text = "ประมวลผลเรียบร้อย" OrElse customerDuringTheRun <> customer OrElse Now > deadline
+                                                     Application.DoEvents()
+                                                     Threading.Thread.Sleep(20)
+                                                 Loop
+                                             End Sub, DialogResult.Yes)
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            frm.Close()
+            Assert.Equal(customer, customerDuringTheRun)
+            Assert.True(search.Enabled)
+        End Using
+    End Sub
+
 End Class

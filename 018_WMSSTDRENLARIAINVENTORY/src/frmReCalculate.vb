@@ -336,8 +336,13 @@ Public Class frmReCalculate
                 tmpLog.Insert(Sy_Audit_Log.Log_Type.Closing_Data)
                 _strtStart = Now.ToString
                 ' RunWorkerAsync throws InvalidOperationException while the worker is busy.
-                ' Disabling Start keeps a second click from reaching it.
+                ' Disabling Start keeps a second click from reaching it. The worker reads the
+                ' customer and the end date until it ends, so the controls that change them are
+                ' locked too, as in admin mode; RunWorkerCompleted unlocks them.
                 btnOK.Enabled = False
+                btnSeachCustomer.Enabled = False
+                chkCustomer.Enabled = False
+                dtpEndRecal.Enabled = False
 
                 BackgroundWorker1.RunWorkerAsync()
             End If
@@ -773,6 +778,11 @@ Public Class frmReCalculate
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If ChkSetAuto.Checked = False Then
+                chkCustomer.Enabled = True
+                btnSeachCustomer.Enabled = chkCustomer.Checked
+                dtpEndRecal.Enabled = True
+            End If
             If e.Error Is Nothing Then
                 ProgressBar1.Value = 0
                 Label1.Text = "ประมวลผลเรียบร้อย"

@@ -136,6 +136,23 @@ Public Class Part020Tests
         Assert.Equal("INV" & invoiceIndex.Substring(0, 8), history.DataTable.Rows(0)("Invoice_No").ToString)
     End Sub
 
+    ''' <summary>A service charge added and then edited on the service charge screen is listed among all charges.</summary>
+    <Fact>
+    Public Sub ServiceCharge_AddedAndEdited_IsListedAmongAllCharges()
+        Dim k = NewKey()
+        Dim charge As New svar_Service_Charge(svar_Service_Charge.enuOperation_Type.Insert_Master) With {
+            .ServiceCharge_Index = k, .ServiceCharge_Id = "S" & k.Substring(0, 8), .Description = "Unloading", .VatType = "", .VatCode = "", .VatGroup = ""}
+        charge.Insert_Master()
+        Dim all As New svar_Service_Charge(svar_Service_Charge.enuOperation_Type.SelectData)
+        all.GetAllAsDataTable()
+        Assert.Single(all.DataTable.Select("ServiceCharge_Index = '" & k & "'"))
+
+        charge.Description = "Unloading by pallet"
+        charge.Update()
+        all.GetAllAsDataTable()
+        Assert.Equal({"Unloading by pallet"}, all.DataTable.Select("ServiceCharge_Index = '" & k & "'").Select(Function(r) r("Description").ToString).ToArray)
+    End Sub
+
     <Fact>
     Public Sub ServiceChargeGroup_IsExistDesc_FindsOnlyTheSameCustomersLiveGroup()
         Dim description = "G" & NewKey()

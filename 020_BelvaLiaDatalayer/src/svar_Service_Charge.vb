@@ -367,7 +367,7 @@ Public Class svar_Service_Charge
             '********************************************** select command **********************************************
             strSQL = " SELECT     *  " & _
                     "FROM svar_Service_Charge " & _
-                    " WHERE    status_id = 0 "
+                    " WHERE    status_id <> -1 "
 
             'set property SQLString
             SetSQLString = strSQL

@@ -1225,7 +1225,7 @@ Public Class svar_StorageCharge
             disconnectDB()
         End Try
     End Sub
-    Public Sub getSkuLoadCharge(ByVal pstrWhere As String)
+    Public Sub getSkuLoadCharge(ByVal pstrWhere As String, ByVal _customer_index As String, ByVal _svcharge_index As String)
         Dim strSQL As String = ""
         strSQL = " select * FROM ( "
         strSQL = strSQL & " SELECT 	chkSelect = convert(bit,0),Process_Id,DocumentPlan_Index,DocumentPlan_No  ,Customer_Index,Currency,Currency_Index,Load_Unit_Index "
@@ -1251,8 +1251,8 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "              	                WHEN '4' THEN (SELECT dbo.SelectUnitRT(Weight,Volume)) "
         strSQL = strSQL & "                               End "
         strSQL = strSQL & "					FROM        VIEW_ChargeStorageLoad "
-        strSQL = strSQL & "             	    WHERE	isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3 AND  Customer_Index='0010000000001' "
-        strSQL = strSQL & "					And Sku_index  not in ( select sku_index from ms_SkuServiceNoCharge where status_id <> - 1 and ServiceCharge_index = '0010000000024'   )		"
+        strSQL = strSQL & "             	    WHERE	isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3 AND  Customer_Index=@Customer_Index "
+        strSQL = strSQL & "					And Sku_index  not in ( select sku_index from ms_SkuServiceNoCharge where status_id <> - 1 and ServiceCharge_index = @ServiceCharge_Index   )		"
         strSQL = strSQL & "					) AS tmpDailyLoad "
         strSQL = strSQL & "	WHERE  DocumentPlan_Index not in ("
         strSQL = strSQL & "									select MMI.DocumentPlan_Index"
@@ -1276,12 +1276,12 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "			from VIEW_ChargeStorageLoad  "
         strSQL = strSQL & "			LEFT OUTER JOIN ms_SkuServiceNoCharge "
         strSQL = strSQL & "			ON VIEW_ChargeStorageLoad.Sku_Index = ms_SkuServiceNoCharge.Sku_Index "
-        strSQL = strSQL & "			where isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3  AND  Customer_Index='0010000000001' "
+        strSQL = strSQL & "			where isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3  AND  Customer_Index=@Customer_Index "
         strSQL = strSQL & "			And VIEW_ChargeStorageLoad.Sku_Index  in ( "
         strSQL = strSQL & "														select Sku_index "
         strSQL = strSQL & "														from ms_SkuServiceNoCharge "
-        strSQL = strSQL & "														where  ServiceCharge_Index <> '' And ServiceFee_Unit_Index <> '' and status_id <> -1 and ServiceCharge_index = '0010000000024' )"
-        strSQL = strSQL & "		   and ServiceCharge_index = '0010000000024'"
+        strSQL = strSQL & "														where  ServiceCharge_Index <> '' And ServiceFee_Unit_Index <> '' and status_id <> -1 and ServiceCharge_index = @ServiceCharge_Index )"
+        strSQL = strSQL & "		   and ServiceCharge_index = @ServiceCharge_Index"
         strSQL = strSQL & "			)as selectSku"
         strSQL = strSQL & "     WHERE  DocumentPlan_Index not in ("
         strSQL = strSQL & "									  select MMI.DocumentPlan_Index"
@@ -1294,6 +1294,11 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "	)xxx"
 
         Try
+            With SQLServerCommand.Parameters
+                .Clear()
+                .Add(New SqlClient.SqlParameter("@Customer_Index", SqlDbType.VarChar, 13)).Value = _customer_index
+                .Add(New SqlClient.SqlParameter("@ServiceCharge_Index", SqlDbType.VarChar, 13)).Value = _svcharge_index
+            End With
             SetSQLString = strSQL & pstrWhere
             connectDB()
             EXEC_DataAdapter()

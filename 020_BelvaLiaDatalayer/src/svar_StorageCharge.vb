@@ -1732,7 +1732,7 @@ Public Class svar_StorageCharge
             sqlStr.Append("    ,Max(NumDay) as NumDay")
             sqlStr.Append("    FROM (")
             sqlStr.Append("    SELECT     RateTotal =  (select dbo.fnCalculateRateDaily_WithDraw  (Customer_Index,Order_Date,WithDraw_Date,OrderItem_Index, sum(Total_Qty), sum(Weight), sum(Volume)))")
-            sqlStr.Append("    ,Rate = (Select min(Rate) from svar_StorageCharge svst where svst.Customer_Index=Customer_Index and svst.ProductType_Index = ProductType_Index and status_id <> -1)")
+            sqlStr.Append("    ,Rate = (Select min(Rate) from svar_StorageCharge svst where svst.Customer_Index=VIEW_STORAGECHARGE_WITHDRAW.Customer_Index and svst.ProductType_Index = ProductType_Index and status_id <> -1)")
             sqlStr.Append("    ,Withdraw_Index,WithDraw_no,WithDraw_Date,Unit,Currency,Currency_Index,OrderItem_Index,Customer_Index,Customer_Shipping_Index,Order_Date")
             sqlStr.Append("    ,Ref_No1,Ref_No2")
             sqlStr.Append("    ,sum(Total_Qty) as Total_Qty")

@@ -509,7 +509,7 @@ Public Class svar_StorageCharge
 
         Dim strSQL As String
 
-        If (Customer_Index <> "") Then strWhere.Append(" AND  Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
+        If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 
         Try
@@ -614,7 +614,7 @@ Public Class svar_StorageCharge
 
         Dim strSQL As String
 
-        If (Customer_Index <> "") Then strWhere.Append(" AND  Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
+        If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageUnLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 
         Try
@@ -1059,7 +1059,7 @@ Public Class svar_StorageCharge
         Dim strWhere As New StringBuilder
         Dim strSQL As String
 
-        If (Customer_Index <> "") Then strWhere.Append(" AND  Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
+        If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageUnLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 
         Try
@@ -1199,7 +1199,7 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "				from VIEW_ChargeStorageUnLoad  "
         strSQL = strSQL & "				LEFT OUTER JOIN ms_SkuServiceNoCharge "
         strSQL = strSQL & "				ON VIEW_ChargeStorageUnLoad.Sku_Index = ms_SkuServiceNoCharge.Sku_Index "
-        strSQL = strSQL & "				where isnull(VIEW_ChargeStorageUnLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageUnLoad.Charge_Status,0) <> 3  AND  Customer_Index='" & Replace(_customer_index, "'", "''") & "' "
+        strSQL = strSQL & "				where isnull(VIEW_ChargeStorageUnLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageUnLoad.Charge_Status,0) <> 3  AND  VIEW_ChargeStorageUnLoad.Customer_Index='" & Replace(_customer_index, "'", "''") & "' "
         strSQL = strSQL & "					  And VIEW_ChargeStorageUnLoad.Sku_Index  in ( "
         strSQL = strSQL & "																select Sku_index "
         strSQL = strSQL & "																from ms_SkuServiceNoCharge "
@@ -1276,7 +1276,7 @@ Public Class svar_StorageCharge
         strSQL = strSQL & "			from VIEW_ChargeStorageLoad  "
         strSQL = strSQL & "			LEFT OUTER JOIN ms_SkuServiceNoCharge "
         strSQL = strSQL & "			ON VIEW_ChargeStorageLoad.Sku_Index = ms_SkuServiceNoCharge.Sku_Index "
-        strSQL = strSQL & "			where isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3  AND  Customer_Index=@Customer_Index "
+        strSQL = strSQL & "			where isnull(VIEW_ChargeStorageLoad.Status,0) <> -1 AND isnull(VIEW_ChargeStorageLoad.Charge_Status,0) <> 3  AND  VIEW_ChargeStorageLoad.Customer_Index=@Customer_Index "
         strSQL = strSQL & "			And VIEW_ChargeStorageLoad.Sku_Index  in ( "
         strSQL = strSQL & "														select Sku_index "
         strSQL = strSQL & "														from ms_SkuServiceNoCharge "
@@ -1347,7 +1347,7 @@ Public Class svar_StorageCharge
         Dim strWhere As New StringBuilder
         Dim strSQL As String
 
-        If (Customer_Index <> "") Then strWhere.Append(" AND  Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
+        If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
         If (Order_No <> "") Then strWhere.Append(" AND  Withdraw_No='" & Replace(Order_No, "'", "''") & "'")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 

@@ -79,4 +79,16 @@ Public Class Part024Tests
         Assert.Equal("ITEM2", Scalar("SELECT OrderItem_Index FROM tb_ProductionOrder WHERE ProductionOrder_Index = '" & header.ProductionOrder_Index & "'"))
     End Sub
 
+    ''' <summary>Confirming a production order saves its status and closes the connection it opened, as its other saves do.</summary>
+    <Fact>
+    Public Sub UpdateStatus_ConfirmingAnOrder_SavesItAndClosesTheConnection()
+        Dim header As New tb_ProductionOrder With {.ProductionOrder_Index = NewIndex(), .ProductionOrder_No = NewIndex()}
+        Scalar("INSERT INTO tb_ProductionOrder (ProductionOrder_Index, ProductionOrder_No, status) VALUES ('" & header.ProductionOrder_Index & "', '" & header.ProductionOrder_No & "', 1)")
+        Dim trans As New ProductionOrderTransaction
+
+        Assert.True(trans.UpdateStatus(header, 2))
+        Assert.Equal("2", Scalar("SELECT status FROM tb_ProductionOrder WHERE ProductionOrder_Index = '" & header.ProductionOrder_Index & "'"))
+        Assert.Equal(ConnectionState.Closed, trans.Connection.State)
+    End Sub
+
 End Class

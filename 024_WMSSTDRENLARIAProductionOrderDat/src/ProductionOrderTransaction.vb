@@ -457,6 +457,8 @@ Public Class ProductionOrderTransaction
         Catch ex As Exception
             oTrans.Rollback()
             Throw ex
+        Finally
+            Call disconnectDB()
         End Try
     End Function
     Public Function Delete() As String

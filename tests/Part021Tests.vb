@@ -293,4 +293,18 @@ Public Class Part021Tests
         Assert.True(screen.Join(60000), "the screen stopped (an error message?)")
         Assert.Equal("3|2", Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & received & "'") & "|" & Scalar("SELECT Status FROM tb_Packing WHERE Packing_Index = '" & taken & "'"))
     End Sub
+
+    ''' <summary>A packing job made for an order item keeps that item, on its first save and when saved again.</summary>
+    <Fact>
+    Public Sub SaveData_AJobLinkedToAnOrderItem_StoresTheOrderItem()
+        Dim header As New tb_Packing With {.Packing_Index = NewIndex(), .Packing_No = NewIndex(), .Packing_date = New Date(2024, 3, 1),
+            .Customer_Index = "0010000000001", .MfgDate = "2024-03-01", .ExpDate = "2025-03-01", .OrderIndex = "ORD1", .OrderItemIndex = "ITEM1"}
+        Dim save = Sub(type As PackingTransaction.enuOperation_Type) Call New PackingTransaction(type, header, New List(Of tb_PackingItem), New List(Of tb_Packing_WorkTime)).SaveData()
+        save(PackingTransaction.enuOperation_Type.ADDNEW)
+        Assert.Equal("ORD1|ITEM1", Scalar("SELECT Order_Index + '|' + OrderItem_Index FROM tb_Packing WHERE Packing_Index = '" & header.Packing_Index & "'"))
+
+        header.OrderItemIndex = "ITEM2"
+        save(PackingTransaction.enuOperation_Type.UPDATE)
+        Assert.Equal("ORD1|ITEM2", Scalar("SELECT Order_Index + '|' + OrderItem_Index FROM tb_Packing WHERE Packing_Index = '" & header.Packing_Index & "'"))
+    End Sub
 End Class

@@ -191,7 +191,7 @@ Public Class PackingTransaction
                 .Add("@Exp_date", SqlDbType.SmallDateTime, 15).Value = _objHeader.ExpDate
                 .Add("@Order_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
                 .Add("@currency_index", SqlDbType.VarChar, 13).Value = _objHeader.CurrencyIndex
-                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
+                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderItemIndex
             End With
             SetSQLString = strSql
             SetCommandType = DBType_SQLServer.enuCommandType.SQL
@@ -383,7 +383,7 @@ Public Class PackingTransaction
                 .Add("@Exp_date", SqlDbType.SmallDateTime, 15).Value = _objHeader.ExpDate
                 .Add("@currency_index", SqlDbType.VarChar, 13).Value = _objHeader.CurrencyIndex
                 .Add("@Order_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
-                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderIndex
+                .Add("@OrderItem_Index", SqlDbType.VarChar, 13).Value = _objHeader.OrderItemIndex
             End With
             SetSQLString = strSql
             SetCommandType = DBType_SQLServer.enuCommandType.SQL

@@ -180,4 +180,38 @@ Public Class Part023Tests
         Assert.Equal(CDbl(1234.5).ToString("##,##0.00") & " KGS.", values("T023WeightLabel"))
     End Sub
 
+    ''' <summary>Printing the stickers of the ticked pallet tags shows the sticker report in the report viewer.</summary>
+    <Fact>
+    Public Sub PalletTags_StickerPrint_ShowsTheReportInTheViewer()
+        Part030Tests.Scalar("INSERT INTO config_Report (Report_Name, DataSet_Name, DataTable_Name, View_Name, Report_Path, Process_Id, IsVisible) " &
+                            "VALUES ('TagStickerPrintOut', 'dsTag', 'tb_ProductionOrderTAG', 'tb_ProductionOrderTAG', 'rptTagSticker.rpt', 7, 0)")
+        Part030Tests.Scalar("INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No) VALUES ('T023S1', 'T023S1-TAG'), ('T023S2', 'T023S2-TAG')")
+        ' The barcode images are read back from the program's folder; Mono's image saving does not turn the code's "\" into "/".
+        Dim images = {"T023S1-TAG", "T023S2-TAG", "PO-T023S"}.Select(Function(name) IO.Path.Combine(Application.StartupPath, name & ".bmp")).ToList
+        images.ForEach(Sub(image) IO.File.WriteAllBytes(image, {0}))
+        Dim shown As New List(Of String)
+        OnSta(Sub()
+                  Using main As New frmPallet_Slip_Main, closer As New Timer With {.Interval = 300}
+                      Dim grid = Find(Of DataGridView)(main, "grdProductionOrderTAG")
+                      For Each tag In {"T023S1", "T023S2"}
+                          Dim row = grid.Rows(grid.Rows.Add())
+                          row.Cells("chkSelect").Value = True
+                          row.Cells("col_TAG_Index").Value = tag
+                          row.Cells("col_TAG_NO").Value = tag & "-TAG"
+                          row.Cells("col_Order_No").Value = "PO-T023S"
+                      Next
+                      AddHandler closer.Tick, Sub()
+                                                  For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot main AndAlso o.Modal).ToList
+                                                      shown.Add(f.GetType.Name)
+                                                      f.Close()
+                                                  Next
+                                              End Sub
+                      closer.Start()
+                      Click(main, "btnPrint_StickerTag_Click")
+                  End Using
+              End Sub)
+        images.ForEach(AddressOf IO.File.Delete)
+        Assert.Equal({"frmReportViewerMain"}, shown.ToArray)
+    End Sub
+
 End Class

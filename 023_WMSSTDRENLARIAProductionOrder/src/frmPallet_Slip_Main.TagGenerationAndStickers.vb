@@ -94,15 +94,15 @@ Partial Public Class frmPallet_Slip_Main
             Dim oCon As New WMS_STD_Master.config_Report
             Dim strListTAG As String = ""
             Dim dtbImageDB As New DataTable
-            Dim frm As Object = New Object
+            Dim frm As New WMS_STD_RENLARIA_Report.frmReportViewerMain
             dtbImageDB.Columns.Add("pic", GetType(Byte()))    'รูปสินค้า 
             dtbImageDB.Columns.Add("picOrder", GetType(Byte()))
             For i As Integer = 0 To grdProductionOrderTAG.Rows.Count - 1
                 If grdProductionOrderTAG.Rows(i).Cells("chkSelect").Value = True Then
-                    Dim TagNo As String = grdProductionOrderTAG.Rows(i).Cells("Col_ProductionOrderTAG_No").Value
+                    Dim TagNo As String = grdProductionOrderTAG.Rows(i).Cells("col_TAG_NO").Value
                     Dim OrderNo As String = grdProductionOrderTAG.Rows(i).Cells("Col_Order_No").Value
                     If strListTAG <> "" Then strListTAG &= ","
-                    strListTAG &= "'" & grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_Index").Value.ToString.Replace("'", "''") & "'"
+                    strListTAG &= "'" & grdProductionOrderTAG.Rows(i).Cells("col_TAG_Index").Value.ToString.Replace("'", "''") & "'"
 
                     Dim bmp As New Barcode
                     bmp.GenBarcode(TagNo)

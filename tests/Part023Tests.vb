@@ -214,4 +214,32 @@ Public Class Part023Tests
         Assert.Equal({"frmReportViewerMain"}, shown.ToArray)
     End Sub
 
+    ''' <summary>The sticker button prints each ticked pallet tag and marks it printed; an unticked tag stays as it was.</summary>
+    <Fact>
+    Public Sub PalletTags_PrintSticker_MarksTheTickedTagsPrinted()
+        Part030Tests.Scalar("INSERT INTO tb_ProductionOrderTAG (ProductionOrderTAG_Index, ProductionOrderTAG_No, Print_Status) VALUES ('T023P1', 'T023P1-TAG', 0), ('T023P2', 'T023P2-TAG', 0), ('T023P3', 'T023P3-TAG', 0)")
+        Dim tags As New DataTable
+        tags.Columns.Add("chkSelect", GetType(Boolean))
+        For Each column In {"ProductionOrderTAG_Index", "ProductionOrderTAG_No", "Print_Status"}
+            tags.Columns.Add(column)
+        Next
+        For Each tag In {({"T023P1", "True"}), ({"T023P2", "False"}), ({"T023P3", "True"})}
+            tags.Rows.Add(CBool(tag(1)), tag(0), tag(0) & "-TAG", "0")
+        Next
+        Part030Tests.Scalar("INSERT INTO config_CustomSetting (Config_Key, Config_Value) VALUES ('ITEM_BARCODE_TEMPLATE', '/SKU_Barcode.btw')") ' the test host's base folder has no closing /
+        Try
+            OnSta(Sub()
+                      Using main As New frmPallet_Slip_Main
+                          Dim grid = Find(Of DataGridView)(main, "grdProductionOrderTAG")
+                          grid.AutoGenerateColumns = False
+                          grid.DataSource = tags
+                          Part031Tests.MessagesClosed(main, Sub() Click(main, "btnPrintSticker_Click"))
+                      End Using
+                  End Sub)
+        Finally
+            Part030Tests.Scalar("DELETE FROM config_CustomSetting WHERE Config_Key = 'ITEM_BARCODE_TEMPLATE'")
+        End Try
+        Assert.Equal("1|0|1", String.Join("|", {"T023P1", "T023P2", "T023P3"}.Select(Function(tag) Part030Tests.Scalar("SELECT Print_Status FROM tb_ProductionOrderTAG WHERE ProductionOrderTAG_Index = '" & tag & "'"))))
+    End Sub
+
 End Class

@@ -330,7 +330,7 @@ Partial Public Class frmPallet_Slip_Main
 
     ''' <summary>
     ''' Same flow as btnPrintTagIn_Click, but status is updated through the receive data layer's
-    ''' tb_TAG and the tag number is read from col_ProductionOrderTAG_No.
+    ''' tb_TAG and the tag number is read from col_TAG_NO.
     ''' </summary>
     Private Sub PrintSticker()
         Try
@@ -379,13 +379,13 @@ Partial Public Class frmPallet_Slip_Main
             For i As Integer = 0 To grdProductionOrderTAG.Rows.Count - 1
                 If grdProductionOrderTAG.Rows(i).Cells("chkSelect").Value = True Then
                     '1.set TAG Barcode
-                    setTagBarcode(grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_No").Value.ToString, printFile)
+                    setTagBarcode(grdProductionOrderTAG.Rows(i).Cells("col_TAG_NO").Value.ToString, printFile)
 
                     flgCheck = True
                     '2.update TAG Print Status
-                    ostbTAG.UpdatePrintStatus(grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_Index").Value.ToString)
+                    ostbTAG.UpdatePrintStatus(grdProductionOrderTAG.Rows(i).Cells("col_TAG_Index").Value.ToString)
                     '3.Change color
-                    grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_No").Style.BackColor = Color.LightGreen
+                    grdProductionOrderTAG.Rows(i).Cells("col_TAG_NO").Style.BackColor = Color.LightGreen
                 End If
             Next
             If flgCheck = False Then
@@ -491,7 +491,7 @@ Partial Public Class frmPallet_Slip_Main
                         objOrder.UpdatePrintStatus(grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_Index").Value.ToString, 1, "COPY(      )")
                     End If
                     'Change color
-                    grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_No").Style.BackColor = Color.LightGreen
+                    grdProductionOrderTAG.Rows(i).Cells("col_TAG_NO").Style.BackColor = Color.LightGreen
                 End If
             Next
             Return True
@@ -580,7 +580,7 @@ Partial Public Class frmPallet_Slip_Main
                     For i As Integer = 0 To grdProductionOrderTAG.Rows.Count - 1
                         ' The tag number is read for every row, but it is used only for selected
                         ' ones.
-                        TagNo = grdProductionOrderTAG.Rows(i).Cells("col_ProductionOrderTAG_No").Value
+                        TagNo = grdProductionOrderTAG.Rows(i).Cells("col_TAG_NO").Value
                         If grdProductionOrderTAG.Rows(i).Cells("chkSelect").Value = True Then
                             Dim objCF As New WMS_STD_Formula.config_CustomSetting
                             ' With the Crystal setting, each selected tag opens its own modal

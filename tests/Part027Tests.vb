@@ -228,4 +228,27 @@ Public Class Part027Tests
         If failure IsNot Nothing Then Throw failure
         Assert.Equal(line, Scalar("SELECT ReserveLocation_Index FROM tb_ReserveLocation WHERE Reserve_Index = '" & index & "'"))
     End Sub
+
+    ''' <summary>Saving a reservation one of whose lines holds no quantity stops with a message, not silently.</summary>
+    <Fact>
+    Public Sub Reserve_SavedWithALineOfNoQuantity_SaysSoAndWritesNothing()
+        Dim index = InsertReserve("RS-" & NewIndex(), 1)
+        InsertLine(index, 4)
+        Dim empty = InsertLine(index, 2)
+        Execute("UPDATE tb_ReserveLocation SET Qty = 0 WHERE LocationBalance_Index = '" & empty & "'")
+        Dim messages As List(Of String) = Nothing
+        Dim screen As New Threading.Thread(
+            Sub()
+                Using edit As New frmReserve(frmReserve.enuOperation_Type.UPDATE, index)
+                    Part031Tests.MessagesClosed(edit, AddressOf edit.Show)
+                    Ctl(Of TextBox)(edit, "txtRemark").Text = "changed"
+                    messages = Part015MasterDataTests.ClosingMessages(edit, AddressOf edit.Save_ReserveItem)
+                End Using
+            End Sub)
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "the screen stopped")
+        Assert.Equal({"Information"}, messages)
+        Assert.Equal("", Scalar("SELECT ISNULL(Remark, '') FROM tb_Reserve WHERE Reserve_Index = '" & index & "'"))
+    End Sub
 End Class

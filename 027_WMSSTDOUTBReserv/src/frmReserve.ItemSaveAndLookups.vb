@@ -271,6 +271,7 @@ Partial Public Class frmReserve
                     ' col_NewItem value of 0 they were given.
                     objReserveitems.Qty = Val(.Rows(icount).Cells("col_Reserve_Package_Qty").Value)
                     If objReserveitems.Qty = 0 Then
+                        W_Language.W_MSG_Information("กรุณากรอกจำนวนสินค้า")
                         Exit Sub
                     End If
                     ' If the package cell is Nothing, Package_Index keeps the value a new

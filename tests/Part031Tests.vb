@@ -369,6 +369,29 @@ Public Class Part031Tests
         Assert.Equal("1", Part030Tests.Scalar("SELECT status_id FROM svar_TransportChargePerFuelPriceItem WHERE TransportChargeFuel_Index = '" & t & "'"))
     End Sub
 
+    ''' <summary>Saving a new fuel-rate setup (frmSetupTransportFuelPrice) twice keeps one rate per cell.</summary>
+    <Fact>
+    Public Sub FuelRateSetup_SavedTwice_KeepsOneRatePerCell()
+        Dim t = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO ms_Province (Province_index, Province_Id, Province) VALUES ('" & t & "', 'P1', 'Province')")
+        Part030Tests.Scalar("INSERT INTO svms_TransportFuelPriceGap (TransportFuelPriceGap_Index, Price_Start, Price_End, status_id) VALUES ('" & t & "', 9200, 9210, 1)")
+        Part030Tests.Scalar("INSERT INTO svms_Currency (Currency_Index, Currency_Id, Description, status_id) VALUES ('" & t & "', 'THB', 'Baht', 0)")
+        Try
+            Using frm As New frmSetupTransportFuelPrice With {.SaveType = 0, .TransportChargeFuel_Index = t}
+                MessagesClosed(frm, Sub()
+                                        frm.Show()
+                                        Dim grd = CType(frm.Controls.Find("grdTransportFuelPrice", True)(0), DataGridView)
+                                        grd.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Province_Index").Value) = t).Cells(t).Value = "3"
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                        CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    End Sub)
+            End Using
+        Finally
+            Part030Tests.Scalar("DELETE FROM ms_Province WHERE Province_index = '" & t & "'") ' the province lists of other screens stay as they were
+        End Try
+        Assert.Equal("1", Part030Tests.Scalar("SELECT COUNT(*) FROM svar_TransportChargePerFuelPriceItem WHERE TransportChargeFuel_Index = '" & t & "' AND status_id = 1"))
+    End Sub
+
     ''' <summary>Ticking and then unticking "last tier" after a tier of 1 to 20 (service and payment rate setup) starts the
     ''' next tier at 21.</summary>
     <Fact>

@@ -15,7 +15,7 @@ Public Class frmSetupTransportFuelPrice
 #Region "Attribute Property Events"
     ''' <summary>
     ''' 0 inserts the grid's rates; 1 deletes the rule's stored rates first and then inserts them
-    ''' again.
+    ''' again. Once the rule has stored rates (saved here or loaded by GetData), it is 1.
     ''' </summary>
     Public SaveType As Integer = 0
     Private _datatable As New DataTable
@@ -366,6 +366,7 @@ Public Class frmSetupTransportFuelPrice
             ' status holds only the result of the last insert. If every cell is zero or empty, no
             ' insert runs, so the currency is not updated and no message appears.
             If status = True Then
+                Me.SaveType = 1
                 TransportChargeFuel.UpdateStatusTransportChargeFuel(Me._TransportChargeFuel_Index, cboCurrency.SelectedValue.ToString)
                 W_Language.W_MSG_Information("ตั้งค่าเรียบร้อย")
             End If
@@ -428,6 +429,7 @@ Public Class frmSetupTransportFuelPrice
                 Case 0
                     TransportChargeFuel.GetTransportChargeFuelItem(Me._TransportChargeFuel_Index, "", 0)
                     ddt = TransportChargeFuel.GetDataTable
+                    If ddt.Rows.Count > 0 Then Me.SaveType = 1
 
                     For row As Integer = 0 To grdTransportFuelPrice.Rows.Count - 1
                         For rddt As Integer = 0 To ddt.Rows.Count - 1

@@ -109,6 +109,16 @@ Public Class Part032Tests
         Assert.Equal("-1", Part030Tests.Scalar("SELECT status_id FROM svar_TransportChargeFuel WHERE TransportChargeFuel_Index = '" & t & "'"))
         Assert.Equal("", New ms_TransportFuelPrice(ms_TransportFuelPrice.enuOperation_Type.Search).Select_End_Date(2099))
     End Sub
+    ''' <summary>Updating a fuel-rate entry whose creation date was never read in stores the change and keeps that date.</summary>
+    <Fact>
+    Public Sub FuelRate_UpdatedWithoutItsCreationDate_IsStored_AndKeepsThatDate()
+        Dim t = Part030Tests.NewIndex()
+        Part030Tests.Scalar("INSERT INTO svar_TransportChargeFuel (TransportChargeFuel_Index, Customer_Index, add_date, status_id) VALUES ('" & t & "', '" & t & "', '2024-03-05', 0)")
+        Dim fuel As New svar_TransportChargeFuel With {.TransportChargeFuel_Index = t, .Customer_Index = t, .Description = "Changed", .status_id = 1}
+        fuel.Update()
+        Assert.Equal({"Changed", "2024-03-05"}, {Part030Tests.Scalar("SELECT Description FROM svar_TransportChargeFuel WHERE TransportChargeFuel_Index = '" & t & "'"),
+                     CDate(Part030Tests.Scalar("SELECT add_date FROM svar_TransportChargeFuel WHERE TransportChargeFuel_Index = '" & t & "'")).ToString("yyyy-MM-dd")})
+    End Sub
     ''' <summary>The by-trip charge list takes the fuel-price band that holds the price, fraction and all.</summary>
     <Fact>
     Public Sub TransportChargeByTrip_MatchesTheBandOfAFractionalFuelPrice()

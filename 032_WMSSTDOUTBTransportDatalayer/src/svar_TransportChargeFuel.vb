@@ -588,7 +588,7 @@ Public Class svar_TransportChargeFuel
                      "     Flo4=@Flo4," & _
                      "     Flo5=@Flo5," & _
                      "     add_by=@add_by," & _
-                     "     add_date=@add_date," & _
+                     "     add_date=ISNULL(@add_date, add_date)," & _
                      "     add_branch=@add_branch," & _
                      "     update_by=@update_by," & _
                      "     update_date=@update_date," & _
@@ -626,11 +626,11 @@ Public Class svar_TransportChargeFuel
                 .Add("@Flo5", SqlDbType.Float, 15).Value = _Flo5
                 .Add("@add_by", SqlDbType.VarChar, 50).Value = _add_by
                 ' The add_* values come from the properties, not from the session. A caller must
-                ' first load add_by, add_date and add_branch from the existing row, or the row's
-                ' creation data is overwritten. add_date has no initializer, so it starts at
-                ' DateTime.MinValue. That value lies below the range SmallDateTime can hold, so
-                ' the command fails unless add_date is set first.
-                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = _add_date
+                ' first load add_by and add_branch from the existing row, or the row's creation
+                ' data is overwritten. add_date has no initializer, so it starts at
+                ' DateTime.MinValue, below the range SmallDateTime can hold; unset, it goes as
+                ' NULL and the row keeps its stored add_date.
+                .Add("@add_date", SqlDbType.SmallDateTime, 16).Value = IIf(_add_date = DateTime.MinValue, DBNull.Value, _add_date)
                 .Add("@add_branch", SqlDbType.Int, 10).Value = _add_branch
                 .Add("@update_by", SqlDbType.VarChar, 50).Value = _update_by
                 ' update_date records the time at which Update runs. SmallDateTime keeps the time

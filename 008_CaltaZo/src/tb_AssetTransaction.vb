@@ -846,7 +846,7 @@ Public Class tb_AssetTransaction
                     strSQL &= "  OrderItem_Index=@OrderItem_Index,LocationBalance_Index=@LocationBalance_Index,Location_Index=@Location_Index,Tag_No=@Tag_No,ItemStatus_Index=@ItemStatus_Index"
                     strSQL &= " ,Package_Index=@Package_Index,Qty_Bal=@Qty_Bal,Weight_Bal=@Weight_Bal,Volume_Bal=@Volume_Bal,IsExp_Date=@IsExp_Date,IsMfg_Date=@IsMfg_Date"
                     strSQL &= " ,Mfg_Date=@Mfg_Date,Exp_Date=@Exp_Date"
-                    strSQL &= " WHERE Order_Index=@Order_Index "
+                    strSQL &= " WHERE Order_Index=@Order_Index AND OrderItem_Index=@OrderItem_Index "
                     ' This is another reference to the shared SQLServerCommand, not a new command.
                     ' Clear therefore drops the SELECT's @Order_Index, while the connection,
                     ' transaction and timeout set above remain.
@@ -915,7 +915,7 @@ Public Class tb_AssetTransaction
                     strSQL &= " SET "
                     strSQL &= " Lot_No=@Lot_No,PLot=@PLot,ItemStatus_Index=@ItemStatus_Index,Process_Id=@Process_Id,Transation_Date=@Transation_Date,Tag_No=@Tag_No,From_Location_Index=@From_Location_Index,To_Location_Index=@To_Location_Index"
                     strSQL &= " ,ItemDefinition_Index=@ItemDefinition_Index,Customer_Index=@Customer_Index,DocumentType_Index=@DocumentType_Index,Referent_1=@Referent_1,Referent_2=@Referent_2,Order_Date=@Order_Date,OrderItem_Index=@OrderItem_Index,ProductType_Index=@ProductType_Index"
-                    strSQL &= " WHERE Order_Index=@Order_Index "
+                    strSQL &= " WHERE Order_Index=@Order_Index AND OrderItem_Index=@OrderItem_Index "
 
                     ' This is again the shared command. Clearing here discards the balance
                     ' UPDATE's parameters, which is why that UPDATE has already executed above.

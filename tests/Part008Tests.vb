@@ -413,4 +413,17 @@ Public Class Part008Tests
         Assert.Equal("T008AL1|T008AT1", Scalar("SELECT To_Location_Index + '|' + Tag_No FROM tb_AssetTransaction WHERE AssetTransaction_Index = '" & k & "1'"))
         Assert.Equal("T008AL2|T008AT2", Scalar("SELECT To_Location_Index + '|' + Tag_No FROM tb_AssetTransaction WHERE AssetTransaction_Index = '" & k & "2'"))
     End Sub
+
+    ''' <summary>Consignee dialog: editing one saved with no province opens with its title and no error.</summary>
+    <Fact>
+    Public Sub ConsigneeDialog_EditOfOneWithNoProvince_OpensWithItsTitle()
+        Scalar("INSERT INTO ms_Province (Province_index, Province, Province_Id, status_id) VALUES ('T008CPV1', 'Bangkok', 'T008CPV1', 0)")
+        Scalar("INSERT INTO ms_Title (title_Index, title_Id, title_Name, status_id) VALUES ('T008CTI1', 'T008CTI1', 'T008 Khun', 0)")
+        Scalar("INSERT INTO ms_Customer_Shipping (Customer_Shipping_Index, Customer_Index, Str1, Company_Name, Title, Province_Index, status_id) " &
+               "VALUES ('T008CS1', 'T008CC', 'T008CS1', 'Consignee', 'T008 Khun', '', 0)")
+        Using frm As New frmGet_CustomerShipping_Old With {.SaveType = 1, .Customer_Shipping_Index = "T008CS1", .Customer_Index = "T008CC"}
+            Assert.Empty(Part015MasterDataTests.ClosingMessages(frm, AddressOf frm.Show))
+            Assert.Equal("T008 Khun", frm.Controls.Find("cboTitle", True)(0).Text)
+        End Using
+    End Sub
 End Class

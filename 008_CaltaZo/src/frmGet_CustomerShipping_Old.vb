@@ -470,9 +470,8 @@ Public Class frmGet_CustomerShipping_Old
         Dim oMS As New ms_District(ms_District.enuOperation_Type.Adm_User_by_Click)
         Dim oDR As DataRow
         Dim oDT As New DataTable
-        ' This reads SelectedValue before the Try, so an exception here is not caught by the
-        ' handler.
-        Dim strProvince As String = cboProvince.SelectedValue.ToString
+        ' With no province selected the filter is empty, so every district is listed.
+        Dim strProvince As String = Convert.ToString(cboProvince.SelectedValue)
         Try
             '//__ Search DataTable
             oMS.SearchData_Click("", strProvince)

@@ -394,14 +394,14 @@ Public Class Part008Tests
         Assert.Equal("T008RJP", Scalar("SELECT Str3 FROM ms_Customer_Receive_Location WHERE Customer_Receive_Location_Index = 'T008RL1'"))
     End Sub
 
-    ''' <summary>An order of two lines put at two locations: each line's assets take the location and tag of their own line.</summary>
+    ''' <summary>An order of two lines put at two locations: each line's assets take the location, tag and weight of their own line.</summary>
     <Fact>
-    Public Sub AssetSaveOfAnOrder_GivesEachLinesAssetsTheLocationOfThatLine()
+    Public Sub AssetSaveOfAnOrder_GivesEachLinesAssetsTheLocationAndWeightOfThatLine()
         Dim k = NewIndex().Substring(0, 11)
         Scalar("INSERT INTO tb_Order (Order_Index, Order_No, Order_Date, Customer_Index) VALUES ('" & k & "', '" & k & "', '2031-05-06', 'T008AC')")
         Scalar("INSERT INTO tb_OrderItem (OrderItem_Index, Order_Index, Sku_Index) VALUES ('" & k & "1', '" & k & "', 'T008AS'), ('" & k & "2', '" & k & "', 'T008AS')")
         Scalar("INSERT INTO tb_OrderItemLocation (OrderItemLocation_Index, OrderItem_Index, Order_Index, Sku_Index, Location_Index, Tag_No, Weight, Volume) " &
-               "VALUES ('" & k & "1', '" & k & "1', '" & k & "', 'T008AS', 'T008AL1', 'T008AT1', 0, 0), ('" & k & "2', '" & k & "2', '" & k & "', 'T008AS', 'T008AL2', 'T008AT2', 0, 0)")
+               "VALUES ('" & k & "1', '" & k & "1', '" & k & "', 'T008AS', 'T008AL1', 'T008AT1', 2.5, 0), ('" & k & "2', '" & k & "2', '" & k & "', 'T008AS', 'T008AL2', 'T008AT2', 0, 0)")
         Scalar("INSERT INTO tb_LocationBalance (LocationBalance_Index, OrderItem_Index, Location_Index) VALUES ('" & k & "1', '" & k & "1', 'T008AL1'), ('" & k & "2', '" & k & "2', 'T008AL2')")
         Scalar("INSERT INTO tb_AssetLocationBalance (AssetLocationBalance_Index, Order_Index, OrderItem_Index, Serial_No, Status) VALUES ('" & k & "1', '" & k & "', '" & k & "1', 'S1', -9), ('" & k & "2', '" & k & "', '" & k & "2', 'S2', -9)")
         Scalar("INSERT INTO tb_AssetTransaction (AssetTransaction_Index, Order_Index, OrderItem_Index, Serial_No) VALUES ('" & k & "1', '" & k & "', '" & k & "1', 'S1'), ('" & k & "2', '" & k & "', '" & k & "2', 'S2')")
@@ -412,6 +412,7 @@ Public Class Part008Tests
         Assert.Equal("T008AL2|T008AT2", Scalar("SELECT Location_Index + '|' + Tag_No FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & k & "2'"))
         Assert.Equal("T008AL1|T008AT1", Scalar("SELECT To_Location_Index + '|' + Tag_No FROM tb_AssetTransaction WHERE AssetTransaction_Index = '" & k & "1'"))
         Assert.Equal("T008AL2|T008AT2", Scalar("SELECT To_Location_Index + '|' + Tag_No FROM tb_AssetTransaction WHERE AssetTransaction_Index = '" & k & "2'"))
+        Assert.Equal("2.5", Scalar("SELECT CAST(Weight_Bal AS varchar(9)) FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & k & "1'"))
     End Sub
 
     ''' <summary>Consignee dialog: editing one saved with no province opens with its title and no error.</summary>

@@ -874,7 +874,7 @@ Public Class tb_AssetTransaction
                         .Parameters.Add("@Ratio", SqlDbType.Float, 8).Value = DS.Tables("tbl").Rows(i).Item("Ratio")
                         '@Qty_Bal
                         .Parameters.Add("@Qty_Bal", SqlDbType.Float, 8).Value = 1
-                        Dim lng_Weight As Integer = 0
+                        Dim lng_Weight As Double = 0
                         Dim lng_Volume As Double = 0
                         lng_Weight = DS.Tables("tbl").Rows(i).Item("Weight") / 1
                         lng_Volume = DS.Tables("tbl").Rows(i).Item("Volume") / 1

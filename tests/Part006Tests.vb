@@ -213,6 +213,22 @@ Public Class Part006Tests
         Assert.Equal(0.5, CDbl(New RPT_In_Out().SumQtyBal("Vol", " AND Customer_Index = 'T006YV'")))
     End Sub
 
+    ''' <summary>Stat In/Out of February 2024 with the year box left on June (today's month): the 29th has its column.</summary>
+    <Fact>
+    Public Sub SummaryInOut_LeapFebruary_ShowsItsTwentyNinthDay()
+        Exec("INSERT INTO svar_DailyBalance (add_date, Customer_Index, Qty_Amount, Sum_QtyIn, Sum_QtyOut, Sum_QtyBal) VALUES ('2024-02-29', 'T006FB', 1, 3, 0, 3)")
+        Using screen As New frmSummaryInOut
+            Dim messages = Part015MasterDataTests.ClosingMessages(screen, Sub()
+                screen.Show()
+                Find(Of DateTimePicker)(screen, "DateMonth").Value = New Date(2024, 2, 1)
+                Find(Of DateTimePicker)(screen, "DateYear").Value = New Date(2024, 6, 1)
+                Find(Of Button)(screen, "OK").PerformClick()
+            End Sub)
+            Assert.Empty(messages)
+            Assert.Equal(29, Find(Of DataGridView)(screen, "grdSummaryInOut").Columns.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PackingReport_HoldsTheRowsOfThatPackingOnly()
         Exec("INSERT INTO tb_Packing (Packing_Index, Packing_No) VALUES ('T006K1', 'PK1')")

@@ -140,7 +140,7 @@ Public Class frmSummaryInOut
                             W_MSG_Information("ข้อมูลปิดยอกล่าสุดคือ : " & strDateProcess(0) & " ถึง " & strDateProcess(1))
                         End If
                     End If
-                    objMonthlyInOut.GetQtyIN_IN_OUT_CrossTab(DateYear.Value, DateMonth.Text, strCriteria, strGroupBy, strType, DateMonth.Value.Month, DateYear.Value.Month, Display)
+                    objMonthlyInOut.GetQtyIN_IN_OUT_CrossTab(DateYear.Value, DateMonth.Text, strCriteria, strGroupBy, strType, DateMonth.Value.Month, DateYear.Value.Year, Display)
                 Case "YEAR"
                     'STEP 1 Check Pass day
                     If objMonthlyInOut.chkRecal(DateTimePicker1.Value, "") = False Then

@@ -625,4 +625,18 @@ Public Class Part015MasterDataTests
             Assert.Equal({"T015SRL-01"}, Find(Of DataGridView)(frm, "grdShipping_Location").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Col_CarrieId").Value.ToString).ToArray)
         End Using
     End Sub
+
+    ''' <summary>Consignee delivery location dialog edit: a location saved with no province opens with no error and shows its district.</summary>
+    <Fact>
+    Public Sub DeliveryLocationDialog_EditOfOneWithNoProvince_OpensWithItsDistrict()
+        Exec("INSERT INTO ms_Country (Country_Index, Country_Code, Country_Name, status_id) VALUES ('T015NTH','TH','THAILAND',0)")
+        Exec("INSERT INTO ms_Province (Province_index, Province, Province_Id, status_id) VALUES ('T015NPA','T015 Province N','T015NP',0)")
+        Exec("INSERT INTO ms_District (District_Index, District, District_Id, Province_Index, status_id) VALUES ('T015NDA','T015 District N','T015ND','T015NPA',0)")
+        Exec("INSERT INTO ms_Customer_Shipping_Location (Customer_Shipping_Location_Index, Customer_Shipping_Location_Id, Customer_Shipping_Index, Shipping_Location_Name, Str3, Province_Index, District_Index, status_id) " &
+             "VALUES ('T015NL1','T015NL1','T015NCS','No province','T015NTH','','T015NDA',0)")
+        Using frm As New frmCustomer_Shipping_Location With {.SaveType = 1, .Customer_Shipping_Location_Index = "T015NL1"}
+            Assert.Empty(ClosingMessages(frm, AddressOf frm.Show))
+            Assert.Equal("T015NDA", Convert.ToString(Find(Of ComboBox)(frm, "cboCity").SelectedValue))
+        End Using
+    End Sub
 End Class

@@ -535,7 +535,7 @@ Public Class frmCustomer_Shipping_Location
         oConn = New WMS_STD_Master_Datalayer.ms_District(WMS_STD_Master_Datalayer.ms_District.enuOperation_Type.UseForWCF)
         Dim oReturnDtRow As DataRow
         Dim dtbConn As New DataTable
-        Dim Province As String = cboProvince.SelectedValue.ToString
+        Dim Province As String = Convert.ToString(cboProvince.SelectedValue)
         Dim i As Integer
         Try
             oConn.SearchData_Click("", Province)

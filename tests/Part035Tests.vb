@@ -180,6 +180,29 @@ Public Class Part035Tests
         End Using
     End Sub
 
+    ''' <summary>Space Usage by Bay: the locks picked in the chooser are dropped, as the lock box is, when the lock filter is unticked and ticked again.</summary>
+    <Fact>
+    Public Sub SpaceUsageByBay_UntickingTheLockFilter_DropsTheLocksPickedBefore()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Max_Pallet, status_id) VALUES ('T035U1', 'U-1', 'T035W', 'T035U', 'T035UA', 2, 0), ('T035U2', 'U-2', 'T035W', 'T035U', 'T035UB', 3, 0)")
+        Using frm As New frmSpaceUtilization_By_LocationRack2
+            frm.Show()
+            CType(frm.Controls.Find("chkStore", True)(0), CheckBox).Checked = True
+            Dim lockFilter = CType(frm.Controls.Find("chbLock", True)(0), CheckBox)
+            lockFilter.Checked = True
+            CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource = New List(Of String) From {"T035U"}
+            Dim locks = CType(GetType(frmSpaceUtilization_By_LocationRack2).GetField("_DtLock", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), DataTable)
+            locks.Select("Lock = 'T035UA'")(0)("Check") = True
+            Part015MasterDataTests.ClosingMessages(frm, Sub() CType(frm.Controls.Find("btnChooesLock", True)(0), Button).PerformClick())
+            Assert.Equal("'T035UA'", frm.Controls.Find("txtLock", True)(0).Text)
+            lockFilter.Checked = False
+            lockFilter.Checked = True
+            Assert.Equal("", frm.Controls.Find("txtLock", True)(0).Text)
+            Dim condition = CStr(GetType(frmSpaceUtilization_By_LocationRack2).GetMethod("ConditionQueryString", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim rows = New Repor_Customize_Graph().Report_SpaceUtilization_By_LocationRack2("", condition).Tables(0).Rows.Cast(Of DataRow)
+            Assert.Equal({"T035UA", "T035UB"}, rows.Select(Function(r) r("Lock").ToString).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
     ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
     <Fact>

@@ -222,9 +222,9 @@ Public Class frmSpaceUtilization_By_LocationRack2
             btnChooesLock.Enabled = True
         Else
             btnChooesLock.Enabled = False
-            ' strLock is not cleared here, but ConditionQueryString only uses it while chbLock is
-            ' checked.
+            ' strLock goes with the box, so the report is not filtered by locks it no longer shows.
             txtLock.Text = ""
+            strLock = ""
         End If
     End Sub
 End Class

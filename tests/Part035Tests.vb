@@ -203,6 +203,29 @@ Public Class Part035Tests
         End Using
     End Sub
 
+    ''' <summary>Space Usage by Bay: unticking every lock in the chooser empties the lock box, as the report then lists every bay.</summary>
+    <Fact>
+    Public Sub SpaceUsageByBay_UntickingEveryLockInTheChooser_EmptiesTheLockBox()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias, Warehouse_Index, Room, Lock, Max_Pallet, status_id) VALUES ('T035V1', 'V-1', 'T035W', 'T035V', 'T035VA', 2, 0), ('T035V2', 'V-2', 'T035W', 'T035V', 'T035VB', 3, 0)")
+        Using frm As New frmSpaceUtilization_By_LocationRack2
+            frm.Show()
+            CType(frm.Controls.Find("chkStore", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("chbLock", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("cbRoom", True)(0), ComboBox).DataSource = New List(Of String) From {"T035V"}
+            Dim locks = CType(GetType(frmSpaceUtilization_By_LocationRack2).GetField("_DtLock", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), DataTable)
+            Dim choose = Sub() Part015MasterDataTests.ClosingMessages(frm, Sub() CType(frm.Controls.Find("btnChooesLock", True)(0), Button).PerformClick())
+            locks.Select("Lock = 'T035VA'")(0)("Check") = True
+            choose()
+            Assert.Equal("'T035VA'", frm.Controls.Find("txtLock", True)(0).Text)
+            locks.Select("Lock = 'T035VA'")(0)("Check") = False
+            choose()
+            Assert.Equal("", frm.Controls.Find("txtLock", True)(0).Text)
+            Dim condition = CStr(GetType(frmSpaceUtilization_By_LocationRack2).GetMethod("ConditionQueryString", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing))
+            Dim rows = New Repor_Customize_Graph().Report_SpaceUtilization_By_LocationRack2("", condition).Tables(0).Rows.Cast(Of DataRow)
+            Assert.Equal({"T035VA", "T035VB"}, rows.Select(Function(r) r("Lock").ToString).ToArray)
+        End Using
+    End Sub
+
     ''' <summary>The stock aging graphs (btnMgntAging4, and btnMgntAging5 by SKU range): stock received exactly 30 days ago is in the
     ''' 1 - 3 month bar; a begin and end SKU take the begin SKU itself and codes that extend the end SKU.</summary>
     <Fact>

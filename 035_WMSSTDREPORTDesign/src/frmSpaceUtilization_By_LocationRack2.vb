@@ -214,6 +214,8 @@ Public Class frmSpaceUtilization_By_LocationRack2
 
         If strLock <> "" Then
             txtLock.Text = strLock
+        Else
+            txtLock.Text = ""
         End If
     End Sub
 

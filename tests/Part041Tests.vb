@@ -471,6 +471,20 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    ''' <summary>The layout editor's font button with a box selected first opens the font dialog, with no error.</summary>
+    <Fact>
+    Public Sub LayoutEditor_FontButtonWithABoxSelected_OpensTheFontDialog()
+        Using frm As New frmSetting_Layout
+            Part015MasterDataTests.ClosingMessages(frm, Sub() frm.Show())
+            CType(frm.Controls.Find("ToolStrip2", True)(0), ToolStrip).Items("tsbmenuBox").PerformClick()
+            Dim box = frm.Controls.Find("pnlLayout", True)(0).Controls.OfType(Of ucBox).Single
+            Dim pick = CType(GetType(frmSetting_Layout).GetField("_PickBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), PickBox)
+            pick.SelectControlMouseSelect(box, EventArgs.Empty)
+            Dim messages = Part015MasterDataTests.ClosingMessages(frm, Sub() CType(frm.Controls.Find("FontStyle", True)(0), Button).PerformClick())
+            Assert.Single(messages)
+        End Using
+    End Sub
+
     ''' <summary>The layout editor's matrix of a circle that holds bins: the new circle carries the layout its bins were copied to.</summary>
     <Fact>
     Public Sub LayoutEditor_AMatrixOfACircle_TagsTheNewCircleWithItsCopiedBins()

@@ -246,9 +246,9 @@ Partial Public Class frmSetting_Layout
     Private Sub FontStyle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontStyle.Click
 
         If _PickBox.SelectedControls.Count > 0 Then
-            ' The dialog starts from the first selected control's font.
+            ' The dialog starts from the first selected control's font when that is a text label.
             Dim device As Object = GetControl(_PickBox.SelectedControls.Item(0))
-            FontDialog.Font = CType(device, TextBox).Font
+            If TypeOf device Is TextBox Then FontDialog.Font = CType(device, TextBox).Font
         End If
 
         If (FontDialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then

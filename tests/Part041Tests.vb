@@ -485,6 +485,50 @@ Public Class Part041Tests
         End Using
     End Sub
 
+    ''' <summary>The layout editor's background button for a room with a saved background: the saved picture is released
+    ''' and replaced by the one picked, which the room then shows.</summary>
+    <Fact>
+    Public Sub LayoutEditor_ANewBackgroundForARoomWithOne_ReplacesTheSavedPicture()
+        Exec("INSERT INTO ms_Warehouse (Warehouse_Index, status_id, Description, Warehouse_Id) VALUES ('T041YW', 0, 'T041Y', 'T041YW')")
+        Exec("INSERT INTO ms_Room (Room_Index, status_id, Warehouse_Index, Room_Id, Description, Seq) VALUES ('T041YR', 0, 'T041YW', 'Y1', 'RoomY', 1)")
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "T041Y" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(folder)
+        Using saved As New Bitmap(10, 10), picked As New Bitmap(20, 30)
+            saved.Save(folder & "T041YRoomY.jpg", Imaging.ImageFormat.Jpeg)
+            picked.Save(folder & "picked.jpg", Imaging.ImageFormat.Jpeg)
+        End Using
+        Using frm As New frmSetting_Layout, answer As New Timer With {.Interval = 200}
+            Part015MasterDataTests.ClosingMessages(frm, Sub() frm.Show())
+            GetType(frmSetting_Layout).GetField("_DEFAULT_LAYOUT_BG_IMAGE", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, folder)
+            Dim panel = frm.Controls.Find("pnlLayout", True)(0)
+            CType(frm.Controls.Find("cboWareHouse", True)(0), ComboBox).SelectedValue = "T041YW"
+            Dim shown = panel.BackgroundImage
+            Assert.Equal(10, shown.Width)
+            Dim messages As New List(Of String)
+            Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.OpenFileDialog)
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList
+                                            If box Is field("form") Then
+                                                CType(field("fileNameComboBox"), ComboBox).Text = folder & "picked.jpg"
+                                                CType(field("openSaveButton"), Button).PerformClick()
+                                            Else
+                                                messages.Add(box.Text)
+                                                box.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            answer.Start()
+            CType(frm.Controls.Find("btnBgImagepath", True)(0), Button).PerformClick()
+            Assert.Throws(Of ArgumentException)(Function() shown.Width)
+            Assert.Single(messages)
+            Assert.Equal(30, panel.BackgroundImage.Height)
+            Using file = Image.FromFile(folder & "T041YRoomY.jpg")
+                Assert.Equal(30, file.Height)
+            End Using
+        End Using
+        IO.Directory.Delete(folder, True)
+    End Sub
+
     ''' <summary>The layout editor's matrix of a circle that holds bins: the new circle carries the layout its bins were copied to.</summary>
     <Fact>
     Public Sub LayoutEditor_AMatrixOfACircle_TagsTheNewCircleWithItsCopiedBins()

@@ -13,6 +13,8 @@ Partial Public Class frmSetting_Layout
         Try
             ' ----------- Xóa tất cả các control đang có-----
             pnlLayout.Controls.Clear()
+            ' The shown picture is released, so its file is not held open by a dropped image.
+            If pnlLayout.BackgroundImage IsNot Nothing Then pnlLayout.BackgroundImage.Dispose()
             pnlLayout.BackgroundImage = Nothing
             '-------- Gắn thêm image backgound -----------
 
@@ -269,10 +271,12 @@ Partial Public Class frmSetting_Layout
     Private Sub btnBgImagepath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBgImagepath.Click
         If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
+                ' The shown picture may be the room's saved one, which stays locked until released.
+                If pnlLayout.BackgroundImage IsNot Nothing Then pnlLayout.BackgroundImage.Dispose()
                 pnlLayout.BackgroundImage = Nothing
                 Dim bitmap As Image = Image.FromFile(OpenFileDialog.FileName)
-                If IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE) Then
-                    IO.File.Delete(_DEFAULT_LAYOUT_BG_IMAGE)
+                If IO.File.Exists(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem.Item("Description") & cboRoom.SelectedItem.Item("Description") & ".jpg") Then
+                    IO.File.Delete(_DEFAULT_LAYOUT_BG_IMAGE & cboWareHouse.SelectedItem.Item("Description") & cboRoom.SelectedItem.Item("Description") & ".jpg")
                     MsgBox("OK Delete")
                 End If
                 ' Saving under the warehouse and room descriptions lets PaintLayout find this

@@ -63,27 +63,37 @@ Public Class Part018Tests
     Public Sub Closing_WhileItRuns_KeepsItsCustomer()
         Dim customer = NewIndex()
         AddTransaction(customer, "2019-03-02")
-        AddTransaction(customer, "2019-04-20")
+        AddTransaction(customer, "2019-03-05")
         Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim previous = Threading.SynchronizationContext.Current
+        Dim handedBack As New Part019Tests.HandedBack
         Dim customerDuringTheRun As String = Nothing
         ' The program runs in en-GB (dates are parsed day first), as Load sets it.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-        Using frm As New frmReCalculate With {.Customer_Index = customer}
+        Using frm As New frmReCalculate With {.Customer_Index = customer}, answer As New Timer With {.Interval = 300}
             Dim search = CType(frm.Controls.Find("btnSeachCustomer", True)(0), Button)
             Dim status = frm.Controls.Find("Label1", True)(0)
-            Part031Tests.MessagesClosed(frm, Sub()
-                                                 frm.Show()
-                                                 CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
-                                                 CType(frm.Controls.Find("btnOK", True)(0), Button).PerformClick()
-                                                 ' The search popup, when it opens, is closed with no customer picked.
-                                                 search.PerformClick()
-                                                 customerDuringTheRun = frm.Customer_Index
-                                                 Dim deadline = Now.AddMinutes(2)
-                                                 Do Until status.Text = "ประมวลผลเรียบร้อย" OrElse customerDuringTheRun <> customer OrElse Now > deadline
-                                                     Application.DoEvents()
-                                                     Threading.Thread.Sleep(20)
-                                                 Loop
-                                             End Sub, DialogResult.Yes)
+            ' Message boxes and the search popup are answered Yes. The worker hands its progress and completion back
+            ' through the context it finds once the confirm's message loop ends; this one runs them between the DoEvents below.
+            AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList.ForEach(
+                Sub(f)
+                    Threading.SynchronizationContext.SetSynchronizationContext(handedBack)
+                    f.DialogResult = DialogResult.Yes
+                End Sub)
+            answer.Start()
+            frm.Show()
+            CType(frm.Controls.Find("chkCustomer", True)(0), CheckBox).Checked = True
+            CType(frm.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            ' The search popup, when it opens, is closed with no customer picked.
+            search.PerformClick()
+            customerDuringTheRun = frm.Customer_Index
+            Dim deadline = Now.AddMinutes(1)
+            Do Until status.Text = "ประมวลผลเรียบร้อย" OrElse customerDuringTheRun <> customer OrElse Now > deadline
+                handedBack.RunPosted()
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Threading.SynchronizationContext.SetSynchronizationContext(previous)
             Threading.Thread.CurrentThread.CurrentCulture = culture
             frm.Close()
             Assert.Equal(customer, customerDuringTheRun)

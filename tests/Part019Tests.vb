@@ -158,7 +158,7 @@ Public Class Part019Tests
              "VALUES ('" & k & "R', '" & k & "C', '" & k & "G', '" & k & "V', '0', '0', 0, 0, 0, 1, 0, '1', '1', '1', '1', 0, " & rateSetValues & ")")
     End Sub
 
-    Private NotInheritable Class HandedBack
+    Friend NotInheritable Class HandedBack
         Inherits Threading.SynchronizationContext
         Private ReadOnly posted As New Collections.Concurrent.ConcurrentQueue(Of Action)
         Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)

@@ -505,6 +505,7 @@ Public Class Part041Tests
             Dim shown = panel.BackgroundImage
             Assert.Equal(10, shown.Width)
             Dim messages As New List(Of String)
+            frm.OpenFileDialog.InitialDirectory = folder
             Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.OpenFileDialog)
             AddHandler answer.Tick, Sub()
                                         For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Modal).ToList

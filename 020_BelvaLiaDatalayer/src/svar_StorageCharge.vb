@@ -1060,6 +1060,8 @@ Public Class svar_StorageCharge
         Dim strSQL As String
 
         If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageUnLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
+        If (Order_No <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageUnLoad.Order_No=@Order_No")
+        If (Order_RefNo2 <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageUnLoad.Ref_No2=@Order_RefNo2")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 
         Try
@@ -1137,6 +1139,11 @@ Public Class svar_StorageCharge
             strSQL = strSQL & " )as selectUnion"
             strSQL = strSQL & " group by Process_Id,DocumentPlan_Index,DocumentPlan_No,Customer_Index,Currency,Currency_Index,Unit"
 
+            With SQLServerCommand.Parameters
+                .Clear()
+                .Add(New SqlClient.SqlParameter("@Order_No", SqlDbType.VarChar, 50)).Value = Order_No
+                .Add(New SqlClient.SqlParameter("@Order_RefNo2", SqlDbType.NVarChar, 100)).Value = Order_RefNo2
+            End With
             SetSQLString = strSQL
             connectDB()
             EXEC_DataAdapter()
@@ -1349,6 +1356,7 @@ Public Class svar_StorageCharge
 
         If (Customer_Index <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageLoad.Customer_Index='" & Replace(Customer_Index, "'", "''") & "'")
         If (Order_No <> "") Then strWhere.Append(" AND  Withdraw_No='" & Replace(Order_No, "'", "''") & "'")
+        If (Order_RefNo2 <> "") Then strWhere.Append(" AND  VIEW_ChargeStorageLoad.Ref_No2=@Order_RefNo2")
         If (strDate <> "") Then strWhere.Append(" AND " & strDate)
 
         Try
@@ -1424,6 +1432,10 @@ Public Class svar_StorageCharge
             strSQL = strSQL & " )as selectUnion"
             strSQL = strSQL & " group by Process_Id,DocumentPlan_Index,DocumentPlan_No,Customer_Index,Currency,Currency_Index,Unit"
 
+            With SQLServerCommand.Parameters
+                .Clear()
+                .Add(New SqlClient.SqlParameter("@Order_RefNo2", SqlDbType.NVarChar, 100)).Value = Order_RefNo2
+            End With
             SetSQLString = strSQL
             connectDB()
             EXEC_DataAdapter()

@@ -517,6 +517,21 @@ Public Class Part020InvoiceChargeTests
         Assert.Equal(18.0, CDbl(memo.DataTable.Rows(0)("Amount")))
     End Sub
 
+    <Fact>
+    Public Sub OverflowOfAReceiptByRT_IsChargedOnTheLargerOfItsTonnesAndItsVolume()
+        Dim k = Receipt()
+        Exec("INSERT INTO ms_Location (Location_Index, Location_Alias) VALUES ('" & k & "L', 'L" & k & "')")
+        Exec("INSERT INTO tb_Tag (TAG_Index, TAG_No, Order_Index, TAG_Status) VALUES ('" & k & "T', 'T" & k & "', '" & k & "O', 2)")
+        Exec("INSERT INTO tb_LocationBalance (LocationBalance_Index, Location_Index, Tag_No, Sku_Index, Qty_Bal, Weight_Bal, Volume_Bal) VALUES ('" & k & "B', '" & k & "L', 'T" & k & "', '" & k & "S', 10, 2500, 1.8)")
+        Exec("INSERT INTO svar_ServiceChargeGroup (ServiceChargeGroup_Index, ServiceCharge_Index, Customer_Index, Description, status_id, IsActiveGroup) VALUES ('" & k & "G', '" & k & "V', '" & k & "C', 'Over', 0, 1)")
+        Exec("INSERT INTO svar_Handling (Handling_Index, ServiceCharge_Index, Customer_Index, DocumentType_Index, Process_Id, Rate, Minimumrate, ServiceFee_Unit_Index, ServiceChargeGroup_Index, IsAuto, IsActive, IsOverflow, IsFraction, IsHandlingType) " &
+             "VALUES ('" & k & "H', '" & k & "V', '" & k & "C', '0019000000001', 1, 10, 0, '4', '" & k & "G', 1, 1, 1, 0, 0)")
+
+        Dim memo As New MemoTransaction(MemoTransaction.enuOperation_Type.Create)
+        Assert.Equal("PASS", memo.AutoCreateMEMO(MemoTransaction.enuOperation_MemoProcess.Accept, k & "O", MemoTransaction.enuOperation_Process.Order, ""))
+        Assert.Equal(25.0, CDbl(memo.DataTable.Rows(0)("Amount")))
+    End Sub
+
     ''' <summary>A payment number typed longer than the running numbers (the payment box takes 35 characters) is found as used.</summary>
     <Fact>
     Public Sub PaymentNumberCheck_FindsALongNumberAlreadyUsed()

@@ -1974,7 +1974,8 @@ Public Class MemoTransaction
 
                 Case enuOperation_Process.PACKING
             End Select
-
+            ' RT: the larger of weight/1000 and volume, as the daily storage charge figures it.
+            objQtyUsed(4) = IIf(objQtyUsed(1) / 1000 >= objQtyUsed(2), objQtyUsed(1) / 1000, objQtyUsed(2))
 
             mst.Commit()
             Return objQtyUsed

@@ -281,24 +281,32 @@ Public Class Part031Tests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub DeliveryConfirmation_RefusesADropWithNoMileage()
+    ''' <summary>Saves a sales order numbered salesOrderNo with the given number of drops on a truck's manifest, none with a mileage yet.</summary>
+    Private Shared Function OrderOnTheTruck(salesOrderNo As String, drops As Integer) As List(Of tb_TransportManifestItem)
         Dim temp = Part030Tests.NewIndex()
         Dim line As New tb_SalesOrderItem
         Part030Tests.FillLine(line, temp, 4)
-        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}, New List(Of tb_SalesOrderItem) From {line}).SaveData()
-        Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10}
-        Call New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}, New List(Of tb_TransportManifestItem) From {item}).SaveData()
-        Dim mileage = "SELECT Mile_AtDestination FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '" & item.TransportManifestItem_Index & "'"
-        Part030Tests.Scalar("UPDATE tb_TransportManifestItem SET Mile_AtDestination = NULL, chk_Problem = 0 WHERE TransportManifestItem_Index = '" & item.TransportManifestItem_Index & "'")
+        Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = salesOrderNo}, New List(Of tb_SalesOrderItem) From {line}).SaveData()
+        Dim items = Enumerable.Range(0, drops).Select(Function(i) New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10}).ToList
+        Call New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}, items).SaveData()
+        Part030Tests.Scalar("UPDATE tb_TransportManifestItem SET Mile_AtDestination = NULL, chk_Problem = 0 WHERE SalesOrder_Index = '" & so & "'")
+        Return items
+    End Function
+
+    <Fact>
+    Public Sub DeliveryConfirmation_ADropWithNoMileageYet_IsSavedWithTheOthers()
+        Dim no = Part030Tests.NewIndex()
+        Dim items = OrderOnTheTruck(no, 2)
         Dim oTM As New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Data)
-        oTM.getTransportManifest_DeliveryRrsult(" AND SalesOrder_Index = '" & so & "'", "5", "")
+        oTM.getTransportManifest_DeliveryRrsult(" AND SalesOrder_No = '" & no & "'", "5", "")
+        oTM.DataTable.Select("TransportManifestItem_Index = '" & items(0).TransportManifestItem_Index & "'")(0)("Mile_AtDestination") = 120
         Using frm As New frmTransportPOD
             frm.Show()
             CType(frm.Controls.Find("grdSoView_Check", True)(0), DataGridView).DataSource = oTM.DataTable
             MessagesClosed(frm, Sub() CType(frm.Controls.Find("btnSave", True)(0), Button).PerformClick())
         End Using
-        Assert.Equal("", Part030Tests.Scalar(mileage))
+        Dim mileage = "SELECT Mile_AtDestination FROM tb_TransportManifestItem WHERE TransportManifestItem_Index = '"
+        Assert.Equal("120|0", Part030Tests.Scalar(mileage & items(0).TransportManifestItem_Index & "'") & "|" & Part030Tests.Scalar(mileage & items(1).TransportManifestItem_Index & "'"))
     End Sub
 
     ''' <summary>A fuel-price band (frmAddTransportFuelPrice) is refused where it shares a price with any saved band, not
@@ -539,17 +547,11 @@ Public Class Part031Tests
     End Sub
 
     <Fact>
-    Public Sub DeliveryConfirmation_ASecondConfirmWithoutALookup_LeavesTheListedOrdersAsTheyWere()
+    Public Sub DeliveryConfirmation_AConfirmWithoutALookup_FirstOrAgain_LeavesTheListedOrdersAsTheyWere()
         Dim numbers As New List(Of String)
         For i = 1 To 2
-            Dim temp = Part030Tests.NewIndex()
-            Dim line As New tb_SalesOrderItem
-            Part030Tests.FillLine(line, temp, 4)
-            Dim order As New tb_SalesOrder With {.SalesOrder_Index = temp, .SalesOrder_No = Part030Tests.NewIndex()}
-            Dim so = New SOTransaction(SOTransaction.enuOperation_Type.ADDNEW, order, New List(Of tb_SalesOrderItem) From {line}).SaveData()
-            Dim item As New tb_TransportManifestItem(tb_TransportManifestItem.enuOperation_Type.Insert) With {.TransportManifestItem_Index = Part030Tests.NewIndex(), .SalesOrder_Index = so, .Process_Id = 10}
-            Call New ManifestTransaction(ManifestTransaction.enuOperation_Type.Add, New tb_TransportManifest(tb_TransportManifest.enuOperation_Type.Insert) With {.TransportManifest_Date = Now, .Status = 6}, New List(Of tb_TransportManifestItem) From {item}).SaveData()
-            numbers.Add(order.SalesOrder_No)
+            numbers.Add(Part030Tests.NewIndex())
+            OrderOnTheTruck(numbers.Last, 1)
         Next
         Using frm As New frmTransportPOD
             Dim search = frm.Controls.Find("txtSaleOrder_NoSeach", True)(0)
@@ -557,6 +559,8 @@ Public Class Part031Tests
             Dim grd = CType(frm.Controls.Find("grdSoView_Check", True)(0), DataGridView)
             MessagesClosed(frm, Sub()
                                     frm.Show()
+                                    ' Confirm pressed before any order is looked up.
+                                    confirm.PerformClick()
                                     For Each number In numbers
                                         search.Text = number
                                         frm.LoadDataSalsOrder()

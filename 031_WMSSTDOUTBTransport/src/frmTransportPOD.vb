@@ -29,7 +29,7 @@ Public Class frmTransportPOD
     ''' Holds the rows of the last order looked up until btnConfrim applies the header values. A
     ''' confirm hands these rows to the grid and then clears this field.
     ''' </summary>
-    Private _odtManifestItem As New DataTable
+    Private _odtManifestItem As DataTable
 #End Region
 
 #Region "Properties"
@@ -355,9 +355,9 @@ Public Class frmTransportPOD
                         otbl_tb_TransportManifestItem.Time_DocConfirmedByOwner = .Rows(_row).Cells("col_Time_DocConfirmedByOwner").Value.ToString()
                     End If
 
-                    ' An empty or non-numeric mileage, or an empty problem flag, makes CInt or
-                    ' CBool throw. The catch then shows the error and nothing is saved.
-                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString())
+                    ' A mileage not entered yet counts as 0. An empty problem flag makes CBool
+                    ' throw; the catch then shows the error and nothing is saved.
+                    otbl_tb_TransportManifestItem.Mile_AtDestination = CInt(Val(.Rows(_row).Cells("col_Mile_AtDestination").Value.ToString()))
                     otbl_tb_TransportManifestItem.chk_Problem = CBool(.Rows(_row).Cells("col_chkResult").Value.ToString())
                     otbl_tb_TransportManifestItem.Comment = .Rows(_row).Cells("col_Remark").Value.ToString()
                     otbl_tb_TransportManifestItem.SalesOrder_Index = .Rows(_row).Cells("col_SalesOrder_Index").Value.ToString()

@@ -79,6 +79,19 @@ Public Class Part008Tests
         Assert.Equal(otherSerial, Scalar("SELECT Serial_No FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & other & "'"))
     End Sub
 
+    ''' <summary>An order of two lines: updating one of its assets gives that asset alone the new line and status.</summary>
+    <Fact>
+    Public Sub Update_OfOneAssetOfAnOrder_ChangesThatAssetOnly()
+        Dim k = NewIndex().Substring(0, 11)
+        Scalar("INSERT INTO tb_AssetLocationBalance (AssetLocationBalance_Index, Order_Index, OrderItem_Index, Status) VALUES ('" & k & "1', '" & k & "', '" & k & "1', 1), ('" & k & "2', '" & k & "', '" & k & "2', 1)")
+
+        Call New tb_AssetLocationBalance With {.AssetLocationBalance_Index = k & "1", .Order_Index = k, .OrderItem_Index = k & "3", .Status = 2, .update_by = "admin", .update_date = Now, .update_branch = 1}.Update()
+
+        Dim lineAndStatus = "SELECT OrderItem_Index + '|' + CAST(Status AS varchar(5)) FROM tb_AssetLocationBalance WHERE AssetLocationBalance_Index = '" & k
+        Assert.Equal(k & "3|2", Scalar(lineAndStatus & "1'"))
+        Assert.Equal(k & "2|1", Scalar(lineAndStatus & "2'"))
+    End Sub
+
     <Fact>
     Public Sub StockCard_OpensAndTotalsTheCustomersMovementsBySku()
         Dim customer = NewIndex()

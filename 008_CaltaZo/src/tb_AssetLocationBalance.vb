@@ -628,12 +628,13 @@ Public Class tb_AssetLocationBalance
                                 & "     update_date=@update_date," _
                                 & "     update_branch=@update_branch " _
                                 & "          WHERE     " _
-                                & "     Order_Index = @Order_Index"
+                                & "     AssetLocationBalance_Index = @AssetLocationBalance_Index"
 
             With SQLServerCommand.Parameters
 
                 .Clear()
 
+                .Add(New SqlParameter("@AssetLocationBalance_Index", SqlDbType.VarChar, 13)).Value = _AssetLocationBalance_Index
                 .Add(New SqlParameter("@Order_Index", SqlDbType.VarChar, 13)).Value = _Order_Index
                 .Add(New SqlParameter("@OrderItem_Index", SqlDbType.VarChar, 13)).Value = _OrderItem_Index
                 .Add(New SqlParameter("@Status", SqlDbType.Int, 10)).Value = _Status
